@@ -1,0 +1,3 @@
+Partial Module Common
+
+End Module

@@ -1,0 +1,64 @@
+Partial Class Frm_EmployeeProfiles
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Txt_Id As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_DisplayId As System.Windows.Forms.Label
+    Friend WithEvents Tb_Navigation As System.Windows.Forms.ToolStrip
+    Friend WithEvents Txt_DisplayId As System.Windows.Forms.TextBox
+    Friend WithEvents Tab_Main As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_Entry As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_List As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_Results As System.Windows.Forms.DataGridView
+
+    Friend WithEvents Txt_StandingCount As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Txt_StandingAt As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel6 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Lbl_FormCaption As System.Windows.Forms.Label
+    Friend WithEvents Tb_Main As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_Add As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Edit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Revert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTxt_Itembarcode As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tb_Close As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_FiscalYear As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_Company As System.Windows.Forms.ComboBox
+    Friend WithEvents Move_First As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Previous As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Last As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_ShowResults As System.Windows.Forms.Button
+    Friend WithEvents Cmd_ShowMenu As System.Windows.Forms.Button
+    Friend WithEvents PBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents Tab_Setup As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Grd_Setup As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_MoveFlpMaster As System.Windows.Forms.Button
+    Friend WithEvents Tlp_DisplayId As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Flp_Master As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Cmd_ResizeFlpMaster As System.Windows.Forms.Button
+    Friend WithEvents ULabelX1 As iGreen.Controls.uControls.uLabelX.uLabelX
+    Friend WithEvents TableLayoutPanel6 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo3 As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Flp_List As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents TableLayoutPanel10 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_LocationFindFrom As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_NameFind As System.Windows.Forms.Label
+    Friend WithEvents Txt_NameFind As System.Windows.Forms.TextBox
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Dt_Main As System.Windows.Forms.DateTimePicker
+End Class

@@ -1,0 +1,51 @@
+Partial Class Frm_Items2
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Cmb_Group2Find As System.Windows.Forms.ComboBox
+    Friend WithEvents Chk_Group2Find As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_Group1Find As System.Windows.Forms.CheckBox
+    Friend WithEvents Chk_OriginFind As System.Windows.Forms.CheckBox
+    Friend WithEvents Lbl_Group2Find As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Group1Find As System.Windows.Forms.Label
+    Friend WithEvents Lbl_VoucherIdFrom As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ShowResults As System.Windows.Forms.Button
+    Friend WithEvents Cmb_BrandFind As System.Windows.Forms.ComboBox
+    Friend WithEvents Chk_BrandFind As System.Windows.Forms.CheckBox
+    Friend WithEvents Txt_VoucherIdFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_ItemsCategoryFind As System.Windows.Forms.ComboBox
+    Friend WithEvents Chk_ItemCategoryFind As System.Windows.Forms.CheckBox
+    Friend WithEvents Lbl_VoucherIdTo As System.Windows.Forms.Label
+    Friend WithEvents Txt_VoucherIdTo As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_ItemsCategoryFind As System.Windows.Forms.Label
+    Friend WithEvents Lbl_BrandFind As System.Windows.Forms.Label
+    Friend WithEvents Lbl_barcodeFind As System.Windows.Forms.Label
+    Friend WithEvents Lbl_ItemFind As System.Windows.Forms.Label
+    Friend WithEvents Txt_barcodeFind As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_ItemFind As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_OriginFind As System.Windows.Forms.Label
+    Friend WithEvents Grd_Results As System.Windows.Forms.DataGridView
+    Friend WithEvents Tab_Setup As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_Setup As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_Add As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Edit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Revert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Print As System.Windows.Forms.ToolStripButton
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Txt_ItemId As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_IsPostable As System.Windows.Forms.ComboBox
+    Friend WithEvents Tlp0 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SlcMultiCombo_HeadOfAccount As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_Name3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Name2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Name3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Name2 As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_MinSellingCarton As System.Windows.Forms.Label
+    Friend WithEvents Cmb_MinSellingCartonUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents Txt_MinSellingCarton As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_MinSellingCartonCurrency As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_IsPostableFind As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+End Class

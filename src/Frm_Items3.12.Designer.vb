@@ -1,0 +1,52 @@
+Partial Class Frm_Items3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ContraCapitalAccount As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Txt_NameUrdu As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_NameUrdu As System.Windows.Forms.Label
+    Friend WithEvents Tlp_Units As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_UoM4 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_UoM3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_UoM2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_UoM1 As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Unit1Caption As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit2Caption As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit3Caption As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit4Caption As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_MRP As System.Windows.Forms.Label
+    Friend WithEvents Lbl_DiscPrice As System.Windows.Forms.Label
+    Friend WithEvents Txt_Multiplier4 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Multiplier3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Multiplier2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Multiplier1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_RetailPrice3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_RetailPrice2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_RetailPrice1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DiscPrice1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DiscPrice2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DiscPrice3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DiscPrice4 As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_MinSelling As System.Windows.Forms.Label
+    Friend WithEvents Txt_MinPrice2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MinPrice3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MinPrice4 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice1 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice2 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice3 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice4 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_RetailPrice4 As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MinPrice1 As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CostBox As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit2 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit4 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_ScanCodes As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ScanCodesUnit1 As System.Windows.Forms.Button
+    Friend WithEvents Cmd_ScanCodesUnit2 As System.Windows.Forms.Button
+    Friend WithEvents Cmd_ScanCodesUnit3 As System.Windows.Forms.Button
+End Class

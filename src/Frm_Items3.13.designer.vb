@@ -1,0 +1,57 @@
+Partial Class Frm_Items3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Lbl_MinSellingFind As System.Windows.Forms.Label
+    Friend WithEvents Txt_MinPrice2Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MinPrice3Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MinPrice4Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice1Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice2Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice3Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CostPrice4Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_RetailPrice4Find As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_MinPrice1Find As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_CostBoxFind As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit1Find As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit2Find As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit3Find As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Unit4Find As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_CurrencyFind As System.Windows.Forms.Label
+    Friend WithEvents Txt_Curr2Find As System.Windows.Forms.Label
+    Friend WithEvents Txt_Curr3Find As System.Windows.Forms.Label
+    Friend WithEvents Txt_Curr4Find As System.Windows.Forms.Label
+    Friend WithEvents Lbl_PicFileName As System.Windows.Forms.Label
+    Friend WithEvents Panel_PicFileName As System.Windows.Forms.Panel
+    Friend WithEvents Txt_PicFileName As System.Windows.Forms.TextBox
+    Friend WithEvents Cmd_PicFileName As System.Windows.Forms.Button
+    Friend WithEvents Cmb_Touch As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_Touch As System.Windows.Forms.Label
+    Friend WithEvents Panel_Group1Change As System.Windows.Forms.Panel
+    Friend WithEvents Lbl_Group1Change As System.Windows.Forms.Label
+    Friend WithEvents Tb_Group1Change As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_Group1ChangeCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Group1ChangeOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmb_Group1Change As System.Windows.Forms.ComboBox
+    Friend WithEvents Tb_ActionUpdateGroup1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ActionDeleteSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_UnitLevel As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionChangeHead As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_HeadChange As System.Windows.Forms.Panel
+    Friend WithEvents Lbl_HeadChange As System.Windows.Forms.Label
+    Friend WithEvents Tb_HeadChange As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_HeadChangeCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_HeadChangeOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SlcMultiCombo_HeadofAccountChange As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tb_ActionChangeMultiplier As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_MultiplierChange As System.Windows.Forms.Panel
+    Friend WithEvents Cmb_MultiplierChange As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_MultiplierChange As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_MultiplierChangeCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_MultiplierChangeOk As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Txt_MultiplierChange As System.Windows.Forms.TextBox
+    Friend WithEvents Cmd_PrintResult As System.Windows.Forms.Button
+    Friend WithEvents Cmb_UnitLevel As System.Windows.Forms.ComboBox
+End Class

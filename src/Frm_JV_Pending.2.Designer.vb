@@ -1,0 +1,61 @@
+Partial Class Frm_JV_Pending
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Txt_AmountTotal As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Amount As System.Windows.Forms.Label
+    Friend WithEvents Cmb_FiscalYear As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Company As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Tab_Main As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_Entry As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_List As System.Windows.Forms.TabPage
+    Friend WithEvents SlcMultiCombo_Coa As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Dt_To As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Dt_From As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Txt_AmountTo As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Txt_VoucherIdTo As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Txt_VoucherIdFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_AmountFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Narration As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_Add As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Edit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Print As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Navigation As System.Windows.Forms.ToolStrip
+    Friend WithEvents Move_First As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Previous As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Last As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_FormCaption As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ShowMenu As System.Windows.Forms.Button
+    Friend WithEvents Tb_Main As System.Windows.Forms.ToolStrip
+    Friend WithEvents tb_Close As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_JV As System.Windows.Forms.DataGridView
+    Friend WithEvents Tb_AddDeleteEditD As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_AddJVd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_DeleteJVd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_Results As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_ShowResults As System.Windows.Forms.Button
+    Friend WithEvents Tlp_1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_DisplayId As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Description As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Txt_VoucherId As System.Windows.Forms.TextBox
+    Friend WithEvents Tab_Setup As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_Setup As System.Windows.Forms.DataGridView
+    Friend WithEvents Tb_Refresh As System.Windows.Forms.ToolStripButton
+
+End Class

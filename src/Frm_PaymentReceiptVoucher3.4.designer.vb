@@ -1,0 +1,55 @@
+Partial Class Frm_PaymentReceiptVoucher3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tab_Options As System.Windows.Forms.TabPage
+    Friend WithEvents Tlp_TaxLedgerAccount As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TaxLedgerAccount As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_TaxLedgerAccount As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tb_ActionChangeTag As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_TagFind As System.Windows.Forms.Label
+    Friend WithEvents Panel_ChangeTag As System.Windows.Forms.Panel
+    Friend WithEvents Cmb_ChangeTag As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_ChangeTag As System.Windows.Forms.Label
+    Friend WithEvents Tb_ChangeTag As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ChangeTagCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ChangeTagOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_PrintResults As System.Windows.Forms.Button
+    Friend WithEvents Tb_ActionDeleteSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_ChangeAccount As System.Windows.Forms.Panel
+    Friend WithEvents Lbl_ChangeAccount As System.Windows.Forms.Label
+    Friend WithEvents Tb_ChangeAccount As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ChangeAccountCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ChangeAccountOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SlcMultiCombo_ChangeAccount As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tb_ActionChangeAccount As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents SlcMultiCombo_TagFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents ToolStrip5 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ConvertToAnotherVoucherType As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents NewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tb_ActionPrintSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_DisplayIdFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Txt_DisplayIdTo As System.Windows.Forms.TextBox
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Lbl_TaxTotalAdded As System.Windows.Forms.Label
+    Friend WithEvents Txt_TaxTotalAdded As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_AfterTaxTotalAddition As System.Windows.Forms.Label
+    Friend WithEvents Txt_AfterTaxTotalAddition As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_TaxAddLedgerAccount As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TaxAddLedgerAccount As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_TaxAddLedgerAccount As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tb_ActionApproveSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_FindChqBank As System.Windows.Forms.Label
+    Friend WithEvents Txt_FindChqTID As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_FindChqBank As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_FindChqName As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_FindChqTID As System.Windows.Forms.Label
+    Friend WithEvents Lbl_FindChqName As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionUnApproveSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_FindApproved As System.Windows.Forms.Label
+    Friend WithEvents Cmb_FindApproved As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_CoaHead As slcMultiCombo.slcMultiCombo
+End Class

@@ -1,0 +1,66 @@
+Partial Class Frm_ProcessingRice
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tb_Main As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripTxt_Itembarcode As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents tb_Close As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_ShowMenu As System.Windows.Forms.Button
+    Friend WithEvents Lbl_FormCaption As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Company As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_FiscalYear As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_Add As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Edit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Revert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Print As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents Tab_Main As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_mainEntry As System.Windows.Forms.TabPage
+    Friend WithEvents Tlp_1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Folio As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ProcessingCont As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_DisplayId As System.Windows.Forms.Label
+    Friend WithEvents Txt_DisplayId As System.Windows.Forms.TextBox
+    Friend WithEvents Panel_Pics As System.Windows.Forms.Panel
+    Friend WithEvents Tb_Pics As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_PicsAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_PicsDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_PicsDownload As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_Pics As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_Pics As System.Windows.Forms.Label
+    Friend WithEvents Tab_mainStatus As System.Windows.Forms.TabPage
+    Friend WithEvents Lbl_PartyNameAddressStatus As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Cmd_PrintPartyLedger As System.Windows.Forms.Button
+    Friend WithEvents Lbl_PartyBalance As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ShowPartyHistory As System.Windows.Forms.Button
+    Friend WithEvents Lbl_PartyHistory As System.Windows.Forms.Label
+    Friend WithEvents Grd_PartyHistory As System.Windows.Forms.DataGridView
+    Friend WithEvents Tab_mainList As System.Windows.Forms.TabPage
+    Friend WithEvents SlcMultiCombo_FindCustomer As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Cmd_ShowResults As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Txt_IdTo As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Txt_IdFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Grd_Results As System.Windows.Forms.DataGridView
+    Friend WithEvents Tab_Setup As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_Setup As System.Windows.Forms.DataGridView
+    Friend WithEvents Txt_Id As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_Navigation As System.Windows.Forms.ToolStrip
+    Friend WithEvents Move_First As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Previous As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Last As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Dt_From As System.Windows.Forms.DateTimePicker
+
+End Class

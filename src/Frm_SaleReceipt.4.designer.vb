@@ -1,0 +1,56 @@
+Partial Class Frm_SaleReceipt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel_Find As System.Windows.Forms.Panel
+    Friend WithEvents Txt_TextToFindinGrid As System.Windows.Forms.TextBox
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_FindInColumn As System.Windows.Forms.ComboBox
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Tb_PanelFind As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_FindCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_FindOk As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionFind As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Navigation As System.Windows.Forms.ToolStrip
+    Friend WithEvents Move_First As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Previous As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Last As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Main As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_Add As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Edit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Revert As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Save As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTxt_Itembarcode As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents Tb_Print As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Copy As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Paste As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tb_close As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_FormCaption As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ShowMenu As System.Windows.Forms.Button
+    Friend WithEvents TbActionVoidCancelled As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Txt_CustId As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_CustomerDetail As System.Windows.Forms.Label
+    Friend WithEvents Lbl_CustomerCellNo As System.Windows.Forms.Label
+    Friend WithEvents Lbl_SlcMultiComboCustomer As System.Windows.Forms.Label
+    Friend WithEvents Txt_CustFindId As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_ForwardToAnotherAccountFindId As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ZoneFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Chk_ZoneFind As System.Windows.Forms.CheckBox
+    Friend WithEvents Lbl_ZoneFind As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_BuildingFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Chk_BuildingFind As System.Windows.Forms.CheckBox
+    Friend WithEvents Tb_ActionSMS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TabMain_Subscription As System.Windows.Forms.TabPage
+    Friend WithEvents Tb_Subscription As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_SubscriptionAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_SubscriptionDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_SubscriptionEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_Subscription As System.Windows.Forms.DataGridView
+End Class

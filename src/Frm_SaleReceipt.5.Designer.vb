@@ -1,0 +1,53 @@
+Partial Class Frm_SaleReceipt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Cmd_ShowSubscription As System.Windows.Forms.Button
+    Friend WithEvents Tb_ActionSelectAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ActionSelectNone As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tab_Setup As System.Windows.Forms.TabPage
+    Friend WithEvents Lbl_Currency As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Currency As System.Windows.Forms.ComboBox
+    Friend WithEvents TabMain_EntryByScan As System.Windows.Forms.TabPage
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ScanCodeEntry As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ScanCodeDisc As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ScanCodeAmount As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_ScanCodePartyId As System.Windows.Forms.TextBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ScanCodeSave As System.Windows.Forms.Button
+    Friend WithEvents Txt_ScancodeDisplayId As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Cmd_PrintPartyLedger As System.Windows.Forms.Button
+    Friend WithEvents Lbl_Schedule As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Schedule As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Panel_Schedule As System.Windows.Forms.Panel
+    Friend WithEvents Grd_Schedule As System.Windows.Forms.DataGridView
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_SubJob As slcMultiCombo.slcMultiCombo
+    Friend WithEvents SlcMultiCombo_Job As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Txt_JobDetails As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents ULabelX1 As iGreen.Controls.uControls.uLabelX.uLabelX
+    Friend WithEvents SlcMultiCombo_Candidates As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_Candidates As System.Windows.Forms.Label
+    Friend WithEvents Txt_CandidateDetails As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ChequeAmountFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ChequeAmountTo As System.Windows.Forms.TextBox
+    Friend WithEvents SlcMultiCombo_Tag As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_Tag As System.Windows.Forms.Label
+    Friend WithEvents Panel_ChangeTag As System.Windows.Forms.Panel
+    Friend WithEvents Cmb_ChangeTag As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_ChangeTag As System.Windows.Forms.Label
+    Friend WithEvents Tb_ChangeTag As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ChangeTagCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ChangeTagOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ActionChangeTag As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SlcMultiCombo_TagFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_TagFind As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,56 @@
+Partial Class Frm_SaleTaxInvoice3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Move_Next As ToolStripButton
+    Friend WithEvents Move_Last As ToolStripButton
+    Friend WithEvents Cmd_ShowResults As Button
+    Friend WithEvents Cmd_ShowPartyLedger As Button
+    Friend WithEvents Lbl_Currency As Label
+    Friend WithEvents Cmb_Currency As ComboBox
+    Friend WithEvents Txt_TotalAfterSpecialDiscount As Label
+    Friend WithEvents Lbl_SpecialDiscount As Label
+    Friend WithEvents Lbl_TotalAfterSpecialDiscount As Label
+    Friend WithEvents Txt_TotalAfterPaid As Label
+    Friend WithEvents Lbl_PaidByCash As Label
+    Friend WithEvents Lbl_TotalAfterPaid As Label
+    Friend WithEvents Txt_AmountTendered As TextBox
+    Friend WithEvents Txt_SpecialDiscount As TextBox
+    Friend WithEvents Txt_CellNumber As TextBox
+    Friend WithEvents Lbl_Name As Label
+    Friend WithEvents Lbl_CellNumber As Label
+    Friend WithEvents Txt_Name As TextBox
+    Friend WithEvents Cmd_ShowMenu As Button
+    Friend WithEvents Chk_CompactSearch As CheckBox
+    Friend WithEvents Lbl_PreviousBal As Label
+    Friend WithEvents Txt_TotalAfterPreviousBal As Label
+    Friend WithEvents Lbl_TotalAfterPreviousBal As Label
+    Friend WithEvents Txt_PreviousBal As Label
+    Friend WithEvents Cmb_BooksCash As ComboBox
+    Friend WithEvents Txt_FreightRebate As TextBox
+    Friend WithEvents Lbl_FreightRebate As Label
+    Friend WithEvents Lbl_PartyCode As Label
+    Friend WithEvents Txt_CustId As TextBox
+    Friend WithEvents Dt_RefDate As DateTimePicker
+    Friend WithEvents Lbl_RefDate As Label
+    Friend WithEvents Lbl_AmountTendered As Label
+    Friend WithEvents Txt_AmountAdjustedCash As TextBox
+    Friend WithEvents Lbl_ChangeReturn As Label
+    Friend WithEvents Txt_ChangeReturn As Label
+    Friend WithEvents tb_ResultActions As ToolStrip
+    Friend WithEvents Tb_ActionDeleteSelected As ToolStripButton
+    Friend WithEvents Tb_ActionSMS As ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As ToolStripSeparator
+    Friend WithEvents Tb_StatusTotalCount As ToolStripLabel
+    Friend WithEvents ToolStripLabel1 As ToolStripLabel
+    Friend WithEvents Tb_StatusSelectedCount As ToolStripLabel
+    Friend WithEvents ToolStripLabel3 As ToolStripLabel
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As ToolStripSeparator
+    Friend WithEvents ToolStripLabel5 As ToolStripLabel
+    Friend WithEvents ToolStripLabel7 As ToolStripLabel
+    Friend WithEvents ToolStripLabel8 As ToolStripLabel
+    Friend WithEvents ToolStripLabel9 As ToolStripLabel
+    Friend WithEvents Tb_ActionSelectAll As ToolStripButton
+    Friend WithEvents Tb_ActionSelectNone As ToolStripButton
+    Friend WithEvents PBar As ProgressBar
+End Class

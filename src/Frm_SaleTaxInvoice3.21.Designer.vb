@@ -1,0 +1,49 @@
+Partial Class Frm_SaleTaxInvoice3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tb_Touch_Cmb_QtyUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Tb_Touch_Txt_Qty As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_Touch_Txt_Rate As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionChangeRep As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_ChangeRep As System.Windows.Forms.Panel
+    Friend WithEvents Lbl_ChangeRep As System.Windows.Forms.Label
+    Friend WithEvents Tb_ChangeRep As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ChangeRepCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ChangeRepOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SlcMultiCombo_ChangeRep As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tlp_RepFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SlcMultiCombo_RepFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_RepFind As System.Windows.Forms.Label
+    Friend WithEvents Tb_StatusUnSelected As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel12 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Tb_StatusSelected As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel11 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Tmr_GridCellEnter As System.Windows.Forms.Timer
+    Friend WithEvents Panel_Settlement As System.Windows.Forms.Panel
+    Friend WithEvents Txt_SettlementTotal As System.Windows.Forms.Label
+    Friend WithEvents Lbl_SettlementTotal As System.Windows.Forms.Label
+    Friend WithEvents Grd_Settlement As System.Windows.Forms.DataGridView
+    Friend WithEvents Tb_Settlement As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_AddSettlement As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_DeleteSettlement As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_EditSettlement As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_ResizeSettlement As System.Windows.Forms.Button
+    Friend WithEvents Cmd_MoveSettlement As System.Windows.Forms.Button
+    Friend WithEvents Pic_TouchLeft As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_TouchItems As System.Windows.Forms.PictureBox
+    Friend WithEvents Tb_AutoAddSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_AddMultipleD As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_ResizeTotals As System.Windows.Forms.Button
+    Friend WithEvents Cmd_MoveTotals As System.Windows.Forms.Button
+    Friend WithEvents Tlp_Zone As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Zone As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Zone As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tlp_PercentToAdd As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Opt_PercentToAdd5 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd4 As System.Windows.Forms.RadioButton
+End Class

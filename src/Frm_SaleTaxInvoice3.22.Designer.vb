@@ -1,0 +1,52 @@
+Partial Class Frm_SaleTaxInvoice3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Opt_PercentToAdd3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd0 As System.Windows.Forms.RadioButton
+    Friend WithEvents Lbl_PercentToAdd As System.Windows.Forms.Label
+    Friend WithEvents Tlp_CashCarryDiscount As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_CashCarryDiscount As System.Windows.Forms.Label
+    Friend WithEvents Cmb_CashCarryDiscount As System.Windows.Forms.ComboBox
+    Friend WithEvents Tb_ItemHistory As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents Tb_ItemHistory1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tb_ItemAndThisVTypeHistory1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tb_ItemAndThisVTypeThisCustHistory1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tb_ItemAndOtherVTypeThisCustHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Opt_PercentToAdd6 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd7 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel_ItemComparison As System.Windows.Forms.Panel
+    Friend WithEvents Cmd_ItemComparisonShowHide As System.Windows.Forms.Button
+    Friend WithEvents Lbl_ItemComparison As System.Windows.Forms.Label
+    Friend WithEvents Grd_ItemComparison As System.Windows.Forms.DataGridView
+    Friend WithEvents Tlp_MmFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SlcMultiCombo_MmFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_MmFind As System.Windows.Forms.Label
+    Friend WithEvents Tlp_VehicleFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_VehicleFind As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_VehicleFind As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionPrintManifest As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tlp_Driver As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Driver As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Driver As System.Windows.Forms.ComboBox
+    Friend WithEvents Tlp_TotalTax2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalTax2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalTax2 As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalWht As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lbl_TotalWht As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalWht As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalDistDisc As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalDistDisc As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalDistDisc As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalSoleDisc As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalSoleDisc As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalSoleDisc As System.Windows.Forms.Label
+    Friend WithEvents Tlp_Transporter As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_TransportCharges As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_TransportationCharges As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TransportationAccount As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Transporter As slcMultiCombo.slcMultiCombo
+    Friend WithEvents TableLayoutPanel11 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class Frm_SaleTaxInvoice3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SlcMultiCombo_ContraTransportLedger As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tb_AddD_SizeColor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_DeleteD_SizeColor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_EditD_SizeColor As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tlp_CashCarryDiscount2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Cmb_CashCarryDiscount2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_CashCarryDiscount2 As System.Windows.Forms.Label
+    Friend WithEvents Tlp_SpecialDiscount2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_SpecialDiscount2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_SpecialDiscount2 As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_DeliveryDetail As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_Table As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Table As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Table As System.Windows.Forms.ComboBox
+    Friend WithEvents Grd_TableStatus As System.Windows.Forms.DataGridView
+    Friend WithEvents SplitContainer_Ledger As System.Windows.Forms.SplitContainer
+    Friend WithEvents Tlp_GrandTotalForex As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_GrandTotalForex As System.Windows.Forms.Label
+    Friend WithEvents Txt_GrandTotalForex As System.Windows.Forms.Label
+    Friend WithEvents Tb_InsertFrom As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tlp_CustJob As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_CustJobDetails As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_CustJob As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Panel_Pics As System.Windows.Forms.Panel
+    Friend WithEvents Tb_Pics As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_PicsAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_PicsDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_PicsDownload As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_Pics As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_Pics As System.Windows.Forms.Label
+    Friend WithEvents Panel_AssetTags As System.Windows.Forms.Panel
+    Friend WithEvents Tb_AssetTags As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_AssetTagAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_AssetTagDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_AssetTags As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_AssetTag As System.Windows.Forms.Label
+    Friend WithEvents Tb_AssetTagEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ExchangeRate As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_CurrExchangeRate As System.Windows.Forms.ComboBox
+    Friend WithEvents Tlp_RateFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Txt_FindRateFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_FindRateTo As System.Windows.Forms.TextBox
+    Friend WithEvents Grd_Results As System.Windows.Forms.DataGridView
+    Friend WithEvents Tlp_PONoDate As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Dt_PO As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Tlp_DeliveryDateValidity As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Dt_Delivery As System.Windows.Forms.DateTimePicker
+End Class

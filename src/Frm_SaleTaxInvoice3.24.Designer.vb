@@ -1,0 +1,51 @@
+Partial Class Frm_SaleTaxInvoice3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Txt_DeliveryValidity As System.Windows.Forms.TextBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Txt_PO As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_LineRemarksFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_LineRemarksFind As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_LineRemarksFind As System.Windows.Forms.Label
+    Friend WithEvents Panel_LinkedTrans As System.Windows.Forms.Panel
+    Friend WithEvents Grd_LinkedTransM As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_LinkedTransShowHide As System.Windows.Forms.Button
+    Friend WithEvents Lbl_LinkedTrans As System.Windows.Forms.Label
+    Friend WithEvents Grd_LinkedTransD As System.Windows.Forms.DataGridView
+    Friend WithEvents Tab_LinkedTrans As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_LinkedTransGen As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_LinkedTransItem As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_LinkedTransItemM As System.Windows.Forms.DataGridView
+    Friend WithEvents Grd_LinkedTransItemD As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel_PartyAging As System.Windows.Forms.Panel
+    Friend WithEvents Tab_PartyAging As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_PartyAgingSummary As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_PartyAgingSummary As System.Windows.Forms.DataGridView
+    Friend WithEvents Tab_PartyAgingDetail As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_PartyAgingDetail As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_PartyAgingShowHide As System.Windows.Forms.Button
+    Friend WithEvents Lbl_PartyAging As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ConvertRefToDocNo As System.Windows.Forms.Button
+    Friend WithEvents Tlp_TotalDisc2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalDisc2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalDisc2 As System.Windows.Forms.Label
+    Friend WithEvents Grd_Serial As System.Windows.Forms.DataGridView
+    Friend WithEvents Tlp_Rtf1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Rtf1 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Rtf1 As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_Rtf2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Rtf2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Rtf2 As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_Commission As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Commission As System.Windows.Forms.Label
+    Friend WithEvents Txt_Commission As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalAfterCommission As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalAfterCommission As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAfterCommission As System.Windows.Forms.Label
+    Friend WithEvents Tlp_Shipment As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Shipment As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,65 @@
+Partial Class Frm_SaleTaxInvoice3
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tlp_GSTonShipment As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_GSTonShipment As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalAfterGstOnShipment As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalAfterGstOnShipment As System.Windows.Forms.Label
+    Friend WithEvents Tlp_IbftCharges As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_IbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Txt_IbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalAfterIbftCharges As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalAfterIbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAfterIbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Txt_Shipment As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_GSTonShipment As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_TotalAfterGstOnShipment As System.Windows.Forms.TextBox
+
+    Friend WithEvents Tlp_TouchTransType As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Txt_TouchDeliveryName As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_TouchDeliveryAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_TouchDeliveryContNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Flp_Touch_M As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Rb_DineIn As System.Windows.Forms.RadioButton
+    Friend WithEvents Rb_Delivery As System.Windows.Forms.RadioButton
+    Friend WithEvents Rb_TakeAway As System.Windows.Forms.RadioButton
+    Friend WithEvents Cmb_Customer_Touch As System.Windows.Forms.ComboBox
+    Friend WithEvents SplitContainer_Balances As System.Windows.Forms.SplitContainer
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ShowCoaBalances As System.Windows.Forms.Button
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Button4 As System.Windows.Forms.Button
+    Friend WithEvents Tlp_TotalCarry As TableLayoutPanel
+    Friend WithEvents Lbl_TotalCarry As Label
+    Friend WithEvents Txt_TotalCarry As Label
+    Friend WithEvents Tlp_TotalZakat As TableLayoutPanel
+    Friend WithEvents Lbl_TotalZakat As Label
+    Friend WithEvents Txt_TotalZakat As Label
+    Friend WithEvents Tlp_FindCustName As TableLayoutPanel
+    Friend WithEvents Txt_FindCustName As TextBox
+    Friend WithEvents Lbl_FindCustName As Label
+    Friend WithEvents Tlp_FindCustAddress As TableLayoutPanel
+    Friend WithEvents Txt_FindCustAddress As TextBox
+    Friend WithEvents lbl_FindCustAddress As Label
+    Friend WithEvents TableLayoutPanel10 As TableLayoutPanel
+    Friend WithEvents Button1 As Button
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents TableLayoutPanel12 As TableLayoutPanel
+    Friend WithEvents Label64 As Label
+    Friend WithEvents Label65 As Label
+    Friend WithEvents TextBox3 As TextBox
+    Friend WithEvents DateTimePicker2 As DateTimePicker
+    Friend WithEvents DateTimePicker3 As DateTimePicker
+    Friend WithEvents Label66 As Label
+    Friend WithEvents ComboBox2 As ComboBox
+    Friend WithEvents Label67 As Label
+    Friend WithEvents ComboBox3 As ComboBox
+    Friend WithEvents Label68 As Label
+End Class

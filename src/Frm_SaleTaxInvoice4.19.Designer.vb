@@ -1,0 +1,54 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tb_Refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Last As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_ShowResults As System.Windows.Forms.Button
+    Friend WithEvents Cmd_ShowPartyLedger As System.Windows.Forms.Button
+    Friend WithEvents Lbl_Currency As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Currency As System.Windows.Forms.ComboBox
+    Friend WithEvents Txt_TotalAfterSpecialDiscount As System.Windows.Forms.Label
+    Friend WithEvents Lbl_SpecialDiscount As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TotalAfterSpecialDiscount As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAfterPaid As System.Windows.Forms.Label
+    Friend WithEvents Lbl_PaidByCash As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TotalAfterPaid As System.Windows.Forms.Label
+    Friend WithEvents Txt_AmountTendered As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_SpecialDiscount As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CellNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Name As System.Windows.Forms.Label
+    Friend WithEvents Lbl_CellNumber As System.Windows.Forms.Label
+    Friend WithEvents Txt_Name As System.Windows.Forms.TextBox
+    Friend WithEvents Cmd_ShowMenu As System.Windows.Forms.Button
+    Friend WithEvents Chk_CompactSearch As System.Windows.Forms.CheckBox
+    Friend WithEvents Lbl_PreviousBal As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAfterPreviousBal As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TotalAfterPreviousBal As System.Windows.Forms.Label
+    Friend WithEvents Txt_PreviousBal As System.Windows.Forms.Label
+    Friend WithEvents Cmb_BooksCash As System.Windows.Forms.ComboBox
+    Friend WithEvents Txt_FreightRebate As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_FreightRebate As System.Windows.Forms.Label
+    Friend WithEvents Lbl_PartyCode As System.Windows.Forms.Label
+    Friend WithEvents Txt_CustId As System.Windows.Forms.TextBox
+    Friend WithEvents Dt_RefDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Lbl_RefDate As System.Windows.Forms.Label
+    Friend WithEvents Lbl_AmountTendered As System.Windows.Forms.Label
+    Friend WithEvents Txt_AmountAdjustedCash As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_ChangeReturn As System.Windows.Forms.Label
+    Friend WithEvents Txt_ChangeReturn As System.Windows.Forms.Label
+    Friend WithEvents tb_ResultActions As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ActionDeleteSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ActionSMS As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Tb_StatusTotalCount As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Tb_StatusSelectedCount As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel7 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel8 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel9 As System.Windows.Forms.ToolStripLabel
+End Class

@@ -1,0 +1,55 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tb_ActionSelectAll As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ActionSelectNone As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents Txt_Folio As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Folio As System.Windows.Forms.Label
+    Friend WithEvents Lbl_AgainstVoucher0 As System.Windows.Forms.Label
+    Friend WithEvents cmb_AgainstVoucher As System.Windows.Forms.ComboBox
+    Friend WithEvents SlcMultiCombo_AgainstVoucher As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_AgainstVoucher1 As System.Windows.Forms.Label
+    Friend WithEvents Cmd_PrintPartyLedger As System.Windows.Forms.Button
+    Friend WithEvents Lbl_AmountAfterValueAddion As System.Windows.Forms.Label
+    Friend WithEvents Lbl_ValueAddition As System.Windows.Forms.Label
+    Friend WithEvents Txt_AmountAfterValueAddion As System.Windows.Forms.Label
+    Friend WithEvents Txt_ValueAddition As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TotalAsPerMRP As System.Windows.Forms.Label
+    Friend WithEvents Txt_Saving As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Saving As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAsPerMRP As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tab_Setup As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Grd_Setup As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_ItemBarcode As System.Windows.Forms.Label
+    Friend WithEvents Txt_Barcode As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_CreditLimit As System.Windows.Forms.Label
+    Friend WithEvents Lbl_CreditLimit As System.Windows.Forms.Label
+    Friend WithEvents Tb_AddDeleteEditD As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_AddD As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_DeleteD As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_EditD As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_LBLItemName As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsBarcode As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_LblItemsRateC As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsQtyC As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_TxtItemsRateC As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_LBLItemsBalQtyC As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsBalQtyC As System.Windows.Forms.Label
+    Friend WithEvents Tb_LBLItemsCostRate As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsCostRate As System.Windows.Forms.Label
+    Friend WithEvents tb_LblItemLocalId As System.Windows.Forms.Label
+    Friend WithEvents Txt_Delivery As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Validity As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Delivery As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Validity As System.Windows.Forms.Label
+    Friend WithEvents Tlp_ItemEntry As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_MinRate As System.Windows.Forms.Label
+    Friend WithEvents Tb_LblItemsDiscValue As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsMinRate As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsDiscValue As System.Windows.Forms.TextBox
+End Class

@@ -1,0 +1,51 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Tlp_GainLedgerAccount As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_FixedLedgerAccount As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ContraFixedLedgerAccount As slcMultiCombo.slcMultiCombo
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo3 As slcMultiCombo.slcMultiCombo
+    Friend WithEvents FlowLayoutPanel2 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ContraDiscountLedger As slcMultiCombo.slcMultiCombo
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ContraFreightLedger As slcMultiCombo.slcMultiCombo
+    Friend WithEvents TableLayoutPanel7 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ContraGst01Ledger As slcMultiCombo.slcMultiCombo
+    Friend WithEvents TableLayoutPanel8 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ContraGst02Ledger As slcMultiCombo.slcMultiCombo
+    Friend WithEvents TableLayoutPanel9 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_ContraWht01Ledger As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tlp_Filter As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SlcMultiCombo_ItemFilterbyBarcode As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsBarcodeFilter As System.Windows.Forms.TextBox
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ClearFilter As System.Windows.Forms.Button
+    Friend WithEvents Flp_List As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Tlp_LetterHeadFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_RefFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_CustomerFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_Barcode As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_ItemFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_RemarksFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_VoucherIdFromTo As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_DateFindFromTo As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_LocationFindTo As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_LocationFindTo As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_LocationFindTo As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tlp_ShowResult As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_LocationFindFrom As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_LocationFindFrom As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_LocationFindFrom As slcMultiCombo.slcMultiCombo
+End Class

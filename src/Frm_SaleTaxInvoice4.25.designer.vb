@@ -1,0 +1,54 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Txt_TouchTotalAfterDisc As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel18 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TouchAmountTendered As System.Windows.Forms.Label
+    Friend WithEvents Txt_TouchAmountTendered As System.Windows.Forms.TextBox
+    Friend WithEvents TableLayoutPanel19 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TouchChangeReturn As System.Windows.Forms.Label
+    Friend WithEvents Txt_TouchChangeReturn As System.Windows.Forms.Label
+    Friend WithEvents Pic_TouchTop As System.Windows.Forms.PictureBox
+    Friend WithEvents Tab_TouchItems As System.Windows.Forms.TabControl
+    Friend WithEvents ULabelX1_Touch As iGreen.Controls.uControls.uLabelX.uLabelX
+    Friend WithEvents Tb_AddDeleteEditD_Touch As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_DeleteD_Touch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tlp_ItemEntry_Touch As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tb_Touch_Txt_Item As System.Windows.Forms.Label
+    Friend WithEvents Tb_Touch_Cmb_RateUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents Tb_Touch_Cmb_QtyUnit As System.Windows.Forms.ComboBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Tb_Touch_Txt_Qty As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_Touch_Txt_Rate As System.Windows.Forms.TextBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionChangeRep As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_ChangeRep As System.Windows.Forms.Panel
+    Friend WithEvents Lbl_ChangeRep As System.Windows.Forms.Label
+    Friend WithEvents Tb_ChangeRep As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ChangeRepCancel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ChangeRepOK As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SlcMultiCombo_ChangeRep As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tlp_RepFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SlcMultiCombo_RepFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_RepFind As System.Windows.Forms.Label
+    Friend WithEvents Tb_StatusUnSelected As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel12 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Tb_StatusSelected As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel11 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Tmr_GridCellEnter As System.Windows.Forms.Timer
+    Friend WithEvents Tb_TxtItemsBalQtyCPL As System.Windows.Forms.Label
+    Friend WithEvents Tb_LBLItemsBalQtyCPL As System.Windows.Forms.Label
+    Friend WithEvents Panel_Settlement As System.Windows.Forms.Panel
+    Friend WithEvents Txt_SettlementTotal As System.Windows.Forms.Label
+    Friend WithEvents Lbl_SettlementTotal As System.Windows.Forms.Label
+    Friend WithEvents Grd_Settlement As System.Windows.Forms.DataGridView
+    Friend WithEvents Tb_Settlement As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_AddSettlement As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_DeleteSettlement As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_EditSettlement As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_ResizeSettlement As System.Windows.Forms.Button
+    Friend WithEvents Cmd_MoveSettlement As System.Windows.Forms.Button
+End Class

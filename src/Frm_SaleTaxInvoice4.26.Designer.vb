@@ -1,0 +1,50 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Pic_TouchLeft As System.Windows.Forms.PictureBox
+    Friend WithEvents Pic_TouchItems As System.Windows.Forms.PictureBox
+    Friend WithEvents Tb_AutoAddSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_AddMultipleD As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Cmd_ResizeTotals As System.Windows.Forms.Button
+    Friend WithEvents Cmd_MoveTotals As System.Windows.Forms.Button
+    Friend WithEvents Tlp_Zone As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Zone As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Zone As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tlp_PercentToAdd As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Opt_PercentToAdd5 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd4 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd2 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd1 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd0 As System.Windows.Forms.RadioButton
+    Friend WithEvents Lbl_PercentToAdd As System.Windows.Forms.Label
+    Friend WithEvents Tlp_CashCarryDiscount As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_CashCarryDiscount As System.Windows.Forms.Label
+    Friend WithEvents Cmb_CashCarryDiscount As System.Windows.Forms.ComboBox
+    Friend WithEvents Tb_ItemHistory As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents Tb_ItemHistory1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tb_ItemAndThisVTypeHistory1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tb_ItemAndThisVTypeThisCustHistory1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Tb_ItemAndOtherVTypeThisCustHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Opt_PercentToAdd6 As System.Windows.Forms.RadioButton
+    Friend WithEvents Opt_PercentToAdd7 As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel_ItemComparison As System.Windows.Forms.Panel
+    Friend WithEvents Cmd_ItemComparisonShowHide As System.Windows.Forms.Button
+    Friend WithEvents Lbl_ItemComparison As System.Windows.Forms.Label
+    Friend WithEvents Grd_ItemComparison As System.Windows.Forms.DataGridView
+    Friend WithEvents Tlp_MmFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SlcMultiCombo_MmFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_MmFind As System.Windows.Forms.Label
+    Friend WithEvents Tlp_VehicleFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_VehicleFind As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_VehicleFind As System.Windows.Forms.Label
+    Friend WithEvents Tb_ActionPrintManifest As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tlp_Driver As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Driver As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Driver As System.Windows.Forms.ComboBox
+    Friend WithEvents Tlp_TotalTax2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalTax2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalTax2 As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalWht As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lbl_TotalWht As System.Windows.Forms.Label
+End Class

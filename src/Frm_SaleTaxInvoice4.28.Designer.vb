@@ -1,0 +1,54 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tb_AssetTagAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_AssetTagDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_AssetTags As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_AssetTag As System.Windows.Forms.Label
+    Friend WithEvents Tb_AssetTagEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Txt_ExchangeRate As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_CurrExchangeRate As System.Windows.Forms.ComboBox
+    Friend WithEvents Tlp_RateFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Txt_FindRateFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_FindRateTo As System.Windows.Forms.TextBox
+    Friend WithEvents Grd_Results As System.Windows.Forms.DataGridView
+    Friend WithEvents Tlp_PONoDate As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Dt_PO As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Lbl_PONo As System.Windows.Forms.Label
+    Friend WithEvents Tlp_DeliveryDateValidity As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Dt_Delivery As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents DateTimePicker1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Txt_DeliveryValidity As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_PODt As System.Windows.Forms.Label
+    Friend WithEvents Txt_PO As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_LineRemarksFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_LineRemarksFind As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_LineRemarksFind As System.Windows.Forms.Label
+    Friend WithEvents Panel_LinkedTrans As System.Windows.Forms.Panel
+    Friend WithEvents Grd_LinkedTransM As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_LinkedTransShowHide As System.Windows.Forms.Button
+    Friend WithEvents Lbl_LinkedTrans As System.Windows.Forms.Label
+    Friend WithEvents Grd_LinkedTransD As System.Windows.Forms.DataGridView
+    Friend WithEvents Tab_LinkedTrans As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_LinkedTransGen As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_LinkedTransItem As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_LinkedTransItemM As System.Windows.Forms.DataGridView
+    Friend WithEvents Grd_LinkedTransItemD As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_GroupTag As System.Windows.Forms.Label
+    Friend WithEvents Txt_GroupTag As System.Windows.Forms.TextBox
+    Friend WithEvents Panel_PartyAging As System.Windows.Forms.Panel
+    Friend WithEvents Tab_PartyAging As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_PartyAgingSummary As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_PartyAgingSummary As System.Windows.Forms.DataGridView
+    Friend WithEvents Tab_PartyAgingDetail As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_PartyAgingDetail As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_PartyAgingShowHide As System.Windows.Forms.Button
+    Friend WithEvents Lbl_PartyAging As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ConvertRefToDocNo As System.Windows.Forms.Button
+    Friend WithEvents Tb_LblItemsDisc2Percent As System.Windows.Forms.Label
+End Class

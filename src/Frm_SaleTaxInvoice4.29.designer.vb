@@ -1,0 +1,60 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Tb_LblItemsDisc2Value As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsDisc2Value As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_TxtItemsDisc2Percent As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_TotalDisc2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalDisc2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalDisc2 As System.Windows.Forms.Label
+    Friend WithEvents Grd_Serial As System.Windows.Forms.DataGridView
+    Friend WithEvents Tlp_Rtf1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Rtf1 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Rtf1 As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_Rtf2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Rtf2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Rtf2 As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_Commission As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Commission As System.Windows.Forms.Label
+    Friend WithEvents Txt_Commission As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalAfterCommission As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalAfterCommission As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAfterCommission As System.Windows.Forms.Label
+    Friend WithEvents Tlp_Shipment As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_Shipment As System.Windows.Forms.Label
+    Friend WithEvents Tlp_GSTonShipment As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_GSTonShipment As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalAfterGstOnShipment As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalAfterGstOnShipment As System.Windows.Forms.Label
+    Friend WithEvents Tlp_IbftCharges As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_IbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Txt_IbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalAfterIbftCharges As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalAfterIbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAfterIbftCharges As System.Windows.Forms.Label
+    Friend WithEvents Txt_Shipment As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_GSTonShipment As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_TotalAfterGstOnShipment As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_TouchTransType As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Txt_TouchDeliveryName As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_TouchDeliveryAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_TouchDeliveryContNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents Flp_Touch_M As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Rb_DineIn As System.Windows.Forms.RadioButton
+    Friend WithEvents Rb_Delivery As System.Windows.Forms.RadioButton
+    Friend WithEvents Rb_TakeAway As System.Windows.Forms.RadioButton
+    Friend WithEvents Cmb_Customer_Touch As System.Windows.Forms.ComboBox
+    Friend WithEvents SplitContainer_Balances As System.Windows.Forms.SplitContainer
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ShowCoaBalances As System.Windows.Forms.Button
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SlcMultiCombo_ZakatPayableLedger As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ScanCodesAdd As System.Windows.Forms.Button
+    Friend WithEvents Tlp_SubListEmp As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_SubListEmpName As System.Windows.Forms.TextBox
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Txt_SubListEmpDetail As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_SubListEmpId As System.Windows.Forms.TextBox
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Tlp_PartyFolio As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_PartyFolio As System.Windows.Forms.Label
+    Friend WithEvents Txt_PartyFolio As System.Windows.Forms.TextBox
+    Friend WithEvents Tlp_ParentSaletaxM_Id As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_ParentSaletaxM_Id As System.Windows.Forms.Label
+    Friend WithEvents Txt_ParentSaletaxM_Id As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_IgpId As System.Windows.Forms.Label
+    Friend WithEvents Txt_IgpId As System.Windows.Forms.TextBox
+    Private WithEvents barcode As System.Windows.Forms.GroupBox
+    Friend WithEvents Tb_PrintTag As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Pic_PasteCust As System.Windows.Forms.PictureBox
+    Friend WithEvents Tlp_PartyName2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_PartyName2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_CustomerCellNo2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_CustomerDetail2 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Customer2 As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tb_TxtItemsSaleRate As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_LblItemsSaleRate As System.Windows.Forms.Label
+    Friend WithEvents Tlp_PartyFolioFind As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Txt_PartyFolioFind As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_PartyFolioFind As System.Windows.Forms.Label
+    Friend WithEvents Lbl_OwnerName As System.Windows.Forms.Label
+    Friend WithEvents Tab_JournalEntry As System.Windows.Forms.TabPage
+    Friend WithEvents Cmd_PrintJournalEntry As System.Windows.Forms.Button
+    Friend WithEvents Cmd_ShowJournalEntry As System.Windows.Forms.Button
+    Friend WithEvents Grd_JournalEntry As System.Windows.Forms.DataGridView
+    Friend WithEvents Tlp_VehicleAccount As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_VehicleAccount As System.Windows.Forms.Label
+    Friend WithEvents Txt_VehicleMake As System.Windows.Forms.Label
+    Friend WithEvents Txt_VehicleModel As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Vehicle As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Tb_LblItemsMRP As System.Windows.Forms.Label
+    Friend WithEvents Tb_LblItemsSaving As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsSaving As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_TxtItemsMRP As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_TxtItemsTax2Value As System.Windows.Forms.TextBox
+    Friend WithEvents Tb_TxtItemsTax2Percent As System.Windows.Forms.TextBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+End Class

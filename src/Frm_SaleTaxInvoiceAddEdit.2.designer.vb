@@ -1,0 +1,56 @@
+Partial Class Frm_SaleTaxInvoiceAddEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Txt_Barcode As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Barcode As System.Windows.Forms.Label
+    Friend WithEvents Txt_Qty As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Qty As System.Windows.Forms.Label
+    Friend WithEvents Lbl_item As System.Windows.Forms.Label
+    Friend WithEvents Txt_Seq As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_SaleTaxdId As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Rate As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Rate As System.Windows.Forms.Label
+    Friend WithEvents Txt_LineTotal As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_LineTotal As System.Windows.Forms.Label
+    Friend WithEvents Txt_TaxValue As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_TaxPercent As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DiscValue As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DiscPercent As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_LineTotalBeforeTax As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_LineTotalBeforeTax As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Item As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_TradeOffer As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Units As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_UnitRate As System.Windows.Forms.ComboBox
+    Friend WithEvents Txt_LineTotalBeforeDiscount As System.Windows.Forms.TextBox
+    Friend WithEvents lbl_LineTotalBeforeDiscount As System.Windows.Forms.Label
+    Friend WithEvents Lbl_DiscPercent As System.Windows.Forms.Label
+    Friend WithEvents Lbl_DiscValue As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TaxValue As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TaxPercent As System.Windows.Forms.Label
+    Friend WithEvents Txt_TradeOffer As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_DcdId As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Weight As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Weight As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Attrib1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Serial As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Attrib5 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Attrib4 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Attrib3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_Attrib2 As System.Windows.Forms.Label
+    Friend WithEvents Dt_Expiry As System.Windows.Forms.DateTimePicker
+    Friend WithEvents SlcMultiCombo_Serial As slcMultiCombo.slcMultiCombo
+    Friend WithEvents TLP_QtyRate As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TLP_Item As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Cancel As System.Windows.Forms.Button
+    Friend WithEvents Cmd_Save As System.Windows.Forms.Button
+    Friend WithEvents Cmd_SaveNew As System.Windows.Forms.Button
+    Friend WithEvents Lbl_Id As System.Windows.Forms.Label
+    Friend WithEvents Panel_SaveCancel As System.Windows.Forms.Panel
+    Friend WithEvents Cmb_UnitSaving As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_UnitRateMax As System.Windows.Forms.ComboBox
+    Friend WithEvents Txt_Saving As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_RateMax As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Saving As System.Windows.Forms.Label
+    Friend WithEvents Lbl_RateMax As System.Windows.Forms.Label
+End Class

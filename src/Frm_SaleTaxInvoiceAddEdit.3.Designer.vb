@@ -1,0 +1,56 @@
+Partial Class Frm_SaleTaxInvoiceAddEdit
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SlcMultiCombo_Job As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_Job As System.Windows.Forms.Label
+    Friend WithEvents Txt_LineRemarks As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_LineRemarks As System.Windows.Forms.Label
+    Friend WithEvents Lbl_qty2 As System.Windows.Forms.Label
+    Friend WithEvents Txt_Qty2 As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_Attrib2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_Attrib5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_Attrib4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Cmb_Attrib3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Grd_RecentTransactions As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_Tax2Percent As System.Windows.Forms.Label
+    Friend WithEvents Txt_Tax2Percent As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Tax2Value As System.Windows.Forms.Label
+    Friend WithEvents Txt_Tax2Value As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_FromLocation As System.Windows.Forms.Label
+    Friend WithEvents Tlp_Totals As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Tlp_PackingWeight As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_Wht1Value As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Wht1Value As System.Windows.Forms.Label
+    Friend WithEvents Txt_Wht1Percent As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_Wht1Percent As System.Windows.Forms.Label
+    Friend WithEvents Txt_LineTotalBeforeWht As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_LineTotalBeforeWht As System.Windows.Forms.Label
+    Friend WithEvents Lbl_ToLocation As System.Windows.Forms.Label
+    Friend WithEvents Txt_DiscOnRate As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Order As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_Order As System.Windows.Forms.Label
+    Friend WithEvents Lbl_ItemLocalId As System.Windows.Forms.Label
+    Friend WithEvents Txt_ItemLocalId As System.Windows.Forms.Label
+    Friend WithEvents Cmb_TransType As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_TransType As System.Windows.Forms.Label
+    Friend WithEvents Lbl_MinRate As System.Windows.Forms.Label
+    Friend WithEvents Lbl_BalQty As System.Windows.Forms.Label
+    Friend WithEvents Lbl_CostRate As System.Windows.Forms.Label
+    Friend WithEvents Cmb_UnitMinRateC As System.Windows.Forms.Label
+    Friend WithEvents Txt_BalQtyC As System.Windows.Forms.Label
+    Friend WithEvents Cmb_UnitBalQtyC As System.Windows.Forms.Label
+    Friend WithEvents Txt_MinRateC As System.Windows.Forms.Label
+    Friend WithEvents Cmb_UnitCostRateC As System.Windows.Forms.Label
+    Friend WithEvents Txt_CostRateC As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ResizePanelPicsD As System.Windows.Forms.Button
+    Friend WithEvents Cmd_MovePanelPicsD As System.Windows.Forms.Button
+    Friend WithEvents Panel_PicsD As System.Windows.Forms.Panel
+    Friend WithEvents Flp_PicsD As System.Windows.Forms.FlowLayoutPanel
+    Private WithEvents trackBarSize As System.Windows.Forms.TrackBar
+    Friend WithEvents Tb_PicsD As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ScanPicD As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_RemovePicD As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SlcMultiCombo_FromLocation As slcMultiCombo.slcMultiCombo
+End Class

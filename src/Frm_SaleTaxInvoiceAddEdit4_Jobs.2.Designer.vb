@@ -1,0 +1,56 @@
+Partial Class Frm_SaleTaxInvoiceAddEdit4_Jobs
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel_SaveCancel As System.Windows.Forms.Panel
+    Friend WithEvents Cmd_Save As System.Windows.Forms.Button
+    Friend WithEvents Cancel As System.Windows.Forms.Button
+    Friend WithEvents Cmd_SaveNew As System.Windows.Forms.Button
+    Friend WithEvents TLP_Item As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_AgainstVoucher0 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_AgainstVoucher1 As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_AgainstVoucher As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_Job As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Job As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_BeamWaft As System.Windows.Forms.ComboBox
+    Friend WithEvents cmb_AgainstVoucher As System.Windows.Forms.ComboBox
+    Friend WithEvents lbl_saletaxd_id As System.Windows.Forms.Label
+    Friend WithEvents lbl_saletaxjob_id As System.Windows.Forms.Label
+    Friend WithEvents Lbl_JobDetail As System.Windows.Forms.Label
+    Friend WithEvents Tlp_job As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_JobId As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Lbl_JobName As System.Windows.Forms.Label
+    Friend WithEvents Txt_JobId As System.Windows.Forms.Label
+    Friend WithEvents Txt_JobName As System.Windows.Forms.Label
+    Friend WithEvents Txt_JobQty As System.Windows.Forms.Label
+    Friend WithEvents Txt_JobQtyChecked As System.Windows.Forms.Label
+    Friend WithEvents Txt_JobQtyBal As System.Windows.Forms.Label
+    Friend WithEvents TLP_QtyRate As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_AgainstQtyEditable As System.Windows.Forms.Label
+    Friend WithEvents Txt_UnitTotalQtyEditable As System.Windows.Forms.Label
+    Friend WithEvents Lbl_TotalQtyEditable As System.Windows.Forms.Label
+    Friend WithEvents Txt_UnitAgainstQtyEditable As System.Windows.Forms.Label
+    Friend WithEvents Txt_AgainstQtyEditable As System.Windows.Forms.Label
+    Friend WithEvents Lbl_RaisePercentEditable As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalQtyEditable As System.Windows.Forms.Label
+    Friend WithEvents Lbl_RaiseValueEditable As System.Windows.Forms.Label
+    Friend WithEvents Txt_RaisePercentEditable As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_RaiseQtyEditable As System.Windows.Forms.TextBox
+    Friend WithEvents Cmb_UnitRaiseEditable As System.Windows.Forms.ComboBox
+    Friend WithEvents Lbl_WastagePercentEditable As System.Windows.Forms.Label
+    Friend WithEvents Cmb_UnitWastageEditable As System.Windows.Forms.ComboBox
+    Friend WithEvents Txt_WastageQtyEditable As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_WastageValueEditable As System.Windows.Forms.Label
+    Friend WithEvents Txt_WastagePercent As System.Windows.Forms.Label
+    Friend WithEvents Lbl_WastagePercent As System.Windows.Forms.Label
+    Friend WithEvents Txt_UnitWastage As System.Windows.Forms.Label
+    Friend WithEvents Txt_WastageQty As System.Windows.Forms.Label
+    Friend WithEvents Cmb_UnitAgainstQty As System.Windows.Forms.ComboBox
+    Friend WithEvents Txt_AgainstQty As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_WastageValue As System.Windows.Forms.Label
+    Friend WithEvents Lbl_AgainstQty As System.Windows.Forms.Label
+    Friend WithEvents Txt_WastagePercentEditable As System.Windows.Forms.TextBox
+End Class

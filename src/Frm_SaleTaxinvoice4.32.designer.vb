@@ -1,0 +1,56 @@
+Partial Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents Tb_HoldTrans As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_QT2100 As System.Windows.Forms.Panel
+    Friend WithEvents Cmd_Qt2100ShowHide As System.Windows.Forms.Button
+    Friend WithEvents Lbl_Qt2100 As System.Windows.Forms.Label
+    Friend WithEvents Tlp_Tag As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Cmb_Tag As System.Windows.Forms.ComboBox
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TotalAfterCarry As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalAfterCarry As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalAfterCarry As System.Windows.Forms.Label
+    Friend WithEvents Cmd_Qt2100Resize As System.Windows.Forms.Button
+    Friend WithEvents Lbl_TransporterBalance As System.Windows.Forms.Label
+    Friend WithEvents Txt_TransporterBalance As System.Windows.Forms.Label
+    Friend WithEvents Tlp_TransporterBalance As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_TotalTransport As System.Windows.Forms.Label
+    Friend WithEvents Txt_TotalTransport As System.Windows.Forms.Label
+    Friend WithEvents Tb_ImportTransportChqAdjfromExcel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_ActionApproveSelected As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Panel_Job As System.Windows.Forms.Panel
+    Friend WithEvents Tb_Job As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_JobAdd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_JobDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_JobEdit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_Job As System.Windows.Forms.DataGridView
+    Friend WithEvents Lbl_HeadingJob As System.Windows.Forms.Label
+    Friend WithEvents Tb_AutoAddSave_MasterDetail As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Txt_CustomerMemo As System.Windows.Forms.Label
+    Friend WithEvents Tlp_PartyCellSearch As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_PartyCellSearch As System.Windows.Forms.TextBox
+    Friend WithEvents Lbl_PartyCellSearch As System.Windows.Forms.Label
+    Friend WithEvents Panel_Last3Trans As System.Windows.Forms.Panel
+    Friend WithEvents Grd_Last3Trans As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_Last3Trans As System.Windows.Forms.Button
+    Friend WithEvents Lbl_Last3Trans As System.Windows.Forms.Label
+    Friend WithEvents Tb_RepairBrokenJobLink As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Dt_CashDated As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Tb_ActionWA As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Whatsapp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_WhatsappText As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tlp_ServiceCharges As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Lbl_ServiceCharges As Label
+    Friend WithEvents Lbl_TotalAfterServiceCharges As Label
+    Friend WithEvents Txt_ServiceCharges As TextBox
+    Friend WithEvents Txt_TotalAfterServiceCharges As Label
+    Friend WithEvents Tlp_OpenText1 As TableLayoutPanel
+    Friend WithEvents Lbl_OpenText1 As Label
+    Friend WithEvents Txt_OpenText1 As TextBox
+    Friend WithEvents Tlp_OpenText2 As TableLayoutPanel
+    Friend WithEvents Lbl_OpenText2 As Label
+    Friend WithEvents Txt_OpenText2 As TextBox
+End Class

@@ -1,0 +1,60 @@
+Partial Class Frm_Schedule_PaymentReceipt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Txt_ScheduledAmountTotal As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_FiscalYear As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Cmb_Company As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Tab_Main As System.Windows.Forms.TabControl
+    Friend WithEvents Tab_Entry As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_Status As System.Windows.Forms.TabPage
+    Friend WithEvents Tab_List As System.Windows.Forms.TabPage
+    Friend WithEvents SlcMultiCombo_PartyFind As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Txt_VoucherIdTo As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Txt_VoucherIdFrom As System.Windows.Forms.TextBox
+    Friend WithEvents Txt_Narration As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_Add As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Edit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Print As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_Navigation As System.Windows.Forms.ToolStrip
+    Friend WithEvents Move_First As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Previous As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Next As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Move_Last As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Lbl_FormCaption As System.Windows.Forms.Label
+    Friend WithEvents Cmd_ShowMenu As System.Windows.Forms.Button
+    Friend WithEvents Tb_Main As System.Windows.Forms.ToolStrip
+    Friend WithEvents tb_Close As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_Schedule As System.Windows.Forms.DataGridView
+    Friend WithEvents ToolStrip3 As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_AddJVd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_DeleteJVd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Tb_EditJvd As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Grd_PartyLedger As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_ShowPartyLedger As System.Windows.Forms.Button
+    Friend WithEvents Lbl_PartyBalance As System.Windows.Forms.Label
+    Friend WithEvents Lbl_PartyLedger As System.Windows.Forms.Label
+    Friend WithEvents Grd_Results As System.Windows.Forms.DataGridView
+    Friend WithEvents Cmd_ShowResults As System.Windows.Forms.Button
+    Friend WithEvents Tlp_1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Txt_DisplayId As System.Windows.Forms.Label
+    Friend WithEvents Lbl_DisplayId As System.Windows.Forms.Label
+    Friend WithEvents Txt_VoucherId As System.Windows.Forms.TextBox
+    Friend WithEvents Tab_Setup As System.Windows.Forms.TabPage
+    Friend WithEvents Grd_Setup As System.Windows.Forms.DataGridView
+    Friend WithEvents Tb_Refresh As System.Windows.Forms.ToolStripButton
+    Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
+    Friend WithEvents tb_ResultActions As System.Windows.Forms.ToolStrip
+    Friend WithEvents Tb_ActionSelectAll As System.Windows.Forms.ToolStripButton
+
+End Class
