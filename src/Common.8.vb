@@ -182,12 +182,12 @@ Partial Module Common
         Dim NewEndDate1 As Object
 
         ' A Feb 29 end becomes Feb 28 because ActiveOn's year may not be a leap year.
-        If leapyear_check(Year(tmpds.Tables(0).Rows(0)(1))) = True And Month(tmpds.Tables(0).Rows(0)(1)) = 2 And Day(tmpds.Tables(0).Rows(0)(1)) = 29 Then
+        If leapyear_check(Year(tmpds.Tables(0).Rows(0)(1))) = True And Month(tmpds.Tables(0).Rows(0)(1)) = 2 And DateAndTime.Day(tmpds.Tables(0).Rows(0)(1)) = 29 Then
             ' The date is built as month/day/year text, so converting it needs a culture that
             ' reads month first.
             NewEndDate = Month(tmpds.Tables(0).Rows(0)(1)) & "/" & 28 & "/" & Year(ActiveOn) & " 23:59:59"
         Else
-            NewEndDate = Month(tmpds.Tables(0).Rows(0)(1)) & "/" & Day(tmpds.Tables(0).Rows(0)(1)) & "/" & Year(ActiveOn) & " 23:59:59"
+            NewEndDate = Month(tmpds.Tables(0).Rows(0)(1)) & "/" & DateAndTime.Day(tmpds.Tables(0).Rows(0)(1)) & "/" & Year(ActiveOn) & " 23:59:59"
         End If
 
         NewStartDate = DateAdd(DateInterval.Second, 1, NewEndDate)

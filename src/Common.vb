@@ -194,7 +194,7 @@ Partial Module Common
     End Function
 
     Public Function MySqlDateTime(ByVal StandardDateTime As Date) As String
-        Return Year(StandardDateTime) & "-" & Month(StandardDateTime) & "-" & Day(StandardDateTime) & " " & Hour(StandardDateTime) & ":" & Minute(StandardDateTime) & ":" & Second(StandardDateTime)
+        Return Year(StandardDateTime) & "-" & Month(StandardDateTime) & "-" & DateAndTime.Day(StandardDateTime) & " " & Hour(StandardDateTime) & ":" & Minute(StandardDateTime) & ":" & Second(StandardDateTime)
     End Function
 
     Public Sub LockTextbox(ByVal TextBoxname As Control)
