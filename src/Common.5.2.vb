@@ -1,4 +1,7 @@
 Partial Module Common
+    ' The ODBC option flags of the DSN that the report viewer makes: the same as Frm_Connect's.
+    Public Const SendMessageToParent_Server As Integer = 3
+
     ' AES-256 (ECB, PKCS7) over the UTF-8 text; the key is the SHA-256 of the pass phrase and the
     ' result is Base64. It is deterministic, because login compares the stored password in SQL.
     Public Function AES_Encrypt(ByVal input As String, ByVal pass As String) As String

@@ -119,7 +119,7 @@ Partial Module Common
     Public Function MakeMySQLDSN(ByVal DB_Name As String, ByVal DSN As String, ByVal Description As String, _
                            ByVal Driver_Name As String, ByVal userid As String, ByVal password As String, _
                            ByVal Server_Name As String, ByVal port As String, ByVal stroption As String, _
-                           ByVal stmt As String) _
+                           Optional ByVal stmt As String = "") _
                            As Boolean
         Dim blnMySQLDSNCreated As Boolean = True
         Dim MyKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine

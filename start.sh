@@ -1,0 +1,12 @@
+#!/bin/bash
+# Starts the program: MariaDB and the databases when needed (setup.sh), a build, then DORNEMEX
+# itself on the display in DISPLAY (or on a new Xvfb server when there is none).
+set -euo pipefail
+cd "$(dirname "${BASH_SOURCE[0]}")"
+bash setup.sh
+dotnet build src/DORNEMEX.vbproj -c Release -nologo -v q
+export MONO_IOMAP=all
+if [ -z "${DISPLAY:-}" ]; then
+  exec xvfb-run -a -s "-screen 0 1280x1024x24" mono src/bin/Release/net48/DORNEMEX.exe
+fi
+exec mono src/bin/Release/net48/DORNEMEX.exe

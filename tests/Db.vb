@@ -1,0 +1,44 @@
+Imports MySql.Data.MySqlClient
+
+' The test database (made from db/ by the README's test command) and the child runs of the program.
+Friend Module Db
+    Public Function Connection() As MySqlConnection
+        Dim C As New MySqlConnection("server=127.0.0.1;uid=" & DbUser & ";pwd=" & DbPassword & ";database=" & Database & ";CharacterSet=utf8;Pooling=false;Allow User Variables=true")
+        C.Open()
+        Return C
+    End Function
+
+    Public Function Scalar(ByVal Sql As String, ParamArray Values As Object()) As Object
+        Using C As MySqlConnection = Connection(), Cmd As New MySqlCommand(Sql, C)
+            For I As Integer = 0 To Values.Length - 1
+                Cmd.Parameters.AddWithValue("@p" & I, Values(I))
+            Next
+            Return Cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ' A new application user made like the seeded admin (same bounds and rights), with its own
+    ' name, password and validity, stored as the program stores them.
+    Public Sub MakeUser(ByVal Name As String, ByVal Password As String, ByVal ValidUpto As Date, Optional ByVal SetColumns As String = "")
+        Scalar("delete from rights where user_id in (select user_id from users where user_name=@p0)", Name)
+        Scalar("delete from users where user_name=@p0", Name)
+        Dim Id As Integer = Scalar("select max(user_id)+1 from users")
+        Scalar("create temporary table u select * from users where user_name='admin'; " &
+               "update u set user_id=@p0, user_name=@p1, password=@p2, Valid_Upto=@p3, Logged_In=0" & SetColumns & "; " &
+               "insert into users select * from u; " &
+               "set @r=(select max(right_id) from rights); " &
+               "insert into rights (right_id, user_id, module_id, accesstype_id) select @r:=@r+1, @p0, module_id, accesstype_id from rights where user_id=(select user_id from users where user_name='admin')",
+               Id, Name, Global.DORNEMEX.AES_Encrypt(Password, "YOUR_AES_KEY"), Global.DORNEMEX.AES_Encrypt(Global.DORNEMEX.MySqlDateTime(ValidUpto), Name))
+    End Sub
+
+    ' Runs the program from its start in a child process with the given steps (see Program).
+    Public Function Run(ParamArray Steps As String()) As String
+        Dim Info As New ProcessStartInfo("mono", """" & GetType(Db).Assembly.Location & """ " & String.Join(" ", Steps.Select(Function(S) """" & S & """"))) With {
+            .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Using P As Process = Process.Start(Info)
+            Dim Output As String = P.StandardOutput.ReadToEnd()
+            P.WaitForExit(120000)
+            Return Output
+        End Using
+    End Function
+End Module

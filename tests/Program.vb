@@ -1,0 +1,46 @@
+Imports MySql.Data.MySqlClient
+
+' The test assembly is also a small program: each test that needs a fresh start of DORNEMEX (the
+' login ends the process on some refusals, Quit ends it) runs it in a child process with a list
+' of steps, and reads what it prints.
+Public Module Program
+    Public Function Main(ByVal Args As String()) As Integer
+        Dim I As Integer = 0
+        While I < Args.Length
+            Select Case Args(I)
+                Case "login"
+                    Login(Args(I + 1), Args(I + 2)) : I += 3
+                    Console.WriteLine("MAIN: " & If(App.mdiMain.TableLayoutPanel1.Visible, "menu " & App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).Sum(Function(N) N.Nodes.Count), "no menu"))
+                Case "open"
+                    Dim Item As TreeNode = App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).First(Function(N) N.Text = Args(I + 1))
+                    App.mdiMain.Tvw_Menu.SelectedNode = Item
+                    Key(App.mdiMain.Tvw_Menu, Chr(13))
+                    Pump(1)
+                    For Each F As Form In App.mdiMain.MdiChildren
+                        If F.Visible Then Console.WriteLine("OPEN: " & F.GetType.Name)
+                    Next
+                    For Each R As DataGridViewRow In App.mdiMain.Grd_OpenForms.Rows
+                        Console.WriteLine("LISTED: " & R.Cells(1).Value)
+                    Next
+                    I += 2
+                Case "connect"
+                    Connect(Args(I + 1)) : I += 2
+                    Press(App.Frm_Connect.OK)
+                    Pump()
+                Case "password"
+                    Dim F As Frm_ChangePassword = App.mdiMain.MdiChildren.OfType(Of Frm_ChangePassword).First
+                    F.Txt_Password.Text = Args(I + 1) : F.Txt_ConfirmPassword.Text = Args(I + 1)
+                    Press(F.Cmd_OK)
+                    Pump() : I += 2
+                Case "ping"
+                    App.mdiMain.Timer_UserPing_Tick(Nothing, EventArgs.Empty) : I += 1
+                Case "quit"
+                    Press(App.mdiMain.Cmd_Quit) : I += 1
+                Case Else
+                    Throw New ArgumentException(Args(I))
+            End Select
+        End While
+        Console.WriteLine("DONE")
+        Return 0
+    End Function
+End Module

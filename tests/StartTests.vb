@@ -1,0 +1,66 @@
+' Issue "Start the program": connect, log in, the main window and its menu, change password.
+Public Class StartTests
+    <Fact>
+    Public Sub WrongDatabasePasswordShowsTheProgramsErrorBox()
+        Dim Output As String = Run("connect", "wrong")
+        Assert.Matches("MSG: .*(denied|failed)", Output)
+        Assert.DoesNotContain("MAIN:", Output)
+    End Sub
+
+    <Fact>
+    Public Sub AdminLogsInAndTheMenuFills()
+        Dim Output As String = Run("login", "admin", "admin", "quit")
+        Assert.Matches("MAIN: menu [1-9]", Output)
+    End Sub
+
+    <Fact>
+    Public Sub WrongPasswordAndEmptyUserAreRefused()
+        MakeUser("t_wrong", "right", Today.AddDays(30))
+        Assert.Contains("MSG: Invalid Application Access Credentials", Run("login", "t_wrong", "wrong"))
+        Assert.Contains("MSG: Enter User Id", Run("login", "", "x"))
+    End Sub
+
+    <Fact>
+    Public Sub ExpiredUserIsRefusedButAdminIsExempt()
+        MakeUser("t_expired", "pw", Today.AddDays(-1))
+        Dim Output As String = Run("login", "t_expired", "pw")
+        Assert.Contains("MSG: Validty Expired", Output)
+        Assert.DoesNotContain("MAIN:", Output)
+        Dim AdminValidity As String = Scalar("select Valid_Upto from users where user_name='admin'")
+        Scalar("update users set Valid_Upto=@p0 where user_name='admin'", Global.DORNEMEX.AES_Encrypt(Global.DORNEMEX.MySqlDateTime(Today.AddDays(-1)), "admin"))
+        Try
+            Assert.Matches("MAIN: menu [1-9]", Run("login", "admin", "admin", "quit"))
+        Finally
+            Scalar("update users set Valid_Upto=@p0 where user_name='admin'", AdminValidity)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserOutsideWorkingHoursIsRefused()
+        MakeUser("t_hours", "pw", Today.AddDays(30), ", WorkingHours_Enabled=1, Monday_Working=1, Tuesday_Working=1, Wednesday_Working=1, Thursday_Working=1, Friday_Working=1, Saturday_Working=1, Sunday_Working=1, WorkingHours_Start='00:00:00', WorkingHours_End='00:00:01'")
+        Dim Output As String = Run("login", "t_hours", "pw")
+        Assert.Contains("MSG: Invalid working hours", Output)
+        Assert.DoesNotContain("MAIN:", Output)
+    End Sub
+
+    <Fact>
+    Public Sub MenuItemOpensItsScreenAndTheHeartbeatAndQuitWriteTheSession()
+        MakeUser("t_menu", "pw", Today.AddDays(30))
+        Scalar("update users set LastPingged_At='2000-01-01' where user_name='t_menu'")
+        Dim Output As String = Run("login", "t_menu", "pw", "open", "Change Password", "ping", "quit")
+        Assert.Contains("OPEN: Frm_ChangePassword", Output)
+        Assert.Contains("LISTED: Change Password", Output)
+        Assert.True(CDate(Scalar("select LastPingged_At from users where user_name='t_menu'")) > Today.AddDays(-1))
+        Assert.Equal(0, CInt(Scalar("select Logged_In from users where user_name='t_menu'")))
+        Assert.DoesNotContain("DONE", Output)
+    End Sub
+
+    <Fact>
+    Public Sub ChangedPasswordLogsIn()
+        MakeUser("t_change", "old", Today.AddDays(30))
+        Dim Output As String = Run("login", "t_change", "old", "open", "Change Password", "password", "new", "quit")
+        Assert.Contains("MSG: Password changed successfully", Output)
+        Assert.Matches("MAIN: menu [1-9]", Run("login", "t_change", "new"))
+        Assert.Contains("MSG: Invalid Application Access Credentials", Run("login", "t_change", "old"))
+    End Sub
+End Class
