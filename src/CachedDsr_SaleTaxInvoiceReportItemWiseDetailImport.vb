@@ -49,7 +49,7 @@ Public Class CachedDsr_SaleTaxInvoiceReportItemWiseDetailImport
     ''' <summary>
     ''' The request argument is never read.
     ''' </summary>
-    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
         Dim key As String = Nothing
 
         ' The key will default to the one supplied by Crystal Reports

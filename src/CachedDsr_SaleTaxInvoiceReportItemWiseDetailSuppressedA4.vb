@@ -48,7 +48,7 @@ Public Class CachedDsr_SaleTaxInvoiceReportItemWiseDetailSuppressedA4
     ''' <summary>
     ''' The request argument is never read.
     ''' </summary>
-    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
         Dim key As String = Nothing
 
         ' The key will default to the one supplied by Crystal Reports

@@ -401,7 +401,7 @@ Public Class CachedDsr_SaleTaxInvoicePrint_MivoNix
     ''' <summary>
     ''' The request is not examined. This method always returns Nothing.
     ''' </summary>
-    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
         Dim key As String = Nothing
         Return key
     End Function

@@ -289,7 +289,7 @@ Public Class CachedDsr_SaleTaxInvoicePrint_QualeVex_Multiple_2
     ''' <summary>
     ''' Ignores the request and always returns Nothing. No per-request cache key is built here.
     ''' </summary>
-    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String
+    Public Overridable Function GetCustomizedCacheKey(ByVal request As CrystalDecisions.Shared.RequestContext) As String Implements CrystalDecisions.ReportSource.ICachedReport.GetCustomizedCacheKey
         Dim key As String = Nothing
         Return key
     End Function
