@@ -32,6 +32,18 @@ Public Module Program
                     F.Txt_Password.Text = Args(I + 1) : F.Txt_ConfirmPassword.Text = Args(I + 1)
                     Press(F.Cmd_OK)
                     Pump() : I += 2
+                Case "call"
+                    ' A scenario of an area's tests (a Public Shared Sub of this assembly, named
+                    ' Class.Method), run inside the program after the steps before it.
+                    Dim Parts As String() = Args(I + 1).Split("."c)
+                    Try
+                        GetType(Program).Assembly.GetType("DORNEMEX.Tests." & Parts(0)).GetMethod(Parts(1)).Invoke(Nothing, Nothing)
+                        Console.WriteLine("CALLED: " & Args(I + 1))
+                    Catch ex As Reflection.TargetInvocationException
+                        Console.WriteLine("ERROR: " & ex.InnerException.ToString)
+                        Return 1
+                    End Try
+                    I += 2
                 Case "ping"
                     App.mdiMain.Timer_UserPing_Tick(Nothing, EventArgs.Empty) : I += 1
                 Case "quit"

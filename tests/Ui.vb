@@ -90,6 +90,12 @@ Friend Module Ui
         Pump(0.1)
     End Sub
 
+    ' The open screen of the given class (the one the menu opened).
+    Public Function Screen(Of T As Form)() As T
+        WaitFor(Function() App.mdiMain.MdiChildren.OfType(Of T).Any(Function(F) F.Visible), 10)
+        Return App.mdiMain.MdiChildren.OfType(Of T).First(Function(F) F.Visible)
+    End Function
+
     ' Starts the main window (its Load opens Frm_Connect) and connects to this machine's server.
     Public Sub Connect(Optional ByVal Password As String = DbPassword)
         Messages.Clear()
