@@ -140,6 +140,8 @@ Partial Public Class Frm_COA
                     Case 2
                         .Txt_Ispostable.Text = "Yes & Linked"
                         Tlp_LinkedAccount.Visible = True
+                        .Txt_LinkedCoa.Tag = Ds.Tables(0).Rows(0).Item("LinkedCoa_Id")
+                        .Txt_LinkedCoa.Text = MyDataSet("select ifnull((select coa_name from coa where coa_id=" & CLng(Ds.Tables(0).Rows(0).Item("LinkedCoa_Id")) & "),'')", "coa").Tables(0).Rows(0).Item(0)
                 End Select
 
                 ' Accounts without a parent show an empty head of account.

@@ -65,6 +65,7 @@ Public Class Frm_CoaAddEdit
                 Cmd.Parameters.AddWithValue("@coacompare_id", SlcMultiCombo_CoaCompare.MyId)
                 Cmd.Parameters.AddWithValue("@coa_id", Lbl_CoaId.Text)
                 Cmd.ExecuteNonQuery()
+                Save_LinkedAccount(Lbl_CoaId.Text)
                 ' SelectedItems is empty when the node has no child accounts, and then this second
                 ' update is skipped.
                 If Len(SelectedItems) Then
@@ -114,6 +115,7 @@ Public Class Frm_CoaAddEdit
                 Cmd.Parameters.AddWithValue("@vouchertype_id", SourceForm.Tag)
                 Cmd.Parameters.AddWithValue("@coacompare_id", compare)
                 Cmd.ExecuteNonQuery()
+                Save_LinkedAccount(MaxCOAId)
                 Log(Me.Tag, "APPENDED", Txt_CoaName.Text)
                 ' Tree keys are "C" followed by coa_id for accounts and "T" for group nodes. The
                 ' new node is added under the current selection and then selected, found by that
@@ -123,6 +125,15 @@ Public Class Frm_CoaAddEdit
 
         End Select
         Me.Dispose()
+    End Sub
+    ''' <summary>
+    ''' Stores the linked account chosen for a "Yes &amp; Linked" account, and none otherwise.
+    ''' </summary>
+    Private Sub Save_LinkedAccount(ByVal Coa_Id As Long)
+        Dim Cmd As New MySql.Data.MySqlClient.MySqlCommand("update coa set LinkedCoa_Id=@linkedcoa_id where coa_id=@coa_id", conn)
+        Cmd.Parameters.AddWithValue("@linkedcoa_id", IIf(Cmb_IsPostable.Text = "Yes & Linked", MyConvertToDecimal(SlcMultiCombo_LlinkedAccount.MyId), 0))
+        Cmd.Parameters.AddWithValue("@coa_id", Coa_Id)
+        Cmd.ExecuteNonQuery()
     End Sub
     Private Sub Frm_COAAddEdit_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
@@ -217,6 +228,14 @@ Public Class Frm_CoaAddEdit
             Case "Edit " + SourceForm.Text
                 SlcMultiCombo_CoaCompare.MyText = SourceForm.Txt_CompareWithAccount.Text
                 SlcMultiCombo_CoaCompare.MyId = SourceForm.Txt_CompareWithAccount.Tag
+                If SourceForm.Txt_Ispostable.Text = "Yes & Linked" And SourceForm.LinkTo_Visible = 1 Then
+                    Dim LinkedCmd As New MySql.Data.MySqlClient.MySqlCommand("select ifnull(vouchertype_id,0) from coa where coa_id=@coa_id", conn)
+                    LinkedCmd.Parameters.AddWithValue("@coa_id", SourceForm.Txt_LinkedCoa.Tag)
+                    Cmb_LinkedCOA_DropDown(Me, e)
+                    ShowComboText(Cmb_LinkedCOA, MyConvertToDecimal(CStr(LinkedCmd.ExecuteScalar)))
+                    SlcMultiCombo_LlinkedAccount.MyText = SourceForm.Txt_LinkedCoa.Text
+                    SlcMultiCombo_LlinkedAccount.MyId = SourceForm.Txt_LinkedCoa.Tag
+                End If
         End Select
 
     End Sub

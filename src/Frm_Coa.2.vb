@@ -170,7 +170,7 @@ Partial Public Class Frm_COA
 
             Dim SQLCommand As New MySqlCommand(SQLQuery, conn)
             SQLCommand.ExecuteNonQuery()
-            Tvw_COA.Nodes.Remove(Tvw_COA.SelectedNode)
+            Tvw_COA.SelectedNode.Remove()
         End If
     End Sub
 
@@ -221,7 +221,7 @@ Partial Public Class Frm_COA
             .Tlp_Type.Visible = Tlp_Group.Visible
 
             If Tvw_COA.SelectedNode.Nodes.Count > 0 Then
-                Tlp_Ispostable.Visible = False
+                .Tlp_IsPostable.Visible = False
             End If
             .SlcMultiCombo_HeadOfAccount.MyText = Ds_CoaRecord.Tables(0).Rows(0).Item("headofaccount")
             .SlcMultiCombo_HeadOfAccount.MyId = IIf(audituser_enabled = 0, Ds_CoaRecord.Tables(0).Rows(0).Item("head_coaid"), Ds_CoaRecord.Tables(0).Rows(0).Item("head_coaid_audit"))

@@ -67,7 +67,7 @@ Public Class Frm_CoaTypeAddEdit
 
     Private Sub SourceFormAddEdit_Load(sender As Object, e As System.EventArgs) Handles Me.Load
         Select Case Me.Text
-            Case "Add " + SourceForm.Text
+            Case "Add New " + SourceForm.Text
                 Dim command As New MySqlCommand("select max(coatype_id)+1 from coa_type ", conn)
                 Dim maxid As Integer = IIf(TypeOf (command.ExecuteScalar) Is DBNull, 1, command.ExecuteScalar())
                 If IsNumeric(maxid) Then

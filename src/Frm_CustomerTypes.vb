@@ -147,7 +147,7 @@ Public Class Frm_CustomerTypes
             ' The row or node is removed from whichever control had focus, so the view updates
             ' without a reload.
             If Tvw_COA.Focused = True Then
-                Tvw_COA.Nodes.Remove(Tvw_COA.SelectedNode)
+                Tvw_COA.SelectedNode.Remove()
             ElseIf DataGridView1.Focused = True Then
                 DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
             End If

@@ -1,0 +1,159 @@
+-- Area masters1: chart of accounts, account groups, lookup lists (issue 7) and HR (issue 6).
+-- Written to compose with the harvested schema: tables only if missing, columns only if missing.
+
+-- Account groups (the "T" roots of the chart).
+CREATE TABLE IF NOT EXISTS coa_type (
+  coatype_id int NOT NULL,
+  coatype_name varchar(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (coatype_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Chart of accounts. Ids may reach 2147483647 and beyond (Frm_Reindex_Coa renumbers them).
+CREATE TABLE IF NOT EXISTS coa (
+  coa_id bigint NOT NULL,
+  coa_name varchar(150) NOT NULL DEFAULT '',
+  coa_name_urdu varchar(150) NOT NULL DEFAULT '',
+  coa_name_audit varchar(150) NOT NULL DEFAULT '',
+  ref varchar(50) NOT NULL DEFAULT '',
+  ispostable int NOT NULL DEFAULT 0,
+  coatype_id int NOT NULL DEFAULT 0,
+  open_date datetime NULL,
+  open_amount decimal(18,2) NOT NULL DEFAULT 0,
+  head_coaid bigint NOT NULL DEFAULT 0,
+  head_coaid_audit bigint NOT NULL DEFAULT 0,
+  seq_id int NOT NULL DEFAULT 0,
+  level_id int NOT NULL DEFAULT 0,
+  Vouchertype_Id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  active int NOT NULL DEFAULT 1,
+  Owner_Id int NOT NULL DEFAULT 0,
+  coaCompare_Id bigint NOT NULL DEFAULT 0,
+  PRIMARY KEY (coa_id),
+  KEY (head_coaid),
+  KEY (companies_id, fiscalyear_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+-- The account a "Yes & Linked" account is linked to (Frm_CoaAddEdit saves it, Frm_COA shows it).
+ALTER TABLE coa ADD COLUMN IF NOT EXISTS LinkedCoa_Id bigint NOT NULL DEFAULT 0;
+
+-- Opening lines of a ledger account (per currency, rep and tag; credit stored negative).
+CREATE TABLE IF NOT EXISTS coa_d (
+  coaD_Id bigint NOT NULL,
+  coa_id bigint NOT NULL DEFAULT 0,
+  rep_id bigint NOT NULL DEFAULT 0,
+  currency_id bigint NOT NULL DEFAULT 0,
+  open_amount decimal(18,2) NOT NULL DEFAULT 0,
+  tag_id bigint NOT NULL DEFAULT 0,
+  narration varchar(255) NOT NULL DEFAULT '',
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (coaD_Id),
+  KEY (coa_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Settings of the chart screen that Frm_COA.Setup_VoucherType reads.
+ALTER TABLE vouchertype_coa
+  ADD COLUMN IF NOT EXISTS LinkTo_Visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS LinkTo_CoaVoucherTypeId varchar(100) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS CurrencyVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Currency_Visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rep_visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS RepVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinancialEntries int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tag_visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tag_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tag_defaultId bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS SortingType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS DragDrop_Allow int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Urdu_Visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ref_visible int NOT NULL DEFAULT 0;
+
+-- Re-index maps and the lists of columns that hold an account / list id.
+CREATE TABLE IF NOT EXISTS coa_reindex (
+  Coa_Id_Old bigint NOT NULL,
+  Coa_Id_New bigint NOT NULL DEFAULT 0,
+  done int NOT NULL DEFAULT 0,
+  PRIMARY KEY (Coa_Id_Old)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS coa_fk (
+  fk_TableName varchar(64) NOT NULL,
+  fk_FieldName varchar(64) NOT NULL,
+  PRIMARY KEY (fk_TableName, fk_FieldName)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS customertype_reindex (
+  CustomerType_Id_Old bigint NOT NULL,
+  CustomerType_Id_New bigint NOT NULL DEFAULT 0,
+  done int NOT NULL DEFAULT 0,
+  PRIMARY KEY (CustomerType_Id_Old)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS customertype_fk (
+  fk_TableName varchar(64) NOT NULL,
+  fk_FieldName varchar(64) NOT NULL,
+  PRIMARY KEY (fk_TableName, fk_FieldName)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Tables of other areas that these screens check before a delete (only the columns read here;
+-- the areas that own them define them in full).
+CREATE TABLE IF NOT EXISTS vouchers_d (
+  vouchersd_id bigint NOT NULL AUTO_INCREMENT,
+  voucher_id bigint NOT NULL DEFAULT 0,
+  coa_id bigint NOT NULL DEFAULT 0,
+  PRIMARY KEY (vouchersd_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS books (
+  books_id bigint NOT NULL AUTO_INCREMENT,
+  coa_id bigint NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (books_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS items (
+  item_id bigint NOT NULL,
+  item_name varchar(150) NOT NULL DEFAULT '',
+  PRIMARY KEY (item_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE items
+  ADD COLUMN IF NOT EXISTS item_coaid bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS itemscategory_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ValuationMethod_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Brand_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Origin_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS retailPriceCurrency_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS discountedPriceCurrency_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Current_CostCurrency_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Group1_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Group2_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS customers (
+  customer_id bigint NOT NULL,
+  customer_name varchar(150) NOT NULL DEFAULT '',
+  PRIMARY KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE customers
+  ADD COLUMN IF NOT EXISTS customer_coaid bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customertype_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Building_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS zone_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS saletax_m (
+  saletaxm_id bigint NOT NULL,
+  PRIMARY KEY (saletaxm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE saletax_m
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS display_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS location_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS middleman_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rep_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Currency_Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS saletax_d (
+  saletaxd_id bigint NOT NULL,
+  saletaxm_id bigint NOT NULL DEFAULT 0,
+  PRIMARY KEY (saletaxd_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE saletax_d
+  ADD COLUMN IF NOT EXISTS RateCurrency_Id bigint NOT NULL DEFAULT 0;
