@@ -100,7 +100,7 @@ Public Class Frm_CoaType
             cmd.Parameters.AddWithValue("@coatype_id", DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(0).Value)
             cmd.ExecuteNonQuery()
             Log(Tag, "DELETE", DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells(1).Value)
-            DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
+            Fill_All()
         End If
     End Sub
 

@@ -370,8 +370,8 @@ Public Class Frm_CustomerTypes
         DataGridView1.Columns("customertype_nameUrdu").HeaderText = "Name (Urdu)"
         DataGridView1.Columns("customertype_nameUrdu").Width = 150
 
-        DataGridView1.Columns("Fiscalyear_id").Visible = False
-        DataGridView1.Columns("Company_id").Visible = False
+        DataGridView1.Columns("FiscalYear_Id").Visible = False
+        DataGridView1.Columns("Company_Id").Visible = False
 
 
         DataGridView1.AlternatingRowsDefaultCellStyle.BackColor = System.Drawing.Color.LightGray

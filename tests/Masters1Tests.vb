@@ -3,6 +3,66 @@ Imports System.Reflection
 ' Issue "Chart of accounts and lookup lists" (and HR): each job run from the menu as a user would.
 Public Class Masters1Tests
 
+    ' Runs the program as admin (a run that failed may have left admin's session open).
+    Private Shared Function RunAsAdmin(ByVal Menu As String, ByVal Scenario As String) As String
+        Scalar("update users set Logged_In=0 where user_name='admin'")
+        Dim Output As String = Run("login", "admin", "admin", "open", Menu, "call", "Masters1Tests." & Scenario, "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("CALLED: Masters1Tests." & Scenario, Output)
+        Return Output
+    End Function
+
+    ' A new account of the chart (vouchertype 110) in group 1 of company 1, year 1; returns its id.
+    Private Shared Function NewAccount(ByVal Name As String, ByVal Head As Long, ByVal Postable As Integer) As Long
+        Dim Id As Long = Scalar("select ifnull(max(coa_id),0)+1 from coa where coa_id<2147483647")
+        Scalar("insert into coa (coa_id, coa_name, ispostable, head_coaid, head_coaid_audit, coatype_id, Vouchertype_Id, companies_id, fiscalyear_id) values (@p0,@p1,@p2,@p3,@p3,1,110,1,1)", Id, Name, Postable, Head)
+        Return Id
+    End Function
+
+    <Fact>
+    Public Sub CoaAddEditDeleteWithLinkedAccount()
+        Scalar("delete from coa where coa_name like '% T'")
+        Dim Groups As Long = Scalar("select count(*) from coa_type")
+        Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaAccounts")
+        Assert.Contains("GROUPS: " & Groups, Output)
+        Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
+        Assert.Contains("EDIT LINKED: Current Assets T", Output)
+        Assert.Contains("TREE: Current Assets T,Cash in Hand T" & vbLf, Output)
+        Dim Head As Long = Scalar("select coa_id from coa where coa_name='Current Assets T'")
+        Assert.Equal(0L, CLng(Scalar("select ispostable from coa where coa_id=@p0", Head)))
+        Assert.Equal(2L, CLng(Scalar("select ispostable from coa where coa_name='Cash in Hand T' and head_coaid=@p0", Head)))
+        Assert.Equal(Head, CLng(Scalar("select LinkedCoa_Id from coa where coa_name='Cash in Hand T'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from coa where coa_name in ('Bank T','Cash T')")))
+    End Sub
+
+    <Fact>
+    Public Sub CoaDragFindAndPrint()
+        Scalar("delete from coa where coa_name like '% D'")
+        Dim Head As Long = NewAccount("Cash Head D", 0, 0)
+        NewAccount("Other Head D", 0, 0)
+        NewAccount("Petty Cash D", Head, 1)
+        Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaDragFindPrint")
+        Assert.Contains("MOVED UNDER: Other Head D", Output)
+        Assert.Contains("FOUND: Petty Cash D / Assets\Other Head D\Petty Cash D", Output)
+        Assert.Contains("REPORT: Dsr_Coa {fiscalyear.fiscalyear_id} = 1 and  {companies.companies_id} = 1", Output)
+        Assert.Equal(CLng(Scalar("select coa_id from coa where coa_name='Other Head D'")), CLng(Scalar("select head_coaid from coa where coa_name='Petty Cash D'")))
+    End Sub
+
+    <Fact>
+    Public Sub CoaOpeningLines()
+        Scalar("delete from coa_d where coa_id in (select coa_id from coa where coa_name like '% O')")
+        Scalar("delete from coa where coa_name like '% O'")
+        Dim Head As Long = NewAccount("Banks O", 0, 0)
+        Dim Bank As Long = NewAccount("Bank O", Head, 1)
+        Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaOpenings")
+        Assert.Contains("OPENING PANEL: True", Output)
+        Assert.Contains("NO AMOUNT KEPT OPEN: True", Output)
+        Assert.Contains("EDITING: 1,500.00 Credit", Output)
+        Assert.Contains("LINE: Pak Rupee 1,200.00 Credit", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from coa_d where coa_id=@p0", Bank)))
+        Assert.Equal(-1200D, CDec(Scalar("select open_amount from coa_d where coa_id=@p0", Bank)))
+    End Sub
+
     ' The open dialog of the given class (a modal window the screen showed).
     Private Shared Function Dialog(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).FirstOrDefault(Function(F) F.Visible)
@@ -32,6 +92,58 @@ Public Class Masters1Tests
         Return {N}.Concat(N.Nodes.Cast(Of TreeNode).SelectMany(Function(C) Flatten(C)))
     End Function
 
+    <Fact>
+    Public Sub AccountGroupsAddEditDelete()
+        Scalar("delete from coa_type where coatype_name like '% G'")
+        Dim Output As String = RunAsAdmin("Account Groups", "CoaTypes")
+        Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
+        Assert.DoesNotContain("NEW ID SHOWN: " & vbLf, Output)
+        Assert.Contains("EDITING: Contra G", Output)
+        Assert.Contains("Reason: Reference found.", Output)
+        Assert.Matches("GRID: Assets,Liabilities,Capital,Revenue,Expenses,.*Contra Accounts G", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from coa_type where coatype_name='Contra Accounts G'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from coa_type where coatype_name in ('Suspense G','Contra G')")))
+    End Sub
+
+    <Fact>
+    Public Sub LookupListParentsChildrenDragFindPrint()
+        Scalar("delete from customer_type where customertype_name like '% L'")
+        Dim Output As String = RunAsAdmin("Customer Types", "LookupLists")
+        Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
+        Assert.Contains("MOVED UNDER: Wholesale L", Output)
+        Assert.Contains("FOUND: Retail L", Output)
+        Assert.Contains("REPORT: Dsr_CustomerType {customer_type.fiscalyear_id} = 1 and  {customer_type.Company_Id} = 1 and  {customer_type.VoucherType_Id} = 112", Output)
+        Dim Wholesale As Long = Scalar("select customertype_id from customer_type where customertype_name='Wholesale L' and ispostable=0 and VoucherType_Id=112")
+        Assert.Equal(Wholesale, CLng(Scalar("select head_coaid from customer_type where customertype_name='Regular Buyers L' and ispostable=1")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customer_type where customertype_name in ('Walk-in L','Regular L')")))
+        Assert.Equal("Ret", Scalar("select customertype_code from customer_type where customertype_name='Retail L'"))
+    End Sub
+
+    <Fact>
+    Public Sub ReindexChartOfAccountsRenumbersAndRewritesReferences()
+        Scalar("delete from coa where coa_id>=2147483647 or coa_name like '% R'")
+        Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, Vouchertype_Id, companies_id, fiscalyear_id) values (3000000000, 'Big Head R', 0, 1, 110, 1, 1)")
+        Dim Child As Long = NewAccount("Child R", 3000000000L, 1)
+        Dim Output As String = RunAsAdmin("Re-index Chart of Accounts", "ReindexCoa")
+        Assert.Contains("FOR: admin / DORNEMEX / 2026-2027", Output)
+        Assert.Contains("MSG: Started at:", Output)
+        Dim NewId As Long = Scalar("select coa_id from coa where coa_name='Big Head R'")
+        Assert.True(NewId < 2147483647L)
+        Assert.Equal(NewId, CLng(Scalar("select head_coaid from coa where coa_id=@p0", Child)))
+    End Sub
+
+    <Fact>
+    Public Sub ReindexLookupListsRenumbersAndRewritesReferences()
+        Scalar("delete from customer_type where customertype_id>=2147483647 or customertype_name like '% R'")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2147483647, 112, 'Big Type R', 1, 1, 0)")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, fiscalyear_id, company_id, ispostable, head_coaid) values (900000, 112, 'Child Type R', 1, 1, 1, 2147483647)")
+        Dim Output As String = RunAsAdmin("Re-index Lookup Lists", "ReindexLists")
+        Assert.Contains("MSG: Started at:", Output)
+        Dim NewId As Long = Scalar("select customertype_id from customer_type where customertype_name='Big Type R'")
+        Assert.True(NewId < 2147483647L)
+        Assert.Equal(NewId, CLng(Scalar("select head_coaid from customer_type where customertype_name='Child Type R'")))
+    End Sub
+
 #Region "Chart of accounts"
     Public Shared Sub CoaAccounts()
         Dim F As Frm_COA = Screen(Of Frm_COA)()
@@ -45,16 +157,13 @@ Public Class Masters1Tests
                                         Console.WriteLine("EMPTY NAME KEPT OPEN: " & D.Visible)
                                         D.Txt_CoaName.Text = "Current Assets T"
                                         Press(D.Cmd_Ok)
-                                        Console.WriteLine("DBG after ok disposed=" & D.IsDisposed)
                                     End Sub)
         Click(F.Tb_Add)
-        Console.WriteLine("DBG after add")
         ' Two ledger accounts under it; the second is linked to the head.
         For Each Name As String In {"Bank T", "Cash T"}
             F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Current Assets T")
             Dim Linked As Boolean = (Name = "Cash T")
             OnDialog(Of Frm_CoaAddEdit)(Sub(D)
-                                            Console.WriteLine("DBG dialog " & D.Text)
                                             D.Txt_CoaName.Text = Name
                                             If Linked Then
                                                 D.Cmb_IsPostable.SelectedIndex = 2
@@ -65,14 +174,12 @@ Public Class Masters1Tests
                                             End If
                                             Press(D.Cmd_Ok)
                                         End Sub)
-            Console.WriteLine("DBG add " & Name & " node " & F.Tvw_COA.SelectedNode.Text & " postable " & F.Txt_Ispostable.Text)
             Click(F.Tb_Add)
         Next
         ' Edit the linked account's name; its link stays.
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Cash T")
         Console.WriteLine("LINKED SHOWN: " & F.Txt_LinkedCoa.Text)
         App.mdiMain.Activate() : F.Activate() : Pump() : F.Tvw_COA.Select() : Pump()
-        Console.WriteLine("DBG focus " & F.Tvw_COA.ContainsFocus)
         OnDialog(Of Frm_CoaAddEdit)(Sub(D)
                                         Console.WriteLine("EDIT LINKED: " & D.SlcMultiCombo_LlinkedAccount.MyText)
                                         D.Txt_CoaName.Text = "Cash in Hand T"
@@ -82,7 +189,158 @@ Public Class Masters1Tests
         ' Delete the other ledger account.
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Bank T")
         Click(F.Tb_Delete)
-        Console.WriteLine("TREE: " & String.Join(",", Flatten(F.Tvw_COA.Nodes("T1")).Select(Function(N) N.Text)))
+        Console.WriteLine("TREE: " & String.Join(",", Flatten(Node(F.Tvw_COA, "Current Assets T")).Select(Function(N) N.Text)))
+    End Sub
+
+    Public Shared Sub CoaDragFindPrint()
+        Dim F As Frm_COA = Screen(Of Frm_COA)()
+        WaitFor(Function() F.Tvw_COA.Nodes.Count >= 5)
+        ' Drag the ledger "Petty Cash D" from its head onto the other head.
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Other Head D")
+        Dim Data As New DataObject(Node(F.Tvw_COA, "Petty Cash D"))
+        Raise(F.Tvw_COA, "OnDragDrop", New DragEventArgs(Data, 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+        Console.WriteLine("MOVED UNDER: " & Node(F.Tvw_COA, "Petty Cash D").Parent.Text)
+        ' Find: the filter box opens and Enter selects the matching account.
+        Click(F.Tb_find)
+        F.tb_FilterTxt.Text = "petty"
+        Raise(F.tb_FilterTxt, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Console.WriteLine("FOUND: " & F.Tvw_COA.SelectedNode.Text & " / " & F.Txt_AccountPath.Text)
+        ' Print the chart.
+        Click(F.Tb_Print)
+        Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
+    Public Shared Sub CoaOpenings()
+        Dim F As Frm_COA = Screen(Of Frm_COA)()
+        WaitFor(Function() F.Tvw_COA.Nodes.Count >= 5)
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Bank O")
+        Console.WriteLine("OPENING PANEL: " & F.Panel_OB.Visible)
+        ' Two lines; the first Ok has no amount and saves nothing.
+        For Each Line As String() In {New String() {"1500", "1"}, New String() {"2000", "0"}}
+            Dim Amount As String = Line(0), Side As Integer = CInt(Line(1))
+            OnDialog(Of Frm_CoaOpeningAddEdit)(Sub(D)
+                                                   Press(D.Cmd_Ok)
+                                                   Console.WriteLine("NO AMOUNT KEPT OPEN: " & D.Visible)
+                                                   D.Txt_Amount.Text = Amount
+                                                   D.Cmb_DrCr.SelectedIndex = Side
+                                                   D.Txt_Narration.Text = "opening " & Amount
+                                                   Press(D.Cmd_Ok)
+                                               End Sub)
+            Click(F.Tb_AddCoaOpeningD)
+        Next
+        ' Edit the first line, delete the second.
+        F.Grd_CoaOpening.CurrentCell = F.Grd_CoaOpening.Rows(0).Cells("drcr")
+        OnDialog(Of Frm_CoaOpeningAddEdit)(Sub(D)
+                                               Console.WriteLine("EDITING: " & D.Txt_Amount.Text & " " & D.Cmb_DrCr.Text)
+                                               D.Txt_Amount.Text = "1200"
+                                               Press(D.Cmd_Ok)
+                                           End Sub)
+        Raise(F.Grd_CoaOpening, "OnDoubleClick", EventArgs.Empty)
+        F.Grd_CoaOpening.CurrentCell = F.Grd_CoaOpening.Rows(1).Cells("drcr")
+        Click(F.Tb_DeleteCoaOpeningD)
+        ' Reselecting the account reads the lines back from the database.
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes("T1")
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Bank O")
+        For Each R As DataGridViewRow In F.Grd_CoaOpening.Rows
+            Console.WriteLine("LINE: " & R.Cells("currency_name").Value & " " & R.Cells("open_amount").Value & " " & R.Cells("drcr").Value)
+        Next
+    End Sub
+#End Region
+
+#Region "Account groups, lookup lists, re-index"
+    Private Shared Sub SelectRow(ByVal Grid As DataGridView, ByVal Column As Integer, ByVal Text As String)
+        Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(Column).Value) = Text).Cells(Column)
+    End Sub
+
+    Public Shared Sub CoaTypes()
+        Dim F As Frm_CoaType = Screen(Of Frm_CoaType)()
+        WaitFor(Function() F.DataGridView1.RowCount >= 5)
+        For Each Name As String In {"Suspense G", "Contra G"}
+            OnDialog(Of Frm_CoaTypeAddEdit)(Sub(D)
+                                                Press(D.Cmd_Ok)
+                                                Console.WriteLine("EMPTY NAME KEPT OPEN: " & D.Visible)
+                                                Console.WriteLine("NEW ID SHOWN: " & D.Lbl_CoaTypeId.Text)
+                                                D.Txt_CoaTypeName.Text = Name
+                                                Press(D.Cmd_Ok)
+                                            End Sub)
+            Click(F.Tb_Add)
+        Next
+        SelectRow(F.DataGridView1, 1, "Contra G")
+        OnDialog(Of Frm_CoaTypeAddEdit)(Sub(D)
+                                            Console.WriteLine("EDITING: " & D.Txt_CoaTypeName.Text)
+                                            D.Txt_CoaTypeName.Text = "Contra Accounts G"
+                                            Press(D.Cmd_Ok)
+                                        End Sub)
+        Click(F.Tb_Edit)
+        SelectRow(F.DataGridView1, 1, "Assets")
+        Click(F.Tb_Delete)
+        SelectRow(F.DataGridView1, 1, "Suspense G")
+        Click(F.Tb_Delete)
+        Console.WriteLine("GRID: " & String.Join(",", F.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(1).Value)))
+    End Sub
+
+    Public Shared Sub LookupLists()
+        Dim F As Frm_CustomerTypes = Screen(Of Frm_CustomerTypes)()
+        ' Two parents, the first Ok with an empty name saving nothing.
+        For Each Name As String In {"Retail L", "Wholesale L"}
+            OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
+                                                      Press(D.Cmd_Ok)
+                                                      Console.WriteLine("EMPTY NAME KEPT OPEN: " & D.Visible)
+                                                      D.Txt_Code.Text = Left(Name, 3)
+                                                      D.Txt_Name.Text = Name
+                                                      Press(D.Cmd_Ok)
+                                                  End Sub)
+            Click(F.Tb_AddParent)
+        Next
+        ' A parent added while no node is selected shows after a refresh.
+        Press(F.Cmd_Refresh)
+        ' Two children of the first parent.
+        For Each Name As String In {"Walk-in L", "Regular L"}
+            F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Retail L")
+            OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
+                                                      D.Txt_Name.Text = Name
+                                                      Press(D.Cmd_Ok)
+                                                  End Sub)
+            Click(F.Tb_AddChild)
+        Next
+        ' Edit and delete through the tree.
+        App.mdiMain.Activate() : F.Activate() : Pump() : F.Tvw_COA.Select() : Pump()
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Regular L")
+        OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
+                                                  D.Txt_Name.Text = "Regular Buyers L"
+                                                  Press(D.Cmd_Ok)
+                                              End Sub)
+        Click(F.Tb_Edit)
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Walk-in L")
+        F.Activate() : F.Tvw_COA.Select() : Pump()
+        Click(F.Tb_Delete)
+        ' Drag the child to the other parent.
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Wholesale L")
+        Raise(F.Tvw_COA, "OnDragDrop", New DragEventArgs(New DataObject(Node(F.Tvw_COA, "Regular Buyers L")), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+        Console.WriteLine("MOVED UNDER: " & Node(F.Tvw_COA, "Regular Buyers L").Parent.Text)
+        Console.WriteLine("SIBLINGS: " & F.DataGridView1.RowCount)
+        ' Find by key and print.
+        Dim Key As String = Node(F.Tvw_COA, "Retail L").Name
+        F.Tvw_COA.SelectedNode = Nothing
+        Click(F.Tb_filter)
+        F.tb_FilterTxt.Text = Key
+        Raise(F.tb_FilterTxt, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Console.WriteLine("FOUND: " & F.Tvw_COA.SelectedNode.Text)
+        Click(F.Tb_Print)
+        Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
+    Public Shared Sub ReindexCoa()
+        Dim F As Frm_Reindex_Coa = Screen(Of Frm_Reindex_Coa)()
+        Console.WriteLine("FOR: " & F.Cmb_User.Text & " / " & F.Cmb_Company.Text & " / " & F.Cmb_FiscalYear.Text)
+        Press(F.Cmd_UpdateAverageCosting)
+    End Sub
+
+    Public Shared Sub ReindexLists()
+        Dim F As Frm_Reindex_CustomerType = Screen(Of Frm_Reindex_CustomerType)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_StartReindex)
     End Sub
 #End Region
 End Class
+
