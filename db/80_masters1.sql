@@ -157,3 +157,25 @@ CREATE TABLE IF NOT EXISTS saletax_d (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 ALTER TABLE saletax_d
   ADD COLUMN IF NOT EXISTS RateCurrency_Id bigint NOT NULL DEFAULT 0;
+
+-- HR (issue 6) ------------------------------------------------------------------------------
+-- Departments (Frm_Departments): name, description, default; numbered per type, year, company.
+CREATE TABLE IF NOT EXISTS departments (
+  department_id bigint NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id bigint NOT NULL DEFAULT 0,
+  department_name varchar(150) NOT NULL DEFAULT '',
+  department_description varchar(255) NOT NULL DEFAULT '',
+  defa int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (department_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE vouchertype_dept
+  ADD COLUMN IF NOT EXISTS Description_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS NavigationBar_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Name_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Description_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS DisplayId_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS StartupTab_Name varchar(100) NOT NULL DEFAULT '';

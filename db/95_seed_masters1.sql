@@ -65,3 +65,11 @@ INSERT INTO customertype_fk (fk_TableName, fk_FieldName) VALUES
  ('items', 'Group1_Id'), ('items', 'Group2_Id'),
  ('saletax_m', 'location_id'), ('saletax_m', 'middleman_id'), ('saletax_m', 'rep_id'), ('saletax_m', 'Currency_Id'),
  ('saletax_d', 'RateCurrency_Id'), ('users', 'Location_Id');
+
+-- HR (issue 6).
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (60, 'Departments', 3, 0, 1, 60);
+INSERT INTO vouchertype_dept (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name) VALUES
+ (60, 1, 1, 'Frm_Departments', '');
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (6001, 1, 60, 1), (6002, 1, 60, 2), (6003, 1, 60, 3), (6005, 1, 60, 5), (6006, 1, 60, 6), (6007, 1, 60, 7);

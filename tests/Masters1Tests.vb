@@ -144,7 +144,24 @@ Public Class Masters1Tests
         Assert.Equal(NewId, CLng(Scalar("select head_coaid from customer_type where customertype_name='Child Type R'")))
     End Sub
 
+    <Fact>
+    Public Sub DepartmentsAddEditBrowseListDelete()
+        Scalar("delete from departments where department_name like '% H'")
+        Dim Output As String = RunAsAdmin("Departments", "Departments")
+        Assert.Contains("MSG: Enter Name", Output)
+        Assert.Contains("STILL EDITING: True", Output)
+        Assert.Matches("FIRST: \d+ Sales H front office", Output)
+        Assert.Contains("NEXT: Accounts H Yes", Output)
+        Assert.Contains("OPENED: Accounts H", Output)
+        Assert.Equal("front office and counter", Scalar("select department_description from departments where department_name='Sales H'"))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from departments where department_name='Accounts H'")))
+    End Sub
+
 #Region "Chart of accounts"
+    Public Shared Sub Hold() ' TEMP
+        Pump(10)
+    End Sub
+
     Public Shared Sub CoaAccounts()
         Dim F As Frm_COA = Screen(Of Frm_COA)()
         WaitFor(Function() F.Tvw_COA.Nodes.Count >= 5)
@@ -340,6 +357,42 @@ Public Class Masters1Tests
         Dim F As Frm_Reindex_CustomerType = Screen(Of Frm_Reindex_CustomerType)()
         ShowComboText(F.Cmb_User, 1)
         Press(F.Cmd_StartReindex)
+    End Sub
+#End Region
+
+#Region "HR"
+    Public Shared Sub Departments()
+        Dim F As Frm_Departments = Screen(Of Frm_Departments)()
+        ' Save without a name is refused; then two departments, the second the default.
+        Click(F.Tb_Add)
+        Click(F.Tb_Save)
+        Console.WriteLine("STILL EDITING: " & F.Tb_Save.Visible)
+        F.Txt_Name.Text = "Sales H"
+        F.Txt_Description.Text = "front office"
+        Click(F.Tb_Save)
+        Click(F.Tb_Add)
+        F.Txt_Name.Text = "Accounts H"
+        F.Cmb_IsItDefault.Text = "Yes"
+        Click(F.Tb_Save)
+        ' Browse back to the first and edit it.
+        Click(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_DisplayId.Text & " " & F.Txt_Name.Text & " " & F.Txt_Description.Text)
+        Click(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_Name.Text & " " & F.Cmb_IsItDefault.Text)
+        Click(F.Move_Previous)
+        Click(F.Tb_Edit)
+        F.Txt_Description.Text = "front office and counter"
+        Click(F.Tb_Save)
+        ' List, open from the list, delete.
+        Click(F.Tb_find)
+        F.Txt_NameFind.Text = "H"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("LISTED: " & F.Grd_Results.RowCount)
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(2).Value) = "Accounts H").Cells(2)
+        Raise(F.Grd_Results, "OnDoubleClick", EventArgs.Empty)
+        Console.WriteLine("OPENED: " & F.Txt_Name.Text)
+        Click(F.Tb_Delete)
+        Console.WriteLine("AFTER DELETE: " & F.Txt_StandingCount.Text)
     End Sub
 #End Region
 End Class
