@@ -179,3 +179,110 @@ ALTER TABLE vouchertype_dept
   ADD COLUMN IF NOT EXISTS Description_Caption varchar(100) NOT NULL DEFAULT '',
   ADD COLUMN IF NOT EXISTS DisplayId_Caption varchar(100) NOT NULL DEFAULT '',
   ADD COLUMN IF NOT EXISTS StartupTab_Name varchar(100) NOT NULL DEFAULT '';
+
+-- Employees (Frm_Employees.save_saletax writes employees_m and its three detail tables).
+CREATE TABLE IF NOT EXISTS employees_m (
+  Employee_id bigint NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  Display_Id bigint NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  Company_Id int NOT NULL DEFAULT 0,
+  FiscalYear_Id int NOT NULL DEFAULT 0,
+  Salutation varchar(20) NOT NULL DEFAULT '',
+  OldId varchar(50) NOT NULL DEFAULT '',
+  FirstName varchar(100) NOT NULL DEFAULT '',
+  SecondName varchar(100) NOT NULL DEFAULT '',
+  DOB datetime NULL,
+  Gender int NOT NULL DEFAULT 0,
+  PersonalEmailAddress varchar(150) NOT NULL DEFAULT '',
+  PersonalMobilePhone varchar(50) NOT NULL DEFAULT '',
+  EmergencyContact varchar(100) NOT NULL DEFAULT '',
+  EmergencyContactRelation varchar(50) NOT NULL DEFAULT '',
+  PermanentAddress_Type int NOT NULL DEFAULT 0,
+  PermanentAddress varchar(255) NOT NULL DEFAULT '',
+  CurrentAddress_Type int NOT NULL DEFAULT 0,
+  CurrentAddress varchar(255) NOT NULL DEFAULT '',
+  BloodGroup varchar(10) NOT NULL DEFAULT '',
+  NTN_No varchar(50) NOT NULL DEFAULT '',
+  CNIC_No varchar(50) NOT NULL DEFAULT '',
+  PRIMARY KEY (Employee_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS employee_qualifications (
+  EmployeeQualification_Id bigint NOT NULL AUTO_INCREMENT,
+  Employee_Id bigint NOT NULL DEFAULT 0,
+  SchoolUniversity varchar(150) NOT NULL DEFAULT '',
+  Qualification varchar(150) NOT NULL DEFAULT '',
+  QualificationLevel_Id bigint NOT NULL DEFAULT 0,
+  YearOfPassing datetime NULL,
+  Class varchar(50) NOT NULL DEFAULT '',
+  Percentage varchar(20) NOT NULL DEFAULT '',
+  SubjectsMajorOptional varchar(255) NOT NULL DEFAULT '',
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (EmployeeQualification_Id),
+  KEY (Employee_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS employee_experience (
+  EmployeeExperience_Id bigint NOT NULL AUTO_INCREMENT,
+  Employee_Id bigint NOT NULL DEFAULT 0,
+  CompanyName varchar(150) NOT NULL DEFAULT '',
+  Designation varchar(100) NOT NULL DEFAULT '',
+  Salary varchar(50) NOT NULL DEFAULT '',
+  Address varchar(255) NOT NULL DEFAULT '',
+  Contact varchar(100) NOT NULL DEFAULT '',
+  ExperienceInYears varchar(20) NOT NULL DEFAULT '',
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (EmployeeExperience_Id),
+  KEY (Employee_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS employee_resignation (
+  EmployeeResignation_Id bigint NOT NULL AUTO_INCREMENT,
+  Employee_Id bigint NOT NULL DEFAULT 0,
+  ResignationLetter_Date datetime NULL,
+  Relieving_Date datetime NULL,
+  ReasonforLeaving_Id bigint NOT NULL DEFAULT 0,
+  LeaveEncashed datetime NULL,
+  LeaveEncashment_Date datetime NULL,
+  ExitInterview_Date datetime NULL,
+  NewWorkplace varchar(150) NOT NULL DEFAULT '',
+  Feedback varchar(255) NOT NULL DEFAULT '',
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (EmployeeResignation_Id),
+  KEY (Employee_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Employee profiles (Frm_EmployeeProfiles).
+CREATE TABLE IF NOT EXISTS employee_profiles (
+  employeeprofile_id bigint NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id bigint NOT NULL DEFAULT 0,
+  dated datetime NULL,
+  employee_id bigint NOT NULL DEFAULT 0,
+  letterhead_id bigint NOT NULL DEFAULT 0,
+  customertype_id bigint NOT NULL DEFAULT 0,
+  holidaylist_id bigint NOT NULL DEFAULT 0,
+  allowed int NOT NULL DEFAULT 0,
+  amount decimal(18,2) NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (employeeprofile_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE vouchertype_employeeprofile
+  ADD COLUMN IF NOT EXISTS NavigationBar_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS StartupTab_Name varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS LetterHeadID_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS LetterHeadID_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS LetterHead_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS CustomerTypeId_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS CustomerTypeId_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS CustomerType_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS HolidayListId_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS HolidayListId_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS HolidayList_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS EmployeeId_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS EmployeeId_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Employee_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Allowed_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Allowed_Caption varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Amount_visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Amount_caption varchar(100) NOT NULL DEFAULT '';

@@ -73,3 +73,15 @@ INSERT INTO vouchertype_dept (vouchertype_id, FiscalYear_Id, Company_Id, BaseObj
  (60, 1, 1, 'Frm_Departments', '');
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (6001, 1, 60, 1), (6002, 1, 60, 2), (6003, 1, 60, 3), (6005, 1, 60, 5), (6006, 1, 60, 6), (6007, 1, 60, 7);
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (61, 'Employee Profiles', 3, 0, 1, 61),
+ (62, 'Holiday Lists', 2, 0, 1, 62);
+-- Profiles pick customer types from the list 'Customer Types' and holiday lists from 'Holiday Lists'.
+INSERT INTO vouchertype_employeeprofile (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+                                         CustomerType_VoucherTypeId, HolidayList_VoucherTypeId)
+VALUES (61, 1, 1, 'Frm_EmployeeProfiles', '', 112, 62);
+INSERT INTO vouchertype_setup (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, DragDrop_Allow)
+VALUES (62, 1, 1, 'Frm_CustomerTypes', '', 1);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (6101, 1, 61, 1), (6102, 1, 61, 2), (6103, 1, 61, 3), (6105, 1, 61, 5), (6106, 1, 61, 6), (6107, 1, 61, 7),
+ (6201, 1, 62, 1), (6202, 1, 62, 2), (6203, 1, 62, 3), (6204, 1, 62, 4), (6205, 1, 62, 5), (6206, 1, 62, 6);

@@ -79,6 +79,15 @@ Public Class Masters1Tests
         Pump(0.1)
     End Sub
 
+    ' Types into a drop-down picker, opens its list and picks the first row, as the user does.
+    Private Shared Sub PickFirst(ByVal Picker As Object, ByVal Text As String)
+        Picker.MyText = Text
+        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        Picker.GetType.GetMethod("OpenList", Flags).Invoke(Picker, Nothing)
+        Picker.GetType.GetMethod("Pick", Flags).Invoke(Picker, {0})
+        Pump(0.1)
+    End Sub
+
     ' Clicks a tool strip button as the user does.
     Private Shared Sub Click(ByVal Item As ToolStripItem)
         Raise(Item, "OnClick", EventArgs.Empty)
@@ -155,6 +164,26 @@ Public Class Masters1Tests
         Assert.Contains("OPENED: Accounts H", Output)
         Assert.Equal("front office and counter", Scalar("select department_description from departments where department_name='Sales H'"))
         Assert.Equal(0L, CLng(Scalar("select count(*) from departments where department_name='Accounts H'")))
+    End Sub
+
+    <Fact>
+    Public Sub EmployeeProfilesAddEditBrowseListDelete()
+        Scalar("delete from employee_profiles where employee_id in (select Employee_id from employees_m where SecondName='P')")
+        Scalar("delete from employees_m where SecondName='P'")
+        Scalar("delete from customer_type where customertype_name in ('Staff P','Sundays P')")
+        For Each Name As String In {"Asad", "Bilal"}
+            Scalar("insert into employees_m (Employee_id, VoucherType_Id, Display_Id, FirstName, SecondName, Company_Id, FiscalYear_Id) select ifnull(max(Employee_id),0)+1, 63, ifnull(max(Employee_id),0)+1, @p0, 'P', 1, 1 from employees_m", Name)
+        Next
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, fiscalyear_id, company_id) select max(customertype_id)+1, 112, 'Staff P', 1, 1 from customer_type where customertype_id<2147483600")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, fiscalyear_id, company_id) select max(customertype_id)+1, 62, 'Sundays P', 1, 1 from customer_type where customertype_id<2147483600")
+        Dim Output As String = RunAsAdmin("Employee Profiles", "EmployeeProfiles")
+        Assert.Contains("MSG: Select Employee", Output)
+        Assert.Contains("STILL EDITING: True", Output)
+        Assert.Contains("FIRST: Asad P Sundays P 2500.00 Yes", Output)
+        Assert.Contains("NEXT: Bilal P", Output)
+        Assert.Contains("OPENED: Asad P", Output)
+        Assert.Equal(3500D, CDec(Scalar("select amount from employee_profiles p join employees_m e on p.employee_id=e.Employee_id where e.FirstName='Bilal' and e.SecondName='P'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from employee_profiles p join employees_m e on p.employee_id=e.Employee_id where e.FirstName='Asad' and e.SecondName='P'")))
     End Sub
 
 #Region "Chart of accounts"
@@ -394,6 +423,37 @@ Public Class Masters1Tests
         Click(F.Tb_Delete)
         Console.WriteLine("AFTER DELETE: " & F.Txt_StandingCount.Text)
     End Sub
+    Public Shared Sub EmployeeProfiles()
+        Dim F As Frm_EmployeeProfiles = Screen(Of Frm_EmployeeProfiles)()
+        ' Save without an employee is refused; then two profiles.
+        Click(F.Tb_Add)
+        Click(F.Tb_Save)
+        Console.WriteLine("STILL EDITING: " & F.Tb_Save.Visible)
+        For Each Emp As String In {"Asad P", "Bilal P"}
+            If Not F.Tb_Save.Visible Then Click(F.Tb_Add)
+            ' The pickers list what the user types; the first match is picked.
+            PickFirst(F.SlcMultiCombo_Emp, Emp)
+            PickFirst(F.SlcMultiCombo_CustomerType, "Staff P")
+            PickFirst(F.SlcMultiCombo_HolidayList, "Sundays P")
+            F.Cmb_Allowed.Text = "Yes"
+            F.Txt_Amount.Text = IIf(Emp = "Asad P", "2500", "3000")
+            Click(F.Tb_Save)
+        Next
+        Click(F.Move_First)
+        Console.WriteLine("FIRST: " & F.SlcMultiCombo_Emp.MyText & " " & F.SlcMultiCombo_HolidayList.MyText & " " & F.Txt_Amount.Text & " " & F.Cmb_Allowed.Text)
+        Click(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.SlcMultiCombo_Emp.MyText)
+        Click(F.Tb_Edit)
+        F.Txt_Amount.Text = "3500"
+        Click(F.Tb_Save)
+        Click(F.Tb_find)
+        F.Txt_NameFind.Text = " P"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("LISTED: " & F.Grd_Results.RowCount)
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(3).Value) = "Asad P").Cells(3)
+        Raise(F.Grd_Results, "OnDoubleClick", EventArgs.Empty)
+        Console.WriteLine("OPENED: " & F.SlcMultiCombo_Emp.MyText)
+        Click(F.Tb_Delete)
+    End Sub
 #End Region
 End Class
-
