@@ -104,7 +104,7 @@ Public Class Connect_to_Application
                 mdiMain.Padding = X
                 mdiMain.TableLayoutPanel1.Visible = True
                 mdiMain.TreeViewLeft_Setup()
-                Me.Hide()
+                Me.Close() ' Ends the ShowDialog and enables the main window again (Hide leaves it disabled under Mono).
 
                 sqlCmd = New MySqlCommand("select fiscalyear_id from fiscalyear where defa=1", conn)
                 Global_FiscalYearId = IIf(TypeOf (sqlCmd.ExecuteScalar) Is DBNull, 0, sqlCmd.ExecuteScalar)

@@ -17,7 +17,7 @@ Public Module Program
                     Key(App.mdiMain.Tvw_Menu, Chr(13))
                     Pump(1)
                     For Each F As Form In App.mdiMain.MdiChildren
-                        If F.Visible Then Console.WriteLine("OPEN: " & F.GetType.Name)
+                        If F.Visible Then Console.WriteLine("OPEN: " & F.GetType.Name & If(F.CanFocus, "", " (disabled)"))
                     Next
                     For Each R As DataGridViewRow In App.mdiMain.Grd_OpenForms.Rows
                         Console.WriteLine("LISTED: " & R.Cells(1).Value)

@@ -48,7 +48,7 @@ Public Class StartTests
         MakeUser("t_menu", "pw", Today.AddDays(30))
         Scalar("update users set LastPingged_At='2000-01-01' where user_name='t_menu'")
         Dim Output As String = Run("login", "t_menu", "pw", "open", "Change Password", "ping", "quit")
-        Assert.Contains("OPEN: Frm_ChangePassword", Output)
+        Assert.Contains("OPEN: Frm_ChangePassword" & vbLf, Output)
         Assert.Contains("LISTED: Change Password", Output)
         Assert.True(CDate(Scalar("select LastPingged_At from users where user_name='t_menu'")) > Today.AddDays(-1))
         Assert.Equal(0, CInt(Scalar("select Logged_In from users where user_name='t_menu'")))
