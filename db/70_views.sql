@@ -1,0 +1,9 @@
+-- Views the code queries as tables (qry_*). Left for the invoices area: qry_saletax_landedcost
+-- (saletaxm_id, LandedCostCarton, LandedCostPack, LandedCostLoose, ValueAddition_Rationalized) and
+-- qry_saletaxextraexp_rationalized (saletaxd_id, ExtraExp_Rationalized).
+
+-- Invoice totals per invoice (read as ifnull(saletaxm_total,0) ... where saletaxm_id=).
+CREATE VIEW qry_saletax AS
+  SELECT saletax_d.saletaxm_id, SUM(saletax_d.amount) AS saletaxm_total
+  FROM saletax_d
+  GROUP BY saletax_d.saletaxm_id;
