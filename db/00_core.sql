@@ -42,6 +42,10 @@ CREATE TABLE letterheads (
   letterhead_id int NOT NULL,
   letterhead_name varchar(150) NOT NULL DEFAULT '',
   Short_Code varchar(20) NOT NULL DEFAULT '',
+  letterhead_Address varchar(255) NOT NULL DEFAULT '',
+  letterhead_CellNo varchar(50) NOT NULL DEFAULT '',
+  defa int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   PRIMARY KEY (letterhead_id)
@@ -51,6 +55,8 @@ CREATE TABLE units (
   unit_id int NOT NULL,
   unit_name varchar(50) NOT NULL DEFAULT '',
   equalto decimal(18,6) NOT NULL DEFAULT 1,
+  equalunit_id int NOT NULL DEFAULT 0,
+  readonly int NOT NULL DEFAULT 0,
   PRIMARY KEY (unit_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -73,11 +79,13 @@ CREATE TABLE vouchertype (
   KEY (MenuType_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
+-- type_id 1: granted or not (rights; Frm_UserRights lists these), 2: a value (rights_detail).
 -- mdiMain lists menu items for rights.accesstype_id = 6, screens check accesstype_name = 'Open':
 -- 'Open' must be id 6.
 CREATE TABLE access_types (
   accesstype_id int NOT NULL,
   accesstype_name varchar(50) NOT NULL DEFAULT '',
+  type_id int NOT NULL DEFAULT 1,
   PRIMARY KEY (accesstype_id),
   UNIQUE KEY (accesstype_name)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -12,10 +12,10 @@ INSERT INTO companies (companies_id, companies_name, defa, GL_Included, Inventor
                        FinancialsTable_Name, StocksTable_Name)
 VALUES (1, 'DORNEMEX', 1, 1, 1, 0, 'financials', 'stocks');
 
-INSERT INTO letterheads (letterhead_id, letterhead_name, Short_Code, Company_Id, FiscalYear_Id)
-VALUES (1, 'DORNEMEX', 'DX', 1, 1);
+INSERT INTO letterheads (letterhead_id, letterhead_name, Short_Code, defa, Owner_Id, Company_Id, FiscalYear_Id)
+VALUES (1, 'DORNEMEX', 'DX', 1, 1, 1, 1);
 
-INSERT INTO units (unit_id, unit_name, equalto) VALUES (1, 'Pcs', 1);
+INSERT INTO units (unit_id, unit_name, equalto, equalunit_id, readonly) VALUES (1, 'Pcs', 1, 1, 1);
 
 -- 'Open' is id 6: mdiMain lists menu items for rights.accesstype_id = 6.
 INSERT INTO access_types (accesstype_id, accesstype_name) VALUES
@@ -24,6 +24,7 @@ INSERT INTO access_types (accesstype_id, accesstype_name) VALUES
  (12, 'Add Item'), (13, 'Edit Item'), (14, 'Del Item'),
  (15, 'Add Linked Item'), (16, 'Edit Linked Item'), (17, 'Del Linked Item'),
  (18, 'Disc. Locked'), (19, 'Rate Locked'), (20, 'No.of edits allowed'), (21, 'No.of prints allowed');
+UPDATE access_types SET type_id = 2 WHERE accesstype_id >= 18;
 
 INSERT INTO menu_type (menutype_id, menutype_name) VALUES
  (1, 'Administration'), (2, 'Setup'), (3, 'Masters'), (4, 'Sales'), (5, 'Purchases'),
