@@ -23,6 +23,20 @@ Public Module Program
                         Console.WriteLine("LISTED: " & R.Cells(1).Value)
                     Next
                     I += 2
+                Case "openall"
+                    ' Every screen of the menu in turn: what opened, and any message it showed.
+                    For Each Item As TreeNode In App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).ToList
+                        Messages.Clear()
+                        App.mdiMain.Tvw_Menu.SelectedNode = Item
+                        Key(App.mdiMain.Tvw_Menu, Chr(13))
+                        Pump(1)
+                        Dim Opened As Form() = App.mdiMain.MdiChildren.Where(Function(F) F.Visible).ToArray
+                        Console.WriteLine("SCREEN: " & Item.Text & " -> " & String.Join(",", Opened.Select(Function(F) F.GetType.Name)) & If(Messages.Count > 0, " | " & String.Join(" / ", Messages), ""))
+                        For Each F As Form In Opened
+                            F.Dispose()
+                        Next
+                    Next
+                    I += 1
                 Case "connect"
                     Connect(Args(I + 1)) : I += 2
                     Press(App.Frm_Connect.OK)
