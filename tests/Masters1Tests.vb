@@ -131,8 +131,8 @@ Public Class Masters1Tests
     <Fact>
     Public Sub ReindexChartOfAccountsRenumbersAndRewritesReferences()
         Scalar("delete from coa where coa_id>=2147483647 or coa_name like '% R'")
-        Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, Vouchertype_Id, companies_id, fiscalyear_id) values (3000000000, 'Big Head R', 0, 1, 110, 1, 1)")
-        Dim Child As Long = NewAccount("Child R", 3000000000L, 1)
+        Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, Vouchertype_Id, companies_id, fiscalyear_id) values (2147483647, 'Big Head R', 0, 1, 110, 1, 1)")
+        Dim Child As Long = NewAccount("Child R", 2147483647L, 1)
         Dim Output As String = RunAsAdmin("Re-index Chart of Accounts", "ReindexCoa")
         Assert.Contains("FOR: admin / DORNEMEX / 2026-2027", Output)
         Assert.Contains("MSG: Started at:", Output)
