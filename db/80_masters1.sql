@@ -431,3 +431,13 @@ ALTER TABLE employee_profiles
   ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS Owner_Id int NOT NULL DEFAULT 0;
+ALTER TABLE vouchertype_emp
+  ADD COLUMN IF NOT EXISTS NavigationBar_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS StartupTab_Name varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Gender_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS QualificationLevel_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ReasonForLeaving_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ftpServer_address varchar(255) NOT NULL DEFAULT '';
+-- save_saletax inserts qualification rows without an id: the id numbers itself.
+ALTER TABLE employee_qualifications ADD KEY IF NOT EXISTS EmployeeQualification_Id (EmployeeQualification_Id);
+ALTER TABLE employee_qualifications MODIFY COLUMN EmployeeQualification_Id bigint NOT NULL AUTO_INCREMENT;

@@ -80,8 +80,30 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
 INSERT INTO vouchertype_employeeprofile (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
                                          CustomerType_VoucherTypeId, HolidayList_VoucherTypeId)
 VALUES (61, 1, 1, 'Frm_EmployeeProfiles', '', 112, 62);
+UPDATE vouchertype_employeeprofile SET Employee_VoucherTypeId=63 WHERE vouchertype_id=61;
 INSERT INTO vouchertype_setup (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, DragDrop_Allow)
 VALUES (62, 1, 1, 'Frm_CustomerTypes', '', 1);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (6101, 1, 61, 1), (6102, 1, 61, 2), (6103, 1, 61, 3), (6105, 1, 61, 5), (6106, 1, 61, 6), (6107, 1, 61, 7),
  (6201, 1, 62, 1), (6202, 1, 62, 2), (6203, 1, 62, 3), (6204, 1, 62, 4), (6205, 1, 62, 5), (6206, 1, 62, 6);
+
+-- Employees read their gender, qualification level and reason for leaving from lists.
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (63, 'Employees', 3, 0, 1, 63),
+ (64, 'Genders', 2, 0, 1, 64),
+ (65, 'Qualification Levels', 2, 0, 1, 65),
+ (66, 'Reasons for Leaving', 2, 0, 1, 66);
+INSERT INTO vouchertype_emp (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+                             Gender_VoucherTypeId, QualificationLevel_VoucherTypeId, ReasonForLeaving_VoucherTypeId)
+VALUES (63, 1, 1, 'Frm_Employees', '', 64, 65, 66);
+INSERT INTO vouchertype_setup (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, DragDrop_Allow) VALUES
+ (64, 1, 1, 'Frm_CustomerTypes', '', 1), (65, 1, 1, 'Frm_CustomerTypes', '', 1), (66, 1, 1, 'Frm_CustomerTypes', '', 1);
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable, head_coaid) VALUES
+ (4, 64, 1, 'M', 'Male', 1, 1, 1, 1, 1, 0),
+ (5, 64, 2, 'F', 'Female', 0, 1, 1, 1, 1, 0);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (6301, 1, 63, 1), (6302, 1, 63, 2), (6303, 1, 63, 3), (6305, 1, 63, 5), (6306, 1, 63, 6), (6307, 1, 63, 7),
+ (6401, 1, 64, 1), (6402, 1, 64, 2), (6403, 1, 64, 3), (6404, 1, 64, 4), (6405, 1, 64, 5), (6406, 1, 64, 6),
+ (6501, 1, 65, 1), (6502, 1, 65, 2), (6503, 1, 65, 3), (6504, 1, 65, 4), (6505, 1, 65, 5), (6506, 1, 65, 6),
+ (6601, 1, 66, 1), (6602, 1, 66, 2), (6603, 1, 66, 3), (6604, 1, 66, 4), (6605, 1, 66, 5), (6606, 1, 66, 6);

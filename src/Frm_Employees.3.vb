@@ -34,43 +34,43 @@ Partial Public Class Frm_Employees
                     ReDim Preserve ins_param(2, ins_param_seq)
                     ins_param(0, ins_param_seq) = "Display_Id" : ins_param(1, ins_param_seq) = Txt_DisplayId.Text : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "Salutation" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Cmb_Salutation.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "Salutation" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Cmb_Salutation.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
                     ins_param(0, ins_param_seq) = "Company_Id" : ins_param(1, ins_param_seq) = Cmb_Company.SelectedValue : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
                     ins_param(0, ins_param_seq) = "FiscalYear_Id" : ins_param(1, ins_param_seq) = Cmb_FiscalYear.SelectedValue : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "OldId" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_OldId.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "OldId" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_OldId.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "FirstName" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_FirstName.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "FirstName" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_FirstName.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "SecondName" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_SecondName.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "SecondName" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_SecondName.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
                     ins_param(0, ins_param_seq) = "DOB" : ins_param(1, ins_param_seq) = "'" & MySqlDateTime(Dt_DOB.Value) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
                     ins_param(0, ins_param_seq) = "Gender" : ins_param(1, ins_param_seq) = Cmb_Gender.SelectedValue : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "PersonalEmailAddress" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_PersonalEmailAddress.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "PersonalEmailAddress" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_PersonalEmailAddress.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "PersonalMobilePhone" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_PersonalMobilePhone.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "PersonalMobilePhone" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_PersonalMobilePhone.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "EmergencyContact" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_EmergencyContact.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "EmergencyContact" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_EmergencyContact.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "EmergencyContactRelation" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_EmergencyContactRelation.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "EmergencyContactRelation" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_EmergencyContactRelation.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
                     ins_param(0, ins_param_seq) = "PermanentAddress_Type" : ins_param(1, ins_param_seq) = Cmb_PermanentAddress_Type.SelectedIndex + 1 : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "PermanentAddress" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_PermanentAddress.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "PermanentAddress" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_PermanentAddress.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
                     ins_param(0, ins_param_seq) = "CurrentAddress_Type" : ins_param(1, ins_param_seq) = Cmb_CurrentAddress_Type.SelectedIndex + 1 : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "CurrentAddress" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_CurrentAddress.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "CurrentAddress" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_CurrentAddress.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "BloodGroup" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Cmb_BloodGroup.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "BloodGroup" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Cmb_BloodGroup.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "NTN_No" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_NTN_No.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "NTN_No" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_NTN_No.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     ReDim Preserve ins_param(2, ins_param_seq)
-                    ins_param(0, ins_param_seq) = "CNIC_No" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_CNIC_No.Text, "'", "`")) & "'" : ins_param_seq += 1
+                    ins_param(0, ins_param_seq) = "CNIC_No" : ins_param(1, ins_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_CNIC_No.Text, "'", "`"), "")) & "'" : ins_param_seq += 1
                     '#END-INSERT-PARAM
 
                     Dim ins_param_value As String = "("
@@ -236,43 +236,43 @@ Partial Public Class Frm_Employees
 
                     '#UPDATE-PARAM
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "Salutation" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Cmb_Salutation.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "Salutation" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Cmb_Salutation.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
                     upd_param(0, upd_param_seq) = "Company_Id" : upd_param(1, upd_param_seq) = Cmb_Company.SelectedValue : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
                     upd_param(0, upd_param_seq) = "FiscalYear_Id" : upd_param(1, upd_param_seq) = Cmb_FiscalYear.SelectedValue : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "OldId" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_OldId.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "OldId" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_OldId.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "FirstName" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_FirstName.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "FirstName" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_FirstName.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "SecondName" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_SecondName.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "SecondName" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_SecondName.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
                     upd_param(0, upd_param_seq) = "DOB" : upd_param(1, upd_param_seq) = "'" & MySqlDateTime(Dt_DOB.Value) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
                     upd_param(0, upd_param_seq) = "Gender" : upd_param(1, upd_param_seq) = Cmb_Gender.SelectedValue : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "PersonalEmailAddress" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_PersonalEmailAddress.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "PersonalEmailAddress" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_PersonalEmailAddress.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "PersonalMobilePhone" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_PersonalMobilePhone.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "PersonalMobilePhone" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_PersonalMobilePhone.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "EmergencyContact" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_EmergencyContact.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "EmergencyContact" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_EmergencyContact.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "EmergencyContactRelation" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_EmergencyContactRelation.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "EmergencyContactRelation" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_EmergencyContactRelation.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
                     upd_param(0, upd_param_seq) = "PermanentAddress_Type" : upd_param(1, upd_param_seq) = Cmb_PermanentAddress_Type.SelectedIndex + 1 : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "PermanentAddress" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_PermanentAddress.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "PermanentAddress" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_PermanentAddress.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
                     upd_param(0, upd_param_seq) = "CurrentAddress_Type" : upd_param(1, upd_param_seq) = Cmb_CurrentAddress_Type.SelectedIndex + 1 : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "CurrentAddress" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_CurrentAddress.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "CurrentAddress" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_CurrentAddress.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "BloodGroup" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Cmb_BloodGroup.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "BloodGroup" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Cmb_BloodGroup.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "NTN_No" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_NTN_No.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "NTN_No" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_NTN_No.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     ReDim Preserve upd_param(2, upd_param_seq)
-                    upd_param(0, upd_param_seq) = "CNIC_No" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(Replace(Txt_CNIC_No.Text, "'", "`")) & "'" : upd_param_seq += 1
+                    upd_param(0, upd_param_seq) = "CNIC_No" : upd_param(1, upd_param_seq) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_CNIC_No.Text, "'", "`"), "")) & "'" : upd_param_seq += 1
                     '#END-UPDATE-PARAM
 
                     Dim upd_params As String = ""
@@ -370,7 +370,7 @@ Partial Public Class Frm_Employees
                     Next
 
                     If Len(ins_command) > 0 Then
-                        For i As Integer = 0 To upd_param_seq - 1
+                        For i As Integer = 0 To ins_param.GetUpperBound(1)
                             ins_fields &= IIf(ins_fields = "", "", ",") & ins_param(0, i)
                         Next
                         Dim insert_Command As New MySqlCommand("insert into employee_qualifications (" & ins_fields & ") values " & ins_command, conn)
@@ -466,7 +466,7 @@ Partial Public Class Frm_Employees
                     Next
 
                     If Len(ins_command) > 0 Then
-                        For i As Integer = 0 To upd_param_seq - 1
+                        For i As Integer = 0 To ins_param.GetUpperBound(1)
                             ins_fields &= IIf(ins_fields = "", "", ",") & ins_param(0, i)
                         Next
                         Dim insert_Command As New MySqlCommand("insert into employee_experience (" & ins_fields & ") values " & ins_command, conn)
@@ -570,7 +570,7 @@ Partial Public Class Frm_Employees
                     Next
 
                     If Len(ins_command) > 0 Then
-                        For i As Integer = 0 To upd_param_seq - 1
+                        For i As Integer = 0 To ins_param.GetUpperBound(1)
                             ins_fields &= IIf(ins_fields = "", "", ",") & ins_param(0, i)
                         Next
                         Dim insert_Command As New MySqlCommand("insert into employee_resignation (" & ins_fields & ") values " & ins_command, conn)

@@ -88,6 +88,15 @@ Public Class Masters1Tests
         Pump(0.1)
     End Sub
 
+    ' Types a value into a cell of a grid, as the user does in its editing box.
+    Private Shared Sub TypeCell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = Text
+        Grid.EndEdit()
+        Pump(0.1)
+    End Sub
+
     ' Clicks a tool strip button as the user does.
     Private Shared Sub Click(ByVal Item As ToolStripItem)
         Raise(Item, "OnClick", EventArgs.Empty)
@@ -184,6 +193,25 @@ Public Class Masters1Tests
         Assert.Contains("OPENED: Asad P", Output)
         Assert.Equal(3500D, CDec(Scalar("select amount from employee_profiles p join employees_m e on p.employee_id=e.Employee_id where e.FirstName='Bilal' and e.SecondName='P'")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from employee_profiles p join employees_m e on p.employee_id=e.Employee_id where e.FirstName='Asad' and e.SecondName='P'")))
+    End Sub
+
+    <Fact>
+    Public Sub EmployeesWithQualificationExperienceResignationRows()
+        For Each T As String In {"employee_qualifications", "employee_experience", "employee_resignation"}
+            Scalar("delete from " & T & " where Employee_Id in (select Employee_id from employees_m where SecondName='E')")
+        Next
+        Scalar("delete from employees_m where SecondName='E'")
+        Dim Output As String = RunAsAdmin("Employees", "Employees")
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("FIRST: Kamran q2 x1 r1", Output)
+        Assert.Contains("NEXT: Zubair", Output)
+        Assert.Contains("AFTER EDIT: School 1 changed,School 3", Output)
+        Assert.Contains("OPENED: Zubair", Output)
+        Dim Id As Long = Scalar("select Employee_id from employees_m where FirstName='Kamran' and SecondName='E'")
+        Assert.Equal(2L, CLng(Scalar("select count(*) from employee_qualifications where Employee_Id=@p0", Id)))
+        Assert.Equal("Acme Kamran", Scalar("select CompanyName from employee_experience where Employee_Id=@p0", Id))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from employee_resignation where Employee_Id=@p0", Id)))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from employees_m where FirstName='Zubair' and SecondName='E'")))
     End Sub
 
 #Region "Chart of accounts"
@@ -453,6 +481,56 @@ Public Class Masters1Tests
         F.Grd_Results.CurrentCell = F.Grd_Results.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(3).Value) = "Asad P").Cells(3)
         Raise(F.Grd_Results, "OnDoubleClick", EventArgs.Empty)
         Console.WriteLine("OPENED: " & F.SlcMultiCombo_Emp.MyText)
+        Click(F.Tb_Delete)
+    End Sub
+    Public Shared Sub Employees()
+        Dim F As Frm_Employees = Screen(Of Frm_Employees)()
+        ' Save without a first name is refused.
+        Click(F.Tb_Add)
+        Click(F.Tb_Save)
+        For Each Emp As String() In {New String() {"Kamran", "2"}, New String() {"Zubair", "1"}}
+            If Not F.Tb_Save.Visible Then Click(F.Tb_Add)
+            F.Cmb_Salutation.Text = "Mr."
+            F.Txt_FirstName.Text = Emp(0)
+            F.Txt_SecondName.Text = "E"
+            F.Txt_CNIC_No.Text = "35202-" & Emp(1)
+            For q As Integer = 1 To CInt(Emp(1))
+                Click(F.Tb_AddQualification)
+                TypeCell(F.Grd_Qualification, q - 1, "School/University", "School " & q)
+                TypeCell(F.Grd_Qualification, q - 1, "Qualification", "Degree " & q)
+            Next
+            Click(F.Tb_AddExperience)
+            TypeCell(F.Grd_Experience, 0, "Company Name", "Acme " & Emp(0))
+            Click(F.Tb_AddResignation)
+            TypeCell(F.Grd_Resignation, 0, "New Workplace", "Elsewhere")
+            Click(F.Tb_Save)
+        Next
+        ' Open the first employee from the list, then browse on to the next.
+        Click(F.Tb_find)
+        F.Txt_NameFind.Text = " E"
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(2).Value) = "Mr. Kamran E").Cells(2)
+        Raise(F.Grd_Results, "OnDoubleClick", EventArgs.Empty)
+        Console.WriteLine("FIRST: " & F.Txt_FirstName.Text & " q" & F.Grd_Qualification.RowCount & " x" & F.Grd_Experience.RowCount & " r" & F.Grd_Resignation.RowCount)
+        Click(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_FirstName.Text)
+        Click(F.Move_Previous)
+        ' Edit: change one qualification, delete the other, add a new one.
+        Click(F.Tb_Edit)
+        TypeCell(F.Grd_Qualification, 0, "School/University", "School 1 changed")
+        F.Grd_Qualification.CurrentCell = F.Grd_Qualification.Rows(1).Cells("Qualification")
+        Click(F.Tb_DeleteQualification)
+        Click(F.Tb_AddQualification)
+        TypeCell(F.Grd_Qualification, 2, "School/University", "School 3")
+        Click(F.Tb_Save)
+        Console.WriteLine("AFTER EDIT: " & String.Join(",", F.Grd_Qualification.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("School/University").Value)))
+        Click(F.Tb_find)
+        F.Txt_NameFind.Text = " E"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("LISTED: " & F.Grd_Results.RowCount)
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(2).Value) = "Mr. Zubair E").Cells(2)
+        Raise(F.Grd_Results, "OnDoubleClick", EventArgs.Empty)
+        Console.WriteLine("OPENED: " & F.Txt_FirstName.Text)
         Click(F.Tb_Delete)
     End Sub
 #End Region
