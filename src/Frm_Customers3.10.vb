@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_Customers3
     Inherits System.Windows.Forms.Form
 
-    Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Setup.DoubleClick
         Dim myvalue As String = InputBox(CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value), "Edit Setup", CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value))
         If myvalue <> Nothing Then
             Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = myvalue
@@ -15,7 +15,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Tb_FamilyMembersAdd_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_FamilyMembersAdd_Click(sender As Object, e As EventArgs) Handles Tb_FamilyMembersAdd.Click
         If Tb_FamilyMembersAdd.Visible = False Then Return
         Dim NewValue As String = InputBox("Enter " & Me.Lbl_FamilyMembers.Text & " name", Me.Lbl_FormCaption.Text, "")
         If Not NewValue = Nothing Then
@@ -29,7 +29,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_FamilyMembersDelete_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_FamilyMembersDelete_Click(sender As Object, e As EventArgs) Handles Tb_FamilyMembersDelete.Click
 
         If Grd_FamilyMembers.CurrentCellAddress.Y < 0 Then Return
         If Tb_FamilyMembersDelete.Visible = False Then Return
@@ -41,7 +41,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Tb_FamilyMembersEdit_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_FamilyMembersEdit_Click(sender As Object, e As EventArgs) Handles Tb_FamilyMembersEdit.Click
         If Grd_FamilyMembers.CurrentCellAddress.Y < 0 Then Return
         If Tb_FamilyMembersEdit.Visible = False Then Return
 
@@ -58,7 +58,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Txt_CreditLimit_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_CreditLimit_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_CreditLimit.KeyPress
         Dim valid As String = "0123456789"
         If Asc(e.KeyChar) = 8 Then Exit Sub
         If valid.IndexOf(e.KeyChar) = -1 Then
@@ -66,7 +66,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub SlcMultiCombo_LedgerAccHeadCoaId_AfterSelectEvent()
+    Private Sub SlcMultiCombo_LedgerAccHeadCoaId_AfterSelectEvent() Handles SlcMultiCombo_LedgerAccHeadCoaId.AfterSelectEvent
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         Dim cmd As New MySqlCommand("update vouchertype_cust set LedgerAccHead_CoaId=@coa_id where vouchertype_id=@vouchertype_id and FiscalYear_Id=@fiscalyear_id and Company_Id=@company_id", conn)
         cmd.Parameters.AddWithValue("@coa_id", CStr(SlcMultiCombo_LedgerAccHeadCoaId.MyId))
@@ -76,7 +76,7 @@ Partial Public Class Frm_Customers3
         cmd.ExecuteNonQuery()
     End Sub
 
-    Private Sub SlcMultiCombo_LedgerAccHeadCoaId_Dropdown()
+    Private Sub SlcMultiCombo_LedgerAccHeadCoaId_Dropdown() Handles SlcMultiCombo_LedgerAccHeadCoaId.Dropdown
         If Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Or Not IsNumeric(Tb_CmbCompany.SelectedValue) Then Exit Sub
         Dim cmd As New MySqlCommand("SELECT coa_id as 'Id', coa_name as Name FROM coa WHERE vouchertype_id=" & CStr(Coa_VouchertypeId) & " and coa.companies_id=" & Tb_CmbCompany.SelectedValue & " and coa.fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and coa_name like @search and ispostable=0 order by coa_name", conn)
         cmd.Parameters.AddWithValue("@search", "%" & Replace(CStr(SlcMultiCombo_LedgerAccHeadCoaId.MyText), "'", "") & "%")
@@ -102,7 +102,7 @@ Partial Public Class Frm_Customers3
         TextBoxname.ForeColor = Color.Black
     End Sub
 
-    Private Sub Tb_PicsAdd_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_PicsAdd_Click(sender As Object, e As EventArgs) Handles Tb_PicsAdd.Click
         Dim fd As New OpenFileDialog
         fd.ShowDialog()
         If fd.FileName = "" Then Exit Sub
@@ -147,11 +147,11 @@ Partial Public Class Frm_Customers3
         MsgBox("Attached Successfully", MsgBoxStyle.Information)
     End Sub
 
-    Private Sub Cmb_FreightTerms_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_FreightTerms_DropDown(sender As Object, e As EventArgs) Handles Cmb_FreightTerms.DropDown
         FillComboBox(Cmb_FreightTerms, "freightpaidby", "freightpaidby.freightpaidby_Id", "freightpaidby.freightpaidby_Name", "", "")
     End Sub
 
-    Private Sub Tb_PicsDelete_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_PicsDelete_Click(sender As Object, e As EventArgs) Handles Tb_PicsDelete.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim request As Net.FtpWebRequest
 
@@ -171,7 +171,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs) Handles Tb_PicsDownload.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim downloader = New System.Net.WebClient()
         downloader.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
@@ -188,7 +188,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_AddCoaOpeningD_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_AddCoaOpeningD_Click(sender As Object, e As EventArgs) Handles Tb_AddCoaOpeningD.Click
         If Tb_AddCoaOpeningD.Visible = False Or CDbl(Txt_CustomerId.Text) = 0 Then Exit Sub
         Dim Obj As New Frm_Customer3_OpeningBal
         Obj.Text = "Add New " & Me.Text & " Opening Balance"
@@ -198,7 +198,7 @@ Partial Public Class Frm_Customers3
         Obj = Nothing
     End Sub
 
-    Private Sub Tb_DeleteCoaOpeningD_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_DeleteCoaOpeningD_Click(sender As Object, e As EventArgs) Handles Tb_DeleteCoaOpeningD.Click
         If Grd_CoaOpening.CurrentCellAddress.Y < 0 Then Return
         If Tb_DeleteCoaOpeningD.Visible = False Then Return
 
@@ -209,7 +209,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_EditCoaOpeningD_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_EditCoaOpeningD_Click(sender As Object, e As EventArgs) Handles Tb_EditCoaOpeningD.Click
         If Grd_CoaOpening.CurrentCellAddress.Y < 0 Or CDbl(Txt_CustomerId.Text) = 0 Then Exit Sub
         If Tb_EditCoaOpeningD.Visible = False Then Return
         Dim Obj As New Frm_Customer3_OpeningBal
@@ -220,21 +220,21 @@ Partial Public Class Frm_Customers3
         Obj = Nothing
     End Sub
 
-    Private Sub Grd_CoaOpening_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Grd_CoaOpening_DoubleClick(sender As Object, e As EventArgs) Handles Grd_CoaOpening.DoubleClick
         Tb_EditCoaOpeningD_Click(Grd_CoaOpening, e)
     End Sub
 
-    Private Sub Cmb_PriceGroup_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_PriceGroup_DropDown(sender As Object, e As EventArgs) Handles Cmb_PriceGroup.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         FillComboBox(Cmb_PriceGroup, "saletax_m", "saletax_m.saletaxm_id", "saletax_m.ref_no", " where companies_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and VoucherType_Id=" & PriceGroupVoucherType_Id & " order by saletax_m.ref_no", "")
     End Sub
 
-    Private Sub Cmb_DeliveryRoute_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_DeliveryRoute_DropDown(sender As Object, e As EventArgs) Handles Cmb_DeliveryRoute.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         FillComboBox(Cmb_DeliveryRoute, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where ispostable=1 and Company_Id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and VoucherType_Id=" & DeliveryRoute_VouchertypeId & " order by customer_type.customertype_name", "")
     End Sub
 
-    Private Sub Tb_JobsAdd_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_JobsAdd_Click(sender As Object, e As EventArgs) Handles Tb_JobsAdd.Click
 
         If CDbl(Txt_CustomerId.Text) = 0 Then Return
         Dim dsMax As DataSet = MyDataSet("select ifnull(max(display_id)+1,1) from customer_jobs where vouchertype_id=" & Me.Tag & " and company_id=" & Me.Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Me.Tb_CmbFiscalYear.SelectedValue, "customer_jobs")
@@ -250,7 +250,7 @@ Partial Public Class Frm_Customers3
         Cmd_RefreshJobs_Click(Me, Nothing)
     End Sub
 
-    Private Sub Cmd_RefreshJobs_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_RefreshJobs_Click(sender As Object, e As EventArgs) Handles Cmd_RefreshJobs.Click
         If Cmd_RefreshJobs.Text = "Stop" Then
             Cmd_RefreshJobs.Text = "&Refresh"
         Else

@@ -36,14 +36,14 @@ Partial Public Class Frm_Customers3
         Tvw_Jobs.CollapseAll()
     End Sub
 
-    Private Sub Tb_JobsDelete_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_JobsDelete_Click(sender As Object, e As EventArgs) Handles Tb_JobsDelete.Click
         If Tvw_Jobs.SelectedNode Is Nothing Then Exit Sub
         ExecuteQuery("delete from customer_jobs where CustomerJob_Id=" & Tvw_Jobs.SelectedNode.Name)
         ExecuteQuery("delete from customer_jobs_d where Customer_Job_Id=" & Tvw_Jobs.SelectedNode.Name)
         Cmd_RefreshJobs_Click(Me, Nothing)
     End Sub
 
-    Private Sub Tvw_Jobs_AfterSelect(sender As Object, e As TreeViewEventArgs)
+    Private Sub Tvw_Jobs_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles Tvw_Jobs.AfterSelect
         Grd_JobParameters.RowCount = 0
         If Tvw_Jobs.SelectedNode Is Nothing Then Exit Sub
         Dim Ds_JobParams As DataSet = MyDataSet("select * from customer_jobs_d inner join customer_type on customer_jobs_d.JobType_Id=customer_type.customertype_id   where Customer_Job_Id=" & Tvw_Jobs.SelectedNode.Name, "customer_jobs_d")
@@ -54,7 +54,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Grd_JobParameters_CellEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub Grd_JobParameters_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_JobParameters.CellEnter
         GrdCellEditing(Grd_JobParameters)
     End Sub
 

@@ -88,7 +88,7 @@ Partial Public Class Frm_Customers3
         End With
     End Sub
 
-    Private Sub Grd_Discounts_CellEnter(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub Grd_Discounts_CellEnter(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Discounts.CellEnter
         ' The edit right is checked on every cell entry, with Me.Tag as the voucher type. No row,
         ' or a null right, gives 0, so no editor opens.
         Dim Cmd_Add As MySqlCommand = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Edit'))", conn)

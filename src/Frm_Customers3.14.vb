@@ -7,7 +7,7 @@ Partial Public Class Frm_Customers3
 
 #Region "Combo boxes"
 
-    Private Sub Cmb_Area_SelectedValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub Cmb_Area_SelectedValueChanged(sender As Object, e As System.EventArgs) Handles Cmb_Area.SelectedValueChanged
 
 
         Cmb_Territory.SelectedIndex = -1
@@ -18,7 +18,7 @@ Partial Public Class Frm_Customers3
 
 
 
-    Private Sub Cmb_Territory_SelectedValueChanged(sender As Object, e As System.EventArgs)
+    Private Sub Cmb_Territory_SelectedValueChanged(sender As Object, e As System.EventArgs) Handles Cmb_Territory.SelectedValueChanged
 
 
         Cmb_TerritorySub.SelectedIndex = -1
@@ -26,7 +26,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Cmb_Belt_DropDown(sender As Object, e As System.EventArgs)
+    Private Sub Cmb_Belt_DropDown(sender As Object, e As System.EventArgs) Handles Cmb_Belt.DropDown
         Common.FillComboBox(Cmb_Belt, "salebelts_main", "salebelts_main.BeltId", "salebelts_main.BeltDesc", "where salebelts_main.company_id=" & Tb_CmbCompany.SelectedValue & " and salebelts_main.fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue, "")
     End Sub
 
@@ -95,7 +95,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tvw_ShipmentCharges_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub Tvw_ShipmentCharges_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_ShipmentCharges.AfterSelect
 
 
         Dim WeightSlapsclicked As Boolean = Mid(Tvw_ShipmentCharges.SelectedNode.Name, 1, 1) = "W"
@@ -153,7 +153,7 @@ Partial Public Class Frm_Customers3
         Return ds
     End Function
 
-    Private Sub Txt_Shipment_DeliveryChg_LostFocus(sender As Object, e As System.EventArgs)
+    Private Sub Txt_Shipment_DeliveryChg_LostFocus(sender As Object, e As System.EventArgs) Handles Txt_Shipment_DeliveryChg.LostFocus
 
         If Not ShipmentCharges_Visible = 1 Then
             Exit Sub
@@ -178,7 +178,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_ActionApplyShipmentCharges_Click(sender As Object, e As System.EventArgs)
+    Private Sub Tb_ActionApplyShipmentCharges_Click(sender As Object, e As System.EventArgs) Handles Tb_ActionApplyShipmentCharges.Click
 
         If Panel_ShipmentChgApply.Visible = True Then
         Else
@@ -209,7 +209,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_PanelShipmentCancel_Click(sender As Object, e As System.EventArgs)
+    Private Sub Tb_PanelShipmentCancel_Click(sender As Object, e As System.EventArgs) Handles Tb_PanelShipmentCancel.Click
 
         If Panel_ShipmentChgApply.Visible Then
             Panel_ShipmentChgApply.Visible = False
@@ -218,7 +218,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_PanelShipmentOk_Click(sender As Object, e As System.EventArgs)
+    Private Sub Tb_PanelShipmentOk_Click(sender As Object, e As System.EventArgs) Handles Tb_PanelShipmentOK.Click
 
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Print'))", Common.conn)
         cmd.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
@@ -249,7 +249,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_ActionSelectAll_Click(sender As Object, e As System.EventArgs)
+    Private Sub Tb_ActionSelectAll_Click(sender As Object, e As System.EventArgs) Handles Tb_ActionSelectAll.Click
 
         Dim x As Integer
         For x = 0 To Grd_Results.RowCount - 1
@@ -258,7 +258,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_ActionSelectNone_Click(sender As Object, e As System.EventArgs)
+    Private Sub Tb_ActionSelectNone_Click(sender As Object, e As System.EventArgs) Handles Tb_ActionSelectNone.Click
 
         Dim x As Integer
         For x = 0 To Grd_Results.RowCount - 1
@@ -267,7 +267,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_ActionSelectInverse_Click(sender As Object, e As System.EventArgs)
+    Private Sub Tb_ActionSelectInverse_Click(sender As Object, e As System.EventArgs) Handles Tb_ActionSelectInverse.Click
 
         Dim x As Integer
         For x = 0 To Grd_Results.RowCount - 1
@@ -276,7 +276,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub SlcMultiCombo_ShipmentSourceShipper_Dropdown()
+    Private Sub SlcMultiCombo_ShipmentSourceShipper_Dropdown() Handles SlcMultiCombo_ShipmentSourceShipper.Dropdown
 
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then
             Exit Sub
@@ -296,7 +296,7 @@ Partial Public Class Frm_Customers3
 
 #End Region
 
-    Private Sub Opt_ApiManual_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Opt_ApiManual_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Opt_ApiManual.CheckedChanged
         If Opt_ApiManual.Checked Then
             Txt_ApiKey.Visible = False
             Txt_ApiPassword.Visible = False
@@ -305,7 +305,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Opt_ApiConnected_CheckedChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Opt_ApiConnected_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles Opt_ApiConnected.CheckedChanged
         If Opt_ApiConnected.Checked Then
             Txt_ApiKey.Visible = True
             Txt_ApiPassword.Visible = True

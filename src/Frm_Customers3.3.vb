@@ -18,7 +18,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Refresh.Click
         ' Nothing selected is not numeric, so the refresh stops before any query runs.
         If Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Or Not IsNumeric(Tb_CmbCompany.SelectedValue) Then
             Return

@@ -85,7 +85,7 @@ Partial Public Class Frm_Customers3
             Case "Add"
                 Txt_CustomerId.Text = NextAvailableID("customers", "customer_id", "")
                 If CopyCustIdOnSave_Enabled = 1 Then
-                    Common.CustIdM_Clipboard = Txt_DisplayId.Text
+                    Common.CustIdM_Clipboard = Txt_CustomerId.Text
                 End If
                 NextAvailableCustomerDisplayId()
                 NextAvailableCustomerFolio()
@@ -100,6 +100,7 @@ Partial Public Class Frm_Customers3
                         VoucherType_Id = CoaVoucherTypeDs.Tables(0).Rows(0)(0)
                     End If
                     Common.ExecuteQuery("insert into coa (Vouchertype_Id,fiscalyear_id,companies_Id,coa_Id,coa_name,ispostable,head_coaId,coatype_Id,open_date,open_amount,Owner_Id) values (" & VoucherType_Id & "," & Me.Tb_CmbFiscalYear.SelectedValue & "," & Me.Tb_CmbCompany.SelectedValue & "," & nextAvailableCoaId & ",'" & Replace(Me.SlcMultiCombo_Coa.Text & " (" & Txt_DisplayId.Text & ")", "'", "`") & "',1," & LedgerAccHead_CoaId & "," & Common.MyConvertToDecimal(coaType_id) & ",'" & Common.MySqlDateTime(Today) & "',0," & Common.CurrentUser_Id & ")")
+                    SlcMultiCombo_Coa.MyId = nextAvailableCoaId
                 ElseIf SlcMultiCombo_Coa.MyId = "" And AutoCreateCoa_Enabled = 1 Then
                     Dim da As MySqlCommand = New MySqlCommand("select coatype_id from coa where coa_id=" & LedgerAccHead_CoaId, conn)
                     Dim coaType_id As Integer = da.ExecuteScalar()
@@ -362,7 +363,7 @@ Partial Public Class Frm_Customers3
                     Exit Sub
                 End If
                 If CopyCustIdOnSave_Enabled = 1 Then
-                    Common.CustIdM_Clipboard = Txt_DisplayId.Text
+                    Common.CustIdM_Clipboard = Txt_CustomerId.Text
                 End If
                 If AutoCreateCoa_Enabled = 1 And CreateCOAzone_Enabled = 0 Then
                     Common.ExecuteQuery("update coa set coa_name='" & Replace(Me.Txt_CustomerName.Text, "'", "`") & "' where coa_id=" & Me.SlcMultiCombo_Coa.MyId)

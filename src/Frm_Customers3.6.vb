@@ -61,7 +61,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Edit.Click
         Edit_customer()
     End Sub
 
@@ -97,7 +97,7 @@ Partial Public Class Frm_Customers3
         Txt_CustomerName.Focus()
     End Sub
 
-    Private Sub Tb_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Delete.Click
         Delete_customer()
     End Sub
 
@@ -227,7 +227,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Tb_Addcustomerd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Addcustomerd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_AddItemsD.Click
         Add_customerd()
     End Sub
 
@@ -243,7 +243,7 @@ Partial Public Class Frm_Customers3
         obj_AddEdit.Dispose()
     End Sub
 
-    Private Sub Tb_Editcustomerd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Editcustomerd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_EditItemsD.Click
         edit_customerd()
     End Sub
 
@@ -268,7 +268,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Tb_Deletecustomerd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Deletecustomerd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_DeleteItemsD.Click
         delete_customerd()
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class Frm_Customers3
     End Sub
 
 
-    Private Sub Grd_customer_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Grd_customer_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Grd_PriceList.KeyUp
 
         Select Case e.KeyCode
             ' Keys.Subtract and Keys.Delete both delete the current price row. Keys.Add adds a row
@@ -304,7 +304,7 @@ Partial Public Class Frm_Customers3
         End Select
     End Sub
 
-    Private Sub Tb_CmbFiscalYear_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tb_CmbFiscalYear_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_CmbFiscalYear.DropDown
         fill_fiscalyear()
     End Sub
 
@@ -320,7 +320,7 @@ Partial Public Class Frm_Customers3
         Tb_CmbCompany.SelectedIndex = -1
     End Sub
 
-    Private Sub Move_First_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_First_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_First.Click
 
         RowPosition = 0
 
@@ -328,7 +328,7 @@ Partial Public Class Frm_Customers3
         Fill_All(0, RowPosition, 0, 0)
     End Sub
 
-    Private Sub Move_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Previous.Click
         RowPosition = RowPosition - 1
 
         ' Going back from the first record is clamped to 0 instead of moving on.
@@ -341,7 +341,7 @@ Partial Public Class Frm_Customers3
         Fill_All(0, RowPosition, 0, 0)
     End Sub
 
-    Private Sub Move_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Next.Click
         RowPosition = RowPosition + 1
 
         ' RowPosition indexes the DefaultView, so it follows that view's sort and filter. For
@@ -356,27 +356,27 @@ Partial Public Class Frm_Customers3
         Fill_All(0, RowPosition, 0, 0)
     End Sub
 
-    Private Sub Move_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Last.Click
         RowPosition = ds_customer.Tables(0).DefaultView.Count - 1
 
         'Fill lower grid
         Fill_All(0, RowPosition, 0, 0)
     End Sub
 
-    Private Sub Tb_Revert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Revert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Revert.Click
         revert_customer()
     End Sub
 
-    Private Sub Tb_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Save.Click
         save_customer()
     End Sub
 
-    Private Sub Tb_CmbCompany_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tb_CmbCompany_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_CmbCompany.DropDown
         fill_Companies()
     End Sub
 
 
-    Private Sub Tb_CmbCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_CmbCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_CmbCompany.SelectedIndexChanged
         ' SelectedValue is numeric only once both lists are bound and have a selection. Until then
         ' the voucher types are not set up and the screen is left as it is.
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
@@ -393,11 +393,11 @@ Partial Public Class Frm_Customers3
     End Sub
 
 
-    Private Sub Grd_customer_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_customer_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_PriceList.DoubleClick
         edit_customerd()
     End Sub
 
-    Private Sub Tb_find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_find.Click
 
         Dim cmd As MySqlCommand = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN " _
      & "vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE " _
@@ -423,7 +423,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Cmb_customerType_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_customerType_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_CustomerType.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         ' Customer types and genders both come from customer_type and are told apart only by
         ' VoucherType_Id. Note that customer_type filters on company_id, while customers and coa
@@ -432,23 +432,23 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Cmb_Gender_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_Gender_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Gender.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         FillComboBox(Cmb_Gender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where ispostable=1 and company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and VoucherType_Id=" & Gender_VouchertypeId & " order by defa desc", "")
 
     End Sub
 
-    Private Sub Cmb_HeadCustId_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_HeadCustId_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_HeadCustId.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         FillComboBox(Cmb_HeadCustId, "customers", "customers.customer_id", "customers.customer_name", " where companies_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and VoucherType_Id=" & HeadCustVouchertype_Id & " order by defa desc", "")
 
     End Sub
 
-    Private Sub Txt_Cellno_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_Cellno_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Cellno.KeyPress
 
     End Sub
 
-    Private Sub SlcMultiCombo_Coa_Dropdown()
+    Private Sub SlcMultiCombo_Coa_Dropdown() Handles SlcMultiCombo_Coa.Dropdown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
 
         Dim cmd As New MySqlCommand("SELECT coa.coa_id as 'Id', coa.coa_name 'Name' FROM coa WHERE  companies_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and (coa.ispostable = 1) and (coa.coa_name like @coa_name)", conn)
@@ -470,14 +470,14 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Cmb_LetterHead_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_LetterHead_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_LetterHead.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         FillComboBox(Cmb_LetterHead, "LetterHeads", "LetterHeads.letterhead_id", "LetterHeads.letterhead_name", " where company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue, "")
 
     End Sub
 
 
-    Private Sub Txt_VoucherIdFrom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_VoucherIdFrom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_VoucherIdFrom.KeyPress
         Dim allowed_characters As String = "0123456789"
 
         ' Code 8 is Backspace, which must stay allowed for editing. Every other non-digit key is
@@ -487,7 +487,7 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Txt_VoucherIdTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_VoucherIdTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_VoucherIdTo.KeyPress
         Dim allowed_characters As String = "0123456789"
 
         If (Asc(e.KeyChar) = 8) Then Return

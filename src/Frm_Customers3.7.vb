@@ -4,7 +4,7 @@ Partial Public Class Frm_Customers3
     Inherits System.Windows.Forms.Form
 
 #Region "Search Result Tab Code"
-   Private Sub Cmd_ShowResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub Cmd_ShowResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowResults.Click
        Dim cmd As MySqlCommand
        Dim cmdList As MySqlCommand
 
@@ -139,7 +139,7 @@ Partial Public Class Frm_Customers3
        Txt_StandingAt.Text = "1"
 
    End Sub
-   Private Sub Grd_Results_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+   Private Sub Grd_Results_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Results.DoubleClick
        ' A visible Revert button means a record is already open for editing, so a second one is
        ' not loaded.
        If Tb_Revert.Visible = True Then
@@ -163,10 +163,10 @@ Partial Public Class Frm_Customers3
        ds_customer.Tables(0).DefaultView.RowFilter = ""
 
    End Sub
-   Private Sub Tab_mainList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub Tab_mainList_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tab_mainList.Click
 
    End Sub
-   Private Sub Txt_PhoneNoFind_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+   Private Sub Txt_PhoneNoFind_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_PhoneNoFind.KeyPress
        Dim allowedChars As String = "0123456789"
        ' 8 is backspace and is always allowed. Every other non-digit key is swallowed.
        If Asc(e.KeyChar) = 8 Then
@@ -175,7 +175,7 @@ Partial Public Class Frm_Customers3
            e.Handled = True
        End If
    End Sub
-   Private Sub Txt_cellNoFind_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+   Private Sub Txt_cellNoFind_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_cellNoFind.KeyPress
        Dim allowedChars As String = "0123456789"
        If Asc(e.KeyChar) = 8 Then
            Exit Sub
@@ -183,7 +183,7 @@ Partial Public Class Frm_Customers3
            e.Handled = True
        End If
    End Sub
-   Private Sub Grd_Results_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+   Private Sub Grd_Results_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Grd_Results.KeyPress
        Select Case e.KeyChar
            Case ChrW(32) ' spacebar
                ' Nothing is passed as the event args, so the click handler must not rely on e.
@@ -195,7 +195,7 @@ Partial Public Class Frm_Customers3
 
 
 #Region "Party Ledger Tab Code"
-   Private Sub Cmd_ShowPartyHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+   Private Sub Cmd_ShowPartyHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowPartyHistory.Click
        ' 0 means no account is chosen.
        If SlcMultiCombo_Coa.MyId = 0 Then Exit Sub
 
@@ -295,7 +295,7 @@ Partial Public Class Frm_Customers3
        End If
    End Sub
 
-   Private Sub tb_Close_Click(sender As System.Object, e As System.EventArgs)
+   Private Sub tb_Close_Click(sender As System.Object, e As System.EventArgs) Handles tb_Close.Click
        ' With only two forms open, the main window's 230-pixel left padding and its side panel are
        ' restored before this form is disposed.
        If My.Application.OpenForms.Count = 2 Then
@@ -307,7 +307,7 @@ Partial Public Class Frm_Customers3
        Me.Dispose()
    End Sub
 
-   Private Sub ToolStripTxt_Itembarcode_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs)
+   Private Sub ToolStripTxt_Itembarcode_KeyPress(sender As System.Object, e As System.Windows.Forms.KeyPressEventArgs) Handles ToolStripTxt_Itembarcode.KeyPress
        If e.KeyChar = ChrW(Keys.Enter) Then
            ' Handling Enter stops the key from reaching the text box.
            e.Handled = True

@@ -10,7 +10,7 @@ Partial Public Class Frm_Customers3
     ''' Requires the Print right on the voucher type held in Tag for the logged-in user, then picks
     ''' a report by PrintType_Id. A value outside 1 to 7 prints nothing.
     ''' </summary>
-    Private Sub Tb_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Print.Click
         Dim rights As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs" & _
                                          " FROM rights" & _
                                          " INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id" & _
@@ -253,12 +253,12 @@ Partial Public Class Frm_Customers3
 
     End Sub
 
-    Private Sub Chk_ZoneFind_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Chk_ZoneFind_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_ZoneFind.CheckedChanged
         ' The find combo is usable only while its checkbox is ticked.
         SlcMultiCombo_ZoneFind.Enabled = sender.checked
     End Sub
 
-    Private Sub SlcMultiCombo_Zone_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Zone_AfterSelectEvent() Handles SlcMultiCombo_Zone.AfterSelectEvent
         ' Only a new customer gets a fresh display id and folio when the zone changes; an edited
         ' customer keeps its own.
         If AddorEdit = "Add" Then
@@ -267,7 +267,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub SlcMultiCombo_Zone_Dropdown()
+    Private Sub SlcMultiCombo_Zone_Dropdown() Handles SlcMultiCombo_Zone.Dropdown
         ' Company and fiscal year are concatenated into the query, so nothing runs until both are
         ' numeric.
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
@@ -298,7 +298,7 @@ Partial Public Class Frm_Customers3
     ''' Same lookup as the zone combo but feeds the search filter; the two queries should stay
     ''' alike.
     ''' </summary>
-    Private Sub SlcMultiCombo_ZoneFind_Dropdown()
+    Private Sub SlcMultiCombo_ZoneFind_Dropdown() Handles SlcMultiCombo_ZoneFind.Dropdown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
 
         Dim command As New MySqlCommand("SELECT customer_type.customertype_id as 'Id', customer_type.customertype_name as 'Name'" & _
@@ -319,7 +319,7 @@ Partial Public Class Frm_Customers3
         SlcMultiCombo_ZoneFind.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 
-    Private Sub Grd_Results_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub Grd_Results_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grd_Results.CellMouseClick
         ' A click with no current cell, such as on a header, gives -1 here.
         If Grd_Results.CurrentCellAddress.X = -1 Then Exit Sub
         If Grd_Results.CurrentCellAddress.Y = -1 Then Exit Sub
@@ -336,7 +336,7 @@ Partial Public Class Frm_Customers3
             End If
         End If
     End Sub
-    Private Sub Grd_Results_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Grd_Results_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_Results.RowEnter
         ' RowIndex is zero-based, so one is added for display.
         Txt_StandingAt.Text = e.RowIndex + 1
     End Sub
