@@ -281,6 +281,12 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
+    ''' <summary>The letterheads of the list tab's filter (Cmd_ShowResults reads its SelectedValue).</summary>
+    Private Sub Cmb_LetterHeadFind_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_LetterHeadFind.DropDown
+        If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
+        FillComboBox(Cmb_LetterHeadFind, "LetterHeads", "LetterHeads.letterhead_id", "LetterHeads.letterhead_name", " where company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue, "")
+    End Sub
+
     Private Sub Cmb_Area_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Area.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         FillComboBox(Cmb_Area, "saleareas", "saleareas.SaleArea_ID", "saleareas.SaleArea_Detail", " where company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " order by SaleArea_Detail", "")

@@ -1,0 +1,352 @@
+-- Tables the customer screen (Frm_Customers3) and its dialogs read and write, as its code
+-- fills and reads them (columns of save_customer's insert, Fill_All's reads, the dialogs).
+-- Written to compose with the area harvest: CREATE TABLE IF NOT EXISTS.
+
+CREATE TABLE IF NOT EXISTS customers (
+  `customer_id` bigint NOT NULL DEFAULT 0,
+  `VoucherType_Id` bigint NOT NULL DEFAULT 0,
+  `Display_Id` bigint NOT NULL DEFAULT 0,
+  `customertype_id` bigint NOT NULL DEFAULT 0,
+  `active` bigint NOT NULL DEFAULT 0,
+  `ContactPerson` varchar(255) NOT NULL DEFAULT '',
+  `customer_name` varchar(255) NOT NULL DEFAULT '',
+  `customer_address` varchar(255) NOT NULL DEFAULT '',
+  `customer_cellno` varchar(255) NOT NULL DEFAULT '',
+  `customer_phone` varchar(255) NOT NULL DEFAULT '',
+  `customer_fax` varchar(255) NOT NULL DEFAULT '',
+  `customer_email` varchar(255) NOT NULL DEFAULT '',
+  `customer_coaid` bigint NOT NULL DEFAULT 0,
+  `fiscalyear_id` bigint NOT NULL DEFAULT 0,
+  `companies_id` bigint NOT NULL DEFAULT 0,
+  `defa` bigint NOT NULL DEFAULT 0,
+  `LetterHead_id` bigint NOT NULL DEFAULT 0,
+  `zone_id` bigint NOT NULL DEFAULT 0,
+  `customer_address1` varchar(255) NOT NULL DEFAULT '',
+  `Building_Id` bigint NOT NULL DEFAULT 0,
+  `NTN` varchar(255) NOT NULL DEFAULT '',
+  `STN` varchar(255) NOT NULL DEFAULT '',
+  `Owner_Id` bigint NOT NULL DEFAULT 0,
+  `Customer_Folio` varchar(255) NOT NULL DEFAULT '',
+  `LicienceNumber` varchar(255) NOT NULL DEFAULT '',
+  `LicienceExpiry` datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  `ResaleNumber` varchar(255) NOT NULL DEFAULT '',
+  `customer_address2` varchar(255) NOT NULL DEFAULT '',
+  `Nominee_Name` varchar(255) NOT NULL DEFAULT '',
+  `Nominee_CNIC` varchar(255) NOT NULL DEFAULT '',
+  `Nominee_ContactRes` varchar(255) NOT NULL DEFAULT '',
+  `Nominee_ContactOff` varchar(255) NOT NULL DEFAULT '',
+  `Nominee_Cell` varchar(255) NOT NULL DEFAULT '',
+  `Nominee_Email` varchar(255) NOT NULL DEFAULT '',
+  `Credit_Limit` decimal(18,4) NOT NULL DEFAULT 0,
+  `PrevBalanceInTrans_Visible` bigint NOT NULL DEFAULT 0,
+  `shipto_ContactPerson` varchar(255) NOT NULL DEFAULT '',
+  `shipto_name` varchar(255) NOT NULL DEFAULT '',
+  `shipto_address` varchar(255) NOT NULL DEFAULT '',
+  `shipto_cellno` varchar(255) NOT NULL DEFAULT '',
+  `shipto_phone` varchar(255) NOT NULL DEFAULT '',
+  `shipto_fax` varchar(255) NOT NULL DEFAULT '',
+  `shipto_email` varchar(255) NOT NULL DEFAULT '',
+  `ref` varchar(255) NOT NULL DEFAULT '',
+  `HeadCust_Id` bigint NOT NULL DEFAULT 0,
+  `FreightTerm_Id` bigint NOT NULL DEFAULT 0,
+  `Lead_Days` bigint NOT NULL DEFAULT 0,
+  `OurAccount_Number` varchar(255) NOT NULL DEFAULT '',
+  `pricegroup_id` bigint NOT NULL DEFAULT 0,
+  `PercentToAdd_Id` bigint NOT NULL DEFAULT 0,
+  `DeliveryRoute_Id` bigint NOT NULL DEFAULT 0,
+  `Print_Header` bigint NOT NULL DEFAULT 0,
+  `SubList_ServerType` varchar(255) NOT NULL DEFAULT '',
+  `SubList_ConnectionString` varchar(255) NOT NULL DEFAULT '',
+  `SubList_DbName` varchar(255) NOT NULL DEFAULT '',
+  `SubList_TableName` varchar(255) NOT NULL DEFAULT '',
+  `SubList_IdFieldName` varchar(255) NOT NULL DEFAULT '',
+  `SubList_DetailFieldName` varchar(255) NOT NULL DEFAULT '',
+  `cust_nameUrdu` varchar(255) NOT NULL DEFAULT '',
+  `relation` varchar(255) NOT NULL DEFAULT '',
+  `customer_sname` varchar(255) NOT NULL DEFAULT '',
+  `Saluatation` varchar(255) NOT NULL DEFAULT '',
+  `dob` datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  `gender` bigint NOT NULL DEFAULT 0,
+  `PartyCompany_Id` bigint NOT NULL DEFAULT 0,
+  `PartyType_Id` bigint NOT NULL DEFAULT 0,
+  `PartyZone_Id` bigint NOT NULL DEFAULT 0,
+  `PartyArea_Id` bigint NOT NULL DEFAULT 0,
+  `PartyTerritory_Id` bigint NOT NULL DEFAULT 0,
+  `PartyTerritorySub_Id` bigint NOT NULL DEFAULT 0,
+  `PartyRoute_Id` bigint NOT NULL DEFAULT 0,
+  `PartyBelt_Id` bigint NOT NULL DEFAULT 0,
+  `PartyFiler` bigint NOT NULL DEFAULT 0,
+  `PartyNatureOfBusiness_Id` bigint NOT NULL DEFAULT 0,
+  `PartyCreditDays` decimal(18,4) NOT NULL DEFAULT 0,
+  `PartyReDistAllowance` decimal(18,4) NOT NULL DEFAULT 0,
+  `PartyLeakageAllowancee` bigint NOT NULL DEFAULT 0,
+  `PartyUnloadingAllowance` bigint NOT NULL DEFAULT 0,
+  `PartyBusinessCategory_Id` bigint NOT NULL DEFAULT 0,
+  `API_ManualConnected` bigint NOT NULL DEFAULT 0,
+  `API_Key` varchar(255) NOT NULL DEFAULT '',
+  `API_Password` varchar(255) NOT NULL DEFAULT '',
+  `memo` text NOT NULL DEFAULT '',
+  `DiscPerPc` decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (customer_id),
+  KEY (VoucherType_Id, fiscalyear_id, companies_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS coa (
+  coa_id bigint NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  coa_name varchar(255) NOT NULL DEFAULT '',
+  ispostable int NOT NULL DEFAULT 1,
+  head_coaid bigint NOT NULL DEFAULT 0,
+  coatype_id int NOT NULL DEFAULT 0,
+  open_date datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  open_amount decimal(18,4) NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (coa_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS items (
+  item_id bigint NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  item_name varchar(255) NOT NULL DEFAULT '',
+  head_itemid bigint NOT NULL DEFAULT 0,
+  ispostable int NOT NULL DEFAULT 1,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (item_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS items_unit (
+  itemunit_id bigint NOT NULL,
+  item_id bigint NOT NULL DEFAULT 0,
+  uom_name varchar(100) NOT NULL DEFAULT '',
+  retail_price decimal(18,4) NOT NULL DEFAULT 0,
+  discounted_price decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (itemunit_id),
+  KEY (item_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Price-list lines (Frm_CustomerAddEdit3 writes them).
+CREATE TABLE IF NOT EXISTS customer_pricelist (
+  customerpricelist_id bigint NOT NULL,
+  customer_id bigint NOT NULL DEFAULT 0,
+  HeadItem_Id bigint NOT NULL DEFAULT 0,
+  item_id bigint NOT NULL DEFAULT 0,
+  ItemId_applicable bigint NOT NULL DEFAULT 0,
+  Currency_id int NOT NULL DEFAULT 0,
+  trade_price decimal(18,4) NOT NULL DEFAULT 0,
+  unit_id bigint NOT NULL DEFAULT 0,
+  discount_percent decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (customerpricelist_id),
+  KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Opening-balance lines (Frm_Customer3_OpeningBal writes them): a credit is a negative amount.
+CREATE TABLE IF NOT EXISTS customer_opening (
+  customeropening_Id bigint NOT NULL,
+  customer_Id bigint NOT NULL DEFAULT 0,
+  rep_id int NOT NULL DEFAULT 0,
+  currency_id int NOT NULL DEFAULT 0,
+  open_date datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  open_amount decimal(18,4) NOT NULL DEFAULT 0,
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (customeropening_Id),
+  KEY (customer_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customer_familymembers (
+  customerfamilymember_id bigint NOT NULL AUTO_INCREMENT,
+  customer_id bigint NOT NULL DEFAULT 0,
+  FamilyMember_Name varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (customerfamilymember_id),
+  KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customer_deliverydays (
+  customer_id bigint NOT NULL DEFAULT 0,
+  day_id int NOT NULL DEFAULT 0,
+  KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customer_discounts (
+  CustomerDiscounts_Id bigint NOT NULL,
+  Customer_Id bigint NOT NULL DEFAULT 0,
+  Brand_Id int NOT NULL DEFAULT 0,
+  Discount_Percent decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (CustomerDiscounts_Id),
+  KEY (Customer_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customer_jobs (
+  CustomerJob_Id bigint NOT NULL AUTO_INCREMENT,
+  Customer_Id bigint NOT NULL DEFAULT 0,
+  Display_Id bigint NOT NULL DEFAULT 0,
+  Display_Prefix varchar(50) NOT NULL DEFAULT '',
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  FiscalYear_Id int NOT NULL DEFAULT 0,
+  Company_Id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (CustomerJob_Id),
+  KEY (Customer_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customer_jobs_d (
+  CustomerJobD_Id bigint NOT NULL AUTO_INCREMENT,
+  Customer_Job_Id bigint NOT NULL DEFAULT 0,
+  JobType_Id int NOT NULL DEFAULT 0,
+  detail varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (CustomerJobD_Id),
+  KEY (Customer_Job_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customer_pic (
+  custpic_id bigint NOT NULL,
+  customer_id bigint NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (custpic_id),
+  KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customer_shipmentcharges (
+  customershipmentcharges_id bigint NOT NULL AUTO_INCREMENT,
+  customer_id bigint NOT NULL DEFAULT 0,
+  ShipmentType_CustTypeId int NOT NULL DEFAULT 0,
+  GeoDist_CustTypeId int NOT NULL DEFAULT 0,
+  WeightSlap_CustTypeId int NOT NULL DEFAULT 0,
+  WeightFrom decimal(18,4) NOT NULL DEFAULT 0,
+  WeightTo decimal(18,4) NOT NULL DEFAULT 0,
+  DeliveryChg decimal(18,4) NOT NULL DEFAULT 0,
+  ReturnChg decimal(18,4) NOT NULL DEFAULT 0,
+  FuelSurcharge decimal(18,4) NOT NULL DEFAULT 0,
+  GST decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (customershipmentcharges_id),
+  KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS freightpaidby (
+  FreightPaidBy_Id int NOT NULL,
+  FreightPaidBy_Name varchar(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (FreightPaidBy_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS saleareas (
+  SaleArea_ID int NOT NULL,
+  SaleArea_Detail varchar(255) NOT NULL DEFAULT '',
+  company_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (SaleArea_ID)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS saleterritories (
+  SaleTerritory_ID int NOT NULL,
+  SaleTerritory_Detail varchar(255) NOT NULL DEFAULT '',
+  company_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (SaleTerritory_ID)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS salesubterritories (
+  SaleSubTerritory_Id int NOT NULL,
+  SaleSubTerritory_Description varchar(255) NOT NULL DEFAULT '',
+  company_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (SaleSubTerritory_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS salebelts_main (
+  BeltId int NOT NULL,
+  BeltDesc varchar(255) NOT NULL DEFAULT '',
+  company_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (BeltId)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- SMS queue that the outside SMS engine polls.
+CREATE TABLE IF NOT EXISTS sms (
+  sms_id bigint NOT NULL,
+  number varchar(50) NOT NULL DEFAULT '',
+  message text NOT NULL DEFAULT '',
+  PRIMARY KEY (sms_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS tmp_pricelist (
+  Party_Id bigint NOT NULL DEFAULT 0,
+  Item_Id bigint NOT NULL DEFAULT 0,
+  unit_name varchar(100) NOT NULL DEFAULT '',
+  MaxRate decimal(18,4) NOT NULL DEFAULT 0,
+  DiscRate decimal(18,4) NOT NULL DEFAULT 0,
+  tradeoffer decimal(18,4) NOT NULL DEFAULT 0,
+  DistDiscount decimal(18,4) NOT NULL DEFAULT 0,
+  SoleDiscount decimal(18,4) NOT NULL DEFAULT 0,
+  Rate_maxLevel decimal(18,4) NOT NULL DEFAULT 0
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS subscribables (
+  subscribable_id bigint NOT NULL,
+  subscribable_name varchar(255) NOT NULL DEFAULT '',
+  barcode varchar(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (subscribable_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS subscription_m (
+  subscriptionm_id bigint NOT NULL,
+  customer_id bigint NOT NULL DEFAULT 0,
+  PRIMARY KEY (subscriptionm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS subscription_d (
+  subscriptiond_id bigint NOT NULL,
+  subscriptionm_id bigint NOT NULL DEFAULT 0,
+  subscribable_id bigint NOT NULL DEFAULT 0,
+  SubscriptionBillingMethod_Detail varchar(100) NOT NULL DEFAULT '',
+  Subscription_StartingDate datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  Subscription_EndingDate datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  qty decimal(18,4) NOT NULL DEFAULT 0,
+  rate decimal(18,4) NOT NULL DEFAULT 0,
+  disc_percent decimal(18,4) NOT NULL DEFAULT 0,
+  disc_value decimal(18,4) NOT NULL DEFAULT 0,
+  tax_percent decimal(18,4) NOT NULL DEFAULT 0,
+  tax_value decimal(18,4) NOT NULL DEFAULT 0,
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (subscriptiond_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS transallowance_cust (
+  transallowance_id bigint NOT NULL DEFAULT 0,
+  customer_id bigint NOT NULL DEFAULT 0,
+  KEY (transallowance_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS transallowance_item (
+  transallowance_id bigint NOT NULL DEFAULT 0,
+  item_id bigint NOT NULL DEFAULT 0,
+  KEY (transallowance_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Read by the customer screen's delete checks, price-group list and subscription column; the
+-- invoice and voucher areas own these tables (their files come first and win).
+CREATE TABLE IF NOT EXISTS saletax_m (
+  saletaxm_id bigint NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  customer_id bigint NOT NULL DEFAULT 0,
+  ref_no varchar(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (saletaxm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS salereceipt_m (
+  salereceiptm_id bigint NOT NULL,
+  customer_id bigint NOT NULL DEFAULT 0,
+  display_id bigint NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  PRIMARY KEY (salereceiptm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS vouchers_d (
+  vouchersd_id bigint NOT NULL AUTO_INCREMENT,
+  vouchersm_id bigint NOT NULL DEFAULT 0,
+  coa_id bigint NOT NULL DEFAULT 0,
+  PRIMARY KEY (vouchersd_id),
+  KEY (coa_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

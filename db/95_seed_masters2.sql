@@ -1,0 +1,35 @@
+-- Seed of the masters2 area: the customer screen (Frm_Customers3) in the menu, its settings row,
+-- the lists it needs to be usable (customer types, zones, currencies), the ledger head under which
+-- new customers' accounts are made, and admin's rights. Vouchertype ids 140-199.
+
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (140, 'Customers', 3, 0, 1, 140),
+ (141, 'Zones', 2, 0, 1, 141),
+ (142, 'Customer Types', 2, 0, 1, 142),
+ (143, 'Currencies', 2, 0, 1, 143),
+ (144, 'Accounts', 2, 0, 1, 144);
+
+-- Frm_Customers3 reads vouchertype_cust (Setup_VoucherType): numbering per year and company,
+-- folio left blank, a ledger account made under account 1 for a new customer, the customer list
+-- as the print (PrintType_Id 3), the list in display id order; the subscription
+-- tab off (its screen, Frm_Subscription, is not in the build yet).
+INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  ZoneVoucherType_Id, CustTypeVouchertype_Id, CurrencyVoucherType_Id, Coa_VouchertypeId,
+  DisplayNumberType_Id, FolioType_Id, AutoCreateCoa_Enabled, LedgerAccHead_CoaId, PrintType_Id, Subscription_visible, OrderBy)
+VALUES (140, 1, 1, 'Frm_Customers3', '', 141, 142, 143, 144, 1, 1, 1, 1, 3, 0, 'customers.display_id');
+
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
+ (14001, 141, 1, 'CITY', 'City', 1, 1, 1, 1, 1),
+ (14002, 142, 1, 'RET', 'Retail', 1, 1, 1, 1, 1),
+ (14003, 142, 2, 'WHL', 'Wholesale', 0, 1, 1, 1, 1),
+ (14004, 143, 1, 'PKR', 'PKR', 1, 1, 1, 1, 1);
+
+-- The head (not postable) of the customers' ledger accounts.
+INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, coatype_id, Owner_Id)
+VALUES (1, 144, 1, 1, 'Customers', 0, 0, 1, 1);
+
+-- admin: Add 1, Edit 2, Delete 3, Print 4, Search 5, Open 6, Setup 7, SMS 10.
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (14001, 1, 140, 1), (14002, 1, 140, 2), (14003, 1, 140, 3), (14004, 1, 140, 4),
+ (14005, 1, 140, 5), (14006, 1, 140, 6), (14007, 1, 140, 7), (14010, 1, 140, 10);

@@ -1,0 +1,170 @@
+Imports System.Reflection
+Imports Xunit
+
+' Issue "Customers and trade schemes" (masters2): the customer screen Frm_Customers3 opened from the
+' menu, its price-list and opening-balance dialogs, its list and its print.
+Public Class Masters2Tests
+    Private Shared Function Customers() As Frm_Customers3
+        Return Screen(Of Frm_Customers3)()
+    End Function
+
+    ' Drops the list of a multi-column combo (its Dropdown fills it from the typed text) and picks
+    ' the first row, as the user does with the arrow and Enter.
+    Private Shared Sub PickFirst(ByVal Combo As slcMultiCombo.slcMultiCombo, ByVal Typed As String)
+        Combo.MyText = Typed
+        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Flags).Invoke(Combo, Nothing)
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", Flags).Invoke(Combo, {0})
+    End Sub
+
+    Private Shared Sub AddCustomer(ByVal F As Frm_Customers3, ByVal Name As String)
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = Name
+        F.Txt_Address.Text = Name & " Road"
+        F.Txt_Cellno.Text = "0300-1234567"
+        F.Cmb_BusinessCategory.Text = "Individual"
+        F.Txt_LicienceNumber.Text = "CNIC-" & Name
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_CustomerName.Text & " id=" & F.Txt_CustomerId.Text & " display=" & F.Txt_DisplayId.Text)
+    End Sub
+
+    ' Add with the name left empty, then with an individual's licence (CNIC) left empty (neither is
+    ' saved, the form stays in Add), then two customers.
+    Public Shared Sub AddCustomers()
+        Dim F As Frm_Customers3 = Customers()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EMPTY NAME: mode=" & F.AddorEdit)
+        F.Txt_CustomerName.Text = "No Licence"
+        F.Cmb_BusinessCategory.Text = "Individual"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("NO LICENCE: mode=" & F.AddorEdit)
+        F.Tb_Revert.PerformClick() : Pump()
+        AddCustomer(F, "Alpha Traders")
+        AddCustomer(F, "Beta Stores")
+    End Sub
+
+    ' A customer is added, its address edited, the records browsed (after Refresh, which loads the
+    ' list the navigation moves in), then it is deleted.
+    Public Shared Sub EditBrowseDelete()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Gamma Co")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Address.Text = "New Market Road"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("FIRST: " & F.Txt_CustomerName.Text)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("LAST: " & F.Txt_CustomerName.Text)
+        Console.WriteLine("EDITED: " & F.Txt_Address.Text)
+        F.Move_Previous.PerformClick() : Pump()
+        Console.WriteLine("PREVIOUS: " & F.Txt_CustomerName.Text)
+        F.Move_Last.PerformClick() : Pump()
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    ' Price-list lines and opening-balance lines through their dialogs, once with no item picked.
+    Public Shared Sub PriceListAndOpening()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Delta Mart")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_PriceList : Pump()
+        Dim Tries As Integer = 0
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_CustomerAddEdit3).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_CustomerAddEdit3 = Application.OpenForms.OfType(Of Frm_CustomerAddEdit3).First
+                      D.Cmd_Ok.PerformClick()
+                      Pump()
+                      PickFirst(D.SlcMultiCombo_Item, "Soap")
+                      D.Txt_Price.Text = "12.5"
+                      D.Txt_Discount.Text = "2"
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        F.Tb_AddItemsD.PerformClick() : Pump()
+        Console.WriteLine("PRICE ROWS: " & F.Grd_PriceList.RowCount & " " & F.Grd_PriceList.Rows(0).Cells(4).Value & " " & F.Grd_PriceList.Rows(0).Cells(7).Value)
+
+        Dim ObPage As TabPage = Nothing
+        Dim P As Control = F.Grd_CoaOpening
+        While P IsNot Nothing And ObPage Is Nothing
+            ObPage = TryCast(P, TabPage) : P = P.Parent
+        End While
+        F.Tab_Main.SelectedTab = ObPage : Pump()
+        For Each Amount As String In {"500", "120"}
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_Customer3_OpeningBal).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_Customer3_OpeningBal = Application.OpenForms.OfType(Of Frm_Customer3_OpeningBal).First
+                          D.Txt_Amount.Text = Amount
+                          D.Cmb_Type.SelectedIndex = If(Amount = "120", 1, 0)
+                          D.Cmd_Ok.PerformClick()
+                      End Sub)
+            F.Tb_AddCoaOpeningD.PerformClick() : Pump()
+        Next
+        Console.WriteLine("OPENING ROWS: " & F.Grd_CoaOpening.RowCount)
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' The list tab shows the customers; the print shows the customer list report.
+    Public Shared Sub ListAndPrint()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Epsilon Ltd")
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_LetterHeadFind, {EventArgs.Empty})
+        F.Cmb_LetterHeadFind.SelectedIndex = 0
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("LISTED ROWS: " & F.Grd_Results.RowCount)
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
+    <Fact>
+    Public Sub CustomersAreAddedWithTheirLedgerAccountsAndAnEmptyNameIsNotSaved()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.AddCustomers", "quit")
+        Assert.Contains("CALLED: Masters2Tests.AddCustomers", Output)
+        Assert.Contains("EMPTY NAME: mode=Add", Output)
+        Assert.Contains("MSG: Licience No is mandatory", Output)
+        Assert.Contains("NO LICENCE: mode=Add", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name='No Licence'")))
+        For Each Name As String In {"Alpha Traders", "Beta Stores"}
+            Dim CoaId As Object = Scalar("select customer_coaid from customers where customer_name=@p0", Name)
+            Assert.NotNull(CoaId)
+            Assert.Equal(Name & " (" & Scalar("select display_id from customers where customer_name=@p0", Name).ToString & ")", Scalar("select coa_name from coa where coa_id=@p0 and head_coaid=1", CoaId))
+        Next
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name=''")))
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerIsEditedBrowsedAndDeletedWithItsAccount()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.EditBrowseDelete", "quit")
+        Assert.Contains("CALLED: Masters2Tests.EditBrowseDelete", Output)
+        Assert.Contains("MSG: Are you Sure ?", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Contains("LAST: Gamma Co", Output)
+        Assert.DoesNotContain("PREVIOUS: Gamma Co", Output)
+        Assert.Contains("EDITED: New Market Road", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name='Gamma Co'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from coa where coa_name like 'Gamma Co (%'")))
+    End Sub
+
+    <Fact>
+    Public Sub PriceListAndOpeningBalanceLinesAreStored()
+        Scalar("insert ignore into items (item_id, item_name, ispostable) values (9001, 'Soap Bar', 1)")
+        Scalar("insert ignore into items_unit (itemunit_id, item_id, uom_name) values (9001, 9001, 'Pcs')")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PriceListAndOpening", "quit")
+        Assert.Contains("CALLED: Masters2Tests.PriceListAndOpening", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("PRICE ROWS: 1 Soap Bar 12.5", Output)
+        Assert.Contains("OPENING ROWS: 2", Output)
+        Dim CustId As Object = Scalar("select customer_id from customers where customer_name='Delta Mart'")
+        Assert.Equal(12.5D, CDec(Scalar("select trade_price from customer_pricelist where customer_id=@p0 and item_id=9001 and unit_id=9001 and currency_id=14004", CustId)))
+        Assert.Equal(380D, CDec(Scalar("select sum(open_amount) from customer_opening where customer_id=@p0", CustId)))
+    End Sub
+
+    <Fact>
+    Public Sub TheListShowsTheCustomersAndPrintShowsTheCustomerListReport()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.ListAndPrint", "quit")
+        Assert.Contains("CALLED: Masters2Tests.ListAndPrint", Output)
+        Assert.Matches("LISTED ROWS: [1-9]", Output)
+        Assert.Contains("REPORT: Dsr_Customers {Customers.VoucherType_Id} = 140", Output)
+    End Sub
+End Class
