@@ -350,3 +350,18 @@ CREATE TABLE IF NOT EXISTS vouchers_d (
   PRIMARY KEY (vouchersd_id),
   KEY (coa_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Frm_Reindex_Customers: the old -> new id map of a run, and the columns that refer to a
+-- customer id (each rewritten before the id itself).
+CREATE TABLE IF NOT EXISTS customers_reindex (
+  customer_id_Old bigint NOT NULL,
+  customer_id_New bigint NOT NULL DEFAULT 0,
+  done int NOT NULL DEFAULT 0,
+  PRIMARY KEY (customer_id_Old)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS customers_fk (
+  fk_TableName varchar(100) NOT NULL,
+  fk_FieldName varchar(100) NOT NULL,
+  PRIMARY KEY (fk_TableName, fk_FieldName)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -7,7 +7,8 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (141, 'Zones', 2, 0, 1, 141),
  (142, 'Customer Types', 2, 0, 1, 142),
  (143, 'Currencies', 2, 0, 1, 143),
- (144, 'Accounts', 2, 0, 1, 144);
+ (144, 'Accounts', 2, 0, 1, 144),
+ (145, 'Re-index Customers', 1, 0, 1, 145);
 
 -- Frm_Customers3 reads vouchertype_cust (Setup_VoucherType): numbering per year and company,
 -- folio left blank, a ledger account made under account 1 for a new customer, the customer list
@@ -25,6 +26,18 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (14003, 142, 2, 'WHL', 'Wholesale', 0, 1, 1, 1, 1),
  (14004, 143, 1, 'PKR', 'PKR', 1, 1, 1, 1, 1);
 
+-- Frm_Reindex_Customers reads no settings row; it is registered beside the customer screen.
+INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
+VALUES (145, 1, 1, 'Frm_Reindex_Customers', '');
+
+-- The columns that hold a customer id, which Frm_Reindex_Customers rewrites.
+INSERT INTO customers_fk (fk_TableName, fk_FieldName) VALUES
+ ('customer_pricelist', 'customer_id'), ('customer_opening', 'customer_Id'),
+ ('customer_familymembers', 'customer_id'), ('customer_deliverydays', 'customer_id'),
+ ('customer_discounts', 'Customer_Id'), ('customer_jobs', 'Customer_Id'), ('customer_pic', 'customer_id'),
+ ('customer_shipmentcharges', 'customer_id'), ('saletax_m', 'customer_id'), ('salereceipt_m', 'customer_id'),
+ ('subscription_m', 'customer_id'), ('transallowance_cust', 'customer_id'), ('customers', 'HeadCust_Id');
+
 -- The head (not postable) of the customers' ledger accounts.
 INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, coatype_id, Owner_Id)
 VALUES (1, 144, 1, 1, 'Customers', 0, 0, 1, 1);
@@ -32,4 +45,5 @@ VALUES (1, 144, 1, 1, 'Customers', 0, 0, 1, 1);
 -- admin: Add 1, Edit 2, Delete 3, Print 4, Search 5, Open 6, Setup 7, SMS 10.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (14001, 1, 140, 1), (14002, 1, 140, 2), (14003, 1, 140, 3), (14004, 1, 140, 4),
- (14005, 1, 140, 5), (14006, 1, 140, 6), (14007, 1, 140, 7), (14010, 1, 140, 10);
+ (14005, 1, 140, 5), (14006, 1, 140, 6), (14007, 1, 140, 7), (14010, 1, 140, 10),
+ (14506, 1, 145, 6);

@@ -117,6 +117,14 @@ Public Class Masters2Tests
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
     End Sub
 
+    ' Re-index: the company and year come from the chosen user; Start renumbers the ids out of
+    ' int range to the lowest free ids, with the rows that refer to them.
+    Public Shared Sub Reindex()
+        Dim F As Frm_Reindex_Customers = Application.OpenForms.OfType(Of Frm_Reindex_Customers).First
+        F.Cmb_User.SelectedValue = 1 : Pump()
+        F.Cmd_UpdateAverageCosting.PerformClick() : Pump()
+    End Sub
+
     <Fact>
     Public Sub CustomersAreAddedWithTheirLedgerAccountsAndAnEmptyNameIsNotSaved()
         Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.AddCustomers", "quit")
@@ -166,5 +174,17 @@ Public Class Masters2Tests
         Assert.Contains("CALLED: Masters2Tests.ListAndPrint", Output)
         Assert.Matches("LISTED ROWS: [1-9]", Output)
         Assert.Contains("REPORT: Dsr_Customers {Customers.VoucherType_Id} = 140", Output)
+    End Sub
+
+    <Fact>
+    Public Sub ReindexMovesCustomerIdsOutOfIntRangeWithTheirReferences()
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id) values (3000000000, 140, 900, 'Far Id', 1, 1)")
+        Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 14004, 75)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "Masters2Tests.Reindex", "quit")
+        Assert.Contains("MSG: Started at:", Output)
+        Dim NewId As Object = Scalar("select customer_id from customers where customer_name='Far Id'")
+        Assert.True(CLng(NewId) < 2147483647)
+        Assert.Equal(NewId, Scalar("select customer_Id from customer_opening where customeropening_Id=9100"))
+        Assert.Equal(1L, CLng(Scalar("select done from customers_reindex where customer_id_Old=3000000000")))
     End Sub
 End Class
