@@ -365,3 +365,68 @@ CREATE TABLE IF NOT EXISTS customers_fk (
   fk_FieldName varchar(100) NOT NULL,
   PRIMARY KEY (fk_TableName, fk_FieldName)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Trade schemes (Frm_TransactionAllowance): one row a scheme, for one, several or all customers
+-- and for one item, several items, item classes (heads) or categories, or all items.
+CREATE TABLE IF NOT EXISTS transallowance (
+  transallowance_id bigint NOT NULL,
+  display_id bigint NOT NULL DEFAULT 0,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  Name varchar(255) NOT NULL DEFAULT '',
+  active int NOT NULL DEFAULT 1,
+  From_Dated datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  To_Dated datetime NOT NULL DEFAULT '2000-01-01 00:00:00',
+  TransAllowanceType_Id int NOT NULL DEFAULT 0,
+  Customer_id bigint NOT NULL DEFAULT 0,
+  Customer_All int NOT NULL DEFAULT 0,
+  Customer_Multiple int NOT NULL DEFAULT 0,
+  Item_Id bigint NOT NULL DEFAULT 0,
+  Item_All int NOT NULL DEFAULT 0,
+  Item_Multiple int NOT NULL DEFAULT 0,
+  Tier1_MinQty decimal(18,4) NOT NULL DEFAULT 0,
+  Tier2_MinQty decimal(18,4) NOT NULL DEFAULT 0,
+  Tier3_MinQty decimal(18,4) NOT NULL DEFAULT 0,
+  Tier4_MinQty decimal(18,4) NOT NULL DEFAULT 0,
+  Tier1_LessAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Tier2_LessAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Tier3_LessAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Tier4_LessAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Tier1_LessPercentage decimal(18,4) NOT NULL DEFAULT 0,
+  Tier2_LessPercentage decimal(18,4) NOT NULL DEFAULT 0,
+  Tier3_LessPercentage decimal(18,4) NOT NULL DEFAULT 0,
+  Tier4_LessPercentage decimal(18,4) NOT NULL DEFAULT 0,
+  Tier1_FixedAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Tier2_FixedAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Tier3_FixedAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Tier4_FixedAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Trans_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  Free_ItemId bigint NOT NULL DEFAULT 0,
+  Free_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  Free_ItemUnitId bigint NOT NULL DEFAULT 0,
+  TradeOffer_Percent decimal(18,4) NOT NULL DEFAULT 0,
+  DistDisc_Percent decimal(18,4) NOT NULL DEFAULT 0,
+  SoleDisc_Percent decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (transallowance_id),
+  KEY (vouchertype_id, fiscalyear_id, company_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS transallowance_itemhead (
+  transallowance_id bigint NOT NULL DEFAULT 0,
+  Item_Id bigint NOT NULL DEFAULT 0,
+  KEY (transallowance_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS transallowance_itemcategory (
+  transallowance_id bigint NOT NULL DEFAULT 0,
+  Item_Id bigint NOT NULL DEFAULT 0,
+  KEY (transallowance_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- The lists the trade-scheme screen reads (its Setup_VoucherType).
+ALTER TABLE vouchertype_transallowance ADD COLUMN IF NOT EXISTS TransAllowanceType_VoucherTypeId int NOT NULL DEFAULT 0;
+ALTER TABLE vouchertype_transallowance ADD COLUMN IF NOT EXISTS Cust_VoucherTypeId int NOT NULL DEFAULT 0;
+ALTER TABLE vouchertype_transallowance ADD COLUMN IF NOT EXISTS Item_VoucherTypeId int NOT NULL DEFAULT 0;
+ALTER TABLE vouchertype_transallowance ADD COLUMN IF NOT EXISTS CategoryVoucherType_Id int NOT NULL DEFAULT 0;

@@ -8,7 +8,10 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (142, 'Customer Types', 2, 0, 1, 142),
  (143, 'Currencies', 2, 0, 1, 143),
  (144, 'Accounts', 2, 0, 1, 144),
- (145, 'Re-index Customers', 1, 0, 1, 145);
+ (145, 'Re-index Customers', 1, 0, 1, 145),
+ (146, 'Trade Scheme Types', 2, 0, 1, 146),
+ (147, 'Item Categories', 2, 0, 1, 147),
+ (148, 'Trade Schemes', 3, 0, 1, 148);
 
 -- Frm_Customers3 reads vouchertype_cust (Setup_VoucherType): numbering per year and company,
 -- folio left blank, a ledger account made under account 1 for a new customer, the customer list
@@ -38,6 +41,24 @@ INSERT INTO customers_fk (fk_TableName, fk_FieldName) VALUES
  ('customer_shipmentcharges', 'customer_id'), ('saletax_m', 'customer_id'), ('salereceipt_m', 'customer_id'),
  ('subscription_m', 'customer_id'), ('transallowance_cust', 'customer_id'), ('customers', 'HeadCust_Id');
 
+-- Frm_TransactionAllowance reads vouchertype_transallowance: its scheme types, the customers of
+-- the customer screen, all items, the item categories.
+INSERT INTO vouchertype_transallowance (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  TransAllowanceType_VoucherTypeId, Cust_VoucherTypeId, Item_VoucherTypeId, CategoryVoucherType_Id)
+VALUES (148, 1, 1, 'Frm_TransactionAllowance', '', 146, 140, 0, 147);
+
+-- The seven scheme types; their Display_Id (1-7) selects the fields of each.
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
+ (14601, 146, 1, 'LA', 'Less Amount (tiers)', 1, 1, 1, 1, 1),
+ (14602, 146, 2, 'LP', 'Less Percent (tiers)', 0, 1, 1, 1, 1),
+ (14603, 146, 3, 'FR', 'Fixed Rate (tiers)', 0, 1, 1, 1, 1),
+ (14604, 146, 4, 'BXGY', 'Buy X Get Y Free', 0, 1, 1, 1, 1),
+ (14605, 146, 5, 'TO', 'Trade Offer %', 0, 1, 1, 1, 1),
+ (14606, 146, 6, 'DD', 'Distributor Discount %', 0, 1, 1, 1, 1),
+ (14607, 146, 7, 'SD', 'Sole Discount %', 0, 1, 1, 1, 1),
+ (14701, 147, 1, 'GEN', 'General', 1, 1, 1, 1, 1);
+
 -- The head (not postable) of the customers' ledger accounts.
 INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, coatype_id, Owner_Id)
 VALUES (1, 144, 1, 1, 'Customers', 0, 0, 1, 1);
@@ -46,4 +67,5 @@ VALUES (1, 144, 1, 1, 'Customers', 0, 0, 1, 1);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (14001, 1, 140, 1), (14002, 1, 140, 2), (14003, 1, 140, 3), (14004, 1, 140, 4),
  (14005, 1, 140, 5), (14006, 1, 140, 6), (14007, 1, 140, 7), (14010, 1, 140, 10),
- (14506, 1, 145, 6);
+ (14506, 1, 145, 6),
+ (14801, 1, 148, 1), (14802, 1, 148, 2), (14803, 1, 148, 3), (14805, 1, 148, 5), (14806, 1, 148, 6);

@@ -111,7 +111,7 @@ Partial Public Class Frm_TransactionAllowance
         Dim mycomm As New MySqlCommand("delete from transallowance_cust where TransAllowance_Id=" & MyConvertToDecimal(Txt_TransAllowanceId.Text), conn)
         mycomm.ExecuteNonQuery()
     End Sub
-    Private Sub Tb_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Edit.Click
         Edit_TransAllowance()
     End Sub
     Private Sub Edit_TransAllowance()
@@ -147,7 +147,7 @@ Partial Public Class Frm_TransactionAllowance
         'locate focus to the second control
         Txt_TransName.Focus()
     End Sub
-    Private Sub Tb_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Delete.Click
         Delete_TransAllowance()
     End Sub
     ''' <summary>
@@ -193,7 +193,7 @@ Partial Public Class Frm_TransactionAllowance
         End If
     End Sub
   
-    Private Sub Tb_CmbFiscalYear_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_CmbFiscalYear_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_CmbFiscalYear.DropDown
         ' The list is refilled on every drop-down, so it shows the rows in the database at that
         ' moment.
         fill_fiscalyear()
@@ -208,11 +208,11 @@ Partial Public Class Frm_TransactionAllowance
                   "companies.companies_id", _
                   "companies.companies_name", "", "")
     End Sub
-    Private Sub Move_First_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_First_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_First.Click
         RowPosition = 0
         Fill_All(0, RowPosition, 0, 0)
     End Sub
-    Private Sub Move_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Previous.Click
         ' At the first record this drops to -1, is reset to 0, and nothing is reloaded.
         RowPosition = RowPosition - 1
         If RowPosition < 0 Then
@@ -222,7 +222,7 @@ Partial Public Class Frm_TransactionAllowance
             Fill_All(0, RowPosition, 0, 0)
         End If
     End Sub
-    Private Sub Move_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Next.Click
         RowPosition = RowPosition + 1
         ' Past the last record the position is clamped back without a reload; on an empty view
         ' Count - 1 is -1, so RowPosition becomes -1.
@@ -233,27 +233,27 @@ Partial Public Class Frm_TransactionAllowance
             Fill_All(0, RowPosition, 0, 0)
         End If
     End Sub
-    Private Sub Move_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Last.Click
         ' On an empty view this passes -1 to Fill_All.
         RowPosition = ds_TransAllowance.Tables(0).DefaultView.Count - 1
         Fill_All(0, RowPosition, 0, 0)
     End Sub
-    Private Sub Tb_Revert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Revert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Revert.Click
         revert_TransAllowance()
     End Sub
 
     '   ADD/EDIT STATUS ----------------------------------------------
 
-    Private Sub Tb_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Save.Click
         save_TransAllowance()
     End Sub
 
     '   FIND ROUTINE -------------------------------------------------
-    Private Sub Tb_CmbCompany_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_CmbCompany_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_CmbCompany.DropDown
         fill_Companies()
     End Sub
 
-    Private Sub Tb_CmbCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_CmbCompany_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_CmbCompany.SelectedIndexChanged
         ' Both selections must hold numeric ids before the navigation buttons are hidden;
         ' otherwise nothing changes.
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then
@@ -264,7 +264,7 @@ Partial Public Class Frm_TransactionAllowance
         Move_Next.Visible = False
         Move_Previous.Visible = False
     End Sub
-    Private Sub Tb_find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_find.Click
         Dim mycomm As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM" & _
                                          " rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id" & _
                                          " WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) )" & _
@@ -286,7 +286,7 @@ Partial Public Class Frm_TransactionAllowance
             Fill_All(0, 0, findid, 0)
         End If
     End Sub
-    Private Sub Cmb_TransType_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_TransType_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_TransType.DropDown
         ' Both ids are joined straight into the filter text, so the list is filled only when both
         ' are numeric.
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then
@@ -300,7 +300,7 @@ Partial Public Class Frm_TransactionAllowance
                                            "customer_type.customertype_name", _
                                            " where ispostable=1 and company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and VoucherType_Id=" & transallowancetype_vouchertypeId & " order by defa desc", "")
     End Sub
-    Private Sub Cmb_TransTypeFind_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_TransTypeFind_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_TransTypeFind.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then
             Exit Sub
         End If
@@ -310,7 +310,7 @@ Partial Public Class Frm_TransactionAllowance
                                            "customer_type.customertype_name", _
                                            " where ispostable=1 and company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and VoucherType_Id=" & transallowancetype_vouchertypeId & " order by defa desc", "")
     End Sub
-    Private Sub Txt_VoucherIdFrom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_VoucherIdFrom_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_IdFrom.KeyPress
         Dim numbers As String = "0123456789"
 
         ' Backspace is let through so the user can still erase; every other key that is not a
@@ -323,7 +323,7 @@ Partial Public Class Frm_TransactionAllowance
 
         End If
     End Sub
-    Private Sub Txt_VoucherIdTo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_VoucherIdTo_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_IdTo.KeyPress
         Dim numbers As String = "0123456789"
         ' This follows the same digit-only rule as Txt_VoucherIdFrom.
         If Asc(e.KeyChar) = System.Windows.Forms.Keys.Back Then

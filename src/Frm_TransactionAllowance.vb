@@ -95,7 +95,7 @@ Partial Public Class Frm_TransactionAllowance
         Dt_To.Value = tempDs.Tables(0).DefaultView(0)("To_Dated")
 
         SlcMultiCombo_CustomerSingle.MyId = tempDs.Tables(0).DefaultView(0)("Customer_id")
-        SlcMultiCombo_CustomerSingle.MyText = tempDs.Tables(0).DefaultView(0)("Customer_name")
+        SlcMultiCombo_CustomerSingle.MyText = Convert.ToString(tempDs.Tables(0).DefaultView(0)("Customer_name"))
         Rb_CustomerSingle.Checked = IIf(tempDs.Tables(0).DefaultView(0)("Customer_id") > 0, True, False)
         Rb_CustomersAll.Checked = IIf(tempDs.Tables(0).DefaultView(0)("Customer_All") > 0, True, False)
         Rb_CustomersMultiple.Checked = IIf(tempDs.Tables(0).DefaultView(0)("Customer_Multiple") > 0, True, False)
@@ -105,7 +105,7 @@ Partial Public Class Frm_TransactionAllowance
         fill_Grd_ItemClasses()
         fill_Grd_ItemCategory()
         SlcMultiCombo_ItemSingle.MyId = tempDs.Tables(0).DefaultView(0)("item_id")
-        SlcMultiCombo_ItemSingle.MyText = tempDs.Tables(0).DefaultView(0)("item_name")
+        SlcMultiCombo_ItemSingle.MyText = Convert.ToString(tempDs.Tables(0).DefaultView(0)("item_name"))
         Rb_ItemSingle.Checked = IIf(tempDs.Tables(0).DefaultView(0)("item_id") > 0, True, False)
         Rb_ItemsAll.Checked = IIf(tempDs.Tables(0).DefaultView(0)("Item_All") > 0, True, False)
         Rb_ItemsMultiple.Checked = IIf(tempDs.Tables(0).DefaultView(0)("Item_Multiple") > 0, True, False)
@@ -186,7 +186,7 @@ Partial Public Class Frm_TransactionAllowance
                 Tlp_SoleDiscPercent.Visible = False
                 Txt_TransQty.Text = tempDs.Tables(0).DefaultView(0)("Trans_Qty")
                 SlcMultiCombo_ItemFree.MyId = tempDs.Tables(0).DefaultView(0)("Free_ItemId")
-                SlcMultiCombo_ItemFree.MyText = tempDs.Tables(0).DefaultView(0)("Free_ItemName")
+                SlcMultiCombo_ItemFree.MyText = Convert.ToString(tempDs.Tables(0).DefaultView(0)("Free_ItemName"))
                 Txt_QtyFree.Text = tempDs.Tables(0).DefaultView(0)("Free_Qty")
                 ' Without a free item unit, the unit list is emptied instead of keeping a
                 ' stale selection.
@@ -315,7 +315,7 @@ Partial Public Class Frm_TransactionAllowance
 
     End Sub
 
-    Private Sub Tb_Add_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Add_Click(sender As Object, e As EventArgs) Handles Tb_Add.Click
         Add_TransAllowance()
     End Sub
 
@@ -361,7 +361,7 @@ Partial Public Class Frm_TransactionAllowance
     ''' Each click advances the range: today, this month, this year, fiscal year, then back to
     ''' today. A DateCase outside 0 to 3 does nothing.
     ''' </summary>
-    Private Sub Lbl_DtFromTo_Click(sender As Object, e As EventArgs)
+    Private Sub Lbl_DtFromTo_Click(sender As Object, e As EventArgs) Handles Lbl_DtFrom.Click, Lbl_DtTo.Click
 
         If DateCase = 0 Then
             DateCase = 1
