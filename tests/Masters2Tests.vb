@@ -125,6 +125,62 @@ Public Class Masters2Tests
         F.Cmd_UpdateAverageCosting.PerformClick() : Pump()
     End Sub
 
+    ' Trade schemes: an empty name is refused; a trade-offer scheme for all customers and items; a
+    ' tiered less-percent scheme for a customer picked in the ask-customer dialog and one item;
+    ' browse, edit, list and delete.
+    Public Shared Sub TradeSchemes()
+        Dim F As Frm_TransactionAllowance = Screen(Of Frm_TransactionAllowance)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+
+        F.Txt_TransName.Text = "Summer Offer"
+        F.Cmb_TransType.SelectedValue = 14605 : Pump()
+        Console.WriteLine("TRADE OFFER PANEL: " & F.Tlp_TraderOfferPercent.Visible)
+        F.Txt_TradeOfferPercent.Text = "5"
+        F.Rb_CustomersAll.Checked = True
+        F.Rb_ItemsAll.Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_TransName.Text = "Soap Tiers"
+        F.Cmb_TransType.SelectedValue = 14602 : Pump()
+        F.Txt_Tier1MinQtyLessPercentage.Text = "10" : F.Txt_Tier1LessPercent.Text = "2"
+        F.Txt_Tier2MinQtyLessPercentage.Text = "50" : F.Txt_Tier2LessPercent.Text = "4"
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_TransactionAllowance_AskCustomer).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_TransactionAllowance_AskCustomer = Application.OpenForms.OfType(Of Frm_TransactionAllowance_AskCustomer).First
+                      PickFirst(D.SlcMultiCombo_Cust, "Zeta")
+                      D.OK_Button.PerformClick()
+                  End Sub)
+        F.Cmd_AddCustSelected.PerformClick() : Pump()
+        F.Rb_ItemsMultiple.Checked = True
+        PickFirst(F.SlcMultiCombo_ItemSingle, "Soap")
+        F.Cmd_AddItemSelected.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_DisplayId.Text & " " & F.Txt_TransName.Text & " customers=" & F.Grd_CustSelected.RowCount & " items=" & F.Grd_ItemSelected.RowCount)
+
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("FIRST: " & F.Txt_TransName.Text & " " & F.Txt_TradeOfferPercent.Text)
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_TradeOfferPercent.Text = "7"
+        F.Tb_Save.PerformClick() : Pump()
+
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("LISTED ROWS: " & F.Grd_Results.RowCount)
+
+        F.Tab_Main.SelectedTab = F.Tab_mainEntry : Pump()
+        F.Move_First.PerformClick() : Pump()
+        F.Move_Next.PerformClick() : Pump()
+        Console.WriteLine("NEXT: " & F.Txt_TransName.Text & " customers=" & F.Grd_CustSelected.RowCount)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    ' Keeps the opened screen up for a while (to look at it).
+    Public Shared Sub Look()
+        Pump(8)
+    End Sub
+
     <Fact>
     Public Sub CustomersAreAddedWithTheirLedgerAccountsAndAnEmptyNameIsNotSaved()
         Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.AddCustomers", "quit")
@@ -178,7 +234,7 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub ReindexMovesCustomerIdsOutOfIntRangeWithTheirReferences()
-        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id) values (3000000000, 140, 900, 'Far Id', 1, 1)")
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id) values (3000000000, 140, 900, 'Far Id', 1, 1, 14001, 1, 14002, 1)")
         Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 14004, 75)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "Masters2Tests.Reindex", "quit")
         Assert.Contains("MSG: Started at:", Output)
@@ -186,5 +242,22 @@ Public Class Masters2Tests
         Assert.True(CLng(NewId) < 2147483647)
         Assert.Equal(NewId, Scalar("select customer_Id from customer_opening where customeropening_Id=9100"))
         Assert.Equal(1L, CLng(Scalar("select done from customers_reindex where customer_id_Old=3000000000")))
+    End Sub
+
+    <Fact>
+    Public Sub TradeSchemesAreAddedEditedListedAndDeleted()
+        Scalar("insert ignore into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id) values (9200, 140, 920, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1)")
+        Scalar("insert ignore into items (item_id, item_name, ispostable) values (9001, 'Soap Bar', 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Masters2Tests.TradeSchemes", "quit")
+        Assert.Contains("CALLED: Masters2Tests.TradeSchemes", Output)
+        Assert.Contains("MSG: Please enter the name and the type", Output)
+        Assert.Contains("TRADE OFFER PANEL: True", Output)
+        Assert.Contains("SAVED: 2 Soap Tiers customers=1 items=1", Output)
+        Assert.Contains("FIRST: Summer Offer 5", Output)
+        Assert.Contains("LISTED ROWS: 2", Output)
+        Assert.Contains("NEXT: Soap Tiers customers=1", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal(7D, CDec(Scalar("select TradeOffer_Percent from transallowance where Name='Summer Offer' and Customer_All=1 and Item_All=1")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance where Name='Soap Tiers'")))
     End Sub
 End Class
