@@ -182,6 +182,9 @@ Partial Public Class Frm_TransactionAllowance
             Dim deletecomm As MySqlCommand = New MySqlCommand(mysql)
             deletecomm.Connection = conn
             deletecomm.ExecuteNonQuery()
+            Delete_Detail_cust()
+            Delete_Detail_Item()
+            Delete_Detail_ItemClassesAndCategories()
 
             MessageBox.Show("Deleted successfully", "Belralix Accounting", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Tb_Refresh_Click(Me, New System.EventArgs) ' to refresh the combobox

@@ -204,11 +204,7 @@ Partial Public Class Frm_TransactionAllowance
 
         Delete_Detail_cust()
         Delete_Detail_Item()
-        For Each DetailTable As String In {"transallowance_itemhead", "transallowance_itemcategory"}
-            Dim cmdDel As New MySqlCommand("delete from " & DetailTable & " where TransAllowance_Id=@id", conn)
-            cmdDel.Parameters.AddWithValue("@id", MyConvertToDecimal(Txt_TransAllowanceId.Text))
-            cmdDel.ExecuteNonQuery()
-        Next
+        Delete_Detail_ItemClassesAndCategories()
         If Rb_CustomersMultiple.Checked Then Save_Detail_Cust()
         If Rb_ItemsMultiple.Checked Then Save_Detail_Item()
         If Rb_ItemsMultipleClasses.Checked Then Save_Detail_ItemClasses()
@@ -218,6 +214,14 @@ Partial Public Class Frm_TransactionAllowance
         Tb_Refresh_Click(Me, New EventArgs)
         Fill_All(MyConvertToDecimal(Txt_TransAllowanceId.Text), 0, 0, 0)
         SetRecordStatus("lock")
+    End Sub
+
+    Private Sub Delete_Detail_ItemClassesAndCategories()
+        For Each DetailTable As String In {"transallowance_itemhead", "transallowance_itemcategory"}
+            Dim cmdDel As New MySqlCommand("delete from " & DetailTable & " where TransAllowance_Id=@id", conn)
+            cmdDel.Parameters.AddWithValue("@id", MyConvertToDecimal(Txt_TransAllowanceId.Text))
+            cmdDel.ExecuteNonQuery()
+        Next
     End Sub
 
     Private Sub FillDetailGrid(ByVal Grd As DataGridView, ByVal Sql As String)

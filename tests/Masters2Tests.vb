@@ -212,8 +212,8 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub PriceListAndOpeningBalanceLinesAreStored()
-        Scalar("insert ignore into items (item_id, item_name, ispostable) values (9001, 'Soap Bar', 1)")
-        Scalar("insert ignore into items_unit (itemunit_id, item_id, uom_name) values (9001, 9001, 'Pcs')")
+        Scalar("insert into items (item_id, item_name, ispostable) select 9001, 'Soap Bar', 1 from dual where not exists (select 1 from items where item_id=9001)")
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) select 9001, 9001, 'Pcs' from dual where not exists (select 1 from items_unit where itemunit_id=9001)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PriceListAndOpening", "quit")
         Assert.Contains("CALLED: Masters2Tests.PriceListAndOpening", Output)
         Assert.Contains("MSG: Invalid Data", Output)
@@ -234,7 +234,7 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub ReindexMovesCustomerIdsOutOfIntRangeWithTheirReferences()
-        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id) values (3000000000, 140, 900, 'Far Id', 1, 1, 14001, 1, 14002, 1)")
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3000000000, 140, 900, 'Far Id', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
         Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 14004, 75)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "Masters2Tests.Reindex", "quit")
         Assert.Contains("MSG: Started at:", Output)
@@ -246,8 +246,8 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub TradeSchemesAreAddedEditedListedAndDeleted()
-        Scalar("insert ignore into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id) values (9200, 140, 920, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1)")
-        Scalar("insert ignore into items (item_id, item_name, ispostable) values (9001, 'Soap Bar', 1)")
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (9200, 140, 920, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
+        Scalar("insert into items (item_id, item_name, ispostable) select 9001, 'Soap Bar', 1 from dual where not exists (select 1 from items where item_id=9001)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Masters2Tests.TradeSchemes", "quit")
         Assert.Contains("CALLED: Masters2Tests.TradeSchemes", Output)
         Assert.Contains("MSG: Please enter the name and the type", Output)
@@ -259,5 +259,6 @@ Public Class Masters2Tests
         Assert.Contains("MSG: Deleted successfully", Output)
         Assert.Equal(7D, CDec(Scalar("select TradeOffer_Percent from transallowance where Name='Summer Offer' and Customer_All=1 and Item_All=1")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance where Name='Soap Tiers'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance_cust where TransAllowance_Id not in (select TransAllowance_Id from transallowance)")))
     End Sub
 End Class
