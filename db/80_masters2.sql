@@ -715,3 +715,15 @@ ALTER TABLE customers DROP COLUMN IF EXISTS Zone_Name;
 ALTER TABLE customers DROP COLUMN IF EXISTS customer_coaname;
 ALTER TABLE transallowance DROP COLUMN IF EXISTS TransAllowanceType_DisplayId;
 ALTER TABLE transallowance DROP COLUMN IF EXISTS Free_ItemName;
+
+-- Frm_Reindex_Items: the old -> new id map and the columns that refer to an item id.
+CREATE TABLE IF NOT EXISTS items_reindex (
+  Item_Id_Old bigint NOT NULL,
+  Item_Id_New bigint NOT NULL DEFAULT 0,
+  done int NOT NULL DEFAULT 0
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS items_fk (
+  fk_TableName varchar(100) NOT NULL DEFAULT '',
+  fk_FieldName varchar(100) NOT NULL DEFAULT ''
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

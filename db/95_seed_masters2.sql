@@ -11,7 +11,8 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (145, 'Re-index Customers', 1, 0, 1, 145),
  (146, 'Trade Scheme Types', 2, 0, 1, 146),
  (147, 'Item Categories', 2, 0, 1, 147),
- (148, 'Trade Schemes', 3, 0, 1, 148);
+ (148, 'Trade Schemes', 3, 0, 1, 148),
+ (150, 'Re-index Items', 1, 0, 1, 150);
 
 -- Frm_Customers3 reads vouchertype_cust (Setup_VoucherType): numbering per year and company,
 -- folio left blank, a ledger account made under account 1 for a new customer, the customer list
@@ -59,6 +60,23 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (14607, 146, 7, 'SD', 'Sole Discount %', 0, 1, 1, 1, 1),
  (14701, 147, 1, 'GEN', 'General', 1, 1, 1, 1, 1);
 
+-- Frm_Reindex_Items reads no settings row; it is registered in the items' table.
+INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
+VALUES (150, 1, 1, 'Frm_Reindex_Items', '');
+
+-- The columns that hold an item id, which Frm_Reindex_Items rewrites.
+INSERT INTO items_fk (fk_TableName, fk_FieldName) VALUES
+ ('items', 'head_Itemid'), ('items_unit', 'item_id'), ('items_opening', 'item_id'), ('items_sizes', 'item_id'),
+ ('items_colors', 'item_id'), ('items_pic', 'item_id'), ('items_spareparts', 'item_id'), ('item_params', 'item_id'),
+ ('items_maintenanceparam', 'item_id'), ('items_natureofcomplain', 'item_id'),
+ ('items_receipe_m', 'item_id'), ('items_receipe_d', 'item_id'), ('items_receipe2_m', 'item_id'), ('items_receipe2_d', 'item_id'),
+ ('items_commission_item', 'Item_Id'), ('customer_pricelist', 'item_id'), ('saletax_d', 'item_id'), ('purchase_d', 'item_id'),
+ ('salerice_articles_d', 'item_id'), ('trans_manifestcolumns', 'item_id'),
+ ('transallowance', 'Item_Id'), ('transallowance', 'Free_ItemId'), ('transallowance_item', 'item_id'),
+ ('transallowance_itemhead', 'Item_Id'),
+ ('processrice_input', 'item_id'), ('processrice_loading', 'item_id'), ('processrice_output_by', 'item_id'),
+ ('processrice_output_core', 'item_id'), ('processrice_output_dustpowder', 'item_id');
+
 -- The head (not postable) of the customers' ledger accounts.
 INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, coatype_id, Owner_Id)
 VALUES (1, 144, 1, 1, 'Customers', 0, 0, 1, 1);
@@ -68,4 +86,5 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (14001, 1, 140, 1), (14002, 1, 140, 2), (14003, 1, 140, 3), (14004, 1, 140, 4),
  (14005, 1, 140, 5), (14006, 1, 140, 6), (14007, 1, 140, 7), (14010, 1, 140, 10),
  (14506, 1, 145, 6),
- (14801, 1, 148, 1), (14802, 1, 148, 2), (14803, 1, 148, 3), (14805, 1, 148, 5), (14806, 1, 148, 6);
+ (14801, 1, 148, 1), (14802, 1, 148, 2), (14803, 1, 148, 3), (14805, 1, 148, 5), (14806, 1, 148, 6),
+ (15006, 1, 150, 6);

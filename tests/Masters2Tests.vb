@@ -176,6 +176,13 @@ Public Class Masters2Tests
         F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
+    ' Item re-index for all users (the first entry, "-ALL-", of the user list): Start renumbers.
+    Public Shared Sub ReindexItems()
+        Dim F As Frm_Reindex_Items = Application.OpenForms.OfType(Of Frm_Reindex_Items).First
+        F.Cmb_User.SelectedValue = 0 : Pump()
+        F.Cmd_StartReindex.PerformClick() : Pump()
+    End Sub
+
     ' Keeps the opened screen up for a while (to look at it).
     Public Shared Sub Look()
         Pump(8)
@@ -260,5 +267,18 @@ Public Class Masters2Tests
         Assert.Equal(7D, CDec(Scalar("select TradeOffer_Percent from transallowance where Name='Summer Offer' and Customer_All=1 and Item_All=1")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance where Name='Soap Tiers'")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance_cust where TransAllowance_Id not in (select TransAllowance_Id from transallowance)")))
+    End Sub
+
+    <Fact>
+    Public Sub ItemReindexMovesItemIdsAtTheIntLimitWithTheirUnitsAndPrices()
+        Scalar("insert into items (item_id, item_name, ispostable) values (2147483647, 'Far Item', 1)")
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (9300, 2147483647, 'Box')")
+        Scalar("insert into customer_pricelist (customerpricelist_id, customer_id, item_id) values (9300, 1, 2147483647)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Items", "call", "Masters2Tests.ReindexItems", "quit")
+        Assert.Contains("MSG: Started at:", Output)
+        Dim NewId As Object = Scalar("select item_id from items where item_name='Far Item'")
+        Assert.True(CLng(NewId) < 2147483647)
+        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from items_unit where itemunit_id=9300")))
+        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from customer_pricelist where customerpricelist_id=9300")))
     End Sub
 End Class
