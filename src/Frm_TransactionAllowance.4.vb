@@ -38,6 +38,20 @@ Partial Public Class Frm_TransactionAllowance
         SetRecordStatus("lock")
     End Sub
 
+    Private Sub Frm_TransactionAllowance_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleCreated
+        Me.Left = 0
+        Me.Top = 0
+        Me.Width = mdiMain.DisplayRectangle.Width - 7
+        Me.Height = mdiMain.DisplayRectangle.Height - 7
+    End Sub
+
+    ''' <summary>Enter moves to the next field, as on the program's other entry screens.</summary>
+    Private Sub Frm_TransactionAllowance_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Chr(Keys.Enter) And Me.ActiveControl IsNot Nothing AndAlso Not Me.ActiveControl.Name = "" Then
+            SendKeys.Send("{Tab}")
+        End If
+    End Sub
+
     ''' <summary>
     ''' Reads this screen's row of vouchertype_transallowance: the lists of scheme types, customers,
     ''' items and item categories; builds the detail grids and the setup grid.
