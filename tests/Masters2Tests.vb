@@ -1,0 +1,284 @@
+Imports System.Reflection
+Imports Xunit
+
+' Issue "Customers and trade schemes" (masters2): the customer screen Frm_Customers3 opened from the
+' menu, its price-list and opening-balance dialogs, its list and its print.
+Public Class Masters2Tests
+    Private Shared Function Customers() As Frm_Customers3
+        Return Screen(Of Frm_Customers3)()
+    End Function
+
+    ' Drops the list of a multi-column combo (its Dropdown fills it from the typed text) and picks
+    ' the first row, as the user does with the arrow and Enter.
+    Private Shared Sub PickFirst(ByVal Combo As slcMultiCombo.slcMultiCombo, ByVal Typed As String)
+        Combo.MyText = Typed
+        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Flags).Invoke(Combo, Nothing)
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", Flags).Invoke(Combo, {0})
+    End Sub
+
+    Private Shared Sub AddCustomer(ByVal F As Frm_Customers3, ByVal Name As String)
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = Name
+        F.Txt_Address.Text = Name & " Road"
+        F.Txt_Cellno.Text = "0300-1234567"
+        F.Cmb_BusinessCategory.Text = "Individual"
+        F.Txt_LicienceNumber.Text = "CNIC-" & Name
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_CustomerName.Text & " id=" & F.Txt_CustomerId.Text & " display=" & F.Txt_DisplayId.Text)
+    End Sub
+
+    ' Add with the name left empty, then with an individual's licence (CNIC) left empty (neither is
+    ' saved, the form stays in Add), then two customers.
+    Public Shared Sub AddCustomers()
+        Dim F As Frm_Customers3 = Customers()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EMPTY NAME: mode=" & F.AddorEdit)
+        F.Txt_CustomerName.Text = "No Licence"
+        F.Cmb_BusinessCategory.Text = "Individual"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("NO LICENCE: mode=" & F.AddorEdit)
+        F.Tb_Revert.PerformClick() : Pump()
+        AddCustomer(F, "Alpha Traders")
+        AddCustomer(F, "Beta Stores")
+    End Sub
+
+    ' A customer is added, its address edited, the records browsed (after Refresh, which loads the
+    ' list the navigation moves in), then it is deleted.
+    Public Shared Sub EditBrowseDelete()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Gamma Co")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Address.Text = "New Market Road"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("FIRST: " & F.Txt_CustomerName.Text)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("LAST: " & F.Txt_CustomerName.Text)
+        Console.WriteLine("EDITED: " & F.Txt_Address.Text)
+        F.Move_Previous.PerformClick() : Pump()
+        Console.WriteLine("PREVIOUS: " & F.Txt_CustomerName.Text)
+        F.Move_Last.PerformClick() : Pump()
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    ' Price-list lines and opening-balance lines through their dialogs, once with no item picked.
+    Public Shared Sub PriceListAndOpening()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Delta Mart")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_PriceList : Pump()
+        Dim Tries As Integer = 0
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_CustomerAddEdit3).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_CustomerAddEdit3 = Application.OpenForms.OfType(Of Frm_CustomerAddEdit3).First
+                      D.Cmd_Ok.PerformClick()
+                      Pump()
+                      PickFirst(D.SlcMultiCombo_Item, "Soap")
+                      D.Txt_Price.Text = "12.5"
+                      D.Txt_Discount.Text = "2"
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        F.Tb_AddItemsD.PerformClick() : Pump()
+        Console.WriteLine("PRICE ROWS: " & F.Grd_PriceList.RowCount & " " & F.Grd_PriceList.Rows(0).Cells(4).Value & " " & F.Grd_PriceList.Rows(0).Cells(7).Value)
+
+        Dim ObPage As TabPage = Nothing
+        Dim P As Control = F.Grd_CoaOpening
+        While P IsNot Nothing And ObPage Is Nothing
+            ObPage = TryCast(P, TabPage) : P = P.Parent
+        End While
+        F.Tab_Main.SelectedTab = ObPage : Pump()
+        For Each Amount As String In {"500", "120"}
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_Customer3_OpeningBal).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_Customer3_OpeningBal = Application.OpenForms.OfType(Of Frm_Customer3_OpeningBal).First
+                          D.Txt_Amount.Text = Amount
+                          D.Cmb_Type.SelectedIndex = If(Amount = "120", 1, 0)
+                          D.Cmd_Ok.PerformClick()
+                      End Sub)
+            F.Tb_AddCoaOpeningD.PerformClick() : Pump()
+        Next
+        Console.WriteLine("OPENING ROWS: " & F.Grd_CoaOpening.RowCount)
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' The list tab shows the customers; the print shows the customer list report.
+    Public Shared Sub ListAndPrint()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Epsilon Ltd")
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_LetterHeadFind, {EventArgs.Empty})
+        F.Cmb_LetterHeadFind.SelectedIndex = 0
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("LISTED ROWS: " & F.Grd_Results.RowCount)
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
+    ' Re-index: the company and year come from the chosen user; Start renumbers the ids out of
+    ' int range to the lowest free ids, with the rows that refer to them.
+    Public Shared Sub Reindex()
+        Dim F As Frm_Reindex_Customers = Application.OpenForms.OfType(Of Frm_Reindex_Customers).First
+        F.Cmb_User.SelectedValue = 1 : Pump()
+        F.Cmd_UpdateAverageCosting.PerformClick() : Pump()
+    End Sub
+
+    ' Trade schemes: an empty name is refused; a trade-offer scheme for all customers and items; a
+    ' tiered less-percent scheme for a customer picked in the ask-customer dialog and one item;
+    ' browse, edit, list and delete.
+    Public Shared Sub TradeSchemes()
+        Dim F As Frm_TransactionAllowance = Screen(Of Frm_TransactionAllowance)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+
+        F.Txt_TransName.Text = "Summer Offer"
+        F.Cmb_TransType.SelectedValue = 14605 : Pump()
+        Console.WriteLine("TRADE OFFER PANEL: " & F.Tlp_TraderOfferPercent.Visible)
+        F.Txt_TradeOfferPercent.Text = "5"
+        F.Rb_CustomersAll.Checked = True
+        F.Rb_ItemsAll.Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_TransName.Text = "Soap Tiers"
+        F.Cmb_TransType.SelectedValue = 14602 : Pump()
+        F.Txt_Tier1MinQtyLessPercentage.Text = "10" : F.Txt_Tier1LessPercent.Text = "2"
+        F.Txt_Tier2MinQtyLessPercentage.Text = "50" : F.Txt_Tier2LessPercent.Text = "4"
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_TransactionAllowance_AskCustomer).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_TransactionAllowance_AskCustomer = Application.OpenForms.OfType(Of Frm_TransactionAllowance_AskCustomer).First
+                      PickFirst(D.SlcMultiCombo_Cust, "Zeta")
+                      D.OK_Button.PerformClick()
+                  End Sub)
+        F.Cmd_AddCustSelected.PerformClick() : Pump()
+        F.Rb_ItemsMultiple.Checked = True
+        PickFirst(F.SlcMultiCombo_ItemSingle, "Soap")
+        F.Cmd_AddItemSelected.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_DisplayId.Text & " " & F.Txt_TransName.Text & " customers=" & F.Grd_CustSelected.RowCount & " items=" & F.Grd_ItemSelected.RowCount)
+
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("FIRST: " & F.Txt_TransName.Text & " " & F.Txt_TradeOfferPercent.Text)
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_TradeOfferPercent.Text = "7"
+        F.Tb_Save.PerformClick() : Pump()
+
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("LISTED ROWS: " & F.Grd_Results.RowCount)
+
+        F.Tab_Main.SelectedTab = F.Tab_mainEntry : Pump()
+        F.Move_First.PerformClick() : Pump()
+        F.Move_Next.PerformClick() : Pump()
+        Console.WriteLine("NEXT: " & F.Txt_TransName.Text & " customers=" & F.Grd_CustSelected.RowCount)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    ' Item re-index for all users (the first entry, "-ALL-", of the user list): Start renumbers.
+    Public Shared Sub ReindexItems()
+        Dim F As Frm_Reindex_Items = Application.OpenForms.OfType(Of Frm_Reindex_Items).First
+        F.Cmb_User.SelectedValue = 0 : Pump()
+        F.Cmd_StartReindex.PerformClick() : Pump()
+    End Sub
+
+    ' Keeps the opened screen up for a while (to look at it).
+    Public Shared Sub Look()
+        Pump(8)
+    End Sub
+
+    <Fact>
+    Public Sub CustomersAreAddedWithTheirLedgerAccountsAndAnEmptyNameIsNotSaved()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.AddCustomers", "quit")
+        Assert.Contains("CALLED: Masters2Tests.AddCustomers", Output)
+        Assert.Contains("EMPTY NAME: mode=Add", Output)
+        Assert.Contains("MSG: Licience No is mandatory", Output)
+        Assert.Contains("NO LICENCE: mode=Add", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name='No Licence'")))
+        For Each Name As String In {"Alpha Traders", "Beta Stores"}
+            Dim CoaId As Object = Scalar("select customer_coaid from customers where customer_name=@p0", Name)
+            Assert.NotNull(CoaId)
+            Assert.Equal(Name & " (" & Scalar("select display_id from customers where customer_name=@p0", Name).ToString & ")", Scalar("select coa_name from coa where coa_id=@p0 and head_coaid=1", CoaId))
+        Next
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name=''")))
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerIsEditedBrowsedAndDeletedWithItsAccount()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.EditBrowseDelete", "quit")
+        Assert.Contains("CALLED: Masters2Tests.EditBrowseDelete", Output)
+        Assert.Contains("MSG: Are you Sure ?", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Contains("LAST: Gamma Co", Output)
+        Assert.DoesNotContain("PREVIOUS: Gamma Co", Output)
+        Assert.Contains("EDITED: New Market Road", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name='Gamma Co'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from coa where coa_name like 'Gamma Co (%'")))
+    End Sub
+
+    <Fact>
+    Public Sub PriceListAndOpeningBalanceLinesAreStored()
+        Scalar("insert into items (item_id, item_name, ispostable) select 9001, 'Soap Bar', 1 from dual where not exists (select 1 from items where item_id=9001)")
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) select 9001, 9001, 'Pcs' from dual where not exists (select 1 from items_unit where itemunit_id=9001)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PriceListAndOpening", "quit")
+        Assert.Contains("CALLED: Masters2Tests.PriceListAndOpening", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("PRICE ROWS: 1 Soap Bar 12.5", Output)
+        Assert.Contains("OPENING ROWS: 2", Output)
+        Dim CustId As Object = Scalar("select customer_id from customers where customer_name='Delta Mart'")
+        Assert.Equal(12.5D, CDec(Scalar("select trade_price from customer_pricelist where customer_id=@p0 and item_id=9001 and unit_id=9001 and currency_id=14004", CustId)))
+        Assert.Equal(380D, CDec(Scalar("select sum(open_amount) from customer_opening where customer_id=@p0", CustId)))
+    End Sub
+
+    <Fact>
+    Public Sub TheListShowsTheCustomersAndPrintShowsTheCustomerListReport()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.ListAndPrint", "quit")
+        Assert.Contains("CALLED: Masters2Tests.ListAndPrint", Output)
+        Assert.Matches("LISTED ROWS: [1-9]", Output)
+        Assert.Contains("REPORT: Dsr_Customers {Customers.VoucherType_Id} = 140", Output)
+    End Sub
+
+    <Fact>
+    Public Sub ReindexMovesCustomerIdsOutOfIntRangeWithTheirReferences()
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3000000000, 140, 900, 'Far Id', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
+        Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 14004, 75)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "Masters2Tests.Reindex", "quit")
+        Assert.Contains("MSG: Started at:", Output)
+        Dim NewId As Object = Scalar("select customer_id from customers where customer_name='Far Id'")
+        Assert.True(CLng(NewId) < 2147483647)
+        Assert.Equal(NewId, Scalar("select customer_Id from customer_opening where customeropening_Id=9100"))
+        Assert.Equal(1L, CLng(Scalar("select done from customers_reindex where customer_id_Old=3000000000")))
+    End Sub
+
+    <Fact>
+    Public Sub TradeSchemesAreAddedEditedListedAndDeleted()
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (9200, 140, 920, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
+        Scalar("insert into items (item_id, item_name, ispostable) select 9001, 'Soap Bar', 1 from dual where not exists (select 1 from items where item_id=9001)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Masters2Tests.TradeSchemes", "quit")
+        Assert.Contains("CALLED: Masters2Tests.TradeSchemes", Output)
+        Assert.Contains("MSG: Please enter the name and the type", Output)
+        Assert.Contains("TRADE OFFER PANEL: True", Output)
+        Assert.Contains("SAVED: 2 Soap Tiers customers=1 items=1", Output)
+        Assert.Contains("FIRST: Summer Offer 5", Output)
+        Assert.Contains("LISTED ROWS: 2", Output)
+        Assert.Contains("NEXT: Soap Tiers customers=1", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal(7D, CDec(Scalar("select TradeOffer_Percent from transallowance where Name='Summer Offer' and Customer_All=1 and Item_All=1")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance where Name='Soap Tiers'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance_cust where TransAllowance_Id not in (select TransAllowance_Id from transallowance)")))
+    End Sub
+
+    <Fact>
+    Public Sub ItemReindexMovesItemIdsAtTheIntLimitWithTheirUnitsAndPrices()
+        Scalar("insert into items (item_id, item_name, ispostable) values (2147483647, 'Far Item', 1)")
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (9300, 2147483647, 'Box')")
+        Scalar("insert into customer_pricelist (customerpricelist_id, customer_id, item_id) values (9300, 1, 2147483647)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Items", "call", "Masters2Tests.ReindexItems", "quit")
+        Assert.Contains("MSG: Started at:", Output)
+        Dim NewId As Object = Scalar("select item_id from items where item_name='Far Item'")
+        Assert.True(CLng(NewId) < 2147483647)
+        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from items_unit where itemunit_id=9300")))
+        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from customer_pricelist where customerpricelist_id=9300")))
+    End Sub
+End Class
