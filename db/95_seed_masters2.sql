@@ -1,16 +1,13 @@
 -- Seed of the masters2 area: the customer screen (Frm_Customers3) in the menu, its settings row,
--- the lists it needs to be usable (customer types, zones, currencies), the ledger head under which
+-- the lists it needs to be usable (zones; customer types, currencies and item categories are
+-- the lists of the lookup screens, 112-114), the ledger head under which
 -- new customers' accounts are made, and admin's rights. Vouchertype ids 140-199.
 
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (140, 'Customers', 3, 0, 1, 140),
  (141, 'Zones', 2, 0, 1, 141),
- (142, 'Customer Types', 2, 0, 1, 142),
- (143, 'Currencies', 2, 0, 1, 143),
- (144, 'Accounts', 2, 0, 1, 144),
  (145, 'Re-index Customers', 1, 0, 1, 145),
  (146, 'Trade Scheme Types', 2, 0, 1, 146),
- (147, 'Item Categories', 2, 0, 1, 147),
  (148, 'Trade Schemes', 3, 0, 1, 148),
  (150, 'Re-index Items', 1, 0, 1, 150);
 
@@ -21,14 +18,13 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   ZoneVoucherType_Id, CustTypeVouchertype_Id, CurrencyVoucherType_Id, Coa_VouchertypeId,
   DisplayNumberType_Id, FolioType_Id, AutoCreateCoa_Enabled, LedgerAccHead_CoaId, PrintType_Id, Subscription_visible, OrderBy)
-VALUES (140, 1, 1, 'Frm_Customers3', '', 141, 142, 143, 144, 1, 1, 1, 1, 3, 0, 'customers.display_id');
+VALUES (140, 1, 1, 'Frm_Customers3', '', 141, 112, 114, 110, 1, 1, 1, 1, 3, 0, 'customers.display_id');
 
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
  (14001, 141, 1, 'CITY', 'City', 1, 1, 1, 1, 1),
- (14002, 142, 1, 'RET', 'Retail', 1, 1, 1, 1, 1),
- (14003, 142, 2, 'WHL', 'Wholesale', 0, 1, 1, 1, 1),
- (14004, 143, 1, 'PKR', 'PKR', 1, 1, 1, 1, 1);
+ (14002, 112, 1, 'RET', 'Retail', 1, 1, 1, 1, 1),
+ (14003, 112, 2, 'WHL', 'Wholesale', 0, 1, 1, 1, 1);
 
 -- Frm_Reindex_Customers reads no settings row; it is registered beside the customer screen.
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
@@ -46,7 +42,7 @@ INSERT INTO customers_fk (fk_TableName, fk_FieldName) VALUES
 -- the customer screen, all items, the item categories.
 INSERT INTO vouchertype_transallowance (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   TransAllowanceType_VoucherTypeId, Cust_VoucherTypeId, Item_VoucherTypeId, CategoryVoucherType_Id)
-VALUES (148, 1, 1, 'Frm_TransactionAllowance', '', 146, 140, 0, 147);
+VALUES (148, 1, 1, 'Frm_TransactionAllowance', '', 146, 140, 0, 113);
 
 -- The seven scheme types; their Display_Id (1-7) selects the fields of each.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
@@ -58,7 +54,7 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (14605, 146, 5, 'TO', 'Trade Offer %', 0, 1, 1, 1, 1),
  (14606, 146, 6, 'DD', 'Distributor Discount %', 0, 1, 1, 1, 1),
  (14607, 146, 7, 'SD', 'Sole Discount %', 0, 1, 1, 1, 1),
- (14701, 147, 1, 'GEN', 'General', 1, 1, 1, 1, 1);
+ (14701, 113, 1, 'GEN', 'General', 1, 1, 1, 1, 1);
 
 -- Frm_Reindex_Items reads no settings row; it is registered in the items' table.
 INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
@@ -79,7 +75,7 @@ INSERT INTO items_fk (fk_TableName, fk_FieldName) VALUES
 
 -- The head (not postable) of the customers' ledger accounts.
 INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, coatype_id, Owner_Id)
-VALUES (1, 144, 1, 1, 'Customers', 0, 0, 1, 1);
+VALUES (1, 110, 1, 1, 'Customers', 0, 0, 1, 1);
 
 -- admin: Add 1, Edit 2, Delete 3, Print 4, Search 5, Open 6, Setup 7, SMS 10.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES

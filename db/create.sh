@@ -2,7 +2,8 @@
 # Creates the program's databases on a MariaDB server: the main database (default
 # "retailer-basic") from db/*.sql and the log database rb_Log from db/rb_log/*.sql (files
 # loaded in name order), and the database user the login screen prefills (dornemex /
-# YOUR_DB_PASSWORD) with rights on both. Drops and recreates both databases, so it can be rerun.
+# YOUR_DB_PASSWORD) with rights on both. Drops and recreates the main database, so it can be
+# rerun; the log database, which every main database on the server shares, is kept.
 #
 #   db/create.sh [-h host] [-P port] [-u admin_user] [-p admin_password] [-d main_db] [-l log_db]
 #
@@ -50,9 +51,8 @@ fi
 echo "Creating \`$MAIN_DB\` and \`$LOG_DB\`"
 sql <<SQL
 DROP DATABASE IF EXISTS \`$MAIN_DB\`;
-DROP DATABASE IF EXISTS \`$LOG_DB\`;
 CREATE DATABASE \`$MAIN_DB\` CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
-CREATE DATABASE \`$LOG_DB\` CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
+CREATE DATABASE IF NOT EXISTS \`$LOG_DB\` CHARACTER SET utf8mb4 COLLATE utf8mb4_general_ci;
 CREATE USER IF NOT EXISTS '$APP_USER'@'localhost' IDENTIFIED BY '$APP_PASSWORD';
 CREATE USER IF NOT EXISTS '$APP_USER'@'127.0.0.1' IDENTIFIED BY '$APP_PASSWORD';
 ALTER USER '$APP_USER'@'localhost' IDENTIFIED BY '$APP_PASSWORD';

@@ -227,7 +227,7 @@ Public Class Masters2Tests
         Assert.Contains("PRICE ROWS: 1 Soap Bar 12.5", Output)
         Assert.Contains("OPENING ROWS: 2", Output)
         Dim CustId As Object = Scalar("select customer_id from customers where customer_name='Delta Mart'")
-        Assert.Equal(12.5D, CDec(Scalar("select trade_price from customer_pricelist where customer_id=@p0 and item_id=9001 and unit_id=9001 and currency_id=14004", CustId)))
+        Assert.Equal(12.5D, CDec(Scalar("select trade_price from customer_pricelist where customer_id=@p0 and item_id=9001 and unit_id=9001 and currency_id=3", CustId)))
         Assert.Equal(380D, CDec(Scalar("select sum(open_amount) from customer_opening where customer_id=@p0", CustId)))
     End Sub
 
@@ -242,7 +242,7 @@ Public Class Masters2Tests
     <Fact>
     Public Sub ReindexMovesCustomerIdsOutOfIntRangeWithTheirReferences()
         Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3000000000, 140, 900, 'Far Id', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 14004, 75)")
+        Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 3, 75)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "Masters2Tests.Reindex", "quit")
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Object = Scalar("select customer_id from customers where customer_name='Far Id'")

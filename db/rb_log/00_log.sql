@@ -1,6 +1,6 @@
 -- The log database rb_Log (Frm_Connect opens it as conn_Log); Common.Log (src/Common.2.2.vb)
 -- writes one row per event.
-CREATE TABLE log (
+CREATE TABLE IF NOT EXISTS log (
   log_id int NOT NULL AUTO_INCREMENT,
   Vouchertype_Id int NOT NULL DEFAULT 0,
   User_Id int NOT NULL DEFAULT 0,
