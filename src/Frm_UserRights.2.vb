@@ -32,7 +32,7 @@ Partial Public Class Frm_UserRights
         Txt_UserName.Text = ds_user.Tables(0).Rows(RowPosition).Item("user_name")
         ' The box is hidden before the decrypted password is placed in it.
         Txt_Password.Visible = False
-        Txt_Password.Text = AES_Decrypt(ds_user.Tables(0).Rows(RowPosition).Item("password"), "q7ehre3")
+        Txt_Password.Text = AES_Decrypt(ds_user.Tables(0).Rows(RowPosition).Item("password"), "YOUR_AES_KEY")
         SlcMultiCombo_Coa.MyId = ds_user.Tables(0).Rows(RowPosition).Item("coa_id")
         ' Only the id is stored for the user, so the account name is read from coa. If no row
         ' matches, the text is left empty.
@@ -136,7 +136,7 @@ Partial Public Class Frm_UserRights
         Txt_GmailId.Text = ds_user.Tables(0).Rows(RowPosition).Item("BackupEmailSending_GmailId")
         ' The box is hidden before the decrypted mail password is placed in it.
         Txt_GmailPassword.Visible = False
-        Txt_GmailPassword.Text = AES_Decrypt(ds_user.Tables(0).Rows(RowPosition).Item("BackupEmailSending_GmailPassword"), "q7ehre3")
+        Txt_GmailPassword.Text = AES_Decrypt(ds_user.Tables(0).Rows(RowPosition).Item("BackupEmailSending_GmailPassword"), "YOUR_AES_KEY")
         Txt_SendtoEmailAddress.Text = ds_user.Tables(0).Rows(RowPosition).Item("BackupEmailSending_SendToEmailAddress")
         ' The fiscal year text is set only when a row matches. Otherwise it keeps the blank value
         ' set by Blank_All.

@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_UserRights
     Inherits System.Windows.Forms.Form
 
-    Private Sub Tb_Edit_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Edit_Click(sender As Object, e As EventArgs) Handles Tb_Edit.Click
         Edit_user()
     End Sub
 
@@ -37,7 +37,7 @@ Partial Public Class Frm_UserRights
         Txt_UserName.Focus()
     End Sub
 
-    Private Sub Tb_Delete_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Delete_Click(sender As Object, e As EventArgs) Handles Tb_Delete.Click
 
         Delete_user()
 
@@ -135,7 +135,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub Tb_Addcontractord_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Addcontractord_Click(sender As Object, e As EventArgs) Handles Tb_AddD.Click
         Add_userd()
     End Sub
 
@@ -151,7 +151,7 @@ ErrHandler:
     End Sub
 
 
-    Private Sub Tb_Editcontractord_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Editcontractord_Click(sender As Object, e As EventArgs) Handles Tb_EditD.Click
         edit_userd()
     End Sub
 
@@ -176,7 +176,7 @@ ErrHandler:
             ids = "access_types.accesstype_id"
             names = "access_types.accesstype_name"
             tables = "access_types"
-            wheres = ""
+            wheres = "where type_id=0"
             Dim lst As CheckedListBox = .Lst_Rights
             Dim cmd As New MySqlCommand("SELECT " & ids & "," & names & " FROM " & tables & " " & wheres & " order by " & ids, conn)
             Dim ds As New DataSet
@@ -185,9 +185,9 @@ ErrHandler:
             da = New MySqlDataAdapter
             da.SelectCommand = cmd
             da.Fill(ds, tables)
-            lst.DataSource = ds
-            lst.DisplayMember = names
-            lst.ValueMember = ids
+            lst.DataSource = ds.Tables(tables)
+            lst.DisplayMember = "accesstype_name"
+            lst.ValueMember = "accesstype_id"
 
             Dim i As Integer
 
@@ -216,7 +216,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub Tb_Deletecontractord_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Deletecontractord_Click(sender As Object, e As EventArgs) Handles Tb_DeleteD.Click
         delete_userd()
     End Sub
 
@@ -239,7 +239,7 @@ ErrHandler:
     ''' <summary>
     ''' Minus and Delete both delete a rights row, Plus adds one, and F2 edits one.
     ''' </summary>
-    Private Sub Grd_Rights_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub Grd_Rights_KeyUp(sender As Object, e As KeyEventArgs) Handles Grd_Rights.KeyUp
         Select Case e.KeyCode
             Case Keys.Subtract
                 delete_userd()
@@ -252,12 +252,12 @@ ErrHandler:
         End Select
     End Sub
 
-    Private Sub Move_First_Click(sender As Object, e As EventArgs)
+    Private Sub Move_First_Click(sender As Object, e As EventArgs) Handles Move_First.Click
         RowPosition = 0
         Fill_All(RowPosition)
     End Sub
 
-    Private Sub Move_Previous_Click(sender As Object, e As EventArgs)
+    Private Sub Move_Previous_Click(sender As Object, e As EventArgs) Handles Move_Previous.Click
         RowPosition = RowPosition - 1
         If RowPosition < 0 Then
             MsgBox("No previous records found", MsgBoxStyle.OkOnly, "Belralix Accounting")
@@ -267,7 +267,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub Move_Next_Click(sender As Object, e As EventArgs)
+    Private Sub Move_Next_Click(sender As Object, e As EventArgs) Handles Move_Next.Click
         RowPosition = RowPosition + 1
         ' When the table is empty, RowPosition ends at -1.
         If RowPosition > (ds_user.Tables(0).Rows.Count - 1) Then
@@ -278,14 +278,14 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub Move_Last_Click(sender As Object, e As EventArgs)
+    Private Sub Move_Last_Click(sender As Object, e As EventArgs) Handles Move_Last.Click
         ' An empty table makes this -1, and that value is passed to Fill_All.
         RowPosition = ds_user.Tables(0).Rows.Count - 1
         Fill_All(RowPosition)
 
     End Sub
 
-    Private Sub Tb_Revert_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Revert_Click(sender As Object, e As EventArgs) Handles Tb_Revert.Click
         Dim MsgAns As Integer
         ' Yes saves and skips the revert. No discards the edits.
         MsgAns = MsgBox("Do you want to save ?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
@@ -297,16 +297,16 @@ ErrHandler:
         Exit Sub
     End Sub
 
-    Private Sub Tb_Save_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Save_Click(sender As Object, e As EventArgs) Handles Tb_Save.Click
         save_user(sender, Txt_UserName.Text)
     End Sub
 
-    Private Sub Grd_Rights_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Grd_Rights_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Rights.DoubleClick
         edit_userd()
 
     End Sub
 
-    Private Sub Tb_Find_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Find_Click(sender As Object, e As EventArgs) Handles Tb_find.Click
         Dim cmd As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @module_id) AND (rights.user_id = (select user_id from users where user_name=@user_name)) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd.Parameters.AddWithValue("@module_id", Me.Tag)
         cmd.Parameters.AddWithValue("@user_name", My.Forms.Connect_to_Application.Txt_Id.Text)
@@ -318,7 +318,7 @@ ErrHandler:
     End Sub
   
 
-    Private Sub Tb_Refresh_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Refresh_Click(sender As Object, e As EventArgs) Handles Tb_Refresh.Click, Cmd_Refresh.Click
         ' Refresh requires the Search right, the same as Find.
         Dim cmd As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @module_id) AND (rights.user_id = (select user_id from users where user_name=@user_name)) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd.Parameters.AddWithValue("@module_id", Me.Tag)
@@ -337,7 +337,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub Cmd_ShowMenu_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowMenu_Click(sender As Object, e As EventArgs) Handles Cmd_ShowMenu.Click
         If Not (mdiMain.TableLayoutPanel1.Visible) Then
             Dim myPad As New Padding()
             myPad.Left = 230
@@ -385,7 +385,7 @@ ErrHandler:
     End Sub
 
 
-    Private Sub tb_Close_Click(sender As Object, e As EventArgs)
+    Private Sub tb_Close_Click(sender As Object, e As EventArgs) Handles tb_close.Click
         ' Two open forms means this one and a single other. In that case the menu panel and its
         ' padding are restored before closing.
         If My.Application.OpenForms.Count = 2 Then
@@ -401,36 +401,36 @@ ErrHandler:
     ''' CheckState is assigned to a Boolean: Unchecked (0) gives False, while Checked (1) and
     ''' Indeterminate (2) both give True. The handlers below behave the same.
     ''' </summary>
-    Private Sub Chk_FiscalYear_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_FiscalYear_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_FiscalYear.CheckedChanged
         SlcMultiCombo_FiscalYear.Enabled = Chk_FiscalYear.CheckState
 
     End Sub
 
-    Private Sub Chk_Company_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_Company_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Company.CheckedChanged
         SlcMultiCombo_Company.Enabled = Chk_Company.CheckState
     End Sub
 
-    Private Sub Chk_Letterhead_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_Letterhead_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Letterhead.CheckedChanged
         SlcMultiCombo_Letterhead.Enabled = Chk_Letterhead.CheckState
     End Sub
 
-    Private Sub Chk_Location_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_Location_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Location.CheckedChanged
         SlcMultiCombo_Location.Enabled = Chk_Location.CheckState
     End Sub
 
-    Private Sub Chk_Rep_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_Rep_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Rep.CheckedChanged
         SlcMultiCombo_Rep.Enabled = Chk_Rep.CheckState
     End Sub
 
-    Private Sub Chk_DeliveryRoutes_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_DeliveryRoutes_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_DeliveryRoutes.CheckedChanged
         SlcMultiCombo_DeliveryRoutes.Enabled = Chk_DeliveryRoutes.CheckState
     End Sub
 
-    Private Sub Chk_BackDateEntryAllowed_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_BackDateEntryAllowed_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_BackDateEntryAllowed.CheckedChanged
         Txt_BackDateEntryAllowedDays.Enabled = Chk_BackDateEntryAllowed.CheckState
     End Sub
 
-    Private Sub SlcMultiCombo_Company_Dropdown()
+    Private Sub SlcMultiCombo_Company_Dropdown() Handles SlcMultiCombo_Company.Dropdown
 
         Dim cmd As New MySqlCommand("SELECT companies_id as 'Id', companies_name as Name  FROM companies WHERE  companies_name like @name", conn)
         ' Quotes are stripped and the text is wrapped in % for a contains match. For example,
@@ -447,7 +447,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub SlcMultiCombo_FiscalYear_Dropdown()
+    Private Sub SlcMultiCombo_FiscalYear_Dropdown() Handles SlcMultiCombo_FiscalYear.Dropdown
 
         Dim cmd As New MySqlCommand("SELECT fiscalyear_id as 'Id', fiscalyear_name as Name  FROM fiscalyear WHERE  fiscalyear_name like @name", conn)
         cmd.Parameters.AddWithValue("@name", "%" & Replace(SlcMultiCombo_FiscalYear.MyText, "'", "") & "%")
@@ -462,7 +462,7 @@ ErrHandler:
 
     End Sub
 
-    Private Sub SlcMultiCombo_Letterhead_Dropdown()
+    Private Sub SlcMultiCombo_Letterhead_Dropdown() Handles SlcMultiCombo_Letterhead.Dropdown
 
         Dim cmd As New MySqlCommand("SELECT LetterHead_id as 'Id', LetterHead_name as Name  FROM letterheads WHERE  LetterHead_name like @name", conn)
         cmd.Parameters.AddWithValue("@name", "%" & Replace(SlcMultiCombo_Letterhead.MyText, "'", "") & "%")
@@ -476,7 +476,7 @@ ErrHandler:
         SlcMultiCombo_Letterhead.ColumnsToDisplay = New String() {"Id", "Name"}
 
     End Sub
-    Private Sub SlcMultiCombo_Location_Dropdown()
+    Private Sub SlcMultiCombo_Location_Dropdown() Handles SlcMultiCombo_Location.Dropdown
 
         ' Both ids are concatenated into the SQL, so a missing or non-numeric id stops the lookup.
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then Exit Sub

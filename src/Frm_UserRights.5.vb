@@ -7,7 +7,7 @@ Imports Newtonsoft
 Partial Public Class Frm_UserRights
     Inherits System.Windows.Forms.Form
 
-    Private Sub SlcMultiCombo_Rep_Dropdown()
+    Private Sub SlcMultiCombo_Rep_Dropdown() Handles SlcMultiCombo_Rep.Dropdown
         ' Both company and fiscal year must be numeric before any query runs; otherwise the combo
         ' keeps whatever table it last had.
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then
@@ -33,7 +33,7 @@ Partial Public Class Frm_UserRights
         SlcMultiCombo_Rep.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 
-    Private Sub SlcMultiCombo_Middleman_Dropdown()
+    Private Sub SlcMultiCombo_Middleman_Dropdown() Handles SlcMultiCombo_Middleman.Dropdown
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then
             Exit Sub
         End If
@@ -53,7 +53,7 @@ Partial Public Class Frm_UserRights
         SlcMultiCombo_Middleman.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 
-    Private Sub SlcMultiCombo_Currency_Dropdown()
+    Private Sub SlcMultiCombo_Currency_Dropdown() Handles SlcMultiCombo_Currency.Dropdown
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then
             Exit Sub
         End If
@@ -77,7 +77,7 @@ Partial Public Class Frm_UserRights
     ''' Payment terms are not tied to a company or fiscal year, so this list has no guard and no
     ''' company filter.
     ''' </summary>
-    Private Sub SlcMultiCombo_PaymentTerms_Dropdown()
+    Private Sub SlcMultiCombo_PaymentTerms_Dropdown() Handles SlcMultiCombo_PaymentTerms.Dropdown
         Dim command As MySqlCommand = New MySqlCommand("SELECT PaymentTerm_Id as 'Id', PaymentTerm_Name as Name " & _
                      " FROM paymentterms" & _
                      " WHERE  PaymentTerm_Name like @SearchText", Common.conn)
@@ -92,7 +92,7 @@ Partial Public Class Frm_UserRights
         SlcMultiCombo_PaymentTerms.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 
-    Private Sub SlcMultiCombo_CashBook_Dropdown()
+    Private Sub SlcMultiCombo_CashBook_Dropdown() Handles SlcMultiCombo_CashBook.Dropdown
 
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then
             Exit Sub
@@ -111,7 +111,7 @@ Partial Public Class Frm_UserRights
         SlcMultiCombo_CashBook.ColumnsToDisplay = {"Id", "Name"}
 
     End Sub
-    Private Sub SlcMultiCombo_BankBook_Dropdown()
+    Private Sub SlcMultiCombo_BankBook_Dropdown() Handles SlcMultiCombo_BankBook.Dropdown
 
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then
             Exit Sub
@@ -129,7 +129,7 @@ Partial Public Class Frm_UserRights
         SlcMultiCombo_BankBook.ColumnsToDisplay = {"Id", "Name"}
 
     End Sub
-    Private Sub SlcMultiCombo_DeductionBook_Dropdown()
+    Private Sub SlcMultiCombo_DeductionBook_Dropdown() Handles SlcMultiCombo_DeductionBook.Dropdown
 
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then
             Exit Sub
@@ -147,7 +147,7 @@ Partial Public Class Frm_UserRights
         SlcMultiCombo_DeductionBook.ColumnsToDisplay = {"Id", "Name"}
 
     End Sub
-    Private Sub SlcMultiCombo_DeliveryRoutes_Dropdown()
+    Private Sub SlcMultiCombo_DeliveryRoutes_Dropdown() Handles SlcMultiCombo_DeliveryRoutes.Dropdown
         If Not IsNumeric(SlcMultiCombo_Company.MyId) Or Not IsNumeric(SlcMultiCombo_FiscalYear.MyId) Then
             Exit Sub
         End If
@@ -170,30 +170,30 @@ Partial Public Class Frm_UserRights
     End Sub
     Private Sub dispose_ROPanel(ByVal Tp As Control)
     End Sub
-    Private Sub Chk_Middleman_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_Middleman_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Middleman.CheckedChanged
         ' CheckState converts to Boolean as nonzero, so both Checked and Indeterminate enable the
         ' combo; only Unchecked disables it.
         SlcMultiCombo_Middleman.Enabled = Chk_Middleman.CheckState
     End Sub
 
-    Private Sub Chk_PaymentTerms_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_PaymentTerms_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_PaymentTerms.CheckedChanged
         SlcMultiCombo_PaymentTerms.Enabled = Chk_PaymentTerms.CheckState
     End Sub
 
-    Private Sub Chk_Currency_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_Currency_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_Currency.CheckedChanged
         SlcMultiCombo_Currency.Enabled = Chk_Currency.CheckState
     End Sub
 
-    Private Sub Chk_CashBook_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_CashBook_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_CashBook.CheckedChanged
         SlcMultiCombo_CashBook.Enabled = Chk_CashBook.CheckState
     End Sub
-    Private Sub Chk_BankBook_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_BankBook_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_BankBook.CheckedChanged
         SlcMultiCombo_BankBook.Enabled = Chk_BankBook.CheckState
     End Sub
-    Private Sub Chk_DeductionBook_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_DeductionBook_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_DeductionBook.CheckedChanged
         SlcMultiCombo_DeductionBook.Enabled = Chk_DeductionBook.CheckState
     End Sub
-    Private Sub Chk_SendBackupEmail_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_SendBackupEmail_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_SendBackupEmail.CheckedChanged
         ' One checkbox drives all four backup e-mail fields together; none of them can be enabled
         ' on its own from here.
         Dt_EmailSendingTime.Enabled = Chk_SendBackupEmail.CheckState
@@ -202,7 +202,7 @@ Partial Public Class Frm_UserRights
         Txt_SendtoEmailAddress.Enabled = Chk_SendBackupEmail.CheckState
 
     End Sub
-    Private Sub Chk_TimeServer_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub Chk_TimeServer_CheckedChanged(sender As Object, e As EventArgs) Handles Chk_TimeServer.CheckedChanged
         ' The time server text box follows the checkbox the same way: enabled for Checked or
         ' Indeterminate.
         Txt_TimeServer.Enabled = Chk_TimeServer.CheckState
@@ -227,7 +227,7 @@ Partial Public Class Frm_UserRights
     ''' AddorEdit also runs it. Cases match the tab's Name text, so renaming a tab page silently
     ''' drops it from this switch.
     ''' </summary>
-    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
         If AddorEdit <> "" Then
             Exit Sub
         End If
@@ -254,12 +254,12 @@ Partial Public Class Frm_UserRights
         End Select
     End Sub
 
-    Private Sub Cmb_Bureau_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_Bureau_DropDown(sender As Object, e As EventArgs) Handles Cmb_Bureau.DropDown
         ' Lists only non-postable (ispostable=0) entries of the bureau voucher type; these are the
         ' heads the reporter list filters by.
         Common.FillComboBox(sender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where  vouchertype_id=" & BureauVouchertype_Id & " and ispostable=0", "")
     End Sub
-    Private Sub SlcMultiCombo_Reporter_Dropdown()
+    Private Sub SlcMultiCombo_Reporter_Dropdown() Handles SlcMultiCombo_Reporter.Dropdown
         ' The combo's current text is passed as the search term unchanged.
         FillReporter(SlcMultiCombo_Reporter, SlcMultiCombo_Reporter.MyText)
     End Sub

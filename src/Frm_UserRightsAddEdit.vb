@@ -4,7 +4,9 @@ Public Class Frm_UserRightsAddEdit
     Dim AddorEdit As String
     Public SourceForm As Frm_UserRights
     Private Sub Frm_UserRightsAddEdit_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        Me.Dispose()
+        ' A dialog is disposed by its caller after ShowDialog returns (disposing it inside its own
+        ' modal loop leaves that loop waiting under Mono).
+        If Not Me.Modal Then Me.Dispose()
     End Sub
 
     Private Sub Frm_UserRightsAddEdit_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -20,11 +22,14 @@ Public Class Frm_UserRightsAddEdit
         Dim Da_Table As New MySqlDataAdapter
         Da_Table.SelectCommand = Cmd
         Da_Table.Fill(Ds_Table, Str3)
-        With Lst_Rights
-            .DataSource = Ds_Table
-            .DisplayMember = Str2
-            .ValueMember = Str1
-        End With
+        ' Edit mode binds and ticks the list before the dialog shows (Frm_UserRights.edit_userd).
+        If Lst_Rights.DataSource Is Nothing Then
+            With Lst_Rights
+                .DataSource = Ds_Table.Tables(Str3)
+                .DisplayMember = "accesstype_name"
+                .ValueMember = "accesstype_id"
+            End With
+        End If
 
         CreateTextBoxCol(Grd_RightsDetail, "Id", False, 0)
         CreateTextBoxCol(Grd_RightsDetail, "Parameter", True, 0)
@@ -113,7 +118,7 @@ Public Class Frm_UserRightsAddEdit
                         ' The lookup uses the signed-in user (Connect_to_Application.Txt_Id), not
                         ' the user being edited. A checked right is marked "X" only if that user
                         ' already holds it on this module.
-                        Dim Obj As Long = Ds_AS.Tables(0).Rows(0).Item(0)
+                        Dim Obj As Long = If(Ds_AS.Tables(0).Rows.Count > 0, Ds_AS.Tables(0).Rows(0).Item(0), 0)
 
                         If Obj <> 0 Then
                             ' Rights columns in the source grid are indexed by access type id plus
@@ -187,11 +192,11 @@ Public Class Frm_UserRightsAddEdit
                 End With
         End Select
 
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Cmd_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Cancel.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub SlcMultiCombo_Module_Dropdown() Handles SlcMultiCombo_Module.Dropdown

@@ -32,7 +32,7 @@ Partial Public Class Frm_UserRights
                 Fields(0, 1) = "user_name"
                 Fields(1, 1) = "'" & MySqlHelper.EscapeString(User_name) & "'"
                 Fields(0, 2) = "password"
-                Fields(1, 2) = "'" & AES_Encrypt(Txt_Password.Text, "YOUR_ENCRYPTION_KEY") & "'"
+                Fields(1, 2) = "'" & AES_Encrypt(Txt_Password.Text, "YOUR_AES_KEY") & "'"
 
                 Fields(0, 3) = "FiscalYear_id"
                 Fields(1, 3) = IIf(Chk_FiscalYear.CheckState = CheckState.Checked, MyConvertToDecimal(SlcMultiCombo_FiscalYear.MyId), 0)
@@ -91,7 +91,7 @@ Partial Public Class Frm_UserRights
                 Fields(0, 25) = "BackupEmailSending_GmailId"
                 Fields(1, 25) = "'" & MySqlHelper.EscapeString(Txt_GmailId.Text) & "'"
                 Fields(0, 26) = "BackupEmailSending_GmailPassword"
-                Fields(1, 26) = "'" & AES_Encrypt(Txt_GmailPassword.Text, "YOUR_ENCRYPTION_KEY") & "'"
+                Fields(1, 26) = "'" & AES_Encrypt(Txt_GmailPassword.Text, "YOUR_AES_KEY") & "'"
                 Fields(0, 27) = "BackupEmailSending_SendToEmailAddress"
                 Fields(1, 27) = "'" & MySqlHelper.EscapeString(Txt_SendtoEmailAddress.Text) & "'"
 
@@ -130,7 +130,7 @@ Partial Public Class Frm_UserRights
                 ElseIf sender.name = "Tb_Save" And AddorEdit = "Add Child" Then
                     ValildUpto = AES_Encrypt(MySqlDateTime(Dt_ValildUpto.Value), Txt_UserName.Text)
                 ElseIf sender.name = "Tb_AddLike" Then
-                    ValildUpto = AES_Encrypt(MySqlDateTime(DateAdd(DateInterval.Day, 5, Today)), Txt_UserName.Text)
+                    ValildUpto = AES_Encrypt(MySqlDateTime(DateAdd(DateInterval.Day, 5, Today)), User_name)
                 End If
                 Fields(0, 37) = "Valid_Upto"
                 Fields(1, 37) = "'" & ValildUpto & "'"
@@ -237,7 +237,7 @@ Partial Public Class Frm_UserRights
                             Fields(0, 0) = "module_id"
                             Fields(1, 0) = .Cells("module_id").Value
                             Fields(0, 1) = "user_id"
-                            Fields(1, 1) = .Cells("user_id").Value
+                            Fields(1, 1) = Txt_UserId.Text
                             Fields(0, 2) = "accesstype_id"
                             Fields(1, 2) = .Cells("accesstype_id").Value
                             Fields(0, 3) = "Value"
@@ -270,7 +270,7 @@ Partial Public Class Frm_UserRights
                 Fields(1, 1) = "'" & MySqlHelper.EscapeString(Txt_UserName.Text) & "'"
 
                 Fields(0, 2) = "password"
-                Fields(1, 2) = "'" & AES_Encrypt(Txt_Password.Text, "YOUR_ENCRYPTION_KEY") & "'"
+                Fields(1, 2) = "'" & AES_Encrypt(Txt_Password.Text, "YOUR_AES_KEY") & "'"
 
                 Fields(0, 3) = "FiscalYear_id"
                 Fields(1, 3) = IIf(Chk_FiscalYear.CheckState = CheckState.Checked, MyConvertToDecimal(SlcMultiCombo_FiscalYear.MyId), 0)
@@ -329,7 +329,7 @@ Partial Public Class Frm_UserRights
                 Fields(0, 25) = "BackupEmailSending_GmailId"
                 Fields(1, 25) = "'" & MySqlHelper.EscapeString(Txt_GmailId.Text) & "'"
                 Fields(0, 26) = "BackupEmailSending_GmailPassword"
-                Fields(1, 26) = "'" & AES_Encrypt(Txt_GmailPassword.Text, "YOUR_ENCRYPTION_KEY") & "'"
+                Fields(1, 26) = "'" & AES_Encrypt(Txt_GmailPassword.Text, "YOUR_AES_KEY") & "'"
                 Fields(0, 27) = "BackupEmailSending_SendToEmailAddress"
                 Fields(1, 27) = "'" & MySqlHelper.EscapeString(Txt_SendtoEmailAddress.Text) & "'"
 

@@ -1,0 +1,40 @@
+-- Area admin (issues 5 and 20): what the users, rights, configuration and data-tool screens
+-- read or write beyond the core schema. Written to compose with the schema harvest
+-- (CREATE TABLE IF NOT EXISTS, ADD COLUMN IF NOT EXISTS).
+
+-- access_types.type_id: 0 = a right ticked per screen (a column of Frm_UserRights.Grd_Rights),
+-- 1 = a valued parameter kept in rights_detail (Frm_UserRightsAddEdit.Grd_RightsDetail).
+ALTER TABLE access_types ADD COLUMN IF NOT EXISTS type_id int NOT NULL DEFAULT 0;
+
+-- Frm_UserRights.Setup_VoucherType: the tabs and fields the users screen shows.
+ALTER TABLE vouchertype_users
+  ADD COLUMN IF NOT EXISTS Accounts_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Inventory_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Backup_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Election_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS NewsMIS_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Misc_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS Validity_visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS ModuleDetail_visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS saveas_visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS fbr_visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS hms_visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS audit_visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS DeliveryRoute_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS DeliveryRoute_VouchertypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS DeliveryRoute_Caption varchar(100) NOT NULL DEFAULT 'Delivery Route',
+  ADD COLUMN IF NOT EXISTS WorkingHours_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS BureauVouchertype_Id int NOT NULL DEFAULT 0;
+
+-- Look-ups the users screen shows by id (accounts, payment terms).
+CREATE TABLE IF NOT EXISTS coa (
+  coa_id int NOT NULL,
+  coa_name varchar(150) NOT NULL DEFAULT '',
+  PRIMARY KEY (coa_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS paymentterms (
+  PaymentTerm_Id int NOT NULL,
+  PaymentTerm_Name varchar(100) NOT NULL DEFAULT '',
+  PRIMARY KEY (PaymentTerm_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -1,0 +1,18 @@
+-- Seed of area admin (issues 5 and 20): its screens in the menu (vouchertype ids 10-59), their
+-- settings rows, and admin's rights on them (right_id = vouchertype_id*100 + accesstype_id).
+
+-- The valued rights are parameters (rights_detail), the others are ticked per screen.
+UPDATE access_types SET type_id=1 WHERE accesstype_name IN ('No.of edits allowed', 'No.of prints allowed');
+
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (10, 'Users and Rights', 1, 0, 1, 10),
+ (11, 'User Validities', 1, 0, 1, 11);
+
+INSERT INTO vouchertype_users (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name) VALUES
+ (10, 1, 1, 'Frm_UserRights', ''),
+ (11, 1, 1, 'Frm_UserValidities', '');
+
+-- admin: Open on every screen of the area; Add, Edit, Delete and Search where the screen checks them.
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (1006, 1, 10, 6), (1001, 1, 10, 1), (1002, 1, 10, 2), (1003, 1, 10, 3), (1005, 1, 10, 5),
+ (1106, 1, 11, 6);

@@ -1,0 +1,132 @@
+' Issues 5 and 20 (area admin): users and rights, validities, configuration, letterheads,
+' currency rates, unlinked data, dashboard; data import, Excel migration, backup and restore.
+' Each test starts the program in a child process, logs in, opens the screen from the menu and
+' runs one of the scenarios below inside it.
+Public Class AdminTests
+
+    ' ---- Scenarios (run inside the program by the step "call") ----
+
+    ' Fills a new user on Frm_UserRights (Add), grants it Open on Change Password through
+    ' Frm_UserRightsAddEdit and saves. Name, password and validity come from the environment.
+    Public Shared Sub AddUser()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.AddToolStripMenuItem.PerformClick()
+        Pump()
+        F.Txt_UserName.Text = Environment.GetEnvironmentVariable("T_USER")
+        F.Txt_Password.Text = Environment.GetEnvironmentVariable("T_PASSWORD")
+        F.Chk_Company.Checked = True
+        F.SlcMultiCombo_Company.MyId = "1" : F.SlcMultiCombo_Company.MyText = "DORNEMEX"
+        F.Chk_FiscalYear.Checked = True
+        F.SlcMultiCombo_FiscalYear.MyId = "1" : F.SlcMultiCombo_FiscalYear.MyText = "2026-2027"
+        F.Chk_Location.Checked = True
+        F.SlcMultiCombo_Location.MyId = "1" : F.SlcMultiCombo_Location.MyText = "Main Store"
+        F.Cmb_UserType.SelectedIndex = 0
+        F.chk_DDMonday.Checked = True : F.chk_DDfri.Checked = True
+        F.Dt_ValildUpto.Value = Today.AddDays(CInt(Environment.GetEnvironmentVariable("T_DAYS")))
+        For Each Module_Id As String In Environment.GetEnvironmentVariable("T_MODULES").Split(","c)
+            GrantOpen(F, Module_Id)
+        Next
+        F.Tb_Save.PerformClick()
+        Pump()
+    End Sub
+
+    ' Opens the user on Frm_UserRights, takes away its first rights row and saves.
+    Public Shared Sub RevokeFirstRight()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Find("U" & Environment.GetEnvironmentVariable("T_USERID"), True)(0)
+        Pump()
+        F.Tb_Edit.PerformClick()
+        Pump()
+        F.Grd_Rights.CurrentCell = F.Grd_Rights.Rows(0).Cells(2)
+        F.Tb_DeleteD.PerformClick()
+        F.Tb_Save.PerformClick()
+        Pump()
+    End Sub
+
+    ' Tries to save a new user without a name (the screen refuses it).
+    Public Shared Sub AddUserWithoutName()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.AddToolStripMenuItem.PerformClick()
+        F.Txt_Password.Text = "x"
+        F.Txt_UserName.Text = ""
+        F.Tb_Save.PerformClick()
+        Pump()
+    End Sub
+
+    Public Shared Sub ShowValidities()
+        Dim F As Frm_UserValidities = Screen(Of Frm_UserValidities)()
+        For Each R As DataGridViewRow In F.Grd_Rights.Rows
+            Console.WriteLine("VALIDITY: " & R.Cells(1).Value & " " & R.Cells(2).Value)
+        Next
+    End Sub
+
+    Private Shared Sub GrantOpen(ByVal F As Frm_UserRights, ByVal Module_Id As String)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_UserRightsAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_UserRightsAddEdit = Application.OpenForms.OfType(Of Frm_UserRightsAddEdit).First
+                      D.SlcMultiCombo_Module.MyId = Module_Id
+                      D.SlcMultiCombo_Module.MyText = CStr(Scalar("select vouchertype_name from vouchertype where vouchertype_id=@p0", Module_Id))
+                      For i As Integer = 0 To D.Lst_Rights.Items.Count - 1
+
+                          If D.Lst_Rights.GetItemText(D.Lst_Rights.Items(i)) = "Open" Then D.Lst_Rights.SetItemChecked(i, True)
+                      Next
+                      Press(D.Cmd_Ok)
+                  End Sub)
+        F.Tb_AddD.PerformClick()
+        Pump()
+    End Sub
+
+    ' ---- Tests ----
+
+    Private Shared Function RunWith(ByVal Env As Dictionary(Of String, String), ParamArray Steps As String()) As String
+        For Each KV In Env
+            Environment.SetEnvironmentVariable(KV.Key, KV.Value)
+        Next
+        Return Run(Steps)
+    End Function
+
+    Private Shared Sub DropUser(ByVal Name As String)
+        Scalar("delete from rights where user_id in (select user_id from users where user_name=@p0)", Name)
+        Scalar("delete from rights_detail where user_id in (select user_id from users where user_name=@p0)", Name)
+        Scalar("delete from users where user_name=@p0", Name)
+    End Sub
+
+    <Fact>
+    Public Sub UserMadeOnTheUsersScreenLogsInAndSeesOnlyItsGrantedScreens()
+        DropUser("t_made")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_made"}, {"T_PASSWORD", "made1"}, {"T_DAYS", "10"}, {"T_MODULES", "1,11"}},
+                                       "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUser", "quit")
+        Assert.Contains("CALLED: AdminTests.AddUser", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from users where user_name='t_made' and Company_Id=1 and Location_Id=1 and Location_Bounded=1 and Monday_Working=1 and Sunday_Working=0")))
+        Assert.Equal(2L, CLng(Scalar("select count(*) from rights where accesstype_id=6 and module_id in (1,11) and user_id=(select user_id from users where user_name='t_made')")))
+        Dim Login As String = Run("login", "t_made", "made1", "quit")
+        Assert.Contains("MAIN: menu 2", Login)
+        ' Revoke one of the two screens: the menu then lists one.
+        Dim Revoke As String = RunWith(New Dictionary(Of String, String) From {{"T_USERID", CStr(Scalar("select user_id from users where user_name='t_made'"))}},
+                                       "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.RevokeFirstRight", "quit")
+        Assert.Contains("CALLED: AdminTests.RevokeFirstRight", Revoke)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from rights where user_id=(select user_id from users where user_name='t_made')")))
+        Assert.Contains("MAIN: menu 1", Run("login", "t_made", "made1", "quit"))
+    End Sub
+
+    <Fact>
+    Public Sub UserMadeWithAPastValidityIsRefusedAndANamelessUserIsNotSaved()
+        DropUser("t_late")
+        RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_late"}, {"T_PASSWORD", "late1"}, {"T_DAYS", "-2"}, {"T_MODULES", "1"}},
+                "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUser", "quit")
+        Dim Output As String = Run("login", "t_late", "late1")
+        Assert.Contains("MSG: Validty Expired", Output)
+        Assert.DoesNotContain("MAIN:", Output)
+        Dim Users As Long = CLng(Scalar("select count(*) from users"))
+        Assert.Contains("MSG: Invalid User Name", Run("login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUserWithoutName", "quit"))
+        Assert.Equal(Users, CLng(Scalar("select count(*) from users")))
+    End Sub
+
+    <Fact>
+    Public Sub ValiditiesListEveryUserWithItsDate()
+        MakeUser("t_valid", "pw", New Date(2027, 3, 4))
+        Dim Output As String = Run("login", "admin", "admin", "open", "User Validities", "call", "AdminTests.ShowValidities", "quit")
+        Assert.Contains("VALIDITY: t_valid 2027-3-4 0:0:0", Output)
+        Assert.Contains("VALIDITY: clerk 2027-12-15 0:0:0", Output)
+    End Sub
+End Class
