@@ -38,3 +38,65 @@ CREATE TABLE IF NOT EXISTS paymentterms (
   PaymentTerm_Name varchar(100) NOT NULL DEFAULT '',
   PRIMARY KEY (PaymentTerm_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Frm_LetterHeads and Frm_letterheadsAddEdit.
+ALTER TABLE letterheads
+  ADD COLUMN IF NOT EXISTS letterhead_Address varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS letterhead_CellNo varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS defa int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Owner_Id int NOT NULL DEFAULT 0;
+
+-- Frm_CurrencyRates and Frm_CurrencyRatesAddEdit: the rate of a currency (a customer_type row of
+-- the currency list) per company and fiscal year.
+CREATE TABLE IF NOT EXISTS currency_rate (
+  currencyrate_id int NOT NULL,
+  currency_custtypeid int NOT NULL DEFAULT 0,
+  Company_Id int NOT NULL DEFAULT 0,
+  FiscalYear_Id int NOT NULL DEFAULT 0,
+  currency_rate decimal(18,6) NOT NULL DEFAULT 0,
+  PRIMARY KEY (currencyrate_id),
+  KEY (currency_custtypeid, Company_Id, FiscalYear_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Tables other screens own, with the columns this area's screens read (Frm_LetterHeads checks
+-- references in customers and saletax_m; Frm_UnlinkedData compares saletax_m with the company's
+-- financial and stock ledgers). The harvest's full definitions come first where they exist.
+CREATE TABLE IF NOT EXISTS customers (
+  customer_id int NOT NULL,
+  letterhead_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS saletax_m (
+  saletaxm_id int NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  Display_Id int NOT NULL DEFAULT 0,
+  dated datetime NULL,
+  companies_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  letterhead_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (saletaxm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS financials (
+  financials_id int NOT NULL AUTO_INCREMENT,
+  m_id int NOT NULL DEFAULT 0,
+  Dated datetime NULL,
+  coa_id int NOT NULL DEFAULT 0,
+  ref varchar(100) NOT NULL DEFAULT '',
+  Detail varchar(255) NOT NULL DEFAULT '',
+  Narration varchar(500) NOT NULL DEFAULT '',
+  Amount decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (financials_id),
+  KEY (m_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS stocks (
+  stocks_id int NOT NULL AUTO_INCREMENT,
+  m_id int NOT NULL DEFAULT 0,
+  Dated datetime NULL,
+  item_id int NOT NULL DEFAULT 0,
+  Qty decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (stocks_id),
+  KEY (m_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

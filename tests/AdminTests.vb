@@ -76,6 +76,75 @@ Public Class AdminTests
         Pump()
     End Sub
 
+
+    ' Letterheads: adds two (the first try without a name), edits the second, deletes the first.
+    Public Shared Sub LetterHeadsAddEditDelete()
+        Dim F As Frm_LetterHeads = Screen(Of Frm_LetterHeads)()
+        Pump()
+        For Each Name As String In {"North Branch", "South Branch"}
+            Dim N As String = Name
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_letterheadsAddEdit = Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).First
+                          If N = "North Branch" Then Press(D.Cmd_Ok)
+                          D.Txt_LetterHeadName.Text = N
+                          D.Txt_Address.Text = N & " Road"
+                          D.Txt_CellNo.Text = "0300"
+                          Press(D.Cmd_Ok)
+                      End Sub)
+            F.Tb_Add.PerformClick()
+            Pump()
+        Next
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(F.DataGridView1.Rows.Count - 1).Cells(1)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_letterheadsAddEdit = Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).First
+                      D.Txt_LetterHeadName.Text = "South Office"
+                      Press(D.Cmd_Ok)
+                  End Sub)
+        F.Tb_Edit.PerformClick()
+        Pump()
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(F.DataGridView1.Rows.Count - 2).Cells(1)
+        F.Tb_Delete.PerformClick()
+        Pump()
+        For Each R As DataGridViewRow In F.DataGridView1.Rows
+            Console.WriteLine("LETTERHEAD: " & R.Cells(1).Value)
+        Next
+    End Sub
+
+    ' Currency rates: sets the dollar's rate (first a wrong one), then changes it.
+    Public Shared Sub CurrencyRateAddAndEdit()
+        Dim F As Frm_CurrencyRates = Screen(Of Frm_CurrencyRates)()
+        Pump()
+        For Each Rate As String In {"280.5", "281"}
+            Dim R As String = Rate
+            Dim Row As DataGridViewRow = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Currency").Value) = "Dollar")
+            F.DataGridView1.CurrentCell = Row.Cells("Currency")
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_CurrencyRatesAddEdit).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_CurrencyRatesAddEdit = Application.OpenForms.OfType(Of Frm_CurrencyRatesAddEdit).First
+                          If R = "280.5" Then D.Txt_Rate.Text = "abc" : Press(D.Cmd_Ok)
+                          D.Txt_Rate.Text = R
+                          Press(D.Cmd_Ok)
+                      End Sub)
+            F.Tb_Edit.PerformClick()
+            Pump()
+        Next
+        For Each X As DataGridViewRow In F.DataGridView1.Rows
+            Console.WriteLine("RATE: " & X.Cells("Currency").Value & " " & X.Cells("Rate").Value)
+        Next
+    End Sub
+
+    ' Unlinked data: picks the user admin (which sets company and year) and shows the four lists.
+    Public Shared Sub ShowUnlinked()
+        Dim F As Frm_UnlinkedData = Screen(Of Frm_UnlinkedData)()
+        ShowComboText(F.Cmb_UserName, 1)
+        Press(F.Cmd_ShowDetail)
+        For Each G As DataGridView In {F.Grd_ST_Yes_Fin_No, F.Grd_ST_No_Fin_Yes, F.Grd_ST_Yes_Stk_No, F.Grd_ST_No_Stk_Yes}
+            Console.WriteLine("UNLINKED: " & G.Name & " " & String.Join(",", G.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(If(G.Columns.Contains("Display_Id"), "Display_Id", "m_id")).Value))))
+        Next
+    End Sub
+
     ' ---- Tests ----
 
     Private Shared Function RunWith(ByVal Env As Dictionary(Of String, String), ParamArray Steps As String()) As String
@@ -128,5 +197,38 @@ Public Class AdminTests
         Dim Output As String = Run("login", "admin", "admin", "open", "User Validities", "call", "AdminTests.ShowValidities", "quit")
         Assert.Contains("VALIDITY: t_valid 2027-3-4 0:0:0", Output)
         Assert.Contains("VALIDITY: clerk 2027-12-15 0:0:0", Output)
+    End Sub
+    <Fact>
+    Public Sub LetterHeadsAreAddedEditedAndDeleted()
+        Scalar("delete from letterheads where letterhead_id>1")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Letter Heads", "call", "AdminTests.LetterHeadsAddEditDelete", "quit")
+        Assert.Contains("MSG: Invalid [Name]", Output)
+        Assert.Contains("MSG: Record deleted successfully", Output)
+        Assert.Contains("LETTERHEAD: South Office", Output)
+        Assert.DoesNotContain("LETTERHEAD: North Branch", Output)
+        Assert.Equal("South Office|South Branch Road|1|1", CStr(Scalar("select concat(letterhead_name,'|',letterhead_Address,'|',Company_Id,'|',FiscalYear_Id) from letterheads where letterhead_id>1")))
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyRateIsAddedThenChanged()
+        Scalar("delete from currency_rate")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Currency Rates", "call", "AdminTests.CurrencyRateAddAndEdit", "quit")
+        Assert.Contains("MSG: Invalid [Rate]", Output)
+        Assert.Contains("RATE: Rupee 0", Output)
+        Assert.Matches("RATE: Dollar 281(\.0+)?\n", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from currency_rate where currency_custtypeid=31 and currency_rate=281 and Company_Id=1")))
+    End Sub
+
+    <Fact>
+    Public Sub UnlinkedDataListsInvoicesWithoutPostingsAndPostingsWithoutInvoices()
+        Scalar("delete from saletax_m; delete from financials; delete from stocks")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, Display_Id, dated, companies_id, fiscalyear_id) values (501, 1, 71, now(), 1, 1), (502, 1, 72, now(), 1, 1)")
+        Scalar("insert into financials (m_id, Dated, Amount) values (501, now(), 10), (909, now(), 5)")
+        Scalar("insert into stocks (m_id, Dated, Qty) values (502, now(), 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Unlinked Data", "call", "AdminTests.ShowUnlinked", "quit")
+        Assert.Contains("UNLINKED: Grd_ST_Yes_Fin_No 72" & vbLf, Output)
+        Assert.Contains("UNLINKED: Grd_ST_No_Fin_Yes 909" & vbLf, Output)
+        Assert.Contains("UNLINKED: Grd_ST_Yes_Stk_No 71" & vbLf, Output)
+        Assert.Contains("UNLINKED: Grd_ST_No_Stk_Yes " & vbLf, Output)
     End Sub
 End Class
