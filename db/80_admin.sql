@@ -58,45 +58,13 @@ CREATE TABLE IF NOT EXISTS currency_rate (
   KEY (currency_custtypeid, Company_Id, FiscalYear_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
--- Tables other screens own, with the columns this area's screens read (Frm_LetterHeads checks
--- references in customers and saletax_m; Frm_UnlinkedData compares saletax_m with the company's
--- financial and stock ledgers). The harvest's full definitions come first where they exist.
-CREATE TABLE IF NOT EXISTS customers (
-  customer_id int NOT NULL,
-  letterhead_id int NOT NULL DEFAULT 0,
-  PRIMARY KEY (customer_id)
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE IF NOT EXISTS saletax_m (
-  saletaxm_id int NOT NULL,
-  VoucherType_Id int NOT NULL DEFAULT 0,
-  Display_Id int NOT NULL DEFAULT 0,
-  dated datetime NULL,
-  companies_id int NOT NULL DEFAULT 0,
-  fiscalyear_id int NOT NULL DEFAULT 0,
-  letterhead_id int NOT NULL DEFAULT 0,
-  PRIMARY KEY (saletaxm_id)
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE IF NOT EXISTS financials (
-  financials_id int NOT NULL AUTO_INCREMENT,
-  m_id int NOT NULL DEFAULT 0,
-  Dated datetime NULL,
-  coa_id int NOT NULL DEFAULT 0,
-  ref varchar(100) NOT NULL DEFAULT '',
-  Detail varchar(255) NOT NULL DEFAULT '',
-  Narration varchar(500) NOT NULL DEFAULT '',
-  Amount decimal(18,4) NOT NULL DEFAULT 0,
-  PRIMARY KEY (financials_id),
-  KEY (m_id)
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
-
-CREATE TABLE IF NOT EXISTS stocks (
-  stocks_id int NOT NULL AUTO_INCREMENT,
-  m_id int NOT NULL DEFAULT 0,
-  Dated datetime NULL,
-  item_id int NOT NULL DEFAULT 0,
-  Qty decimal(18,4) NOT NULL DEFAULT 0,
-  PRIMARY KEY (stocks_id),
-  KEY (m_id)
-) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+-- The ledgers Frm_UnlinkedData compares with saletax_m: the columns it lists.
+ALTER TABLE financials
+  ADD COLUMN IF NOT EXISTS Dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ref varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Detail varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Narration varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Amount decimal(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE stocks
+  ADD COLUMN IF NOT EXISTS Dated datetime NULL;

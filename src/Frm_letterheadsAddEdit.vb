@@ -61,22 +61,25 @@ Public Class Frm_letterheadsAddEdit
         Cmd.Parameters.AddWithValue("@FiscalYear_Id", SourceForm.Cmb_FiscalYear.SelectedValue)
         Cmd.Parameters.AddWithValue("@Owner_Id", CurrentUser_Id)
         Cmd.ExecuteNonQuery()
-        ' The list is bound to its DataSet: the row there is updated or added in place.
-        Dim Tbl As DataTable = CType(SourceForm.DataGridView1.DataSource, DataSet).Tables(SourceForm.DataGridView1.DataMember)
-        Dim Row As DataRow
-        If Me.Text = "Edit " & SourceForm.Text Then
-            Row = CType(SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).DataBoundItem, DataRowView).Row
-        Else
-            Row = Tbl.NewRow
-            Row("Owner_Id") = CurrentUser_Id
-        End If
-        Row("letterhead_id") = CInt(Lbl_LetterHeadId.Text)
-        Row("letterhead_name") = Txt_LetterHeadName.Text
-        Row("letterhead_Address") = Txt_Address.Text
-        Row("letterhead_CellNo") = Txt_CellNo.Text
-        Row("defa") = IIf(Chk_Default.Checked, 1, 0)
-        If Row.RowState = DataRowState.Detached Then Tbl.Rows.Add(Row)
-        Tbl.AcceptChanges()
+        With SourceForm.DataGridView1
+            If Me.Text = "Edit " & SourceForm.Text Then
+                ' The edited row is updated in place, so it must still be the current row.
+                .Rows(.CurrentCellAddress.Y).Cells(1).Value = Txt_LetterHeadName.Text
+                .Rows(.CurrentCellAddress.Y).Cells(2).Value = Txt_Address.Text
+                .Rows(.CurrentCellAddress.Y).Cells(3).Value = Txt_CellNo.Text
+                .Rows(.CurrentCellAddress.Y).Cells(4).Value = IIf(Chk_Default.Checked, 1, 0)
+            Else
+                ' After an insert the list of the company and year is reloaded and rebound.
+                Dim sc As New MySqlCommand("SELECT letterhead_id,letterhead_name,letterhead_Address,letterhead_CellNo,defa,Owner_Id from letterheads where company_id=@company_id and fiscalyear_id=@fiscalyear_id", conn)
+                sc.Parameters.AddWithValue("@company_id", SourceForm.Cmb_Company.SelectedValue)
+                sc.Parameters.AddWithValue("@fiscalyear_id", SourceForm.Cmb_FiscalYear.SelectedValue)
+                Dim ds As New DataSet
+                Dim da As New MySqlDataAdapter(sc)
+                da.Fill(ds, "letterheads")
+                .DataSource = ds
+                .DataMember = "letterheads"
+            End If
+        End With
         Me.Close()
     End Sub
 End Class
