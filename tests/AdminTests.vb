@@ -145,6 +145,18 @@ Public Class AdminTests
         Next
     End Sub
 
+
+    ' Waits (up to 90 s) for mdiMain's backup timer to make the user's backup in its folder.
+    Public Shared Sub WaitForBackup()
+        Console.WriteLine("TIMER: " & App.mdiMain.Timer_BackupPing.Enabled)
+        Dim Folder As String = Environment.GetEnvironmentVariable("T_FOLDER")
+        WaitFor(Function() IO.Directory.Exists(Folder) AndAlso IO.Directory.GetFiles(Folder, "*.zip").Length > 0, 90)
+        Pump(1)
+        For Each Line As String In App.mdiMain.Lst_Alerts.Items
+            Console.WriteLine("ALERT: " & Line)
+        Next
+    End Sub
+
     ' ---- Tests ----
 
     Private Shared Function RunWith(ByVal Env As Dictionary(Of String, String), ParamArray Steps As String()) As String
@@ -230,5 +242,23 @@ Public Class AdminTests
         Assert.Contains("UNLINKED: Grd_ST_No_Fin_Yes 909" & vbLf, Output)
         Assert.Contains("UNLINKED: Grd_ST_Yes_Stk_No 71" & vbLf, Output)
         Assert.Contains("UNLINKED: Grd_ST_No_Stk_Yes " & vbLf, Output)
+    End Sub
+    <Fact>
+    Public Sub ScheduledBackupDumpsZipsAndSavesToTheUsersFolder()
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex_backup_test")
+        If IO.Directory.Exists(Folder) Then IO.Directory.Delete(Folder, True)
+        MakeUser("t_backup", "pw", Today.AddDays(30), ", BackupEmailSending_Enabled=1, BackupEmailSending_Time=now() + interval 5 second, PingTime_Backup=1000, BackupSendingMethod_Id=2, BackupLocalFolderName='" & Folder & "'")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_FOLDER", Folder}}, "login", "t_backup", "pw", "call", "AdminTests.WaitForBackup", "quit")
+        Assert.Contains("TIMER: True", Output)
+        Assert.Contains("ALERT: ", Output)
+        Assert.Contains(": Backup sent: ", Output)
+        Dim Zips As String() = IO.Directory.GetFiles(Folder, "*.zip")
+        Assert.Single(Zips)
+        Using Zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(Zips(0))
+            Dim Dump As String = New IO.StreamReader(Zip("backup.sql").OpenReader()).ReadToEnd()
+            Assert.Contains("CREATE TABLE `users`", Dump)
+            Assert.Contains("t_backup", Dump)
+            Assert.Contains("backup.sql", New IO.StreamReader(Zip("restore.bat").OpenReader()).ReadToEnd())
+        End Using
     End Sub
 End Class
