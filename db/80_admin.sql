@@ -68,3 +68,33 @@ ALTER TABLE financials
   ADD COLUMN IF NOT EXISTS Amount decimal(18,4) NOT NULL DEFAULT 0;
 ALTER TABLE stocks
   ADD COLUMN IF NOT EXISTS Dated datetime NULL;
+
+-- Frm_DashBoard.Setup_VoucherType: the lists of panels, panel types, periods and locations, the
+-- voucher types its tiles pick from, and the header colours (ARGB numbers).
+ALTER TABLE vouchertype_dashboard
+  ADD COLUMN IF NOT EXISTS PartyVouchertype_Id varchar(255) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS ItemVoucherType_Id varchar(255) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS CoaVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PanelVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PanelTypeVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PeriodVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS LocationVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Header_BG_Color varchar(20) NOT NULL DEFAULT '-12566464',
+  ADD COLUMN IF NOT EXISTS Header_FG_Color varchar(20) NOT NULL DEFAULT '-1';
+
+-- dashboard: Tile_Id holds a comma-separated id list (accounts, items or screens of the panel),
+-- Refresh_Time minutes between redraws, seq_id the drawing order (a cut panel is pasted at
+-- seq_id + 0.01 before renumbering).
+ALTER TABLE dashboard
+  MODIFY COLUMN Tile_Id varchar(1000) NOT NULL DEFAULT '',
+  MODIFY COLUMN Refresh_Time int NOT NULL DEFAULT 0,
+  MODIFY COLUMN seq_id decimal(10,2) NOT NULL DEFAULT 0;
+-- Panel_Name, PanelType_Name, Period_Name and Location are the names Frm_DashBoard joins in
+-- from customer_type (aliases of its SELECT dashboard.*, ...), not columns of dashboard: kept as
+-- columns they would shadow the joined names.
+ALTER TABLE dashboard
+  DROP COLUMN IF EXISTS Panel_Name,
+  DROP COLUMN IF EXISTS PanelType_Name,
+  DROP COLUMN IF EXISTS Period_Name,
+  DROP COLUMN IF EXISTS Location;

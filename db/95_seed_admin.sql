@@ -12,7 +12,47 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (13, 'Letter Heads', 1, 0, 1, 13),
  (14, 'Currency Rates', 1, 0, 1, 14),
  (15, 'Unlinked Data', 1, 0, 1, 15),
- (30, 'Currencies', 2, 0, 1, 30);
+ (16, 'Dashboard', 1, 0, 1, 16),
+ (30, 'Currencies', 2, 0, 1, 30),
+ (31, 'Dashboard Panels', 2, 0, 1, 31),
+ (32, 'Dashboard Panel Types', 2, 0, 1, 32),
+ (33, 'Dashboard Periods', 2, 0, 1, 33);
+
+-- The dashboard: its panels, panel types and periods are the rows of the lists 31-33; headers
+-- dark grey on white.
+INSERT INTO vouchertype_dashboard (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+                                   PanelVoucherType_Id, PanelTypeVoucherType_Id, PeriodVoucherType_Id, LocationVoucherType_Id,
+                                   CoaVoucherType_Id, ItemVoucherType_Id, PartyVouchertype_Id)
+VALUES (16, 1, 1, 'Frm_DashBoard', '', 31, 32, 33, 101, 0, '0', '0');
+
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
+ (3101, 31, 1, '', 'Main Menu', 0, 1, 1, 1, 1),
+ (3102, 31, 2, '', 'Balances', 0, 1, 1, 1, 1),
+ (3201, 32, 1, '', 'Account Balance', 0, 1, 1, 1, 1),
+ (3202, 32, 2, '', 'Stock Balance', 0, 1, 1, 1, 1),
+ (3203, 32, 3, '', 'Account Balance with Debit & Credit Transactions', 0, 1, 1, 1, 1),
+ (3204, 32, 4, '', 'Menu', 0, 1, 1, 1, 1),
+ (3205, 32, 5, '', 'Menu (Selected)', 0, 1, 1, 1, 1),
+ (3206, 32, 6, '', 'Picture', 0, 1, 1, 1, 1),
+ (3207, 32, 7, '', 'Jobs Detail', 0, 1, 1, 1, 1),
+ (3208, 32, 8, '', 'Stock Balance on Grid', 0, 1, 1, 1, 1),
+ (3209, 32, 9, '', 'Account Balance on Grid', 0, 1, 1, 1, 1),
+ (3210, 32, 10, '', 'Account Balance on Grid (Detailed)', 0, 1, 1, 1, 1),
+ (3211, 32, 11, '', 'Account Trans on Grid', 0, 1, 1, 1, 1),
+ (3212, 32, 12, '', 'Doc on Grid', 0, 1, 1, 1, 1),
+ (3213, 32, 13, '', 'Docs on Grid (all)', 0, 1, 1, 1, 1),
+ (3214, 32, 14, '', 'Linked Doc on Grid', 0, 1, 1, 1, 1),
+ (3215, 32, 15, '', 'Parties Payments/Receipts on Grid', 0, 1, 1, 1, 1),
+ (3301, 33, 1, '', 'Now', 0, 1, 1, 1, 1),
+ (3302, 33, 2, '', 'Yesterday', 0, 1, 1, 1, 1),
+ (3303, 33, 3, '', 'This Week', 0, 1, 1, 1, 1),
+ (3304, 33, 4, '', 'Last Week', 0, 1, 1, 1, 1),
+ (3305, 33, 5, '', 'This Month', 0, 1, 1, 1, 1),
+ (3306, 33, 6, '', 'Last Month', 0, 1, 1, 1, 1),
+ (3307, 33, 7, '', 'This Calender Year', 0, 1, 1, 1, 1),
+ (3308, 33, 8, '', 'Last Calender year', 0, 1, 1, 1, 1),
+ (3309, 33, 9, '', 'Fiscal Year', 0, 1, 1, 1, 1);
 
 INSERT INTO vouchertype_setup (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name) VALUES
  (13, 1, 1, 'Frm_LetterHeads', ''),
@@ -37,4 +77,5 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (1106, 1, 11, 6),
  (1306, 1, 13, 6), (1301, 1, 13, 1), (1302, 1, 13, 2), (1303, 1, 13, 3), (1305, 1, 13, 5),
  (1406, 1, 14, 6), (1402, 1, 14, 2),
- (1506, 1, 15, 6), (1507, 1, 15, 7);
+ (1506, 1, 15, 6), (1507, 1, 15, 7),
+ (1606, 1, 16, 6);

@@ -56,7 +56,7 @@ Partial Public Class Frm_DashBoard
         Next
     End Sub
 
-    Private Sub Lst_Periods_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub Lst_Periods_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles Lst_Periods.SelectedIndexChanged
 
         Fill_All(0)
 

@@ -157,6 +157,34 @@ Public Class AdminTests
         Next
     End Sub
 
+
+    ' Dashboard: lists the panels and tiles drawn for the period, then clicks the tile of the
+    ' screen named in T_TILE.
+    Public Shared Sub DashboardOpenTile()
+        Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
+        Pump(1)
+        Dim Tiles As New List(Of Label)
+        Dim Walk As Action(Of Control) = Nothing
+        Walk = Sub(C As Control)
+                   For Each Child As Control In C.Controls
+                       If TypeOf Child Is Label AndAlso Child.Tag IsNot Nothing Then Tiles.Add(CType(Child, Label))
+                       If TypeOf Child Is FlowLayoutPanel AndAlso Child.Visible Then Console.WriteLine("PANEL: " & Child.Controls(0).Text.Replace(vbCrLf, " | "))
+                       Walk(Child)
+                   Next
+               End Sub
+        Walk(F.Flp_Main)
+        For Each T As Label In Tiles
+            Console.WriteLine("TILE: " & T.Text)
+        Next
+        ' T_LOOK: seconds to leave the screen up for a look (by hand).
+        Pump(Val(Environment.GetEnvironmentVariable("T_LOOK")))
+        Press(Tiles.First(Function(T) T.Text = Environment.GetEnvironmentVariable("T_TILE")))
+        Pump(1)
+        For Each Child As Form In App.mdiMain.MdiChildren
+            If Child.Visible Then Console.WriteLine("NOW OPEN: " & Child.GetType.Name)
+        Next
+    End Sub
+
     ' ---- Tests ----
 
     Private Shared Function RunWith(ByVal Env As Dictionary(Of String, String), ParamArray Steps As String()) As String
@@ -260,5 +288,17 @@ Public Class AdminTests
             Assert.Contains("t_backup", Dump)
             Assert.Contains("backup.sql", New IO.StreamReader(Zip("restore.bat").OpenReader()).ReadToEnd())
         End Using
+    End Sub
+    <Fact>
+    Public Sub DashboardDrawsTheMenuPanelAndItsTileOpensTheScreen()
+        Scalar("delete from dashboard")
+        Scalar("insert into dashboard (vouchertype_id, company_id, fiscalyear_id, owner_id, active, Panel_Id, Panel_TypeId, Panel_PeriodId, Tile_Id, Tile_BG_Color, Tile_FG_Color, Tile_Height, Tile_Width, Panel_BG_Color, Panel_FG_Color, Refresh_Time, seq_id) " &
+               "values (16, 1, 1, 1, 1, 3101, 3204, 3301, '', '-16744448', '-1', '60', '140', '-8355712', '-1', 30, 1)")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TILE", "Change Password"}}, "login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardOpenTile", "quit")
+        Assert.Contains("PANEL: Main Menu | Now", Output)
+        Assert.Contains("PANEL: Administration", Output)
+        Assert.Contains("TILE: Users and Rights", Output)
+        Assert.Contains("NOW OPEN: Frm_ChangePassword", Output)
+        Assert.DoesNotContain("ERROR", Output)
     End Sub
 End Class
