@@ -110,27 +110,27 @@ Partial Public Class frm_DataMigrationCore3
             End If
             If dsManifest.Tables(0).Rows(0).Item("touch") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "touch" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("touch"))) : X = X + 1
+                ItemArray(0, X) = "touch" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("touch"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("TaxMethod_Id") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "TaxMethod_Id" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("TaxMethod_Id"))) : X = X + 1
+                ItemArray(0, X) = "TaxMethod_Id" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("TaxMethod_Id"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("Tax_Multiplier") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "Tax_Multiplier" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Tax_Multiplier"))) : X = X + 1
+                ItemArray(0, X) = "Tax_Multiplier" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Tax_Multiplier"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("MinorServiceTime") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "MinorServiceTime" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("MinorServiceTime"))) : X = X + 1
+                ItemArray(0, X) = "MinorServiceTime" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("MinorServiceTime"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("MajorServiceTime") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "MajorServiceTime" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("MajorServiceTime"))) : X = X + 1
+                ItemArray(0, X) = "MajorServiceTime" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("MajorServiceTime"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("PCT_Code") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "PCT_Code" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("PCT_Code"))) : X = X + 1
+                ItemArray(0, X) = "PCT_Code" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("PCT_Code"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("Remarks1") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
@@ -142,15 +142,15 @@ Partial Public Class frm_DataMigrationCore3
             End If
             If dsManifest.Tables(0).Rows(0).Item("Company_Code") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "Company_Code" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Company_Code"))) : X = X + 1
+                ItemArray(0, X) = "Company_Code" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Company_Code"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("BeamUsage_Pound") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "BeamUsage_Pound" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("BeamUsage_Pound"))) : X = X + 1
+                ItemArray(0, X) = "BeamUsage_Pound" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("BeamUsage_Pound"))) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("WaftUsage_Pound") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "WaftUsage_Pound" : ItemArray(1, X) = SqlText(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("WaftUsage_Pound"))) : X = X + 1
+                ItemArray(0, X) = "WaftUsage_Pound" : ItemArray(1, X) = SqlQuote(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("WaftUsage_Pound"))) : X = X + 1
             End If
             Dim pCatTypeId As Long
             If dsManifest.Tables(0).Rows(0).Item("itemscategory_id") <> 999 Then
@@ -362,7 +362,7 @@ Partial Public Class frm_DataMigrationCore3
                "Time spent: " & DateDiff(DateInterval.Minute, MyStartedAt, COMPLETED) & " minutes")
     End Sub
 
-    Private Shared Function SqlText(ByVal value As Object) As String
+    Private Shared Function SqlQuote(ByVal value As Object) As String
         Return "'" & CStr(value).Replace("\", "\\").Replace("'", "''") & "'"
     End Function
 
