@@ -98,3 +98,7 @@ ALTER TABLE dashboard
   DROP COLUMN IF EXISTS PanelType_Name,
   DROP COLUMN IF EXISTS Period_Name,
   DROP COLUMN IF EXISTS Location;
+
+-- datatypes_vouchertypes: ForeignTable_Criteria is a WHERE text with ?fiscalyear_id? and
+-- ?company_id? placeholders (Frm_ConfigDataAddEdit), so text rather than a number.
+ALTER TABLE datatypes_vouchertypes MODIFY COLUMN ForeignTable_Criteria varchar(500) NULL;

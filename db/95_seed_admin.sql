@@ -12,7 +12,11 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (13, 'Letter Heads', 1, 0, 1, 13),
  (14, 'Currency Rates', 1, 0, 1, 14),
  (15, 'Unlinked Data', 1, 0, 1, 15),
+ (12, 'Configuration', 1, 0, 1, 12),
  (16, 'Dashboard', 1, 0, 1, 16),
+ (20, 'Data Import', 1, 0, 1, 20),
+ (21, 'Data Migration from Excel', 1, 0, 1, 21),
+ (22, 'Restore from Zip', 1, 0, 1, 22),
  (30, 'Currencies', 2, 0, 1, 30),
  (31, 'Dashboard Panels', 2, 0, 1, 31),
  (32, 'Dashboard Panel Types', 2, 0, 1, 32),
@@ -55,7 +59,11 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (3309, 33, 9, '', 'Fiscal Year', 0, 1, 1, 1, 1);
 
 INSERT INTO vouchertype_setup (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name) VALUES
+ (12, 1, 1, 'Frm_ConfigData', ''),
  (13, 1, 1, 'Frm_LetterHeads', ''),
+ (20, 1, 1, 'Frm_DataImport', ''),
+ (21, 1, 1, 'frm_DataMigrationCore3', ''),
+ (22, 1, 1, 'Frm_RestoreFromZip', ''),
  (15, 1, 1, 'Frm_UnlinkedData', '');
 
 -- Currency rates are kept for the rows of the list 'Currencies' (30).
@@ -71,6 +79,16 @@ INSERT INTO vouchertype_users (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
  (10, 1, 1, 'Frm_UserRights', ''),
  (11, 1, 1, 'Frm_UserValidities', '');
 
+-- Field types of settings columns, for the editor of Configuration (Frm_ConfigDataAddEdit).
+INSERT INTO datatypes_vouchertypes (table_name, field_name, DataType, ForeignTable, ForeignField_Id, ForeignField_Name, ForeignTable_Criteria) VALUES
+ ('vouchertype_setup', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL),
+ ('vouchertype_setup', 'WebObject_Name', 'WEBFORM_NAME', '', 0, '', NULL),
+ ('vouchertype_setup', 'DragDrop_Allow', 'NUM01', '', 0, '', NULL),
+ ('vouchertype_users', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL),
+ ('vouchertype_users', 'DeliveryRoute_Caption', 'TEXT', '', 0, '', NULL),
+ ('vouchertype_currencyrate', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL),
+ ('vouchertype_dashboard', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL);
+
 -- admin: Open on every screen of the area; Add, Edit, Delete and Search where the screen checks them.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (1006, 1, 10, 6), (1001, 1, 10, 1), (1002, 1, 10, 2), (1003, 1, 10, 3), (1005, 1, 10, 5),
@@ -78,4 +96,10 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (1306, 1, 13, 6), (1301, 1, 13, 1), (1302, 1, 13, 2), (1303, 1, 13, 3), (1305, 1, 13, 5),
  (1406, 1, 14, 6), (1402, 1, 14, 2),
  (1506, 1, 15, 6), (1507, 1, 15, 7),
- (1606, 1, 16, 6);
+ (1606, 1, 16, 6),
+ (1206, 1, 12, 6), (1201, 1, 12, 1), (1202, 1, 12, 2), (1203, 1, 12, 3), (1205, 1, 12, 5),
+ (2006, 1, 20, 6),
+ (2106, 1, 21, 6);
+-- Restore from Zip (22) is registered, but no seed user holds its Open right: its Load waits on
+-- a file dialog, and the menu test opens every screen admin may open. Grant it in Users and
+-- Rights to use it.

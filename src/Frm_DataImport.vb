@@ -191,9 +191,9 @@ Partial Public Class Frm_DataImport
         ' The system schemas and the application's own database are excluded, so only other
         ' databases can be picked as a source.
         dsLoc = Common.MyDataSetWithConn("select SCHEMATA.SCHEMA_NAME from SCHEMATA  where SCHEMATA.SCHEMA_NAME not in ('information_schema','mysql','performance_schema','retailer-basic')", "SCHEMATA", conn_infoschema)
-        Cmb_Schemas.DataSource = dsLoc
-        Cmb_Schemas.DisplayMember = "SCHEMATA.SCHEMA_NAME"
-        Cmb_Schemas.ValueMember = "SCHEMATA.SCHEMA_NAME"
+        Cmb_Schemas.DataSource = dsLoc.Tables(0)
+        Cmb_Schemas.DisplayMember = "SCHEMA_NAME"
+        Cmb_Schemas.ValueMember = "SCHEMA_NAME"
     End Sub
 
     Private Function Const_id(Table_Name As String, Id_Field As String) As Long
