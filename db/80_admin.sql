@@ -99,6 +99,7 @@ ALTER TABLE dashboard
   DROP COLUMN IF EXISTS Period_Name,
   DROP COLUMN IF EXISTS Location;
 
--- datatypes_vouchertypes: ForeignTable_Criteria is a WHERE text with ?fiscalyear_id? and
+-- datatypes_vouchertypes: ForeignField_Id names the id column of ForeignTable, and ForeignTable_Criteria is a WHERE text with ?fiscalyear_id? and
 -- ?company_id? placeholders (Frm_ConfigDataAddEdit), so text rather than a number.
-ALTER TABLE datatypes_vouchertypes MODIFY COLUMN ForeignTable_Criteria varchar(500) NULL;
+ALTER TABLE datatypes_vouchertypes MODIFY COLUMN ForeignTable_Criteria varchar(500) NULL,
+  MODIFY COLUMN ForeignField_Id varchar(100) NOT NULL DEFAULT '';

@@ -81,13 +81,13 @@ INSERT INTO vouchertype_users (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
 
 -- Field types of settings columns, for the editor of Configuration (Frm_ConfigDataAddEdit).
 INSERT INTO datatypes_vouchertypes (table_name, field_name, DataType, ForeignTable, ForeignField_Id, ForeignField_Name, ForeignTable_Criteria) VALUES
- ('vouchertype_setup', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL),
- ('vouchertype_setup', 'WebObject_Name', 'WEBFORM_NAME', '', 0, '', NULL),
- ('vouchertype_setup', 'DragDrop_Allow', 'NUM01', '', 0, '', NULL),
- ('vouchertype_users', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL),
- ('vouchertype_users', 'DeliveryRoute_Caption', 'TEXT', '', 0, '', NULL),
- ('vouchertype_currencyrate', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL),
- ('vouchertype_dashboard', 'BaseObject_Name', 'WINFORM_NAME', '', 0, '', NULL);
+ ('vouchertype_setup', 'BaseObject_Name', 'WINFORM_NAME', '', '', '', NULL),
+ ('vouchertype_setup', 'WebObject_Name', 'WEBFORM_NAME', '', '', '', NULL),
+ ('vouchertype_setup', 'DragDrop_Allow', 'NUM01', '', '', '', NULL),
+ ('vouchertype_users', 'BaseObject_Name', 'WINFORM_NAME', '', '', '', NULL),
+ ('vouchertype_users', 'DeliveryRoute_Caption', 'TEXT', '', '', '', NULL),
+ ('vouchertype_currencyrate', 'BaseObject_Name', 'WINFORM_NAME', '', '', '', NULL),
+ ('vouchertype_dashboard', 'BaseObject_Name', 'WINFORM_NAME', '', '', '', NULL);
 
 -- admin: Open on every screen of the area; Add, Edit, Delete and Search where the screen checks them.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
