@@ -103,3 +103,15 @@ ALTER TABLE dashboard
 -- ?company_id? placeholders (Frm_ConfigDataAddEdit), so text rather than a number.
 ALTER TABLE datatypes_vouchertypes MODIFY COLUMN ForeignTable_Criteria varchar(500) NULL,
   MODIFY COLUMN ForeignField_Id varchar(100) NOT NULL DEFAULT '';
+
+-- frm_DataMigrationCore3: each column of items_/trans_/cust_manifestcolumns holds the Excel
+-- column number of the field of that name (0 = not mapped), so every mapped column is a number.
+SET @s = (SELECT CONCAT('ALTER TABLE items_manifestcolumns ', GROUP_CONCAT(CONCAT('MODIFY COLUMN `', column_name, '` int NOT NULL DEFAULT 0')))
+          FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'items_manifestcolumns' AND data_type <> 'int');
+SET @s = IFNULL(@s, 'DO 0'); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
+SET @s = (SELECT CONCAT('ALTER TABLE trans_manifestcolumns ', GROUP_CONCAT(CONCAT('MODIFY COLUMN `', column_name, '` int NOT NULL DEFAULT 0')))
+          FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'trans_manifestcolumns' AND data_type <> 'int');
+SET @s = IFNULL(@s, 'DO 0'); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;
+SET @s = (SELECT CONCAT('ALTER TABLE cust_manifestcolumns ', GROUP_CONCAT(CONCAT('MODIFY COLUMN `', column_name, '` int NOT NULL DEFAULT 0')))
+          FROM information_schema.columns WHERE table_schema = DATABASE() AND table_name = 'cust_manifestcolumns' AND data_type <> 'int');
+SET @s = IFNULL(@s, 'DO 0'); PREPARE st FROM @s; EXECUTE st; DEALLOCATE PREPARE st;

@@ -10,7 +10,7 @@ Public Class Frm_ConfigDataAddEdit
     Private Da_Coa1 As MySql.Data.MySqlClient.MySqlDataAdapter
 
     Private Sub Cmd_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Cancel.Click
-        Dispose()
+        Close()
     End Sub
 
 
@@ -59,7 +59,7 @@ Public Class Frm_ConfigDataAddEdit
     Private Sub frm_customerTypesAddEdit_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         Select Case e.KeyCode
             Case Windows.Forms.Keys.Escape
-                Dispose()
+                Close()
         End Select
     End Sub
     Private Sub Frm_customerTypesAddEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -82,7 +82,7 @@ Public Class Frm_ConfigDataAddEdit
                 Dim ds As DataSet = MyDataSet("select * from datatypes_vouchertypes where table_name='" & SourceForm.Tvw_COA.SelectedNode.Parent.Text & "' and field_name='" & SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(0).Value & "'", "datatypes_vouchertypes")
                 If ds.Tables(0).Rows.Count = 0 Then
                     MsgBox("Field/Column detail not found in [datatypes_vouchertypes]")
-                    Dispose()
+                    Close()
                 Else
                     Lbl_FieldName.Text = SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(0).Value
                     Select Case ds.Tables(0).Rows(0).Item("DataType")
@@ -424,7 +424,7 @@ Public Class Frm_ConfigDataAddEdit
                 _MySqlCmd.Parameters.AddWithValue("@id", SourceForm.DataGridView1.Rows(0).Cells(1).Value)
                 _MySqlCmd.ExecuteNonQuery()
         End Select
-        Dispose()
+        Close()
     End Sub
     Private Sub Cmb_WinFormName_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_WinFormName.DropDown
         FillComboBox(Cmb_WinFormName, SourceForm.Tvw_COA.SelectedNode.Parent.Text, "distinct " & SourceForm.Tvw_COA.SelectedNode.Parent.Text & ".BaseObject_Name", SourceForm.Tvw_COA.SelectedNode.Parent.Text & ".BaseObject_Name", "", "")

@@ -289,6 +289,8 @@ Partial Public Class frm_DataMigrationCore3
     ''' Cells(1) supplies the caption text.
     ''' </summary>
     Private Sub Grd_VType_Cust_CellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_VType_Cust.CellEnter
+        ' Under Mono the grid enters a new row's cell before the row holds its values.
+        If Grd_VType_Cust.CurrentCellAddress.Y < 0 OrElse Grd_VType_Cust.CurrentRow.Cells(0).Value Is Nothing Then Exit Sub
         Grd_CustManifestColumns.ColumnCount = 0
         Grd_CustManifestColumns.RowCount = 0
         Common.CreateTextBoxCol(Grd_CustManifestColumns, "Field Name", True, 0)

@@ -7,6 +7,8 @@ Partial Public Class frm_DataMigrationCore3
     ''' voucher-type grid.
     ''' </summary>
     Private Sub Grd_VType_Items_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_VType_Items.CellEnter
+        ' Under Mono the grid enters a new row's cell before the row holds its values.
+        If Grd_VType_Items.CurrentCellAddress.Y < 0 OrElse Grd_VType_Items.CurrentRow.Cells(0).Value Is Nothing Then Exit Sub
         ' Columns and rows are cleared first so repeated reloads don't stack extra columns.
         Grd_ItemsManifestColumns.ColumnCount = 0
         Grd_ItemsManifestColumns.RowCount = 0

@@ -346,6 +346,8 @@ Partial Public Class frm_DataMigrationCore3
     ''' the transaction grid is entered.
     ''' </summary>
     Private Sub Grd_VType_Trans_CellContentClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Grd_VType_Trans.CellEnter
+        ' Under Mono the grid enters a new row's cell before the row holds its values.
+        If Grd_VType_Trans.CurrentCellAddress.Y < 0 OrElse Grd_VType_Trans.CurrentRow.Cells(0).Value Is Nothing Then Exit Sub
         Dim l_DataSet As DataSet
         ' Columns and rows are cleared first so that repeated entries do not stack duplicate
         ' columns.

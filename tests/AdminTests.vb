@@ -185,6 +185,62 @@ Public Class AdminTests
         Next
     End Sub
 
+
+    ' Configuration: loads the settings tree for admin's company and year, shows the row of the
+    ' screen T_VT in the table T_TABLE, edits its field T_FIELD to T_VALUE and copies the row.
+    Public Shared Sub ConfigEditCopyDelete()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        Pump(1)
+        Dim Table As TreeNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE"))
+        Console.WriteLine("TABLE: " & Table.Text & " " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Name & "=" & N.Text)))
+        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_VT"))
+        Pump()
+        Dim Row As DataGridViewRow = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_FIELD"))
+        Console.WriteLine("FIELD: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
+        F.DataGridView1.CurrentCell = Row.Cells(1)
+        F.DataGridView1.Focus()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ConfigDataAddEdit = Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).First
+                      D.Txt_Text.Text = Environment.GetEnvironmentVariable("T_VALUE")
+                      Press(D.Cmd_Ok)
+                  End Sub)
+        F.Tb_Edit.PerformClick()
+        Pump()
+        Console.WriteLine("EDITED: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
+        F.Tb_AddLike.PerformClick()
+        Pump()
+    End Sub
+
+
+    ' Excel migration: shows the column map of the items module T_VT; the first double-click
+    ' makes the module's map row.
+    Public Shared Sub MigrationColumnMap()
+        Dim F As frm_DataMigrationCore3 = Screen(Of frm_DataMigrationCore3)()
+        Pump()
+        Dim Row As DataGridViewRow = F.Grd_VType_Items.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_VT"))
+        Console.WriteLine("MODULE: " & Row.Cells(0).Value & " " & Row.Cells(1).Value)
+        F.Grd_VType_Items.CurrentCell = Row.Cells(1)
+        Pump()
+        F.Grd_ItemsManifestColumns.CurrentCell = F.Grd_ItemsManifestColumns.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_ItemsManifestColumns, {EventArgs.Empty})
+        Pump()
+        Console.WriteLine("MAP: " & String.Join(",", F.Grd_ItemsManifestColumns.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(0).Value & "=" & R.Cells(1).Value)))
+    End Sub
+
+
+    ' Data import: picks the schema T_SCHEMA and starts the import.
+    Public Shared Sub ImportSchema()
+        Dim F As Frm_DataImport = Screen(Of Frm_DataImport)()
+        GetType(Frm_DataImport).GetMethod("Cmb_Schemas_DropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.Cmb_Schemas, EventArgs.Empty})
+        F.Cmb_Schemas.SelectedValue = Environment.GetEnvironmentVariable("T_SCHEMA")
+        Press(F.Cmd_DoImport)
+        Pump()
+        Console.WriteLine("IMPORT LOG: " & F.TextBox1.Text.Replace(vbCrLf, " / "))
+    End Sub
+
     ' ---- Tests ----
 
     Private Shared Function RunWith(ByVal Env As Dictionary(Of String, String), ParamArray Steps As String()) As String
@@ -300,5 +356,78 @@ Public Class AdminTests
         Assert.Contains("TILE: Users and Rights", Output)
         Assert.Contains("NOW OPEN: Frm_ChangePassword", Output)
         Assert.DoesNotContain("ERROR", Output)
+    End Sub
+    ' Configuration, data import and Excel migration read information_schema under the database
+    ' name their SQL names ('retailer-basic', the program's database): their tests run against
+    ' that database only (the README's test command), and do nothing against another one.
+    ' T_NAMED_DB names another database for a run by hand with a build whose SQL names that one.
+    Private Shared ReadOnly Property NamedDatabase As Boolean
+        Get
+            Return Database = If(Environment.GetEnvironmentVariable("T_NAMED_DB"), "retailer-basic")
+        End Get
+    End Property
+
+    ' Runs SQL as the server's administrator (root on the local socket), for a second schema.
+    Private Shared Sub RootSql(ByVal Sql As String)
+        Dim Info As New ProcessStartInfo("mysql", "-uroot") With {.UseShellExecute = False, .RedirectStandardInput = True}
+        Using P As Process = Process.Start(Info)
+            P.StandardInput.WriteLine(Sql)
+            P.StandardInput.Close()
+            P.WaitForExit()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationEditsAFieldAndCopiesARow()
+        If Not NamedDatabase Then Return
+        Scalar("delete from vouchertype_users where vouchertype_id=12")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TABLE", "vouchertype_users"}, {"T_VT", "10"}, {"T_FIELD", "DeliveryRoute_Caption"}, {"T_VALUE", "Route"}},
+                                       "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigEditCopyDelete", "quit")
+        Try
+            Assert.Contains("TABLE: vouchertype_users 1=Change Password,10=Users and Rights,11=User Validities", Output)
+            Assert.Contains("EDITED: DeliveryRoute_Caption=Route", Output)
+            Assert.Equal("Route", CStr(Scalar("select DeliveryRoute_Caption from vouchertype_users where vouchertype_id=10")))
+            Assert.Equal("Frm_UserRights|Route", CStr(Scalar("select concat(BaseObject_Name,'|',DeliveryRoute_Caption) from vouchertype_users where vouchertype_id=12")))
+        Finally
+            Scalar("delete from vouchertype_users where vouchertype_id=12")
+            Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MigrationShowsTheColumnMapOfAModuleAndMakesItsRow()
+        If Not NamedDatabase Then Return
+        Scalar("delete from items_manifestcolumns where VoucherType_Id=101")
+        Scalar("delete from vouchertype_item where vouchertype_id=101")
+        Scalar("insert into vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name) values (101, 1, 1, '')")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_VT", "101"}}, "login", "admin", "admin", "open", "Data Migration from Excel", "call", "AdminTests.MigrationColumnMap", "quit")
+            Assert.Contains("MODULE: 101 Locations", Output)
+            Assert.Matches("MAP: .*item_name=0", Output)
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Equal(1L, CLng(Scalar("select count(*) from items_manifestcolumns where VoucherType_Id=101 and companies_id=1 and fiscalyear_id=1")))
+        Finally
+            Scalar("delete from items_manifestcolumns where VoucherType_Id=101")
+            Scalar("delete from vouchertype_item where vouchertype_id=101")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportMergesAnotherSchemaWithMovedIds()
+        If Not NamedDatabase Then Return
+        RootSql("drop database if exists dornemex_import_src; create database dornemex_import_src; " &
+                "create table dornemex_import_src.letterheads like `" & Database & "`.letterheads; " &
+                "insert into dornemex_import_src.letterheads (letterhead_id, letterhead_name, Company_Id, FiscalYear_Id) values (1, 'Imported A', 1, 1), (2, 'Imported B', 1, 1); " &
+                "grant all privileges on dornemex_import_src.* to 'dornemex'@'localhost'; grant all privileges on dornemex_import_src.* to 'dornemex'@'127.0.0.1';")
+        Scalar("delete from letterheads where letterhead_id>1")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_SCHEMA", "dornemex_import_src"}}, "login", "admin", "admin", "open", "Data Import", "call", "AdminTests.ImportSchema", "quit")
+            Assert.Contains("MSG: Import finished: 2 rows", Output)
+            Assert.Contains("letterheads: 2 rows, ids moved by 1", Output)
+            Assert.Equal("Imported A,Imported B", CStr(Scalar("select group_concat(letterhead_name order by letterhead_id) from letterheads where letterhead_id in (2,3)")))
+        Finally
+            Scalar("delete from letterheads where letterhead_id>1")
+            RootSql("drop database if exists dornemex_import_src;")
+        End Try
     End Sub
 End Class
