@@ -1,0 +1,433 @@
+' Issues 5 and 20 (area admin): users and rights, validities, configuration, letterheads,
+' currency rates, unlinked data, dashboard; data import, Excel migration, backup and restore.
+' Each test starts the program in a child process, logs in, opens the screen from the menu and
+' runs one of the scenarios below inside it.
+Public Class AdminTests
+
+    ' ---- Scenarios (run inside the program by the step "call") ----
+
+    ' Fills a new user on Frm_UserRights (Add), grants it Open on Change Password through
+    ' Frm_UserRightsAddEdit and saves. Name, password and validity come from the environment.
+    Public Shared Sub AddUser()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.AddToolStripMenuItem.PerformClick()
+        Pump()
+        F.Txt_UserName.Text = Environment.GetEnvironmentVariable("T_USER")
+        F.Txt_Password.Text = Environment.GetEnvironmentVariable("T_PASSWORD")
+        F.Chk_Company.Checked = True
+        F.SlcMultiCombo_Company.MyId = "1" : F.SlcMultiCombo_Company.MyText = "DORNEMEX"
+        F.Chk_FiscalYear.Checked = True
+        F.SlcMultiCombo_FiscalYear.MyId = "1" : F.SlcMultiCombo_FiscalYear.MyText = "2026-2027"
+        F.Chk_Location.Checked = True
+        F.SlcMultiCombo_Location.MyId = "1" : F.SlcMultiCombo_Location.MyText = "Main Store"
+        F.Cmb_UserType.SelectedIndex = 0
+        F.chk_DDMonday.Checked = True : F.chk_DDfri.Checked = True
+        F.Dt_ValildUpto.Value = Today.AddDays(CInt(Environment.GetEnvironmentVariable("T_DAYS")))
+        For Each Module_Id As String In Environment.GetEnvironmentVariable("T_MODULES").Split(","c)
+            GrantOpen(F, Module_Id)
+        Next
+        F.Tb_Save.PerformClick()
+        Pump()
+    End Sub
+
+    ' Opens the user on Frm_UserRights, takes away its first rights row and saves.
+    Public Shared Sub RevokeFirstRight()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Find("U" & Environment.GetEnvironmentVariable("T_USERID"), True)(0)
+        Pump()
+        F.Tb_Edit.PerformClick()
+        Pump()
+        F.Grd_Rights.CurrentCell = F.Grd_Rights.Rows(0).Cells(2)
+        F.Tb_DeleteD.PerformClick()
+        F.Tb_Save.PerformClick()
+        Pump()
+    End Sub
+
+    ' Tries to save a new user without a name (the screen refuses it).
+    Public Shared Sub AddUserWithoutName()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.AddToolStripMenuItem.PerformClick()
+        F.Txt_Password.Text = "x"
+        F.Txt_UserName.Text = ""
+        F.Tb_Save.PerformClick()
+        Pump()
+    End Sub
+
+    Public Shared Sub ShowValidities()
+        Dim F As Frm_UserValidities = Screen(Of Frm_UserValidities)()
+        For Each R As DataGridViewRow In F.Grd_Rights.Rows
+            Console.WriteLine("VALIDITY: " & R.Cells(1).Value & " " & R.Cells(2).Value)
+        Next
+    End Sub
+
+    Private Shared Sub GrantOpen(ByVal F As Frm_UserRights, ByVal Module_Id As String)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_UserRightsAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_UserRightsAddEdit = Application.OpenForms.OfType(Of Frm_UserRightsAddEdit).First
+                      D.SlcMultiCombo_Module.MyId = Module_Id
+                      D.SlcMultiCombo_Module.MyText = CStr(Scalar("select vouchertype_name from vouchertype where vouchertype_id=@p0", Module_Id))
+                      For i As Integer = 0 To D.Lst_Rights.Items.Count - 1
+
+                          If D.Lst_Rights.GetItemText(D.Lst_Rights.Items(i)) = "Open" Then D.Lst_Rights.SetItemChecked(i, True)
+                      Next
+                      Press(D.Cmd_Ok)
+                  End Sub)
+        F.Tb_AddD.PerformClick()
+        Pump()
+    End Sub
+
+
+    ' Letterheads: adds two (the first try without a name), edits the second, deletes the first.
+    Public Shared Sub LetterHeadsAddEditDelete()
+        Dim F As Frm_LetterHeads = Screen(Of Frm_LetterHeads)()
+        Pump()
+        For Each Name As String In {"North Branch", "South Branch"}
+            Dim N As String = Name
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_letterheadsAddEdit = Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).First
+                          If N = "North Branch" Then Press(D.Cmd_Ok)
+                          D.Txt_LetterHeadName.Text = N
+                          D.Txt_Address.Text = N & " Road"
+                          D.Txt_CellNo.Text = "0300"
+                          Press(D.Cmd_Ok)
+                      End Sub)
+            F.Tb_Add.PerformClick()
+            Pump()
+        Next
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(F.DataGridView1.Rows.Count - 1).Cells(1)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_letterheadsAddEdit = Application.OpenForms.OfType(Of Frm_letterheadsAddEdit).First
+                      D.Txt_LetterHeadName.Text = "South Office"
+                      Press(D.Cmd_Ok)
+                  End Sub)
+        F.Tb_Edit.PerformClick()
+        Pump()
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows(F.DataGridView1.Rows.Count - 2).Cells(1)
+        For Each R As DataGridViewRow In F.DataGridView1.Rows
+            Console.WriteLine("LETTERHEAD: " & R.Cells(1).Value)
+        Next
+        F.Tb_Delete.PerformClick()
+        Pump()
+    End Sub
+
+    ' Currency rates: sets the dollar's rate (first a wrong one), then changes it.
+    Public Shared Sub CurrencyRateAddAndEdit()
+        Dim F As Frm_CurrencyRates = Screen(Of Frm_CurrencyRates)()
+        Pump()
+        For Each Rate As String In {"280.5", "281"}
+            Dim R As String = Rate
+            Dim Row As DataGridViewRow = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(X) CStr(X.Cells("Currency").Value) = "Dollar")
+            F.DataGridView1.CurrentCell = Row.Cells("Currency")
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_CurrencyRatesAddEdit).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_CurrencyRatesAddEdit = Application.OpenForms.OfType(Of Frm_CurrencyRatesAddEdit).First
+                          If R = "280.5" Then D.Txt_Rate.Text = "abc" : Press(D.Cmd_Ok)
+                          D.Txt_Rate.Text = R
+                          Press(D.Cmd_Ok)
+                      End Sub)
+            F.Tb_Edit.PerformClick()
+            Pump()
+        Next
+        For Each X As DataGridViewRow In F.DataGridView1.Rows
+            Console.WriteLine("RATE: " & X.Cells("Currency").Value & " " & X.Cells("Rate").Value)
+        Next
+    End Sub
+
+    ' Unlinked data: picks the user admin (which sets company and year) and shows the four lists.
+    Public Shared Sub ShowUnlinked()
+        Dim F As Frm_UnlinkedData = Screen(Of Frm_UnlinkedData)()
+        ShowComboText(F.Cmb_UserName, 1)
+        Press(F.Cmd_ShowDetail)
+        For Each G As DataGridView In {F.Grd_ST_Yes_Fin_No, F.Grd_ST_No_Fin_Yes, F.Grd_ST_Yes_Stk_No, F.Grd_ST_No_Stk_Yes}
+            Console.WriteLine("UNLINKED: " & G.Name & " " & String.Join(",", G.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(If(G.Columns.Contains("Display_Id"), "Display_Id", "m_id")).Value))))
+        Next
+    End Sub
+
+
+    ' Waits (up to 90 s) for mdiMain's backup timer to make the user's backup in its folder.
+    Public Shared Sub WaitForBackup()
+        Console.WriteLine("TIMER: " & App.mdiMain.Timer_BackupPing.Enabled)
+        Dim Folder As String = Environment.GetEnvironmentVariable("T_FOLDER")
+        WaitFor(Function() IO.Directory.Exists(Folder) AndAlso IO.Directory.GetFiles(Folder, "*.zip").Length > 0, 90)
+        Pump(1)
+        For Each Line As String In App.mdiMain.Lst_Alerts.Items
+            Console.WriteLine("ALERT: " & Line)
+        Next
+    End Sub
+
+
+    ' Dashboard: lists the panels and tiles drawn for the period, then clicks the tile of the
+    ' screen named in T_TILE.
+    Public Shared Sub DashboardOpenTile()
+        Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
+        Pump(1)
+        Dim Tiles As New List(Of Label)
+        Dim Walk As Action(Of Control) = Nothing
+        Walk = Sub(C As Control)
+                   For Each Child As Control In C.Controls
+                       If TypeOf Child Is Label AndAlso Child.Tag IsNot Nothing Then Tiles.Add(CType(Child, Label))
+                       If TypeOf Child Is FlowLayoutPanel AndAlso Child.Visible Then Console.WriteLine("PANEL: " & Child.Controls(0).Text.Replace(vbCrLf, " | "))
+                       Walk(Child)
+                   Next
+               End Sub
+        Walk(F.Flp_Main)
+        For Each T As Label In Tiles
+            Console.WriteLine("TILE: " & T.Text)
+        Next
+        ' T_LOOK: seconds to leave the screen up for a look (by hand).
+        Pump(Val(Environment.GetEnvironmentVariable("T_LOOK")))
+        Press(Tiles.First(Function(T) T.Text = Environment.GetEnvironmentVariable("T_TILE")))
+        Pump(1)
+        For Each Child As Form In App.mdiMain.MdiChildren
+            If Child.Visible Then Console.WriteLine("NOW OPEN: " & Child.GetType.Name)
+        Next
+    End Sub
+
+
+    ' Configuration: loads the settings tree for admin's company and year, shows the row of the
+    ' screen T_VT in the table T_TABLE, edits its field T_FIELD to T_VALUE and copies the row.
+    Public Shared Sub ConfigEditCopyDelete()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        Pump(1)
+        Dim Table As TreeNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE"))
+        Console.WriteLine("TABLE: " & Table.Text & " " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Name & "=" & N.Text)))
+        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_VT"))
+        Pump()
+        Dim Row As DataGridViewRow = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_FIELD"))
+        Console.WriteLine("FIELD: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
+        F.DataGridView1.CurrentCell = Row.Cells(1)
+        F.DataGridView1.Focus()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ConfigDataAddEdit = Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).First
+                      D.Txt_Text.Text = Environment.GetEnvironmentVariable("T_VALUE")
+                      Press(D.Cmd_Ok)
+                  End Sub)
+        F.Tb_Edit.PerformClick()
+        Pump()
+        Console.WriteLine("EDITED: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
+        F.Tb_AddLike.PerformClick()
+        Pump()
+    End Sub
+
+
+    ' Excel migration: shows the column map of the items module T_VT; the first double-click
+    ' makes the module's map row.
+    Public Shared Sub MigrationColumnMap()
+        Dim F As frm_DataMigrationCore3 = Screen(Of frm_DataMigrationCore3)()
+        Pump()
+        Dim Row As DataGridViewRow = F.Grd_VType_Items.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_VT"))
+        Console.WriteLine("MODULE: " & Row.Cells(0).Value & " " & Row.Cells(1).Value)
+        F.Grd_VType_Items.CurrentCell = Row.Cells(1)
+        Pump()
+        F.Grd_ItemsManifestColumns.CurrentCell = F.Grd_ItemsManifestColumns.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_ItemsManifestColumns, {EventArgs.Empty})
+        Pump()
+        Console.WriteLine("MAP: " & String.Join(",", F.Grd_ItemsManifestColumns.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(0).Value & "=" & R.Cells(1).Value)))
+    End Sub
+
+
+    ' Data import: picks the schema T_SCHEMA and starts the import.
+    Public Shared Sub ImportSchema()
+        Dim F As Frm_DataImport = Screen(Of Frm_DataImport)()
+        GetType(Frm_DataImport).GetMethod("Cmb_Schemas_DropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.Cmb_Schemas, EventArgs.Empty})
+        F.Cmb_Schemas.SelectedValue = Environment.GetEnvironmentVariable("T_SCHEMA")
+        Press(F.Cmd_DoImport)
+        Pump()
+        Console.WriteLine("IMPORT LOG: " & F.TextBox1.Text.Replace(vbCrLf, " / "))
+    End Sub
+
+    ' ---- Tests ----
+
+    Private Shared Function RunWith(ByVal Env As Dictionary(Of String, String), ParamArray Steps As String()) As String
+        For Each KV In Env
+            Environment.SetEnvironmentVariable(KV.Key, KV.Value)
+        Next
+        Return Run(Steps)
+    End Function
+
+    Private Shared Sub DropUser(ByVal Name As String)
+        Scalar("delete from rights where user_id in (select user_id from users where user_name=@p0)", Name)
+        Scalar("delete from rights_detail where user_id in (select user_id from users where user_name=@p0)", Name)
+        Scalar("delete from users where user_name=@p0", Name)
+    End Sub
+
+    <Fact>
+    Public Sub UserMadeOnTheUsersScreenLogsInAndSeesOnlyItsGrantedScreens()
+        DropUser("t_made")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_made"}, {"T_PASSWORD", "made1"}, {"T_DAYS", "10"}, {"T_MODULES", "1,11"}},
+                                       "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUser", "quit")
+        Assert.Contains("CALLED: AdminTests.AddUser", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from users where user_name='t_made' and Company_Id=1 and Location_Id=1 and Location_Bounded=1 and Monday_Working=1 and Sunday_Working=0")))
+        Assert.Equal(2L, CLng(Scalar("select count(*) from rights where accesstype_id=6 and module_id in (1,11) and user_id=(select user_id from users where user_name='t_made')")))
+        Dim Login As String = Run("login", "t_made", "made1", "quit")
+        Assert.Contains("MAIN: menu 2", Login)
+        ' Revoke one of the two screens: the menu then lists one.
+        Dim Revoke As String = RunWith(New Dictionary(Of String, String) From {{"T_USERID", CStr(Scalar("select user_id from users where user_name='t_made'"))}},
+                                       "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.RevokeFirstRight", "quit")
+        Assert.Contains("CALLED: AdminTests.RevokeFirstRight", Revoke)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from rights where user_id=(select user_id from users where user_name='t_made')")))
+        Assert.Contains("MAIN: menu 1", Run("login", "t_made", "made1", "quit"))
+    End Sub
+
+    <Fact>
+    Public Sub UserMadeWithAPastValidityIsRefusedAndANamelessUserIsNotSaved()
+        DropUser("t_late")
+        RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_late"}, {"T_PASSWORD", "late1"}, {"T_DAYS", "-2"}, {"T_MODULES", "1"}},
+                "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUser", "quit")
+        Dim Output As String = Run("login", "t_late", "late1")
+        Assert.Contains("MSG: Validty Expired", Output)
+        Assert.DoesNotContain("MAIN:", Output)
+        Dim Users As Long = CLng(Scalar("select count(*) from users"))
+        Assert.Contains("MSG: Invalid User Name", Run("login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUserWithoutName", "quit"))
+        Assert.Equal(Users, CLng(Scalar("select count(*) from users")))
+    End Sub
+
+    <Fact>
+    Public Sub ValiditiesListEveryUserWithItsDate()
+        MakeUser("t_valid", "pw", New Date(2027, 3, 4))
+        Dim Output As String = Run("login", "admin", "admin", "open", "User Validities", "call", "AdminTests.ShowValidities", "quit")
+        Assert.Contains("VALIDITY: t_valid 2027-3-4 0:0:0", Output)
+        Assert.Contains("VALIDITY: clerk 2027-12-15 0:0:0", Output)
+    End Sub
+    <Fact>
+    Public Sub LetterHeadsAreAddedEditedAndDeleted()
+        Scalar("delete from letterheads where letterhead_id>1")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Letter Heads", "call", "AdminTests.LetterHeadsAddEditDelete", "quit")
+        Assert.Contains("MSG: Invalid [Name]", Output)
+        Assert.Contains("MSG: Record deleted successfully", Output)
+        Assert.Contains("LETTERHEAD: North Branch", Output)
+        Assert.Contains("LETTERHEAD: South Office", Output)
+        Assert.Equal("South Office|South Branch Road|1|1", CStr(Scalar("select concat(letterhead_name,'|',letterhead_Address,'|',Company_Id,'|',FiscalYear_Id) from letterheads where letterhead_id>1")))
+    End Sub
+
+    <Fact>
+    Public Sub CurrencyRateIsAddedThenChanged()
+        Scalar("delete from currency_rate")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Currency Rates", "call", "AdminTests.CurrencyRateAddAndEdit", "quit")
+        Assert.Contains("MSG: Invalid [Rate]", Output)
+        Assert.Matches("RATE: Rupee 0(\.0+)?\n", Output)
+        Assert.Matches("RATE: Dollar 281(\.0+)?\n", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from currency_rate where currency_custtypeid=31 and currency_rate=281 and Company_Id=1")))
+    End Sub
+
+    <Fact>
+    Public Sub UnlinkedDataListsInvoicesWithoutPostingsAndPostingsWithoutInvoices()
+        Scalar("delete from saletax_m; delete from financials; delete from stocks")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, Display_Id, dated, companies_id, fiscalyear_id) values (501, 1, 71, now(), 1, 1), (502, 1, 72, now(), 1, 1)")
+        Scalar("insert into financials (m_id, Dated, Amount) values (501, now(), 10), (909, now(), 5)")
+        Scalar("insert into stocks (m_id, Dated) values (502, now())")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Unlinked Data", "call", "AdminTests.ShowUnlinked", "quit")
+        Assert.Contains("UNLINKED: Grd_ST_Yes_Fin_No 72" & vbLf, Output)
+        Assert.Contains("UNLINKED: Grd_ST_No_Fin_Yes 909" & vbLf, Output)
+        Assert.Contains("UNLINKED: Grd_ST_Yes_Stk_No 71" & vbLf, Output)
+        Assert.Contains("UNLINKED: Grd_ST_No_Stk_Yes " & vbLf, Output)
+    End Sub
+    <Fact>
+    Public Sub ScheduledBackupDumpsZipsAndSavesToTheUsersFolder()
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex_backup_test")
+        If IO.Directory.Exists(Folder) Then IO.Directory.Delete(Folder, True)
+        MakeUser("t_backup", "pw", Today.AddDays(30), ", BackupEmailSending_Enabled=1, BackupEmailSending_Time=now() + interval 5 second, PingTime_Backup=1000, BackupSendingMethod_Id=2, BackupLocalFolderName='" & Folder & "'")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_FOLDER", Folder}}, "login", "t_backup", "pw", "call", "AdminTests.WaitForBackup", "quit")
+        Assert.Contains("TIMER: True", Output)
+        Assert.Contains("ALERT: ", Output)
+        Assert.Contains(": Backup sent: ", Output)
+        Dim Zips As String() = IO.Directory.GetFiles(Folder, "*.zip")
+        Assert.Single(Zips)
+        Using Zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(Zips(0))
+            Dim Dump As String = New IO.StreamReader(Zip("backup.sql").OpenReader()).ReadToEnd()
+            Assert.Contains("CREATE TABLE `users`", Dump)
+            Assert.Contains("t_backup", Dump)
+            Assert.Contains("backup.sql", New IO.StreamReader(Zip("restore.bat").OpenReader()).ReadToEnd())
+        End Using
+    End Sub
+    <Fact>
+    Public Sub DashboardDrawsTheMenuPanelAndItsTileOpensTheScreen()
+        Scalar("delete from dashboard")
+        Scalar("insert into dashboard (vouchertype_id, company_id, fiscalyear_id, owner_id, active, Panel_Id, Panel_TypeId, Panel_PeriodId, Tile_Id, Tile_BG_Color, Tile_FG_Color, Tile_Height, Tile_Width, Panel_BG_Color, Panel_FG_Color, Refresh_Time, seq_id) " &
+               "values (16, 1, 1, 1, 1, 3101, 3204, 3301, '', '-16744448', '-1', '60', '140', '-8355712', '-1', 30, 1)")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TILE", "Change Password"}}, "login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardOpenTile", "quit")
+        Assert.Contains("PANEL: Main Menu | Now", Output)
+        Assert.Contains("PANEL: Administration", Output)
+        Assert.Contains("TILE: Users and Rights", Output)
+        Assert.Contains("NOW OPEN: Frm_ChangePassword", Output)
+        Assert.DoesNotContain("ERROR", Output)
+    End Sub
+    ' Configuration, data import and Excel migration read information_schema under the database
+    ' name their SQL names ('retailer-basic', the program's database): their tests run against
+    ' that database only (the README's test command), and do nothing against another one.
+    ' T_NAMED_DB names another database for a run by hand with a build whose SQL names that one.
+    Private Shared ReadOnly Property NamedDatabase As Boolean
+        Get
+            Return Database = If(Environment.GetEnvironmentVariable("T_NAMED_DB"), "retailer-basic")
+        End Get
+    End Property
+
+    ' Runs SQL as the server's administrator (root on the local socket), for a second schema.
+    Private Shared Sub RootSql(ByVal Sql As String)
+        Dim Info As New ProcessStartInfo("mysql", "-uroot") With {.UseShellExecute = False, .RedirectStandardInput = True}
+        Using P As Process = Process.Start(Info)
+            P.StandardInput.WriteLine(Sql)
+            P.StandardInput.Close()
+            P.WaitForExit()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationEditsAFieldAndCopiesARow()
+        If Not NamedDatabase Then Return
+        Scalar("delete from vouchertype_users where vouchertype_id=12")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TABLE", "vouchertype_users"}, {"T_VT", "10"}, {"T_FIELD", "DeliveryRoute_Caption"}, {"T_VALUE", "Route"}},
+                                       "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigEditCopyDelete", "quit")
+        Try
+            Assert.Contains("TABLE: vouchertype_users 1=Change Password,10=Users and Rights,11=User Validities", Output)
+            Assert.Contains("EDITED: DeliveryRoute_Caption=Route", Output)
+            Assert.Equal("Route", CStr(Scalar("select DeliveryRoute_Caption from vouchertype_users where vouchertype_id=10")))
+            Assert.Equal("Frm_UserRights|Route", CStr(Scalar("select concat(BaseObject_Name,'|',DeliveryRoute_Caption) from vouchertype_users where vouchertype_id=12")))
+        Finally
+            Scalar("delete from vouchertype_users where vouchertype_id=12")
+            Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub MigrationShowsTheColumnMapOfAModuleAndMakesItsRow()
+        If Not NamedDatabase Then Return
+        Scalar("delete from items_manifestcolumns where VoucherType_Id=101")
+        Scalar("delete from vouchertype_item where vouchertype_id=101")
+        Scalar("insert into vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name) values (101, 1, 1, '')")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_VT", "101"}}, "login", "admin", "admin", "open", "Data Migration from Excel", "call", "AdminTests.MigrationColumnMap", "quit")
+            Assert.Contains("MODULE: 101 Locations", Output)
+            Assert.Matches("MAP: .*item_name=0", Output)
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Equal(1L, CLng(Scalar("select count(*) from items_manifestcolumns where VoucherType_Id=101 and companies_id=1 and fiscalyear_id=1")))
+        Finally
+            Scalar("delete from items_manifestcolumns where VoucherType_Id=101")
+            Scalar("delete from vouchertype_item where vouchertype_id=101")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportMergesAnotherSchemaWithMovedIds()
+        If Not NamedDatabase Then Return
+        RootSql("drop database if exists dornemex_import_src; create database dornemex_import_src; " &
+                "create table dornemex_import_src.letterheads like `" & Database & "`.letterheads; " &
+                "insert into dornemex_import_src.letterheads (letterhead_id, letterhead_name, Company_Id, FiscalYear_Id) values (1, 'Imported A', 1, 1), (2, 'Imported B', 1, 1); " &
+                "grant all privileges on dornemex_import_src.* to 'dornemex'@'localhost'; grant all privileges on dornemex_import_src.* to 'dornemex'@'127.0.0.1';")
+        Scalar("delete from letterheads where letterhead_id>1")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_SCHEMA", "dornemex_import_src"}}, "login", "admin", "admin", "open", "Data Import", "call", "AdminTests.ImportSchema", "quit")
+            Assert.Contains("MSG: Import finished: 2 rows", Output)
+            Assert.Contains("letterheads: 2 rows, ids moved by 1", Output)
+            Assert.Equal("Imported A,Imported B", CStr(Scalar("select group_concat(letterhead_name order by letterhead_id) from letterheads where letterhead_id in (2,3)")))
+        Finally
+            Scalar("delete from letterheads where letterhead_id>1")
+            RootSql("drop database if exists dornemex_import_src;")
+        End Try
+    End Sub
+End Class
