@@ -115,7 +115,7 @@ Partial Public Class Frm_Items3
         Dim e As Windows.Forms.TreeViewEventArgs = Nothing
         ' A null event argument is passed, so this handler must not read e.
         Tvw_COA_AfterSelect(Frm_Child, e)
-        update_financials()
+        If FinancialEntries = 1 Then update_financials(2, Frm_Child.ItemsOpening_Id)
 
     End Sub
 
@@ -156,7 +156,7 @@ Partial Public Class Frm_Items3
 
         Dim e As Windows.Forms.TreeViewEventArgs = Nothing
         Tvw_COA_AfterSelect(Frm_Child, e)
-        update_financials()
+        If FinancialEntries = 1 Then update_financials(2, Frm_Child.ItemsOpening_Id)
 
     End Sub
 
@@ -203,7 +203,7 @@ Partial Public Class Frm_Items3
 
 #Region "Scheme"
 
-    Private Sub Tb_AddSchemeD_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Tb_AddSchemeD_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_AddSchemeD.Click
         Add_SchemeD()
     End Sub
 
@@ -222,7 +222,7 @@ Partial Public Class Frm_Items3
 
     End Sub
 
-    Private Sub Tb_DeleteSchemeD_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Tb_DeleteSchemeD_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_DeleteSchemeD.Click
         delete_SchemeD()
     End Sub
 
@@ -242,7 +242,7 @@ Partial Public Class Frm_Items3
 
     End Sub
 
-    Private Sub Tb_EditSchemeD_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Tb_EditSchemeD_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_EditSchemeD.Click
         edit_Schemed()
     End Sub
 
@@ -286,11 +286,11 @@ Partial Public Class Frm_Items3
         End With
     End Sub
 
-    Private Sub Grd_Scheme_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Grd_Scheme_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Grd_Scheme.DoubleClick
         edit_Schemed()
     End Sub
 
-    Private Sub Grd_Scheme_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Grd_Scheme_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Grd_Scheme.KeyUp
         Select Case e.KeyCode
             Case Keys.Subtract
                 delete_SchemeD()

@@ -7,7 +7,7 @@ Imports System.Drawing
 Partial Public Class Frm_Items3
     Inherits System.Windows.Forms.Form
 
-    Private Sub Cmd_ShowResults_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowResults_Click(sender As Object, e As EventArgs) Handles Cmd_ShowResults.Click
         ' Skips the search when the form's window has not been created yet.
         If Not Me.Created Then Exit Sub
 
@@ -202,7 +202,7 @@ IIf(Group2_Visible = 0, "", " INNER JOIN customer_type GROUP2S ON items.GROUP2_i
     End Sub
 
 
-    Private Sub Grd_Results_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Grd_Results_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Results.DoubleClick
         ' A visible Revert button marks an entry already open. Loading another item would replace
         ' it, so the open is refused.
         If Tb_Revert.Visible = True Then
@@ -232,7 +232,7 @@ IIf(Group2_Visible = 0, "", " INNER JOIN customer_type GROUP2S ON items.GROUP2_i
 
     End Sub
 
-    Private Sub Grd_Results_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Grd_Results_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Grd_Results.KeyPress
         Select Case e.KeyChar
             ' Space opens the current row the same way a double click does.
             Case Chr(32)

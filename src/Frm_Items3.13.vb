@@ -8,7 +8,7 @@ Partial Public Class Frm_Items3
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Tb_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_Print.Click
 
         ' A user with no matching rights row makes ExecuteScalar return Nothing, which converts to
         ' 0, so a missing row counts as no access.
@@ -236,7 +236,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
     End Sub
 
 
-    Private Sub Chk_ItemCategoryFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chk_ItemCategoryFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_ItemCategoryFind.CheckedChanged
         Cmb_ItemsCategoryFind.Enabled = sender.checked
         ' When ShowResult_Auto is 1, each filter change reruns the search at once. Otherwise the
         ' enable state changes and the results stay as they were.
@@ -244,7 +244,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
 
     End Sub
 
-    Private Sub Chk_ItemsHeadOfAccountFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chk_ItemsHeadOfAccountFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_ItemsHeadOfAccountFind.CheckedChanged
         SlcMultiCombo_ItemsHeadOfAccountFind.Enabled = sender.checked
         If ShowResult_Auto = 1 Then Cmd_ShowResults_Click(sender, e)
     End Sub
@@ -255,30 +255,30 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
 
     End Sub
 
-    Private Sub Chk_BrandCustFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chk_BrandCustFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_BrandCustFind.CheckedChanged
         SlcMultiCombo_BrandFind.Enabled = sender.checked
         If ShowResult_Auto = 1 Then Cmd_ShowResults_Click(sender, e)
 
     End Sub
 
-    Private Sub Chk_OriginFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chk_OriginFind_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_OriginFind.CheckedChanged
         Cmb_OriginFind.Enabled = sender.checked
         If ShowResult_Auto = 1 Then Cmd_ShowResults_Click(sender, e)
     End Sub
 
-    Private Sub Chk_Group1Find_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chk_Group1Find_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_Group1Find.CheckedChanged
         Cmb_Group1Find.Enabled = sender.checked
         If ShowResult_Auto = 1 Then Cmd_ShowResults_Click(sender, e)
 
     End Sub
 
-    Private Sub Chk_Group2Find_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chk_Group2Find_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_Group2Find.CheckedChanged
         Cmb_Group2Find.Enabled = sender.checked
         If ShowResult_Auto = 1 Then Cmd_ShowResults_Click(sender, e)
 
     End Sub
 
-    Private Sub Txt_barcodeFind_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_barcodeFind_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_barcodeFind.KeyPress
         If e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Enter) Then
             SearchByBarcode(Txt_barcodeFind.Text)
         End If
@@ -286,7 +286,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
     End Sub
 
 
-    Private Sub Txt_VoucherIdFrom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Txt_VoucherIdFrom_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_VoucherIdFrom.TextChanged
         ' TextChanged also fires while the form is still being built. Searching only once Created
         ' is true keeps the search from running on an unfinished form.
         If Not CBool(Created) Then
@@ -296,7 +296,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
         If ShowResult_Auto = 1 Then Cmd_ShowResults_Click(sender, e)
     End Sub
 
-    Private Sub Tab_mainList_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tab_mainList_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tab_mainList.Enter
 
         Dim cmd As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = ?VoucherTypeId) AND (rights.user_id = (select user_id from users where user_name=?UserName) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd.Parameters.AddWithValue("?VoucherTypeId", Me.Tag)
@@ -315,7 +315,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
 
 
 
-    Private Sub Cmd_ShowItemHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_ShowItemHistory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ShowItemHistory.Click
         Common.Log(Me.Tag, "SHOW ITEM STOCK BALANCE", Txt_Name.Text & " [" & Txt_DisplayId.Text & "]")
         ' The button stays disabled while the balance loads, so a second click cannot start
         ' another load.
@@ -363,7 +363,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
 
     End Sub
 
-    Private Sub Grd_ItemStockBalance_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_ItemStockBalance_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_ItemStockBalance.DoubleClick
 
         If Not Grd_ItemStockBalance.CurrentCellAddress.Y >= 0 Then Exit Sub
 
@@ -377,7 +377,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
     End Sub
 
 
-    Private Sub Chk_Location_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Chk_Location_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Chk_Location.CheckedChanged
 
         ' CheckState is converted to Boolean. Unchecked gives False, and both Checked and
         ' Indeterminate give True.
@@ -385,7 +385,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
 
     End Sub
 
-    Private Sub Grd_Results_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub Grd_Results_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grd_Results.CellMouseClick
         If Grd_Results.CurrentCellAddress.X = Grd_Results.Columns("Selected").Index Then
             ' The check box is flipped here by code and the count is kept in step by hand.
             ' Example: two ticks and one untick change a count of 5 to 6.
@@ -400,12 +400,12 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
         End If
     End Sub
 
-    Private Sub Grd_Results_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Grd_Results_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_Results.RowEnter
         ' RowIndex starts at 0, so the status shows a position that starts at 1.
         Txt_StandingAt.Text = e.RowIndex + 1
     End Sub
 
-    Private Sub Tb_ActionSelectAll_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionSelectAll_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_ActionSelectAll.Click
         Common.Log(Me.Tag, "SELECT-ALL SELECTED", "")
         Dim i As Integer
         For i = 0 To Grd_Results.RowCount - 1

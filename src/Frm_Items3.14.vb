@@ -336,27 +336,27 @@ Partial Public Class Frm_Items3
 
     End Sub
 
-    Private Sub Tab_mainEntry_Enter(sender As Object, e As EventArgs)
+    Private Sub Tab_mainEntry_Enter(sender As Object, e As EventArgs) Handles Tab_mainEntry.Enter
         Log(Me.Tag, "ENTRY TAB SELECTED", "")
     End Sub
 
-    Private Sub Tab_mainStatus_Enter(sender As Object, e As EventArgs)
+    Private Sub Tab_mainStatus_Enter(sender As Object, e As EventArgs) Handles Tab_mainStatus.Enter
         Log(Me.Tag, "TAB STATUS SELECTED", "")
     End Sub
 
-    Private Sub Tab_OpeningBalance_Enter(sender As Object, e As EventArgs)
+    Private Sub Tab_OpeningBalance_Enter(sender As Object, e As EventArgs) Handles Tab_OpeningBalance.Enter
         Log(Me.Tag, "TAB OPENING BALANCE SELECTED", "")
     End Sub
 
-    Private Sub Tab_Options_Enter(sender As Object, e As EventArgs)
+    Private Sub Tab_Options_Enter(sender As Object, e As EventArgs) Handles Tab_Options.Enter
         Log(Me.Tag, "TAB OPTIONS SELECTED", "")
     End Sub
 
-    Private Sub Tab_Receipes_Enter(sender As Object, e As EventArgs)
+    Private Sub Tab_Receipes_Enter(sender As Object, e As EventArgs) Handles Tab_Receipes.Enter
         Log(Me.Tag, "TAB RECEIPE SELECTED", "")
     End Sub
 
-    Private Sub Tab_Setup_Enter(sender As Object, e As EventArgs)
+    Private Sub Tab_Setup_Enter(sender As Object, e As EventArgs) Handles Tab_Setup.Enter
         Log(Me.Tag, "TAB SETUP SELECTED", "")
     End Sub
 

@@ -183,10 +183,10 @@ Partial Public Class Frm_Items3
 
     End Sub
 
-    Private Sub Tvw_COA_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tvw_COA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tvw_COA.Click
     End Sub
 
-    Private Sub Tvw_COA_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub Tvw_COA_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Tvw_COA.KeyUp
         If e.KeyValue = Keys.Delete Then
             Delete_Items()
         ElseIf e.KeyValue = Keys.F2 Then
@@ -196,7 +196,7 @@ Partial Public Class Frm_Items3
         End If
     End Sub
 
-    Private Sub Cmd_Refresh_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_Refresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_Refresh.Click
         ' Does nothing until both company and year hold numeric values.
         If Not IsNumeric(Cmb_Companies.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
         ' A click while the caption reads Stop only resets the caption. Otherwise the tree is
@@ -212,7 +212,7 @@ Partial Public Class Frm_Items3
         End If
     End Sub
 
-    Private Sub Tvw_COA_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs)
+    Private Sub Tvw_COA_NodeMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles Tvw_COA.NodeMouseDoubleClick
 
     End Sub
 
@@ -245,7 +245,7 @@ Partial Public Class Frm_Items3
         Frm_PrintPreview.Show()
     End Sub
 
-    Private Sub Cmd_ShowMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_ShowMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click
         If Not mdiMain.TableLayoutPanel1.Visible Then
             Dim x As New Padding
             ' A left padding of 230 makes room for the menu panel, and 0 gives the full width back
@@ -298,7 +298,7 @@ Partial Public Class Frm_Items3
         Next
     End Sub
 
-    Private Sub tb_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tb_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_Close.Click
         ' A count of 2 means only mdiMain and this form are open, so closing the last child shows
         ' the menu again.
         If My.Application.OpenForms.Count = 2 Then
@@ -311,7 +311,7 @@ Partial Public Class Frm_Items3
     End Sub
 
 
-    Private Sub Cmb_Companies_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_Companies_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Companies.SelectedIndexChanged
 
     End Sub
 

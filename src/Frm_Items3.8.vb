@@ -3,7 +3,7 @@ Imports System.IO
 Partial Public Class Frm_Items3
     Inherits System.Windows.Forms.Form
 
-    Private Sub Cmb_Brand_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_Brand_DropDown(sender As Object, e As EventArgs) Handles Cmb_Brand.DropDown
         ' The list is refilled on every drop-down, so it follows the current company and fiscal
         ' year. Nothing is loaded until both selections are numeric.
         If (Not IsNumeric(Cmb_FiscalYear.SelectedValue)) Or (Not IsNumeric(Cmb_Companies.SelectedValue)) Then
@@ -17,20 +17,20 @@ Partial Public Class Frm_Items3
             FillComboBox(sender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where company_id=" & Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and VoucherType_Id=" & Group1VoucherType_Id & " and ispostable=1", "")
         End If
     End Sub
-    Private Sub Cmb_Group2_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_Group2_DropDown(sender As Object, e As EventArgs) Handles Cmb_Group2.DropDown
         If (Not IsNumeric(Cmb_FiscalYear.SelectedValue)) Or (Not IsNumeric(Cmb_Companies.SelectedValue)) Then
         Else
             FillComboBox(sender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where company_id=" & Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and VoucherType_Id=" & Group2VoucherType_Id & " and ispostable=1", "")
         End If
     End Sub
-    Private Sub Cmb_ItemsCategory_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_ItemsCategory_DropDown(sender As Object, e As EventArgs) Handles Cmb_ItemsCategory.DropDown
         If (Not IsNumeric(Cmb_FiscalYear.SelectedValue)) Or (Not IsNumeric(Cmb_Companies.SelectedValue)) Then
         Else
             ' Only the category list is sorted by name.
             FillComboBox(sender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where company_id=" & Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and VoucherType_Id=" & CategoryVoucherType_Id & " and ispostable=1 order by customertype_name", "")
         End If
     End Sub
-    Private Sub Cmb_Origin_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_Origin_DropDown(sender As Object, e As EventArgs) Handles Cmb_Origin.DropDown
         If (Not IsNumeric(Cmb_FiscalYear.SelectedValue)) Or (Not IsNumeric(Cmb_Companies.SelectedValue)) Then
         Else
             FillComboBox(sender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where company_id=" & Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and VoucherType_Id=" & OriginVoucherType_Id & " and ispostable=1", "")
@@ -42,7 +42,7 @@ Partial Public Class Frm_Items3
             FillComboBox(sender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where company_id=" & Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and VoucherType_Id=" & CurrencyVoucherType_Id & " and ispostable=1", "")
         End If
     End Sub
-    Private Sub Cmb_Valuation_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_Valuation_DropDown(sender As Object, e As EventArgs) Handles Cmb_Valuation.DropDown
         If (Not IsNumeric(Cmb_FiscalYear.SelectedValue)) Or (Not IsNumeric(Cmb_Companies.SelectedValue)) Then
         Else
             ' Unlike the other lists, valuation entries are not limited to ispostable=1.
@@ -122,7 +122,7 @@ Partial Public Class Frm_Items3
         Next
         MyPanel.BringToFront()
     End Sub
-    Private Sub Cmb_Location_DropDown(sender As Object, e As EventArgs)
+    Private Sub Cmb_Location_DropDown(sender As Object, e As EventArgs) Handles Cmb_Location.DropDown
 
         If (Not IsNumeric(Cmb_Companies.SelectedValue)) Or (Not IsNumeric(Cmb_FiscalYear.SelectedValue)) Then
         Else
@@ -161,7 +161,7 @@ Partial Public Class Frm_Items3
         Cmd.Parameters.AddWithValue("?File", binaryData)
         Cmd.ExecuteNonQuery()
     End Sub
-    Private Sub Cmd_SelectGraphicFile_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_SelectGraphicFile_Click(sender As Object, e As EventArgs) Handles Cmd_SelectGraphicFile.Click
         OpenFileDialog1.ShowDialog()
         ' If the dialog is cancelled, FileName keeps its last value, possibly empty. A missing
         ' file clears the picture.
@@ -179,30 +179,30 @@ Partial Public Class Frm_Items3
 
     End Sub
 
-    Private Sub Rtb_Description_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Rtb_Description_KeyDown(sender As Object, e As KeyEventArgs) Handles Rtb_Description.KeyDown
         ' While Tb_Add is visible, Enter is swallowed here and every character in KeyPress.
         If e.KeyCode = Keys.Enter And Tb_Add.Visible Then
             e.Handled = True
             Exit Sub
         End If
     End Sub
-    Private Sub Rtb_Description_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub Rtb_Description_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Rtb_Description.KeyPress
         If Tb_Add.Visible Then
             e.Handled = True
             Exit Sub
         End If
     End Sub
-    Private Sub Cmd_ClearGraphicFile_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ClearGraphicFile_Click(sender As Object, e As EventArgs) Handles Cmd_ClearGraphicFile.Click
         Txt_GraphicFileName.Text = ""
         PictureBox1.Image = Nothing
         SavePicture()
     End Sub
 
-    Private Sub Tb_Revert_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Revert_Click(sender As Object, e As EventArgs) Handles Tb_Revert.Click
         revert_Items()
     End Sub
 
-    Private Sub Tb_Save_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Save_Click(sender As Object, e As EventArgs) Handles Tb_Save.Click
         save_Items()
     End Sub
     Private Sub revert_Items()
