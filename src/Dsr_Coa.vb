@@ -1,4 +1,6 @@
-Partial Public Class Dsr_Coa
+' Report layout Dsr_Coa (its .rpt is not in the sources): a wrapper like the other Dsr_ classes,
+' over the Crystal Reports stand-in, which shows what the screen hands it.
+Public Class Dsr_Coa
     Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
 
     Public Overrides Property ResourceName() As String
@@ -19,8 +21,6 @@ Partial Public Class Dsr_Coa
     End Property
     Public Overrides Property FullResourceName() As String
         Get
-            ' Must equal the embedded .rpt resource name, namespace prefix included, for this
-            ' layout to load. Assigned values are ignored here and in the overrides above.
             Return "DORNEMEX.Dsr_Coa.rpt"
         End Get
         Set(ByVal value As String)
