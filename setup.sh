@@ -27,3 +27,64 @@ cat > "$KEY/values.xml" <<XML
 type="string">$(ls /usr/lib/*/odbc/libmaodbc.so | head -1)</value>
 </values>
 XML
+
+# FTP (Debian's vsftpd, apt vsftpd libpam-pwdfile) on 127.0.0.1:21 for the attachments, the
+# shared invoices and reports and the backup upload: virtual users, the user names and passwords
+# the program's code names (one user is named with two passwords, so two password files), all
+# sharing one tree /srv/dornemex-ftp. The addresses kept in the database (ftpServer_address) point
+# at it through the seed (db/99_services.sql), the others through stubs/local.config.
+FTP_ETC=/etc/dornemex-ftp
+FTP_ROOT=/srv/dornemex-ftp
+mkdir -p "$FTP_ETC" /var/run/vsftpd/empty
+mkdir -p "$FTP_ROOT"/{attachments,backup,docs/htdocs/pdf,files,ledger-share}
+chown -R ftp:ftp "$FTP_ROOT"
+: > "$FTP_ETC/passwd"; : > "$FTP_ETC/passwd2"
+while IFS=' ' read -r FILE FTP_USER FTP_PASSWORD; do
+  echo "$FTP_USER:$(openssl passwd -1 "$FTP_PASSWORD")" >> "$FTP_ETC/$FILE"
+done <<'USERS'
+passwd ftpuser@files.example FTP_PASSWORD_PLACEHOLDER
+passwd ftp_user@files.example FTP_PASSWORD_PLACEHOLDER
+passwd2 ftp_user@files.example FTP_PASSWORD
+passwd <FTP_USER> <FTP_PASSWORD>
+passwd <ftp-user> <ftp-password>
+passwd FTP_USER_PLACEHOLDER FTP_PASSWORD_PLACEHOLDER
+passwd FTP_USER FTP_PASSWORD
+passwd YOUR_FTP_USER YOUR_FTP_PASSWORD
+passwd reports@files.example <FTP_PASSWORD>
+passwd uploader@files.example <FTP_PASSWORD>
+passwd backup backup
+USERS
+cat > /etc/pam.d/dornemex-ftp <<PAM
+auth sufficient pam_pwdfile.so pwdfile=$FTP_ETC/passwd
+auth sufficient pam_pwdfile.so pwdfile=$FTP_ETC/passwd2
+auth required pam_deny.so
+account required pam_permit.so
+PAM
+cat > "$FTP_ETC/vsftpd.conf" <<CONF
+listen=YES
+listen_address=127.0.0.1
+listen_port=21
+background=YES
+anonymous_enable=NO
+local_enable=YES
+guest_enable=YES
+guest_username=ftp
+virtual_use_local_privs=YES
+write_enable=YES
+local_umask=022
+local_root=$FTP_ROOT
+chroot_local_user=YES
+allow_writeable_chroot=YES
+pam_service_name=dornemex-ftp
+pasv_enable=YES
+pasv_address=127.0.0.1
+pasv_min_port=40000
+pasv_max_port=40100
+secure_chroot_dir=/var/run/vsftpd/empty
+seccomp_sandbox=NO
+xferlog_enable=YES
+vsftpd_log_file=/var/log/dornemex-ftp.log
+CONF
+if ! (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then
+  vsftpd "$FTP_ETC/vsftpd.conf" </dev/null >/dev/null 2>&1
+fi

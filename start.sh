@@ -4,7 +4,8 @@
 set -euo pipefail
 cd "$(dirname "${BASH_SOURCE[0]}")"
 bash setup.sh
-dotnet build src/DORNEMEX.vbproj -c Release -nologo -v q
+dotnet build src/DORNEMEX.vbproj -c Release -nologo -v q -p:AppConfig="$PWD/stubs/local.config"
+(setsid mono stubs/bin/Release/net48/Stubs.exe serve </dev/null >/dev/null 2>&1 &)
 export MONO_IOMAP=all
 if [ -z "${DISPLAY:-}" ]; then
   exec xvfb-run -a -s "-screen 0 1280x1024x24" mono src/bin/Release/net48/DORNEMEX.exe

@@ -69,6 +69,11 @@ for f in "$HERE"/*.sql; do
   echo "  $MAIN_DB < $(basename "$f")"
   sql "$MAIN_DB" < "$f"
 done
+# Stand-ins of the outside databases (db/standins/), loaded with the main database as the current one.
+for f in "$HERE"/standins/*.sql; do
+  echo "  $MAIN_DB < standins/$(basename "$f")"
+  sql "$MAIN_DB" < "$f"
+done
 for f in "$HERE"/rb_log/*.sql; do
   echo "  $LOG_DB < rb_log/$(basename "$f")"
   sql "$LOG_DB" < "$f"

@@ -30,7 +30,7 @@ Partial Module Common
         If check4validnumber(MobileNumber) = False Then
             WhatsApp_Text = False
         Else
-            Dim request As WebRequest = WebRequest.Create("https://api.ultramsg.com/YOUR_INSTANCE_ID/messages/chat")
+            Dim request As WebRequest = WebRequest.Create(My.Settings.WhatsAppUltraMsg_Url & "YOUR_INSTANCE_ID/messages/chat")
             request.Method = "POST"
 
             ' The +92 prefix is added here, so "3001234567" is sent as "+923001234567".
@@ -85,7 +85,7 @@ Partial Module Common
     ''' boxes, not returned.
     ''' </summary>
     Public Sub Whatsapp_Doc(ByVal Doc2Attach As String, ByVal PdfName As String, ByVal NumberWithoutZero As String, Instance As String, Token As String)
-        Dim request As WebRequest = WebRequest.Create("https://api.ultramsg.com/" & Instance & "/messages/document")
+        Dim request As WebRequest = WebRequest.Create(My.Settings.WhatsAppUltraMsg_Url & Instance & "/messages/document")
         request.Method = "POST"
 
         Dim postData As String = "token=" & Token & "&to=" & "+92" & NumberWithoutZero & "&filename=" & PdfName & "&document=" & Doc2Attach & "&caption=Fabrikam Books Accounting Software 555-0100"

@@ -58,7 +58,7 @@ Partial Module Common
     ''' expired. Otherwise it shows a message and returns without sending.
     ''' </summary>
     Public Sub Whatsapp_Doc2(ByVal Doc2Attach As String, ByVal NumberWithoutZero As String, ByVal ApiKey As String, Optional ByVal TextToSend As String = "Belralix")
-        Dim constr As String = "server=wa-db.example;uid=wa;pwd=<password>;CharacterSet=utf8;database=belralix;"
+        Dim constr As String = "server=" & My.Settings.WaAccount_Server & ";uid=wa;pwd=<password>;CharacterSet=utf8;database=belralix;"
         Dim con As MySql.Data.MySqlClient.MySqlConnection = New MySql.Data.MySqlClient.MySqlConnection(constr)
         Dim myDA As MySql.Data.MySqlClient.MySqlDataAdapter
         Dim myDS As DataSet
@@ -89,7 +89,7 @@ Partial Module Common
             Dim Msg As String
             ' The number is sent with a +92 prefix, so the caller passes it without its leading
             ' zero. For example, "3001234567" is sent as "+923001234567".
-            Dim url As String = "https://api.textmebot.com/send.php?apikey=" & ApiKey & "&recipient=+92" & NumberWithoutZero & "&document=" & Doc2Attach & "&text=" & TextToSend
+            Dim url As String = My.Settings.WhatsAppTextMeBot_Url & "?apikey=" & ApiKey & "&recipient=+92" & NumberWithoutZero & "&document=" & Doc2Attach & "&text=" & TextToSend
             Dim client As New System.Net.WebClient
 
             Msg = client.DownloadString(url)
@@ -113,7 +113,7 @@ Partial Module Common
     ''' This is the same account check as Whatsapp_Doc2, but it sends only text.
     ''' </summary>
     Public Sub WhatsApp_Text2(ByVal MessageText As String, ByVal NumberWithoutZero As String, ByVal ApiKey As String)
-        Dim constr As String = "server=wa-db.example;uid=wa;pwd=<password>;CharacterSet=utf8;database=belralix;"
+        Dim constr As String = "server=" & My.Settings.WaAccount_Server & ";uid=wa;pwd=<password>;CharacterSet=utf8;database=belralix;"
         Dim con As MySql.Data.MySqlClient.MySqlConnection = New MySql.Data.MySqlClient.MySqlConnection(constr)
         Dim myDA As MySql.Data.MySqlClient.MySqlDataAdapter
         Dim myDS As DataSet
@@ -137,7 +137,7 @@ Partial Module Common
 
         If Not check4validnumber(NumberWithoutZero) Then
         Else
-            Dim url As String = "https://api.textmebot.com/send.php?apikey=" & ApiKey & "&recipient=+92" & NumberWithoutZero & "&text=" & MessageText
+            Dim url As String = My.Settings.WhatsAppTextMeBot_Url & "?apikey=" & ApiKey & "&recipient=+92" & NumberWithoutZero & "&text=" & MessageText
             Dim client As New System.Net.WebClient
 
             Dim Msg As String = client.DownloadString(url)

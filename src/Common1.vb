@@ -8,7 +8,7 @@ Module Common1
     ''' </summary>
     Public Function GetExternalIP() As System.Net.IPAddress
         Dim client As New System.Net.WebClient
-        Dim ipReply As String = client.DownloadString("http://www.who.is/")
+        Dim ipReply As String = client.DownloadString(My.Settings.ExternalIP_Url)
         Dim strPattern As String = "Your IP address is (.+)"
         Dim matches As MatchCollection = Regex.Matches(ipReply, strPattern)
         Dim rtnstr As String = matches(0).ToString()

@@ -7,11 +7,11 @@ Public Class Frm_Connect
         If Radio_CloudServer1.Checked = True Then
 
             issaved = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "StartUpTab", 1)
-            issaved = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "Server", "cloudserver.example")
+            issaved = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "Server", My.Settings.CloudServer)
         ElseIf Radio_CloudServer2.Checked = True Then
 
             issaved = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "StartUpTab", 2)
-            issaved = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "Server", "cloudserver.example")
+            issaved = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "Server", My.Settings.CloudServer)
         ElseIf Radio_LocalServer.Checked = True Then
 
             issaved = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "StartUpTab", 0)
@@ -124,10 +124,10 @@ Err:
             Txt_Server.Text = ""
             Txt_Server.Visible = True
         ElseIf Radio_CloudServer1.Checked = True Then
-            Txt_Server.Text = "cloudserver.example"
+            Txt_Server.Text = My.Settings.CloudServer
             Txt_Server.Visible = False
         ElseIf Radio_CloudServer2.Checked = True Then
-            Txt_Server.Text = "cloudserver.example"
+            Txt_Server.Text = My.Settings.CloudServer
             Txt_Server.Visible = False
         End If
     End Sub

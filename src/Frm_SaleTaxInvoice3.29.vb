@@ -281,7 +281,7 @@ Partial Public Class Frm_SaleTaxInvoice3
     ''' </summary>
     Private Sub Connect_Cloud()
 
-        myConnectionString_Cloud = "server=sms-cloud.example;uid=<USER>;pwd=<PASSWORD>;database=retailer-basic;"
+        myConnectionString_Cloud = "server=" & My.Settings.SmsCloud_Server & ";uid=<USER>;pwd=<PASSWORD>;database=" & My.Settings.SmsCloud_Database & ";"
 
         Try
             If conn_Cloud.State = ConnectionState.Closed Or conn_Cloud.State = ConnectionState.Broken Then

@@ -222,7 +222,7 @@ Partial Public Class Frm_SaleTaxInvoice3
 
         ' Any error from here on, whether network, HTTP or JSON, jumps to Fbr_Err and the sub ends
         ' silently, so the invoice keeps its old ref_no and nothing tells the user.
-        Dim fbr_Response As HttpResponseMessage = fbr_Client.PostAsync("http://" & FBR_API_URL & "/api/IMSFiscal/GetInvoiceNumberByModel", fbr_Request).Result
+        Dim fbr_Response As HttpResponseMessage = fbr_Client.PostAsync("http://" & My.Settings.FBR_API_URL & "/api/IMSFiscal/GetInvoiceNumberByModel", fbr_Request).Result
         If fbr_Response.IsSuccessStatusCode Then
             ' Result blocks the form's thread until the fiscal service answers.
             Dim fbr_RData As String = fbr_Response.Content.ReadAsStringAsync().Result

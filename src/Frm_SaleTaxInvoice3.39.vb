@@ -877,7 +877,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             End Select
             ' Points the report at the database connection. This runs after all layout changes and
             ' before the parameters are applied.
-            ApplyNewServer(rptDocument, "dbserver.example", "dornemex", "YOUR_DB_PASSWORD", "retailer-basic")
+            ApplyNewServer(rptDocument, My.Settings.ReportDb_Server, "dornemex", "YOUR_DB_PASSWORD", "retailer-basic")
             ' Runs after every Case has appended to SearchString. Any new parameter must be added
             ' above this line.
             ApplyParameters(rptDocument, SearchString, True)

@@ -327,7 +327,7 @@ Partial Public Class Frm_SaleTaxInvoice4
     End Sub
 
     Private Sub Connect_Cloud()
-        myConnectionString_Cloud = "server=sms-cloud.example;uid=<user>;pwd=<password>;database=retailer-basic;"
+        myConnectionString_Cloud = "server=" & My.Settings.SmsCloud_Server & ";uid=<user>;pwd=<password>;database=" & My.Settings.SmsCloud_Database & ";"
 
         Try
             ' Opens only when Closed or Broken, so an already open cloud connection is reused

@@ -184,7 +184,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
                             ' This link is built from the same file name as the FTP upload below,
                             ' so it points at the uploaded copy.
-                            Dim url As String = "https://files.example/uploads/" & newFileName
+                            Dim url As String = My.Settings.FilesLink_Url & "uploads/" & newFileName
                             Dim CrExportOptions As ExportOptions
                             CrExportOptions = rpt.ExportOptions
                             With CrExportOptions
@@ -194,7 +194,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                                 .FormatOptions = formatOpts
                             End With
                             rpt.Export()
-                            Dim request As FtpWebRequest = WebRequest.Create("ftp://ftp.files.example/" & newFileName)
+                            Dim request As FtpWebRequest = WebRequest.Create(My.Settings.FilesFtp_Url & newFileName)
                             request.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
                             request.Method = WebRequestMethods.Ftp.UploadFile
                             ' The file is read only after rpt.Export() has returned, so the whole

@@ -12,7 +12,7 @@ Partial Public Class Frm_ShipmentCollection
     ''' </summary>
     Private Function Request_Leopard_ShippingCharges(ByVal api_key As String, ByVal api_password As String, ByVal cn_numbers As String, ByVal courierShipment_id As Long) As Boolean
 
-        Dim Url As String = "http://new.leopardscod.com/webservice/getShippingCharges/format/json/?" & "api_key=" & api_key & "&api_password=" & api_password & "&cn_numbers=" & cn_numbers
+        Dim Url As String = My.Settings.CourierServiceHttp_Url & "getShippingCharges/format/json/?" & "api_key=" & api_key & "&api_password=" & api_password & "&cn_numbers=" & cn_numbers
         Dim oWebClient As New System.Net.WebClient()
         Dim sResponse As String = oWebClient.DownloadString(Url)
         oWebClient.Dispose()

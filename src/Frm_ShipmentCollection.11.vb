@@ -47,7 +47,7 @@ Partial Public Class Frm_ShipmentCollection
                     Dim InputFileName As String = Application.StartupPath & "\" & FN
                     DiskOpts.DiskFileName = InputFileName
                     Dim Source As String = InputFileName
-                    Dim Targ As String = "http://docs.example:8080/pdf/" & FN
+                    Dim Targ As String = My.Settings.DocsLink_Url & "pdf/" & FN
 
                     Dim CrReportDocument As Object = Nothing
                     Select Case PrintType_Id
@@ -78,7 +78,7 @@ Partial Public Class Frm_ShipmentCollection
 
                     CrReportDocument.Export()
 
-                    Dim request As FtpWebRequest = WebRequest.Create("ftp://docs.example/htdocs/pdf/" & FN)
+                    Dim request As FtpWebRequest = WebRequest.Create(My.Settings.DocsFtp_Url & "htdocs/pdf/" & FN)
                     request.Credentials = New Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
 
                     request.Method = WebRequestMethods.Ftp.UploadFile

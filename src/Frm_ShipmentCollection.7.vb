@@ -104,7 +104,7 @@ txt_SelectedAutoUpdateWt_Click:
     Private Function Request_Leopard_Status(ByVal api_key As String, ByVal api_pwd As String, ByVal cn As String, ByVal courierShipment_id As Long) As Boolean
         On Error GoTo err
 
-        Dim req As WebRequest = WebRequest.Create("https://new.leopardscod.com/webservice/trackBookedPacket")
+        Dim req As WebRequest = WebRequest.Create(My.Settings.CourierService_Url & "trackBookedPacket")
         req.Method = "POST"
         Dim reqstring As String = "api_key=" & api_key & "&api_password=" & api_pwd & "&track_numbers=" & cn
         Dim reqarray1() As Byte
@@ -150,7 +150,7 @@ err:
     End Function
     Private Function Request_Leopard_TrackingDetail(ByVal api_key As String, ByVal api_pwd As String, ByVal cn As String, ByVal courierShipment_id As Long) As String
         On Error GoTo err
-        Dim req As WebRequest = WebRequest.Create("https://new.leopardscod.com/webservice/trackBookedPacket")
+        Dim req As WebRequest = WebRequest.Create(My.Settings.CourierService_Url & "trackBookedPacket")
         req.Method = "POST"
         Dim reqstring As String = "api_key=" & api_key & "&api_password=" & api_pwd & "&track_numbers=" & cn
         Dim reqarray1() As Byte
@@ -196,7 +196,7 @@ err:
                                  ByVal consignment_address As String, ByVal special_instructions As String, ByVal shipment_type As String, ByVal custom_data As String, _
                                   ByVal return_address As String, ByVal return_city As Integer, ByVal is_vpc As Integer) As String
 
-        Dim req As WebRequest = WebRequest.Create("https://merchantapi.leopardscourier.com/api/bookPacket/format/json/")
+        Dim req As WebRequest = WebRequest.Create(My.Settings.CourierMerchantApi_Url & "bookPacket/format/json/")
         req.Method = "POST"
         Dim reqstring As String = "api_key=" & api_key & "&api_password=" & api_pwd _
                                   & "&booked_packet_weight=" & booked_packet_weight _
@@ -259,7 +259,7 @@ err:
     End Function
     Private Function Get_CityID_Leopard(ByVal api_key As String, ByVal api_pwd As String, ByVal CityName_Input As String, ByVal ShipmentType_Input As String) As Integer
 
-        Dim url As String = "https://merchantapi.leopardscourier.com/api/getAllCities/format/json/"
+        Dim url As String = My.Settings.CourierMerchantApi_Url & "getAllCities/format/json/"
 
         Dim responseData As String = ""
         Dim postData As String = "{""api_key"":""" & api_key & """,""api_password"":""" & api_pwd & """}"

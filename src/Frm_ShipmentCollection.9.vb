@@ -136,7 +136,7 @@ next_record:
     ''' the caller instead.
     ''' </summary>
     Private Function Request_Leopard_Payment_Status(ByVal api_key As String, ByVal api_password As String, ByVal cn_numbers As String, ByVal courierShipment_id As Long) As Boolean
-        Dim leopardUrl = "https://new.leopardscod.com/webservice/getPaymentDetails/format/json/?api_key=" & Uri.EscapeDataString(api_key) & "&api_password=" & Uri.EscapeDataString(api_password) & "&cn_numbers=" & Uri.EscapeDataString(cn_numbers)
+        Dim leopardUrl = My.Settings.CourierService_Url & "getPaymentDetails/format/json/?api_key=" & Uri.EscapeDataString(api_key) & "&api_password=" & Uri.EscapeDataString(api_password) & "&cn_numbers=" & Uri.EscapeDataString(cn_numbers)
         ' The Or adds TLS 1.2 to the process-wide setting without dropping the protocols
         ' already enabled. Every later connection in the process uses this setting.
         System.Net.ServicePointManager.SecurityProtocol = System.Net.ServicePointManager.SecurityProtocol Or System.Net.SecurityProtocolType.Tls12

@@ -197,7 +197,7 @@ Partial Public Class rpt_LedgerCust
 
                         Dim pdfpath As String = excelFname
 
-                        Dim pdfURL As String = "https://ledger-share.example/uploads/" & pdfFileName
+                        Dim pdfURL As String = My.Settings.LedgerShareLink_Url & "uploads/" & pdfFileName
 
                         Dim CrExportOptions As ExportOptions = Report.ExportOptions
                         With CrExportOptions
@@ -210,7 +210,7 @@ Partial Public Class rpt_LedgerCust
                         End With
                         Report.Export()
                         'Here Uploading file to FTP
-                        Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create("ftp://ledger-share.example/" & pdfFileName)
+                        Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(My.Settings.LedgerShareFtp_Url & pdfFileName)
                         request.Credentials = New System.Net.NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
                         request.Method = System.Net.WebRequestMethods.Ftp.UploadFile
 

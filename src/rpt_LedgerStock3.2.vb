@@ -997,7 +997,7 @@ relookwtsapno:
                         ftppath = flname
                         ' Built from the same name as the upload so the link points at the file
                         ' sent below.
-                        Dim PdfLink As String = "https://files.example/reports/" & fileWtsap
+                        Dim PdfLink As String = My.Settings.FilesLink_Url & "reports/" & fileWtsap
 
                         ' The viewer's SelectionFormula does not carry over to Export. Without
                         ' this line the PDF would include every user's temp rows.
@@ -1014,7 +1014,7 @@ relookwtsapno:
                         Rpt_Option.Export()
 
                         '-- upload form local to FTP Server....
-                        Dim OpenReq As FtpWebRequest = CType(WebRequest.Create("ftp://ftp.files.example/" & fileWtsap), FtpWebRequest)
+                        Dim OpenReq As FtpWebRequest = CType(WebRequest.Create(My.Settings.FilesFtp_Url & fileWtsap), FtpWebRequest)
                         OpenReq.Credentials = New NetworkCredential("reports@files.example", "<FTP_PASSWORD>")
                         OpenReq.Method = Net.WebRequestMethods.Ftp.UploadFile
                         ' The whole PDF is read into memory and written in one go.
@@ -1143,7 +1143,7 @@ relookwtsapno2:
                         flname = ApplicationPath & "\" & fileWtsap
                         diskOpts.DiskFileName = flname
                         ftppath = flname
-                        Dim PdfLink As String = "https://files.example/reports/" & fileWtsap
+                        Dim PdfLink As String = My.Settings.FilesLink_Url & "reports/" & fileWtsap
 
                         ' Keeps other users' temp rows out of the PDF.
                         Rpt_Option.RecordSelectionFormula = "{tmp_stkledgerserial.user_Id}=" & CurrentUser_Id
@@ -1159,7 +1159,7 @@ relookwtsapno2:
                         Rpt_Option.Export()
 
                         '-- upload form local to FTP Server....
-                        Dim OpenReq As FtpWebRequest = CType(WebRequest.Create("ftp://ftp.files.example/" & fileWtsap), FtpWebRequest)
+                        Dim OpenReq As FtpWebRequest = CType(WebRequest.Create(My.Settings.FilesFtp_Url & fileWtsap), FtpWebRequest)
                         OpenReq.Credentials = New NetworkCredential("reports@files.example", "<FTP_PASSWORD>")
                         OpenReq.Method = Net.WebRequestMethods.Ftp.UploadFile
                         Dim FileBytes() As Byte = IO.File.ReadAllBytes(ftppath)

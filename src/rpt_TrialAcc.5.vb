@@ -94,7 +94,7 @@ tryagain:
                 objOpt.DiskFileName = strReportPath
 
                 Dim FileName As String = strReportPath
-                Dim Link As String = "https://files.example/share/" & ReportName
+                Dim Link As String = My.Settings.FilesLink_Url & "share/" & ReportName
 
                 rpt_Params.RecordSelectionFormula = MakeCriteria()
 
@@ -107,7 +107,7 @@ tryagain:
                 End With
                 rpt_Params.Export()
 
-                Dim request As System.Net.FtpWebRequest = DirectCast(System.Net.WebRequest.Create("ftp://ftp.files.example/" & ReportName), System.Net.FtpWebRequest)
+                Dim request As System.Net.FtpWebRequest = DirectCast(System.Net.WebRequest.Create(My.Settings.FilesFtp_Url & ReportName), System.Net.FtpWebRequest)
 
                 request.Credentials = New Net.NetworkCredential("uploader@files.example", "<FTP_PASSWORD>")
 
@@ -291,7 +291,7 @@ tryagain:
                 objOpt.DiskFileName = strReportPath
 
                 Dim FileName As String = strReportPath
-                Dim Link As String = "https://files.example/share/" & ReportName
+                Dim Link As String = My.Settings.FilesLink_Url & "share/" & ReportName
 
                 rpt_Params.RecordSelectionFormula = MakeCriteria4Col()
 
@@ -304,7 +304,7 @@ tryagain:
                 End With
                 rpt_Params.Export()
 
-                Dim request As System.Net.FtpWebRequest = DirectCast(System.Net.WebRequest.Create("ftp://ftp.files.example/" & ReportName), System.Net.FtpWebRequest)
+                Dim request As System.Net.FtpWebRequest = DirectCast(System.Net.WebRequest.Create(My.Settings.FilesFtp_Url & ReportName), System.Net.FtpWebRequest)
 
                 request.Credentials = New Net.NetworkCredential("uploader@files.example", "<FTP_PASSWORD>")
 

@@ -267,7 +267,7 @@ go_WhatsappNo1:
                 Dim FullPath As String = Application.StartupPath & "\" & FileName
                 DestinationOpts.DiskFileName = FullPath
                 Dim FullPath_local = FullPath
-                Dim ftp_url = "https://files.example/dornemex_ftp/" & FileName
+                Dim ftp_url = My.Settings.FilesLink_Url & "dornemex_ftp/" & FileName
 
                 If Columns = 6 Then
                     ' The viewer's selection formula does not reach the exported document, so the
@@ -289,7 +289,7 @@ go_WhatsappNo1:
 
                 MyReport.Export()
 
-                Dim requestFTP As FtpWebRequest = FtpWebRequest.Create("ftp://ftp.files.example/" & FileName)
+                Dim requestFTP As FtpWebRequest = FtpWebRequest.Create(My.Settings.FilesFtp_Url & FileName)
                 requestFTP.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
                 requestFTP.Method = System.Net.WebRequestMethods.Ftp.UploadFile
 
