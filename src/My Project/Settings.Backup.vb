@@ -1,7 +1,8 @@
 Namespace My
     ' Settings of the scheduled backup (Frm_GenerateBackupAndEmail): the dump tool and the SMTP
     ' server of the backup e-mail. The user's mail account (users.BackupEmailSending_GmailId) is a
-    ' Gmail account, so the server defaults to Gmail's; a start or a test points it elsewhere.
+    ' Gmail account, so the server defaults to Gmail's; the program's .config
+    ' (applicationSettings) points it elsewhere, as stubs/local.config does for the start and the tests.
     Partial Friend NotInheritable Class MySettings
 
         <Global.System.Configuration.UserScopedSettingAttribute(),
@@ -15,7 +16,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("smtp.gmail.com")>
         Public Property BackupSmtp_Server() As String
             Get
@@ -26,7 +27,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("587")>
         Public Property BackupSmtp_Port() As Integer
             Get
@@ -37,7 +38,7 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("True")>
         Public Property BackupSmtp_Ssl() As Boolean
             Get
