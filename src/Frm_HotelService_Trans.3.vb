@@ -173,4 +173,120 @@ Partial Public Class Frm_HotelService_Trans
 #End Region
 
 
+    Private Sub Fill_All(ByVal trans_Id As Integer, ByVal RowPosition As Integer, ByVal Display_Id As Integer)
+        If Not IsNumeric(Cmb_Company.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
+        Dim sqlCmd_access As MySql.Data.MySqlClient.MySqlCommand
+        sqlCmd_access = New MySql.Data.MySqlClient.MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
+        sqlCmd_access.Parameters.AddWithValue("@vouchertype_id", Me.Tag)
+        sqlCmd_access.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
+        Dim HasRights As Integer = sqlCmd_access.ExecuteScalar
+        If HasRights = 0 Then
+            MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
+        If trans_Id > 0 Then
+            ds_trans.Tables(0).DefaultView.RowFilter = "hotelRoomTrans_id=" & trans_Id
+        ElseIf Display_Id > 0 Then
+            ds_trans.Tables(0).DefaultView.RowFilter = "Display_Id=" & Display_Id
+        Else
+            ds_trans.Tables(0).DefaultView.RowFilter = ""
+        End If
+
+        If ds_trans.Tables(0).DefaultView.Count = 0 Then
+            Blank_All()
+            Exit Sub
+        End If
+        If RowPosition < 0 Then
+            Blank_All()
+            Exit Sub
+        End If
+        If RowPosition > ds_trans.Tables(0).DefaultView.Count - 1 Then
+            Blank_All()
+            Exit Sub
+        End If
+
+        Tb_Navigation.Visible = Not Tb_Navigation.Visible : Tb_Main.Visible = Not Tb_Main.Visible
+        Dim sqlCmd_trans_detail As New MySql.Data.MySqlClient.MySqlCommand
+        Dim ds_trans_detail As New DataSet
+        Dim da_trans_detail As New MySql.Data.MySqlClient.MySqlDataAdapter
+
+        sqlCmd_trans_detail = New MySql.Data.MySqlClient.MySqlCommand("SELECT hotelroom_trans.*,  travelagents.customer_name `Travelt Agent`,  party.customer_name `Party`, roomtypes.customertype_name `RoomType` " & _
+                 " FROM hotelroom_trans Left Outer JOIN customers travelagents ON hotelroom_trans.TravelAgent_Id = travelagents.customer_id " & _
+                 " Left Outer JOIN customers Party ON hotelroom_trans.party_Id = party.customer_id " & _
+                 " Left Outer JOIN customer_type roomtypes ON hotelroom_trans.RoomType_Id = roomtypes.customertype_id " & _
+                 " WHERE hotelroom_trans.hotelRoomTrans_id =" & ds_trans.Tables(0).DefaultView.Item(RowPosition).Item("hotelRoomTrans_id"), conn)
+
+        da_trans_detail.SelectCommand = sqlCmd_trans_detail
+        ds_trans_detail.Reset() : da_trans_detail.Fill(ds_trans_detail, "hotelroom_trans")
+
+        With ds_trans_detail.Tables(0).DefaultView.Item(0)
+            RecordOwner_UserId = .Item("Owner_Id")
+            Txt_Id.Text = .Item("hotelRoomTrans_id")
+            Txt_DisplayId.Text = .Item("display_id")
+            Dt_TransDate.Value = .Item("dated")
+            Txt_Remarks.Text = .Item("Remarks")
+            SlcMultiCombo_TravelAgent.MyId = .Item("TravelAgent_Id")
+            SlcMultiCombo_TravelAgent.MyText = IIf(IsDBNull(.Item("Travelt Agent")), "", .Item("Travelt Agent"))
+            SlcMultiCombo_Party.MyId = .Item("Party_Id")
+            SlcMultiCombo_Party.MyText = IIf(IsDBNull(.Item("Party")), "", .Item("Party"))
+            ShowComboText(Cmb_Hotel, .Item("Hotel_Id"))
+            SlcMultiCombo_RoomType.MyId = .Item("RoomType_Id")
+            SlcMultiCombo_RoomType.MyText = IIf(IsDBNull(.Item("RoomType")), "", .Item("RoomType"))
+            Txt_GuestName.Text = .Item("Guest_Name")
+            Txt_ConfirmationCode.Text = .Item("ConfirmationCode")
+            Dt_StayFrom.Value = .Item("Stay_From")
+            Dt_StayTo.Value = .Item("Stay_Upto")
+            Txt_HotelRoomQty.Text = Math.Abs(.Item("RoomQty"))
+            Txt_HotelRate.Text = MyConvertToCurrency_X(Math.Abs(.Item("RoomRate")), 2)
+            ShowComboText(Cmb_Currency, .Item("currency_id"))
+        End With
+        Tb_Navigation.Visible = Not Tb_Navigation.Visible : Tb_Main.Visible = Not Tb_Main.Visible
+        SetRecordStatus("lock")
+    End Sub
+
+    Private Sub SetRecordStatus(ByVal Status As String)
+        Select Case Status
+            Case "lock"
+                LockTextbox(Txt_Id)
+                Dt_TransDate.Enabled = False
+                LockTextbox(Txt_DisplayId)
+                LockTextbox(Txt_Remarks)
+                SlcMultiCombo_Party.Enabled = False
+                SlcMultiCombo_TravelAgent.Enabled = False
+                Cmb_Hotel.Enabled = False
+                SlcMultiCombo_RoomType.Enabled = False
+                LockTextbox(Txt_GuestName)
+                LockTextbox(Txt_ConfirmationCode)
+                LockTextbox(Txt_HotelRoomQty)
+                LockTextbox(Txt_HotelRate)
+                Cmb_Currency.Enabled = False
+                Dt_StayFrom.Enabled = False
+                Dt_StayTo.Enabled = False
+
+                Tb_Add.Visible = True : Tb_Delete.Visible = True : Tb_Edit.Visible = True : Tb_find.Visible = True : Tb_Revert.Visible = False : Tb_Save.Visible = False : Tb_Print.Visible = True
+                Tb_Navigation.Visible = True
+
+            Case "unlock"
+                dispose_ROPanel()
+                LockTextbox(Txt_Id)
+                Dt_TransDate.Enabled = True
+                LockTextbox(Txt_DisplayId)
+                UnLockTextbox(Txt_Remarks)
+                SlcMultiCombo_Party.Enabled = True
+                SlcMultiCombo_TravelAgent.Enabled = True
+                Cmb_Hotel.Enabled = True
+                SlcMultiCombo_RoomType.Enabled = True
+                UnLockTextbox(Txt_GuestName)
+                UnLockTextbox(Txt_ConfirmationCode)
+                UnLockTextbox(Txt_HotelRoomQty)
+                UnLockTextbox(Txt_HotelRate)
+                Cmb_Currency.Enabled = True
+                Dt_StayFrom.Enabled = True
+                Dt_StayTo.Enabled = True
+
+                Tb_Add.Visible = False : Tb_Delete.Visible = False : Tb_Edit.Visible = False : Tb_find.Visible = False : Tb_Revert.Visible = True : Tb_Save.Visible = True : Tb_Print.Visible = False
+                Tb_Navigation.Visible = False
+        End Select
+    End Sub
 End Class

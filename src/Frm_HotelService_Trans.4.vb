@@ -1,8 +1,6 @@
 Partial Public Class Frm_HotelService_Trans
     Inherits System.Windows.Forms.Form
 
-    Dim TransPositive As Int32
-
     Private Sub save_trans()
         If Txt_Id.Text = "" Then
         ElseIf MyConvertToDecimal(SlcMultiCombo_RoomType.MyId) = 0 Or Cmb_Hotel.SelectedIndex = -1 Or Cmb_Currency.SelectedIndex = -1 Then

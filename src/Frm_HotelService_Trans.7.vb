@@ -3,7 +3,6 @@ Imports slcMultiCombo.slcMultiCombo
 Partial Public Class Frm_HotelService_Trans
     Inherits System.Windows.Forms.Form
 
-    Dim RoomType_VouchertypeId As Integer
     ''' <summary>
     ''' Builds a Crystal Reports selection formula that always filters on the voucher type in
     ''' Me.Tag. A blank or unchecked filter adds no clause.

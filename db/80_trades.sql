@@ -1,0 +1,58 @@
+-- Tables of the trade screens (issues 17, 18, 19) that the harvested schema does not hold yet.
+-- Written to compose with it: CREATE TABLE IF NOT EXISTS and ADD COLUMN IF NOT EXISTS.
+
+-- Parties (customers, travel agents, shippers, repairers, ...) as the trade screens read them.
+CREATE TABLE IF NOT EXISTS customers (
+  customer_id int NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  customer_name varchar(150) NOT NULL DEFAULT '',
+  PRIMARY KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE customers
+  ADD COLUMN IF NOT EXISTS customer_code varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_cellno varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_address varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS LetterHead_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS active int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS ref varchar(100) NOT NULL DEFAULT '';
+
+-- The settings of the hotel screen share the row of the transport screen's table.
+ALTER TABLE vouchertype_traveltrans
+  ADD COLUMN IF NOT EXISTS Hotel_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS RoomType_VouchertypeId int NOT NULL DEFAULT 0;
+
+-- Hotel bookings and transport services (Frm_HotelService_Trans, Frm_TransportService_Trans).
+CREATE TABLE IF NOT EXISTS hotelroom_trans (
+  hotelRoomTrans_id int NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  fiscalYear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  Display_Id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  Remarks varchar(500) NOT NULL DEFAULT '',
+  TravelAgent_Id int NOT NULL DEFAULT 0,
+  Hotel_Id int NOT NULL DEFAULT 0,
+  Party_Id int NOT NULL DEFAULT 0,
+  RoomType_Id int NOT NULL DEFAULT 0,
+  RoomQty decimal(18,4) NOT NULL DEFAULT 0,
+  RoomDays decimal(18,4) NOT NULL DEFAULT 0,
+  RoomRate decimal(18,4) NOT NULL DEFAULT 0,
+  RoomAmount decimal(18,4) NOT NULL DEFAULT 0,
+  Stay_From datetime NOT NULL DEFAULT '2000-01-01',
+  Stay_Upto datetime NOT NULL DEFAULT '2000-01-01',
+  Guest_Name varchar(150) NOT NULL DEFAULT '',
+  Guest_Number varchar(100) NOT NULL DEFAULT '',
+  ConfirmationCode varchar(100) NOT NULL DEFAULT '',
+  Destination varchar(255) NOT NULL DEFAULT '',
+  Vehicle varchar(100) NOT NULL DEFAULT '',
+  Driver_Name varchar(150) NOT NULL DEFAULT '',
+  Driver_Number varchar(100) NOT NULL DEFAULT '',
+  currency_id int NOT NULL DEFAULT 0,
+  Detail text,
+  PRIMARY KEY (hotelRoomTrans_id),
+  KEY (VoucherType_Id, fiscalYear_id, company_id, Display_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -1,0 +1,33 @@
+-- Seed of the trade screens (issues 17, 18, 19): vouchertype ids 500-599.
+-- 500-549 screens, 550-599 the lists (customer_type / customers kinds) they pick from.
+
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (500, 'Hotel Services', 10, 0, 1, 500),
+ (501, 'Transport Services', 10, 0, 1, 501),
+ (550, 'Travel Agents', 3, 0, 1, 550),
+ (551, 'Trade Parties', 3, 0, 1, 551),
+ (552, 'Hotels', 2, 0, 1, 552),
+ (553, 'Room Types', 2, 0, 1, 553),
+ (554, 'Currencies', 2, 0, 1, 554);
+
+INSERT INTO vouchertype_traveltrans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  CurrencyVoucherType_Id, FinancialEntries, Party_Visible, Party_VouchertypeId, PrintType_Id, TransPositive,
+  TravelAgent_visible, TravelAgent_VoucherTypeId, Hotel_VoucherTypeId, RoomType_VouchertypeId) VALUES
+ (500, 1, 1, 'Frm_HotelService_Trans', '', 554, 0, 1, 551, 1, 1, 1, 550, 552, 553),
+ (501, 1, 1, 'Frm_TransportService_Trans', '', 554, 0, 1, 551, 1, 1, 1, 550, 0, 0);
+
+-- Lookup rows the screens need to be usable: currencies, hotels, room types.
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
+ (5001, 554, 1, 'PKR', 'PKR', 1, 1, 1, 1, 1),
+ (5002, 554, 2, 'USD', 'USD', 0, 1, 1, 1, 1),
+ (5011, 552, 1, 'H1', 'Pearl Hotel', 0, 1, 1, 1, 1),
+ (5012, 552, 2, 'H2', 'Grand Hotel', 0, 1, 1, 1, 1),
+ (5021, 553, 1, 'SGL', 'Single Room', 0, 1, 1, 1, 1),
+ (5022, 553, 2, 'DBL', 'Double Room', 0, 1, 1, 1, 1);
+
+-- Rights of admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
+SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
+FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7)
+WHERE v.vouchertype_id IN (500, 501);

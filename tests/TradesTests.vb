@@ -1,0 +1,123 @@
+Imports System.Reflection
+
+' Issues 17, 18, 19: the trade screens (hotel, transport, shipments, complaints, repair orders,
+' tenders, purchase contracts, sizing/yarn/beam, vehicles, rice mill).
+Public Class TradesTests
+
+    ' Clicks a tool strip button as the user does.
+    Private Shared Sub Tap(ByVal Item As ToolStripItem)
+        GetType(ToolStripItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Item, {EventArgs.Empty})
+        Pump(0.1)
+    End Sub
+
+    ' Answers the next InputBox the program shows with the given text.
+    Private Shared Sub AnswerInput(ByVal Text As String)
+        WhenReady(Function() InputForm() IsNot Nothing,
+                  Sub()
+                      Dim F As Form = InputForm()
+                      Dim Box As TextBox = AllControls(F).OfType(Of TextBox).First
+                      Box.Text = Text
+                      Console.WriteLine("INPUT: " & Text)
+                      F.DialogResult = DialogResult.OK
+                  End Sub)
+    End Sub
+
+    Private Shared Function InputForm() As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Visible AndAlso F.Modal AndAlso F.GetType.Name <> "MessageBoxForm" AndAlso AllControls(F).OfType(Of TextBox).Any)
+    End Function
+
+    Private Shared Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
+    End Function
+
+    Private Shared Sub Party(ByVal Id As Integer, ByVal VoucherType As Integer, ByVal Name As String)
+        Scalar("delete from customers where customer_id=@p0", Id)
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active) values (@p0, @p1, 1, 1, @p2, '0300', 1)", Id, VoucherType, Name)
+    End Sub
+
+    Private Shared Function Report() As String
+        Dim V = App.Frm_PrintPreview.rpt_Viewer
+        Return If(V.ReportSource Is Nothing, "", V.ReportSource.GetType.Name) & " | " & V.SelectionFormula
+    End Function
+
+    Public Shared Sub Probe()
+        Dim F As Form = App.mdiMain.MdiChildren.First(Function(X) X.Visible)
+        For Each C In AllControls(F).OfType(Of ComboBox)
+            Console.WriteLine("COMBO " & C.Name & " n=" & C.Items.Count & " v=" & If(C.SelectedValue, "null").ToString & " t=" & C.Text & " first=" & If(C.Items.Count > 0, C.Items(0).GetType.Name, ""))
+        Next
+    End Sub
+
+    ' ---- Hotel services (issue 17 job 1) ----
+    Public Shared Sub HotelBookings()
+        Dim F As Frm_HotelService_Trans = Screen(Of Frm_HotelService_Trans)()
+        ' A booking without a room type is refused.
+        Tap(F.Tb_Add)
+        F.Txt_GuestName.Text = "Mr. A"
+        Tap(F.Tb_Save)
+        ' Two bookings.
+        For Each B In {New With {.Guest = "Mr. A", .Qty = "2", .Rate = "100", .Room = "5021"},
+                       New With {.Guest = "Ms. B", .Qty = "1", .Rate = "250", .Room = "5022"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_TravelAgent.MyId = "5501" : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.Cmb_Hotel.SelectedValue = 5011
+            F.SlcMultiCombo_RoomType.MyId = B.Room : F.SlcMultiCombo_RoomType.MyText = "Room"
+            F.Cmb_Currency.SelectedValue = 5002
+            F.Txt_GuestName.Text = B.Guest
+            F.Txt_ConfirmationCode.Text = "CC-" & B.Guest
+            F.Dt_StayFrom.Value = #2026-03-01#
+            F.Dt_StayTo.Value = #2026-03-04#
+            F.Txt_HotelRoomQty.Text = B.Qty
+            F.Txt_HotelRate.Text = B.Rate
+            Tap(F.Tb_Save)
+        Next
+        Console.WriteLine("AMOUNT: " & F.Txt_HotelAmount.Text)
+        ' Edit the second one.
+        Tap(F.Tb_Edit)
+        F.Txt_HotelRate.Text = "300"
+        Tap(F.Tb_Save)
+        ' Browse and find.
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_GuestName.Text)
+        Tap(F.Move_Last)
+        Console.WriteLine("LAST: " & F.Txt_GuestName.Text)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GuestName.Text)
+        ' Search all.
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        F.Dt_CheckinFrom.Checked = False : F.Dt_CheckinTo.Checked = False
+        F.Dt_CheckoutFrom.Checked = False : F.Dt_CheckoutTo.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        ' Print the guest copy.
+        AnswerInput("2")
+        Tap(F.Tb_Print)
+        Pump(0.5)
+        Console.WriteLine("REPORT: " & Report())
+        ' Delete the first one.
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Tap(F.Tb_Delete)
+        Pump(0.5)
+    End Sub
+
+    <Fact>
+    Public Sub HotelBookingIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from hotelroom_trans")
+        Party(5501, 550, "Agent One")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Hotel Services", "call", "TradesTests.HotelBookings", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("AMOUNT: 750.00", Output)
+        Assert.Contains("FIRST: Mr. A", Output)
+        Assert.Contains("LAST: Ms. B", Output)
+        Assert.Contains("FOUND: Mr. A", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("REPORT: Dsr_HotelService_Sale_Guest_Colored | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans")))
+        Assert.Equal(3, CInt(Scalar("select RoomDays from hotelroom_trans where Guest_Name='Ms. B'")))
+        Assert.Equal(900D, CDec(Scalar("select RoomAmount from hotelroom_trans where Guest_Name='Ms. B'")))
+    End Sub
+End Class
