@@ -117,7 +117,7 @@ Partial Public Class Frm_TransportService_Trans
     Private Function SqlText(ByVal value As String) As String
         ' Apostrophes become backticks before escaping, so saved text never holds a single quote.
         ' What remains is escaped for use inside the single-quoted literals built in save_trans.
-        Return MySqlHelper.EscapeString(Replace(value, "'", "`"))
+        Return MySqlHelper.EscapeString(If(Replace(value, "'", "`"), ""))
     End Function
 
     Private Sub Tb_Revert_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Revert.Click

@@ -120,4 +120,59 @@ Public Class TradesTests
         Assert.Equal(3, CInt(Scalar("select RoomDays from hotelroom_trans where Guest_Name='Ms. B'")))
         Assert.Equal(900D, CDec(Scalar("select RoomAmount from hotelroom_trans where Guest_Name='Ms. B'")))
     End Sub
+    ' ---- Transport services (issue 17 job 2) ----
+    Public Shared Sub TransportServices()
+        Dim F As Frm_TransportService_Trans = Screen(Of Frm_TransportService_Trans)()
+        For Each T In {New With {.Guest = "Mr. C", .Dest = "Airport", .Rate = "1500"},
+                       New With {.Guest = "Ms. D", .Dest = "Harbour", .Rate = "2000"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_TravelAgent.MyId = "5501" : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
+            F.Txt_GuestName.Text = T.Guest : F.Txt_GuestContact.Text = "0301"
+            F.Txt_Destination.Text = T.Dest : F.Txt_Vehicle.Text = "LEA-1" : F.Txt_DriverName.Text = "Driver"
+            F.Txt_TransportRate.Text = T.Rate
+            F.Cmb_Currency.SelectedIndex = -1
+            ' No currency: refused.
+            Tap(F.Tb_Save)
+            F.Cmb_Currency.SelectedValue = 5001
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Destination.Text = "Railway Station"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_GuestName.Text)
+        Tap(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_Destination.Text)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GuestName.Text)
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        F.Dt_TransportFrom.Checked = False : F.Dt_TransportTo.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        AnswerInput("1")
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        Tap(F.Tb_AutoAddSave)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub TransportServiceIsAddedEditedFoundPrintedResavedAndDeleted()
+        Scalar("delete from hotelroom_trans")
+        Party(5501, 550, "Agent One")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Transport Services", "call", "TradesTests.TransportServices", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Invalid Currency", Output)
+        Assert.Contains("FIRST: Mr. C", Output)
+        Assert.Contains("NEXT: Railway Station", Output)
+        Assert.Contains("FOUND: Mr. C", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("REPORT: Dsr_TransportService_Sale_Agent | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
+        Assert.Contains("MSG: Finished Auto-Correction", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where VoucherType_Id=501")))
+        Assert.Equal("Railway Station", Scalar("select Destination from hotelroom_trans"))
+    End Sub
 End Class
