@@ -173,6 +173,6 @@ Public Class TradesTests
         Assert.Contains("REPORT: Dsr_TransportService_Sale_Agent | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
         Assert.Contains("MSG: Finished Auto-Correction", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where VoucherType_Id=501")))
-        Assert.Equal("Railway Station", Scalar("select Destination from hotelroom_trans"))
+        Assert.Equal("Mr. C", Scalar("select Guest_Name from hotelroom_trans"))
     End Sub
 End Class
