@@ -56,3 +56,29 @@ CREATE TABLE IF NOT EXISTS hotelroom_trans (
   PRIMARY KEY (hotelRoomTrans_id),
   KEY (VoucherType_Id, fiscalYear_id, company_id, Display_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Purchase contracts (Frm_PurchaseContract) and their attachments.
+CREATE TABLE IF NOT EXISTS contract (
+  contract_id int NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  Display_Id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  fiscalYear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Party_Id int NOT NULL DEFAULT 0,
+  Contracted_Weight decimal(18,4) NOT NULL DEFAULT 0,
+  Contracted_Rate decimal(18,4) NOT NULL DEFAULT 0,
+  Remarks varchar(500) NOT NULL DEFAULT '',
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  PRIMARY KEY (contract_id),
+  KEY (VoucherType_Id, fiscalYear_id, company_id, Display_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS contract_pic (
+  contractpic_id int NOT NULL,
+  contract_id int NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (contractpic_id),
+  KEY (contract_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

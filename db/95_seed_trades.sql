@@ -4,6 +4,7 @@
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (500, 'Hotel Services', 10, 0, 1, 500),
  (501, 'Transport Services', 10, 0, 1, 501),
+ (507, 'Purchase Contracts', 10, 0, 1, 507),
  (550, 'Travel Agents', 3, 0, 1, 550),
  (551, 'Trade Parties', 3, 0, 1, 551),
  (552, 'Hotels', 2, 0, 1, 552),
@@ -15,6 +16,10 @@ INSERT INTO vouchertype_traveltrans (vouchertype_id, FiscalYear_Id, Company_Id, 
   TravelAgent_visible, TravelAgent_VoucherTypeId, Hotel_VoucherTypeId, RoomType_VouchertypeId) VALUES
  (500, 1, 1, 'Frm_HotelService_Trans', '', 554, 0, 1, 551, 1, 1, 1, 550, 552, 553),
  (501, 1, 1, 'Frm_TransportService_Trans', '', 554, 0, 1, 551, 1, 1, 1, 550, 0, 0);
+
+INSERT INTO vouchertype_contract (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  fileattachment_visible, FinancialEntries, ftpServer_address, Party_VoucherTypeId) VALUES
+ (507, 1, 1, 'Frm_PurchaseContract', '', 0, 0, '', 551);
 
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
@@ -30,4 +35,4 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7)
-WHERE v.vouchertype_id IN (500, 501);
+WHERE v.vouchertype_id IN (500, 501, 507);

@@ -109,6 +109,14 @@ Public Class Frm_PurchaseContract
             Grd_Setup.RowHeadersVisible = False
         End If
 
+        With Grd_Pics
+            .ColumnCount = 0
+            .RowHeadersVisible = False
+            CreateTextBoxCol(Grd_Pics, "contractpic_id", False, 0)
+            CreateTextBoxCol(Grd_Pics, "pic_filename", False, 0)
+            CreateTextBoxCol(Grd_Pics, "File Name(s)", True, 0)
+        End With
+
         Dim data As DataSet
         data = MyDataSet("select * from vouchertype_contract where company_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id=(" & Me.Tag & ")", "vouchertype_contract")
         For i = 0 To data.Tables(0).Rows.Count - 1
@@ -481,7 +489,7 @@ Public Class Frm_PurchaseContract
                 newar(0, 6) = "Party_Id" : newar(1, 6) = SlcMultiCombo_Party.MyId
                 newar(0, 7) = "Contracted_Weight" : newar(1, 7) = MyConvertToDecimal(Txt_Wt.Text)
                 newar(0, 8) = "Contracted_Rate" : newar(1, 8) = MyConvertToDecimal(Txt_Rate.Text)
-                newar(0, 9) = "Remarks" : newar(1, 9) = "'" & MySqlHelper.EscapeString(Replace(Txt_Remarks.Text, "'", "`")) & "'"
+                newar(0, 9) = "Remarks" : newar(1, 9) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_Remarks.Text, "'", "`"), "")) & "'"
                 newar(0, 10) = "dated" : newar(1, 10) = "'" & MySqlDateTime(Dt_Contract.Value) & "'"
 
                 Dim fields As String = ""
@@ -505,7 +513,7 @@ Public Class Frm_PurchaseContract
                 newar(0, 6) = "Party_Id" : newar(1, 6) = SlcMultiCombo_Party.MyId
                 newar(0, 7) = "Contracted_Weight" : newar(1, 7) = MyConvertToDecimal(Txt_Wt.Text)
                 newar(0, 8) = "Contracted_Rate" : newar(1, 8) = MyConvertToDecimal(Txt_Rate.Text)
-                newar(0, 9) = "Remarks" : newar(1, 9) = "'" & MySqlHelper.EscapeString(Replace(Txt_Remarks.Text, "'", "`")) & "'"
+                newar(0, 9) = "Remarks" : newar(1, 9) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_Remarks.Text, "'", "`"), "")) & "'"
                 newar(0, 10) = "dated" : newar(1, 10) = "'" & MySqlDateTime(Dt_Contract.Value) & "'"
 
                 Dim fieldvalues As String = ""
@@ -714,6 +722,51 @@ Public Class Frm_PurchaseContract
         If Grd_PartyHistory.CurrentCellAddress.Y < 0 Then Exit Sub
         Common.DefaultTransactionToOpen_Id = Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("m_id").Value
         Open_Voucher(Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("vType_Id").Value)
+    End Sub
+
+    Private Sub SlcMultiCombo_PartyFind_Dropdown() Handles SlcMultiCombo_PartyFind.Dropdown
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
+
+        Dim cmb As New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type', letterheads.LetterHead_name as 'Head',customers.LetterHead_id as 'Hid' FROM            customers LEFT OUTER JOIN letterheads ON customers.LetterHead_id = letterheads.LetterHead_id LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE customers.active=1 and customers.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customers.companies_id = " & Cmb_Company.SelectedValue & " and (Customer_name like @SearchText or ref = @Ref) and customers.vouchertype_id in (" & Party_VoucherTypeId & ") " & " order by customers.customer_name", conn)
+        cmb.Parameters.AddWithValue("@SearchText", "%" & SlcMultiCombo_PartyFind.MyText & "%")
+        cmb.Parameters.AddWithValue("@Ref", SlcMultiCombo_PartyFind.MyText)
+        Dim dttbl As New DataTable
+        Dim daa As New MySqlDataAdapter
+        daa.SelectCommand = cmb
+        daa.Fill(dttbl)
+        SlcMultiCombo_PartyFind.Table = dttbl
+        SlcMultiCombo_PartyFind.DisplayMember = "id"
+        SlcMultiCombo_PartyFind.ColumnsToDisplay = New String() {"Id", "Name", "Contact", "Address", "Cust Type", "Head", "Hid"}
+    End Sub
+
+    Private Sub Tb_find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_find.Click
+        Dim cmdcheck As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
+        Dim hasXs As Integer = cmdcheck.ExecuteScalar
+        If hasXs = 0 Then
+            MsgBox("Dont have enough rights", MsgBoxStyle.Critical, Nothing)
+            Exit Sub
+        End If
+
+        Log(Me.Tag, "FIND", "")
+        Dim Id As Integer = Convert.ToInt32(MyConvertToDecimal(InputBox("Enter " & Lbl_FormCaption.Text & " to find", "")))
+        If Not Id = 0 Then
+            Call Fill_All(0, 0, Id)
+        End If
+    End Sub
+
+    Private Sub Tb_Print_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Print.Click
+        Dim cmdcheck As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Print'))", conn)
+        Dim hasXs As Integer = cmdcheck.ExecuteScalar
+        If hasXs = 0 Then
+            MsgBox("Dont have enough rights", MsgBoxStyle.Critical, Nothing)
+            Exit Sub
+        End If
+        If Txt_Id.Text = "" Then Exit Sub
+
+        Frm_PrintPreview.rpt_Viewer.ReportSource = New Dsr_PurchaseContract_BalanceDetail_Invoice
+        Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{qry_contract_bal.display_id} = " & MyConvertToDecimal(Txt_DisplayId.Text) & " and {qry_contract_bal.fiscalyear_id} = " & Cmb_FiscalYear.SelectedValue & " and {qry_contract_bal.company_id} = " & Cmb_Company.SelectedValue & " and {qry_contract_bal.vouchertype_id} = " & Me.Tag
+        Frm_PrintPreview.MdiParent = mdiMain
+        Frm_PrintPreview.Show()
     End Sub
 
 End Class

@@ -47,6 +47,11 @@ Public Class TradesTests
         Next
     End Sub
 
+    ' Leaves the screen up for a while (to look at it).
+    Public Shared Sub Look()
+        Pump(4)
+    End Sub
+
     ' ---- Hotel services (issue 17 job 1) ----
     Public Shared Sub HotelBookings()
         Dim F As Frm_HotelService_Trans = Screen(Of Frm_HotelService_Trans)()
@@ -174,5 +179,52 @@ Public Class TradesTests
         Assert.Contains("MSG: Finished Auto-Correction", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where VoucherType_Id=501")))
         Assert.Equal("Mr. C", Scalar("select Guest_Name from hotelroom_trans"))
+    End Sub
+    ' ---- Purchase contracts (issue 17 job 7) ----
+    Public Shared Sub PurchaseContracts()
+        Dim F As Frm_PurchaseContract = Screen(Of Frm_PurchaseContract)()
+        ' Without a party the contract is not saved: the screen stays open for entry.
+        Tap(F.Tb_Add)
+        F.Txt_Wt.Text = "1000" : F.Txt_Rate.Text = "55"
+        Tap(F.Tb_Save)
+        Console.WriteLine("STILL EDITING: " & F.Tb_Save.Visible)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5512" : F.SlcMultiCombo_Party.MyText = "Party Two"
+        F.Txt_Wt.Text = "2500" : F.Txt_Rate.Text = "60" : F.Txt_Remarks.Text = "second"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Edit)
+        F.Txt_Rate.Text = "62"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Wt.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.SlcMultiCombo_Party.MyText & " " & F.Txt_Rate.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        F.SlcMultiCombo_PartyFind.MyId = "5512"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseContractIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from contract")
+        Party(5511, 551, "Party One")
+        Party(5512, 551, "Party Two")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Contracts", "call", "TradesTests.PurchaseContracts", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("STILL EDITING: True", Output)
+        Assert.Contains("FIRST: 1000.0000", Output)
+        Assert.Contains("FOUND: Party Two 62.0000", Output)
+        Assert.Contains("REPORT: Dsr_PurchaseContract_BalanceDetail_Invoice | {qry_contract_bal.display_id} = 2", Output)
+        Assert.Contains("RESULTS: 1", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from contract")))
+        Assert.Equal(62D, CDec(Scalar("select Contracted_Rate from contract where Party_Id=5512")))
     End Sub
 End Class
