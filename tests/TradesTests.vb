@@ -49,7 +49,7 @@ Public Class TradesTests
 
     ' Leaves the screen up for a while (to look at it).
     Public Shared Sub Look()
-        Pump(4)
+        Pump(15)
     End Sub
 
     ' ---- Hotel services (issue 17 job 1) ----
