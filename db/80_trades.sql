@@ -82,3 +82,62 @@ CREATE TABLE IF NOT EXISTS contract_pic (
   PRIMARY KEY (contractpic_id),
   KEY (contract_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Repair orders and bills (Frm_RepairOrder), their sourcing lines (Frm_RepairOrderSourcing)
+-- and attachments.
+CREATE TABLE IF NOT EXISTS repairorder (
+  repairorder_Id int NOT NULL,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  ref varchar(100) NOT NULL DEFAULT '',
+  customer_id int NOT NULL DEFAULT 0,
+  customer_name varchar(150) NOT NULL DEFAULT '',
+  customer_cell varchar(100) NOT NULL DEFAULT '',
+  repair_estimate decimal(18,4) NOT NULL DEFAULT 0,
+  ProductName varchar(150) NOT NULL DEFAULT '',
+  Processor varchar(150) NOT NULL DEFAULT '',
+  ram varchar(100) NOT NULL DEFAULT '',
+  hdd varchar(100) NOT NULL DEFAULT '',
+  dvd varchar(100) NOT NULL DEFAULT '',
+  casing varchar(100) NOT NULL DEFAULT '',
+  battery varchar(100) NOT NULL DEFAULT '',
+  scratches varchar(100) NOT NULL DEFAULT '',
+  damage varchar(255) NOT NULL DEFAULT '',
+  problem varchar(500) NOT NULL DEFAULT '',
+  wifi varchar(100) NOT NULL DEFAULT '',
+  lcd_repairing varchar(100) NOT NULL DEFAULT '',
+  charger varchar(100) NOT NULL DEFAULT '',
+  laptop_bag varchar(100) NOT NULL DEFAULT '',
+  RO_No int NOT NULL DEFAULT 0,
+  RO_VoucherTypeId int NOT NULL DEFAULT 0,
+  ro_Dated datetime NOT NULL DEFAULT '2000-01-01',
+  camera varchar(100) NOT NULL DEFAULT '',
+  repair_advancepaid decimal(18,4) NOT NULL DEFAULT 0,
+  repair_finalpaid decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (repairorder_Id),
+  KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS repairorder_d (
+  repairorderD_id int NOT NULL,
+  repairorderM_id int NOT NULL DEFAULT 0,
+  repairer_id int NOT NULL DEFAULT 0,
+  repair_detail varchar(500) NOT NULL DEFAULT '',
+  repair_cost decimal(18,4) NOT NULL DEFAULT 0,
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (repairorderD_id),
+  KEY (repairorderM_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS repairorder_pic (
+  repairorderpic_id int NOT NULL,
+  repairorder_id int NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (repairorderpic_id),
+  KEY (repairorder_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

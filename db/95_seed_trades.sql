@@ -4,7 +4,10 @@
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (500, 'Hotel Services', 10, 0, 1, 500),
  (501, 'Transport Services', 10, 0, 1, 501),
+ (504, 'Repair Orders', 10, 0, 1, 504),
+ (505, 'Repair Bills', 10, 0, 1, 505),
  (507, 'Purchase Contracts', 10, 0, 1, 507),
+ (555, 'Repairers', 3, 0, 1, 555),
  (550, 'Travel Agents', 3, 0, 1, 550),
  (551, 'Trade Parties', 3, 0, 1, 551),
  (552, 'Hotels', 2, 0, 1, 552),
@@ -21,6 +24,13 @@ INSERT INTO vouchertype_contract (vouchertype_id, FiscalYear_Id, Company_Id, Bas
   fileattachment_visible, FinancialEntries, ftpServer_address, Party_VoucherTypeId) VALUES
  (507, 1, 1, 'Frm_PurchaseContract', '', 0, 0, '', 551);
 
+-- Repair orders (role 1, printed as the repair order) and repair bills (role 2, against an order).
+INSERT INTO vouchertype_repairorder (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  fileattachment_visible, FinancialEntries, ftpServer_address, Location_VoucherTypeId, Party_VoucherTypeId, PrintType_Id,
+  QtyPositive, Repairer_Enabled, Repairer_VoucherTypeId, RO_VoucherTypeId, Role_Id) VALUES
+ (504, 1, 1, 'Frm_RepairOrder', '', 0, 0, '', 101, 551, 1, 1, 1, 555, 504, 1),
+ (505, 1, 1, 'Frm_RepairOrder', '', 0, 0, '', 101, 551, 2, 1, 1, 555, 504, 2);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -35,4 +45,4 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7)
-WHERE v.vouchertype_id IN (500, 501, 507);
+WHERE v.vouchertype_id IN (500, 501, 504, 505, 507);

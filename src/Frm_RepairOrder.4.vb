@@ -251,7 +251,7 @@ Partial Public Class Frm_RepairOrder
             ' A failed FTP delete throws out of this loop after the order and detail rows are
             ' already deleted, so the repairorder_pic rows and any later files stay.
             If fileattachment_visible = 1 Then
-                Dim MyDS_pic As DataSet = MyDataSet("select * from repairorder_pic where repairorderpic_id=" & Val(Txt_Id.Text), "repairorder_pic")
+                Dim MyDS_pic As DataSet = MyDataSet("select * from repairorder_pic where repairorder_id=" & Val(Txt_Id.Text), "repairorder_pic")
                 If MyDS_pic.Tables(0).Rows.Count > 0 Then
                     For pic = 0 To MyDS_pic.Tables(0).Rows.Count - 1
                         ' The file name is appended straight to ftpServer_address, so the address

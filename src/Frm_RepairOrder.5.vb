@@ -131,7 +131,7 @@ Partial Public Class Frm_RepairOrder
     End Sub
     Private Function TextParam(cmd As MySqlCommand, value As String) As String
         Dim name As String = "@p" & cmd.Parameters.Count
-        cmd.Parameters.AddWithValue(name, Replace(value, "'", "`"))
+        cmd.Parameters.AddWithValue(name, If(Replace(value, "'", "`"), ""))
         Return name
     End Function
     Private Sub ExecuteCommand(cmd As MySqlCommand)

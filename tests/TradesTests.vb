@@ -227,4 +227,84 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from contract")))
         Assert.Equal(62D, CDec(Scalar("select Contracted_Rate from contract where Party_Id=5512")))
     End Sub
+    ' ---- Repair orders and bills (issue 17 job 5) ----
+    Private Shared Sub Source(ByVal F As Frm_RepairOrder, ByVal Repairer As String, ByVal Detail As String, ByVal Cost As String, Optional ByVal FirstWithoutRepairer As Boolean = False)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_RepairOrderSourcing).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_RepairOrderSourcing = Application.OpenForms.OfType(Of Frm_RepairOrderSourcing).First
+                      D.Txt_Detail.Text = Detail : D.Txt_Cost.Text = Cost
+                      If FirstWithoutRepairer Then D.Cmd_Ok.PerformClick()
+                      D.SlcMultiCombo_Repairer.MyId = Repairer : D.SlcMultiCombo_Repairer.MyText = "Repairer " & Repairer
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        Tap(F.Tb_Add_RepairSourcing)
+        Pump(0.3)
+    End Sub
+
+    Public Shared Sub RepairOrders()
+        Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
+        For Each O In {New With {.Cust = "5511", .Product = "Laptop A", .Estimate = "5000"},
+                       New With {.Cust = "5512", .Product = "Laptop B", .Estimate = "3000"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_SelectCustomer.MyId = O.Cust : F.SlcMultiCombo_SelectCustomer.MyText = "Party"
+            F.Txt_CustName.Text = "Walk in" : F.Txt_CustCell.Text = "0302"
+            F.Txt_ProductName.Text = O.Product : F.Txt_Problem.Text = "no power"
+            F.Txt_RepairingEstimate.Text = O.Estimate : F.Txt_PaidAdvance.Text = "1000"
+            ' A sourcing line without a repairer is refused by the dialog.
+            Source(F, "5551", "board repair", "1200", True)
+            Source(F, "5551", "screen", "800")
+            Tap(F.Tb_Save)
+        Next
+        Console.WriteLine("SOURCED: " & F.Txt_RepairSourcingTotal.Text)
+        Tap(F.Tb_Edit)
+        F.Txt_Problem.Text = "no power, fan noise"
+        F.Grd_RepairSourcing.CurrentCell = F.Grd_RepairSourcing.Rows(1).Cells("Detail")
+        Tap(F.Tb_Delete_RepairSourcing)
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_ProductName.Text & " " & F.Txt_Balance.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_ProductName.Text & " " & F.Txt_RepairSourcingTotal.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    Public Shared Sub RepairBill()
+        Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
+        Tap(F.Tb_Add)
+        F.Txt_RO_No.Text = "2"
+        Key(F.Txt_RO_No, Chr(13))
+        Console.WriteLine("RO: " & F.Txt_ProductName.Text & " " & F.Txt_PaidAdvance.Text)
+        F.Txt_PaidFinal.Text = "2000"
+        Tap(F.Tb_Save)
+        Console.WriteLine("BALANCE: " & F.Txt_Balance.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RepairOrderWithSourcingIsSavedFoundPrintedDeletedAndBilled()
+        Scalar("delete from repairorder") : Scalar("delete from repairorder_d")
+        Party(5511, 551, "Party One")
+        Party(5512, 551, "Party Two")
+        Party(5551, 555, "Repairer One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Repair Orders", "call", "TradesTests.RepairOrders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("SOURCED: 2,000.00", Output)
+        Assert.Contains("FOUND: Laptop B 1,200.00", Output)
+        Assert.Contains("REPORT: Dsr_SaleTaxInvoicePrint_CW_RO", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder_d")))
+        Assert.Equal("no power, fan noise", Scalar("select problem from repairorder"))
+        Output = Run("login", "admin", "admin", "open", "Repair Bills", "call", "TradesTests.RepairBill", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("RO: Laptop B", Output)
+        Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505")))
+    End Sub
 End Class
