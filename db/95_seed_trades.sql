@@ -4,10 +4,18 @@
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (500, 'Hotel Services', 10, 0, 1, 500),
  (501, 'Transport Services', 10, 0, 1, 501),
+ (502, 'Shipments', 10, 0, 1, 502),
  (504, 'Repair Orders', 10, 0, 1, 504),
  (505, 'Repair Bills', 10, 0, 1, 505),
  (507, 'Purchase Contracts', 10, 0, 1, 507),
  (555, 'Repairers', 3, 0, 1, 555),
+ (556, 'Shipment Types', 2, 0, 1, 556),
+ (557, 'Courier Companies', 3, 0, 1, 557),
+ (558, 'Delivery Status', 2, 0, 1, 558),
+ (559, 'Cities', 2, 0, 1, 559),
+ (560, 'Countries', 2, 0, 1, 560),
+ (561, 'Distance Bands', 2, 0, 1, 561),
+ (562, 'Shippers', 3, 0, 1, 562),
  (550, 'Travel Agents', 3, 0, 1, 550),
  (551, 'Trade Parties', 3, 0, 1, 551),
  (552, 'Hotels', 2, 0, 1, 552),
@@ -31,6 +39,12 @@ INSERT INTO vouchertype_repairorder (vouchertype_id, FiscalYear_Id, Company_Id, 
  (504, 1, 1, 'Frm_RepairOrder', '', 0, 0, '', 101, 551, 1, 1, 1, 555, 504, 1),
  (505, 1, 1, 'Frm_RepairOrder', '', 0, 0, '', 101, 551, 2, 1, 1, 555, 504, 2);
 
+INSERT INTO vouchertype_couriershipments (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  CityProvince_VouchertypeId, Country_VouchertypeId, CourierCompany_VoucherTypeId, CurrencyVoucherType_Id,
+  DeliveryStatus_VoucherTypeId, FinancialEntries, GeoDist_VoucherType_Id, PrintType_Id, Shipmenttype_VouchertypeId,
+  Shipper_VouchertypeId, TransPositive) VALUES
+ (502, 1, 1, 'Frm_ShipmentCollection', '', 559, 560, 557, 554, 558, 0, 561, 1, 556, 562, 1);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -39,10 +53,18 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (5011, 552, 1, 'H1', 'Pearl Hotel', 0, 1, 1, 1, 1),
  (5012, 552, 2, 'H2', 'Grand Hotel', 0, 1, 1, 1, 1),
  (5021, 553, 1, 'SGL', 'Single Room', 0, 1, 1, 1, 1),
- (5022, 553, 2, 'DBL', 'Double Room', 0, 1, 1, 1, 1);
+ (5022, 553, 2, 'DBL', 'Double Room', 0, 1, 1, 1, 1),
+ (5031, 556, 1, 'OVN', 'Overnight', 0, 1, 1, 1, 1),
+ (5032, 556, 2, 'DTD', 'Detain', 0, 1, 1, 1, 1),
+ (5041, 558, 1, 'BKD', 'Booked', 0, 1, 1, 1, 1),
+ (5042, 558, 2, 'DLV', 'Delivered', 0, 1, 1, 1, 1),
+ (5043, 558, 3, 'RTN', 'Returned', 0, 1, 1, 1, 1),
+ (5051, 559, 1, 'KHI', 'Karachi', 0, 1, 1, 1, 1),
+ (5052, 559, 2, 'LHE', 'Lahore', 0, 1, 1, 1, 1),
+ (5061, 560, 1, 'PK', 'Pakistan', 0, 1, 1, 1, 1);
 
 -- Rights of admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
-FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7)
-WHERE v.vouchertype_id IN (500, 501, 504, 505, 507);
+FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
+WHERE v.vouchertype_id IN (500, 501, 502, 504, 505, 507);

@@ -48,8 +48,8 @@ Partial Public Class Frm_ShipmentCollection
         Setup_VoucherType()
         Tb_Refresh_Click(Me, e)
 
-        Common.CreateCheckBoxCol(Me.Grd_Results, "Selected")
-        Common.CreateButtonCol(Me.Grd_Results, "Tracking")
+        Common.CreateCheckBoxCol(Me.Grd_Results, "Selected", True)
+        Common.CreateButtonCol(Me.Grd_Results, "Tracking", True)
 
         Dt_From.Checked = True
         Dt_To.Checked = True
@@ -183,6 +183,76 @@ Partial Public Class Frm_ShipmentCollection
             ChangeTextofControlOnAllOpenForms("Cmd_ShowMenu", "Show &Menu")
             mdiMain.Panel1.Visible = False
         End If
+    End Sub
+
+    Private Sub ChangeTextofControlOnAllOpenForms(ByVal ControlName As String, ByVal NewText As String)
+        For Each f As Form In My.Application.OpenForms
+            If UCase(f.Name) <> "MDIMAIN" Then
+                For Each c As Control In f.Controls
+                    If c.Name = ControlName Then
+                        c.Text = NewText
+                        If AutoCascadeWindow = 1 Then
+                            mdiMain.LayoutMdi(MdiLayout.Cascade)
+                        Else
+                            f.Left = 0
+                            f.Top = 0
+                            f.Width = mdiMain.DisplayRectangle.Width - 7
+                            f.Height = mdiMain.DisplayRectangle.Height - 7
+                        End If
+                        Exit For
+                    End If
+                Next
+            End If
+        Next
+    End Sub
+
+    Private Sub SlcMultiCombo_ShipperCity_Dropdown() Handles SlcMultiCombo_ShipperCity.Dropdown
+        Fill_CityPicker(SlcMultiCombo_ShipperCity, CityProvince_VouchertypeId)
+    End Sub
+
+    Private Sub SlcMultiCombo_ConsigneeCity_Dropdown() Handles SlcMultiCombo_ConsigneeCity.Dropdown
+        Fill_CityPicker(SlcMultiCombo_ConsigneeCity, CityProvince_VouchertypeId)
+    End Sub
+
+    Private Sub SlcMultiCombo_ConsigneeCountry_Dropdown() Handles SlcMultiCombo_ConsigneeCountry.Dropdown
+        Fill_CityPicker(SlcMultiCombo_ConsigneeCountry, Country_VouchertypeId)
+    End Sub
+
+    ' Lists the postable rows of a list (cities/provinces or countries) whose name holds the typed text.
+    Private Sub Fill_CityPicker(ByVal Picker As slcMultiCombo.slcMultiCombo, ByVal ListVoucherTypeId As Integer)
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
+        Dim Cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT customertype_id AS Id, customertype_name AS Name, customertype_code AS Code FROM customer_type WHERE ispostable=1 and vouchertype_id=@vouchertype_id and company_id=@company_id and fiscalyear_id=@fiscalyear_id and customertype_name like @SearchText order by customertype_name", conn)
+        Cmd.Parameters.AddWithValue("@vouchertype_id", ListVoucherTypeId)
+        Cmd.Parameters.AddWithValue("@company_id", Cmb_Company.SelectedValue)
+        Cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
+        Cmd.Parameters.AddWithValue("@SearchText", "%" & Picker.MyText & "%")
+        Dim Dt As New DataTable
+        Dim Da As New MySql.Data.MySqlClient.MySqlDataAdapter(Cmd)
+        Da.Fill(Dt)
+        Picker.Table = Dt
+        Picker.DisplayMember = "id"
+        Picker.ColumnsToDisplay = New String() {"Id", "Name", "Code"}
+    End Sub
+
+    Private Sub SlcMultiCombo_ShipperCity_AfterSelectEvent() Handles SlcMultiCombo_ShipperCity.AfterSelectEvent, SlcMultiCombo_ConsigneeCity.AfterSelectEvent
+    End Sub
+
+    ' Sends the shipment's details by WhatsApp to its shipper and its consignee (numbers that
+    ' check4validnumber accepts), through the messaging account as the invoices are sent.
+    Private Sub WA_ShipperConsignee_Text(ByVal courierShipment_id As Long)
+        Dim Ds As DataSet = MyDataSet("SELECT couriershipments.*, ifnull(Consignee_City.customertype_name,'') `Consignee City` FROM couriershipments left outer JOIN customer_type Consignee_City ON couriershipments.consignee_city = Consignee_City.customertype_id WHERE couriershipments.courierShipment_id=" & courierShipment_id, "couriershipments")
+        If Ds.Tables(0).Rows.Count = 0 Then Exit Sub
+        With Ds.Tables(0).Rows(0)
+            Dim Text As String = Cmb_Company.Text & vbNewLine &
+                                 "Packet Id: " & .Item("CollectPacket_Id") & vbNewLine &
+                                 "Tracking Id: " & .Item("CourierTracking_Id") & vbNewLine &
+                                 "Shipper: " & .Item("shipper_name") & vbNewLine &
+                                 "Consignee: " & .Item("consignee_name") & " - " & .Item("Consignee City") & vbNewLine &
+                                 "Amount: " & MyConvertToCurrency_X(.Item("CollectedAmount"), 0)
+            For Each Number As String In {.Item("shipper_phone"), .Item("consignee_phone")}
+                If check4validnumber(Number) Then WhatsApp_Text2(Text, Number, "WHATSAPP_API_KEY")
+            Next
+        End With
     End Sub
 
 End Class

@@ -264,7 +264,7 @@ Partial Public Class Frm_ShipmentCollection
     ''' O'Neil is stored as O`Neil and a stored value never holds a single quote.
     ''' </summary>
     Private Function SqlText(ByVal value As String) As String
-        Return "'" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Replace(value, "'", "`")) & "'"
+        Return "'" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(Replace(value, "'", "`"), "")) & "'"
     End Function
 
     Private Sub Tb_Revert_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_Revert.Click
@@ -315,5 +315,274 @@ Partial Public Class Frm_ShipmentCollection
         Fill_All(0, RowPosition, 0)
     End Sub
 
+
+    Private Sub Fill_All(ByVal trans_Id As Integer, ByVal RowPosition As Integer, ByVal Display_Id As Integer)
+        If Not IsNumeric(Cmb_Company.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
+        Dim Rights_ds As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", "rights")
+        If Rights_ds.Tables(0).Rows.Count = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
+        If ds_trans.Tables.Count = 0 Then Exit Sub
+
+        If trans_Id > 0 Then
+            ds_trans.Tables(0).DefaultView.RowFilter = "courierShipment_id=" & trans_Id
+        ElseIf Display_Id > 0 Then
+            ds_trans.Tables(0).DefaultView.RowFilter = "Display_Id=" & Display_Id
+        Else
+            ds_trans.Tables(0).DefaultView.RowFilter = ""
+        End If
+        If ds_trans.Tables(0).DefaultView.Count = 0 Or RowPosition < 0 Or RowPosition > ds_trans.Tables(0).DefaultView.Count - 1 Then
+            Blank_All()
+            Exit Sub
+        End If
+
+        Tb_Navigation.Visible = Not Tb_Navigation.Visible : Tb_Main.Visible = Not Tb_Main.Visible
+        Dim ds As DataSet = MyDataSet("SELECT couriershipments.*, ifnull(customers.customer_name,'') `Shipper Account`, ifnull(Shipper_City.customertype_name,'') `Shipper City`, " & _
+                                      "ifnull(Consignee_City.customertype_name,'') `Consignee City`, ifnull(Consignee_Country.customertype_name,'') `Consignee Country` FROM couriershipments " & _
+                                      " left outer join customers ON couriershipments.shipper_id = customers.customer_id " & _
+                                      " left outer JOIN customer_type Shipper_City ON couriershipments.shipper_city = Shipper_City.customertype_id " & _
+                                      " left outer JOIN customer_type Consignee_City ON couriershipments.consignee_city = Consignee_City.customertype_id " & _
+                                      " left outer JOIN customer_type Consignee_Country ON couriershipments.consignee_country = Consignee_Country.customertype_id " & _
+                                      " WHERE couriershipments.courierShipment_id=" & ds_trans.Tables(0).DefaultView.Item(RowPosition).Item("courierShipment_id"), "couriershipments")
+        With ds.Tables(0).Rows(0)
+            Txt_Id.Text = .Item("courierShipment_id")
+            Txt_DisplayId.Text = .Item("Display_Id")
+            Dt_TransDate.Value = .Item("dated")
+            Txt_Remarks.Text = .Item("Remarks")
+            SlcMultiCombo_Shipper.MyId = .Item("shipper_id")
+            SlcMultiCombo_Shipper.MyText = .Item("Shipper Account")
+            Txt_ShipperName.Text = .Item("shipper_name")
+            Txt_ShipperPhone.Text = .Item("shipper_phone")
+            Txt_ShipperAddress.Text = .Item("shipper_address")
+            Txt_ShipperEmail.Text = .Item("shipper_email")
+            SlcMultiCombo_ShipperCity.MyId = .Item("shipper_city")
+            SlcMultiCombo_ShipperCity.MyText = .Item("Shipper City")
+            Txt_ConsigneeName.Text = .Item("consignee_name")
+            Txt_ConsigneeEmail.Text = .Item("consignee_email")
+            Txt_ConsigneePhone.Text = .Item("consignee_phone")
+            Txt_ConsigneeAddress.Text = .Item("consignee_address")
+            SlcMultiCombo_ConsigneeCity.MyId = .Item("consignee_city")
+            SlcMultiCombo_ConsigneeCity.MyText = .Item("Consignee City")
+            Txt_BookedPacketCollectAmount.Text = MyConvertToCurrency_X(.Item("CollectedAmount"), 0)
+            Txt_PacketId.Text = .Item("CollectPacket_Id")
+            Txt_BookedPacketWeight.Text = .Item("CollectPacket_Wt")
+            Txt_ProductDescription.Text = .Item("Product_Description")
+            ShowComboText(Cmb_ShipmentType, .Item("ShipmentType_Id"))
+            Txt_Pieces.Text = .Item("Pieces")
+            ShowComboText(Cmb_CourierCompanySentVia, .Item("CourierCompany_Id"))
+            Txt_CourierWeight.Text = .Item("CourierCompany_Wt")
+            Txt_CourierStandardCharges.Text = .Item("StandardCharges")
+            Txt_CourierDeliveryCharges.Text = .Item("DeliveryCharges")
+            Txt_CourierTaxPercent.Text = .Item("Tax_Percent")
+            Txt_CourierTaxValue.Text = .Item("Tax_Value")
+            Txt_CourierPickupCount.Text = .Item("Pickup_Count")
+            Txt_CourierPerPickupRate.Text = .Item("PerPickup_Rate")
+            Txt_CourierPackingCharges.Text = .Item("Packing_Charges")
+            Txt_CourierTrackingId.Text = .Item("CourierTracking_Id")
+            Txt_CourierCharges01.Text = .Item("CourierCharges_01")
+            Txt_CourierCharges02.Text = .Item("CourierCharges_02")
+            Txt_CourierCharges03.Text = .Item("CourierCharges_03")
+            Txt_CourierCharges04.Text = .Item("CourierCharges_04")
+            Txt_TrackingDetail.Text = .Item("TrackingDetail")
+            Txt_CourierPickupAmount.Text = .Item("Pickup_Amount")
+            Txt_ShipperBalance.Text = Math.Abs(.Item("Total_Payable"))
+            Txt_ShipperBalanceDebitCredit.Text = IIf(.Item("Total_Payable") < 0, "Credit", "Debit")
+            Txt_ShipperCNIC.Text = .Item("shipper_cnic")
+            SlcMultiCombo_ConsigneeCountry.MyId = .Item("consignee_country")
+            SlcMultiCombo_ConsigneeCountry.MyText = .Item("Consignee Country")
+            Txt_ConsigneePhone2.Text = .Item("consignee_phone2")
+            Print_SlipLink = .Item("slip_link")
+            Cmd_receipt_slip_link.Tag = .Item("receipt_slip_link")
+        End With
+        Tb_Navigation.Visible = Not Tb_Navigation.Visible : Tb_Main.Visible = Not Tb_Main.Visible
+        SetRecordStatus("lock")
+    End Sub
+
+    Public Sub Blank_All()
+        If Not IsNumeric(Cmb_Company.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
+        Txt_Id.Text = ""
+        Txt_DisplayId.Text = ""
+        Dt_TransDate.Value = Today()
+        SlcMultiCombo_Shipper.MyId = "" : SlcMultiCombo_Shipper.MyText = ""
+        SlcMultiCombo_ShipperCity.MyId = "" : SlcMultiCombo_ShipperCity.MyText = ""
+        SlcMultiCombo_ConsigneeCity.MyId = "" : SlcMultiCombo_ConsigneeCity.MyText = ""
+        SlcMultiCombo_ConsigneeCountry.MyId = "" : SlcMultiCombo_ConsigneeCountry.MyText = ""
+        Cmb_ShipmentType.SelectedIndex = -1
+        Cmb_CourierCompanySentVia.SelectedIndex = -1
+        Txt_Remarks.Text = ""
+        Txt_ShipperName.Text = ""
+        Txt_ShipperPhone.Text = ""
+        Txt_ShipperAddress.Text = ""
+        Txt_ShipperEmail.Text = ""
+        Txt_ConsigneeName.Text = ""
+        Txt_ConsigneeEmail.Text = ""
+        Txt_ConsigneePhone.Text = ""
+        Txt_ConsigneeAddress.Text = ""
+        Txt_PacketId.Text = ""
+        Txt_ProductDescription.Text = ""
+        Txt_CourierTrackingId.Text = ""
+        Txt_ShipperCNIC.Text = ""
+        Txt_ConsigneePhone2.Text = ""
+        Txt_BookedPacketCollectAmount.Text = "0"
+        Txt_BookedPacketWeight.Text = "0"
+        Txt_Pieces.Text = "0"
+        Txt_CourierWeight.Text = "0"
+        Txt_CourierStandardCharges.Text = "0"
+        Txt_CourierDeliveryCharges.Text = "0"
+        Txt_CourierTaxPercent.Text = "0"
+        Txt_CourierTaxValue.Text = "0"
+        Txt_CourierPickupCount.Text = "0"
+        Txt_CourierPerPickupRate.Text = "0"
+        Txt_CourierPickupAmount.Text = "0"
+        Txt_CourierPackingCharges.Text = "0"
+        Txt_CourierCharges01.Text = "0"
+        Txt_CourierCharges02.Text = "0"
+        Txt_CourierCharges03.Text = "0"
+        Txt_CourierCharges04.Text = "0"
+        Txt_ShipperBalance.Text = "0"
+        Txt_TrackingDetail.Text = ""
+        Txt_ShipperBalanceDebitCredit.Text = ""
+        Print_SlipLink = ""
+        Cmd_receipt_slip_link.Tag = ""
+    End Sub
+
+    Private Sub SetRecordStatus(ByVal Status As String)
+        Select Case Status
+            Case "lock"
+                LockTextbox(Txt_Id)
+                LockTextbox(Txt_DisplayId)
+                Dt_TransDate.Enabled = False
+                SlcMultiCombo_Shipper.Enabled = False
+                SlcMultiCombo_ShipperCity.Enabled = False
+                SlcMultiCombo_ConsigneeCity.Enabled = False
+                SlcMultiCombo_ConsigneeCountry.Enabled = False
+                Cmb_ShipmentType.Enabled = False
+                Cmb_CourierCompanySentVia.Enabled = False
+                LockTextbox(Txt_Remarks)
+                LockTextbox(Txt_ShipperName)
+                LockTextbox(Txt_ShipperPhone)
+                LockTextbox(Txt_ShipperAddress)
+                LockTextbox(Txt_ShipperEmail)
+                LockTextbox(Txt_ConsigneeName)
+                LockTextbox(Txt_ConsigneeEmail)
+                LockTextbox(Txt_ConsigneePhone)
+                LockTextbox(Txt_ConsigneeAddress)
+                LockTextbox(Txt_BookedPacketCollectAmount)
+                LockTextbox(Txt_PacketId)
+                LockTextbox(Txt_BookedPacketWeight)
+                LockTextbox(Txt_ProductDescription)
+                LockTextbox(Txt_Pieces)
+                LockTextbox(Txt_CourierWeight)
+                LockTextbox(Txt_CourierStandardCharges)
+                LockTextbox(Txt_CourierTaxPercent)
+                LockTextbox(Txt_CourierPickupCount)
+                LockTextbox(Txt_CourierPerPickupRate)
+                LockTextbox(Txt_CourierPackingCharges)
+                LockTextbox(Txt_CourierTrackingId)
+                LockTextbox(Txt_ShipperCNIC)
+                LockTextbox(Txt_ConsigneePhone2)
+                Tb_Add.Visible = True : Tb_Delete.Visible = True : Tb_Edit.Visible = True : Tb_find.Visible = True : Tb_Revert.Visible = False : Tb_Save.Visible = False : Tb_Print.Visible = True
+                Tb_Navigation.Visible = True
+            Case "unlock"
+                LockTextbox(Txt_Id)
+                LockTextbox(Txt_DisplayId)
+                Dt_TransDate.Enabled = True
+                SlcMultiCombo_Shipper.Enabled = True
+                SlcMultiCombo_ShipperCity.Enabled = True
+                SlcMultiCombo_ConsigneeCity.Enabled = True
+                SlcMultiCombo_ConsigneeCountry.Enabled = True
+                Cmb_ShipmentType.Enabled = True
+                Cmb_CourierCompanySentVia.Enabled = True
+                UnLockTextbox(Txt_Remarks)
+                UnLockTextbox(Txt_ShipperName)
+                UnLockTextbox(Txt_ShipperPhone)
+                UnLockTextbox(Txt_ShipperAddress)
+                UnLockTextbox(Txt_ShipperEmail)
+                UnLockTextbox(Txt_ConsigneeName)
+                UnLockTextbox(Txt_ConsigneeEmail)
+                UnLockTextbox(Txt_ConsigneePhone)
+                UnLockTextbox(Txt_ConsigneeAddress)
+                UnLockTextbox(Txt_BookedPacketCollectAmount)
+                UnLockTextbox(Txt_PacketId)
+                UnLockTextbox(Txt_BookedPacketWeight)
+                UnLockTextbox(Txt_ProductDescription)
+                UnLockTextbox(Txt_Pieces)
+                UnLockTextbox(Txt_CourierWeight)
+                UnLockTextbox(Txt_CourierStandardCharges)
+                UnLockTextbox(Txt_CourierTaxPercent)
+                UnLockTextbox(Txt_CourierPickupCount)
+                UnLockTextbox(Txt_CourierPerPickupRate)
+                UnLockTextbox(Txt_CourierPackingCharges)
+                UnLockTextbox(Txt_CourierTrackingId)
+                UnLockTextbox(Txt_ShipperCNIC)
+                UnLockTextbox(Txt_ConsigneePhone2)
+                Tb_Add.Visible = False : Tb_Delete.Visible = False : Tb_Edit.Visible = False : Tb_find.Visible = False : Tb_Revert.Visible = True : Tb_Save.Visible = True : Tb_Print.Visible = False
+                Tb_Navigation.Visible = False
+        End Select
+    End Sub
+
+    Private Sub Tb_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Refresh.Click
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
+        Move_First.Visible = True : Move_Last.Visible = True : Move_Next.Visible = True : Move_Previous.Visible = True
+        Tb_Navigation.Visible = Not Tb_Navigation.Visible
+        Dim Cmd As New Global.MySql.Data.MySqlClient.MySqlCommand("SELECT couriershipments.courierShipment_id, couriershipments.Display_Id FROM couriershipments WHERE couriershipments.vouchertype_id=@vouchertype_id and couriershipments.fiscalyear_id=@fiscalyear_id and couriershipments.company_id=@company_id order by couriershipments.display_id ASC", conn)
+        Cmd.Parameters.AddWithValue("@vouchertype_id", Me.Tag)
+        Cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
+        Cmd.Parameters.AddWithValue("@company_id", Cmb_Company.SelectedValue)
+        Dim Da As New Global.MySql.Data.MySqlClient.MySqlDataAdapter(Cmd)
+        ds_trans.Reset() : Da.Fill(ds_trans, "couriershipments")
+        Tb_Navigation.Visible = Not Tb_Navigation.Visible
+    End Sub
+
+    Private Sub Tb_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Add.Click
+        Dim Rights_ds As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Add'))", "rights")
+        If Rights_ds.Tables(0).Rows.Count = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
+        If Cmb_FiscalYear.Text = "" Or Cmb_Company.Text = "" Then Exit Sub
+        Tab_Main.SelectedTab = Tab_Main.TabPages("Tab_mainEntry")
+        Blank_All()
+        SetRecordStatus("unlock")
+        Txt_Id.Text = NextAvailableID("couriershipments", "courierShipment_id", "")
+        Txt_DisplayId.Text = NextAvailableID("couriershipments", "display_id", "where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and company_id=" & Cmb_Company.SelectedValue & " and vouchertype_id=" & Me.Tag)
+        AddorEdit = "Add"
+        Dt_TransDate.Focus()
+    End Sub
+
+    Private Sub Tb_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Edit.Click
+        Edit_trans()
+    End Sub
+    Private Sub Edit_trans()
+        Dim Rights_ds As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Edit'))", "rights")
+        If Rights_ds.Tables(0).Rows.Count = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
+        If Txt_Id.Text = "" Then Exit Sub
+        Tab_Main.SelectedTab = Tab_Main.TabPages("Tab_mainEntry")
+        SetRecordStatus("unlock")
+        AddorEdit = "Edit"
+    End Sub
+
+    Private Sub Tb_Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Delete.Click
+        Dim Rights_ds As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Delete'))", "rights")
+        If Rights_ds.Tables(0).Rows.Count = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
+        If Txt_Id.Text = "" Then Exit Sub
+        If MessageBox.Show("Are you Sure ?", "Belralix Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+            Log(Me.Tag, "DELETE", Txt_DisplayId.Text)
+            ExecuteQuery("delete from couriershipments where courierShipment_id=" & MyConvertToDecimal(Txt_Id.Text))
+            MessageBox.Show("Deleted successfully", "Belralix Accounting", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Tb_Refresh_Click(Me, Nothing)
+            Fill_All(0, CInt(RowPosition), 0)
+        End If
+    End Sub
+
+    Private Sub revert_trans()
+        Tb_Refresh_Click(Me, Nothing)
+        AddorEdit = ""
+        Fill_All(CInt(MyConvertToDecimal(Txt_Id.Text)), 0, 0)
+        SetRecordStatus("lock")
+    End Sub
+
+    Private Sub Tb_find_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_find.Click
+        Dim Rights_ds As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & Global.MySql.Data.MySqlClient.MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", "rights")
+        If Rights_ds.Tables(0).Rows.Count = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
+        Log(Me.Tag, "FIND", "")
+        Dim Id As Integer = Convert.ToInt32(MyConvertToDecimal(InputBox("Enter " & Lbl_FormCaption.Text & " to find", "")))
+        If Not Id = 0 Then Fill_All(0, 0, Id)
+    End Sub
 
 End Class

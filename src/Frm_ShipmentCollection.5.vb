@@ -103,8 +103,8 @@ Partial Public Class Frm_ShipmentCollection
 
         ' A date bound is added only for a checked picker. Crystal's Date(year, month, day) is
         ' built from the picker's parts, so the time of day is left out.
-        ls_Desc = ls_Desc & IIf(Dt_From.Checked, " and {couriershipments.dated} >= " & IIf(Dt_From.Checked, "Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & ")", "'2001,01,01'"), "")
-        ls_Desc = ls_Desc & IIf(Dt_To.Checked, " and {couriershipments.dated} <= " & IIf(Dt_To.Checked, "Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & ")", "'2050-01-01'"), "")
+        ls_Desc = ls_Desc & IIf(Dt_From.Checked, " and {couriershipments.dated} >= " & IIf(Dt_From.Checked, "Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ")", "'2001,01,01'"), "")
+        ls_Desc = ls_Desc & IIf(Dt_To.Checked, " and {couriershipments.dated} <= " & IIf(Dt_To.Checked, "Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ")", "'2050-01-01'"), "")
 
         ' A shipper id that converts to 0 means no shipper is chosen, so no clause is added.
         ls_Desc = ls_Desc & IIf(MyConvertToDecimal(SlcMultiCombo_ShipperFind.MyId) = 0, "", " and ({couriershipments.Shipper_id} = " & SlcMultiCombo_ShipperFind.MyId & " or {couriershipments.Shipper_id} = " & SlcMultiCombo_ShipperFind.MyId & " )")

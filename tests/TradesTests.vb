@@ -307,4 +307,53 @@ Public Class TradesTests
         Assert.Contains("RO: Laptop B", Output)
         Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505")))
     End Sub
+    ' ---- Shipments (issue 17 job 3) ----
+    Public Shared Sub Shipments()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        For Each P In {New With {.Packet = "PK-1", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
+                       New With {.Packet = "PK-2", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_Shipper.MyId = "5621" : F.SlcMultiCombo_Shipper.MyText = "Shop One"
+            F.Txt_ShipperName.Text = "Shop One" : F.Txt_ShipperPhone.Text = "03001234567"
+            F.SlcMultiCombo_ShipperCity.MyId = "5051" : F.SlcMultiCombo_ShipperCity.MyText = "Karachi"
+            F.Txt_ConsigneeName.Text = P.Consignee : F.Txt_ConsigneePhone.Text = "03017654321"
+            F.Txt_ConsigneeAddress.Text = "Street 1"
+            F.SlcMultiCombo_ConsigneeCity.MyId = "5052" : F.SlcMultiCombo_ConsigneeCity.MyText = "Lahore"
+            F.SlcMultiCombo_ConsigneeCountry.MyId = "5061" : F.SlcMultiCombo_ConsigneeCountry.MyText = "Pakistan"
+            F.Txt_PacketId.Text = P.Packet : F.Txt_BookedPacketCollectAmount.Text = P.Amount
+            F.Txt_BookedPacketWeight.Text = P.Wt : F.Txt_Pieces.Text = "1"
+            F.Cmb_ShipmentType.SelectedValue = 5031
+            F.Cmb_CourierCompanySentVia.SelectedValue = 5571
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "fragile"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_PacketId.Text & " " & F.SlcMultiCombo_ConsigneeCity.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_ConsigneeName.Text & " " & F.Txt_Remarks.Text)
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+        Console.WriteLine("AFTER DELETE: " & F.Txt_PacketId.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentIsAddedEditedFoundSearchedAndDeleted()
+        Scalar("delete from couriershipments")
+        Party(5621, 562, "Shop One")
+        Party(5571, 557, "Courier One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.Shipments", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("FIRST: PK-1 Lahore", Output)
+        Assert.Contains("FOUND: Sara fragile", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments")))
+        Assert.Equal("PK-2", Scalar("select CollectPacket_Id from couriershipments"))
+        Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
+    End Sub
 End Class
