@@ -221,3 +221,109 @@ CREATE TABLE IF NOT EXISTS couriershipments (
   PRIMARY KEY (courierShipment_id),
   KEY (VoucherType_Id, fiscalYear_id, company_id, Display_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Complaints (Frm_Complain) and the tables it reads beside them.
+ALTER TABLE customers
+  ADD COLUMN IF NOT EXISTS display_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS building_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_address1 varchar(255) NOT NULL DEFAULT '';
+
+CREATE TABLE IF NOT EXISTS complain_m (
+  complainm_id int NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  ref_no varchar(100) NOT NULL DEFAULT '',
+  customer_id int NOT NULL DEFAULT 0,
+  letterhead_id int NOT NULL DEFAULT 0,
+  location_id int NOT NULL DEFAULT 0,
+  asset_id int NOT NULL DEFAULT 0,
+  NatureOfComplain_id int NOT NULL DEFAULT 0,
+  ForwardedToTechnician1_id int NOT NULL DEFAULT 0,
+  ForwardedToTechnician2_id int NOT NULL DEFAULT 0,
+  ForwardedToTechnician_DateTime datetime NOT NULL DEFAULT '2000-01-01',
+  Visited int NOT NULL DEFAULT 0,
+  Visited_DateTime datetime NOT NULL DEFAULT '2000-01-01',
+  Solved int NOT NULL DEFAULT 0,
+  Solved_DateTime datetime NOT NULL DEFAULT '2000-01-01',
+  HowComplainSolved_Id int NOT NULL DEFAULT 0,
+  Priority varchar(50) NOT NULL DEFAULT '',
+  ComplainDetail varchar(1000) NOT NULL DEFAULT '',
+  ComplainantName varchar(150) NOT NULL DEFAULT '',
+  ComplainantMobileNo varchar(100) NOT NULL DEFAULT '',
+  ComplainantDesignation varchar(150) NOT NULL DEFAULT '',
+  Remarks varchar(500) NOT NULL DEFAULT '',
+  PRIMARY KEY (complainm_id),
+  KEY (vouchertype_id, fiscalyear_id, companies_id, display_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS complain_natureofcomplains (
+  Complain_Id int NOT NULL,
+  NatureOfComplain_Id int NOT NULL,
+  KEY (Complain_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS complain_technicians (
+  Complain_Id int NOT NULL,
+  Technician_Id int NOT NULL,
+  KEY (Complain_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS complain_maintenanceparam (
+  complain_id int NOT NULL,
+  Parameter varchar(150) NOT NULL DEFAULT '',
+  Value decimal(18,4) NOT NULL DEFAULT 0,
+  Unit varchar(50) NOT NULL DEFAULT '',
+  Status varchar(50) NOT NULL DEFAULT '',
+  seq_id int NOT NULL DEFAULT 0,
+  Detail varchar(500) NOT NULL DEFAULT '',
+  KEY (complain_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- The SMS queue (sent by another engine).
+CREATE TABLE IF NOT EXISTS sms (
+  sms_id int NOT NULL,
+  number varchar(50) NOT NULL DEFAULT '',
+  message text,
+  PRIMARY KEY (sms_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- One row: the tick column the complaint list cross-joins.
+CREATE TABLE IF NOT EXISTS tmp_selected (
+  Selected int NOT NULL DEFAULT 0
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Read beside a complaint: the asset item, the customer's last subscription and receipt.
+CREATE TABLE IF NOT EXISTS items (
+  item_id int NOT NULL,
+  item_name varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (item_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS subscribables (
+  subscribable_id int NOT NULL,
+  subscribable_name varchar(150) NOT NULL DEFAULT '',
+  PRIMARY KEY (subscribable_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS subscription_m (
+  subscriptionm_id int NOT NULL,
+  customer_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (subscriptionm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS subscription_d (
+  subscriptiond_id int NOT NULL,
+  subscriptionm_id int NOT NULL DEFAULT 0,
+  subscribable_id int NOT NULL DEFAULT 0,
+  Subscription_EndingDate datetime NOT NULL DEFAULT '2000-01-01',
+  PRIMARY KEY (subscriptiond_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS salereceipt_m (
+  SaleReceiptm_id int NOT NULL,
+  customer_id int NOT NULL DEFAULT 0,
+  Display_id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  chq_amount decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (SaleReceiptm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

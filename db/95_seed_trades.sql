@@ -5,6 +5,7 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (500, 'Hotel Services', 10, 0, 1, 500),
  (501, 'Transport Services', 10, 0, 1, 501),
  (502, 'Shipments', 10, 0, 1, 502),
+ (503, 'Complaints', 10, 0, 1, 503),
  (504, 'Repair Orders', 10, 0, 1, 504),
  (505, 'Repair Bills', 10, 0, 1, 505),
  (507, 'Purchase Contracts', 10, 0, 1, 507),
@@ -16,6 +17,10 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (560, 'Countries', 2, 0, 1, 560),
  (561, 'Distance Bands', 2, 0, 1, 561),
  (562, 'Shippers', 3, 0, 1, 562),
+ (563, 'Nature of Complaints', 2, 0, 1, 563),
+ (564, 'Technicians', 3, 0, 1, 564),
+ (565, 'How Complaints Solved', 2, 0, 1, 565),
+ (566, 'Buildings', 2, 0, 1, 566),
  (550, 'Travel Agents', 3, 0, 1, 550),
  (551, 'Trade Parties', 3, 0, 1, 551),
  (552, 'Hotels', 2, 0, 1, 552),
@@ -45,6 +50,14 @@ INSERT INTO vouchertype_couriershipments (vouchertype_id, FiscalYear_Id, Company
   Shipper_VouchertypeId, TransPositive) VALUES
  (502, 1, 1, 'Frm_ShipmentCollection', '', 559, 560, 557, 554, 558, 0, 561, 1, 556, 562, 1);
 
+INSERT INTO vouchertype_complain (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  BaseComplain_VoucherTypeId, BuildingVoucherType_Id, ComplainRole_Id, HowComplainSolvedVouchertype_Id, LetterHeadEnabled,
+  LocationEnabled, LocationVoucherType_Id, NatureOfComplainEnabled, NatureOfComplainVoucherType_Id, Party_VoucherTypeId,
+  PrintType_Id, TechnicianEnabled, TechnicianVoucherType_Id) VALUES
+ (503, 1, 1, 'Frm_Complain', '', 503, 566, 0, 565, 1, 1, 101, 1, 563, 551, 1, 1, 564);
+
+INSERT INTO tmp_selected (Selected) VALUES (0);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -61,10 +74,15 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (5043, 558, 3, 'RTN', 'Returned', 0, 1, 1, 1, 1),
  (5051, 559, 1, 'KHI', 'Karachi', 0, 1, 1, 1, 1),
  (5052, 559, 2, 'LHE', 'Lahore', 0, 1, 1, 1, 1),
- (5061, 560, 1, 'PK', 'Pakistan', 0, 1, 1, 1, 1);
+ (5061, 560, 1, 'PK', 'Pakistan', 0, 1, 1, 1, 1),
+ (5071, 563, 1, 'NPW', 'No power', 0, 1, 1, 1, 1),
+ (5072, 563, 2, 'NSE', 'Noise', 0, 1, 1, 1, 1),
+ (5081, 565, 1, 'PND', 'Pending', 0, 1, 1, 1, 1),
+ (5082, 565, 2, 'RPL', 'Part replaced', 0, 1, 1, 1, 1),
+ (5091, 566, 1, 'B1', 'Tower A', 0, 1, 1, 1, 1);
 
 -- Rights of admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 504, 505, 507);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 507);

@@ -173,7 +173,7 @@ Partial Public Class Frm_Complain
         Me.Move_Last.Visible = True
     End Sub
 
-    Private Sub SlcMultiCombo_Customer_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Customer_AfterSelectEvent() Handles SlcMultiCombo_Customer.AfterSelectEvent
         ' 0 fills contact, address and type and runs the cell-number check. 1 fills only the
         ' address. Any other value fills none of these, but the lookups below still run.
         If Multidimensional_Address = 0 Then

@@ -105,7 +105,7 @@ Partial Public Class Frm_Complain
             Lbl_PartyBalance.Text = MyConvertToCurrency(dset.Tables(0).Rows(i).Item("balance"))
         Next i
     End Sub
-    Private Sub SlcMultiCombo_Customer_Dropdown()
+    Private Sub SlcMultiCombo_Customer_Dropdown() Handles SlcMultiCombo_Customer.Dropdown
         ' Both values are concatenated into the SQL, so the lookup is skipped unless both are
         ' numeric.
         If Not IsNumeric(Cmb_Company.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then

@@ -40,14 +40,14 @@ Partial Public Class Frm_Complain
         frm_PrintPreview.rpt_Viewer.ReportSource = cryrpt1
         frm_PrintPreview.rpt_Viewer.PrintReport()
     End Sub
-    Private Sub Cmb_LetterHead_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_LetterHead_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_LetterHead.DropDown
         If IsNumeric(Cmb_FiscalYear.SelectedValue) And IsNumeric(Cmb_Company.SelectedValue) Then
             ' When LetterHead_Id is set, the list shrinks to that one letterhead. Both fiscal year
             ' and company must be numeric first.
             FillComboBox(Cmb_LetterHead, "LetterHeads", "LetterHeads.letterhead_id", "LetterHeads.letterhead_name", " where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and company_id=" & Cmb_Company.SelectedValue & IIf(LetterHead_Id = Nothing, "", " and LetterHeads.letterhead_id=" & LetterHead_Id), "")
         End If
     End Sub
-    Private Sub Cmd_ShowPartyLedger_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_ShowPartyLedger_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ShowPartyLedger.Click
         ' The button stays disabled while Show_PartyLedger runs, so repeated clicks do not start
         ' it again.
         Cmd_ShowPartyLedger.Enabled = False
@@ -69,7 +69,7 @@ Partial Public Class Frm_Complain
         Else
         End If
     End Sub
-    Private Sub Txt_VoucherIdFrom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_VoucherIdFrom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_VoucherIdFrom.KeyPress
         Dim AllowableChars As String
         AllowableChars = "0123456789"
         ' Key code 8 is backspace and is let through. Any other key that is not a digit is
@@ -80,7 +80,7 @@ Partial Public Class Frm_Complain
         End If
 
     End Sub
-    Private Sub Txt_VoucherIdTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_VoucherIdTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_VoucherIdTo.KeyPress
         Dim AllowableChars As String
         AllowableChars = "0123456789"
         If Asc(e.KeyChar) = 8 Then   'Allow for backspace character
@@ -88,7 +88,7 @@ Partial Public Class Frm_Complain
             e.Handled = True
         End If
     End Sub
-    Private Sub Cmd_ShowResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_ShowResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowResults.Click
         'check rights
         Dim SQLQuery As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name)) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         SQLQuery.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
@@ -197,7 +197,7 @@ Partial Public Class Frm_Complain
     Private Sub Chk_ZoneFind_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Chk_ZoneFind.CheckedChanged
         SlcMultiCombo_ZoneFind.Enabled = sender.checked
     End Sub
-    Private Sub Grd_Results_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub Grd_Results_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grd_Results.CellMouseClick
         ' This acts on the current row rather than on the clicked cell, and it never reads e,
         ' because the Space key handler calls it with Nothing. The selected count goes up or down
         ' by one to match the new checkbox value.
@@ -208,7 +208,7 @@ Partial Public Class Frm_Complain
             Tb_StatusSelectedCount.Text = MyConvertToDecimal(Tb_StatusSelectedCount.Text) - 1
         End If
     End Sub
-    Private Sub Grd_Results_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_Results_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Results.DoubleClick
         ' A visible Tb_Revert means an entry is already open, so a second one is not loaded over
         ' it.
         If Tb_Revert.Visible = True Then
@@ -228,7 +228,7 @@ Partial Public Class Frm_Complain
         Move_Next.Visible = False
         Move_Last.Visible = False
     End Sub
-    Private Sub SlcMultiCombo_CustomerFind_Dropdown()
+    Private Sub SlcMultiCombo_CustomerFind_Dropdown() Handles SlcMultiCombo_CustomerFind.Dropdown
         ' A company and a fiscal year must be chosen first, because both are joined into the
         ' query.
         If IsNumeric(Cmb_Company.SelectedValue) = False Or IsNumeric(Cmb_FiscalYear.SelectedValue) = False Then Exit Sub
@@ -244,12 +244,12 @@ Partial Public Class Frm_Complain
         SlcMultiCombo_CustomerFind.DisplayMember = "id"
         SlcMultiCombo_CustomerFind.ColumnsToDisplay = New String() {"Id", "Name", "Contact", "Address", "Cust Type"}
     End Sub
-    Private Sub Cmb_LetterHeadFind_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_LetterHeadFind_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_LetterHeadFind.DropDown
         If IsNumeric(Cmb_FiscalYear.SelectedValue) And IsNumeric(Cmb_Company.SelectedValue) Then
             FillComboBox(Cmb_LetterHeadFind, "LetterHeads", "LetterHeads.letterhead_id", "LetterHeads.letterhead_name", " where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and company_id=" & Cmb_Company.SelectedValue & IIf(LetterHead_Id = Nothing, "", " and LetterHeads.letterhead_id=" & LetterHead_Id), "")
         End If
     End Sub
-    Private Sub Grd_Results_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Grd_Results_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Grd_Results.KeyPress
         Select Case e.KeyChar
             ' Enter opens the row the same way a double-click does, and Space toggles its Selected
             ' box.
@@ -259,7 +259,7 @@ Partial Public Class Frm_Complain
                 Grd_Results_CellMouseClick(sender, Nothing)
         End Select
     End Sub
-    Private Sub Cmb_NatureOfComplain_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_NatureOfComplain_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_NatureOfComplain.DropDown
         If IsNumeric(Cmb_FiscalYear.SelectedValue) = False Or IsNumeric(Cmb_Company.SelectedValue) = False Then Exit Sub
         ' Only postable types are listed. When NatureOfComplain_Id is set, the list is limited to
         ' that one type.

@@ -11,7 +11,7 @@ Partial Public Class Frm_Complain
         Call FillComboBox(sender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where customer_type.ispostable=1 and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and customer_type.company_id=" & Cmb_Company.SelectedValue & " and vouchertype_id=" & Me.HowComplainSolvedVouchertype_Id, "")
     End Sub
 
-    Private Sub Cmb_Technician_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Technician2.DropDown
+    Private Sub Cmb_Technician_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Technician2.DropDown, Cmb_Technician1.DropDown
         If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
         ' A Technician_Id of 0 adds no customer type filter.
         Call FillComboBox(sender, "customers", "customers.customer_id", "customers.customer_name", " where  customers.active=1 and customers.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and customers.companies_id=" & Cmb_Company.SelectedValue & " and vouchertype_id = " & Me.TechnicianVoucherType_Id & IIf(Technician_Id = 0, "", " And customer_type.customertype_id = " & Technician_Id), "")
@@ -33,7 +33,7 @@ Partial Public Class Frm_Complain
         tb_ResultActions.Enabled = False
     End Sub
 
-    Private Sub Tb_SolvedCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tb_SolvedCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_SolvedCancel.Click
         ' A no-op when the panel is already hidden, so the OK handler can call it in every case.
         If Panel_Solved.Visible = False Then Exit Sub
         Panel_List.Enabled = True
@@ -41,7 +41,7 @@ Partial Public Class Frm_Complain
         tb_ResultActions.Enabled = True
     End Sub
 
-    Private Sub Tb_SolvedOK_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tb_SolvedOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_SolvedOK.Click
         ' ExecuteScalar returns Nothing when the user has no matching row, and that converts to 0,
         ' so a missing right and a NULL right_id both count as no 'Add' right.
         Dim sqlCmd As MySqlCommand = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Add'))", conn)

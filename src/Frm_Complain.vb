@@ -109,9 +109,9 @@ Partial Class Frm_Complain
     ''' </summary>
     Dim RowPosition As Long
     Dim AddorEdit As String
-    Dim sqlCmd_SaleReceipt As MySqlCommand
-    Dim ds_SaleReceipt As DataSet
-    Dim da_SaleReceipt As MySqlDataAdapter
+    Dim sqlCmd_SaleReceipt As New MySqlCommand
+    Dim ds_SaleReceipt As New DataSet
+    Dim da_SaleReceipt As New MySqlDataAdapter
     ''' <summary>
     ''' rb_ is declared without bounds, so it stays Nothing until it is ReDim'd or assigned.
     ''' Indexing it before then throws NullReferenceException.

@@ -10,6 +10,12 @@ Public Class TradesTests
         Pump(0.1)
     End Sub
 
+    ' Opens a combo's list as the user does (its DropDown event fills it).
+    Private Shared Sub Drop(ByVal Box As ComboBox)
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {EventArgs.Empty})
+        Pump(0.1)
+    End Sub
+
     ' Answers the next InputBox the program shows with the given text.
     Private Shared Sub AnswerInput(ByVal Text As String)
         WhenReady(Function() InputForm() IsNot Nothing,
@@ -355,5 +361,78 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments")))
         Assert.Equal("PK-2", Scalar("select CollectPacket_Id from couriershipments"))
         Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
+    End Sub
+    ' ---- Complaints (issue 17 job 4) ----
+    Public Shared Sub Complaints()
+        Dim F As Frm_Complain = Screen(Of Frm_Complain)()
+        ' Saving without a customer is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each C In {New With {.Cust = "5513", .Nature = 5071, .Detail = "AC not starting"},
+                       New With {.Cust = "5514", .Nature = 5072, .Detail = "Fan noise"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Customer.MyId = C.Cust : F.SlcMultiCombo_Customer.MyText = "Customer " & C.Cust
+            Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
+            Drop(F.Cmb_NatureOfComplain) : F.Cmb_NatureOfComplain.SelectedValue = C.Nature
+            Drop(F.Cmb_Technician1) : F.Cmb_Technician1.SelectedValue = 5641
+            Drop(F.Cmb_Technician2) : F.Cmb_Technician2.SelectedValue = 5642
+            Drop(F.Cmb_HowComplainSolved) : F.Cmb_HowComplainSolved.SelectedValue = 5081
+            F.Cmb_Priority.Text = "High"
+            F.Txt_ComplainDetail.Text = C.Detail
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "not kept"
+        Tap(F.Tb_Revert)
+        Console.WriteLine("REVERTED: [" & F.Txt_Remarks.Text & "]")
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "call first"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_ComplainDetail.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Tab_Main.SelectedTab = F.TabMain_List
+        F.Cmb_ComplainSolvedFind.Text = "ALL"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = 1
+        Tap(F.Tb_ActionVisited)
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(1).Cells("Selected").Value = 1
+        Tap(F.Tb_ActionSolved)
+        Console.WriteLine("PANEL: " & F.Panel_Solved.Visible)
+        Drop(F.Cmb_HowComplainSolvedList)
+        F.Cmb_HowComplainSolvedList.SelectedValue = 5082
+        Tap(F.Tb_SolvedOK)
+        Console.WriteLine("PANEL: " & F.Panel_Solved.Visible)
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = 1
+        Tap(F.Tb_ActionSMS)
+    End Sub
+
+    <Fact>
+    Public Sub ComplaintIsRegisteredRevertedVisitedSolvedAndQueuedForSms()
+        Scalar("delete from complain_m") : Scalar("delete from sms")
+        For Each P In {New With {.Id = 5513, .Name = "Customer A", .Cell = "03001112223"}, New With {.Id = 5514, .Name = "Customer B", .Cell = "03004445556"}}
+            Party(P.Id, 551, P.Name)
+            Scalar("update customers set building_id=5091, customer_cellno=@p1 where customer_id=@p0", P.Id, P.Cell)
+        Next
+        Party(5641, 564, "Tech One")
+        Party(5642, 564, "Tech Two")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Complaints", "call", "TradesTests.Complaints", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select a customer", Output)
+        Assert.Contains("REVERTED: []", Output)
+        Assert.Contains("FIRST: AC not starting", Output)
+        Assert.Contains("REPORT: Dsr_ComplainTokenGARRETO", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("PANEL: True", Output)
+        Assert.Contains("PANEL: False", Output)
+        Assert.Equal(2, CInt(Scalar("select count(*) from complain_m")))
+        Assert.Equal("call first", Scalar("select Remarks from complain_m where customer_id=5514"))
+        Assert.Equal(1, CInt(Scalar("select Visited from complain_m where customer_id=5513")))
+        Assert.Equal(1, CInt(Scalar("select Solved from complain_m where customer_id=5514")))
+        Assert.Equal(2, CInt(Scalar("select count(*) from sms")))
     End Sub
 End Class
