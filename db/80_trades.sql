@@ -327,3 +327,82 @@ CREATE TABLE IF NOT EXISTS salereceipt_m (
   chq_amount decimal(18,4) NOT NULL DEFAULT 0,
   PRIMARY KEY (SaleReceiptm_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Tenders (Frm_Tender): the costing sheet, its attachments, and the settings it reads.
+ALTER TABLE vouchertype_tenders
+  ADD COLUMN IF NOT EXISTS Party_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fileattachment_visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ftpServer_address varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS currency_vouchertypeid int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS LedgerAccHead_CoaId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS GST_CoaId int NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS tenders (
+  tender_id int NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  tender_no varchar(100) NOT NULL DEFAULT '',
+  ref varchar(100) NOT NULL DEFAULT '',
+  customer_id int NOT NULL DEFAULT 0,
+  coa_id int NOT NULL DEFAULT 0,
+  item_detail varchar(1000) NOT NULL DEFAULT '',
+  CustomTariffCode varchar(100) NOT NULL DEFAULT '',
+  Remarks varchar(500) NOT NULL DEFAULT '',
+  CF_Forex decimal(18,4) NOT NULL DEFAULT 0,
+  CF_Local decimal(18,4) NOT NULL DEFAULT 0,
+  LandedCost decimal(18,4) NOT NULL DEFAULT 0,
+  LandedCostExGST decimal(18,4) NOT NULL DEFAULT 0,
+  ContractPriceExclGST decimal(18,4) NOT NULL DEFAULT 0,
+  EstiCost decimal(18,4) NOT NULL DEFAULT 0,
+  EstiFreight decimal(18,4) NOT NULL DEFAULT 0,
+  ForexRate decimal(18,4) NOT NULL DEFAULT 0,
+  CustomValuation decimal(18,4) NOT NULL DEFAULT 0,
+  CustomDuty decimal(18,4) NOT NULL DEFAULT 0,
+  SalesTax decimal(18,4) NOT NULL DEFAULT 0,
+  ACD decimal(18,4) NOT NULL DEFAULT 0,
+  RegDuty decimal(18,4) NOT NULL DEFAULT 0,
+  IncomeTax decimal(18,4) NOT NULL DEFAULT 0,
+  AddSalesTax decimal(18,4) NOT NULL DEFAULT 0,
+  CustomClearing decimal(18,4) NOT NULL DEFAULT 0,
+  SuggestedPriceExclGST decimal(18,4) NOT NULL DEFAULT 0,
+  ContractPriceInclGST decimal(18,4) NOT NULL DEFAULT 0,
+  ContractPriceGST decimal(18,4) NOT NULL DEFAULT 0,
+  ExpenseBroughtForward decimal(18,4) NOT NULL DEFAULT 0,
+  FundsReceivedBroughtForward decimal(18,4) NOT NULL DEFAULT 0,
+  EstiCost_Type varchar(50) NOT NULL DEFAULT '',
+  EstiFreight_Type varchar(50) NOT NULL DEFAULT '',
+  ForexRate_Type varchar(50) NOT NULL DEFAULT '',
+  CustomValuation_Type varchar(50) NOT NULL DEFAULT '',
+  CustomDuty_Type varchar(50) NOT NULL DEFAULT '',
+  SalesTax_Type varchar(50) NOT NULL DEFAULT '',
+  ACD_Type varchar(50) NOT NULL DEFAULT '',
+  RegDuty_Type varchar(50) NOT NULL DEFAULT '',
+  IncomeTax_Type varchar(50) NOT NULL DEFAULT '',
+  AddSalesTax_Type varchar(50) NOT NULL DEFAULT '',
+  CustomClearing_Type varchar(50) NOT NULL DEFAULT '',
+  SuggestedPriceExclGST_Type varchar(50) NOT NULL DEFAULT '',
+  ContractPriceInclGST_Type varchar(50) NOT NULL DEFAULT '',
+  PRIMARY KEY (tender_id),
+  KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS tenders_pic (
+  tenderpic_id int NOT NULL,
+  tender_id int NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (tenderpic_id),
+  KEY (tender_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- The chart of accounts as the tender's ledger picker reads it.
+CREATE TABLE IF NOT EXISTS coa (
+  coa_id int NOT NULL,
+  coa_name varchar(255) NOT NULL DEFAULT '',
+  head_coaid int NOT NULL DEFAULT 0,
+  PRIMARY KEY (coa_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -8,6 +8,7 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (503, 'Complaints', 10, 0, 1, 503),
  (504, 'Repair Orders', 10, 0, 1, 504),
  (505, 'Repair Bills', 10, 0, 1, 505),
+ (506, 'Tenders', 10, 0, 1, 506),
  (507, 'Purchase Contracts', 10, 0, 1, 507),
  (555, 'Repairers', 3, 0, 1, 555),
  (556, 'Shipment Types', 2, 0, 1, 556),
@@ -58,6 +59,10 @@ INSERT INTO vouchertype_complain (vouchertype_id, FiscalYear_Id, Company_Id, Bas
 
 INSERT INTO tmp_selected (Selected) VALUES (0);
 
+INSERT INTO vouchertype_tenders (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  Party_VoucherTypeId, fileattachment_visible, ftpServer_address, currency_vouchertypeid, LedgerAccHead_CoaId, GST_CoaId) VALUES
+ (506, 1, 1, 'Frm_Tender', '', 551, 0, '', 554, 0, 0);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -85,4 +90,4 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 507);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507);

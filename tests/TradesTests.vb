@@ -435,4 +435,54 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select Solved from complain_m where customer_id=5514")))
         Assert.Equal(2, CInt(Scalar("select count(*) from sms")))
     End Sub
+    ' ---- Tenders (issue 17 job 6) ----
+    Public Shared Sub Tenders()
+        Dim F As Frm_Tender = Screen(Of Frm_Tender)()
+        ' A tender without a customer and number is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each T In {New With {.No = "T-100", .Cost = "1000", .Freight = "100"}, New With {.No = "T-200", .Cost = "2000", .Freight = "300"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+            F.Txt_TenderNo.Text = T.No : F.Txt_Ref.Text = "F-" & T.No : F.Txt_ItemDetail.Text = "Pumps"
+            F.Txt_EstiCost.Text = T.Cost : F.Txt_EstiFreight.Text = T.Freight : F.Txt_ForexRate.Text = "280"
+            F.Txt_CustomValuation.Text = "300000" : F.Txt_CustomDuty.Text = "30000" : F.Txt_SalesTax.Text = "54000"
+            F.Txt_ContractPriceInclGST.Text = "500000" : F.Txt_ContractPriceGST.Text = "76271"
+            Tap(F.Tb_Save)
+        Next
+        Console.WriteLine("COSTING: " & F.Txt_CF_Forex.Text & " | " & F.Txt_CF_Local.Text & " | " & F.Txt_LandedCost.Text & " | " & F.Txt_LandedCostExGST.Text & " | " & F.Txt_ContractPriceExclGST.Text)
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "revised"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_TenderNo.Text)
+        Tap(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_TenderNo.Text & " " & F.Txt_Remarks.Text)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_TenderNo.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub TenderIsEnteredCostedFoundPrintedAndDeleted()
+        Scalar("delete from tenders")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Tenders", "call", "TradesTests.Tenders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Enter customer and tender no.", Output)
+        Assert.Contains("COSTING: 2,300.00 | 644,000.00 | 728,000.00 | 674,000.00 | 423,729.00", Output)
+        Assert.Contains("FIRST: T-100", Output)
+        Assert.Contains("NEXT: T-200 revised", Output)
+        Assert.Contains("FOUND: T-100", Output)
+        Assert.Contains("REPORT: Dsr_Tender | {tenders.tender_id} = 1", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from tenders")))
+        Assert.Equal(728000D, CDec(Scalar("select LandedCost from tenders where tender_no='T-200'")))
+    End Sub
 End Class
