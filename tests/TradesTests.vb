@@ -16,6 +16,12 @@ Public Class TradesTests
         Pump(0.1)
     End Sub
 
+    ' Picks the item with this text in a combo, as the user does.
+    Private Shared Sub Pick(ByVal Box As ComboBox, ByVal Text As String)
+        Box.SelectedIndex = Box.FindStringExact(Text)
+        Pump(0.1)
+    End Sub
+
     ' Answers the next InputBox the program shows with the given text.
     Private Shared Sub AnswerInput(ByVal Text As String)
         WhenReady(Function() InputForm() IsNot Nothing,
@@ -316,8 +322,8 @@ Public Class TradesTests
     ' ---- Shipments (issue 17 job 3) ----
     Public Shared Sub Shipments()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
-        For Each P In {New With {.Packet = "PK-1", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
-                       New With {.Packet = "PK-2", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
+        For Each P In {New With {.Packet = "1001", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
+                       New With {.Packet = "1002", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
             Tap(F.Tb_Add)
             F.SlcMultiCombo_Shipper.MyId = "5621" : F.SlcMultiCombo_Shipper.MyText = "Shop One"
             F.Txt_ShipperName.Text = "Shop One" : F.Txt_ShipperPhone.Text = "03001234567"
@@ -329,7 +335,7 @@ Public Class TradesTests
             F.Txt_PacketId.Text = P.Packet : F.Txt_BookedPacketCollectAmount.Text = P.Amount
             F.Txt_BookedPacketWeight.Text = P.Wt : F.Txt_Pieces.Text = "1"
             F.Cmb_ShipmentType.SelectedValue = 5031
-            F.Cmb_CourierCompanySentVia.SelectedValue = 5571
+            Pick(F.Cmb_CourierCompanySentVia, "Courier One")
             Tap(F.Tb_Save)
         Next
         Tap(F.Tb_Edit)
@@ -355,11 +361,11 @@ Public Class TradesTests
         Party(5571, 557, "Courier One")
         Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.Shipments", "quit")
         Assert.DoesNotContain("ERROR:", Output)
-        Assert.Contains("FIRST: PK-1 Lahore", Output)
+        Assert.Contains("FIRST: 1001 Lahore", Output)
         Assert.Contains("FOUND: Sara fragile", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments")))
-        Assert.Equal("PK-2", Scalar("select CollectPacket_Id from couriershipments"))
+        Assert.Equal(1002, CInt(Scalar("select CollectPacket_Id from couriershipments")))
         Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
     End Sub
     ' ---- Complaints (issue 17 job 4) ----
@@ -374,8 +380,8 @@ Public Class TradesTests
             F.SlcMultiCombo_Customer.MyId = C.Cust : F.SlcMultiCombo_Customer.MyText = "Customer " & C.Cust
             Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
             Drop(F.Cmb_NatureOfComplain) : F.Cmb_NatureOfComplain.SelectedValue = C.Nature
-            Drop(F.Cmb_Technician1) : F.Cmb_Technician1.SelectedValue = 5641
-            Drop(F.Cmb_Technician2) : F.Cmb_Technician2.SelectedValue = 5642
+            Drop(F.Cmb_Technician1) : Pick(F.Cmb_Technician1, "Tech One")
+            Drop(F.Cmb_Technician2) : Pick(F.Cmb_Technician2, "Tech Two")
             Drop(F.Cmb_HowComplainSolved) : F.Cmb_HowComplainSolved.SelectedValue = 5081
             F.Cmb_Priority.Text = "High"
             F.Txt_ComplainDetail.Text = C.Detail
