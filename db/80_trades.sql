@@ -699,3 +699,16 @@ ALTER TABLE coa
   ADD COLUMN IF NOT EXISTS coa_id int NOT NULL,
   ADD COLUMN IF NOT EXISTS coa_name varchar(255) NOT NULL DEFAULT '',
   ADD COLUMN IF NOT EXISTS head_coaid int NOT NULL DEFAULT 0;
+
+-- Vehicle calibration charts (Frm_Veh_CalibrationChart): the screen stores the place and the
+-- reference of a calibration as text; attachments; its settings.
+ALTER TABLE veh_calibration_chart
+  MODIFY COLUMN Calibration_At varchar(255) NOT NULL DEFAULT '',
+  MODIFY COLUMN Calibration_Ref varchar(255) NOT NULL DEFAULT '';
+ALTER TABLE veh_calibration_chart_pic
+  ADD COLUMN IF NOT EXISTS veh_calibration_chart_pic_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS pic_filename varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS original_filename varchar(255) NOT NULL DEFAULT '';
+ALTER TABLE vouchertype_vehcalibrationchart
+  ADD COLUMN IF NOT EXISTS ftpServer_address varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS vehicle_vouchertypeid int NOT NULL DEFAULT 0;

@@ -491,4 +491,53 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from tenders")))
         Assert.Equal(728000D, CDec(Scalar("select LandedCost from tenders where tender_no='T-200'")))
     End Sub
+    ' ---- Vehicle calibration charts (issue 18 job 5) ----
+    Public Shared Sub CalibrationCharts()
+        Dim F As Frm_Veh_CalibrationChart = Screen(Of Frm_Veh_CalibrationChart)()
+        ' A chart without a vehicle is refused.
+        Tap(F.Tb_Add)
+        F.Txt_Calibration_Ref.Text = "C-1"
+        Tap(F.Tb_Save)
+        For Each C In {New With {.Vehicle = "5101", .Ref = "C-1", .Capacity = "40000"}, New With {.Vehicle = "5102", .Ref = "C-2", .Capacity = "25000"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Vehicle.MyId = C.Vehicle : F.SlcMultiCombo_Vehicle.MyText = "Vehicle " & C.Vehicle
+            Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
+            F.Txt_Calibration_Ref.Text = C.Ref : F.Txt_Calibration_At.Text = "Depot"
+            F.Txt_calibrated_capacity.Text = C.Capacity : F.Txt_length_of_tank.Text = "9.5"
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Move_First)
+        Tap(F.Tb_Edit)
+        F.Txt_calibrated_capacity.Text = "99999"
+        Tap(F.Tb_Revert)
+        Console.WriteLine("REVERTED: " & F.Txt_calibrated_capacity.Text)
+        Tap(F.Tb_Edit)
+        F.Txt_Vendor_Code.Text = "V-9"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_Last)
+        Console.WriteLine("LAST: " & F.Txt_Calibration_Ref.Text & " " & F.SlcMultiCombo_Vehicle.MyText)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_Calibration_Ref.Text & " " & F.Txt_Vendor_Code.Text)
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub CalibrationChartIsEnteredRevertedBrowsedFoundAndDeleted()
+        Scalar("delete from veh_calibration_chart")
+        Scalar("delete from vehicle where Vehicle_Id in (5101, 5102)")
+        Scalar("insert into vehicle (Vehicle_Id, Reg, Make, Model, company_id, fiscalyear_id) values (5101, 'TLA-101', 'Hino', '2020', 1, 1), (5102, 'TLB-202', 'Isuzu', '2021', 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Vehicle Calibration Charts", "call", "TradesTests.CalibrationCharts", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("REVERTED: 40000.0000", Output)
+        Assert.Contains("LAST: C-2 TLB-202 Isuzu 2021", Output)
+        Assert.Contains("FOUND: C-1 V-9", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from veh_calibration_chart")))
+        Assert.Equal("C-2", Scalar("select Calibration_Ref from veh_calibration_chart"))
+    End Sub
 End Class
