@@ -712,3 +712,31 @@ ALTER TABLE veh_calibration_chart_pic
 ALTER TABLE vouchertype_vehcalibrationchart
   ADD COLUMN IF NOT EXISTS ftpServer_address varchar(255) NOT NULL DEFAULT '',
   ADD COLUMN IF NOT EXISTS vehicle_vouchertypeid int NOT NULL DEFAULT 0;
+
+-- Vehicles (Frm_Vehicles): the vehicle card the invoice screens read, its attachments, settings.
+ALTER TABLE vehicle
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Display_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Owner_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Category varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Chassis varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Engine varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Engine_Capacity varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Cylinders varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS HorsePower varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Tyres varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Registered_In varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Loading_Capacity varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Reg_Book_Stat varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Ownership_Name varchar(150) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Ownership_Address varchar(255) NOT NULL DEFAULT '';
+CREATE TABLE IF NOT EXISTS vehicle_pic (
+  vehiclepic_id int NOT NULL,
+  vehicle_id int NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (vehiclepic_id),
+  KEY (vehicle_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE vouchertype_veh
+  ADD COLUMN IF NOT EXISTS ftpServer_address varchar(255) NOT NULL DEFAULT '';

@@ -22,6 +22,7 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (564, 'Technicians', 3, 0, 1, 564),
  (565, 'How Complaints Solved', 2, 0, 1, 565),
  (566, 'Buildings', 2, 0, 1, 566),
+ (510, 'Vehicles', 10, 0, 1, 510),
  (511, 'Vehicle Calibration Charts', 10, 0, 1, 511),
  (550, 'Travel Agents', 3, 0, 1, 550),
  (551, 'Trade Parties', 3, 0, 1, 551),
@@ -68,6 +69,9 @@ INSERT INTO vouchertype_vehcalibrationchart (vouchertype_id, FiscalYear_Id, Comp
   ftpServer_address, vehicle_vouchertypeid) VALUES
  (511, 1, 1, 'Frm_Veh_CalibrationChart', '', '', 510);
 
+INSERT INTO vouchertype_veh (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, ftpServer_address) VALUES
+ (510, 1, 1, 'Frm_Vehicles', '', '');
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -95,4 +99,4 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 511);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 510, 511);

@@ -540,4 +540,43 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from veh_calibration_chart")))
         Assert.Equal("C-2", Scalar("select Calibration_Ref from veh_calibration_chart"))
     End Sub
+    ' ---- Vehicles (issue 18 job 4) ----
+    Public Shared Sub Vehicles()
+        Dim F As Frm_Vehicles = Screen(Of Frm_Vehicles)()
+        ' A vehicle without a registration number is refused.
+        Tap(F.Tb_Add)
+        F.Txt_Make.Text = "Hino"
+        Tap(F.Tb_Save)
+        For Each V In {New With {.Reg = "TLA-101", .Make = "Hino", .Model = "2020"}, New With {.Reg = "TLB-202", .Make = "Isuzu", .Model = "2021"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.Txt_Reg.Text = V.Reg : F.Txt_Make.Text = V.Make : F.Txt_Model.Text = V.Model
+            F.Txt_Chassis.Text = "CH-" & V.Reg : F.Txt_Loading_Capacity.Text = "40000"
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Ownership_Name.Text = "Fleet Co."
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Reg.Text)
+        Tap(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_Reg.Text & " " & F.Txt_Ownership_Name.Text)
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub VehicleIsAddedEditedBrowsedAndDeleted()
+        Scalar("delete from vehicle")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Vehicles", "call", "TradesTests.Vehicles", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("FIRST: TLA-101", Output)
+        Assert.Contains("NEXT: TLB-202 Fleet Co.", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from vehicle")))
+        Assert.Equal("Isuzu", Scalar("select Make from vehicle"))
+    End Sub
 End Class
