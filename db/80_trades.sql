@@ -740,3 +740,25 @@ CREATE TABLE IF NOT EXISTS vehicle_pic (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 ALTER TABLE vouchertype_veh
   ADD COLUMN IF NOT EXISTS ftpServer_address varchar(255) NOT NULL DEFAULT '';
+
+-- Beam inward (Frm_BeamInward) and its settings.
+ALTER TABLE vouchertype_beaminward
+  ADD COLUMN IF NOT EXISTS PartyVouchertype_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS BeamVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintType_Id int NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS beaminward (
+  beaminward_id int NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  party_id int NOT NULL DEFAULT 0,
+  beam_id int NOT NULL DEFAULT 0,
+  beam_width decimal(18,4) NOT NULL DEFAULT 0,
+  beam_weight decimal(18,4) NOT NULL DEFAULT 0,
+  beam_qty decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (beaminward_id),
+  KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -22,7 +22,10 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (564, 'Technicians', 3, 0, 1, 564),
  (565, 'How Complaints Solved', 2, 0, 1, 565),
  (566, 'Buildings', 2, 0, 1, 566),
+ (509, 'Beam Inward', 10, 0, 1, 509),
  (510, 'Vehicles', 10, 0, 1, 510),
+ (567, 'Beams', 2, 0, 1, 567),
+ (568, 'Yarns', 2, 0, 1, 568),
  (511, 'Vehicle Calibration Charts', 10, 0, 1, 511),
  (550, 'Travel Agents', 3, 0, 1, 550),
  (551, 'Trade Parties', 3, 0, 1, 551),
@@ -72,6 +75,10 @@ INSERT INTO vouchertype_vehcalibrationchart (vouchertype_id, FiscalYear_Id, Comp
 INSERT INTO vouchertype_veh (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, ftpServer_address) VALUES
  (510, 1, 1, 'Frm_Vehicles', '', '');
 
+INSERT INTO vouchertype_beaminward (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  PartyVouchertype_Id, BeamVoucherType_Id, PrintType_Id) VALUES
+ (509, 1, 1, 'Frm_BeamInward', '', 551, 567, 1);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -99,4 +106,4 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 510, 511);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 509, 510, 511);

@@ -579,4 +579,51 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from vehicle")))
         Assert.Equal("Isuzu", Scalar("select Make from vehicle"))
     End Sub
+    ' ---- Beam inward (issue 18 job 3) ----
+    Public Shared Sub BeamInward()
+        Dim F As Frm_BeamInward = Screen(Of Frm_BeamInward)()
+        ' Without a beam the inward is refused.
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        For Each B In {New With {.Beam = "5671", .Width = "72", .Weight = "310.5", .Qty = "2"}, New With {.Beam = "5672", .Width = "60", .Weight = "280", .Qty = "3"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_Beam.MyId = B.Beam : F.SlcMultiCombo_Beam.MyText = "Beam " & B.Beam
+            F.Txt_BeamWidth.Text = B.Width : F.Txt_BeamWeight.Text = B.Weight : F.Txt_BeamQty.Text = B.Qty
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_BeamQty.Text = "4"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_BeamWidth.Text & " " & F.SlcMultiCombo_Beam.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_BeamQty.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub BeamInwardIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from beaminward")
+        Party(5511, 551, "Party One")
+        Scalar("delete from items where item_id in (5671, 5672)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5671, 'Beam 72in', 1, 1, 567, 1, 1), (5672, 'Beam 60in', 1, 1, 567, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Beam Inward", "call", "TradesTests.BeamInward", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("FIRST: 72.0000 Beam 72in", Output)
+        Assert.Contains("FOUND: 4.0000", Output)
+        Assert.Contains("REPORT: Dsr_BeamInward | {beaminward.beaminward_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from beaminward")))
+        Assert.Equal(72D, CDec(Scalar("select beam_width from beaminward")))
+    End Sub
 End Class
