@@ -762,3 +762,30 @@ CREATE TABLE IF NOT EXISTS beaminward (
   PRIMARY KEY (beaminward_id),
   KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Yarn inward (Frm_YarnInward) and its settings.
+ALTER TABLE vouchertype_yarninward
+  ADD COLUMN IF NOT EXISTS PartyVouchertype_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS YarnVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS BrandVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS UnitReadOnly_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintType_Id int NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS yarninward (
+  yarninward_id int NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  party_id int NOT NULL DEFAULT 0,
+  yarn_id int NOT NULL DEFAULT 0,
+  brand_id int NOT NULL DEFAULT 0,
+  unit_id int NOT NULL DEFAULT 0,
+  cone_wt decimal(18,4) NOT NULL DEFAULT 0,
+  bag_packing decimal(18,4) NOT NULL DEFAULT 0,
+  bags decimal(18,4) NOT NULL DEFAULT 0,
+  total_weight decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (yarninward_id),
+  KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

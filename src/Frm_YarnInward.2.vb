@@ -6,7 +6,7 @@ Imports iGreen.Controls
 Partial Public Class Frm_YarnInward
     Inherits System.Windows.Forms.Form
 
-    Private Sub SlcMultiCombo_YarnCount_Dropdown()
+    Private Sub SlcMultiCombo_YarnCount_Dropdown() Handles SlcMultiCombo_YarnCount.Dropdown
         ' SelectedValue is joined straight into the SQL text, so the lookup runs only when both
         ' combos hold a number; otherwise the list keeps its previous table.
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
@@ -22,7 +22,7 @@ Partial Public Class Frm_YarnInward
         SlcMultiCombo_YarnCount.DisplayMember = "Id"
         SlcMultiCombo_YarnCount.ColumnsToDisplay = New String() {"Id", "Name"}
     End Sub
-    Private Sub SlcMultiCombo_YarnFind_Dropdown()
+    Private Sub SlcMultiCombo_YarnFind_Dropdown() Handles SlcMultiCombo_YarnFind.Dropdown
         ' This is the same guard and the same items filter as the yarn count lookup.
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         Dim cmd As MySqlCommand = New MySqlCommand("SELECT items.item_id as Id,items.item_name as Name FROM items where item_name like @name and ispostable=1 and active=1 and VoucherType_Id=" & YarnVoucherType_Id & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and companies_id=" & Tb_CmbCompany.SelectedValue, conn)
@@ -35,7 +35,7 @@ Partial Public Class Frm_YarnInward
         SlcMultiCombo_YarnFind.DisplayMember = "Id"
         SlcMultiCombo_YarnFind.ColumnsToDisplay = New String() {"Id", "Name"}
     End Sub
-    Private Sub Txt_Bags_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_Bags_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Bags.KeyPress
         Dim str As String = "0123456789"
         ' Only digits and backspace get through; every other character, Ctrl+V included, is
         ' swallowed.
@@ -44,24 +44,24 @@ Partial Public Class Frm_YarnInward
         End If
     End Sub
 
-    Private Sub Txt_Bags_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Txt_Bags_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Bags.TextChanged
         ' Each of the three boxes recalculates on every change, so the total follows whichever one
         ' is edited.
         Calc_TotalWeight()
     End Sub
 
-    Private Sub Txt_BagPacking_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_BagPacking_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_BagPacking.KeyPress
         Dim str As String = "0123456789"
         If Asc(e.KeyChar) = 8 Then 'backspace
         ElseIf str.IndexOf(e.KeyChar) = -1 Then : e.Handled = True
         End If
     End Sub
 
-    Private Sub Txt_BagPacking_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Txt_BagPacking_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_BagPacking.TextChanged
         Calc_TotalWeight()
     End Sub
 
-    Private Sub Txt_ConeWt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_ConeWt_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_ConeWt.KeyPress
         ' The point may be typed more than once; Val then reads up to the second one, so "1.2.3"
         ' counts as 1.2.
         Dim str As String = "0123456789."
@@ -70,7 +70,7 @@ Partial Public Class Frm_YarnInward
         End If
     End Sub
 
-    Private Sub Txt_ConeWt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Txt_ConeWt_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_ConeWt.TextChanged
         Calc_TotalWeight()
     End Sub
 
@@ -108,7 +108,7 @@ Partial Public Class Frm_YarnInward
 
     End Sub
     
-    Private Sub SlcMultiCombo_BrandFind_Dropdown()
+    Private Sub SlcMultiCombo_BrandFind_Dropdown() Handles SlcMultiCombo_BrandFind.Dropdown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
 
         ' Brands come from customer_type, filtered by company_id rather than companies_id, and

@@ -626,4 +626,55 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from beaminward")))
         Assert.Equal(72D, CDec(Scalar("select beam_width from beaminward")))
     End Sub
+    ' ---- Yarn inward (issue 18 job 3) ----
+    Public Shared Sub YarnInward()
+        Dim F As Frm_YarnInward = Screen(Of Frm_YarnInward)()
+        ' Without a yarn count the inward is refused.
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        For Each Y In {New With {.Yarn = "5681", .Cone = "1.5", .Packing = "24", .Bags = "10"}, New With {.Yarn = "5682", .Cone = "2", .Packing = "20", .Bags = "5"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_YarnCount.MyId = Y.Yarn : F.SlcMultiCombo_YarnCount.MyText = "Yarn " & Y.Yarn
+            F.SlcMultiCombo_YarnBrand.MyId = "5101" : F.SlcMultiCombo_YarnBrand.MyText = "Kohinoor"
+            F.Cmb_Unit.SelectedIndex = 0
+            F.Txt_ConeWt.Text = Y.Cone : F.Txt_BagPacking.Text = Y.Packing : F.Txt_Bags.Text = Y.Bags
+            Console.WriteLine("TOTAL: " & F.Txt_TotalWeight.Text)
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Bags.Text = "6"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Bags.Text & " " & F.SlcMultiCombo_YarnBrand.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_TotalWeight.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub YarnInwardIsWeighedAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from yarninward")
+        Party(5511, 551, "Party One")
+        Scalar("delete from items where item_id in (5681, 5682)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5681, '20s Cotton', 1, 1, 568, 1, 1), (5682, '30s Cotton', 1, 1, 568, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Yarn Inward", "call", "TradesTests.YarnInward", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("TOTAL: 360", Output)
+        Assert.Contains("FIRST: 10.0000 Kohinoor", Output)
+        Assert.Contains("FOUND: 240", Output)
+        Assert.Contains("REPORT: Dsr_YarnInward | {yarninward.yarninward_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from yarninward")))
+        Assert.Equal(360D, CDec(Scalar("select total_weight from yarninward")))
+    End Sub
 End Class
