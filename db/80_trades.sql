@@ -789,3 +789,29 @@ CREATE TABLE IF NOT EXISTS yarninward (
   PRIMARY KEY (yarninward_id),
   KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Sizing work orders (Frm_SizingWorkOrder): a beam inward and a yarn inward sized for a party.
+ALTER TABLE vouchertype_sizingworkorder
+  ADD COLUMN IF NOT EXISTS PartyVouchertype_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS YarnInwardVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS BeamInwardVoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintType_Id int NOT NULL DEFAULT 0;
+CREATE TABLE IF NOT EXISTS sizingworkorder (
+  sizingworkorder_id int NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  display_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  company_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  dated datetime NOT NULL DEFAULT '2000-01-01',
+  party_id int NOT NULL DEFAULT 0,
+  beaminward_id int NOT NULL DEFAULT 0,
+  yarninward_id int NOT NULL DEFAULT 0,
+  sizing_length decimal(18,4) NOT NULL DEFAULT 0,
+  sizing_ends decimal(18,4) NOT NULL DEFAULT 0,
+  sizing_width decimal(18,4) NOT NULL DEFAULT 0,
+  beam_qty decimal(18,4) NOT NULL DEFAULT 0,
+  yarn_required decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (sizingworkorder_id),
+  KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

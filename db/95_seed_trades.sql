@@ -23,6 +23,7 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (565, 'How Complaints Solved', 2, 0, 1, 565),
  (566, 'Buildings', 2, 0, 1, 566),
  (508, 'Yarn Inward', 10, 0, 1, 508),
+ (512, 'Sizing Work Orders', 10, 0, 1, 512),
  (509, 'Beam Inward', 10, 0, 1, 509),
  (569, 'Yarn Brands', 2, 0, 1, 569),
  (510, 'Vehicles', 10, 0, 1, 510),
@@ -85,6 +86,10 @@ INSERT INTO vouchertype_yarninward (vouchertype_id, FiscalYear_Id, Company_Id, B
   PartyVouchertype_Id, YarnVoucherType_Id, BrandVoucherType_Id, UnitReadOnly_Id, PrintType_Id) VALUES
  (508, 1, 1, 'Frm_YarnInward', '', 551, 568, 569, 0, 1);
 
+INSERT INTO vouchertype_sizingworkorder (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  PartyVouchertype_Id, YarnInwardVoucherType_Id, BeamInwardVoucherType_Id, PrintType_Id) VALUES
+ (512, 1, 1, 'Frm_SizingWorkOrder', '', 551, 508, 509, 1);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -113,4 +118,4 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511, 512);

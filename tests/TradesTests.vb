@@ -677,4 +677,53 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from yarninward")))
         Assert.Equal(360D, CDec(Scalar("select total_weight from yarninward")))
     End Sub
+    ' ---- Sizing work orders (issue 18 job 2) ----
+    Public Shared Sub SizingWorkOrders()
+        Dim F As Frm_SizingWorkOrder = Screen(Of Frm_SizingWorkOrder)()
+        ' Without a beam stock the order is refused.
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        For Each W In {New With {.Length = "1200", .Ends = "3600"}, New With {.Length = "1500", .Ends = "4200"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_BeamStock.MyId = "1" : F.SlcMultiCombo_BeamStock.MyText = "Beam 1"
+            F.SlcMultiCombo_YarnStock.MyId = "1" : F.SlcMultiCombo_YarnStock.MyText = "Yarn 1"
+            F.Txt_SizingLength.Text = W.Length : F.Txt_SizingEnds.Text = W.Ends : F.Txt_SizingWidth.Text = "72" : F.Txt_BeamQty.Text = "2"
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_BeamQty.Text = "3"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_SizingEnds.Text & " | " & F.SlcMultiCombo_BeamStock.MyText & " | " & F.SlcMultiCombo_YarnStock.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_BeamQty.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub SizingWorkOrderIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from sizingworkorder") : Scalar("delete from beaminward") : Scalar("delete from yarninward")
+        Party(5511, 551, "Party One")
+        Scalar("delete from items where item_id in (5671, 5681)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5671, 'Beam 72in', 1, 1, 567, 1, 1), (5681, '20s Cotton', 1, 1, 568, 1, 1)")
+        Scalar("insert into beaminward (beaminward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, beam_id, beam_qty) values (1, 509, 1, 1, 1, 5511, 5671, 2)")
+        Scalar("insert into yarninward (yarninward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, yarn_id, bags) values (1, 508, 1, 1, 1, 5511, 5681, 10)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sizing Work Orders", "call", "TradesTests.SizingWorkOrders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("FIRST: 3600.0000 | 1 Beam 72in | 1 20s Cotton", Output)
+        Assert.Contains("FOUND: 3.0000", Output)
+        Assert.Contains("REPORT: Dsr_SizingWorkOrder | {sizingworkorder.sizingworkorder_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from sizingworkorder")))
+    End Sub
 End Class
