@@ -24,6 +24,10 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (566, 'Buildings', 2, 0, 1, 566),
  (508, 'Yarn Inward', 10, 0, 1, 508),
  (512, 'Sizing Work Orders', 10, 0, 1, 512),
+ (513, 'Sizing Orders', 10, 0, 1, 513),
+ (570, 'Yarn Counts', 2, 0, 1, 570),
+ (571, 'Yarn Types', 2, 0, 1, 571),
+ (572, 'Beam Brands', 2, 0, 1, 572),
  (509, 'Beam Inward', 10, 0, 1, 509),
  (569, 'Yarn Brands', 2, 0, 1, 569),
  (510, 'Vehicles', 10, 0, 1, 510),
@@ -90,6 +94,14 @@ INSERT INTO vouchertype_sizingworkorder (vouchertype_id, FiscalYear_Id, Company_
   PartyVouchertype_Id, YarnInwardVoucherType_Id, BeamInwardVoucherType_Id, PrintType_Id) VALUES
  (512, 1, 1, 'Frm_SizingWorkOrder', '', 551, 508, 509, 1);
 
+-- Sizing orders open through a table Open_Voucher searches (vouchertype_sizingworkorder) and read
+-- their settings from vouchertype_sizingorder.
+INSERT INTO vouchertype_sizingworkorder (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name) VALUES
+ (513, 1, 1, 'Frm_SizingOrder', '');
+INSERT INTO vouchertype_sizingorder (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  PrintType_Id, Party_VoucherTypeId, YarnBrand_VoucherTypeId, YarnCount_VoucherTypeId, YarnType_VoucherTypeId, BeamBrand_VoucherTypeId) VALUES
+ (513, 1, 1, 'Frm_SizingOrder', '', 1, 551, 569, 570, 571, 572);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -112,10 +124,13 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (5081, 565, 1, 'PND', 'Pending', 0, 1, 1, 1, 1),
  (5082, 565, 2, 'RPL', 'Part replaced', 0, 1, 1, 1, 1),
  (5091, 566, 1, 'B1', 'Tower A', 0, 1, 1, 1, 1),
- (5101, 569, 1, 'KHT', 'Kohinoor', 0, 1, 1, 1, 1);
+ (5101, 569, 1, 'KHT', 'Kohinoor', 0, 1, 1, 1, 1),
+ (5111, 570, 1, '20S', '20s', 0, 1, 1, 1, 1),
+ (5121, 571, 1, 'CTN', 'Cotton', 0, 1, 1, 1, 1),
+ (5131, 572, 1, 'STD', 'Standard Beam', 0, 1, 1, 1, 1);
 
 -- Rights of admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511, 512);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511, 512, 513);

@@ -4,7 +4,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_SizingOrder
     Inherits System.Windows.Forms.Form
 
-    Private Sub Txt_CustId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_CustId_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_CustId.KeyPress
         If Asc(e.KeyChar) = 13 And MyConvertToDecimal(Txt_CustId.Text) <> Nothing Then
             Dim ObjCmd As New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type' FROM            customers LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE customers.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customers.companies_id = " & Cmb_Company.SelectedValue & " and customers.display_id=" & MyConvertToDecimal(sender.Text) & " and customers.vouchertype_id in (" & Party_VoucherTypeId & ") ", conn)
             Dim aptr As New MySql.Data.MySqlClient.MySqlDataAdapter(ObjCmd)
@@ -25,10 +25,10 @@ Partial Public Class Frm_SizingOrder
             sender.SelectAll()
         End If
     End Sub
-    Private Sub Grd_Results_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub Grd_Results_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_Results.RowEnter
         ToolStripLabel8.Text = e.RowIndex + 1
     End Sub
-    Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Setup.DoubleClick
         Dim obj As String = InputBox(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value, "Edit Setup", Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value)
         If obj <> Nothing Then
             Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = obj
@@ -108,7 +108,7 @@ Partial Public Class Frm_SizingOrder
 Errgo:
         Return 0
     End Function
-    Private Sub SlcMultiCombo_BeamBrand_Dropdown()
+    Private Sub SlcMultiCombo_BeamBrand_Dropdown() Handles SlcMultiCombo_BeamBrand.Dropdown
         If IsNumeric(Cmb_FiscalYear.SelectedValue) = False Or IsNumeric(Cmb_Company.SelectedValue) = False Then
         Else
             Dim ObjCmd As New MySqlCommand("SELECT customer_type.customertype_id AS Id, customer_type.customertype_name AS Name FROM customer_type WHERE customer_type.ispostable=1 and customer_type.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customer_type.Company_Id = " & Cmb_Company.SelectedValue & " and customertype_name like @Name and customer_type.vouchertype_id in (" & BeamBrand_VoucherTypeId & ")  order by customer_type.customertype_name", conn)
@@ -122,7 +122,7 @@ Errgo:
             SlcMultiCombo_BeamBrand.ColumnsToDisplay = {"Id", "Name"}
         End If
     End Sub
-    Private Sub SlcMultiCombo_YarnBrand_Dropdown()
+    Private Sub SlcMultiCombo_YarnBrand_Dropdown() Handles SlcMultiCombo_YarnBrand.Dropdown
         If IsNumeric(Cmb_FiscalYear.SelectedValue) = False Or IsNumeric(Cmb_Company.SelectedValue) = False Then
         Else
             Dim ObjCmd As New MySqlCommand("SELECT customer_type.customertype_id AS Id, customer_type.customertype_name AS Name FROM customer_type WHERE customer_type.ispostable=1 and customer_type.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customer_type.Company_Id = " & Cmb_Company.SelectedValue & " and customertype_name like @Name and customer_type.vouchertype_id in (" & YarnBrand_VoucherTypeId & ")  order by customer_type.customertype_name", conn)
@@ -136,7 +136,7 @@ Errgo:
             SlcMultiCombo_YarnBrand.ColumnsToDisplay = {"Id", "Name"}
         End If
     End Sub
-    Private Sub SlcMultiCombo_YarnCount_Dropdown()
+    Private Sub SlcMultiCombo_YarnCount_Dropdown() Handles SlcMultiCombo_YarnCount.Dropdown
         If IsNumeric(Cmb_FiscalYear.SelectedValue) = False Or IsNumeric(Cmb_Company.SelectedValue) = False Then
         Else
             Dim ObjCmd As New MySqlCommand("SELECT customer_type.customertype_id AS Id, customer_type.customertype_name AS Name FROM customer_type WHERE customer_type.ispostable=1 and customer_type.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customer_type.Company_Id = " & Cmb_Company.SelectedValue & " and customertype_name like @Name and customer_type.vouchertype_id in (" & YarnCount_VoucherTypeId & ")  order by customer_type.customertype_name", conn)

@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_SizingOrder
     Inherits System.Windows.Forms.Form
 
-    Private Sub SlcMultiCombo_YarnType_Dropdown()
+    Private Sub SlcMultiCombo_YarnType_Dropdown() Handles SlcMultiCombo_YarnType.Dropdown
         ' Both pickers must hold numeric ids before querying; otherwise the list keeps its
         ' previous rows.
         If IsNumeric(Cmb_FiscalYear.SelectedValue) = False Or IsNumeric(Cmb_Company.SelectedValue) = False Then

@@ -726,4 +726,51 @@ Public Class TradesTests
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from sizingworkorder")))
     End Sub
+    ' ---- Sizing orders (issue 18 job 1) ----
+    Public Shared Sub SizingOrders()
+        Dim F As Frm_SizingOrder = Screen(Of Frm_SizingOrder)()
+        ' Without a customer the order is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each O In {New With {.Quality = "Poplin", .Ends = "3600", .Weight = "450"}, New With {.Quality = "Lawn", .Ends = "4800", .Weight = "520"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+            F.Txt_RequiredQuality.Text = O.Quality : F.Txt_Ends.Text = O.Ends
+            F.SlcMultiCombo_YarnBrand.MyId = "5101" : F.SlcMultiCombo_YarnBrand.MyText = "Kohinoor"
+            F.SlcMultiCombo_YarnCount.MyId = "5111" : F.SlcMultiCombo_YarnCount.MyText = "20s"
+            F.Txt_YarnBags.Text = "10" : F.Cmb_YarnBags.SelectedIndex = 0
+            F.Txt_YarnWeight.Text = O.Weight : F.Cmb_YarnWeight.SelectedIndex = 0
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "urgent"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_RequiredQuality.Text & " " & F.SlcMultiCombo_YarnCount.MyText & " " & F.Txt_YarnWeight.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_RequiredQuality.Text & " " & F.Txt_Remarks.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub SizingOrderIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from sizingorder")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sizing Orders", "call", "TradesTests.SizingOrders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("FIRST: Poplin 20s 450.0000", Output)
+        Assert.Contains("FOUND: Lawn urgent", Output)
+        Assert.Contains("REPORT: Dsr_SizingOrder | {sizingorder.sizingorder_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from sizingorder")))
+        Assert.Equal("Poplin", Scalar("select RequiredQuality from sizingorder"))
+    End Sub
 End Class
