@@ -912,3 +912,19 @@ CREATE TABLE IF NOT EXISTS sizingorder (
   PRIMARY KEY (sizingorder_id),
   KEY (vouchertype_id, fiscalyear_id, company_id, display_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Rice stock transfer (Frm_StockTransferRice): the columns its save writes, its settings.
+ALTER TABLE transferrice
+  ADD COLUMN IF NOT EXISTS VoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Owner_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS company_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated datetime NOT NULL DEFAULT '2000-01-01';
+ALTER TABLE vouchertype_transferrice
+  ADD COLUMN IF NOT EXISTS fileattachment_visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ftpServer_address varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Article_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PackingMaterial_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Crop_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Brand_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Location_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintType_Id int NOT NULL DEFAULT 0;

@@ -25,6 +25,12 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (508, 'Yarn Inward', 10, 0, 1, 508),
  (512, 'Sizing Work Orders', 10, 0, 1, 512),
  (513, 'Sizing Orders', 10, 0, 1, 513),
+ (520, 'Rice Stock Transfer', 10, 0, 1, 520),
+ (573, 'Crops', 2, 0, 1, 573),
+ (574, 'Rice Brands', 2, 0, 1, 574),
+ (575, 'Rice Articles', 2, 0, 1, 575),
+ (576, 'Packing Material', 2, 0, 1, 576),
+ (577, 'Godowns', 2, 0, 1, 577),
  (570, 'Yarn Counts', 2, 0, 1, 570),
  (571, 'Yarn Types', 2, 0, 1, 571),
  (572, 'Beam Brands', 2, 0, 1, 572),
@@ -102,6 +108,11 @@ INSERT INTO vouchertype_sizingorder (vouchertype_id, FiscalYear_Id, Company_Id, 
   PrintType_Id, Party_VoucherTypeId, YarnBrand_VoucherTypeId, YarnCount_VoucherTypeId, YarnType_VoucherTypeId, BeamBrand_VoucherTypeId) VALUES
  (513, 1, 1, 'Frm_SizingOrder', '', 1, 551, 569, 570, 571, 572);
 
+INSERT INTO vouchertype_transferrice (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  fileattachment_visible, ftpServer_address, Article_VoucherTypeId, PackingMaterial_VoucherTypeId, Crop_VoucherTypeId,
+  Brand_VoucherTypeId, Location_VoucherTypeId, PrintType_Id) VALUES
+ (520, 1, 1, 'Frm_StockTransferRice', '', 0, '', 575, 576, 573, 574, 577, 1);
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -127,10 +138,14 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (5101, 569, 1, 'KHT', 'Kohinoor', 0, 1, 1, 1, 1),
  (5111, 570, 1, '20S', '20s', 0, 1, 1, 1, 1),
  (5121, 571, 1, 'CTN', 'Cotton', 0, 1, 1, 1, 1),
- (5131, 572, 1, 'STD', 'Standard Beam', 0, 1, 1, 1, 1);
+ (5131, 572, 1, 'STD', 'Standard Beam', 0, 1, 1, 1, 1),
+ (5141, 573, 1, 'C26', 'Crop 2026', 0, 1, 1, 1, 1),
+ (5151, 574, 1, 'GLD', 'Golden', 0, 1, 1, 1, 1),
+ (5161, 577, 1, 'G1', 'Godown One', 0, 1, 1, 1, 1),
+ (5162, 577, 2, 'G2', 'Godown Two', 0, 1, 1, 1, 1);
 
 -- Rights of admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511, 512, 513);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511, 512, 513, 520);

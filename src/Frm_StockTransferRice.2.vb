@@ -22,7 +22,7 @@ Partial Public Class Frm_StockTransferRice
     ''' Fills the bag-type list with active, postable packing-material items for the chosen company
     ''' and year.
     ''' </summary>
-    Private Sub SlcMultiCombo_BagType_Dropdown()
+    Private Sub SlcMultiCombo_BagType_Dropdown() Handles SlcMultiCombo_BagType.Dropdown
         ' Company and fiscal year are pasted into the SQL text, so the list keeps its old rows
         ' until both selections are numeric.
         If (IsNumeric(Cmb_FiscalYear.SelectedValue) = False Or IsNumeric(Cmb_Company.SelectedValue) = False) Then
@@ -58,12 +58,12 @@ Partial Public Class Frm_StockTransferRice
         SlcMultiCombo_BagType.ColumnsToDisplay = ColumnstoDisplay
     End Sub
 
-    Private Sub Txt_GrossWeight_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Txt_GrossWeight_TextChanged(sender As Object, e As EventArgs) Handles Txt_GrossWeight.TextChanged, Txt_BardanaWeight.TextChanged
         ' Net weight is gross minus bag weight, rounded to 2 places, e.g. 2000 - 25 = 1975.00.
         Txt_NetWeight.Text = MyConvertToCurrency_X((MyConvertToDecimal(Txt_GrossWeight.Text) - MyConvertToDecimal(Txt_BardanaWeight.Text)), 2)
     End Sub
 
-    Private Sub Txt_Bags_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Txt_Bags_TextChanged(sender As Object, e As EventArgs) Handles Txt_Bags.TextChanged, Txt_BagPacking.TextChanged
         ' Gross weight is bags times packing per bag, e.g. 50 × 40 = 2000.00.
         Txt_GrossWeight.Text = MyConvertToCurrency_X((MyConvertToDecimal(Txt_Bags.Text) * MyConvertToDecimal(Txt_BagPacking.Text)), 2)
     End Sub
@@ -71,7 +71,7 @@ Partial Public Class Frm_StockTransferRice
     ''' <summary>
     ''' Same as the bag-type lookup, but limited to the article voucher type.
     ''' </summary>
-    Private Sub SlcMultiCombo_ArticleFind_Dropdown()
+    Private Sub SlcMultiCombo_ArticleFind_Dropdown() Handles SlcMultiCombo_ArticleFind.Dropdown
         If (IsNumeric(Cmb_FiscalYear.SelectedValue) = False Or IsNumeric(Cmb_Company.SelectedValue) = False) Then
             Exit Sub
         End If
@@ -102,7 +102,7 @@ Partial Public Class Frm_StockTransferRice
         SlcMultiCombo_ArticleFind.ColumnsToDisplay = ColumnstoDisplay
     End Sub
 
-    Private Sub tb_Find_Click(sender As Object, e As EventArgs)
+    Private Sub tb_Find_Click(sender As Object, e As EventArgs) Handles Tb_find.Click
         Dim Dset As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights" _
                                              & " INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id" _
                                              & " WHERE (vouchertype.vouchertype_id = " & Tag & ")" _

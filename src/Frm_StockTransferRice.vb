@@ -105,11 +105,11 @@ Partial Public Class Frm_StockTransferRice
 
     End Sub
 
-    Private Sub Tb_Revert_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Revert_Click(sender As Object, e As EventArgs) Handles Tb_Revert.Click
         revert_contract()
     End Sub
 
-    Private Sub Tb_Save_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Save_Click(sender As Object, e As EventArgs) Handles Tb_Save.Click
         save_contract()
     End Sub
 
@@ -117,7 +117,7 @@ Partial Public Class Frm_StockTransferRice
 
 #Region "pics"
 
-    Private Sub Tb_PicsAdd_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_PicsAdd_Click(sender As Object, e As EventArgs) Handles Tb_PicsAdd.Click
 
         Dim ofd As New OpenFileDialog
         ofd.ShowDialog()
@@ -173,7 +173,7 @@ Partial Public Class Frm_StockTransferRice
 
     End Sub
 
-    Private Sub Tb_PicsDelete_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_PicsDelete_Click(sender As Object, e As EventArgs) Handles Tb_PicsDelete.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
 
         Dim _FtpWebRequest As FtpWebRequest
@@ -194,7 +194,7 @@ Partial Public Class Frm_StockTransferRice
 
     End Sub
 
-    Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs) Handles Tb_PicsDownload.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
 
         Dim WebClient As New WebClient
@@ -217,12 +217,12 @@ Partial Public Class Frm_StockTransferRice
 
 #Region "Looping"
 
-    Private Sub Move_First_Click(sender As Object, e As EventArgs)
+    Private Sub Move_First_Click(sender As Object, e As EventArgs) Handles Move_First.Click
         RowPosition = 0
         Fill_All(0, RowPosition, 0)
     End Sub
 
-    Private Sub Move_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Previous_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Previous.Click
         ' RowPosition indexes ds_contract's default view. It is clamped back to 0 so the next step
         ' starts from the first record.
         RowPosition = RowPosition - 1
@@ -234,7 +234,7 @@ Partial Public Class Frm_StockTransferRice
         End If
     End Sub
 
-    Private Sub Move_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Next_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Next.Click
         RowPosition = RowPosition + 1
         If RowPosition > ds_contract.Tables(0).DefaultView.Count - 1 Then
             MsgBox("Records finished", MsgBoxStyle.OkOnly, "DORNEMEX Accounting")
@@ -245,7 +245,7 @@ Partial Public Class Frm_StockTransferRice
         End If
     End Sub
 
-    Private Sub Move_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Move_Last_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Move_Last.Click
         ' With no rows in the view, this sets -1.
         RowPosition = ds_contract.Tables(0).DefaultView.Count - 1
         Fill_All(0, RowPosition, 0)
@@ -255,7 +255,7 @@ Partial Public Class Frm_StockTransferRice
 
 #Region "search"
 
-    Private Sub Cmd_ShowResults_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowResults_Click(sender As Object, e As EventArgs) Handles Cmd_ShowResults.Click
         'check rights
         Dim cmd_rights As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name)) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd_rights.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
@@ -296,7 +296,7 @@ Partial Public Class Frm_StockTransferRice
         Grd_Results.RowHeadersVisible = False
 
         ' The id stays in the grid for double-click but is hidden.
-        Grd_Results.Columns("transferrice_id").Visible = False
+        Grd_Results.Columns("transferrice_Id").Visible = False
 
         Grd_Results.AlternatingRowsDefaultCellStyle.BackColor = Color.WhiteSmoke
         Grd_Results.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomCenter
@@ -304,7 +304,7 @@ Partial Public Class Frm_StockTransferRice
 
     End Sub
 
-    Private Sub Grd_Results_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Grd_Results_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Results.DoubleClick
         ' A visible Revert button means an entry is open, so it is not replaced.
         If Tb_Revert.Visible = True Then
             MsgBox("Cannot open the selected entry" & vbCrLf & "An entry is already open", MsgBoxStyle.Information)
@@ -314,7 +314,7 @@ Partial Public Class Frm_StockTransferRice
             ' it.
             Blank_All()
             If Grd_Results.CurrentCellAddress.Y < 0 Then Exit Sub
-            Fill_All(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("transferrice_id").Value, 0, 0)
+            Fill_All(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("transferrice_Id").Value, 0, 0)
             ds_contract.Tables(0).DefaultView.RowFilter = ""
 
         End If
@@ -325,7 +325,7 @@ Partial Public Class Frm_StockTransferRice
 #Region "article"
 
 
-    Private Sub SlcMultiCombo_Article_Dropdown()
+    Private Sub SlcMultiCombo_Article_Dropdown() Handles SlcMultiCombo_Article.Dropdown
 
         ' Both values go into the SQL text, so they must be numeric.
         If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub

@@ -773,4 +773,49 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from sizingorder")))
         Assert.Equal("Poplin", Scalar("select RequiredQuality from sizingorder"))
     End Sub
+    ' ---- Rice stock transfer (issue 19 job 3) ----
+    Public Shared Sub RiceStockTransfer()
+        Dim F As Frm_StockTransferRice = Screen(Of Frm_StockTransferRice)()
+        For Each T In {New With {.Bags = "100", .Packing = "50", .Bardana = "20"}, New With {.Bags = "40", .Packing = "25", .Bardana = "8"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_Article.MyId = "5751" : F.SlcMultiCombo_Article.MyText = "Super Basmati"
+            F.SlcMultiCombo_BagType.MyId = "5761" : F.SlcMultiCombo_BagType.MyText = "PP Bag"
+            Pick(F.Cmb_Crop, "Crop 2026") : Pick(F.Cmb_Brand, "Golden")
+            Pick(F.Cmb_LocationFrom, "Godown One") : Pick(F.Cmb_LocationTo, "Godown Two")
+            F.Txt_Bags.Text = T.Bags : F.Txt_BagPacking.Text = T.Packing : F.Txt_BardanaWeight.Text = T.Bardana
+            Console.WriteLine("WEIGHTS: " & F.Txt_GrossWeight.Text & " " & F.Txt_NetWeight.Text)
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Bags.Text = "50"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Bags.Text & " " & F.Cmb_LocationTo.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GrossWeight.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub RiceStockTransferIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from transferrice")
+        Scalar("delete from items where item_id in (5751, 5761)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5761, 'PP Bag', 1, 1, 576, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Stock Transfer", "call", "TradesTests.RiceStockTransfer", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("WEIGHTS: 5,000.00 4,980.00", Output)
+        Assert.Contains("FIRST: 100.0000 Godown Two", Output)
+        Assert.Contains("FOUND: 1250.0000", Output)
+        Assert.Contains("REPORT: Dsr_StockTransferRice | {transferrice.transferrice_Id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from transferrice")))
+        Assert.Equal(4980D, CDec(Scalar("select net_wt from transferrice")))
+    End Sub
 End Class
