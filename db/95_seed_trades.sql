@@ -26,6 +26,9 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (512, 'Sizing Work Orders', 10, 0, 1, 512),
  (513, 'Sizing Orders', 10, 0, 1, 513),
  (520, 'Rice Stock Transfer', 10, 0, 1, 520),
+ (521, 'Rice Purchase', 10, 0, 1, 521),
+ (578, 'Commission Agents', 3, 0, 1, 578),
+ (579, 'Contractors', 3, 0, 1, 579),
  (573, 'Crops', 2, 0, 1, 573),
  (574, 'Rice Brands', 2, 0, 1, 574),
  (575, 'Rice Articles', 2, 0, 1, 575),
@@ -113,6 +116,12 @@ INSERT INTO vouchertype_transferrice (vouchertype_id, FiscalYear_Id, Company_Id,
   Brand_VoucherTypeId, Location_VoucherTypeId, PrintType_Id) VALUES
  (520, 1, 1, 'Frm_StockTransferRice', '', 0, '', 575, 576, 573, 574, 577, 1);
 
+INSERT INTO vouchertype_purchaserice (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  Article_VoucherTypeId, Brand_VoucherTypeId, CommissionAgent_VoucherTypeId, Crop_VoucherTypeId, fileattachment_visible,
+  FinancialEntries, ftpServer_address, LabourContractor_VoucherTypeId, Location_VoucherTypeId, OtherServicesCont_VoucherTypeId,
+  PackingMaterial_VoucherTypeId, Party_VoucherTypeId, UnloadingContractor_VoucherTypeId, Weighbridge_VoucherTypeId) VALUES
+ (521, 1, 1, 'Frm_PurchaseRice', '', 575, 574, '578', 573, 0, 0, '', '579', 577, '579', 576, 551, '579', '579');
+
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -148,4 +157,4 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
-WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511, 512, 513, 520);
+WHERE v.vouchertype_id IN (500, 501, 502, 503, 504, 505, 506, 507, 508, 509, 510, 511, 512, 513, 520, 521);

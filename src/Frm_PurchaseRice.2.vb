@@ -197,6 +197,13 @@ Partial Public Class Frm_PurchaseRice
         LockTextbox(Txt_ArticleAmount)
         LockTextbox(Txt_BagAmount)
         LockTextbox(Txt_NetAmount)
+        With Grd_Pics
+            .ColumnCount = 0
+            .RowHeadersVisible = False
+            CreateTextBoxCol(Grd_Pics, "purchaserice_pic_id", False, 0)
+            CreateTextBoxCol(Grd_Pics, "pic_filename", False, 0)
+            CreateTextBoxCol(Grd_Pics, "File Name(s)", True, 0)
+        End With
 
         If rsm.Tables(0).Rows.Count = 0 Then
             Exit Sub

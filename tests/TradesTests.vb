@@ -818,4 +818,59 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from transferrice")))
         Assert.Equal(4980D, CDec(Scalar("select net_wt from transferrice")))
     End Sub
+    ' ---- Rice purchase (issue 19 job 1) ----
+    Public Shared Sub RicePurchase()
+        Dim F As Frm_PurchaseRice = Screen(Of Frm_PurchaseRice)()
+        ' Without a supplier and article the purchase is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each P In {New With {.Gp = "GP-1", .Bags = "100", .Gross = "8050", .Rate = "3500"}, New With {.Gp = "GP-2", .Bags = "50", .Gross = "4025", .Rate = "3600"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.Txt_GpNo.Text = P.Gp : F.Txt_VehicleNo.Text = "TLA-101"
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_CommissionAgent.MyId = "5781" : F.SlcMultiCombo_CommissionAgent.MyText = "Agent"
+            F.SlcMultiCombo_Article.MyId = "5751" : F.SlcMultiCombo_Article.MyText = "Super Basmati"
+            F.SlcMultiCombo_BagType.MyId = "5761" : F.SlcMultiCombo_BagType.MyText = "PP Bag"
+            Pick(F.Cmb_CropYear, "Crop 2026") : Pick(F.Cmb_Location, "Godown One") : Pick(F.Cmb_Brand, "Golden")
+            F.Txt_Bags.Text = P.Bags : F.Txt_GrossWeight.Text = P.Gross : F.Txt_BagWeight.Text = "0.5"
+            F.Txt_ArticleRate.Text = P.Rate : F.Txt_BagRate.Text = "40"
+            F.Txt_FreightAmount.Text = "5000" : F.Txt_Brokery.Text = "1000"
+            Console.WriteLine("WEIGHTS: " & F.Txt_NetWeightKg.Text & " | " & F.Txt_NetWeightMnd.Text & " | " & F.Txt_ArticleAmount.Text & " | " & F.Txt_NetAmount.Text)
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "moist"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_GpNo.Text & " " & F.Cmb_Location.Text & " " & F.SlcMultiCombo_Article.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GpNo.Text & " " & F.Txt_Remarks.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub RicePurchaseIsWeighedAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from purchaserice")
+        Party(5511, 551, "Party One")
+        Party(5781, 578, "Agent")
+        Scalar("delete from items where item_id in (5751, 5761)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5761, 'PP Bag', 1, 1, 576, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Purchase", "call", "TradesTests.RicePurchase", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("WEIGHTS: 8,000.00 | 200.000 | 700,000.00 | 704,000.00", Output)
+        Assert.Contains("FIRST: GP-1 Godown One Super Basmati", Output)
+        Assert.Contains("FOUND: GP-2 moist", Output)
+        Assert.Contains("REPORT: Dsr_PurchaseRice | {purchaserice.purchaserice_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from purchaserice")))
+        Assert.Equal(8000D, CDec(Scalar("select net_weight from purchaserice")))
+    End Sub
 End Class
