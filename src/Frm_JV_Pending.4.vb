@@ -20,17 +20,15 @@ Partial Public Class Frm_JV_Pending
 
                     nextId2 = NextAvailableID("vouchers_d_pending", "voucher_id2", "")
                     Grd_JV.Rows(checkrow).Cells("Id2").Value = nextId2
-                    Dim Net As Decimal = MyConvertToDecimal(CStr(Grd_JV.Rows(checkrow).Cells("Debit").Value)) - MyConvertToDecimal(CStr(Grd_JV.Rows(checkrow).Cells("Credit").Value))
+                    Dim Net As Decimal = MyConvertToDecimal(CStr(Grd_JV.Rows(checkrow).Cells("Amount").Value))
                     If SaveDirect_Enabled = 1 Then
                         Grd_JV.Rows(checkrow).Cells("Edit_Status").Value = Detail_EditStatus.Original
                     End If
-                    ExecuteQuery("insert into vouchers_d_pending (voucher_id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,rep_id,tag_id,Bank_Name,Branch_Name,Rec_From) " &
+                    ExecuteQuery("insert into vouchers_d_pending (voucher_id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From) " &
                         "values (" & Txt_VoucherId.Text & ",'" &
                                     Grd_JV.Rows(checkrow).Cells("Account Name").Value & "','" &
                                     Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "'," &
-                                    Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Net & "," & nextId2 & "," & (checkrow + 1) & "," &
-                                    IIf(Grd_JV.Rows(checkrow).Cells("Rep_Id").Value = "", 0, Grd_JV.Rows(checkrow).Cells("Rep_Id").Value) & "," &
-                                    Grd_JV.Rows(checkrow).Cells("tag_Id").Value & ",'" &
+                                    Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Net & "," & nextId2 & "," & (checkrow + 1) & ",'" &
                                      Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "','" &
                                      Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "','" &
                                      Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "'" &
