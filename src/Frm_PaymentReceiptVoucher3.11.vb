@@ -53,8 +53,8 @@ Partial Public Class Frm_PaymentReceiptVoucher3
         s = "{vouchers_m.vouchertype_id}=" & Me.Tag & " "
         s = s & IIf(Txt_VoucherIdFrom.Text = "", "", " and {vouchers_m.voucher_id}>=" & MyConvertToDecimal(Txt_VoucherIdFrom.Text)) & IIf(Txt_VoucherIdTo.Text = "", "", " and {vouchers_m.voucher_id}<=" & MyConvertToDecimal(Txt_VoucherIdTo.Text)) & IIf(Cmb_FiscalYear.Text = "", "", " and {vouchers_m.fiscalyear_id}=" & Cmb_FiscalYear.SelectedValue & " ") & IIf(Cmb_Company.Text = "", "", " and {vouchers_m.companies_id}=" & Cmb_Company.SelectedValue & " ")
         ' Crystal's Date(y,m,d) takes unpadded numbers, e.g. day 3 is written as 3, not 03.
-        s = s & IIf(Dt_From.Checked = True, " and {vouchers_m.dated} >= " & IIf(Dt_From.Checked = True, "Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & ")", "'2001,01,01'"), "")
-        s = s & IIf(Dt_To.Checked = True, " and {vouchers_m.dated} <= " & IIf(Dt_To.Checked = True, "Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & ")", "'2050-01-01'"), "")
+        s = s & IIf(Dt_From.Checked = True, " and {vouchers_m.dated} >= " & IIf(Dt_From.Checked = True, "Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ")", "'2001,01,01'"), "")
+        s = s & IIf(Dt_To.Checked = True, " and {vouchers_m.dated} <= " & IIf(Dt_To.Checked = True, "Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ")", "'2050-01-01'"), "")
         ' audituser_enabled picks the audit or normal name column. Any value other than 0 or 1
         ' adds no account-head filter.
         If audituser_enabled = 0 Then

@@ -53,4 +53,99 @@ Public Class FinanceTests
         Assert.Equal(4000D, CDec(Scalar("select sum(amount) from vouchers_d_pending where voucher_id=@p0", Id)))
         Assert.Equal("City Bank", CStr(Scalar("select Bank_Name from vouchers_d_pending where voucher_id=@p0 and chq_detail='100202'", Id)))
     End Sub
+    ' The open dialog of the given class, once it shows.
+    Private Shared Function Dialog(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible)
+    End Function
+
+    ' Runs the action on the modal dialog of the given class once it shows, then clicks the button.
+    Private Shared Sub OnDialog(Of T As Form)(ByVal Fill As Action(Of T))
+        WhenReady(Function() Dialog(Of T)() IsNot Nothing, Sub() Fill(Dialog(Of T)()))
+    End Sub
+
+    ' Enters one voucher line through the line dialog, as a user does.
+    Private Shared Sub VoucherLine(ByVal F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3, ByVal Book As String, ByVal Account As String, ByVal Amount As String, ByVal Narration As String, ByVal Cheque As String)
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
+            Sub(D)
+                D.SlcMultiCombo_Books.MyId = Book
+                D.SlcMultiCombo_Books.MyText = CStr(Scalar("select coa_name from coa where coa_id=@p0", Book))
+                D.SlcMultiCombo_Coa.MyId = Account
+                D.SlcMultiCombo_Coa.MyText = CStr(Scalar("select coa_name from coa where coa_id=@p0", Account))
+                D.Txt_Amount.Text = Amount
+                D.Txt_Narration.Text = Narration
+                D.Txt_ChqDetail.Text = Cheque
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddJVd.PerformClick()
+        Pump()
+    End Sub
+
+    Private Shared Sub MakeAccounts()
+        Scalar("delete from coa where coa_id between 3900 and 3999")
+        Scalar("insert into coa (coa_id, coa_name, ref, head_coaid, ispostable, active, fiscalyear_id, companies_id) values " &
+               "(3900,'Assets','A',0,0,1,1,1),(3901,'Cash in Hand','C1',3900,1,1,1,1),(3902,'City Bank','B1',3900,1,1,1,1)," &
+               "(3911,'Customer Alpha','R1',3900,1,1,1,1),(3912,'Customer Beta','R2',3900,1,1,1,1)")
+    End Sub
+
+    ' --- Frm_PaymentReceiptVoucher3 (issue 12, jobs 1-3) ---
+    Public Shared Sub ReceiptVoucherScenario()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Receipts of the day"
+        ' A line without an account is refused by the dialog.
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
+            Sub(D)
+                D.SlcMultiCombo_Books.MyId = "3901"
+                D.SlcMultiCombo_Books.MyText = "Cash in Hand"
+                D.Txt_Amount.Text = "10"
+                Press(D.Cmd_Save)
+                Press(D.Cmd_Cancel)
+            End Sub)
+        F.Tb_AddJVd.PerformClick() : Pump()
+        VoucherLine(F, "3901", "3911", "1200", "Alpha pays bill 7", "")
+        VoucherLine(F, "3902", "3912", "800", "Beta cheque", "556677")
+        Console.WriteLine("LINES: " & F.Grd_JV.Rows.Count & " TOTAL: " & F.Txt_AmountTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_VoucherId.Text & " LINES: " & F.Grd_JV.Rows.Count & " TOTAL: " & F.Txt_AmountTotal.Text)
+        Hold()
+        ' Edit the second line's amount and save again.
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(1).Cells("Account #")
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
+            Sub(D)
+                D.Txt_Amount.Text = "850"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_EditJvd.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EDITED TOTAL: " & F.Txt_AmountTotal.Text)
+        ' Find, tick all and approve.
+        F.Tb_find.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionApproveSelected.PerformClick() : Pump()
+        ' Print the voucher.
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptVoucherWithTwoLinesSavesEditsFindsApprovesAndPrints()
+        MakeAccounts()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.ReceiptVoucherScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select Account", Output)
+        Assert.Contains("LINES: 2 TOTAL: 2,000.00", Output)
+        Assert.Contains("EDITED TOTAL: 2,050.00", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("PRINTED: Dsr_VoucherInWords", Output)
+        Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=302")
+        Assert.Equal("Receipts of the day", CStr(Scalar("select description from vouchers_m where voucher_id=@p0", Id)))
+        Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(850D, Math.Abs(CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=3912", Id))))
+        Assert.Equal("556677", CStr(Scalar("select chq_detail from vouchers_d where voucher_id=@p0 and coa_id=3902", Id)))
+        Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0 and approved=1", Id)))
+    End Sub
 End Class
