@@ -148,4 +148,57 @@ Public Class FinanceTests
         Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
         Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0 and approved=1", Id)))
     End Sub
+    Public Shared Sub PaymentSettlementScenario()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        ' A voucher added and reverted (answering No to saving) leaves nothing behind.
+        F.Tb_Add.PerformClick() : Pump()
+        VoucherLine(F, "3901", "3912", "75", "Not wanted", "")
+        Answers.Enqueue(MsgBoxResult.No)
+        F.Tb_Revert.PerformClick() : Pump()
+        ' A payment to Alpha, settled against Alpha's receipt line.
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Refund to Alpha"
+        VoucherLine(F, "3901", "3911", "500", "Refund", "")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3Settlement)(
+            Sub(D)
+                D.SlcMultiCombo_AgainstVoucher.MyId = "39802"
+                D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: 98"
+                D.Txt_Amount.Text = "500"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddSettlementd.PerformClick() : Pump()
+        Console.WriteLine("SETTLEMENTS: " & F.Grd_Settlement.Rows.Count)
+        ' Browse back to the receipt and try to delete it: the settlement refers to it.
+        Global.DORNEMEX.Common.DefaultTransactionToOpen_Id = 0
+        Global.DORNEMEX.Common.Open_Voucher(302) : Pump(1)
+        Dim R As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).First(Function(X) X.Tag.ToString = "302")
+        R.Move_First.PerformClick() : Pump()
+        Console.WriteLine("BROWSED: " & R.Txt_Description.Text)
+        R.Tb_Delete.PerformClick() : Pump()
+        ' Remove the settlement, then the payment itself.
+        F.Grd_Settlement.CurrentCell = F.Grd_Settlement.Rows(0).Cells("Amount")
+        F.Tb_DeleteSettlementd.PerformClick() : Pump()
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub PaymentIsSettledAgainstAReceiptWhichThenCannotBeDeleted()
+        MakeAccounts()
+        Scalar("delete from vouchers_m where voucher_id=398")
+        Scalar("delete from vouchers_d where voucher_id=398")
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (398, 98, 'Alpha receipt', now(), 1, 1, 302, 'RV', 98)")
+        Scalar("insert into vouchers_d (voucher_id2, voucher_id, seq_id, parent_voucherid2, coa_id, currency_id, amount, rep_id, chq_dated) values (39801, 398, 0, 0, 3901, 390, 500, 391, now()), (39802, 398, 0, 39801, 3911, 390, -500, 391, now())")
+        Dim Before As Long = CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Payment Voucher", "call", "FinanceTests.PaymentSettlementScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SETTLEMENTS: 1", Output)
+        Assert.Contains("BROWSED: Alpha receipt", Output)
+        Assert.Contains("MSG: Cannot delete." & vbLf & "Reason: Reference found in Settlement.", Output.Replace(vbCrLf, vbLf))
+        Assert.Contains("MSG: Voucher deleted successfully", Output)
+        Assert.Equal(Before, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=39802")))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where voucher_id=398")))
+    End Sub
 End Class
