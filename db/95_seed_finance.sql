@@ -16,7 +16,8 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (301, 'Payment Voucher', 7, 0, 1, 1),
  (302, 'Receipt Voucher', 7, 0, 1, 2),
- (303, 'Post-dated Cheques', 7, 0, 1, 3);
+ (303, 'Post-dated Cheques', 7, 0, 1, 3),
+ (304, 'Journal Voucher', 7, 0, 1, 4);
 
 INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType_Id, AgingStarting_Date,
                                   CurrencyVoucherType_Id, CurrencyDefault_Id, SaveDirect_Enabled, Decimals) VALUES
@@ -30,8 +31,14 @@ INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, Bas
  (301, 1, 1, 'Frm_PaymentReceiptVoucher3', 2, '2026-01-01', 390, 390, 2, 0, 'PV', 391, 392, 302, 1, 1, 391),
  (302, 1, 1, 'Frm_PaymentReceiptVoucher3', 2, '2026-01-01', 390, 390, 2, 1, 'RV', 391, 392, 301, 1, 1, 391);
 
+-- The general journal (Frm_JV): lines are debits and credits that must balance.
+INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType_Id, AgingStarting_Date,
+                                  CurrencyVoucherType_Id, CurrencyDefault_Id, Decimals, Voucher_Prefix,
+                                  Rep_VoucherTypeId, Tag_VoucherTypeId, Approval_Required, DisplayType_Id, Tender_Visible) VALUES
+ (304, 1, 1, 'Frm_JV', 1, '2026-01-01', 390, 390, 2, 'JV', 391, 392, 1, 1, 0);
+
 -- admin may approve the vouchers (rights_detail 'Approval').
-INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value) VALUES (301, 1, 9, 1), (302, 1, 9, 1);
+INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value) VALUES (301, 1, 9, 1), (302, 1, 9, 1), (304, 1, 9, 1);
 
 -- admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)

@@ -311,7 +311,7 @@ Partial Public Class Frm_JV
         LockTextbox(Txt_Difference)
     End Sub
 
-    Private Sub Tb_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Add_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Add.Click
         Add_JV()
     End Sub
 

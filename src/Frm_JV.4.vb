@@ -6,7 +6,7 @@ Partial Public Class Frm_JV
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub Cmd_PrintResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_PrintResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_PrintResults.Click
         Dim cmd As MySqlCommand = New MySqlCommand( _
                                "SELECT " & _
             "ifnull(right_id,0) AS HasXs " & _
@@ -78,7 +78,7 @@ Partial Public Class Frm_JV
 
         Cmd_PrintResults.Enabled = True
     End Sub
-    Private Sub Tb_ActionDeleteSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionDeleteSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ActionDeleteSelected.Click
         Dim cmd As MySqlCommand = New MySqlCommand( _
                                "SELECT " & _
             "ifnull(right_id,0) AS HasXs " & _
@@ -121,7 +121,7 @@ Partial Public Class Frm_JV
     ''' The filter, grid and toolbar are disabled so the selection cannot change while a new account
     ''' is picked. Cancel restores them.
     ''' </summary>
-    Private Sub Tb_ActionChangeAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionChangeAccount_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ActionChangeAccount.Click
         If Panel_ChangeAccount.Visible = True Then Exit Sub
         Lbl_ChangeAccount.Text = "Select new Account"
         Panel_ListFilter.Enabled = False
@@ -144,7 +144,7 @@ Partial Public Class Frm_JV
 
     End Sub
 
-    Private Sub SlcMultiCombo_ChangeAccount_Dropdown()
+    Private Sub SlcMultiCombo_ChangeAccount_Dropdown() Handles SlcMultiCombo_ChangeAccount.Dropdown
         ' Exits while either combo has no numeric value, because the query needs both ids.
         If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
 
@@ -169,7 +169,7 @@ Partial Public Class Frm_JV
         SlcMultiCombo_ChangeAccount.ColumnsToDisplay = New String() {"Id", "Name"}
 
     End Sub
-    Private Sub Tb_ChangeAccountCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ChangeAccountCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ChangeAccountCancel.Click
         If Panel_ChangeAccount.Visible = False Then Exit Sub
         Panel_ChangeAccount.Visible = False
 
@@ -180,7 +180,7 @@ Partial Public Class Frm_JV
     End Sub
 
 
-    Private Sub Tb_ChangeAccountOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ChangeAccountOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ChangeAccountOK.Click
 
         Dim cmd As MySqlCommand = New MySqlCommand( _
                                "SELECT " & _
@@ -230,7 +230,7 @@ Partial Public Class Frm_JV
         Tb_ChangeAccountCancel_Click(sender, e)
     End Sub
 
-    Private Sub SlcMultiCombo_TagFind_Dropdown()
+    Private Sub SlcMultiCombo_TagFind_Dropdown() Handles SlcMultiCombo_TagFind.Dropdown
         If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
         Dim cmd As MySqlCommand = New MySqlCommand("SELECT customer_type.customertype_id as 'Id', customer_type.customertype_name 'Name' FROM customer_type WHERE vouchertype_id=@vouchertype_id and (customer_type.ispostable = 1) AND (fiscalyear_id = @fiscalyear_id)" & _
                                               " AND (company_id = @company_id)" & _

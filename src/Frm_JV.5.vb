@@ -8,7 +8,7 @@ Partial Public Class Frm_JV
     Inherits System.Windows.Forms.Form
 
 #Region "Date and Dates Save direct"
-    Private Sub Dt_Voucher_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Dt_Voucher_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Dt_Voucher.LostFocus
         ' Saves only when direct saving is set to 1 and the voucher id converts to more than zero,
         ' so a voucher without an id is not written.
         If SaveDirect_Enabled = 1 And Common.MyConvertToDecimal(Txt_VoucherId.Text) > 0 Then
@@ -17,7 +17,7 @@ Partial Public Class Frm_JV
             Tb_Refresh_Click(Me, e)
         End If
     End Sub
-    Private Sub Txt_Description_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Txt_Description_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Description.LostFocus
         If SaveDirect_Enabled = 1 And Common.MyConvertToDecimal(Txt_VoucherId.Text) > 0 Then
             ' The description sits inside quotes in the SQL, so it is escaped first.
             Common.ExecuteQuery("update vouchers_m set description='" & MySqlHelper.EscapeString(Txt_Description.Text) & "' where voucher_id=" & Common.MyConvertToDecimal(Txt_VoucherId.Text))
@@ -27,7 +27,7 @@ Partial Public Class Frm_JV
 #End Region
 
 #Region "Approve Selected"
-    Private Sub Tb_ActionApproveSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionApproveSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ActionApproveSelected.Click
         ' The form's Tag supplies the module id for the rights lookup; ifnull turns a null value
         ' into 0.
         Dim dt_Rights = Common.MyDataSet("SELECT ifnull(rights_detail.value,0) FROM rights_detail inner join access_types on rights_detail.accesstype_id=access_types.accesstype_id " _

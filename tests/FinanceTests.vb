@@ -171,10 +171,9 @@ Public Class FinanceTests
         F.Tb_AddSettlementd.PerformClick() : Pump()
         Console.WriteLine("SETTLEMENTS: " & F.Grd_Settlement.Rows.Count)
         ' Browse back to the receipt and try to delete it: the settlement refers to it.
-        Global.DORNEMEX.Common.DefaultTransactionToOpen_Id = 0
+        Global.DORNEMEX.Common.DefaultTransactionToOpen_Id = 398
         Global.DORNEMEX.Common.Open_Voucher(302) : Pump(1)
         Dim R As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).First(Function(X) X.Tag.ToString = "302")
-        R.Move_First.PerformClick() : Pump()
         Console.WriteLine("BROWSED: " & R.Txt_Description.Text)
         R.Tb_Delete.PerformClick() : Pump()
         ' Remove the settlement, then the payment itself.
@@ -200,5 +199,87 @@ Public Class FinanceTests
         Assert.Equal(Before, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=39802")))
         Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where voucher_id=398")))
+    End Sub
+    ' Types a value into a cell of the journal grid, as a user does.
+    Private Shared Sub Cell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = Text
+        Grid.EndEdit()
+        Pump(0.1)
+    End Sub
+
+    ' --- Frm_JV (issue 12, job 4) ---
+    Public Shared Sub JournalScenario()
+        Dim F As Global.DORNEMEX.Frm_JV = Screen(Of Global.DORNEMEX.Frm_JV)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Month-end adjustments"
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 0, "Account #", "3901")
+        Cell(F.Grd_JV, 0, "Debit", "1000")
+        Cell(F.Grd_JV, 0, "Narration", "Cash found")
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 1, "Account #", "3911")
+        Cell(F.Grd_JV, 1, "Credit", "600")
+        ' Not balanced yet: the save is refused.
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("FOOTER: " & F.Lbl_StatusFooter.Text)
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 2, "Account #", "3912")
+        Cell(F.Grd_JV, 2, "Credit", "400")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_VoucherId.Text & " LINES: " & F.Grd_JV.Rows.Count & " DR: " & F.Txt_DebitTotal.Text & " CR: " & F.Txt_CreditTotal.Text)
+        Hold()
+        ' Edit: move 100 from Beta to Alpha, drop nothing; save.
+        F.Tb_Edit.PerformClick() : Pump()
+        Cell(F.Grd_JV, 1, "Credit", "700")
+        Cell(F.Grd_JV, 2, "Credit", "300")
+        F.Tb_Save.PerformClick() : Pump()
+        ' A second voucher, reverted instead of saved.
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 0, "Account #", "3902")
+        Answers.Enqueue(MsgBoxResult.No)
+        F.Tb_Revert.PerformClick() : Pump()
+        Console.WriteLine("REVERTED TO: " & F.Txt_Description.Text)
+        F.Move_First.PerformClick() : Pump()
+        F.Tb_find.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        ' A second, balanced voucher is saved and then deleted.
+        F.Tab_Main.SelectedTab = F.Tab_Entry
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "To be deleted"
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 0, "Account #", "3902")
+        Cell(F.Grd_JV, 0, "Debit", "50")
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 1, "Account #", "3901")
+        Cell(F.Grd_JV, 1, "Credit", "50")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SECOND: " & F.Txt_Description.Text)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub JournalIsRefusedUntilBalancedThenSavedEditedFoundAndPrinted()
+        MakeAccounts()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Journal Voucher", "call", "FinanceTests.JournalScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Voucher not balanced", Output)
+        Assert.Contains("FOOTER: Voucher not balanced", Output)
+        Assert.Contains("LINES: 3 DR: 1,000.00 CR: 1,000.00", Output)
+        Assert.Contains("REVERTED TO: Month-end adjustments", Output)
+        Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
+        Assert.Contains("SECOND: To be deleted", Output)
+        Assert.Contains("MSG: Voucher deleted successfully", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_m where description='To be deleted'")))
+        Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=304")
+        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=304 and description='Month-end adjustments'")))
+        Assert.Equal(3L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(-700D, CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=3911", Id)))
     End Sub
 End Class
