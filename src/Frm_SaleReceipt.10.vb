@@ -18,12 +18,12 @@ Partial Public Class Frm_SaleReceipt
             .ColumnCount = 0
             CreateTextBoxCol(Grd_Schedule, "SchTransM_Id", False)
             CreateTextBoxCol(Grd_Schedule, "SchTransD_Id", False)
-            CreateTextBoxCol(Grd_Schedule, "Dated")
-            CreateTextBoxCol(Grd_Schedule, "Scheduled Amount")
+            CreateTextBoxCol(Grd_Schedule, "Dated", True)
+            CreateTextBoxCol(Grd_Schedule, "Scheduled Amount", True)
             CreateTextBoxCol(Grd_Schedule, "saleReceiptM_id", False)
-            CreateTextBoxCol(Grd_Schedule, "Received Amount")
-            CreateTextBoxCol(Grd_Schedule, "Amount Adjusted")
-            CreateTextBoxCol(Grd_Schedule, "Amount Balance")
+            CreateTextBoxCol(Grd_Schedule, "Received Amount", True)
+            CreateTextBoxCol(Grd_Schedule, "Amount Adjusted", True)
+            CreateTextBoxCol(Grd_Schedule, "Amount Balance", True)
             '----------------------------------
             .Columns.Item("Scheduled Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             .Columns.Item("Received Amount").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

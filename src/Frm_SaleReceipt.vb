@@ -27,9 +27,9 @@ Partial Public Class Frm_SaleReceipt
     ''' These data objects start as Nothing. Any member access before they are assigned throws
     ''' NullReferenceException.
     ''' </summary>
-    Dim sqlCmd_SaleReceipt As MySql.Data.MySqlClient.MySqlCommand
-    Dim ds_SaleReceipt As DataSet
-    Dim da_SaleReceipt As MySql.Data.MySqlClient.MySqlDataAdapter
+    Dim sqlCmd_SaleReceipt As New MySql.Data.MySqlClient.MySqlCommand
+    Dim ds_SaleReceipt As New DataSet
+    Dim da_SaleReceipt As New MySql.Data.MySqlClient.MySqlDataAdapter
 
     ''' <summary>
     ''' This is declared without bounds, so the array is Nothing until it is assigned or ReDim'd.

@@ -18,8 +18,8 @@ Partial Public Class Frm_Subscription
 		groupbx_ro.Parent = groupbx.Parent
 		groupbx_ro.BringToFront()
 		groupbx_ro.Name = "GroupBx_Ro"
-		For Each x In groupbx_ro.Controls
-			x.dispose()
+		For Each ctl In groupbx_ro.Controls
+			ctl.dispose()
 		Next
 		Dim i As Integer = 0
 		Dim k As Integer = groupbx.Controls.Count
