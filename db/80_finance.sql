@@ -229,3 +229,218 @@ CREATE TABLE IF NOT EXISTS projects (
   project_name varchar(255) NOT NULL DEFAULT '',
   PRIMARY KEY (project_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Parties as the finance screens read them (customers, their list and their ledger account).
+ALTER TABLE customers
+  ADD COLUMN IF NOT EXISTS display_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_address varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_address1 varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_cellno varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS active int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS building_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS zone_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0;
+
+-- Frm_ChequeReceiptIssue: a party document with many cheques and their clearing status.
+CREATE TABLE IF NOT EXISTS chequereceiveissue_m (
+  ChequeReceiveIssueM_id int NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  LetterHead_Id int NOT NULL DEFAULT 0,
+  Display_Id int NOT NULL DEFAULT 0,
+  dated datetime NULL,
+  ref_no varchar(100) NULL DEFAULT '',
+  customer_id int NOT NULL DEFAULT 0,
+  middleman_id int NOT NULL DEFAULT 0,
+  rep_id int NOT NULL DEFAULT 0,
+  currency_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (ChequeReceiveIssueM_id),
+  KEY (VoucherType_Id, fiscalyear_id, companies_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS chequereceiveissue_d (
+  ChequeReceiveIssueD_id int NOT NULL,
+  ChequeReceiveIssueM_id int NOT NULL DEFAULT 0,
+  ChqBankCoa_Id int NOT NULL DEFAULT 0,
+  Chq_Detail varchar(100) NOT NULL DEFAULT '',
+  Chq_Dated datetime NULL,
+  Chq_Amount decimal(18,4) NOT NULL DEFAULT 0,
+  Discount decimal(18,4) NOT NULL DEFAULT 0,
+  Tax decimal(18,4) NOT NULL DEFAULT 0,
+  ClearingStatus_Id int NOT NULL DEFAULT 0,
+  Clearing_CoaId int NOT NULL DEFAULT 0,
+  Clearing_Dated datetime NULL,
+  remarks varchar(500) NOT NULL DEFAULT '',
+  seq int NOT NULL DEFAULT 0,
+  PRIMARY KEY (ChequeReceiveIssueD_id),
+  KEY (ChequeReceiveIssueM_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- The cheque search joins this one-row table only for its Selected column.
+CREATE TABLE IF NOT EXISTS tmp_selected (
+  Selected tinyint(1) NOT NULL DEFAULT 0
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Outgoing SMS queue that the SMS engine (issue 4) polls.
+CREATE TABLE IF NOT EXISTS sms (
+  sms_id int NOT NULL,
+  number varchar(50) NOT NULL DEFAULT '',
+  message varchar(1000) NOT NULL DEFAULT '',
+  PRIMARY KEY (sms_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Frm_SaleReceipt: a receipt (cheque or cash) and its adjustments against bills.
+CREATE TABLE IF NOT EXISTS salereceipt_m (
+  SaleReceiptm_id int NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  LetterHead_Id int NOT NULL DEFAULT 0,
+  Display_Id int NOT NULL DEFAULT 0,
+  dated datetime NULL,
+  ref_no varchar(100) NOT NULL DEFAULT '',
+  customer_id int NOT NULL DEFAULT 0,
+  location_id int NOT NULL DEFAULT 0,
+  middleman_id int NOT NULL DEFAULT 0,
+  rep_id int NOT NULL DEFAULT 0,
+  currency_id int NOT NULL DEFAULT 0,
+  Chq_Detail varchar(100) NOT NULL DEFAULT '',
+  Chq_Dated datetime NULL,
+  Chq_Amount decimal(18,4) NOT NULL DEFAULT 0,
+  Discount_Given decimal(18,4) NOT NULL DEFAULT 0,
+  Tax_Deducted decimal(18,4) NOT NULL DEFAULT 0,
+  ClearingStatus_Id int NOT NULL DEFAULT 0,
+  Clearing_CoaId int NOT NULL DEFAULT 0,
+  Clearing_Dated datetime NULL,
+  remarks varchar(500) NOT NULL DEFAULT '',
+  SchTransM_Id int NOT NULL DEFAULT 0,
+  Job_Id int NOT NULL DEFAULT 0,
+  SubJob_Id int NOT NULL DEFAULT 0,
+  Candidate_Id int NOT NULL DEFAULT 0,
+  Tag_Id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (SaleReceiptm_id),
+  KEY (VoucherType_Id, fiscalyear_id, companies_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS salereceipt_d (
+  SaleReceiptd_id int NOT NULL,
+  SaleReceiptm_id int NOT NULL DEFAULT 0,
+  AgainstSaleTaxM_Id int NOT NULL DEFAULT 0,
+  AmountAdjusted decimal(18,4) NOT NULL DEFAULT 0,
+  seq_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (SaleReceiptd_id),
+  KEY (SaleReceiptm_id),
+  KEY (AgainstSaleTaxM_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Frm_Schedule_PaymentReceipt: an entry split into dated instalments.
+CREATE TABLE IF NOT EXISTS scheduled_trans_m (
+  SchTransM_Id int NOT NULL,
+  Vouchertype_Id int NOT NULL DEFAULT 0,
+  Company_Id int NOT NULL DEFAULT 0,
+  FiscalYear_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  Display_Id int NOT NULL DEFAULT 0,
+  Party_Id int NOT NULL DEFAULT 0,
+  Entry_VoucherTypeId int NOT NULL DEFAULT 0,
+  Entry_Id int NOT NULL DEFAULT 0,
+  Entry_Name varchar(255) NOT NULL DEFAULT '',
+  Entry_amount decimal(18,4) NOT NULL DEFAULT 0,
+  ActualTrans_Date datetime NULL,
+  ActualTrans_Amount decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (SchTransM_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS scheduled_trans_d (
+  SchTransD_Id int NOT NULL,
+  SchTransM_Id int NOT NULL DEFAULT 0,
+  Dated datetime NULL,
+  Description varchar(500) NOT NULL DEFAULT '',
+  Currency_Id int NOT NULL DEFAULT 0,
+  Amount decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (SchTransD_Id),
+  KEY (SchTransM_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS scheduled_trans_d_adj (
+  SchTransDAdj_Id int NOT NULL AUTO_INCREMENT,
+  SchTransD_Id int NOT NULL DEFAULT 0,
+  SaleReceiptm_id int NOT NULL DEFAULT 0,
+  Amount decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (SchTransDAdj_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Subscriptions: services that can be subscribed, a customer's subscription and its lines, and
+-- the due dates the posting procedure derives from them.
+CREATE TABLE IF NOT EXISTS subscribables (
+  subscribable_id int NOT NULL,
+  VoucherType_Id int NOT NULL DEFAULT 0,
+  Display_Id int NOT NULL DEFAULT 0,
+  barcode varchar(100) NOT NULL DEFAULT '',
+  subscribable_name varchar(255) NOT NULL DEFAULT '',
+  itemscategory_id int NOT NULL DEFAULT 0,
+  BillingMethod_Id int NOT NULL DEFAULT 0,
+  subscription decimal(18,4) NOT NULL DEFAULT 0,
+  active int NOT NULL DEFAULT 1,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  companies_id int NOT NULL DEFAULT 0,
+  subscribable_coaid int NOT NULL DEFAULT 0,
+  PRIMARY KEY (subscribable_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS subscription_m (
+  subscriptionm_id int NOT NULL,
+  vouchertype_id int NOT NULL DEFAULT 0,
+  letterhead_id int NOT NULL DEFAULT 0,
+  location_id int NOT NULL DEFAULT 0,
+  display_id int NOT NULL DEFAULT 0,
+  dated datetime NULL,
+  ref_no varchar(100) NULL DEFAULT '',
+  Customer_id int NOT NULL DEFAULT 0,
+  remarks varchar(500) NOT NULL DEFAULT '',
+  companies_id int NOT NULL DEFAULT 0,
+  fiscalyear_id int NOT NULL DEFAULT 0,
+  middleman_id int NOT NULL DEFAULT 0,
+  rep_id int NOT NULL DEFAULT 0,
+  Owner_Id int NOT NULL DEFAULT 0,
+  currency_id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (subscriptionm_id),
+  KEY (Customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS subscription_d (
+  subscriptiond_id int NOT NULL AUTO_INCREMENT,
+  subscriptionm_id int NOT NULL DEFAULT 0,
+  subscribable_id int NOT NULL DEFAULT 0,
+  Subscription_StartingDate datetime NULL,
+  Subscription_EndingDate datetime NULL,
+  qty decimal(18,4) NOT NULL DEFAULT 0,
+  SubscriptionBillingMethod_Detail varchar(255) NOT NULL DEFAULT '',
+  rate decimal(18,4) NOT NULL DEFAULT 0,
+  disc_percent decimal(18,4) NOT NULL DEFAULT 0,
+  disc_value decimal(18,4) NOT NULL DEFAULT 0,
+  tax_percent decimal(18,4) NOT NULL DEFAULT 0,
+  tax_value decimal(18,4) NOT NULL DEFAULT 0,
+  seq_Id int NOT NULL DEFAULT 0,
+  PRIMARY KEY (subscriptiond_id),
+  KEY (subscriptionm_id),
+  KEY (subscribable_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+CREATE TABLE IF NOT EXISTS subscription_duedates (
+  subscriptionduedates_id int NOT NULL AUTO_INCREMENT,
+  subscriptiond_id int NOT NULL DEFAULT 0,
+  customer_id int NOT NULL DEFAULT 0,
+  subscribable_id int NOT NULL DEFAULT 0,
+  due_date datetime NULL,
+  amount decimal(18,4) NOT NULL DEFAULT 0,
+  PRIMARY KEY (subscriptionduedates_id),
+  KEY (subscriptiond_id),
+  KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -5,19 +5,35 @@
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (390, 'Currencies', 2, 0, 1, 90),
  (391, 'Representatives', 2, 0, 1, 91),
- (392, 'Tags', 2, 0, 1, 92);
+ (392, 'Tags', 2, 0, 1, 92),
+ (393, 'Cheque Statuses', 2, 0, 1, 93),
+ (394, 'Finance Parties', 2, 0, 1, 94),
+ (395, 'Middlemen', 2, 0, 1, 95),
+ (396, 'Party Types', 2, 0, 1, 96);
 
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
  (390, 390, 1, 'PKR', 'PKR', 1, 1, 1, 1, 1),
- (391, 391, 1, 'OFFICE', 'Office', 1, 1, 1, 1, 1);
+ (391, 391, 1, 'OFFICE', 'Office', 1, 1, 1, 1, 1),
+ (395, 395, 1, 'NONE', 'Direct', 1, 1, 1, 1, 1),
+ (396, 396, 1, 'REG', 'Regular', 1, 1, 1, 1, 1),
+ -- Cheque statuses: the screens find them by these names and read them in this order.
+ (3931, 393, 1, 'NYC', 'Not Yet Cleared', 1, 1, 1, 1, 1),
+ (3932, 393, 2, 'ISS', 'Issued to Another Account', 0, 1, 1, 1, 1),
+ (3933, 393, 3, 'CLR', 'Cleared', 0, 1, 1, 1, 1),
+ (3934, 393, 4, 'VOID', 'Void / Cancelled', 0, 1, 1, 1, 1);
+
+-- The cheque search cross-joins this table for its Selected column: it holds one row.
+INSERT INTO tmp_selected (Selected) VALUES (0);
 
 -- Screens.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (301, 'Payment Voucher', 7, 0, 1, 1),
  (302, 'Receipt Voucher', 7, 0, 1, 2),
  (303, 'Post-dated Cheques', 7, 0, 1, 3),
- (304, 'Journal Voucher', 7, 0, 1, 4);
+ (304, 'Journal Voucher', 7, 0, 1, 4),
+ (305, 'Cheque Receipts', 7, 0, 1, 5),
+ (306, 'Payment Schedules', 7, 0, 1, 6);
 
 INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType_Id, AgingStarting_Date,
                                   CurrencyVoucherType_Id, CurrencyDefault_Id, SaveDirect_Enabled, Decimals) VALUES
@@ -36,6 +52,17 @@ INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, Bas
                                   CurrencyVoucherType_Id, CurrencyDefault_Id, Decimals, Voucher_Prefix,
                                   Rep_VoucherTypeId, Tag_VoucherTypeId, Approval_Required, DisplayType_Id, Tender_Visible) VALUES
  (304, 1, 1, 'Frm_JV', 1, '2026-01-01', 390, 390, 2, 'JV', 391, 392, 1, 1, 0);
+
+-- Cheques received from parties, several to a document, with their clearing status.
+INSERT INTO vouchertype_cheque (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, Party_VoucherTypeId, PrintType_Id,
+                                ChequeStatus_VoucherTypeId, ChqStatusId_Default, CurrencyVoucherType_Id, rep_VoucherTypeId,
+                                middleman_VoucherTypeId, PaidFromBank_Visible, AmountPositve, LetterHeadEnabled, LetterHead_Id) VALUES
+ (305, 1, 1, 'Frm_ChequeReceiptIssue', 394, 1, 393, 3931, 390, 391, 395, 0, 1, 1, 1);
+
+-- Instalment schedules of the vouchers and invoices of the parties.
+INSERT INTO vouchertype_schtrans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PartyVoucherType_Id,
+                                  Against_VoucherTypeId, CurrencyVoucherType_Id, CurrencyDefault_Id, PrintType_Id) VALUES
+ (306, 1, 1, 'Frm_Schedule_PaymentReceipt', 394, 302, 390, 390, 1);
 
 -- admin may approve the vouchers (rights_detail 'Approval').
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value) VALUES (301, 1, 9, 1), (302, 1, 9, 1), (304, 1, 9, 1);

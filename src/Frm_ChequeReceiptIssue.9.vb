@@ -135,8 +135,8 @@ Partial Public Class Frm_ChequeReceiptIssue
             Grd_Results.Columns("Cleared by A/c").Width = 100
             Grd_Results.Columns("Status").Width = 70
         End If
-        Grd_Results.Columns("vouchertype_id").Visible = False
-        Grd_Results.Columns("letterhead_id").Visible = False
+        Grd_Results.Columns("VoucherType_Id").Visible = False
+        Grd_Results.Columns("LetterHead_id").Visible = False
         If Disc_Visible = 1 Then
             Grd_Results.Columns("Disc.").Width = 30
             Grd_Results.Columns("Disc.").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

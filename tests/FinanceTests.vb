@@ -282,4 +282,79 @@ Public Class FinanceTests
         Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
         Assert.Equal(-700D, CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=3911", Id)))
     End Sub
+    Private Shared Sub MakeParties()
+        MakeAccounts()
+        Scalar("delete from customers where customer_id between 3900 and 3999")
+        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, customer_cellno, letterhead_id, active, fiscalyear_id, companies_id) values " &
+               "(3911, 1, 394, 396, 'Customer Alpha', 3911, '03001234567', 1, 1, 1, 1), (3912, 2, 394, 396, 'Customer Beta', 3912, '03007654321', 1, 1, 1, 1)")
+    End Sub
+
+    ' Enters one cheque through the cheque dialog.
+    Private Shared Sub ChequeLine(ByVal F As Global.DORNEMEX.Frm_ChequeReceiptIssue, ByVal Amount As String, ByVal Cheque As String)
+        OnDialog(Of Global.DORNEMEX.Frm_ChequeReceiptIssueAddEdit)(
+            Sub(D)
+                D.Txt_Amount.Text = Amount
+                D.Txt_ChqDetail.Text = Cheque
+                D.Dt_Cheque.Value = Today.AddDays(10)
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddD.PerformClick()
+        Pump()
+    End Sub
+
+    ' --- Frm_ChequeReceiptIssue (issue 13, job 3) ---
+    Public Shared Sub ChequeReceiptScenario()
+        Dim F As Global.DORNEMEX.Frm_ChequeReceiptIssue = Screen(Of Global.DORNEMEX.Frm_ChequeReceiptIssue)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
+        ' A cheque without an amount is refused by the dialog.
+        OnDialog(Of Global.DORNEMEX.Frm_ChequeReceiptIssueAddEdit)(Sub(D)
+                                                                        Press(D.Cmd_Save)
+                                                                        Press(D.Cmd_Cancel)
+                                                                    End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+        ChequeLine(F, "2500", "CHQ-1001")
+        ChequeLine(F, "1500", "CHQ-1002")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_Id.Text & " CHEQUES: " & F.Grd_SaleReceipt.Rows.Count & " TOTAL: " & F.Txt_TotalAmount.Text)
+        Hold()
+        ' Edit: change the second cheque's amount.
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_SaleReceipt.CurrentCell = F.Grd_SaleReceipt.Rows(1).Cells(1)
+        OnDialog(Of Global.DORNEMEX.Frm_ChequeReceiptIssueAddEdit)(Sub(D)
+                                                                        D.Txt_Amount.Text = "1750"
+                                                                        Press(D.Cmd_Save)
+                                                                    End Sub)
+        F.Tb_EditD.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        ' Find the cheques, deposit both in the bank, then revert the first to not cleared.
+        F.Dt_FromChq.Checked = False
+        F.Dt_ToChq.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionBankDepositEncash.PerformClick() : Pump()
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3902"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "City Bank"
+        F.Tb_ForwardOK.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.Tb_ActionRevertToNotCleared.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub ChequeReceiptWithTwoChequesIsSavedAndCleared()
+        MakeParties()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Cheque Receipts", "call", "FinanceTests.ChequeReceiptScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Enter Amount", Output)
+        Dim Id As Object = Scalar("select max(ChequeReceiveIssueM_id) from chequereceiveissue_m where VoucherType_Id=305")
+        Assert.Equal(2L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Id)))
+        Assert.Equal(4250D, CDec(Scalar("select sum(abs(Chq_Amount)) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Id)))
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("MSG: Transaction(s) deposited / encashed", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3933 and Clearing_CoaId=3902", Id)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3931", Id)))
+    End Sub
 End Class
