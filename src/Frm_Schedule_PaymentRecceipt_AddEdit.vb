@@ -18,7 +18,7 @@ Partial Public Class Frm_Schedule_PaymentRecceipt_AddEdit
     Private Sub Blank()
         Dim Grd As DataGridView = SourceForm.Grd_Schedule
         ' A new instalment falls a month after the last one.
-        Dt_Schedule.Value = IIf(Grd.Rows.Count > 0, DateAdd(DateInterval.Month, 1, CDate(Grd.Rows(Grd.Rows.Count - 1).Cells("Dated").Value)), Today)
+        Dt_Schedule.Value = If(Grd.Rows.Count > 0, DateAdd(DateInterval.Month, 1, CDate(Grd.Rows(Grd.Rows.Count - 1).Cells("Dated").Value)), Today)
         Txt_Description.Text = ""
         Cmb_Currency_DropDown(Me, Nothing)
         ShowComboText(Cmb_Currency, SourceForm.CurrencyDefault_Id)

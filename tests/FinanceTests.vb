@@ -357,4 +357,55 @@ Public Class FinanceTests
         Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3933 and Clearing_CoaId=3902", Id)))
         Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3931", Id)))
     End Sub
+    ' --- Frm_Schedule_PaymentReceipt (issue 13, job 4) ---
+    Public Shared Sub ScheduleScenario()
+        Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Party.MyId = "3911"
+        F.SlcMultiCombo_Party.MyText = "Customer Alpha"
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 302)
+        F.SlcMultiCombo_Voucher.MyId = "39802"
+        F.SlcMultiCombo_Voucher.MyText = "Alpha receipt"
+        F.Txt_EntryAmountTotal.Text = "3,000.00"
+        ' One instalment of 1000: the schedule does not add up and the save is refused.
+        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceipt_AddEdit)(
+            Sub(D)
+                D.Txt_Description.Text = "Advance"
+                D.Txt_Amount.Text = "1000"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddJVd.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        ' The remaining 2000 in two monthly instalments.
+        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceiptMultiple_AddEdit)(
+            Sub(D)
+                D.Txt_Description.Text = "Balance"
+                D.Txt_Instalments.Text = "2"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddJvMultipleD.PerformClick() : Pump()
+        Console.WriteLine("INSTALMENTS: " & F.Grd_Schedule.Rows.Count & " DIFF: " & F.Txt_Difference.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Hold()
+        F.Tb_find.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleSplitsAnEntryIntoInstalmentsThatMustAddUp()
+        MakeParties()
+        Dim Before As Long = CLng(Scalar("select count(*) from scheduled_trans_m"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Payment Schedules", "call", "FinanceTests.ScheduleScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Difference Found", Output)
+        Assert.Contains("INSTALMENTS: 3 DIFF: 0.00", Output)
+        Assert.Equal(Before + 1, CLng(Scalar("select count(*) from scheduled_trans_m")))
+        Dim Id As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m")
+        Assert.Equal(3L, CLng(Scalar("select count(*) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
+        Assert.Equal(3000D, CDec(Scalar("select sum(Amount) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
+        Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
+    End Sub
 End Class
