@@ -28,6 +28,7 @@ Partial Public Class Frm_SaleReceipt
 
     Public Sub Blank_All()
         Txt_Id.Text = ""
+        Cmb_LetterHead_DropDown(Me, Nothing)
         Txt_DisplayId.Text = ""
         Txt_Ref.Text = ""
         Dt_SaleReceipt.Value = Now

@@ -408,4 +408,67 @@ Public Class FinanceTests
         Assert.Equal(3000D, CDec(Scalar("select sum(Amount) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
         Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
     End Sub
+    ' --- Frm_SaleReceipt (issue 13, jobs 1-2) ---
+    Public Shared Sub SaleReceiptScenario()
+        Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
+        F.Tb_Add.PerformClick() : Pump()
+        ' No customer yet: the save is refused.
+        F.Tb_Save.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3912"
+        F.SlcMultiCombo_Customer.MyText = "Customer Beta"
+        F.Txt_ChqDetail.Text = "BETA-77"
+        F.Txt_ChqAmount.Text = "900"
+        F.Txt_Remarks.Text = "First receipt"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_Id.Text & " " & F.Txt_ChqAmount.Text & " ROWS: " & Scalar("select count(*) from salereceipt_m"))
+        Hold()
+        ' A second receipt, from Alpha; then edit its amount.
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
+        F.Txt_ChqDetail.Text = "ALPHA-12"
+        F.Txt_ChqAmount.Text = "400"
+        F.Txt_Remarks.Text = "Second receipt"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_ChqAmount.Text = "450"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("ROWS2: " & Scalar("select count(*) from salereceipt_m"))
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        ' The list: find both, queue SMS, issue both to the bank, then revert one.
+        F.Dt_FromChq.Checked = False
+        F.Dt_ToChq.Checked = False
+        F.Dt_From.Checked = False
+        F.Dt_To.Checked = False
+        F.Dt_FromIssue.Checked = False
+        F.Dt_ToIssue.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionSMS.PerformClick() : Pump()
+        F.Tb_ActionIssueToAnotherAccount.PerformClick() : Pump()
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3902"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "City Bank"
+        F.Tb_ForwardOK.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.Tb_ActionRevertToNotCleared.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub SaleReceiptIsSavedForACustomer()
+        MakeParties()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select Party Search", Output)
+        Assert.Equal(900D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='First receipt'")))
+        Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
+        Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("MSG: Forwarded successfully", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and Clearing_CoaId=3902 and ClearingStatus_Id=3932")))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
+        Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
+    End Sub
 End Class
