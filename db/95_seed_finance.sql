@@ -33,7 +33,8 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (303, 'Post-dated Cheques', 7, 0, 1, 3),
  (304, 'Journal Voucher', 7, 0, 1, 4),
  (305, 'Cheque Receipts', 7, 0, 1, 5),
- (306, 'Payment Schedules', 7, 0, 1, 6);
+ (306, 'Payment Schedules', 7, 0, 1, 6),
+ (307, 'Sale Receipts', 7, 0, 1, 7);
 
 INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType_Id, AgingStarting_Date,
                                   CurrencyVoucherType_Id, CurrencyDefault_Id, SaveDirect_Enabled, Decimals) VALUES
@@ -63,6 +64,13 @@ INSERT INTO vouchertype_cheque (vouchertype_id, FiscalYear_Id, Company_Id, BaseO
 INSERT INTO vouchertype_schtrans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PartyVoucherType_Id,
                                   Against_VoucherTypeId, CurrencyVoucherType_Id, CurrencyDefault_Id, PrintType_Id) VALUES
  (306, 1, 1, 'Frm_Schedule_PaymentReceipt', 394, 302, 390, 390, 1);
+
+-- Receipts from customers (cheque or cash) with their clearing status.
+INSERT INTO vouchertype_receipt (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, Party_VoucherTypeId, PrintType_Id,
+                                 ChequeStatus_VoucherTypeId, ChqStatusId_Default, CurrencyVoucherType_Id, rep_VoucherTypeId,
+                                 middleman_VoucherTypeId, location_VoucherTypeId, AmountPositve, LetterHeadEnabled, LetterHead_Id,
+                                 SchTrans_Visible, Job_Visible, Candidate_Visible, Tag_VoucherTypeId) VALUES
+ (307, 1, 1, 'Frm_SaleReceipt', 394, 1, 393, 3931, 390, 391, 395, 101, 1, 1, 1, 0, 0, 0, 392);
 
 -- admin may approve the vouchers (rights_detail 'Approval').
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value) VALUES (301, 1, 9, 1), (302, 1, 9, 1), (304, 1, 9, 1);
