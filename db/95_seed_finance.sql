@@ -9,7 +9,8 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (393, 'Cheque Statuses', 2, 0, 1, 93),
  (394, 'Finance Parties', 2, 0, 1, 94),
  (395, 'Middlemen', 2, 0, 1, 95),
- (396, 'Party Types', 2, 0, 1, 96);
+ (396, 'Party Types', 2, 0, 1, 96),
+ (397, 'Subscription Categories', 2, 0, 1, 97);
 
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
@@ -17,6 +18,7 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (391, 391, 1, 'OFFICE', 'Office', 1, 1, 1, 1, 1),
  (395, 395, 1, 'NONE', 'Direct', 1, 1, 1, 1, 1),
  (396, 396, 1, 'REG', 'Regular', 1, 1, 1, 1, 1),
+ (397, 397, 1, 'SVC', 'Services', 1, 1, 1, 1, 1),
  -- Cheque statuses: the screens find them by these names and read them in this order.
  (3931, 393, 1, 'NYC', 'Not Yet Cleared', 1, 1, 1, 1, 1),
  (3932, 393, 2, 'ISS', 'Issued to Another Account', 0, 1, 1, 1, 1),
@@ -34,7 +36,18 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (304, 'Journal Voucher', 7, 0, 1, 4),
  (305, 'Cheque Receipts', 7, 0, 1, 5),
  (306, 'Payment Schedules', 7, 0, 1, 6),
- (307, 'Sale Receipts', 7, 0, 1, 7);
+ (307, 'Sale Receipts', 7, 0, 1, 7),
+ (308, 'Subscriptions', 9, 0, 1, 1),
+ (309, 'Subscribables', 9, 0, 1, 2),
+ (310, 'Close and Extend Subscriptions', 9, 0, 1, 3),
+ (311, 'Extend Half-yearly Subscriptions', 9, 0, 1, 4),
+ (312, 'Extend Yearly Subscriptions', 9, 0, 1, 5),
+ (313, 'Update Cost of Sales', 6, 0, 1, 90),
+ (314, 'Costing Log', 6, 0, 1, 91);
+
+-- Billing methods of the subscribables (the closure screens work on 2, 3 = yearly, 6 = half-yearly).
+INSERT INTO subscription_billingmethods (SubscriptionBillingMethod_Id, SubscriptionBillingMethod_Name) VALUES
+ (1, 'Monthly'), (2, 'Monthly, closed and extended'), (3, 'Yearly'), (6, 'Half-yearly');
 
 INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType_Id, AgingStarting_Date,
                                   CurrencyVoucherType_Id, CurrencyDefault_Id, SaveDirect_Enabled, Decimals) VALUES
@@ -71,6 +84,24 @@ INSERT INTO vouchertype_receipt (vouchertype_id, FiscalYear_Id, Company_Id, Base
                                  middleman_VoucherTypeId, location_VoucherTypeId, AmountPositve, LetterHeadEnabled, LetterHead_Id,
                                  SchTrans_Visible, Job_Visible, Candidate_Visible, Tag_VoucherTypeId) VALUES
  (307, 1, 1, 'Frm_SaleReceipt', 394, 1, 393, 3931, 390, 391, 395, 101, 1, 1, 1, 0, 0, 0, 392);
+
+-- Subscriptions of customers to the subscribables of type 309.
+INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, Party_VoucherTypeId, Item_VoucherTypeId,
+                               RateColumnVisible, TaxColumnVisible, QtyPositve, PrintType_Id, LetterHead_Id, LetterHeadEnabled,
+                               Location_Id, LocationEnabled, Location_VoucherTypeId, CurrencyVoucherType_Id, Middleman_VoucherTypeId,
+                               Rep_VoucherTypeId) VALUES
+ (308, 1, 1, 'Frm_Subscription', 394, 309, 1, 1, 1, 15, 1, 1, 1, 1, 101, 390, 395, 391);
+
+INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, CategoryVoucherType_Id) VALUES
+ (309, 1, 1, 'Frm_Subscribables', 397);
+
+-- Batch screens that read no settings row.
+INSERT INTO vouchertype_setup (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name) VALUES
+ (310, 1, 1, 'Frm_SubscriptionClosureAndExtension'),
+ (311, 1, 1, 'Frm_SubscriptionClosureAndExtensionHalfYearly'),
+ (312, 1, 1, 'Frm_SubscriptionClosureAndExtensionYearly'),
+ (313, 1, 1, 'Frm_UpdateCostofSales'),
+ (314, 1, 1, 'Frm_LogUpdateCosting');
 
 -- admin may approve the vouchers (rights_detail 'Approval').
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value) VALUES (301, 1, 9, 1), (302, 1, 9, 1), (304, 1, 9, 1);

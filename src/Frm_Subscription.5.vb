@@ -316,7 +316,7 @@ Partial Public Class Frm_Subscription
             .ColumnCount = 16
             .RowHeadersVisible = False
             .Columns(0).HeaderText = "Trans #"
-            .Columns(0).Width = 0
+            .Columns(0).Visible = False
             .Columns(1).HeaderText = "Item #"
             ' Widths are percentages of Panel1. For example, a width of 1000 gives Item # 50, Item
             ' / Product Name 200 and Qty 40. Columns 4 to 6 keep the default width.

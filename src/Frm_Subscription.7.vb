@@ -165,8 +165,8 @@ Partial Public Class Frm_Subscription
         Grd_Results.Columns("customer_id").Visible = False
         Grd_Results.Columns("fiscalyear_id").Visible = False
         Grd_Results.Columns("companies_id").Visible = False
-        Grd_Results.Columns("vouchertype_id").Visible = False
-        Grd_Results.Columns("letterhead_id").Visible = False
+        Grd_Results.Columns("VoucherType_Id").Visible = False
+        Grd_Results.Columns("LetterHead_id").Visible = False
 
         Grd_Results.AlternatingRowsDefaultCellStyle.BackColor = Color.WhiteSmoke
         Grd_Results.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomCenter

@@ -83,7 +83,7 @@ Public Class Frm_SubscriptionClosureAndExtensionHalfYearly
 
             If leapyear_check(Year(dsX.Tables(0).Rows(0)(1))) = True _
                                  And Month(dsX.Tables(0).Rows(0)(1)) = 2 _
-                                 And Day(dsX.Tables(0).Rows(0)(1)) = 29 Then
+                                 And DateAndTime.Day(dsX.Tables(0).Rows(0)(1)) = 29 Then
                 ' When the old end date is 29 February, day 28 is used, because the year comes
                 ' from Active On and that year may have no 29 February, which would make CDate
                 ' fail.
@@ -92,7 +92,7 @@ Public Class Frm_SubscriptionClosureAndExtensionHalfYearly
                 ' The extension starts from the old end month and day, moved into the Active On
                 ' year at 23:59:59. For example, an end of 30 June 2024 with Active On 10 March
                 ' 2025 gives 30 June 2025 23:59:59.
-                _ExtendFrom = CDate(Month(dsX.Tables(0).Rows(0)(1)) & "/" & Day(dsX.Tables(0).Rows(0)(1)) & "/" & Year(Dt_ActiveOn.Value) & " 23:59:59")
+                _ExtendFrom = CDate(Month(dsX.Tables(0).Rows(0)(1)) & "/" & DateAndTime.Day(dsX.Tables(0).Rows(0)(1)) & "/" & Year(Dt_ActiveOn.Value) & " 23:59:59")
             End If
 
             ' Adding one second moves the start to midnight of the next day, so the new row begins

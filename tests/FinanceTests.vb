@@ -471,4 +471,70 @@ Public Class FinanceTests
         Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
         Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
     End Sub
+    Private Shared Sub MakeSubscribables()
+        MakeParties()
+        Scalar("delete from subscribables where subscribable_id between 3950 and 3959")
+        Scalar("insert into subscribables (subscribable_id, VoucherType_Id, Display_Id, subscribable_name, itemscategory_id, BillingMethod_Id, subscription, active, fiscalyear_id, companies_id, subscribable_coaid) values " &
+               "(3951, 309, 51, 'Internet 10MB', 397, 3, 12000, 1, 1, 1, 3902), (3952, 309, 52, 'Cable TV', 397, 6, 3000, 1, 1, 1, 3902), (3953, 309, 53, 'Maintenance', 397, 2, 500, 1, 1, 1, 3902)")
+    End Sub
+
+    ' Enters one subscribed service through the line dialog.
+    Private Shared Sub SubscriptionLine(ByVal F As Global.DORNEMEX.Frm_Subscription, ByVal Id As String, ByVal Name As String, ByVal Rate As String, ByVal Qty As String)
+        OnDialog(Of Global.DORNEMEX.Frm_SubscriptionAddEdit)(
+            Sub(D)
+                D.SlcMultiCombo_Subscribable.MyId = Id
+                D.SlcMultiCombo_Subscribable.MyText = Name
+                D.Dt_Starting.Value = New Date(2026, 1, 1)
+                D.Dt_Ending.Value = New Date(2026, 12, 31)
+                D.Txt_Qty.Text = Qty
+                D.Txt_Rate.Text = Rate
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddD.PerformClick()
+        Pump()
+    End Sub
+
+    ' --- Frm_Subscription (issue 14, job 1) ---
+    Public Shared Sub SubscriptionScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
+        F.Dt_subscription.Value = New Date(2026, 1, 1)
+        F.Txt_Remarks.Text = "Alpha services"
+        ' A line without a subscribable is refused by the dialog.
+        OnDialog(Of Global.DORNEMEX.Frm_SubscriptionAddEdit)(Sub(D)
+                                                                  Press(D.Cmd_Save)
+                                                                  Press(D.Cmd_Cancel)
+                                                              End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+        SubscriptionLine(F, "3951", "Internet 10MB", "12000", "1")
+        SubscriptionLine(F, "3952", "Cable TV", "3000", "2")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_Id.Text & " LINES: " & F.Grd_Subscription.Rows.Count)
+        Hold()
+        F.Tb_find.PerformClick() : Pump()
+        For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_StartingFrom, F.Dt_StartingTo, F.Dt_EndingFrom, F.Dt_EndingTo}
+            Picker.Checked = False
+        Next
+        F.Dt_ValidOn.Checked = True
+        F.Dt_ValidOn.Value = New Date(2026, 6, 1)
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SubscriptionWithTwoServicesIsSavedAndPostedAsDueDates()
+        MakeSubscribables()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select the subscribable", Output)
+        Assert.Contains("LINES: 2", Output)
+        Assert.Matches("RESULTS: ([2-9]|\d\d)", Output)
+        Dim Id As Object = Scalar("select max(subscriptionm_id) from subscription_m where remarks='Alpha services'")
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0", Id)))
+        ' Yearly internet: one due date of 12000; half-yearly cable TV x2: two of 6000.
+        Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
+        Assert.Equal(24000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
+    End Sub
 End Class

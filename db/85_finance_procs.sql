@@ -1,0 +1,132 @@
+-- Stored procedures of the finance area (issue 14), written from how the screens fill and read
+-- their tables.
+--
+-- Subscriptions post their billing as due dates (subscription_duedates): one row per billing
+-- period of each subscription line, on the first day of the period, for the line's amount
+-- (qty x rate - discount + tax). The period follows the subscribable's billing method:
+-- 3 = yearly (12 months), 6 = half-yearly (6 months), otherwise monthly.
+
+DELIMITER $$
+
+DROP PROCEDURE IF EXISTS proc_AccSubscriptionTrans $$
+-- Rebuilds the due dates of one subscription line inside [v_from_Dated, v_to_Dated].
+-- Called by Common.Subscription_YearlyRewal and the half-yearly extension.
+CREATE PROCEDURE proc_AccSubscriptionTrans(IN v_subscriptiond_id INT, IN v_from_Dated DATETIME, IN v_to_Dated DATETIME)
+BEGIN
+  DECLARE v_customer_id INT DEFAULT 0;
+  DECLARE v_subscribable_id INT DEFAULT 0;
+  DECLARE v_start DATETIME;
+  DECLARE v_end DATETIME;
+  DECLARE v_amount DECIMAL(18,4) DEFAULT 0;
+  DECLARE v_months INT DEFAULT 1;
+  DECLARE v_due DATETIME;
+  DECLARE v_found INT DEFAULT 0;
+
+  SELECT COUNT(*) INTO v_found FROM subscription_d WHERE subscriptiond_id = v_subscriptiond_id;
+  DELETE FROM subscription_duedates WHERE subscriptiond_id = v_subscriptiond_id;
+  IF v_found > 0 THEN
+    SELECT subscription_m.customer_id, subscription_d.subscribable_id,
+           subscription_d.Subscription_StartingDate, subscription_d.Subscription_EndingDate,
+           ABS(subscription_d.qty) * subscription_d.rate - ABS(subscription_d.disc_value) + ABS(subscription_d.tax_value),
+           CASE IFNULL(subscribables.BillingMethod_Id, 0) WHEN 3 THEN 12 WHEN 6 THEN 6 ELSE 1 END
+      INTO v_customer_id, v_subscribable_id, v_start, v_end, v_amount, v_months
+      FROM subscription_d
+      INNER JOIN subscription_m ON subscription_m.subscriptionm_id = subscription_d.subscriptionm_id
+      LEFT JOIN subscribables ON subscribables.subscribable_id = subscription_d.subscribable_id
+     WHERE subscription_d.subscriptiond_id = v_subscriptiond_id;
+
+    SET v_due = v_start;
+    WHILE v_due IS NOT NULL AND v_due <= v_end AND v_due <= v_to_Dated DO
+      IF v_due >= v_from_Dated THEN
+        INSERT INTO subscription_duedates (subscriptionduedates_id, customer_id, subscriptiond_id, subscribable_id, due_date, amount)
+        SELECT IFNULL(MAX(subscriptionduedates_id), 0) + 1, v_customer_id, v_subscriptiond_id, v_subscribable_id, v_due, v_amount
+          FROM subscription_duedates;
+      END IF;
+      SET v_due = DATE_ADD(v_due, INTERVAL v_months MONTH);
+    END WHILE;
+  END IF;
+END $$
+
+DROP PROCEDURE IF EXISTS proc_AccSubscriptionTransCoa $$
+-- Rebuilds the due dates of every subscription line of the customer whose ledger account is
+-- v_coa_id. Frm_Subscription calls it after each change, having deleted the customer's due dates.
+CREATE PROCEDURE proc_AccSubscriptionTransCoa(IN v_coa_id BIGINT, IN v_from_Dated DATETIME, IN v_to_Dated DATETIME)
+BEGIN
+  DECLARE v_done INT DEFAULT 0;
+  DECLARE v_id INT;
+  DECLARE cur CURSOR FOR
+    SELECT subscription_d.subscriptiond_id
+      FROM subscription_d
+      INNER JOIN subscription_m ON subscription_m.subscriptionm_id = subscription_d.subscriptionm_id
+      INNER JOIN customers ON customers.customer_id = subscription_m.customer_id
+     WHERE customers.customer_coaid = v_coa_id;
+  DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
+  OPEN cur;
+  lines_loop: LOOP
+    FETCH cur INTO v_id;
+    IF v_done = 1 THEN
+      LEAVE lines_loop;
+    END IF;
+    CALL proc_AccSubscriptionTrans(v_id, v_from_Dated, v_to_Dated);
+  END LOOP;
+  CLOSE cur;
+END $$
+
+DROP PROCEDURE IF EXISTS proc_SubscriptionClosureAndExtention $$
+-- Frm_SubscriptionClosureAndExtension: every line of the subscribable (of this company and year's
+-- subscriptions) running on v_ActiveOn_Dated is closed on v_CloseOn_Dated and continued by a copy
+-- from the next day up to v_ExtendUpto_Dated at its rate plus V_AddToRate; both are reposted.
+CREATE PROCEDURE proc_SubscriptionClosureAndExtention(IN v_company_id INT, IN v_fiscalyear_id INT, IN v_subscribable_id INT,
+  IN v_ActiveOn_Dated DATETIME, IN v_CloseOn_Dated DATETIME, IN v_ExtendUpto_Dated DATETIME, IN V_AddToRate DECIMAL(18,4))
+BEGIN
+  DECLARE v_done INT DEFAULT 0;
+  DECLARE v_id INT;
+  DECLARE v_new INT;
+  DECLARE cur CURSOR FOR
+    SELECT subscription_d.subscriptiond_id
+      FROM subscription_d
+      INNER JOIN subscription_m ON subscription_m.subscriptionm_id = subscription_d.subscriptionm_id
+     WHERE subscription_d.subscribable_id = v_subscribable_id
+       AND subscription_m.companies_id = v_company_id
+       AND subscription_m.fiscalyear_id = v_fiscalyear_id
+       AND v_ActiveOn_Dated BETWEEN subscription_d.Subscription_StartingDate AND subscription_d.Subscription_EndingDate;
+  DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
+
+  DROP TEMPORARY TABLE IF EXISTS tmp_closing_lines;
+  CREATE TEMPORARY TABLE tmp_closing_lines (subscriptiond_id INT NOT NULL);
+  OPEN cur;
+  read_loop: LOOP
+    FETCH cur INTO v_id;
+    IF v_done = 1 THEN
+      LEAVE read_loop;
+    END IF;
+    INSERT INTO tmp_closing_lines VALUES (v_id);
+  END LOOP;
+  CLOSE cur;
+
+  SET v_done = 0;
+  BEGIN
+    DECLARE cur2 CURSOR FOR SELECT subscriptiond_id FROM tmp_closing_lines;
+    DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
+    OPEN cur2;
+    close_loop: LOOP
+      FETCH cur2 INTO v_id;
+      IF v_done = 1 THEN
+        LEAVE close_loop;
+      END IF;
+      INSERT INTO subscription_d (subscriptionm_id, subscribable_id, Subscription_StartingDate, Subscription_EndingDate, qty,
+                                  SubscriptionBillingMethod_Detail, rate, disc_percent, disc_value, tax_percent, tax_value, seq_Id)
+      SELECT subscriptionm_id, subscribable_id, DATE_ADD(DATE(v_CloseOn_Dated), INTERVAL 1 DAY), v_ExtendUpto_Dated, qty,
+             SubscriptionBillingMethod_Detail, rate + V_AddToRate, disc_percent, disc_value, tax_percent, tax_value, seq_Id
+        FROM subscription_d WHERE subscriptiond_id = v_id;
+      SET v_new = LAST_INSERT_ID();
+      UPDATE subscription_d SET Subscription_EndingDate = v_CloseOn_Dated WHERE subscriptiond_id = v_id;
+      CALL proc_AccSubscriptionTrans(v_id, '1901-01-01', '2099-12-31');
+      CALL proc_AccSubscriptionTrans(v_new, '1901-01-01', '2099-12-31');
+    END LOOP;
+    CLOSE cur2;
+  END;
+  DROP TEMPORARY TABLE IF EXISTS tmp_closing_lines;
+END $$
+
+DELIMITER ;

@@ -1,0 +1,39 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
+''' <summary>
+''' Wraps the embedded report Dsr_ItemsList.rpt, named by the finance screens.
+''' </summary>
+Public Class Dsr_ItemsList
+    Inherits ReportClass
+
+    Public Sub New()
+        MyBase.New
+    End Sub
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "Dsr_ItemsList.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "DORNEMEX.Dsr_ItemsList.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+End Class
