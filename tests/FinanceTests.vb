@@ -537,4 +537,77 @@ Public Class FinanceTests
         Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
         Assert.Equal(24000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
     End Sub
+    ' A subscription of Beta to the three subscribables for 2026, made directly (test data).
+    Private Shared Function MakeSubscription() As Long
+        MakeSubscribables()
+        Dim M As Long = CLng(Scalar("select ifnull(max(subscriptionm_id),0)+1 from subscription_m"))
+        Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id) values (@p0, 308, 1, 1, @p0, '2026-01-01', '', 3912, 'Beta services', 1, 1, 390)", M)
+        Scalar("insert into subscription_d (subscriptionm_id, subscribable_id, Subscription_StartingDate, Subscription_EndingDate, qty, rate, seq_Id) values " &
+               "(@p0, 3951, '2026-01-01', '2026-12-31', 1, 12000, 0), (@p0, 3952, '2026-01-01', '2026-06-30', 1, 3000, 1), (@p0, 3953, '2026-01-01', '2026-12-31', 1, 500, 2)", M)
+        Return M
+    End Function
+
+    ' --- closure screens (issue 14, job 2) ---
+    Public Shared Sub MonthlyClosureScenario()
+        Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtension = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtension)()
+        ' Nothing picked: nothing happens.
+        Press(F.Cmd_OK)
+        F.Cmb_Subscribables.DroppedDown = False
+        GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3953)
+        F.Dt_ActiveOn.Value = New Date(2026, 6, 15)
+        F.Dt_CloseOn.Value = New Date(2026, 6, 30)
+        F.Dt_ExtendUpto.Value = New Date(2027, 6, 30)
+        F.Txt_AddToRate.Text = "50"
+        Press(F.Cmd_OK)
+    End Sub
+
+    Public Shared Sub YearlyExtensionScenario()
+        Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionYearly = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionYearly)()
+        GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3951)
+        F.Dt_ActiveOn.Value = New Date(2026, 6, 15)
+        F.Txt_YearsExtention.Text = "1"
+        F.Txt_AddToRate.Text = "13000"
+        Press(F.Cmd_OK)
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyClosureClosesAndExtendsTheRunningLinesAtTheNewRate()
+        Dim M As Long = MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Close and Extend Subscriptions", "call", "FinanceTests.MonthlyClosureScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Finished Successfully", Output)
+        Assert.Equal(CDate("2026-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953 and rate=500", M)))
+        Assert.Equal(CDate("2026-07-01"), CDate(Scalar("select Subscription_StartingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953 and rate=550", M)))
+        ' Monthly: 6 due dates of the closed line (Jan-Jun 2026) and 12 of the extension (Jul 2026 - Jun 2027).
+        Assert.Equal(18L, CLng(Scalar("select count(*) from subscription_duedates where subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953)", M)))
+    End Sub
+
+    <Fact>
+    Public Sub YearlyExtensionRenewsTheYearlyLines()
+        Dim M As Long = MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Extend Yearly Subscriptions", "call", "FinanceTests.YearlyExtensionScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951", M)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951 and rate=13000", M)))
+    End Sub
+    Public Shared Sub HalfYearlyExtensionScenario()
+        Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionHalfYearly = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionHalfYearly)()
+        GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3952)
+        F.Dt_ActiveOn.Value = New Date(2026, 3, 15)
+        F.Txt_YearsExtention.Text = "1"
+        F.Txt_AddToRate.Text = "3300"
+        Press(F.Cmd_OK)
+    End Sub
+
+    <Fact>
+    Public Sub HalfYearlyExtensionAddsTheNextHalfYearAtTheNewRate()
+        Dim M As Long = MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Extend Half-yearly Subscriptions", "call", "FinanceTests.HalfYearlyExtensionScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952 and rate=3300", M)))
+    End Sub
 End Class
