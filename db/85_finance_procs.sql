@@ -129,4 +129,52 @@ BEGIN
   DROP TEMPORARY TABLE IF EXISTS tmp_closing_lines;
 END $$
 
+DROP PROCEDURE IF EXISTS proc_ItemPerpetualAVCO $$
+-- Perpetual weighted average cost of one item in a fiscal year and company: its invoice lines are
+-- walked in date order; a line that brings stock in (qty > 0) adds qty x rate to the stock value,
+-- a line that takes stock out (qty < 0) is costed at the running average, which it carries in
+-- saletax_d.cost, and leaves the stock at that average. Each line walked is marked AvgCosting_Done.
+-- Called by Frm_UpdateCostofSales for every item of its scope and by the invoice screens after a
+-- save (Frm_SaleTaxInvoice3 / 4).
+CREATE PROCEDURE proc_ItemPerpetualAVCO(IN v_itemId BIGINT, IN v_FiscalYearId BIGINT, IN v_CompanyId BIGINT)
+BEGIN
+  DECLARE v_done INT DEFAULT 0;
+  DECLARE v_id INT;
+  DECLARE v_qty DECIMAL(18,4);
+  DECLARE v_rate DECIMAL(18,4);
+  DECLARE v_stock DECIMAL(18,4) DEFAULT 0;
+  DECLARE v_value DECIMAL(18,4) DEFAULT 0;
+  DECLARE v_avg DECIMAL(18,4) DEFAULT 0;
+  DECLARE cur CURSOR FOR
+    SELECT saletax_d.saletaxd_id, saletax_d.qty * IF(saletax_d.unit_equalto = 0, 1, saletax_d.unit_equalto),
+           saletax_d.rate / IF(saletax_d.unit_equalto = 0, 1, saletax_d.unit_equalto)
+      FROM saletax_d
+      INNER JOIN saletax_m ON saletax_m.saletaxm_id = saletax_d.saletaxm_id
+     WHERE saletax_d.item_id = v_itemId
+       AND saletax_m.fiscalyear_id = v_FiscalYearId
+       AND saletax_m.companies_id = v_CompanyId
+     ORDER BY saletax_m.dated, saletax_d.saletaxd_id;
+  DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
+  OPEN cur;
+  walk: LOOP
+    FETCH cur INTO v_id, v_qty, v_rate;
+    IF v_done = 1 THEN
+      LEAVE walk;
+    END IF;
+    IF v_qty > 0 THEN
+      SET v_value = v_value + v_qty * v_rate;
+      SET v_stock = v_stock + v_qty;
+      IF v_stock > 0 THEN
+        SET v_avg = v_value / v_stock;
+      END IF;
+      UPDATE saletax_d SET AvgCosting_Done = 1 WHERE saletaxd_id = v_id;
+    ELSE
+      UPDATE saletax_d SET cost = v_avg, AvgCosting_Done = 1 WHERE saletaxd_id = v_id;
+      SET v_stock = v_stock + v_qty;
+      SET v_value = v_stock * v_avg;
+    END IF;
+  END LOOP;
+  CLOSE cur;
+END $$
+
 DELIMITER ;

@@ -104,6 +104,8 @@ Public Class Frm_UpdateCostofSales
             Dim param As Object
             param = MyCommand2.Parameters.Add("v_itemId", MySqlDbType.Int64)
             param.Value = ds_items.Tables(0).Rows(r)("item_id")
+            MyCommand2.Parameters.Add("v_FiscalYearId", MySqlDbType.Int64).Value = 1
+            MyCommand2.Parameters.Add("v_CompanyId", MySqlDbType.Int64).Value = 1
             ' A timeout of 0 lets the procedure run for as long as it needs.
             MyCommand2.CommandTimeout = 0
             Debug.Print("r: " & r & " Started " & Common.Now2())

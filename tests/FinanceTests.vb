@@ -610,4 +610,23 @@ Public Class FinanceTests
         Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
         Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952 and rate=3300", M)))
     End Sub
+    ' --- Frm_UpdateCostofSales (issue 14, job 4) ---
+    Public Shared Sub UpdateCostScenario()
+        Dim F As Global.DORNEMEX.Frm_UpdateCostofSales = Screen(Of Global.DORNEMEX.Frm_UpdateCostofSales)()
+        WaitFor(Function() CInt(Scalar("select count(*) from saletax_d where item_id=3990 and AvgCosting_Done=1")) = 3, 20)
+        Console.WriteLine("COSTED: " & Scalar("select cost from saletax_d where saletaxd_id=39903"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCostOfSalesCostsTheIssuesAtThePerpetualAverage()
+        Scalar("delete from items where item_id=3990")
+        Scalar("delete from saletax_d where item_id=3990")
+        Scalar("delete from saletax_m where saletaxm_id in ('3991','3992','3993')")
+        Scalar("insert into items (item_id, item_name, vouchertype_id, fiscalyear_id, companies_id) values (3990, 'Cable drum', 19, 1, 1)")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, dated, fiscalyear_id, companies_id) values ('3991', 201, '2026-02-01', 1, 1), ('3992', 201, '2026-02-10', 1, 1), ('3993', 202, '2026-02-20', 1, 1)")
+        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, rate, unit_equalto) values (39901, '3991', 3990, 10, 100, 1), (39902, '3992', 3990, 10, 120, 1), (39903, '3993', 3990, -5, 150, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Update Cost of Sales", "call", "FinanceTests.UpdateCostScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(110D, CDec(Scalar("select cost from saletax_d where saletaxd_id=39903")))
+    End Sub
 End Class
