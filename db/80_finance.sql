@@ -114,3 +114,6 @@ ALTER TABLE subscribables MODIFY COLUMN display_id int NOT NULL DEFAULT 0;
 -- procedure and the paste, and with NextAvailableID by the screen: the id counts by itself.
 ALTER TABLE subscription_d MODIFY COLUMN subscriptiond_id int NOT NULL AUTO_INCREMENT;
 ALTER TABLE subscription_m MODIFY COLUMN subscriptionm_id int NOT NULL DEFAULT 0;
+
+-- Frm_LogUpdateCosting lists the costing log by its Id.
+ALTER TABLE log_updatecosting ADD COLUMN IF NOT EXISTS Id int NOT NULL AUTO_INCREMENT, ADD KEY IF NOT EXISTS log_updatecosting_id (Id);

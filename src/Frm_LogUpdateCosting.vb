@@ -124,9 +124,9 @@ Public Class Frm_LogUpdateCosting
 
         ' Replaces the list from fill_users. Only user 1 gets the extra blank row with id 0.
         ds = MyDataSet("SELECT users.user_id, users.user_name FROM users " & IIf(Users.Length = 0, "", "where user_id in (" & Users & ")") & IIf(CurrentUser_Id = 1, " union select 0,''", "") & " order by user_name ", "users")
-        Cmb_User.DataSource = ds
-        Cmb_User.DisplayMember = "users.user_name"
-        Cmb_User.ValueMember = "users.user_id"
+        Cmb_User.DataSource = ds.Tables(0)
+        Cmb_User.DisplayMember = "user_name"
+        Cmb_User.ValueMember = "user_id"
 
         fill_modules()
         fill_items()
@@ -138,9 +138,9 @@ Public Class Frm_LogUpdateCosting
     Sub fill_modules()
         ' Rebuilt on each dropdown. Any text already typed works as a contains-filter on the name.
         Dim Eds As Object = MyDataSet("SELECT distinct saletax_m.Vouchertype_Id, vouchertype.vouchertype_name FROM saletax_m inner join vouchertype on saletax_m.vouchertype_id=vouchertype.vouchertype_id " & IIf(Users.Length = 0, "", "where saletax_m.companies_id = " & Cmb_Company.SelectedValue) & " and saletax_m.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & IIf(Cmb_VoucherType.Text = "", "", " and vouchertype.vouchertype_name like '%" & MySqlHelper.EscapeString(Cmb_VoucherType.Text) & "%' ") & "  order by vouchertype.vouchertype_name ", "vouchertype")
-        Cmb_VoucherType.DataSource = Eds
-        Cmb_VoucherType.DisplayMember = "vouchertype.vouchertype_name"
-        Cmb_VoucherType.ValueMember = "log.vouchertype_id"
+        Cmb_VoucherType.DataSource = Eds.Tables(0)
+        Cmb_VoucherType.DisplayMember = "vouchertype_name"
+        Cmb_VoucherType.ValueMember = "vouchertype_id"
     End Sub
     Private Sub Cmd_ShowResult_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowResult.Click
         ' Unbind first so the grid's columns are rebuilt for the new result.
@@ -223,9 +223,9 @@ IIf(Cmb_VoucherType.Text = "", "", " and log_updatecosting.Vouchertype_Id=" & Cm
     Private Sub fill_items()
         ' Each entry shows as "item name [customer type]", while the value stays item_id.
         Dim ds As DataSet = MyDataSet("select table_1.item_id,table_1.Detail from (SELECT items.item_id,concat(items.item_name,' [',customer_type.customertype_name,']') as Detail  FROM items inner join customer_type on items.itemscategory_id=customer_type.customertype_id where items.companies_id=" & Me.Cmb_Company.SelectedValue & " and items.fiscalyear_id=" & Me.Cmb_FiscalYear.SelectedValue & IIf(Cmb_Item.Text = "", "", " and items.item_name like '%" & MySqlHelper.EscapeString(Cmb_Item.Text) & "%' ") & " order by items.item_name" & ") table_1 ", "table_1")
-        Me.Cmb_Item.DataSource = ds
-        Me.Cmb_Item.DisplayMember = "table_1.Detail"
-        Me.Cmb_Item.ValueMember = "table_1.item_id"
+        Me.Cmb_Item.DataSource = ds.Tables(0)
+        Me.Cmb_Item.DisplayMember = "Detail"
+        Me.Cmb_Item.ValueMember = "item_id"
     End Sub
 
     Private Sub Grd_Log_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Log.CellContentClick

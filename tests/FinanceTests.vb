@@ -629,4 +629,28 @@ Public Class FinanceTests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Equal(110D, CDec(Scalar("select cost from saletax_d where saletaxd_id=39903")))
     End Sub
+    ' --- Frm_LogUpdateCosting (issue 14, job 4) ---
+    Public Shared Sub CostingLogScenario()
+        Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
+        Press(F.Cmd_ShowResult)
+        Console.WriteLine("LOG ROWS: " & F.Grd_Log.Rows.Count)
+        ' Open the logged voucher from its "Doc #" cell.
+        F.Grd_Log.CurrentCell = F.Grd_Log.Rows(0).Cells("Doc #")
+        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Log, {New DataGridViewCellEventArgs(F.Grd_Log.CurrentCell.ColumnIndex, 0)})
+        Pump(1)
+        Dim Opened As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).FirstOrDefault
+        Console.WriteLine("OPENED: " & If(Opened Is Nothing, "", Opened.Txt_Description.Text))
+    End Sub
+
+    <Fact>
+    Public Sub CostingLogListsItsRowsAndOpensTheLoggedVoucher()
+        Scalar("delete from vouchers_m where voucher_id=397")
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (397, 97, 'Logged receipt', now(), 1, 1, 302, 'RV', 97)")
+        Scalar("delete from log_updatecosting where m_id=397")
+        Scalar("insert into log_updatecosting (dated, m_id, d_id, vouchertype_id, display_id, qty, rate, cost, bal, case_id, company_id, fiscalyear_id) values (now(), 397, 0, 302, '97', 5, 150, 110, 15, 1, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Costing Log", "call", "FinanceTests.CostingLogScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Matches("LOG ROWS: [1-9]", Output)
+        Assert.Contains("OPENED: Logged receipt", Output)
+    End Sub
 End Class
