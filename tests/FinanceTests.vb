@@ -653,4 +653,35 @@ Public Class FinanceTests
         Assert.Matches("LOG ROWS: [1-9]", Output)
         Assert.Contains("OPENED: Logged receipt", Output)
     End Sub
+    ' --- Frm_Subscribables (issue 14, job 3) ---
+    Public Shared Sub SubscribablesScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscribables = Screen(Of Global.DORNEMEX.Frm_Subscribables)()
+        For Each Service As String() In {New String() {"Web hosting", "3", "9000"}, New String() {"Backup service", "6", "2400"}}
+            F.Tb_Add.PerformClick() : Pump()
+            F.Txt_Name.Text = Service(0)
+            GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_BillingMethod, {EventArgs.Empty})
+            Global.DORNEMEX.Common.ShowComboText(F.Cmb_BillingMethod, CLng(Service(1)))
+            F.Txt_Subscription.Text = Service(2)
+            F.SlcMultiCombo_SubscriptionCoaId.MyId = "3902"
+            F.SlcMultiCombo_SubscriptionCoaId.MyText = "City Bank"
+            F.Tb_Save.PerformClick() : Pump()
+        Next
+        ' Edit the price of the last one.
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Subscription.Text = "2600"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+    End Sub
+
+    <Fact>
+    Public Sub SubscribablesAreAddedEditedAndListed()
+        MakeParties()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Subscribables", "call", "FinanceTests.SubscribablesScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(9000D, CDec(Scalar("select subscription from subscribables where subscribable_name='Web hosting' order by subscribable_id desc limit 1")))
+        Assert.Equal(2600D, CDec(Scalar("select subscription from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
+        Assert.Equal(6L, CLng(Scalar("select BillingMethod_Id from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
+        Assert.Contains("PRINTED: Dsr_ItemsList", Output)
+    End Sub
 End Class
