@@ -95,6 +95,7 @@ Partial Class Frm_Items3
         'Cmb_UnitLevel
         '
         Me.Cmb_UnitLevel.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.Cmb_UnitLevel.Items.AddRange(New Object() {"All", "1", "2", "3", "4"})
         Me.Cmb_UnitLevel.Font = New System.Drawing.Font("Segoe UI", 8.25!)
         Me.Cmb_UnitLevel.ForeColor = System.Drawing.Color.MidnightBlue
         Me.Cmb_UnitLevel.FormattingEnabled = True
