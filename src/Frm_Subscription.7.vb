@@ -123,8 +123,8 @@ Partial Public Class Frm_Subscription
                      IIf(MyConvertToDecimal(SlcMultiCombo_Item.MyId) <= 0, "", " and subscription_d.subscribable_id =" & MyConvertToDecimal(SlcMultiCombo_Item.MyId)) & _
                      IIf(Len(Txt_RemarksFind.Text) = 0, "", " and subscription_m.remarks  like @remarks") & _
                      IIf(Len(Txt_RefFind.Text) = 0, "", " and subscription_m.ref_no  like @ref_no") & _
-                     IIf(Dt_StartingFrom.Checked Or Dt_StartingTo.Checked, " and subscription_d.Subscription_StartingDate between '" & IIf(Dt_StartingFrom.Checked, MySqlDateTime(Dt_StartingFrom.Value.ToString("MM/dd/yyyy")), MySqlDateTime("1901/1/1")) & "' and '" & IIf(Dt_StartingTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, Dt_StartingTo.Value.ToString("MM/dd/yyyy")))), MySqlDateTime("2999/1/1")) & "' ", "") & _
-                     IIf(Dt_EndingFrom.Checked Or Dt_EndingTo.Checked, " and subscription_d.Subscription_EndingDate between '" & IIf(Dt_EndingFrom.Checked, MySqlDateTime(Dt_EndingFrom.Value.ToString("MM/dd/yyyy")), MySqlDateTime("1901/1/1")) & "' and '" & IIf(Dt_EndingTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, Dt_EndingTo.Value.ToString("MM/dd/yyyy")))), MySqlDateTime("2999/1/1")) & "' ", "") & _
+                     IIf(Dt_StartingFrom.Checked Or Dt_StartingTo.Checked, " and subscription_d.Subscription_StartingDate between '" & IIf(Dt_StartingFrom.Checked, MySqlDateTime(Dt_StartingFrom.Value.ToString("MM/dd/yyyy")), MySqlDateTime("1901/1/1")) & "' and '" & IIf(Dt_StartingTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, CDate(Dt_StartingTo.Value.ToString("MM/dd/yyyy"))))), MySqlDateTime("2999/1/1")) & "' ", "") & _
+                     IIf(Dt_EndingFrom.Checked Or Dt_EndingTo.Checked, " and subscription_d.Subscription_EndingDate between '" & IIf(Dt_EndingFrom.Checked, MySqlDateTime(Dt_EndingFrom.Value.ToString("MM/dd/yyyy")), MySqlDateTime("1901/1/1")) & "' and '" & IIf(Dt_EndingTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, CDate(Dt_EndingTo.Value.ToString("MM/dd/yyyy"))))), MySqlDateTime("2999/1/1")) & "' ", "") & _
                      IIf(Dt_ValidOn.Checked, " and '" & MySqlDateTime(Dt_ValidOn.Value) & "' between subscription_d.Subscription_StartingDate and subscription_d.Subscription_EndingDate ", "") & _
                      IIf(Cmb_Active.SelectedIndex = 2 Or Cmb_Active.SelectedIndex = -1, "", " and customers.active=" & Cmb_Active.SelectedIndex) & _
                      IIf(Txt_Rate.Text = "", "", " and subscription_d.rate=" & MyConvertToDecimal(Txt_Rate.Text))
@@ -165,8 +165,8 @@ Partial Public Class Frm_Subscription
         Grd_Results.Columns("customer_id").Visible = False
         Grd_Results.Columns("fiscalyear_id").Visible = False
         Grd_Results.Columns("companies_id").Visible = False
-        Grd_Results.Columns("vouchertype_id").Visible = False
-        Grd_Results.Columns("letterhead_id").Visible = False
+        Grd_Results.Columns("VoucherType_Id").Visible = False
+        Grd_Results.Columns("LetterHead_id").Visible = False
 
         Grd_Results.AlternatingRowsDefaultCellStyle.BackColor = Color.WhiteSmoke
         Grd_Results.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomCenter

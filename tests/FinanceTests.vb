@@ -1,0 +1,687 @@
+Imports System.Reflection
+
+' Issues 12-14 (finance): vouchers, journal, post-dated cheques, receipts, cheques, schedules,
+' subscriptions and costing, each run from the program's start through its own screens.
+Public Class FinanceTests
+    ' Types text into the in-cell editor the grid opened and leaves it with a key, as a user does.
+    Private Shared Sub TypeInCell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String, ByVal Leave As Keys)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
+        Pump(0.2)
+        Dim Editor As TextBox = Grid.Parent.Controls.Cast(Of Control).Where(Function(C) C.Name = "Holder_TxtBox").SelectMany(Function(C) C.Controls.OfType(Of TextBox)).Last
+        Editor.Text = Text
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Editor, {New KeyEventArgs(Leave)})
+        Pump(0.2)
+    End Sub
+
+    ' Keeps the screen up for a look by hand when FINANCE_HOLD names seconds.
+    Private Shared Sub Hold()
+        Dim Seconds As String = Environment.GetEnvironmentVariable("FINANCE_HOLD")
+        If Seconds <> "" Then Pump(CDbl(Seconds))
+    End Sub
+
+    ' --- Frm_JV_Pending (issue 12, job 5) ---
+    Public Shared Sub PendingChequesScenario()
+        Dim F As Global.DORNEMEX.Frm_JV_Pending = Screen(Of Global.DORNEMEX.Frm_JV_Pending)()
+        F.Txt_Description.Text = "Cheques of week 1"
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Cheques of week 1"
+        F.Tb_AddJVd.PerformClick() : Pump()
+        F.Tb_AddJVd.PerformClick() : Pump()
+        TypeInCell(F.Grd_JV, 0, "Chq. No.", "100201", Keys.Down)
+        TypeInCell(F.Grd_JV, 0, "Amount", "1500", Keys.Down)
+        TypeInCell(F.Grd_JV, 1, "Chq. No.", "100202", Keys.Up)
+        TypeInCell(F.Grd_JV, 1, "Amount", "2500", Keys.Up)
+        TypeInCell(F.Grd_JV, 1, "Bank Name", "City Bank", Keys.Up)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("TOTAL: " & F.Txt_AmountTotal.Text)
+        Hold()
+        F.Tb_find.PerformClick() : Pump()
+        F.Txt_AmountFrom.Text = "2000"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Press(F.Cmd_PrintSummary)
+        Pump(0.5)
+    End Sub
+
+    <Fact>
+    Public Sub PendingChequeRegisterSavesItsLinesAndSearches()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Post-dated Cheques", "call", "FinanceTests.PendingChequesScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("RESULTS: 1", Output)
+        Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m_pending where vouchertype_id=303")
+        Assert.Equal(2L, CLng(Scalar("select count(*) from vouchers_d_pending where voucher_id=@p0", Id)))
+        Assert.Equal(4000D, CDec(Scalar("select sum(amount) from vouchers_d_pending where voucher_id=@p0", Id)))
+        Assert.Equal("City Bank", CStr(Scalar("select Bank_Name from vouchers_d_pending where voucher_id=@p0 and chq_detail='100202'", Id)))
+    End Sub
+    ' The open dialog of the given class, once it shows.
+    Private Shared Function Dialog(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible)
+    End Function
+
+    ' Runs the action on the modal dialog of the given class once it shows, then clicks the button.
+    Private Shared Sub OnDialog(Of T As Form)(ByVal Fill As Action(Of T))
+        WhenReady(Function() Dialog(Of T)() IsNot Nothing, Sub() Fill(Dialog(Of T)()))
+    End Sub
+
+    ' Enters one voucher line through the line dialog, as a user does.
+    Private Shared Sub VoucherLine(ByVal F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3, ByVal Book As String, ByVal Account As String, ByVal Amount As String, ByVal Narration As String, ByVal Cheque As String)
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
+            Sub(D)
+                D.SlcMultiCombo_Books.MyId = Book
+                D.SlcMultiCombo_Books.MyText = CStr(Scalar("select coa_name from coa where coa_id=@p0", Book))
+                D.SlcMultiCombo_Coa.MyId = Account
+                D.SlcMultiCombo_Coa.MyText = CStr(Scalar("select coa_name from coa where coa_id=@p0", Account))
+                D.Txt_Amount.Text = Amount
+                D.Txt_Narration.Text = Narration
+                D.Txt_ChqDetail.Text = Cheque
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddJVd.PerformClick()
+        Pump()
+    End Sub
+
+    Private Shared Sub MakeAccounts()
+        Scalar("delete from coa where coa_id between 3900 and 3999")
+        Scalar("insert into coa (coa_id, coa_name, ref, head_coaid, ispostable, active, fiscalyear_id, companies_id) values " &
+               "(3900,'Assets','A',0,0,1,1,1),(3901,'Cash in Hand','C1',3900,1,1,1,1),(3902,'City Bank','B1',3900,1,1,1,1)," &
+               "(3911,'Customer Alpha','R1',3900,1,1,1,1),(3912,'Customer Beta','R2',3900,1,1,1,1)")
+    End Sub
+
+    ' --- Frm_PaymentReceiptVoucher3 (issue 12, jobs 1-3) ---
+    Public Shared Sub ReceiptVoucherScenario()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Receipts of the day"
+        ' A line without an account is refused by the dialog.
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
+            Sub(D)
+                D.SlcMultiCombo_Books.MyId = "3901"
+                D.SlcMultiCombo_Books.MyText = "Cash in Hand"
+                D.Txt_Amount.Text = "10"
+                Press(D.Cmd_Save)
+                Press(D.Cmd_Cancel)
+            End Sub)
+        F.Tb_AddJVd.PerformClick() : Pump()
+        VoucherLine(F, "3901", "3911", "1200", "Alpha pays bill 7", "")
+        VoucherLine(F, "3902", "3912", "800", "Beta cheque", "556677")
+        Console.WriteLine("LINES: " & F.Grd_JV.Rows.Count & " TOTAL: " & F.Txt_AmountTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_VoucherId.Text & " LINES: " & F.Grd_JV.Rows.Count & " TOTAL: " & F.Txt_AmountTotal.Text)
+        Hold()
+        ' Edit the second line's amount and save again.
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(1).Cells("Account #")
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
+            Sub(D)
+                D.Txt_Amount.Text = "850"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_EditJvd.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EDITED TOTAL: " & F.Txt_AmountTotal.Text)
+        ' Find, tick all and approve.
+        F.Tb_find.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionApproveSelected.PerformClick() : Pump()
+        ' Print the voucher.
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptVoucherWithTwoLinesSavesEditsFindsApprovesAndPrints()
+        MakeAccounts()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.ReceiptVoucherScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select Account", Output)
+        Assert.Contains("LINES: 2 TOTAL: 2,000.00", Output)
+        Assert.Contains("EDITED TOTAL: 2,050.00", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("PRINTED: Dsr_VoucherInWords", Output)
+        Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=302")
+        Assert.Equal("Receipts of the day", CStr(Scalar("select description from vouchers_m where voucher_id=@p0", Id)))
+        Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(850D, Math.Abs(CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=3912", Id))))
+        Assert.Equal("556677", CStr(Scalar("select chq_detail from vouchers_d where voucher_id=@p0 and coa_id=3902", Id)))
+        Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0 and approved=1", Id)))
+    End Sub
+    Public Shared Sub PaymentSettlementScenario()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        ' A voucher added and reverted (answering No to saving) leaves nothing behind.
+        F.Tb_Add.PerformClick() : Pump()
+        VoucherLine(F, "3901", "3912", "75", "Not wanted", "")
+        Answers.Enqueue(MsgBoxResult.No)
+        F.Tb_Revert.PerformClick() : Pump()
+        ' A payment to Alpha, settled against Alpha's receipt line.
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Refund to Alpha"
+        VoucherLine(F, "3901", "3911", "500", "Refund", "")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3Settlement)(
+            Sub(D)
+                D.SlcMultiCombo_AgainstVoucher.MyId = "39802"
+                D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: 98"
+                D.Txt_Amount.Text = "500"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddSettlementd.PerformClick() : Pump()
+        Console.WriteLine("SETTLEMENTS: " & F.Grd_Settlement.Rows.Count)
+        ' Browse back to the receipt and try to delete it: the settlement refers to it.
+        Global.DORNEMEX.Common.DefaultTransactionToOpen_Id = 398
+        Global.DORNEMEX.Common.Open_Voucher(302) : Pump(1)
+        Dim R As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).First(Function(X) X.Tag.ToString = "302")
+        Console.WriteLine("BROWSED: " & R.Txt_Description.Text)
+        R.Tb_Delete.PerformClick() : Pump()
+        ' Remove the settlement, then the payment itself.
+        F.Grd_Settlement.CurrentCell = F.Grd_Settlement.Rows(0).Cells("Amount")
+        F.Tb_DeleteSettlementd.PerformClick() : Pump()
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub PaymentIsSettledAgainstAReceiptWhichThenCannotBeDeleted()
+        MakeAccounts()
+        Scalar("delete from vouchers_m where voucher_id=398")
+        Scalar("delete from vouchers_d where voucher_id=398")
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (398, 98, 'Alpha receipt', now(), 1, 1, 302, 'RV', 98)")
+        Scalar("insert into vouchers_d (voucher_id2, voucher_id, seq_id, parent_voucherid2, coa_id, currency_id, amount, rep_id, chq_dated) values (39801, 398, 0, 0, 3901, 390, 500, 391, now()), (39802, 398, 0, 39801, 3911, 390, -500, 391, now())")
+        Dim Before As Long = CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Payment Voucher", "call", "FinanceTests.PaymentSettlementScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SETTLEMENTS: 1", Output)
+        Assert.Contains("BROWSED: Alpha receipt", Output)
+        Assert.Contains("MSG: Cannot delete." & vbLf & "Reason: Reference found in Settlement.", Output.Replace(vbCrLf, vbLf))
+        Assert.Contains("MSG: Voucher deleted successfully", Output)
+        Assert.Equal(Before, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=39802")))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where voucher_id=398")))
+    End Sub
+    ' Types a value into a cell of the journal grid, as a user does.
+    Private Shared Sub Cell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String)
+        Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
+        Grid.BeginEdit(True)
+        Grid.EditingControl.Text = Text
+        Grid.EndEdit()
+        Pump(0.1)
+    End Sub
+
+    ' --- Frm_JV (issue 12, job 4) ---
+    Public Shared Sub JournalScenario()
+        Dim F As Global.DORNEMEX.Frm_JV = Screen(Of Global.DORNEMEX.Frm_JV)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Month-end adjustments"
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 0, "Account #", "3901")
+        Cell(F.Grd_JV, 0, "Debit", "1000")
+        Cell(F.Grd_JV, 0, "Narration", "Cash found")
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 1, "Account #", "3911")
+        Cell(F.Grd_JV, 1, "Credit", "600")
+        ' Not balanced yet: the save is refused.
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("FOOTER: " & F.Lbl_StatusFooter.Text)
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 2, "Account #", "3912")
+        Cell(F.Grd_JV, 2, "Credit", "400")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_VoucherId.Text & " LINES: " & F.Grd_JV.Rows.Count & " DR: " & F.Txt_DebitTotal.Text & " CR: " & F.Txt_CreditTotal.Text)
+        Hold()
+        ' Edit: move 100 from Beta to Alpha, drop nothing; save.
+        F.Tb_Edit.PerformClick() : Pump()
+        Cell(F.Grd_JV, 1, "Credit", "700")
+        Cell(F.Grd_JV, 2, "Credit", "300")
+        F.Tb_Save.PerformClick() : Pump()
+        ' A second voucher, reverted instead of saved.
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 0, "Account #", "3902")
+        Answers.Enqueue(MsgBoxResult.No)
+        F.Tb_Revert.PerformClick() : Pump()
+        Console.WriteLine("REVERTED TO: " & F.Txt_Description.Text)
+        F.Move_First.PerformClick() : Pump()
+        F.Tb_find.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        ' A second, balanced voucher is saved and then deleted.
+        F.Tab_Main.SelectedTab = F.Tab_Entry
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "To be deleted"
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 0, "Account #", "3902")
+        Cell(F.Grd_JV, 0, "Debit", "50")
+        F.Tb_AddJVd.PerformClick()
+        Cell(F.Grd_JV, 1, "Account #", "3901")
+        Cell(F.Grd_JV, 1, "Credit", "50")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SECOND: " & F.Txt_Description.Text)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub JournalIsRefusedUntilBalancedThenSavedEditedFoundAndPrinted()
+        MakeAccounts()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Journal Voucher", "call", "FinanceTests.JournalScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Voucher not balanced", Output)
+        Assert.Contains("FOOTER: Voucher not balanced", Output)
+        Assert.Contains("LINES: 3 DR: 1,000.00 CR: 1,000.00", Output)
+        Assert.Contains("REVERTED TO: Month-end adjustments", Output)
+        Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
+        Assert.Contains("SECOND: To be deleted", Output)
+        Assert.Contains("MSG: Voucher deleted successfully", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_m where description='To be deleted'")))
+        Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=304")
+        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=304 and description='Month-end adjustments'")))
+        Assert.Equal(3L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
+        Assert.Equal(-700D, CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=3911", Id)))
+    End Sub
+    Private Shared Sub MakeParties()
+        MakeAccounts()
+        Scalar("delete from customers where customer_id between 3900 and 3999")
+        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, customer_cellno, letterhead_id, active, fiscalyear_id, companies_id) values " &
+               "(3911, 1, 394, 396, 'Customer Alpha', 3911, '03001234567', 1, 1, 1, 1), (3912, 2, 394, 396, 'Customer Beta', 3912, '03007654321', 1, 1, 1, 1)")
+    End Sub
+
+    ' Enters one cheque through the cheque dialog.
+    Private Shared Sub ChequeLine(ByVal F As Global.DORNEMEX.Frm_ChequeReceiptIssue, ByVal Amount As String, ByVal Cheque As String)
+        OnDialog(Of Global.DORNEMEX.Frm_ChequeReceiptIssueAddEdit)(
+            Sub(D)
+                D.Txt_Amount.Text = Amount
+                D.Txt_ChqDetail.Text = Cheque
+                D.Dt_Cheque.Value = Today.AddDays(10)
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddD.PerformClick()
+        Pump()
+    End Sub
+
+    ' --- Frm_ChequeReceiptIssue (issue 13, job 3) ---
+    Public Shared Sub ChequeReceiptScenario()
+        Dim F As Global.DORNEMEX.Frm_ChequeReceiptIssue = Screen(Of Global.DORNEMEX.Frm_ChequeReceiptIssue)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
+        ' A cheque without an amount is refused by the dialog.
+        OnDialog(Of Global.DORNEMEX.Frm_ChequeReceiptIssueAddEdit)(Sub(D)
+                                                                        Press(D.Cmd_Save)
+                                                                        Press(D.Cmd_Cancel)
+                                                                    End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+        ChequeLine(F, "2500", "CHQ-1001")
+        ChequeLine(F, "1500", "CHQ-1002")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_Id.Text & " CHEQUES: " & F.Grd_SaleReceipt.Rows.Count & " TOTAL: " & F.Txt_TotalAmount.Text)
+        Hold()
+        ' Edit: change the second cheque's amount.
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_SaleReceipt.CurrentCell = F.Grd_SaleReceipt.Rows(1).Cells(1)
+        OnDialog(Of Global.DORNEMEX.Frm_ChequeReceiptIssueAddEdit)(Sub(D)
+                                                                        D.Txt_Amount.Text = "1750"
+                                                                        Press(D.Cmd_Save)
+                                                                    End Sub)
+        F.Tb_EditD.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        ' Find the cheques, deposit both in the bank, then revert the first to not cleared.
+        F.Dt_FromChq.Checked = False
+        F.Dt_ToChq.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionBankDepositEncash.PerformClick() : Pump()
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3902"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "City Bank"
+        F.Tb_ForwardOK.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.Tb_ActionRevertToNotCleared.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub ChequeReceiptWithTwoChequesIsSavedAndCleared()
+        MakeParties()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Cheque Receipts", "call", "FinanceTests.ChequeReceiptScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Enter Amount", Output)
+        Dim Id As Object = Scalar("select max(ChequeReceiveIssueM_id) from chequereceiveissue_m where VoucherType_Id=305")
+        Assert.Equal(2L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Id)))
+        Assert.Equal(4250D, CDec(Scalar("select sum(abs(Chq_Amount)) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Id)))
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("MSG: Transaction(s) deposited / encashed", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3933 and Clearing_CoaId=3902", Id)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3931", Id)))
+    End Sub
+    ' --- Frm_Schedule_PaymentReceipt (issue 13, job 4) ---
+    Public Shared Sub ScheduleScenario()
+        Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Party.MyId = "3911"
+        F.SlcMultiCombo_Party.MyText = "Customer Alpha"
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 302)
+        F.SlcMultiCombo_Voucher.MyId = "39802"
+        F.SlcMultiCombo_Voucher.MyText = "Alpha receipt"
+        F.Txt_EntryAmountTotal.Text = "3,000.00"
+        ' One instalment of 1000: the schedule does not add up and the save is refused.
+        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceipt_AddEdit)(
+            Sub(D)
+                D.Txt_Description.Text = "Advance"
+                D.Txt_Amount.Text = "1000"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddJVd.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        ' The remaining 2000 in two monthly instalments.
+        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceiptMultiple_AddEdit)(
+            Sub(D)
+                D.Txt_Description.Text = "Balance"
+                D.Txt_Instalments.Text = "2"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddJvMultipleD.PerformClick() : Pump()
+        Console.WriteLine("INSTALMENTS: " & F.Grd_Schedule.Rows.Count & " DIFF: " & F.Txt_Difference.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Hold()
+        F.Tb_find.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleSplitsAnEntryIntoInstalmentsThatMustAddUp()
+        MakeParties()
+        Dim Before As Long = CLng(Scalar("select count(*) from scheduled_trans_m"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Payment Schedules", "call", "FinanceTests.ScheduleScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Difference Found", Output)
+        Assert.Contains("INSTALMENTS: 3 DIFF: 0.00", Output)
+        Assert.Equal(Before + 1, CLng(Scalar("select count(*) from scheduled_trans_m")))
+        Dim Id As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m")
+        Assert.Equal(3L, CLng(Scalar("select count(*) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
+        Assert.Equal(3000D, CDec(Scalar("select sum(Amount) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
+        Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
+    End Sub
+    ' --- Frm_SaleReceipt (issue 13, jobs 1-2) ---
+    Public Shared Sub SaleReceiptScenario()
+        Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
+        F.Tb_Add.PerformClick() : Pump()
+        ' No customer yet: the save is refused.
+        F.Tb_Save.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3912"
+        F.SlcMultiCombo_Customer.MyText = "Customer Beta"
+        F.Txt_ChqDetail.Text = "BETA-77"
+        F.Txt_ChqAmount.Text = "900"
+        F.Txt_Remarks.Text = "First receipt"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_Id.Text & " " & F.Txt_ChqAmount.Text & " ROWS: " & Scalar("select count(*) from salereceipt_m"))
+        Hold()
+        ' A second receipt, from Alpha; then edit its amount.
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
+        F.Txt_ChqDetail.Text = "ALPHA-12"
+        F.Txt_ChqAmount.Text = "400"
+        F.Txt_Remarks.Text = "Second receipt"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_ChqAmount.Text = "450"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("ROWS2: " & Scalar("select count(*) from salereceipt_m"))
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        ' The list: find both, queue SMS, issue both to the bank, then revert one.
+        F.Dt_FromChq.Checked = False
+        F.Dt_ToChq.Checked = False
+        F.Dt_From.Checked = False
+        F.Dt_To.Checked = False
+        F.Dt_FromIssue.Checked = False
+        F.Dt_ToIssue.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionSMS.PerformClick() : Pump()
+        F.Tb_ActionIssueToAnotherAccount.PerformClick() : Pump()
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3902"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "City Bank"
+        F.Tb_ForwardOK.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.Tb_ActionRevertToNotCleared.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub SaleReceiptIsSavedForACustomer()
+        MakeParties()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select Party Search", Output)
+        Assert.Equal(900D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='First receipt'")))
+        Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
+        Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("MSG: Forwarded successfully", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and Clearing_CoaId=3902 and ClearingStatus_Id=3932")))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
+        Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
+    End Sub
+    Private Shared Sub MakeSubscribables()
+        MakeParties()
+        Scalar("delete from subscribables where subscribable_id between 3950 and 3959")
+        Scalar("insert into subscribables (subscribable_id, VoucherType_Id, Display_Id, subscribable_name, itemscategory_id, BillingMethod_Id, subscription, active, fiscalyear_id, companies_id, subscribable_coaid) values " &
+               "(3951, 309, 51, 'Internet 10MB', 397, 3, 12000, 1, 1, 1, 3902), (3952, 309, 52, 'Cable TV', 397, 6, 3000, 1, 1, 1, 3902), (3953, 309, 53, 'Maintenance', 397, 2, 500, 1, 1, 1, 3902)")
+    End Sub
+
+    ' Enters one subscribed service through the line dialog.
+    Private Shared Sub SubscriptionLine(ByVal F As Global.DORNEMEX.Frm_Subscription, ByVal Id As String, ByVal Name As String, ByVal Rate As String, ByVal Qty As String)
+        OnDialog(Of Global.DORNEMEX.Frm_SubscriptionAddEdit)(
+            Sub(D)
+                D.SlcMultiCombo_Subscribable.MyId = Id
+                D.SlcMultiCombo_Subscribable.MyText = Name
+                D.Dt_Starting.Value = New Date(2026, 1, 1)
+                D.Dt_Ending.Value = New Date(2026, 12, 31)
+                D.Txt_Qty.Text = Qty
+                D.Txt_Rate.Text = Rate
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddD.PerformClick()
+        Pump()
+    End Sub
+
+    ' --- Frm_Subscription (issue 14, job 1) ---
+    Public Shared Sub SubscriptionScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
+        F.Dt_subscription.Value = New Date(2026, 1, 1)
+        F.Txt_Remarks.Text = "Alpha services"
+        ' A line without a subscribable is refused by the dialog.
+        OnDialog(Of Global.DORNEMEX.Frm_SubscriptionAddEdit)(Sub(D)
+                                                                  Press(D.Cmd_Save)
+                                                                  Press(D.Cmd_Cancel)
+                                                              End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+        SubscriptionLine(F, "3951", "Internet 10MB", "12000", "1")
+        SubscriptionLine(F, "3952", "Cable TV", "3000", "2")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Txt_Id.Text & " LINES: " & F.Grd_Subscription.Rows.Count)
+        Hold()
+        F.Tb_find.PerformClick() : Pump()
+        For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_StartingFrom, F.Dt_StartingTo, F.Dt_EndingFrom, F.Dt_EndingTo}
+            Picker.Checked = False
+        Next
+        F.Dt_ValidOn.Checked = True
+        F.Dt_ValidOn.Value = New Date(2026, 6, 1)
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SubscriptionWithTwoServicesIsSavedAndPostedAsDueDates()
+        MakeSubscribables()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select the subscribable", Output)
+        Assert.Contains("LINES: 2", Output)
+        Assert.Matches("RESULTS: ([2-9]|\d\d)", Output)
+        Dim Id As Object = Scalar("select max(subscriptionm_id) from subscription_m where remarks='Alpha services'")
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0", Id)))
+        ' Yearly internet: one due date of 12000; half-yearly cable TV x2: two of 6000.
+        Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
+        Assert.Equal(24000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
+    End Sub
+    ' A subscription of Beta to the three subscribables for 2026, made directly (test data).
+    Private Shared Function MakeSubscription() As Long
+        MakeSubscribables()
+        Dim M As Long = CLng(Scalar("select ifnull(max(subscriptionm_id),0)+1 from subscription_m"))
+        Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id) values (@p0, 308, 1, 1, @p0, '2026-01-01', '', 3912, 'Beta services', 1, 1, 390)", M)
+        Scalar("insert into subscription_d (subscriptionm_id, subscribable_id, Subscription_StartingDate, Subscription_EndingDate, qty, rate, seq_Id) values " &
+               "(@p0, 3951, '2026-01-01', '2026-12-31', 1, 12000, 0), (@p0, 3952, '2026-01-01', '2026-06-30', 1, 3000, 1), (@p0, 3953, '2026-01-01', '2026-12-31', 1, 500, 2)", M)
+        Return M
+    End Function
+
+    ' --- closure screens (issue 14, job 2) ---
+    Public Shared Sub MonthlyClosureScenario()
+        Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtension = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtension)()
+        ' Nothing picked: nothing happens.
+        Press(F.Cmd_OK)
+        F.Cmb_Subscribables.DroppedDown = False
+        GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3953)
+        F.Dt_ActiveOn.Value = New Date(2026, 6, 15)
+        F.Dt_CloseOn.Value = New Date(2026, 6, 30)
+        F.Dt_ExtendUpto.Value = New Date(2027, 6, 30)
+        F.Txt_AddToRate.Text = "50"
+        Press(F.Cmd_OK)
+    End Sub
+
+    Public Shared Sub YearlyExtensionScenario()
+        Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionYearly = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionYearly)()
+        GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3951)
+        F.Dt_ActiveOn.Value = New Date(2026, 6, 15)
+        F.Txt_YearsExtention.Text = "1"
+        F.Txt_AddToRate.Text = "13000"
+        Press(F.Cmd_OK)
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyClosureClosesAndExtendsTheRunningLinesAtTheNewRate()
+        Dim M As Long = MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Close and Extend Subscriptions", "call", "FinanceTests.MonthlyClosureScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Finished Successfully", Output)
+        Assert.Equal(CDate("2026-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953 and rate=500", M)))
+        Assert.Equal(CDate("2026-07-01"), CDate(Scalar("select Subscription_StartingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953 and rate=550", M)))
+        ' Monthly: 6 due dates of the closed line (Jan-Jun 2026) and 12 of the extension (Jul 2026 - Jun 2027).
+        Assert.Equal(18L, CLng(Scalar("select count(*) from subscription_duedates where subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953)", M)))
+    End Sub
+
+    <Fact>
+    Public Sub YearlyExtensionRenewsTheYearlyLines()
+        Dim M As Long = MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Extend Yearly Subscriptions", "call", "FinanceTests.YearlyExtensionScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951", M)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951 and rate=13000", M)))
+    End Sub
+    Public Shared Sub HalfYearlyExtensionScenario()
+        Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionHalfYearly = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionHalfYearly)()
+        GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3952)
+        F.Dt_ActiveOn.Value = New Date(2026, 3, 15)
+        F.Txt_YearsExtention.Text = "1"
+        F.Txt_AddToRate.Text = "3300"
+        Press(F.Cmd_OK)
+    End Sub
+
+    <Fact>
+    Public Sub HalfYearlyExtensionAddsTheNextHalfYearAtTheNewRate()
+        Dim M As Long = MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Extend Half-yearly Subscriptions", "call", "FinanceTests.HalfYearlyExtensionScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952 and rate=3300", M)))
+    End Sub
+    ' --- Frm_UpdateCostofSales (issue 14, job 4) ---
+    Public Shared Sub UpdateCostScenario()
+        Dim F As Global.DORNEMEX.Frm_UpdateCostofSales = Screen(Of Global.DORNEMEX.Frm_UpdateCostofSales)()
+        WaitFor(Function() CInt(Scalar("select count(*) from saletax_d where item_id=3990 and AvgCosting_Done=1")) = 3, 20)
+        Console.WriteLine("COSTED: " & Scalar("select cost from saletax_d where saletaxd_id=39903"))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateCostOfSalesCostsTheIssuesAtThePerpetualAverage()
+        Scalar("delete from items where item_id=3990")
+        Scalar("delete from saletax_d where item_id=3990")
+        Scalar("delete from saletax_m where saletaxm_id in ('3991','3992','3993')")
+        Scalar("insert into items (item_id, item_name, vouchertype_id, fiscalyear_id, companies_id) values (3990, 'Cable drum', 19, 1, 1)")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, dated, fiscalyear_id, companies_id) values ('3991', 201, '2026-02-01', 1, 1), ('3992', 201, '2026-02-10', 1, 1), ('3993', 202, '2026-02-20', 1, 1)")
+        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, rate, unit_equalto) values (39901, '3991', 3990, 10, 100, 1), (39902, '3992', 3990, 10, 120, 1), (39903, '3993', 3990, -5, 150, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Update Cost of Sales", "call", "FinanceTests.UpdateCostScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(110D, CDec(Scalar("select cost from saletax_d where saletaxd_id=39903")))
+    End Sub
+    ' --- Frm_LogUpdateCosting (issue 14, job 4) ---
+    Public Shared Sub CostingLogScenario()
+        Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
+        Press(F.Cmd_ShowResult)
+        Console.WriteLine("LOG ROWS: " & F.Grd_Log.Rows.Count)
+        ' Open the logged voucher from its "Doc #" cell.
+        F.Grd_Log.CurrentCell = F.Grd_Log.Rows(0).Cells("Doc #")
+        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Log, {New DataGridViewCellEventArgs(F.Grd_Log.CurrentCell.ColumnIndex, 0)})
+        Pump(1)
+        Dim Opened As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).FirstOrDefault
+        Console.WriteLine("OPENED: " & If(Opened Is Nothing, "", Opened.Txt_Description.Text))
+    End Sub
+
+    <Fact>
+    Public Sub CostingLogListsItsRowsAndOpensTheLoggedVoucher()
+        Scalar("delete from vouchers_m where voucher_id=397")
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (397, 97, 'Logged receipt', now(), 1, 1, 302, 'RV', 97)")
+        Scalar("delete from log_updatecosting where m_id=397")
+        Scalar("insert into log_updatecosting (dated, m_id, d_id, vouchertype_id, display_id, qty, rate, cost, bal, case_id, company_id, fiscalyear_id) values (now(), 397, 0, 302, '97', 5, 150, 110, 15, 1, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Costing Log", "call", "FinanceTests.CostingLogScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Matches("LOG ROWS: [1-9]", Output)
+        Assert.Contains("OPENED: Logged receipt", Output)
+    End Sub
+    ' --- Frm_Subscribables (issue 14, job 3) ---
+    Public Shared Sub SubscribablesScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscribables = Screen(Of Global.DORNEMEX.Frm_Subscribables)()
+        For Each Service As String() In {New String() {"Web hosting", "3", "9000"}, New String() {"Backup service", "6", "2400"}}
+            F.Tb_Add.PerformClick() : Pump()
+            F.Txt_Name.Text = Service(0)
+            GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_BillingMethod, {EventArgs.Empty})
+            Global.DORNEMEX.Common.ShowComboText(F.Cmb_BillingMethod, CLng(Service(1)))
+            F.Txt_Subscription.Text = Service(2)
+            F.SlcMultiCombo_SubscriptionCoaId.MyId = "3902"
+            F.SlcMultiCombo_SubscriptionCoaId.MyText = "City Bank"
+            F.Tb_Save.PerformClick() : Pump()
+        Next
+        ' Edit the price of the last one.
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Subscription.Text = "2600"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+    End Sub
+
+    <Fact>
+    Public Sub SubscribablesAreAddedEditedAndListed()
+        MakeParties()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Subscribables", "call", "FinanceTests.SubscribablesScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(9000D, CDec(Scalar("select subscription from subscribables where subscribable_name='Web hosting' order by subscribable_id desc limit 1")))
+        Assert.Equal(2600D, CDec(Scalar("select subscription from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
+        Assert.Equal(6L, CLng(Scalar("select BillingMethod_Id from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
+        Assert.Contains("PRINTED: Dsr_ItemsList", Output)
+    End Sub
+End Class
