@@ -3,3 +3,7 @@ ALTER TABLE items_maintenanceparam ADD COLUMN IF NOT EXISTS items_MaintenancePar
   ADD COLUMN IF NOT EXISTS Parameter varchar(255) NOT NULL DEFAULT '', ADD COLUMN IF NOT EXISTS Status_C int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS Status_R int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS Status_X int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS Unit varchar(255) NOT NULL DEFAULT '';
+-- The service times are numbers the item screen writes from its text boxes (MyConvertToDecimal)
+-- and shows back as text; no code reads them as dates.
+ALTER TABLE items MODIFY COLUMN MajorServiceTime decimal(18,4) NOT NULL DEFAULT 0,
+  MODIFY COLUMN MinorServiceTime decimal(18,4) NOT NULL DEFAULT 0;

@@ -1,11 +1,13 @@
 -- Seed of the items area: the item screen (Frm_Items3) in the menu, its settings row, the lists it
 -- needs to be usable (categories, valuation methods, brands, origins, two groups, currencies),
 -- the stock account an item is posted to, and admin's rights. Vouchertype ids 151-199.
+-- Sizes (160: a size set heads its sizes) and colours (161) are lists too.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (151, 'Items', 3, 0, 1, 151),
  (152, 'Item Categories (items)', 2, 0, 1, 152), (153, 'Valuation Methods', 2, 0, 1, 153),
  (154, 'Brands', 2, 0, 1, 154), (155, 'Origins', 2, 0, 1, 155), (156, 'Item Group 1', 2, 0, 1, 156),
- (157, 'Item Group 2', 2, 0, 1, 157), (158, 'Item Currencies', 2, 0, 1, 158), (159, 'Stock Accounts', 2, 0, 1, 159);
+ (157, 'Item Group 2', 2, 0, 1, 157), (158, 'Item Currencies', 2, 0, 1, 158), (159, 'Stock Accounts', 2, 0, 1, 159),
+ (160, 'Item Sizes', 2, 0, 1, 160), (161, 'Item Colours', 2, 0, 1, 161);
 
 -- Frm_Items3 reads vouchertype_item (Setup_Vouchertype): the tree on and filled on opening,
 -- units in an article, category shown, numbering per year and company, the item list as the
@@ -13,10 +15,11 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
 INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   CategoryVoucherType_Id, ValuationVoucherType_Id, BrandVoucherType_Id, OriginVoucherType_Id,
   Group1VoucherType_Id, Group2VoucherType_Id, CurrencyVoucherType_Id, LocationVoucherType_Id, Coa_VouchertypeId,
+  size_vouchertypeid, color_vouchertypeid,
   Treeview_visible, Refresh_Action, UnitInArticle_Visible, UnitInGroup_Visible, Category_Visible, HeadofArticle_visible,
   Unit_Visible, OB_visible, Scheme_Visible, Receipe2_Visible, DisplayNumberType_Id, PrintType_Id, OpeningValue_Locked,
   MaintenanceParameters_Visible, Brand_Visible, Origin_Visible, Group1_Visible, Group2_Visible, Currency_Visible, Retail_visible)
-VALUES (151, 1, 1, 'Frm_Items3', '', 152, 153, 154, 155, 156, 157, 158, 101, 159,
+VALUES (151, 1, 1, 'Frm_Items3', '', 152, 153, 154, 155, 156, 157, 158, 101, 159, 160, 161,
   1, 2, 1, 0, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1, 1);
 
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
@@ -25,7 +28,14 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (15301, 153, 1, 'AVG', 'Average', 1, 1, 1, 1, 1), (15302, 153, 2, 'FIFO', 'FIFO', 0, 1, 1, 1, 1),
  (15401, 154, 1, 'NB', 'No Brand', 1, 1, 1, 1, 1), (15501, 155, 1, 'LOC', 'Local', 1, 1, 1, 1, 1),
  (15601, 156, 1, 'G1', 'General', 1, 1, 1, 1, 1), (15701, 157, 1, 'G2', 'General', 1, 1, 1, 1, 1),
- (15801, 158, 1, 'PKR', 'PKR', 1, 1, 1, 1, 1);
+ (15801, 158, 1, 'PKR', 'PKR', 1, 1, 1, 1, 1),
+ (16101, 161, 1, 'RED', 'Red', 0, 1, 1, 1, 1), (16102, 161, 2, 'BLU', 'Blue', 0, 1, 1, 1, 1),
+ (16103, 161, 3, 'BLK', 'Black', 0, 1, 1, 1, 1);
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable, head_coaid) VALUES
+ (16001, 160, 1, 'STD', 'Standard', 1, 1, 1, 1, 0, 0),
+ (16002, 160, 2, 'S', 'Small', 0, 1, 1, 1, 1, 16001), (16003, 160, 3, 'M', 'Medium', 0, 1, 1, 1, 1, 16001),
+ (16004, 160, 4, 'L', 'Large', 0, 1, 1, 1, 1, 16001);
 
 -- The account (postable) under which items' stock is carried.
 INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, coatype_id, Owner_Id)

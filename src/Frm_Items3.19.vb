@@ -66,6 +66,9 @@ Partial Public Class Frm_Items3
     Private Sub Tvw_COA_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_COA.AfterSelect
         If Tvw_COA.SelectedNode Is Nothing Or Ds_Coa Is Nothing Then Exit Sub
         If AddorEdit = "Add" Or AddorEdit = "Edit" Then Exit Sub
+        ' Until Shown has filled the lists Fill_All picks from (the size sets last) nothing is shown:
+        ' Mono's tree selects its first node as soon as Shown focuses it.
+        If Cmb_Sizes.DataSource Is Nothing Then Exit Sub
         Dim Item_Id As Long = MyConvertToDecimal(Mid(Tvw_COA.SelectedNode.Name, 2))
         If Ds_Coa.Tables(0).Select("item_id=" & Item_Id).Length = 0 Then Fill_Ds_Coa()
         Fill_All(Item_Id, 0, 0)
@@ -124,6 +127,8 @@ Partial Public Class Frm_Items3
         End If
         AddorEdit = "Add"
         Blank_All()
+        ' The sizes of the size set shown, for the new item's size prices.
+        If size_visible = 1 Then Cmb_Sizes_SelectedValueChanged(Cmb_Sizes, EventArgs.Empty)
         Txt_ItemId.Text = 0
         SlcMultiCombo_HeadOfAccount.MyId = HeadId
         SlcMultiCombo_HeadOfAccount.MyText = HeadName
@@ -201,7 +206,8 @@ Partial Public Class Frm_Items3
         Dim Fields() As String = {"itemunit_id", "uom_name", "multiplier", "kg_ratio", "retail_price", "discounted_price", "min_price", "max_price", "cost_price", "weight", "weight_net", "weight_tare", "ReOrder_Qty", "packing"}
         Dim Head_ItemUnitId As Long = 0
         For Each Unit As Control() In Units
-            Dim ItemUnit_Id As Long = IIf(AddorEdit = "Edit", MyConvertToDecimal(Unit(0).Text), 0)
+            ' A unit not saved yet holds a stand-in below 1 (Rnd), not an id.
+            Dim ItemUnit_Id As Long = IIf(AddorEdit = "Edit", Fix(MyConvertToDecimal(Unit(0).Text)), 0)
             If Trim(Unit(1).Text) = "" Then
                 If ItemUnit_Id > 0 Then
                     Dim cmdDel As New MySqlCommand("delete from items_unit where itemunit_id=@itemunit_id", conn)
@@ -227,9 +233,43 @@ Partial Public Class Frm_Items3
                 cmd.Parameters.AddWithValue("@" & Fields(f), MyConvertToDecimal(Unit(f).Text))
             Next
             cmd.ExecuteNonQuery()
+            ' Scan codes typed for a unit not yet saved carry the unit's stand-in id (Rnd).
+            For Each Row As DataGridViewRow In Grd_ItemScanCodes.Rows
+                If CStr(Row.Cells("itemunit_id").Value) = Unit(0).Text Then Row.Cells("itemunit_id").Value = ItemUnit_Id
+            Next
             Unit(0).Text = ItemUnit_Id
             Head_ItemUnitId = ItemUnit_Id
         Next
+    End Sub
+
+    ''' <summary>
+    ''' The scan codes of one unit (the button beside it): the grid shows that unit's codes, and
+    ''' while adding or editing gives a new row for the unit to type a code into. Lbl_UnitN holds
+    ''' the unit's id, a stand-in number until the unit is saved.
+    ''' </summary>
+    Private Sub Cmd_ScanCodesUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ScanCodesUnit1.Click, Cmd_ScanCodesUnit2.Click, Cmd_ScanCodesUnit3.Click, Cmd_ScanCodesUnit4.Click
+        Dim Unit As Label = {Lbl_Unit1, Lbl_Unit2, Lbl_Unit3, Lbl_Unit4}(CInt(Strings.Right(sender.Name, 1)) - 1)
+        Grd_ItemScanCodes.Visible = True
+        Grd_ItemScanCodes.BringToFront()
+        Grd_ItemScanCodes.CurrentCell = Nothing
+        For Each Row As DataGridViewRow In Grd_ItemScanCodes.Rows
+            Row.Visible = (CStr(Row.Cells("itemunit_id").Value) = Unit.Text)
+        Next
+        If AddorEdit <> "Add" And AddorEdit <> "Edit" Then Exit Sub
+        Dim i As Integer = Grd_ItemScanCodes.Rows.Add()
+        Grd_ItemScanCodes.Rows(i).Cells("itemunit_id").Value = Unit.Text
+        Grd_ItemScanCodes.Rows(i).Cells("Edit_Status").Value = Detail_EditStatus.Inserted
+        Grd_ItemScanCodes.ReadOnly = False
+        Grd_ItemScanCodes.CurrentCell = Grd_ItemScanCodes.Rows(i).Cells("Scan Code")
+        Grd_ItemScanCodes.BeginEdit(True)
+    End Sub
+
+    ''' <summary>A new scan code row left empty is dropped.</summary>
+    Private Sub Grd_ItemScanCodes_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Grd_ItemScanCodes.CellEndEdit
+        Dim Row As DataGridViewRow = Grd_ItemScanCodes.Rows(e.RowIndex)
+        If Trim(Row.Cells("Scan Code").Value & "") = "" And Row.Cells("Edit_Status").Value = Detail_EditStatus.Inserted Then
+            Grd_ItemScanCodes.BeginInvoke(New Action(Sub() Grd_ItemScanCodes.Rows.Remove(Row)))
+        End If
     End Sub
 
     ''' <summary>Enter in the barcode box shows the item whose unit carries that scan code.</summary>

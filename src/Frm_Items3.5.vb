@@ -129,7 +129,7 @@ Partial Public Class Frm_Items3
                 SlcMultiCombo_Company.MyText = ""
             End If
             SlcMultiCombo_Brand.MyId = Ds.Tables(0).DefaultView(0).Item("BrandCust_Id")
-            SlcMultiCombo_Brand.MyText = Ds.Tables(0).DefaultView(0).Item("BrandCust_Name")
+            SlcMultiCombo_Brand.MyText = IIf(TypeOf (Ds.Tables(0).DefaultView(0).Item("BrandCust_Name")) Is System.DBNull, "", Ds.Tables(0).DefaultView(0).Item("BrandCust_Name"))
 
             RecordOwner_UserId = Ds.Tables(0).DefaultView(0).Item("Owner_Id")
 

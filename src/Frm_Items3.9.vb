@@ -91,9 +91,9 @@ Partial Public Class Frm_Items3
                 ReDim Preserve _Str(1, _ColCounter)
                 _Str(0, _ColCounter) = "head_Itemid" : _Str(1, _ColCounter) = MyConvertToDecimal(SlcMultiCombo_HeadOfAccount.MyId) : _ColCounter += 1
                 ReDim Preserve _Str(1, _ColCounter)
-                _Str(0, _ColCounter) = "item_name2" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name2.Text, "'", "`")) & "'" : _ColCounter += 1
+                _Str(0, _ColCounter) = "item_name2" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_Name2.Text, "'", "`"), "")) & "'" : _ColCounter += 1
                 ReDim Preserve _Str(1, _ColCounter)
-                _Str(0, _ColCounter) = "item_name3" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name3.Text, "'", "`")) & "'" : _ColCounter += 1
+                _Str(0, _ColCounter) = "item_name3" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_Name3.Text, "'", "`"), "")) & "'" : _ColCounter += 1
                 ReDim Preserve _Str(1, _ColCounter)
                 _Str(0, _ColCounter) = "item_nameUrdu" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(Txt_NameUrdu.Text) & "'" : _ColCounter += 1
                 ReDim Preserve _Str(1, _ColCounter)
@@ -202,9 +202,9 @@ Partial Public Class Frm_Items3
                 ReDim Preserve _Str(2, _ColCounter)
                 _Str(0, _ColCounter) = "head_Itemid" : _Str(1, 16) = MyConvertToDecimal(SlcMultiCombo_HeadOfAccount.MyId) : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
-                _Str(0, _ColCounter) = "item_name2" : _Str(1, 17) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name2.Text, "'", "`")) & "'" : _ColCounter += 1
+                _Str(0, _ColCounter) = "item_name2" : _Str(1, 17) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_Name2.Text, "'", "`"), "")) & "'" : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
-                _Str(0, _ColCounter) = "item_name3" : _Str(1, 18) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name3.Text, "'", "`")) & "'" : _ColCounter += 1
+                _Str(0, _ColCounter) = "item_name3" : _Str(1, 18) = "'" & MySqlHelper.EscapeString(If(Replace(Txt_Name3.Text, "'", "`"), "")) & "'" : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
                 _Str(0, _ColCounter) = "item_nameUrdu" : _Str(1, 19) = "'" & MySqlHelper.EscapeString(Txt_NameUrdu.Text) & "'" : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
