@@ -91,6 +91,33 @@ Public Class ItemsTests
         Assert.Equal(0L, CLng(Scalar("select count(*) from items_unit u left join items i on i.item_id=u.item_id where i.item_id is null")))
     End Sub
 
+    ' The item list printed (the print type of the settings), then the sticker rows of one item
+    ' (as the sticker prints write them, with the Code 128 picture of its code).
+    Public Shared Sub PrintListAndSticker()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Sugar", "120", True)
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " | " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        GetType(Frm_Items3).GetMethod("PrintBarcode", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {3, 115D, ""})
+        Console.WriteLine("STICKER: " & F.Txt_DisplayId.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PrintItemListAndBarcodeSticker()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PrintListAndSticker", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("REPORT: Dsr_ItemsList | {items.VoucherType_Id} = 151", Output)
+        Dim DisplayId As Long = CLng(Scalar("select display_id from items where item_name='Sugar'"))
+        Dim Code As String = DisplayId.ToString("00000")
+        Assert.Equal(3L, CLng(Scalar("select count(*) from temp_items where ID=@p0 and disc_rate=115", Code)))
+        Dim Picture As Byte() = Scalar("select pic from temp_items where ID=@p0 limit 1", Code)
+        Using Image As New Drawing.Bitmap(New IO.MemoryStream(Picture))
+            Dim Result As ZXing.Result = New ZXing.BarcodeReader().Decode(Image)
+            Assert.Equal(ZXing.BarcodeFormat.CODE_128, Result.BarcodeFormat)
+            Assert.Equal(Code, Result.Text)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub AddItemsWithUnits()
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.AddItems", "quit")
