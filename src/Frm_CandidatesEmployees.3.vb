@@ -357,9 +357,9 @@ Partial Public Class Frm_CandidatesEmployees
                     Next
                     Dim cmd As MySqlCommand = New MySqlCommand("insert into oep_candidates (" & Ins_Fields & ") values " & Ins_Values, conn)
                     For i = 0 To q - 1
-                        ' Only entries with a row 2 value get a parameter. Literal entries were
-                        ' never given one, so row 2 stays Nothing for them.
-                        If TmpStr(2, i) IsNot Nothing Then cmd.Parameters.AddWithValue("@" & TmpStr(0, i), TmpStr(2, i))
+                        ' Only the "@" entries get a parameter; an empty text (Replace gives
+                        ' Nothing for "") is sent as "".
+                        If CStr(TmpStr(1, i)).StartsWith("@") Then cmd.Parameters.AddWithValue("@" & TmpStr(0, i), If(TmpStr(2, i), ""))
                     Next
                     cmd.ExecuteNonQuery()
                 End If
@@ -648,7 +648,7 @@ Partial Public Class Frm_CandidatesEmployees
                 ' rewritten from the form, including ones the user did not change.
                 Dim cmd As MySqlCommand = New MySqlCommand("update oep_candidates set " & Set_Fields & " where candidate_Id=" & Val(Txt_Id.Text), conn)
                 For i = 0 To q - 1
-                    If TmpStr(2, i) IsNot Nothing Then cmd.Parameters.AddWithValue("@" & TmpStr(0, i), TmpStr(2, i))
+                    If CStr(TmpStr(1, i)).StartsWith("@") Then cmd.Parameters.AddWithValue("@" & TmpStr(0, i), If(TmpStr(2, i), ""))
                 Next
                 cmd.ExecuteNonQuery()
 
