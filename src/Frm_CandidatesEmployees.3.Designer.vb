@@ -1306,7 +1306,7 @@ Partial Class Frm_CandidatesEmployees
         '
         'Flp_Master
         '
-        Me.Flp_Master.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Flp_Master.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Flp_Master.AutoScroll = True
         Me.Flp_Master.Controls.Add(Me.Tlp_DisplayId)
         Me.Flp_Master.Controls.Add(Me.Tlp_EntryDate)
@@ -1331,10 +1331,10 @@ Partial Class Frm_CandidatesEmployees
         Me.Flp_Master.Controls.Add(Me.Tlp_BankAccountTitle)
         Me.Flp_Master.Controls.Add(Me.Tlp_BankAccountNumber)
         Me.Flp_Master.Controls.Add(Me.Tlp_BankAccountName)
-        Me.Flp_Master.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.Flp_Master.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.Flp_Master.Location = New System.Drawing.Point(3, 3)
         Me.Flp_Master.Name = "Flp_Master"
-        Me.Flp_Master.Size = New System.Drawing.Size(980, 460)
+        Me.Flp_Master.Size = New System.Drawing.Size(780, 460)
         Me.Flp_Master.TabIndex = 57
         Me.Flp_Master.WrapContents = True
         '
@@ -1840,7 +1840,7 @@ Partial Class Frm_CandidatesEmployees
         '
         'Flp_2
         '
-        Me.Flp_2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Flp_2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Flp_2.AutoScroll = True
         Me.Flp_2.Controls.Add(Me.Tlp_Agent)
         Me.Flp_2.Controls.Add(Me.TableLayoutPanel8)
@@ -1856,10 +1856,10 @@ Partial Class Frm_CandidatesEmployees
         Me.Flp_2.Controls.Add(Me.Tlp_Sponsor)
         Me.Flp_2.Controls.Add(Me.Tlp_Kafeel)
         Me.Flp_2.Controls.Add(Me.Tlp_CaseStatus)
-        Me.Flp_2.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.Flp_2.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.Flp_2.Location = New System.Drawing.Point(3, 3)
         Me.Flp_2.Name = "Flp_2"
-        Me.Flp_2.Size = New System.Drawing.Size(980, 460)
+        Me.Flp_2.Size = New System.Drawing.Size(780, 460)
         Me.Flp_2.TabIndex = 89
         Me.Flp_2.WrapContents = True
         '

@@ -786,7 +786,7 @@ Partial Class Frm_Permissions
         '
         'Flp_1
         '
-        Me.Flp_1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Flp_1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Flp_1.AutoScroll = True
         Me.Flp_1.Controls.Add(Me.Tlp_DisplayId)
         Me.Flp_1.Controls.Add(Me.Tlp_PTN)
@@ -795,10 +795,10 @@ Partial Class Frm_Permissions
         Me.Flp_1.Controls.Add(Me.Tlp_RequestDate)
         Me.Flp_1.Controls.Add(Me.Tlp_POA_No)
         Me.Flp_1.Controls.Add(Me.Tlp_POA_Date)
-        Me.Flp_1.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.Flp_1.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.Flp_1.Location = New System.Drawing.Point(3, 3)
         Me.Flp_1.Name = "Flp_1"
-        Me.Flp_1.Size = New System.Drawing.Size(980, 460)
+        Me.Flp_1.Size = New System.Drawing.Size(780, 460)
         Me.Flp_1.TabIndex = 25
         Me.Flp_1.WrapContents = True
         '
@@ -1102,7 +1102,7 @@ Partial Class Frm_Permissions
         '
         'Flp_2
         '
-        Me.Flp_2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Flp_2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Flp_2.AutoScroll = True
         Me.Flp_2.Controls.Add(Me.Tlp_EmployerType)
         Me.Flp_2.Controls.Add(Me.Tlp_Employer_Name)
@@ -1113,10 +1113,10 @@ Partial Class Frm_Permissions
         Me.Flp_2.Controls.Add(Me.Tlp_Employer_Fax)
         Me.Flp_2.Controls.Add(Me.Lbl_Employer_Email)
         Me.Flp_2.Controls.Add(Me.Tlp_Employer_Website)
-        Me.Flp_2.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.Flp_2.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.Flp_2.Location = New System.Drawing.Point(3, 3)
         Me.Flp_2.Name = "Flp_2"
-        Me.Flp_2.Size = New System.Drawing.Size(980, 460)
+        Me.Flp_2.Size = New System.Drawing.Size(780, 460)
         Me.Flp_2.TabIndex = 44
         Me.Flp_2.WrapContents = True
         '
@@ -1518,7 +1518,7 @@ Partial Class Frm_Permissions
         '
         'Flp_3
         '
-        Me.Flp_3.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Flp_3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Flp_3.AutoScroll = True
         Me.Flp_3.Controls.Add(Me.Tlp_Employment_Detail_Id)
         Me.Flp_3.Controls.Add(Me.Tlp_employment_trade_category)
@@ -1532,10 +1532,10 @@ Partial Class Frm_Permissions
         Me.Flp_3.Controls.Add(Me.Tlp_employment_salary)
         Me.Flp_3.Controls.Add(Me.Tlp_employment_working_hours)
         Me.Flp_3.Controls.Add(Me.Tlp_employment_place_of_duty)
-        Me.Flp_3.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.Flp_3.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.Flp_3.Location = New System.Drawing.Point(3, 3)
         Me.Flp_3.Name = "Flp_3"
-        Me.Flp_3.Size = New System.Drawing.Size(980, 460)
+        Me.Flp_3.Size = New System.Drawing.Size(780, 460)
         Me.Flp_3.TabIndex = 69
         Me.Flp_3.WrapContents = True
         '
@@ -1863,7 +1863,7 @@ Partial Class Frm_Permissions
         '
         'Flp_4
         '
-        Me.Flp_4.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Flp_4.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Flp_4.AutoScroll = True
         Me.Flp_4.Controls.Add(Me.Tlp_benefits_accomodation)
         Me.Flp_4.Controls.Add(Me.Tlp_benefits_freefood)
@@ -1872,10 +1872,10 @@ Partial Class Frm_Permissions
         Me.Flp_4.Controls.Add(Me.Tlp_benefits_healthinsurance)
         Me.Flp_4.Controls.Add(Me.Tlp_benefits_transportation)
         Me.Flp_4.Controls.Add(Me.Tlp_benefits_others)
-        Me.Flp_4.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.Flp_4.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.Flp_4.Location = New System.Drawing.Point(3, 3)
         Me.Flp_4.Name = "Flp_4"
-        Me.Flp_4.Size = New System.Drawing.Size(980, 460)
+        Me.Flp_4.Size = New System.Drawing.Size(780, 460)
         Me.Flp_4.TabIndex = 91
         Me.Flp_4.WrapContents = True
         '
@@ -2046,17 +2046,17 @@ Partial Class Frm_Permissions
         '
         'Flp_5
         '
-        Me.Flp_5.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Flp_5.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Flp_5.AutoScroll = True
         Me.Flp_5.Controls.Add(Me.Tlp_Demand_UnSkilled)
         Me.Flp_5.Controls.Add(Me.Tlp_Demand_SemiSkilled)
         Me.Flp_5.Controls.Add(Me.Tlp_Demand_Skilled)
         Me.Flp_5.Controls.Add(Me.Tlp_Demand_HighlySkilled)
         Me.Flp_5.Controls.Add(Me.Tlp_Demand_HighlyQualified)
-        Me.Flp_5.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.Flp_5.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.Flp_5.Location = New System.Drawing.Point(3, 3)
         Me.Flp_5.Name = "Flp_5"
-        Me.Flp_5.Size = New System.Drawing.Size(980, 460)
+        Me.Flp_5.Size = New System.Drawing.Size(780, 460)
         Me.Flp_5.TabIndex = 102
         Me.Flp_5.WrapContents = True
         '
@@ -2377,7 +2377,7 @@ Partial Class Frm_Permissions
         '
         'FlowLayoutPanel1
         '
-        Me.FlowLayoutPanel1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.FlowLayoutPanel1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.FlowLayoutPanel1.AutoScroll = True
         Me.FlowLayoutPanel1.Controls.Add(Me.Tlp_Q1)
         Me.FlowLayoutPanel1.Controls.Add(Me.Tlp_Q2)
@@ -2388,10 +2388,10 @@ Partial Class Frm_Permissions
         Me.FlowLayoutPanel1.Controls.Add(Me.Tlp_Q7)
         Me.FlowLayoutPanel1.Controls.Add(Me.Tlp_Q8)
         Me.FlowLayoutPanel1.Controls.Add(Me.Tlp_Q9)
-        Me.FlowLayoutPanel1.FlowDirection = System.Windows.Forms.FlowDirection.TopDown
+        Me.FlowLayoutPanel1.FlowDirection = System.Windows.Forms.FlowDirection.LeftToRight
         Me.FlowLayoutPanel1.Location = New System.Drawing.Point(3, 3)
         Me.FlowLayoutPanel1.Name = "FlowLayoutPanel1"
-        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(980, 460)
+        Me.FlowLayoutPanel1.Size = New System.Drawing.Size(780, 460)
         Me.FlowLayoutPanel1.TabIndex = 121
         Me.FlowLayoutPanel1.WrapContents = True
         '
