@@ -102,7 +102,13 @@ Public Class Hr2Tests
         Scalar("delete from customers where customer_name='Agent C'")
         Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id, Display_id) select ifnull(max(customer_id),0)+1, 'Agent C', 140, 1, 1, ifnull(max(customer_id),0)+1 from customers")
         Scalar("insert into oep_permissions (permission_id, vouchertype_id, display_id, fiscalyear_id, company_id, PTN, Employer_Name, Employer_Country, employment_trade_category) select ifnull(max(permission_id),0)+1, 68, ifnull(max(permission_id),0)+1, 1, 1, 'PTN-C', 'Agency C', 'Qatar', 'Mason' from oep_permissions")
-        Dim Output As String = RunAsAdmin("Candidates", "Candidates")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("Candidates", "Candidates")
+        Finally
+            ' The agent was only this test's: the customer screens' tests browse all customers.
+            Scalar("delete from customers where customer_name='Agent C'")
+        End Try
         Assert.Contains("MSG: Invalid Data", Output)
         Assert.Contains("STILL EDITING: True", Output)
         Assert.Contains("FIRST: Akram C Agent C PTN-C - Agency C", Output)
