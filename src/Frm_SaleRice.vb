@@ -99,10 +99,11 @@ Partial Public Class Frm_SaleRice
     Public AddorEdit As String
     ''' <summary>
     ''' The command, dataset and adapter live at form level, so one instance can be kept between
-    ''' calls while the form is open. All three start as Nothing until created.
+    ''' calls while the form is open. The dataset and adapter exist from the start; the command is
+    ''' made by each refresh.
     ''' </summary>
     Dim sqlCmd_contract As MySql.Data.MySqlClient.MySqlCommand
-    Dim ds_contract As DataSet
-    Dim da_contract As MySql.Data.MySqlClient.MySqlDataAdapter
+    Dim ds_contract As New DataSet
+    Dim da_contract As New MySql.Data.MySqlClient.MySqlDataAdapter
 
 End Class

@@ -31,7 +31,7 @@ Public Class Frm_SaleRiceServicesAddEdit
 
 
     Private Sub Cmd_Ok_Click(sender As Object, e As EventArgs) Handles Cmd_Ok.Click
-        If IsNumeric(MyConvertToDecimal(Txt_ExtraService.Text)) = False Or IsNumeric(MyConvertToDecimal(Txt_Amount.Text)) = False Then
+        If Txt_ExtraService.Text.Trim = "" Or IsNumeric(MyConvertToDecimal(Txt_Amount.Text)) = False Then
             Exit Sub
         End If
         ' The mode is picked by matching the caption to "Add New " or "Edit " plus the sale form's
@@ -41,14 +41,14 @@ Public Class Frm_SaleRiceServicesAddEdit
             Case "Add New " & SourceForm.Lbl_HeadingExtra.Text
                 With SourceForm.Grd_Extra
                     .Rows.Add()
-                    .Rows(.Rows.Count - 1).Cells(0).Value = Rnd()
+                    .Rows(.Rows.Count - 1).Cells(0).Value = NextAvailableID("salerice_services_d", "salerice_services_id", "")
                     .Rows(.Rows.Count - 1).Cells(1).Value = Txt_ExtraService.Text
                     .Rows(.Rows.Count - 1).Cells(2).Value = MyConvertToCurrency_X(Txt_Amount.Text, 2)
                     .Rows(.Rows.Count - 1).Cells(3).Value = 0
                     .Rows(.Rows.Count - 1).Cells(4).Value = Detail_EditStatus.Inserted
                     ' The insert reads back, by column name, the cells just written by index, so
                     ' the grid's column order and names must agree.
-                    ExecuteQuery("insert into salerice_services_d (salerice_id,service_detail,net_Amount,seq_id) values (" & Val(SourceForm.Txt_Id.Text) & "," + "'" & MySqlHelper.EscapeString(CStr(.Rows(.Rows.Count - 1).Cells("Extra Services").Value)) & "'" + "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Amount").Value) & "," & .Rows(.Rows.Count - 1).Cells("seq_id").Value & ")")
+                    ExecuteQuery("insert into salerice_services_d (salerice_services_id,salerice_id,service_detail,net_Amount,seq_id) values (" & .Rows(.Rows.Count - 1).Cells("d_id").Value & "," & Val(SourceForm.Txt_Id.Text) & "," + "'" & MySqlHelper.EscapeString(CStr(.Rows(.Rows.Count - 1).Cells("Extra Services").Value)) & "'" + "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Amount").Value) & "," & .Rows(.Rows.Count - 1).Cells("seq_id").Value & ")")
                 End With
             Case "Edit " & SourceForm.Lbl_HeadingExtra.Text
                 With SourceForm.Grd_Extra

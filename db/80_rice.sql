@@ -1,0 +1,20 @@
+-- Rice mill (issue 19): what the rice sale, processing and purchase report screens need beyond
+-- the harvest (db/50_trades.sql, db/05_vouchertype_settings.sql) and db/80_trades.sql.
+
+-- Rice sales (Frm_SaleRice): the record owner Fill_All reads; numbers the screen orders and
+-- finds by.
+ALTER TABLE salerice_m
+  ADD COLUMN IF NOT EXISTS Owner_Id int NOT NULL DEFAULT 0,
+  MODIFY COLUMN Display_Id int NOT NULL DEFAULT 0,
+  MODIFY COLUMN brokery decimal(18,4) NOT NULL DEFAULT 0,
+  ADD KEY IF NOT EXISTS salerice_m_id (salerice_id),
+  ADD KEY IF NOT EXISTS salerice_m_voucher (vouchertype_id, fiscalyear_id, company_id, Display_Id);
+ALTER TABLE salerice_articles_d
+  ADD KEY IF NOT EXISTS salerice_articles_id (salerice_articles_id),
+  ADD KEY IF NOT EXISTS salerice_articles_m (salerice_id),
+  ADD KEY IF NOT EXISTS salerice_articles_link (linked_salerice_articles_id);
+ALTER TABLE salerice_services_d
+  ADD KEY IF NOT EXISTS salerice_services_id (salerice_services_id);
+-- Its settings: the order types a loading is made against, a comma list as the screen takes it.
+ALTER TABLE vouchertype_salerice
+  MODIFY COLUMN LinkWith_VoucherTypeId varchar(255) NOT NULL DEFAULT '';
