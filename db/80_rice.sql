@@ -18,3 +18,10 @@ ALTER TABLE salerice_services_d
 -- Its settings: the order types a loading is made against, a comma list as the screen takes it.
 ALTER TABLE vouchertype_salerice
   MODIFY COLUMN LinkWith_VoucherTypeId varchar(255) NOT NULL DEFAULT '';
+-- The harvest guessed name columns from the aliases Fill_All gives its joins (location_name,
+-- crop_name, brand_name); as table columns they come first in "salerice_articles_d.*" and hide
+-- the joined names, so every line showed empty crop and brand. The program never writes them.
+ALTER TABLE salerice_articles_d
+  DROP COLUMN IF EXISTS location_name,
+  DROP COLUMN IF EXISTS crop_name,
+  DROP COLUMN IF EXISTS brand_name;
