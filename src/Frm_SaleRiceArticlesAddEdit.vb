@@ -60,7 +60,7 @@ Public Class Frm_SaleRiceArticlesAddEdit
                 Row = .Rows(.Rows.Add())
                 Row.Cells("seq_id").Value = .Rows.Count - 1
                 Row.Cells("Edit_Status").Value = Detail_EditStatus.Inserted
-                cmd.CommandText = "insert into salerice_articles_d set salerice_articles_id=@id,"
+                cmd.CommandText = "insert into salerice_articles_d set salerice_articles_id=@id,linked_vouchertype_id=0,linked_salerice_articles_id=0,"
                 Row.Cells("d_id").Value = NextAvailableID("salerice_articles_d", "salerice_articles_id", "")
             ElseIf Me.Text = "Edit " & SourceForm.Lbl_HeadingItems.Text Then
                 Row = .Rows(.CurrentCellAddress.Y)
@@ -89,7 +89,7 @@ Public Class Frm_SaleRiceArticlesAddEdit
         Row.Cells("Rate/Mnd").Value = MyConvertToCurrency_X(MyConvertToDecimal(Txt_Rate.Text), 2)
         Row.Cells("Net Amount").Value = Txt_Amount.Text
 
-        cmd.CommandText &= "salerice_id=@salerice_id,linked_vouchertype_id=0,linked_salerice_articles_id=0,gp_no=@gp_no,vehicle=@vehicle,locationfrom_id=@locationfrom_id,item_id=@item_id,crop_id=@crop_id,brand_id=@brand_id,bags=@bags,bagweight=@bagweight,gross_weight=@gross_weight,emptybag_weight=@emptybag_weight,net_weight=@net_weight,article_rate=@article_rate,net_Amount=@net_Amount,seq_id=@seq_id" & IIf(cmd.CommandText.StartsWith("update"), " where salerice_articles_id=@id", "")
+        cmd.CommandText &= "salerice_id=@salerice_id,gp_no=@gp_no,vehicle=@vehicle,locationfrom_id=@locationfrom_id,item_id=@item_id,crop_id=@crop_id,brand_id=@brand_id,bags=@bags,bagweight=@bagweight,gross_weight=@gross_weight,emptybag_weight=@emptybag_weight,net_weight=@net_weight,article_rate=@article_rate,net_Amount=@net_Amount,seq_id=@seq_id" & IIf(cmd.CommandText.StartsWith("update"), " where salerice_articles_id=@id", "")
         cmd.Parameters.AddWithValue("@id", MyConvertToDecimal(Row.Cells("d_id").Value))
         cmd.Parameters.AddWithValue("@salerice_id", MyConvertToDecimal(SourceForm.Txt_Id.Text))
         cmd.Parameters.AddWithValue("@gp_no", Txt_GP_No.Text)
