@@ -92,13 +92,6 @@ Partial Public Class Frm_SaleTaxInvoice4
     End Sub
 
 
-    ''' <summary>
-    ''' Convert.ToString turns Nothing and DBNull into "", so null columns are stored as empty
-    ''' strings instead of NULL.
-    ''' </summary>
-    Private Shared Function SqlText(ByVal value As Object) As String
-        Return MySqlHelper.EscapeString(Convert.ToString(value))
-    End Function
 
     Private Sub Upload_Pics_for_Printing()
     End Sub

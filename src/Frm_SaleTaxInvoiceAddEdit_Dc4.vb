@@ -105,7 +105,7 @@ Public Class Frm_SaleTaxInvoiceAddEdit_Dc4
         ' The last character of the combo's name picks the column, so Cmb_Attrib3 reads attrib3.
         ' Renaming a combo changes the query. Values come from both opening stock and sale detail,
         ' limited to the current company and fiscal year.
-        cmd = New MySql.Data.MySqlClient.MySqlCommand("SELECT DISTINCT derivedtbl_1.attrib" & Right(sender.name, 1) & " FROM (SELECT attrib" & Right(sender.name, 1) & ",item_id FROM items_opening UNION Select attrib" & Right(sender.name, 1) & ",item_id FROM saletax_d) derivedtbl_1 INNER JOIN items ON derivedtbl_1.item_id = items.item_id where items.companies_id=" & Common.MyConvertToDecimal(SourceForm.Cmb_Company.SelectedValue) & " and items.fiscalyear_Id=" & Common.MyConvertToDecimal(SourceForm.Cmb_FiscalYear.SelectedValue) & " ", Common.conn)
+        cmd = New MySql.Data.MySqlClient.MySqlCommand("SELECT DISTINCT derivedtbl_1.attrib" & Microsoft.VisualBasic.Right(sender.name, 1) & " FROM (SELECT attrib" & Microsoft.VisualBasic.Right(sender.name, 1) & ",item_id FROM items_opening UNION Select attrib" & Microsoft.VisualBasic.Right(sender.name, 1) & ",item_id FROM saletax_d) derivedtbl_1 INNER JOIN items ON derivedtbl_1.item_id = items.item_id where items.companies_id=" & Common.MyConvertToDecimal(SourceForm.Cmb_Company.SelectedValue) & " and items.fiscalyear_Id=" & Common.MyConvertToDecimal(SourceForm.Cmb_FiscalYear.SelectedValue) & " ", Common.conn)
 
         drd = cmd.ExecuteReader
 

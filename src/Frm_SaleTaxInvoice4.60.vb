@@ -1,0 +1,1553 @@
+Imports System.IO
+Imports MySql.Data.MySqlClient
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.Shared
+Imports ThoughtWorks.QRCode.Codec
+
+' The print path of this screen, ported from its older generation (Frm_SaleTaxInvoice3): the
+' layout is picked by PrintType_Id.
+Partial Public Class Frm_SaleTaxInvoice4
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Print flow, in order: check the Print right, check the print limit, send any SMS notices,
+    ''' print the layout chosen by PrintType_Id, then add one to saletax_m.printed. Each refusal
+    ''' exits before anything is sent or counted.
+    ''' </summary>
+    Private Sub Tb_Print_Click(sender As Object, e As EventArgs) Handles Tb_Print.Click
+        ' Me.Tag holds the voucher type id and goes into the SQL as it stands; only the user name
+        ' is escaped. Any returned row grants the right, whatever right_id holds; only an empty
+        ' result refuses.
+        Dim MyDs2 As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Print'))", "rights")
+        If MyDs2.Tables(0).Rows.Count = 0 Then
+            MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        MyDs2 = MyDataSet("SELECT value FROM rights_detail INNER JOIN vouchertype ON rights_detail.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights_detail.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights_detail.accesstype_id = (select accesstype_id from access_types where accesstype_name='No.of prints allowed'))", "rights_detail")
+
+        If MyDs2.Tables(0).Rows.Count > 0 Then
+            Dim MyDs3 As DataSet = MyDataSet("select printed from saletax_m where saletaxm_id=" & MyConvertToDecimal(Txt_Id.Text), "saletax_m")
+            ' A limit of zero or less skips the count check, so the user may print any number of
+            ' times.
+            If (MyDs3.Tables(0).Rows.Count > 0 And MyDs2.Tables(0).Rows(0).Item("value") > 0) Then
+                ' The count must equal the limit exactly to block. With a limit of 3, printing is
+                ' refused once printed reaches 3, so the user gets three prints in all.
+                If MyDs3.Tables(0).Rows(0).Item(0) = MyDs2.Tables(0).Rows(0).Item(0) Then
+                    MsgBox("Dont have enough rights to print more times", MsgBoxStyle.Critical)
+                    Exit Sub
+                End If
+            End If
+        Else
+            MsgBox("Dont have enough rights to print", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        ' This runs after the rights checks. An id that converts to zero stops here, with no SMS,
+        ' no print and no count.
+        If MyConvertToDecimal(Txt_Id.Text) = 0 Then Exit Sub
+        ' Notices go out before the report opens and before the count is raised. They are sent
+        ' even if the user then cancels a print option below.
+        If SmsAtPrint = 1 Then
+            If SmsViaHTTP_Enabled = 1 Then
+                ' The HTTP and cloud sends run on background workers, so printing does not wait
+                ' for them. If an earlier send on the same worker is still running, RunWorkerAsync
+                ' throws InvalidOperationException.
+                Bw_SmsHttp.RunWorkerAsync()
+            End If
+            If SmsViaDornemexCloud_Enabled = 1 Then
+                ' The letterhead name is read here, on the UI thread, before the worker starts.
+                lh_name = Cmb_LetterHead.Text
+                Bw_SmsDornemexCloud.RunWorkerAsync()
+            End If
+            If SmsViaGSM_Enabled = 1 Then
+                ' The GSM send runs on the UI thread after a Yes, so the report opens only when it
+                ' returns.
+                Dim t As MsgBoxResult = MsgBox("Do you want to Send SMS?", MsgBoxStyle.YesNo)
+                If t = vbYes Then
+                    SmsGsm()
+                End If
+
+            End If
+        End If
+        Select Case PrintType_Id
+            Case 4
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintMultiProducts)
+            Case 6
+                Call_CrystalReport_1(New Dsr_OutwardDeliveryPrintMultiProducts)
+            Case 7
+                Call_CrystalReport_1(New Dsr_SaleInvoicePrintFe)
+            Case 18
+                'On 5 jan 2022 added for new company
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintPrinoLorDC)
+            Case 19
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintPrinoLorTaxInv)
+            Case 20
+                ' InputBox returns an empty string when the user cancels, and that exits before
+                ' the count. Any other entry, for example "4", matches no Case, so nothing prints
+                ' but the count is still raised.
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Invoice" & vbCrLf & "2=Undertaking" & vbCrLf & "3=Commercial Invoice").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintPrinoLorTaxInv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleInvoicePrintMelneToUndertaking)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintPrinoLorTaxInvCommercialInv)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 22
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBravavoDubai)
+            Case 29
+                Call_CrystalReport_1(New Dsr_ServiceTaxInvoicePrintGARRETO)
+            Case 48
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintSolreLinQuot)
+            Case 51
+                Call_CrystalReport_1(New Dsr_TransferNoteGarderio)
+            Case 57
+                Call_CrystalReport_1(New Dsr_ServiceInvoicePrintGARRETO)
+            Case 58
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_TaldeRa)
+            Case 59
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintGarderio)
+            Case 60
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintLorveza)
+            Case 61
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintLcStore_Landscape)
+            Case 62
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintSAR)
+            Case 63
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintLcStore_Portrait)
+            Case 64
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_Fish)
+            Case 65
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_TaldeRaNew)
+            Case 66
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintMilaTec)
+            Case 67
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintMilaTec_Tax)
+            Case 68
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_QualeVex)
+            Case 69
+                Call_CrystalReport_1(New Dsr_PriceGroup_LcStore)
+            Case 70
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintLcStore_Portrait_Tax)
+            Case 71
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintYG)
+            Case 72
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Bill" & vbCrLf & "2=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintWG)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_DcPrintWG)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 73
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintWELLALIX)
+            Case 74
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintSeigniorV3)
+            Case 75
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintRenrorenValmezo)
+            Case 76
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_RenrorenValmezo)
+            Case 77
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_RalneRex_Sale)
+            Case 78
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_RalneRex_Purchase)
+            Case 79
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_QualeVex_ColdStorage)
+            Case 80
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Uv_Ophth)
+            Case 81
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_SS)
+            Case 82
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_SG_chocolate)
+            Case 83
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintGarderio_Grouped)
+            Case 84
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Tax Invoice" & vbCrLf & "2=Bill" & vbCrLf & "3=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_DiscBattery_TaxInv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Quality_Inv)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Quality_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 85
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintWELLALIX2)
+            Case 86
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_MelraviaAndSons)
+            Case 87
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_WithoutUnit)
+            Case 88
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Tax Invoice" & vbCrLf & "2=Bill" & vbCrLf & "3=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Dradarel_TaxInv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Dradarel_Inv)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Dradarel_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 89
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_GoodLiving)
+            Case 90
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Bill" & vbCrLf & "2=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_GarviTix_Inv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_GarviTix_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 91
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_GarviTix_IssueProduction)
+            Case 92
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Dradarel_Sample)
+            Case 93
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Dradarel_Damage)
+            Case 94
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Tax Invoice" & vbCrLf & "2=Bill" & vbCrLf & "3=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_RalleriaBro_TaxInv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_RalleriaBro_Inv)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_RalleriaBro_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 95
+                Call_CrystalReport_1(New Dsr_BatchTicket_MB_Ink)
+            Case 96
+                Call_CrystalReport_1(New Dsr_TransferNoteThermal_GoodLiving)
+            Case 97
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Job)
+            Case 98
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Tax Invoice" & vbCrLf & "2=Bill" & vbCrLf & "3=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_LorlaNor_TaxInv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_LorlaNor_Inv)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_LorlaNor_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 99
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_RENNEFEN_Inward)
+            Case 100
+                Call_CrystalReport_1(New Dsr_TransferNote_RENNEFEN)
+            Case 101
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_Novelty_Sale)
+            Case 102
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Mega)
+            Case 103
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_Mega)
+            Case 104
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Jewellers)
+            Case 105
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintJallaLixThermal)
+            Case 106
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintWG2)
+            Case 107
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Bill" & vbCrLf & "2=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_TS_Lanletia)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_DcPrint_TS_Lanletia)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 108
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_MelraviaAndSons_2)
+            Case 109
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_CW)
+            Case 110
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_CW_Inv)
+            Case 111
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_BabiesBorn_Sale)
+            Case 112
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=A4 Size" & vbCrLf & "2=Half Page" & vbCrLf & "3=DC").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_KN_InvA4)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_KN_Inv)
+                    Case "3"
+                        ' Option 3 reuses the case 98 delivery challan layout. Cases 147 and 121
+                        ' share layouts with case 98 in the same way.
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_LorlaNor_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 113
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_Norleno)
+            Case 114
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Norleno)
+            Case 115
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_Solvomex)
+            Case 116
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Tax Invoice" & vbCrLf & "2=Bill" & vbCrLf & "3=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_QualityBattery_TaxInv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_DiscountBatt_Inv)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Quality_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 117
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MB_SalesOrder)
+            Case 118
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MB_DO)
+            Case 119
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MB_GP)
+            Case 120
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MB_Inv)
+            Case 121
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_LorlaNor_TaxInv)
+            Case 122
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintRALTATIA)
+            Case 123
+                Call_CrystalReport_1(New Dsr_SaleInvoicePrintRALTATIA)
+            Case 124
+                Call_CrystalReport_1(New Dsr_OutwardDeliveryPrintRALTATIA_2)
+            Case 125
+                Call_CrystalReport_1(New Dsr_ServiceTaxInvoicePrintRALTATIA)
+            Case 126
+                Call_CrystalReport_1(New Dsr_PurchaseOrderPrintMelneTo)
+            Case 127
+                Call_CrystalReport_1(New Dsr_PurchaseInvoicePrintMelneTo)
+            Case 128
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_AE_Calbetix4k)
+            Case 129
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_SS_WoHeader)
+            Case 130
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Bill" & vbCrLf & "2=DC").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_PririRa)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_DcPrintBAYLANthermal_PririRa)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 131
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_Scrap)
+            Case 132
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MB_Purchase)
+            Case 133
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_GarredexKiryana)
+            Case 134
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Transfer Note" & vbCrLf & "2=Gate-pass").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_TransferNoteGarderio)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MB_GP_TransferNote)
+                End Select
+            Case 135
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_LorretiaBags)
+            Case 136
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=With Tax" & vbCrLf & "2=Without Tax").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MivoNix)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MivoNix_WoTax)
+                End Select
+            Case 137
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Thermal" & vbCrLf & "2=Full Page").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_MivoNix)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MivoNix_WoTax)
+                End Select
+            Case 138
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_MB_LoanOrder)
+            Case 139
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Bill" & vbCrLf & "2=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Obvalio)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_DcPrint_TS_Lanletia)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 140
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Bill" & vbCrLf & "2=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_CydavoBakery)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_GatePassPrint_CydavoBakery)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 141
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=With Tax" & vbCrLf & "2=Without Tax").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_PurchasePrint_MivoNix)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_PurchasePrint_MivoNix_WoTax)
+                End Select
+            Case 142
+                Call_CrystalReport_1(New Dsr_PurchasePrint_Saver)
+            Case 143
+                Call_CrystalReport_1(New Dsr_SalePrint_Saver)
+            Case 144
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_RailValmezo_TaxInv)
+            Case 145
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=Tax Invoice" & vbCrLf & "2=Bill" & vbCrLf & "3=Delivery Challan").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_QualityBattery_TaxInv)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_TellaLin_Inv)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Quality_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 146
+                Call_CrystalReport_1(New Dsr_EstimatePrint_PelbefenValmezo)
+            Case 147
+                Dim r As String = InputBox("Print Options:" & vbCrLf & "1=A4 Size" & vbCrLf & "2=Half Page" & vbCrLf & "3=DC").ToString
+                Select Case r
+                    Case "1"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Caltalia_InvA4)
+                    Case "2"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Caltalia_Inv)
+                    Case "3"
+                        Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_LorlaNor_DC)
+                    Case ""
+                        Exit Sub
+                End Select
+            Case 148
+                ' Before this layout prints, each detail row gets its Qty_CPL text rebuilt as
+                ' "<count in level-2 units>-<quantity times multiplier>". These updates are saved
+                ' even if the report later fails or is closed unprinted.
+                Dim MyDs As DataSet = MyDataSet("select *,func_itemMultiplier(saletax_d.item_id, saletax_d.unit_id) as multiplier from saletax_d where saletaxm_id=" & MyConvertToDecimal(Txt_Id.Text), "saletax_d")
+                For I As Integer = 0 To MyDs.Tables(0).Rows.Count - 1
+                    ' If the unit level is neither 1 nor 2, ch stays empty and the stored text
+                    ' starts with "-".
+                    Dim ch As String = ""
+
+
+                    Dim MyDsunit As DataSet = MyDataSet("select * from items_unit where item_id=" & MyDs.Tables(0).Rows(I).Item("item_id") & " and itemunit_id=" & MyDs.Tables(0).Rows(I).Item("unit_id"), "items_unit")
+
+                    Select Case MyDsunit.Tables(0).Rows(0).Item("level")
+                        Case 1
+                            ' A level-1 quantity is expressed in level-2 units only when it
+                            ' divides evenly. With a level-2 multiplier of 12, qty 24 gives 2 and
+                            ' qty 25 gives 0. An item with no level-2 unit also gives 0.
+                            Dim MyDsunit1 As DataSet = MyDataSet("select multiplier from items_unit where item_id=" & MyDs.Tables(0).Rows(I).Item("item_id") & " and level=2", "items_unit")
+                            If MyDsunit1.Tables(0).Rows.Count > 0 Then
+                                ' Math.Abs is applied to the quantity, so a negative qty is
+                                ' counted and shown as positive.
+                                If Math.Abs(MyDs.Tables(0).Rows(I).Item("qty")) Mod MyDsunit1.Tables(0).Rows(0).Item("multiplier") = 0 Then
+                                    ch = Int(Math.Abs(MyDs.Tables(0).Rows(I).Item("qty")) / MyDsunit1.Tables(0).Rows(0).Item("multiplier"))
+                                Else
+                                    ch = 0
+                                End If
+                            Else
+                                ch = 0
+                            End If
+
+                        Case 2
+                            ' A level-2 quantity is already in level-2 units and is written as a
+                            ' whole number.
+                            ch = Format(Math.Abs(MyDs.Tables(0).Rows(I).Item("qty")), "0")
+
+                    End Select
+
+
+                    ' The second part uses the multiplier from func_itemMultiplier for the row's
+                    ' own unit. For example, qty 2 with multiplier 12 gives 24, so a level-2 row
+                    ' is stored as "2-24".
+                    Common.ExecuteQuery("update saletax_d  set Qty_CPL='" & ch & "-" & Format(Math.Abs(MyDs.Tables(0).Rows(I).Item("qty")) * MyDs.Tables(0).Rows(I).Item("multiplier"), "0") & "' where saletaxd_id=" & MyDs.Tables(0).Rows(I).Item("saletaxd_id"))
+
+                Next
+
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_TeldaFen_InvA4)
+            Case 149
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_TeldaFen_InvA4_Tax)
+            Case 150
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_Galverio_StockTransferNote)
+            Case 151
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_GaldaNexSaleOrder)
+            Case 152
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_DALTELIX)
+            Case 153
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_ZA)
+            Case 154
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_FOR_PD)
+            Case 155
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_313CaltaliaG)
+            Case 156
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_FOR_PO)
+            Case 157
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_NORTEVO)
+            Case 158
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_FOR_IGP)
+            Case 159
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_FOR_RGP)
+            Case 160
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrint_FOR_PurInv)
+            Case 161
+                ' The QR image is built from the reference number and stored under the invoice id
+                ' before the report is opened.
+                Generate_QR_Code(Txt_Ref.Text)
+                Upload_QRCode(Txt_Id.Text)
+                Call_CrystalReport_1(New Dsr_SaleTaxInvoicePrintBAYLANthermal_ZA_fbr)
+            Case 162
+                Call_CrystalReport_1(New CrystalReport1)
+        End Select
+        ' The count is raised once per click after the layout step, whether or not a report was
+        ' shown. Doing printed+1 in SQL means prints from two machines at once both add to the
+        ' stored count. The command uses the shared conn, which must already be open.
+        Dim cmdup As New MySqlCommand("update saletax_m set printed=printed+1  where saletaxm_id = @saletaxm_id", conn)
+        ' Unlike the other queries here, the raw id text is passed as the parameter. It is not
+        ' converted with MyConvertToDecimal first.
+        cmdup.Parameters.AddWithValue("@saletaxm_id", Txt_Id.Text)
+        cmdup.ExecuteNonQuery()
+        If NoOfPrint_Visible = 1 Then
+            ' The count is re-read instead of adding one locally, so the caption also includes
+            ' prints made by other users.
+            Dim DtTst As DataSet = MyDataSet("select printed from saletax_m where saletaxm_id=" & MyConvertToDecimal(Txt_Id.Text), "saletax_m")
+            If DtTst.Tables(0).Rows.Count > 0 Then
+                Tb_Print.Text = "Print (" & DtTst.Tables(0).Rows(0).Item(0) & ")"
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Adjusts the Crystal Reports document for the layout chosen by PrintType_Id, then previews it
+    ''' as a PDF, prints it, or stops. This method always disposes the passed ReportDocument in
+    ''' Finally, so the caller must not use it after this call returns. Each named report object and
+    ''' section must exist in that layout's report file.
+    ''' </summary>
+    Private Sub Call_CrystalReport_1(ByVal Report_Name As CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        Dim CrDisciplines As CrystalDecisions.CrystalReports.Engine.TextObject
+        Dim ObjField As FieldObject
+        Dim SearchString As String, Str1 As Object, Result As Object
+        Dim rptDocument As ReportDocument
+        ' Parameter string passed to ApplyParameters at the end. Some layouts append
+        ' ";PreviousBal=<amount>" below, so Txt_Id = 25 and a previous balance of 1500 give
+        ' "id=25;PreviousBal=1500".
+        SearchString = "id=" & Txt_Id.Text
+        rptDocument = Report_Name
+        ' There is no Catch, so an error on any step reaches the caller. Finally still disposes
+        ' the report on every exit, including the two Exit Sub paths.
+        Try
+            ' In normal mode the total after special discount is used, and in touch-screen mode
+            ' the touch total after discount. Math.Round on a Decimal with no mode rounds half to
+            ' even, to whole rupees, so 1234.50 becomes 1234 and 1235.50 becomes 1236 before
+            ' spelling.
+            Dim strIn As String = SpellNumber(Math.Round(MyConvertToDecimal(IIf(TouchScreen_Visible = 0, Txt_TotalAfterSpecialDiscount.Text, Txt_TouchTotalAfterDisc.Text))), True)
+            ' The text is uppercased before each Replace because Replace compares case-sensitively
+            ' by default. This lets the uppercase patterns match whatever casing SpellNumber
+            ' returns.
+            strIn = Replace(UCase(strIn), " AND NO PAISAS", "")
+            ' Every layout that uses strIn gets the words without the currency word, ending in "
+            ' ONLY". Case 94 adds "RUPEES " back in front.
+            strIn = Replace(UCase(strIn), " RUPEES", "") + " ONLY"
+            ' These caption settings run before the layout-specific Select below, and the same ids
+            ' appear again there. Layouts 71, 72, 85, 106, 107, 128, 139 and 146 therefore get
+            ' these discount labels and also the freight labels further down.
+            Select Case PrintType_Id
+                Case 71
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblSpecialDisc")
+                    ' The label shows the configured caption followed by the selected discount in
+                    ' brackets, taken from the combo text.
+                    CrDisciplines.Text = SpecialDiscount_Caption & " [" + Cmb_CashCarryDiscount.Text + "]"
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblAfterSpecialDisc")
+                    CrDisciplines.Text = "Total after " & SpecialDiscount_Caption & " [" + Cmb_CashCarryDiscount.Text + "]"
+                ' These layouts have a second special-discount label. The after-discount label
+                ' always reads "TOTAL BILL" here, not a caption built from the discount name.
+                Case 72, 85, 106, 107, 128, 139, 146
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblSpecialDisc")
+                    CrDisciplines.Text = SpecialDiscount_Caption & " [" + Cmb_CashCarryDiscount.Text + "]"
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblSpecialDisc2")
+                    CrDisciplines.Text = SpecialDiscount2_Caption & " [" + Cmb_CashCarryDiscount2.Text + "]"
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblAfterSpecialDisc")
+                    CrDisciplines.Text = "TOTAL BILL"
+            End Select
+            ' In VB Select Case only the first matching Case runs. Every id must therefore appear
+            ' in one Case only, or the later Case is never reached.
+            Select Case PrintType_Id
+                Case 118, 119, 120, 134, 138
+                    ' The copy type is asked on every print of these layouts. InputBox returns a
+                    ' string, which the Case values below compare as numbers.
+                    Dim strInput As String = InputBox("Enter " + vbCrLf + "1=CUSTOMER COPY " + vbCrLf + "2=OFFICE COPY " + vbCrLf + "3=STORE COPY", "", 0)
+                    ' The label is looked up before the answer is checked, so it must exist even
+                    ' if the user then cancels.
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_OriginalDuplicate")
+                    Select Case strInput
+                        Case 1
+                            CrDisciplines.Text = "CUSTOMER COPY"
+                        Case 2
+                            CrDisciplines.Text = "OFFICE COPY"
+                        Case 3
+                            CrDisciplines.Text = "STORE COPY"
+                        Case Else
+                            ' Any answer other than 1, 2 or 3 ends the method here, before
+                            ' anything is printed or exported. Finally still disposes the report.
+                            Exit Sub
+                    End Select
+                    ' Str1 is an Object, so .Text is resolved at run time on whatever object
+                    ' carries this name.
+                    Str1 = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    Str1.Text = UCase(strIn)
+                Case 1, 56, 64, 140, 152
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 2
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                ' Freight captions are built from FreightAccount_Caption. The amount in words is
+                ' filled only when that option is on. Its section is also suppressed further down
+                ' when the option is off.
+                Case 3, 59, 60, 61, 62, 63, 66, 67, 68, 70, 71, 72, 73, 75, 81, 83, 85, 87, 102, 104, 106, 107, 114, 128, 129, 139, 146
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblFreight")
+                    CrDisciplines.Text = FreightAccount_Caption
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblTotalAfterFreight")
+                    CrDisciplines.Text = "Total after " & FreightAccount_Caption
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("LblFreightOnAccOf")
+                    CrDisciplines.Text = FreightAccount_Caption + " will be on a/c. of:"
+                    ' When the option is off, Txt_AmountInWords keeps whatever text the report
+                    ' file holds.
+                    If AmountInWords_Visible = 1 Then
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                        CrDisciplines.Text = UCase(strIn)
+                    End If
+                Case 94
+                    If AmountInWords_Visible = 1 Then
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                        ' The currency word stripped from strIn earlier is added back in front for
+                        ' this layout, in both amount-in-words objects.
+                        CrDisciplines.Text = "RUPEES " + UCase(strIn)
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords2")
+                        CrDisciplines.Text = "RUPEES " + UCase(strIn)
+                    End If
+                Case 74
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 7, 55
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 8
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 11, 80
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 13
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 14
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 15
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 16
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 18
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Party")
+                    ' The caption follows the party label on the active screen, normal or touch,
+                    ' with " Details" added.
+                    CrDisciplines.Text = IIf(TouchScreen_Visible = 0, Lbl_PartyName.Text, Lbl_PartyName_Touch.Text) & " Details"
+                Case 19
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Party")
+                    CrDisciplines.Text = IIf(TouchScreen_Visible = 0, Lbl_PartyName.Text, Lbl_PartyName_Touch.Text) & " Details"
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 20
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 21
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("TxtTerms")
+                    CrDisciplines.Text = TermsConditions_Text
+
+                Case 22
+                    ' This layout spells the amount again without rounding, with False as the
+                    ' second argument and without the " ONLY" suffix. Here touch mode uses the
+                    ' touch total after discount, and normal mode uses the total after freight,
+                    ' not the total after special discount.
+                    strIn = SpellNumber(MyConvertToDecimal(IIf(TouchScreen_Visible = 1, Txt_TouchTotalAfterDisc.Text, Txt_TotalAfterFreight.Text)), False)
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    ' Replace runs before UCase here, so only the exact casing "Rupees" is
+                    ' removed.
+                    CrDisciplines.Text = UCase(Replace(strIn, "Rupees", ""))
+                Case 25
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("TxtTerms")
+                    CrDisciplines.Text = TermsConditions_Text
+                Case 28
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 29
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 30 'DISPLAY PRINTOUT
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_InvNo")
+                    ' With the vehicle box hidden the display id is printed as the invoice number.
+                    ' With it shown, normal mode prints the vehicle text instead. Touch mode
+                    ' always prints the touch display id.
+                    If Txt_Vehicle.Visible = False Then
+                        CrDisciplines.Text = IIf(TouchScreen_Visible = 1, Txt_DisplayId_Touch.Text, Txt_DisplayId.Text)
+                    Else
+                        CrDisciplines.Text = IIf(TouchScreen_Visible = 1, Txt_DisplayId_Touch.Text, Txt_Vehicle.Text)
+                    End If
+                Case 33
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 35
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 37
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("TxtTerms")
+                    CrDisciplines.Text = TermsConditions_Text
+                Case 39
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 40
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 41
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 47
+                    If AmountInWords_Visible = 1 Then
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                        CrDisciplines.Text = UCase(strIn)
+                    End If
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_TermsConditions")
+                    CrDisciplines.Text = TermsConditions_Text
+                Case 49
+                    If AmountInWords_Visible = 1 Then
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                        ' Only this layout prefixes the words with "In Words: ".
+                        CrDisciplines.Text = "In Words: " + UCase(strIn)
+                    End If
+                Case 50
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("TxtCompanyName")
+                    CrDisciplines.Text = Cmb_Company.Text
+                Case 52, 82
+                    If AmountInWords_Visible = 1 Then
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                        CrDisciplines.Text = UCase(strIn)
+                    End If
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_TermsConditions")
+                    CrDisciplines.Text = TermsConditions_Text
+                Case 53
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 54
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 57, 148
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 122, 123
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("TxtUserName")
+                    ' The printed user name is the id text from the connection form,
+                    ' Connect_to_Application.Txt_Id, not from this invoice form.
+                    CrDisciplines.Text = Connect_to_Application.Txt_Id.Text
+                Case 124
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("TxtUserName")
+                    CrDisciplines.Text = Connect_to_Application.Txt_Id.Text
+                Case 125
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn)
+                Case 149
+                    ' Unlike strIn, this amount is not rounded and " AND NO PAISAS" is not
+                    ' removed, so paisas stay in the words. Only " RUPEES" is stripped before "
+                    ' ONLY" is added.
+                    Dim strIn1 As String = SpellNumber(MyConvertToDecimal(IIf(TouchScreen_Visible = 0, Txt_TotalAfterSpecialDiscount.Text, Txt_TouchTotalAfterDisc.Text)), True)
+                    strIn1 = Replace(UCase(strIn1), " RUPEES", "") + " ONLY"
+                    CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_AmountInWords")
+                    CrDisciplines.Text = UCase(strIn1)
+            End Select
+            ' Third pass: hides sections and fields that would print empty, and extends
+            ' SearchString. It runs after the captions above, so a section hidden here may already
+            ' have had its text set.
+            Select Case PrintType_Id
+                ' Ids with an empty Case do nothing in this block, the same as ids that are not
+                ' listed at all.
+                Case 141
+                Case 30
+                    If Middleman_Visible = 0 Then
+                        ' The header section is hidden only when the middleman option is off.
+                        ' Otherwise it keeps the setting from the report file.
+                        rptDocument.ReportDefinition.Sections("ReportHeader_DTRE").SectionFormat.EnableSuppress = True
+                    End If
+                ' 107 and 128 are left out here because they have their own Case below, which adds
+                ' a header prompt. 152 also has its own Case, without the previous balance
+                ' parameter.
+                Case 3, 59, 60, 61, 62, 63, 64, 66, 67, 68, 70, 71, 72, 73, 75, 81, 83, 85, 87, 102, 104, 106, 114, 129, 139, 146
+                    ' Touch mode never appends PreviousBal and never checks the paid or
+                    ' total-after-paid sections. Normal mode does all of this only while the entry
+                    ' tab is visible.
+                    If TouchScreen_Visible = 1 Then
+                        If Rep_Visible = 0 Then
+                            ' A hidden rep clears the label and shrinks the field to zero width
+                            ' and height, so nothing prints in its place. The names Lbl_Rep and
+                            ' Txt_Rep must be a text object and a field object respectively.
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                        ' The freight footer is hidden when freight is switched off or the charge
+                        ' is zero. If either condition is true, the section is suppressed.
+                        If FreightVisible = 0 Or MyConvertToDecimal(Txt_FreightCharges.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        ' Touch mode has a single special-discount box, so only that value decides
+                        ' whether the discount footer is hidden.
+                        If MyConvertToDecimal(Txt_TouchSpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                        End If
+                    Else
+                        If EntryTab_Visible = 1 Then
+                            ' The previous balance parameter is added only on this normal-mode,
+                            ' entry-tab path for this group of layouts.
+                            SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                            If Rep_Visible = 0 Then
+                                CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                                CrDisciplines.Text = ""
+                                ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                                ObjField.Width = 0
+                                ObjField.Height = 0
+                            End If
+                            ' The previous-balance header and the current-balance footer are
+                            ' always hidden together. If either visibility flag is 0, both are
+                            ' suppressed.
+                            If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                                rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                            End If
+                            If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                            End If
+
+
+                            ' The PAID footer is hidden when no cash amount was adjusted against
+                            ' this invoice.
+                            If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                            End If
+                            ' The discount footer is hidden only when both special discounts are
+                            ' zero. If either is non-zero, it prints.
+                            If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 And MyConvertToDecimal(Txt_SpecialDiscount2.Text) = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                            End If
+
+                            If AmountInWords_Visible = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                            End If
+                            ' Total after paid is hidden when it is zero, and also when both
+                            ' TotalAfterPaid_visible and PrevBalanceInTrans_Visible are 1.
+                            If MyConvertToDecimal(Txt_TotalAfterPaid.Text) = 0 Or (TotalAfterPaid_visible = 1 And PrevBalanceInTrans_Visible = 1) Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterTOTALAFTERPAID").SectionFormat.EnableSuppress = True
+                            End If
+                        End If
+                    End If
+                ' Same visibility rules as the group above, but without the previous balance
+                ' parameter, the balance sections, the PAID footer or total after paid.
+                Case 152
+                    If TouchScreen_Visible = 1 Then
+                        If Rep_Visible = 0 Then
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                        If FreightVisible = 0 Or MyConvertToDecimal(Txt_FreightCharges.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_TouchSpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                        End If
+                    Else
+                        If EntryTab_Visible = 1 Then
+                            If Rep_Visible = 0 Then
+                                CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                                CrDisciplines.Text = ""
+                                ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                                ObjField.Width = 0
+                                ObjField.Height = 0
+                            End If
+                            If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                            End If
+
+                            If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 And MyConvertToDecimal(Txt_SpecialDiscount2.Text) = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                            End If
+
+                            If AmountInWords_Visible = 0 Then
+                                rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                            End If
+                        End If
+                    End If
+                Case 5
+                    If TouchScreen_Visible = 0 Then
+                        ' Lbl_PartyBalance is refreshed here, with the invoice date and time plus
+                        ' one second, before its text is read on the next line. The order of these
+                        ' two lines therefore matters.
+                        show_partyBalance(Lbl_PartyBalance, DateAdd(DateInterval.Second, 1, Dt_SaleTax.Value))
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Txt_LedgerBalance")
+                        ' A negative balance prints as its absolute value followed by " Credit",
+                        ' so -2500 prints as 2500 Credit. Zero and positive balances print
+                        ' followed by " Debit".
+                        CrDisciplines.Text = IIf(MyConvertToDecimal(Lbl_PartyBalance.Text) < 0, MyConvertToCurrency(Math.Abs(MyConvertToDecimal(Lbl_PartyBalance.Text))) & " Credit", MyConvertToCurrency(Math.Abs(MyConvertToDecimal(Lbl_PartyBalance.Text))) & " Debit")
+                    End If
+                Case 7, 55
+                    If TouchScreen_Visible = 0 Then
+                        SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                        If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                        End If
+                        If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 15
+                    If TouchScreen_Visible = 0 Then
+                        SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 16
+                    If TouchScreen_Visible = 0 Then
+                        ' Result is an Object, reused for each prompt. Each MsgBox overwrites it.
+                        Result = MsgBox("Print Header/Footer?", vbQuestion + vbYesNo)
+                        If Result = vbYes Then
+                            ' The company header and footer and the blank header are switched as a
+                            ' pair: one prints and the other is suppressed. This keeps the page
+                            ' layout the same height either way.
+                            rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = False
+                            rptDocument.ReportDefinition.Sections("PageFooter_Company").SectionFormat.EnableSuppress = False
+                            rptDocument.ReportDefinition.Sections("PageHeader_Blank").SectionFormat.EnableSuppress = True
+                        ElseIf Result = vbNo Then
+                            rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("PageFooter_Company").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("PageHeader_Blank").SectionFormat.EnableSuppress = False
+                        End If
+                        ' Answering No blanks the NTN label and shrinks the NTN field to zero
+                        ' size. Answering Yes leaves both as they are in the report file.
+                        Result = MsgBox("Print Our NTN?", vbQuestion + vbYesNo)
+                        If Result = vbNo Then
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_NTN")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_NTN")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("Section_Discount").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 23
+                    ' This formula is set on the preview form's viewer, not on rptDocument. It
+                    ' limits rows of tmp_saleretailprint to the current user's id.
+                    Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{tmp_saleretailprint.user_Id}=" & CurrentUser_Id
+                Case 28
+                    If TouchScreen_Visible = 0 Then
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSection_SpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_TotalTax.Text) = 0 Then
+                            ' With no tax on the invoice, both the GST and the WHT footers are
+                            ' hidden.
+                            rptDocument.ReportDefinition.Sections("ReportFooterSection_GST").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterSection_WHT").SectionFormat.EnableSuppress = True
+                        End If
+                        ' Any answer other than Yes hides both header sections.
+                        Result = MsgBox("Print Header?", vbQuestion + vbYesNo)
+                        If Result = vbYes Then
+                            rptDocument.ReportDefinition.Sections("ReportHeaderSection2").SectionFormat.EnableSuppress = False
+                            rptDocument.ReportDefinition.Sections("ReportHeaderSection3").SectionFormat.EnableSuppress = False
+                        Else
+                            rptDocument.ReportDefinition.Sections("ReportHeaderSection2").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportHeaderSection3").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 35
+                    If TouchScreen_Visible = 0 Then
+                        Result = MsgBox("Print Header/Footer?", vbQuestion + vbYesNo)
+                        If Result = vbYes Then
+                            rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = False
+                            rptDocument.ReportDefinition.Sections("PageFooter_Company").SectionFormat.EnableSuppress = False
+                            rptDocument.ReportDefinition.Sections("PageHeader_Blank").SectionFormat.EnableSuppress = True
+                        ElseIf Result = vbNo Then
+                            rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("PageFooter_Company").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("PageHeader_Blank").SectionFormat.EnableSuppress = False
+                        End If
+                        Result = MsgBox("Print Our NTN?", vbQuestion + vbYesNo)
+                        If Result = vbNo Then
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_NTN")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_NTN")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("Section_Discount").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 37, 58
+                    If TouchScreen_Visible = 0 Then
+                        If Rep_Visible = 0 Then
+                            ' Unlike the other layouts, here the whole rep footer section is
+                            ' suppressed rather than the rep field being shrunk.
+                            rptDocument.ReportDefinition.Sections("ReportFooterSection_Rep").SectionFormat.EnableSuppress = True
+                        End If
+                        If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        ' Cash and card payments have separate footers. Each is hidden only when
+                        ' its own amount is zero.
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAIDcash").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_AmountAdjustedCreditCard.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAIDcard").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSection_Discount").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 39
+                    If TouchScreen_Visible = 0 Then
+                        If Result = 2 Then
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("TermsConditionsText1")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                    End If
+                Case 47
+                    If TouchScreen_Visible = 0 Then
+                        SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                        If Rep_Visible = 0 Then
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                        If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                        End If
+                        If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 48
+                    If TouchScreen_Visible = 0 Then
+                        If Rep_Visible = 0 Then
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                    End If
+                Case 49
+                    If TouchScreen_Visible = 0 Then
+                        SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                        If Rep_Visible = 0 Then
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                        If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                        End If
+                        If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 52, 82
+                    If TouchScreen_Visible = 0 Then
+                        SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                        If Rep_Visible = 0 Then
+                            CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                            CrDisciplines.Text = ""
+                            ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                            ObjField.Width = 0
+                            ObjField.Height = 0
+                        End If
+                        If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                        End If
+                        If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                Case 57
+                    ' This prompt has no touch-screen check, so it appears in both modes.
+                    Result = MsgBox("Print Header/Footer?", vbQuestion + vbYesNo)
+                    If Result = vbYes Then
+                        rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = False
+                    Else
+                        rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = True
+                    End If
+                Case 84, 88, 90, 91, 92, 93, 95, 99, 116, 145
+                    If TouchScreen_Visible = 0 Then
+                        SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                        If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                        End If
+                        If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                ' These layouts have a second amount-in-words footer. Both are hidden together.
+                Case 98, 110, 112, 147, 148
+                    If TouchScreen_Visible = 0 Then
+                        SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                        If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                        End If
+                        If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                        End If
+                        If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                        End If
+                        If AmountInWords_Visible = 0 Then
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                            rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords1").SectionFormat.EnableSuppress = True
+                        End If
+                    End If
+                ' This Case has no touch-screen check, so the parameter and section rules apply in
+                ' both modes.
+                Case 94
+                    SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                    If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                        rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                    End If
+                    If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                    End If
+                    If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                    End If
+                    ' Cheque and credit card payments each have their own footer. Each is hidden
+                    ' when its own amount is zero.
+                    If MyConvertToDecimal(Txt_AmountAdjustedChq.Text) = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterPaidChq").SectionFormat.EnableSuppress = True
+                    End If
+                    If MyConvertToDecimal(Txt_AmountAdjustedCreditCard.Text) = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterPaidCC").SectionFormat.EnableSuppress = True
+                    End If
+                    If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                    End If
+                    If AmountInWords_Visible = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                    End If
+                ' Like the main group, this applies in both modes with no entry-tab check, and
+                ' then asks whether to print the company header.
+                Case 107, 128
+                    SearchString = SearchString + ";PreviousBal=" & MyConvertToDecimal(Txt_PreviousBal.Text)
+                    If Rep_Visible = 0 Then
+                        CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_Rep")
+                        CrDisciplines.Text = ""
+                        ObjField = rptDocument.ReportDefinition.ReportObjects("Txt_Rep")
+                        ObjField.Width = 0
+                        ObjField.Height = 0
+                    End If
+                    If PreviousBalance_Visible = 0 Or PrevBalanceInTrans_Visible = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportHeaderPreviousBalance").SectionFormat.EnableSuppress = True
+                        rptDocument.ReportDefinition.Sections("ReportFooterCurrentBalance").SectionFormat.EnableSuppress = True
+                    End If
+                    If FreightVisible = 0 Or Txt_FreightCharges.Text = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterFreight").SectionFormat.EnableSuppress = True
+                    End If
+                    If MyConvertToDecimal(Txt_AmountAdjustedCash.Text) = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterPAID").SectionFormat.EnableSuppress = True
+                    End If
+                    ' The discount footer is hidden only when both special discounts are zero.
+                    If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 And MyConvertToDecimal(Txt_SpecialDiscount2.Text) = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterSpecialDiscount").SectionFormat.EnableSuppress = True
+                    End If
+                    If AmountInWords_Visible = 0 Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterAmountInWords").SectionFormat.EnableSuppress = True
+                    End If
+                    If MyConvertToDecimal(Txt_TotalAfterPaid.Text) = 0 Or (TotalAfterPaid_visible = 1 And PrevBalanceInTrans_Visible = 1) Then
+                        rptDocument.ReportDefinition.Sections("ReportFooterTOTALAFTERPAID").SectionFormat.EnableSuppress = True
+                    End If
+                    Result = MsgBox("Print Header?", vbQuestion + vbYesNo)
+                    If Result = vbYes Then
+                        ' The company header and the blank header are switched as a pair, so
+                        ' exactly one of them prints.
+                        rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = False
+                        rptDocument.ReportDefinition.Sections("PageHeader_Blank").SectionFormat.EnableSuppress = True
+                    Else
+                        rptDocument.ReportDefinition.Sections("PageHeader_Company").SectionFormat.EnableSuppress = True
+                        rptDocument.ReportDefinition.Sections("PageHeader_Blank").SectionFormat.EnableSuppress = False
+                    End If
+                Case 108, 135, 137, 151, 155
+                    ' The paid-by-cash panel wins if both panels are visible. If neither is
+                    ' visible, all three sections keep the report file's settings.
+                    If Tlp_PaidByCash.Visible = True Then
+                        rptDocument.ReportDefinition.Sections("ReportHeaderPrevBal").SectionFormat.EnableSuppress = False
+                        rptDocument.ReportDefinition.Sections("ReportFooterPrevBal").SectionFormat.EnableSuppress = False
+                        rptDocument.ReportDefinition.Sections("ReportFooterChangeReturn").SectionFormat.EnableSuppress = True
+                    ElseIf Tlp_AmountTendered.Visible = True Then
+                        rptDocument.ReportDefinition.Sections("ReportHeaderPrevBal").SectionFormat.EnableSuppress = True
+                        rptDocument.ReportDefinition.Sections("ReportFooterPrevBal").SectionFormat.EnableSuppress = True
+                        rptDocument.ReportDefinition.Sections("ReportFooterChangeReturn").SectionFormat.EnableSuppress = False
+
+                    End If
+                Case 123, 124, 125
+                    If PrintHeader_Visible = 1 Then
+                        ' The header choice is stored per customer. The customer id passes through
+                        ' MyConvertToDecimal before being joined into the SQL text.
+                        Dim ds As DataSet = MyDataSet("select print_header from customers where customer_id=" & MyConvertToDecimal(SlcMultiCombo_Customer.MyId), "customers")
+                        If ds.Tables(0).Rows.Count > 0 Then
+                            ' A value of 1 always prints the two header sections, 0 always hides
+                            ' them, and 2 asks each time. Any other value, or no matching customer
+                            ' row, leaves the report file's settings.
+                            If ds.Tables(0).Rows(0).Item(0) = 1 Then
+                                rptDocument.ReportDefinition.Sections("PageHeader_Company1").SectionFormat.EnableSuppress = False
+                                rptDocument.ReportDefinition.Sections("PageHeader_Company2").SectionFormat.EnableSuppress = False
+                            ElseIf ds.Tables(0).Rows(0).Item(0) = 0 Then
+                                rptDocument.ReportDefinition.Sections("PageHeader_Company1").SectionFormat.EnableSuppress = True
+                                rptDocument.ReportDefinition.Sections("PageHeader_Company2").SectionFormat.EnableSuppress = True
+                            ElseIf ds.Tables(0).Rows(0).Item(0) = 2 Then
+                                Result = MsgBox("Print Header?", vbQuestion + vbYesNo)
+                                If Result = vbYes Then
+                                    rptDocument.ReportDefinition.Sections("PageHeader_Company1").SectionFormat.EnableSuppress = False
+                                    rptDocument.ReportDefinition.Sections("PageHeader_Company2").SectionFormat.EnableSuppress = False
+                                Else
+                                    rptDocument.ReportDefinition.Sections("PageHeader_Company1").SectionFormat.EnableSuppress = True
+                                    rptDocument.ReportDefinition.Sections("PageHeader_Company2").SectionFormat.EnableSuppress = True
+                                End If
+                            End If
+                        End If
+                    End If
+
+
+                ' The ids below have no section or parameter changes in this block.
+                Case 4
+
+                Case 6
+                Case 17
+                Case 18
+                Case 19
+                Case 20
+                Case 21
+                Case 22
+                Case 24
+                Case 25
+                Case 26
+                Case 27
+                Case 29
+
+                Case 31
+                Case 32
+                Case 33
+                Case 34
+                Case 36
+                Case 38
+                Case 40
+                Case 41
+                Case 42
+                Case 43
+                Case 44
+                Case 45
+                Case 46
+
+                Case 50
+                Case 51
+
+                Case 53
+                Case 54
+
+                Case 56
+
+                Case 65
+                Case 69
+                Case 74
+                Case 76
+
+                Case 77
+                Case 78
+                Case 79
+                Case 80
+                Case 86
+
+                Case 89
+                Case 96
+
+                Case 97
+                Case 100
+
+                Case 101
+                Case 103
+                Case 105
+                Case 109
+                Case 111
+                Case 113
+                Case 115
+                Case 117
+
+
+                Case 118
+                Case 119
+                Case 120
+                Case 121
+                Case 122
+                Case 126
+                Case 127
+                Case 136
+
+                Case 138
+                Case 140
+
+                Case 142
+                Case 143
+                Case 144
+                Case 149
+                Case 150
+                Case 153
+                Case 154
+            End Select
+            ' Points the report at the database connection. This runs after all layout changes and
+            ' before the parameters are applied.
+            ApplyNewServer(rptDocument, "dbserver.example", "dornemex", "YOUR_DB_PASSWORD", "retailer-basic")
+            ' Runs after every Case has appended to SearchString. Any new parameter must be added
+            ' above this line.
+            ApplyParameters(rptDocument, SearchString, True)
+            ' A value of 2 asks each time and 1 prints directly. Any other value exports a PDF
+            ' preview.
+            If PrintWithoutPreview_Enabled = 2 Then
+                Result = MsgBox("Preview (Yes)" + vbCrLf + "Print (No)" + vbCrLf + "Do nothing (Cancel)", vbQuestion + vbYesNoCancel)
+                Select Case Result
+                    Case vbYes
+                        ' The preview always goes to the same file in the application folder, so
+                        ' each preview replaces the previous one. Process.Start then opens it with
+                        ' the default handler for .pdf files.
+                        rptDocument.ExportToDisk(ExportFormatType.PortableDocFormat, Application.StartupPath & "\temptest.pdf")
+                        Diagnostics.Process.Start(Application.StartupPath & "\temptest.pdf")
+                    Case vbNo
+                        ' Prints one collated copy, from page 1 up to page 9999.
+                        rptDocument.PrintToPrinter(1, True, 1, 9999)
+                    Case vbCancel
+                        ' Cancel leaves without printing. The Finally block still disposes the
+                        ' report.
+                        Exit Sub
+                End Select
+            ElseIf PrintWithoutPreview_Enabled = 1 Then
+                rptDocument.PrintToPrinter(1, True, 1, 9999)
+            Else
+                rptDocument.ExportToDisk(ExportFormatType.PortableDocFormat, Application.StartupPath & "\temptest.pdf")
+                Diagnostics.Process.Start(Application.StartupPath & "\temptest.pdf")
+            End If
+            ' Close is reached only on the normal path. Dispose in Finally covers the early exits
+            ' and errors.
+            rptDocument.Close()
+        Finally
+            ' rptDocument is set before the Try block, so it is Nothing here only when the caller
+            ' passed Nothing.
+            If Not rptDocument Is Nothing Then
+                rptDocument.Dispose()
+            End If
+        End Try
+    End Sub
+
+    Private Sub Tb_ActionPrintManifest_Click(sender As Object, e As EventArgs) Handles Tb_ActionPrintManifest.Click
+        Dim ds As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id " & _
+                                            "WHERE (vouchertype.vouchertype_id = " & Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Print'))", "rights")
+        ' No row means the user lacks the Print right for this voucher type, so no report is
+        ' built.
+        If ds.Tables(0).Rows.Count = 0 Then
+            MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Dim myReport As Object = Nothing
+        ' Only print types 63 and 104 produce a manifest. Any other type does nothing.
+        Select Case PrintType_Id
+            Case 63, 104
+                Dim ids As String = "" : Dim txtTitle As TextObject
+                For i = 0 To Grd_Results.RowCount - 1
+                    Dim checkCell As Boolean = Grd_Results.Rows(i).Cells("Selected").Value
+                    ' Builds a comma-separated id list from the checked rows. For example, checked
+                    ' ids 15 and 22 give "15,22". With no row checked the list stays empty.
+                    If checkCell = True Then ids &= IIf(ids = "", "", ",") & Grd_Results.Rows(i).Cells("SaletaxM_id").Value
+                    Application.DoEvents()
+                Next
+                Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{saletax_m.saletaxm_id} in [" & ids & "]"
+                myReport = New Dsr_SaleTaxInvoiceManifestBrief()
+                txtTitle = myReport.ReportDefinition.ReportObjects.Item("Txt_Heading1")
+                ' Removes the "&" mnemonic markers from the menu caption, so "&Manifest" becomes
+                ' "Manifest" in the heading.
+                txtTitle.Text = Me.Text & " - " & Replace(sender.text, "&", "")
+                Frm_PrintPreview.MdiParent = mdiMain
+                Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
+                Frm_PrintPreview.Show()
+        End Select
+    End Sub
+
+    ''' <summary>
+    ''' Encodes the text as a QR image and saves it as "&lt;Txt_Id&gt;.jpg" in the startup folder.
+    ''' Upload_QRCode opens that same path by id, so its argument must equal Txt_Id.Text. Empty text
+    ''' only shows a message and writes no file.
+    ''' </summary>
+    Private Sub Generate_QR_Code(ByVal Text2Convert As String)
+        'check for Text
+        If Not (Text2Convert.Length > 0) Then
+            MsgBox("You must Include the data to be Encoded.", MsgBoxStyle.OkOnly, "Data Error")
+        Else
+
+            'create instance of the QR Encoder
+            Dim QRCodeEncoder As Object = New ThoughtWorks.QRCode.Codec.QRCodeEncoder()
+
+            With QRCodeEncoder
+                'setup the Encoder Properties
+                .QRCodeForegroundColor = Color.Black
+                .QRCodeBackgroundColor = Color.White
+                .QRCodeScale = 10          'set overall size of the qrcode
+                ' Version 2 fixes the symbol at 25x25 modules, so the image is about 250 pixels at
+                ' scale 10; with level L in byte mode it holds at most 32 bytes.
+                .QRCodeVersion = 2
+                .QRCodeEncodeMode = ThoughtWorks.QRCode.Codec.QRCodeEncoder.ENCODE_MODE.BYTE
+                .QRCodeErrorCorrect = ThoughtWorks.QRCode.Codec.QRCodeEncoder.ERROR_CORRECTION.L
+            End With
+
+            ' If encoding or saving fails, no new file is written and an earlier file for this id
+            ' stays.
+            Try
+                'create the image
+                QRimg = QRCodeEncoder.Encode(Text2Convert)
+                QRbitmap = New Bitmap(QRimg)
+                Dim img As Object = QRbitmap
+                Dim w As Object = QRbitmap.Width
+                Dim h As Object = QRbitmap.Height
+                'Generated code is Save on local file
+                QRimg.Save(Application.StartupPath & "\" & Txt_Id.Text & ".jpg")
+
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            End Try
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Points the layout's tables at the given database server and logon.
+    ''' </summary>
+    Private Sub ApplyNewServer(ByVal rpt As ReportDocument, ByVal Server As String, ByVal User As String, ByVal Password As String, ByVal Database As String)
+        rpt.SetDatabaseLogon(User, Password, Server, Database)
+    End Sub
+
+    ''' <summary>
+    ''' Hands the layout its parameters from "name=value;name=value" (SearchString). With
+    ''' Trimmed, names and values are taken without surrounding spaces.
+    ''' </summary>
+    Private Sub ApplyParameters(ByVal rpt As ReportDocument, ByVal Parameters As String, ByVal Trimmed As Boolean)
+        For Each Pair As String In Parameters.Split(";"c)
+            Dim pos As Integer = Pair.IndexOf("="c)
+            If pos <= 0 Then Continue For
+            Dim Name As String = Pair.Substring(0, pos)
+            Dim Value As String = Pair.Substring(pos + 1)
+            If Trimmed Then
+                Name = Name.Trim()
+                Value = Value.Trim()
+            End If
+            rpt.SetParameterValue(Name, Value)
+        Next
+    End Sub
+
+End Class
