@@ -35,6 +35,9 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' This is read as a string because it may hold a comma-separated list; see
             ' Against_VoucherTypeId below.
             Wastage_Against_VoucherTypeId = CType(Vch_Data_set.Tables(0).Rows(0).Item("Against_VoucherTypeId"), String)
+            Wastage_FinancialEntries = CType(Vch_Data_set.Tables(0).Rows(0).Item("FinancialEntries"), Integer)
+            Wastage_StockEntries = CType(Vch_Data_set.Tables(0).Rows(0).Item("StockEntries"), Integer)
+            Wastage_RateColumnVisible = CType(Vch_Data_set.Tables(0).Rows(0).Item("RateColumnVisible"), Integer)
         End If
 
 
@@ -93,9 +96,9 @@ Partial Public Class Frm_SaleTaxInvoice4
         cntMaster = 0
         ReDim Preserve Trans_Master(1, cntMaster)
         Trans_Master(0, cntMaster) = "saletaxm_id"
-        ' The header id comes from WastageTrans_saletaxMid rather than from the table. Every line
+        ' The header id is wastage_saletaxmId (kept in the invoice's saletax_m row). Every line
         ' below stores the same id, and the postings are keyed by it.
-        Trans_Master(1, cntMaster) = WastageTrans_saletaxMid
+        Trans_Master(1, cntMaster) = wastage_saletaxmId
         cntMaster = cntMaster + 1
 
         ReDim Preserve Trans_Master(1, cntMaster)
@@ -857,7 +860,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
                 ReDim Preserve Trans2_Master(2, cnt)
                 Trans2_Master(0, cnt) = "saletaxm_id"
-                Trans2_Master(1, cnt) = WastageTrans_saletaxMid
+                Trans2_Master(1, cnt) = wastage_saletaxmId
                 cnt = cnt + 1
 
                 ReDim Preserve Trans2_Master(2, cnt)
@@ -1581,10 +1584,10 @@ Partial Public Class Frm_SaleTaxInvoice4
         ' Postings run only after both inserts, only when their flags are 1, and are keyed by the
         ' same header id.
         If Wastage_FinancialEntries = 1 Then
-            Common.update_financials(4, WastageTrans_saletaxMid)
+            Common.update_financials(4, wastage_saletaxmId)
         End If
         If Wastage_StockEntries = 1 Then
-            Common.update_StockEntries(2, WastageTrans_saletaxMid)
+            Common.update_StockEntries(2, wastage_saletaxmId)
 
         End If
 

@@ -208,10 +208,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                     ExecuteQuery("delete from " & StocksTable_Name & " where m_id=" & Tlp_PartyName2.Tag & " and EntryType_Id=2")
                 End If
                 If Wastage_FinancialEntries = 1 Then
-                    ExecuteQuery("delete from " & FinancialsTable_Name & " where m_id=" & WastageTrans_saletaxMid & " and EntryType_Id=4")
+                    ExecuteQuery("delete from " & FinancialsTable_Name & " where m_id=" & wastage_saletaxmId & " and EntryType_Id=4")
                 End If
                 If Wastage_StockEntries = 1 Then
-                    ExecuteQuery("delete from " & StocksTable_Name & " where m_id=" & WastageTrans_saletaxMid & " and EntryType_Id=2")
+                    ExecuteQuery("delete from " & StocksTable_Name & " where m_id=" & wastage_saletaxmId & " and EntryType_Id=2")
                 End If
             ElseIf Tb_HoldTrans.BackColor = Color.Crimson And IsNumeric(Txt_Id.Text) = True Then
                 Tb_HoldTrans.BackColor = Color.DarkGray
@@ -242,10 +242,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                     update_StockEntries(2, Tlp_PartyName2.Tag)
                 End If
                 If Wastage_FinancialEntries = 1 Then
-                    update_financials(4, WastageTrans_saletaxMid)
+                    update_financials(4, wastage_saletaxmId)
                 End If
                 If Wastage_StockEntries = 1 Then
-                    update_StockEntries(2, WastageTrans_saletaxMid)
+                    update_StockEntries(2, wastage_saletaxmId)
                 End If
             End If
         End If

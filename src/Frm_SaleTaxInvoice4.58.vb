@@ -1713,6 +1713,30 @@ Partial Public Class Frm_SaleTaxInvoice4
             Common.update_StockEntries(2, saletaxm_id)
         End If
 
+        ' The wastage of the lines is kept as a voucher of its own type (WastageTrans_vouchertypeid),
+        ' numbered in wastage_saletaxmId of this invoice; a save writes it anew.
+        If Wastage_Visible = 1 And SaveLines Then
+            If wastage_saletaxmId = 0 Then
+                wastage_saletaxmId = Common.NextAvailableID("saletax_m", "saletaxm_id", "")
+                Dim WCmd As New MySqlCommand("update saletax_m set wastage_saletaxmId=@w where saletaxm_id=@id", conn)
+                WCmd.Parameters.AddWithValue("@w", wastage_saletaxmId)
+                WCmd.Parameters.AddWithValue("@id", saletaxm_id)
+                WCmd.ExecuteNonQuery()
+            Else
+                For Each Tbl As String In New String() {"saletax_d", "saletax_m"}
+                    Dim WDel As New MySqlCommand("delete from " & Tbl & " where saletaxm_id=@w", conn)
+                    WDel.Parameters.AddWithValue("@w", wastage_saletaxmId)
+                    WDel.ExecuteNonQuery()
+                Next
+                For Each Tbl As String In New String() {FinancialsTable_Name, StocksTable_Name}
+                    Dim WDel As New MySqlCommand("delete from " & Tbl & " where m_id=@w", conn)
+                    WDel.Parameters.AddWithValue("@w", wastage_saletaxmId)
+                    WDel.ExecuteNonQuery()
+                Next
+            End If
+            save_saletax_WastageTrans(e)
+        End If
+
         If Not LockAfterSave Then
             ' Direct save: the entry stays open and later saves amend this invoice.
             AddorEdit = "Edit"

@@ -728,7 +728,6 @@ Partial Public Class Frm_SaleTaxInvoice4
     Dim Wastage_Against_VoucherTypeId As String
     Dim Wastage_LocationFromDefault_Id As Long
     Dim Wastage_LocationToDefault_Id As Long
-    Dim WastageTrans_saletaxMid As Long
 
     Dim lh_name As String
 

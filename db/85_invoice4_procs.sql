@@ -1,0 +1,102 @@
+-- Routines of the sale/purchase invoice screen (Frm_SaleTaxInvoice4).
+-- func_itemMultiplier: how many of the item's smallest unit one unit holds (items_unit.multiplier
+-- is per level, relative to the level below, so the levels up to the unit's own multiply).
+-- proc_FinancialEntry / proc_StockEntry are the posting routines Common.update_financials and
+-- Common.update_StockEntries call; this file writes entry type 4 (ledger of a saletax_m voucher)
+-- and 2 (stock of a saletax_m voucher). Other entry types belong to the screens that post them,
+-- so these two are created only where no fuller copy exists yet.
+
+DROP FUNCTION IF EXISTS func_itemMultiplier;
+DELIMITER $$
+CREATE FUNCTION func_itemMultiplier(v_item_id BIGINT, v_unit_id BIGINT) RETURNS DECIMAL(18,6)
+READS SQL DATA
+BEGIN
+  DECLARE v_level INT DEFAULT NULL;
+  DECLARE v_result DECIMAL(18,6) DEFAULT 1;
+  DECLARE v_mult DECIMAL(18,6);
+  DECLARE done INT DEFAULT 0;
+  DECLARE cur CURSOR FOR
+    SELECT IFNULL(NULLIF(TRIM(multiplier), '') + 0, 1) FROM items_unit
+     WHERE item_id = v_item_id AND CAST(IFNULL(NULLIF(level, ''), 0) AS SIGNED) <= v_level;
+  DECLARE CONTINUE HANDLER FOR NOT FOUND SET done = 1;
+
+  SELECT CAST(IFNULL(NULLIF(level, ''), 1) AS SIGNED) INTO v_level
+    FROM items_unit WHERE itemunit_id = v_unit_id AND item_id = v_item_id LIMIT 1;
+  IF v_level IS NULL THEN
+    RETURN 1;
+  END IF;
+  SET done = 0;
+  OPEN cur;
+  read_loop: LOOP
+    FETCH cur INTO v_mult;
+    IF done = 1 THEN LEAVE read_loop; END IF;
+    IF v_mult <> 0 THEN SET v_result = v_result * v_mult; END IF;
+  END LOOP;
+  CLOSE cur;
+  RETURN v_result;
+END$$
+DELIMITER ;
+
+DELIMITER $$
+CREATE PROCEDURE IF NOT EXISTS proc_FinancialEntry(IN v_EntryType_Id INT, IN v_Entry_Id BIGINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  -- Ledger of one invoice (saletax_m): the party carries the invoice value (net plus tax) less
+  -- what was settled at once (cash, cheque, card, discount tendered); the sales/purchase account
+  -- (ContraGainCoa_Id of the voucher type), the tax account (ContraGst1Coa_Id), the discount
+  -- account (ContraDiscCoa_Id) and the books take the other side. saletax_m keeps the amounts
+  -- signed by the voucher type's QtyPositve, so a purchase posts the mirror of a sale.
+  SET @t = v_FinancialsTable_Name;
+  SET @m = v_Entry_Id;
+  SET @e = v_EntryType_Id;
+  SET @sql = CONCAT('DELETE FROM `', REPLACE(@t, '`', ''), '` WHERE m_id = ? AND EntryType_Id = ?');
+  PREPARE st FROM @sql; EXECUTE st USING @m, @e; DEALLOCATE PREPARE st;
+
+  IF v_EntryType_Id = 4 THEN
+    SET @sql = CONCAT('INSERT INTO `', REPLACE(@t, '`', ''), '` (m_id, EntryType_Id, VoucherType_Id, Dated, coa_id, Narration, currency_Id, rep_id, tag_id, Amount, companies_id, fiscalyear_id) ',
+      'SELECT m.saletaxm_id, ?, m.vouchertype_id, m.dated, x.coa_id, CONCAT(vt.vouchertype_name, '' #'', m.display_id), m.currency_Id, m.rep_id, m.tag_id, x.amount, m.companies_id, m.fiscalyear_id ',
+      'FROM saletax_m m ',
+      'JOIN vouchertype vt ON vt.vouchertype_id = m.vouchertype_id ',
+      'LEFT JOIN vouchertype_trans s ON s.vouchertype_id = m.vouchertype_id AND s.Company_Id = m.companies_id AND s.FiscalYear_Id = m.fiscalyear_id ',
+      'LEFT JOIN customers c ON c.customer_id = m.Customer_id ',
+      'JOIN (',
+      '  SELECT 1 AS k UNION ALL SELECT 2 UNION ALL SELECT 3 UNION ALL SELECT 4 UNION ALL SELECT 5 UNION ALL SELECT 6 UNION ALL SELECT 7',
+      ') kk ',
+      'CROSS JOIN LATERAL (SELECT ',
+      '  CASE kk.k WHEN 1 THEN IFNULL(c.customer_coaid, 0) WHEN 2 THEN IFNULL(s.ContraGainCoa_Id, 0) WHEN 3 THEN IFNULL(s.ContraGst1Coa_Id, 0) ',
+      '    WHEN 4 THEN m.CashCoa_Id WHEN 5 THEN m.BankCoa_Id WHEN 6 THEN m.CreditCardCoa_Id ELSE IFNULL(s.ContraDiscCoa_Id, 0) END AS coa_id, ',
+      '  CASE kk.k WHEN 1 THEN m.saletaxm_total + m.saletaxm_TaxTotal + m.cash_adjusted + m.chq_adjusted + m.creditcard_adjusted + m.disc_tendered ',
+      '    WHEN 2 THEN -m.saletaxm_total WHEN 3 THEN -m.saletaxm_TaxTotal WHEN 4 THEN -m.cash_adjusted WHEN 5 THEN -m.chq_adjusted ',
+      '    WHEN 6 THEN -m.creditcard_adjusted ELSE -m.disc_tendered END AS amount) x ',
+      'WHERE m.saletaxm_id = ? AND x.amount <> 0');
+    PREPARE st FROM @sql; EXECUTE st USING @e, @m; DEALLOCATE PREPARE st;
+  END IF;
+END$$
+DELIMITER ;
+
+DELIMITER $$
+CREATE PROCEDURE IF NOT EXISTS proc_StockEntry(IN v_EntryType_Id INT, IN v_Entry_Id BIGINT, IN v_StocksTable_Name VARCHAR(64))
+BEGIN
+  -- Stock of one invoice (saletax_d lines of a voucher whose StkLedgerEffect is 1): each line
+  -- moves qty x unit_equalto of the smallest unit at its location (qty is already signed by
+  -- QtyPositve); a line with another "to" location moves the same quantity in there.
+  SET @t = v_StocksTable_Name;
+  SET @m = v_Entry_Id;
+  SET @e = v_EntryType_Id;
+  SET @sql = CONCAT('DELETE FROM `', REPLACE(@t, '`', ''), '` WHERE m_id = ? AND EntryType_Id = ?');
+  PREPARE st FROM @sql; EXECUTE st USING @m, @e; DEALLOCATE PREPARE st;
+
+  IF v_EntryType_Id = 2 THEN
+    SET @sql = CONCAT('INSERT INTO `', REPLACE(@t, '`', ''), '` (m_id, d_id, EntryType_Id, VoucherType_Id, Dated, item_id, location_id, Serial, Qty, Rate, Amount, companies_id, fiscalyear_id) ',
+      'SELECT m.saletaxm_id, d.saletaxd_id, ?, m.vouchertype_id, m.dated, d.item_id, d.locationD_id, d.Serial, ',
+      '  d.qty * IF(d.unit_equalto = 0, 1, d.unit_equalto), d.rate, d.Amount, m.companies_id, m.fiscalyear_id ',
+      'FROM saletax_d d JOIN saletax_m m ON m.saletaxm_id = d.saletaxm_id ',
+      'WHERE m.saletaxm_id = ? AND m.StkLedgerEffect = 1 AND d.qty <> 0 ',
+      'UNION ALL ',
+      'SELECT m.saletaxm_id, d.saletaxd_id, ?, m.vouchertype_id, m.dated, d.item_id, d.locationDTo_id, d.Serial, ',
+      '  -d.qty * IF(d.unit_equalto = 0, 1, d.unit_equalto), d.rate, -d.Amount, m.companies_id, m.fiscalyear_id ',
+      'FROM saletax_d d JOIN saletax_m m ON m.saletaxm_id = d.saletaxm_id ',
+      'WHERE m.saletaxm_id = ? AND m.StkLedgerEffect = 1 AND d.qty <> 0 AND d.locationDTo_id <> 0 AND d.locationDTo_id <> d.locationD_id');
+    PREPARE st FROM @sql; EXECUTE st USING @e, @m, @e, @m; DEALLOCATE PREPARE st;
+  END IF;
+END$$
+DELIMITER ;
