@@ -1,35 +1,34 @@
-' Stands in for the outside barcode library BarcodeLib (class BarcodeLib.Barcode), with the members
-' the program calls; the bars are drawn by ZXing.Net.
+' Stands in for the outside barcode library BarcodeLib (namespace BarcodeLib), which no package
+' registry serves: the members the program calls, drawing real Code 128 images through ZXing.Net.
 Imports ZXing
-Imports ZXing.Common
 
 Namespace BarcodeLib
 
     Public Enum TYPE
-        CODE128 = 0
+        CODE128
     End Enum
 
     Public Enum AlignmentPositions
-        CENTER = 0
-        LEFT = 1
-        RIGHT = 2
+        CENTER
+        LEFT
+        RIGHT
     End Enum
 
     Public Enum LabelPositions
-        TOPLEFT = 0
-        TOPCENTER = 1
-        TOPRIGHT = 2
-        BOTTOMLEFT = 3
-        BOTTOMCENTER = 4
-        BOTTOMRIGHT = 5
+        TOPLEFT
+        TOPCENTER
+        TOPRIGHT
+        BOTTOMLEFT
+        BOTTOMCENTER
+        BOTTOMRIGHT
     End Enum
 
     Public Enum SaveTypes
-        JPG = 0
-        BMP = 1
-        PNG = 2
-        GIF = 3
-        TIFF = 4
+        JPG
+        BMP
+        PNG
+        GIF
+        TIFF
     End Enum
 
     Public Class Barcode
@@ -37,34 +36,24 @@ Namespace BarcodeLib
         Public Property BarWidth As Integer?
         Public Property AspectRatio As Double?
         Public Property IncludeLabel As Boolean
-        Public Property RotateFlipType As RotateFlipType = RotateFlipType.RotateNoneFlipNone
+        Public Property RotateFlipType As RotateFlipType
         Public Property LabelPosition As LabelPositions
-        Public Property EncodedImage As Image
+        Private Image As Image
 
-        ''' <summary>
-        ''' Draws Data as a Code 128 barcode of the given size and colours (with the text under
-        ''' the bars when IncludeLabel is set) and keeps it for SaveImage.
-        ''' </summary>
-        Public Function Encode(ByVal iType As TYPE, ByVal Data As String, ByVal ForeColor As Color, ByVal BackColor As Color, ByVal Width As Integer, ByVal Height As Integer) As Image
-            Dim writer As New BarcodeWriter()
-            writer.Format = BarcodeFormat.CODE_128
-            writer.Options = New EncodingOptions With {.Width = Width, .Height = Height, .Margin = 0, .PureBarcode = Not IncludeLabel}
-            writer.Renderer = New ZXing.Rendering.BitmapRenderer With {.Foreground = ForeColor, .Background = BackColor}
-            Dim bmp As Bitmap = writer.Write(Data)
-            bmp.RotateFlip(RotateFlipType)
-            EncodedImage = bmp
-            Return bmp
+        Public Function Encode(ByVal Type As TYPE, ByVal Data As String, ByVal ForeColor As Color, ByVal BackColor As Color, ByVal Width As Integer, ByVal Height As Integer) As Image
+            Dim Writer As New BarcodeWriter With {
+                .Format = BarcodeFormat.CODE_128,
+                .Options = New Global.ZXing.Common.EncodingOptions With {.Width = Width, .Height = Height, .PureBarcode = Not IncludeLabel, .Margin = 0}}
+            Writer.Renderer = New Global.ZXing.Rendering.BitmapRenderer With {.Foreground = ForeColor, .Background = BackColor}
+            Dim Result As Bitmap = Writer.Write(Data)
+            Result.RotateFlip(RotateFlipType)
+            Image = Result
+            Return Result
         End Function
 
-        Public Sub SaveImage(ByVal Filename As String, ByVal FileType As SaveTypes)
-            Dim fmt As Imaging.ImageFormat = Imaging.ImageFormat.Jpeg
-            Select Case FileType
-                Case SaveTypes.BMP : fmt = Imaging.ImageFormat.Bmp
-                Case SaveTypes.PNG : fmt = Imaging.ImageFormat.Png
-                Case SaveTypes.GIF : fmt = Imaging.ImageFormat.Gif
-                Case SaveTypes.TIFF : fmt = Imaging.ImageFormat.Tiff
-            End Select
-            EncodedImage.Save(Filename, fmt)
+        Public Sub SaveImage(ByVal FileName As String, ByVal SaveType As SaveTypes)
+            Dim Formats As Imaging.ImageFormat() = {Imaging.ImageFormat.Jpeg, Imaging.ImageFormat.Bmp, Imaging.ImageFormat.Png, Imaging.ImageFormat.Gif, Imaging.ImageFormat.Tiff}
+            Image.Save(FileName.Replace("\\", "\").Replace("\", IO.Path.DirectorySeparatorChar), Formats(SaveType))
         End Sub
     End Class
 
