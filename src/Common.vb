@@ -393,9 +393,9 @@ Partial Module Common
 
     Public Sub FillComboBox(ByVal Cmbo As ComboBox, ByVal TblName As String, ByVal idField As String, ByVal NameField As String, Optional ByVal Where As String = "", Optional ByVal ItemTextToAdd As String = "")
         Dim DS As DataSet = MyDataSet("SELECT " & idField & "," & NameField & " FROM " & TblName & " " & Where & IIf(ItemTextToAdd = "", "", " union select 0,'" & MySqlHelper.EscapeString(If(ItemTextToAdd, "")) & "'"), TblName)
-        Cmbo.DataSource = DS
-        Cmbo.DisplayMember = NameField
-        Cmbo.ValueMember = idField
+        Cmbo.DataSource = DS.Tables(0)
+        Cmbo.DisplayMember = Mid(NameField, InStr(NameField, ".") + 1)
+        Cmbo.ValueMember = Mid(idField, InStr(idField, ".") + 1)
     End Sub
 
     Public Sub FillListBox(ByVal obj As Object, ByVal TblName As String, ByVal idField As String, ByVal NameField As String, Optional ByVal Where As String = "", Optional ByVal ItemTextToAdd As String = "")
