@@ -5,7 +5,8 @@
 --   201 Purchase Invoice  (Purchases)  stock in, ledger, suppliers
 --   202 Delivery Note     (Sales)      stock out only, customers
 -- Lists (rows of customers / items carry these as vouchertype_id): 210 Customers, 211 Suppliers,
--- 220 Items.
+-- 220 Items; 230 and 231 the cash-and-carry discount choices the screen selects the first of when
+-- it blanks (each needs at least one row, 'None').
 
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (200, 'Sale Invoice', 4, 0, 1, 1),
@@ -13,15 +14,24 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (202, 'Delivery Note', 4, 0, 1, 2),
  (210, 'Customers', 3, 0, 1, 10),
  (211, 'Suppliers', 3, 0, 1, 11),
- (220, 'Items', 3, 0, 1, 20);
+ (220, 'Items', 3, 0, 1, 20),
+ (230, 'Cash and Carry Discounts', 2, 0, 1, 30),
+ (231, 'Cash and Carry Discounts 2', 2, 0, 1, 31);
+
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable)
+VALUES (230, 230, 1, 'NONE', 'None', 1, 1, 1, 1, 1),
+       (231, 231, 1, 'NONE', 'None', 1, 1, 1, 1, 1);
 
 INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
     Party_VoucherTypeId, Item_VoucherTypeId, QtyPositve, StkLedgerEffect, FinancialEntries, StockEntries,
-    LocationFromDefault_Id, DetailScreenAppearance, PartyName_Caption, Ref_Caption)
+    LocationFromDefault_Id, DetailScreenAppearance, PartyName_Caption, Ref_Caption,
+    CashCarryDiscountVouchertype_Id, CashCarryDiscount2Vouchertype_Id,
+    fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible)
 VALUES
- (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref'),
- (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.'),
- (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref');
+ (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0),
+ (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0),
+ (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.
@@ -35,3 +45,21 @@ INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value)
 SELECT v.vouchertype_id, 1, a.accesstype_id, CASE a.accesstype_id WHEN 11 THEN 1 ELSE 0 END
   FROM vouchertype v CROSS JOIN access_types a
  WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id IN (9, 11, 20, 21);
+
+-- Who pays the freight of an invoice (Blank_All selects the second entry): 1 deducts the freight
+-- from a sale, 2 adds it to the bill (the other way round on a purchase).
+INSERT INTO freightpaidby (freightpaidby_Id, freightpaidby_Name)
+SELECT 1, 'Paid by Us' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM freightpaidby WHERE freightpaidby_Id = 1);
+INSERT INTO freightpaidby (freightpaidby_Id, freightpaidby_Name)
+SELECT 2, 'Paid by Party' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM freightpaidby WHERE freightpaidby_Id = 2);
+
+-- admin's layout of the entry tab (the screen keeps each user's panel bounds here; without a row
+-- every panel starts as a 200 x 200 box): 1 header, 2 lines, 4 settlement, 5 totals.
+INSERT INTO vouchertype_sizelocation (User_Id, Vouchertype_Id, Object_Id, `left`, Top, Width, Height, `right`, bottom)
+SELECT 1, v.vouchertype_id, o.Object_Id, o.l, o.t, o.w, o.h, '', ''
+  FROM vouchertype v
+  CROSS JOIN (SELECT 1 AS Object_Id, '20' AS l, '20' AS t, '1000' AS w, '170' AS h
+              UNION ALL SELECT 2, '20', '200', '760', '330'
+              UNION ALL SELECT 4, '790', '200', '230', '150'
+              UNION ALL SELECT 5, '790', '360', '230', '300') o
+ WHERE v.vouchertype_id IN (200, 201, 202);

@@ -636,6 +636,42 @@ Partial Public Class Frm_SaleTaxInvoice4
         ' treats 2 as shown while If x = 1 treats it as hidden.
         Tlp_SubListEmp.Visible = IIf(SubListOptions_Visible = 1, True, False)
 
+        ' The parts this generation of the screen adds: open texts, rates, folios, tags, service
+        ' charges and the floating panels (QT2100 keypad, last transactions, job links).
+        Tlp_OpenText1.Visible = IIf(OpenText1_visible = 1, True, False)
+        Lbl_OpenText1.Text = OpenText1_caption
+        Tlp_OpenText2.Visible = IIf(OpenText2_visible = 1, True, False)
+        Lbl_OpenText2.Text = OpenText2_caption
+        Tlp_OpenText3.Visible = IIf(OpenText3_visible = 1, True, False)
+        Lbl_OpenText3.Text = OpenText3_caption
+        Tlp_OpenText4.Visible = IIf(OpenText4_visible = 1, True, False)
+        Lbl_OpenText4.Text = OpenText4_caption
+        Tlp_OpenText5.Visible = IIf(OpenText5_visible = 1, True, False)
+        Lbl_OpenText5.Text = OpenText5_caption
+        Tlp_OpenText6.Visible = IIf(OpenText6_visible = 1, True, False)
+        Lbl_OpenText6.Text = OpenText6_caption
+        Tlp_OpenText7.Visible = IIf(OpenText7_visible = 1, True, False)
+        Lbl_OpenText7.Text = OpenText7_caption
+        Tlp_OpenText8.Visible = IIf(OpenText8_visible = 1, True, False)
+        Lbl_OpenText8.Text = OpenText8_caption
+        Tlp_OpenText9.Visible = IIf(OpenText9_visible = 1, True, False)
+        Lbl_OpenText9.Text = OpenText9_caption
+        Tlp_OpenText10.Visible = IIf(OpenText10_visible = 1, True, False)
+        Lbl_OpenText10.Text = OpenText10_caption
+        Tlp_M_Rate.Visible = IIf(m_rate_visible = 1, True, False)
+        Tlp_PartyFolio.Visible = IIf(PartyFolio_Visible = 1, True, False)
+        Tlp_ParentSaletaxM_Id.Visible = IIf(ParentSaletaxM_Id_Visible = 1, True, False)
+        Tlp_VehicleAccount.Visible = IIf(VehicleAccount_Visible = 1, True, False)
+        Tlp_Tag.Visible = IIf(Tag_Visible = 1, True, False)
+        Tlp_ServiceCharges.Visible = IIf(ServiceCharges_Visible = 1, True, False)
+        Lbl_ServiceCharges.Text = ServiceCharges_Caption
+        Panel_QT2100.Visible = IIf(QT2100_Keypad_Visible = 1, True, False)
+        Cmd_Qt2100Resize.Visible = Panel_QT2100.Visible
+        If QT2100_Keypad_Visible = 1 Then Qt2100_show()
+        Panel_Last3Trans.Visible = IIf(Last3Trans_Party_Item_Visible = 1, True, False)
+        Panel_Job.Visible = IIf(JobMultiple_Visible = 1, True, False)
+
+
         If Me.TouchTransType_visible = 0 Then
             Me.Tlp_TouchTransType.Visible = False
         Else

@@ -45,6 +45,9 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Tb_AddDeleteEditD.Visible = True
                 Tb_Navigation.Visible = False
                 ULabelX1.Visible = False
+                ' Pictures and tags belong to a saved invoice; Fill_All shows them again.
+                Panel_Pics.Visible = False
+                Panel_AssetTags.Visible = False
         End Select
     End Sub
 
