@@ -6,7 +6,8 @@
 --   202 Delivery Note     (Sales)      stock out only, customers
 -- Lists (rows of customers / items carry these as vouchertype_id): 210 Customers, 211 Suppliers,
 -- 220 Items; 230 and 231 the cash-and-carry discount choices the screen selects the first of when
--- it blanks (each needs at least one row, 'None').
+-- it blanks (each needs at least one row, 'None'); 232 the currencies (the local one; a line's
+-- amount is its value times the exchange rate of the chosen currency, 1 without a rate row).
 
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (200, 'Sale Invoice', 4, 0, 1, 1),
@@ -16,22 +17,24 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (211, 'Suppliers', 3, 0, 1, 11),
  (220, 'Items', 3, 0, 1, 20),
  (230, 'Cash and Carry Discounts', 2, 0, 1, 30),
- (231, 'Cash and Carry Discounts 2', 2, 0, 1, 31);
+ (231, 'Cash and Carry Discounts 2', 2, 0, 1, 31),
+ (232, 'Currencies', 2, 0, 1, 32);
 
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable)
 VALUES (230, 230, 1, 'NONE', 'None', 1, 1, 1, 1, 1),
-       (231, 231, 1, 'NONE', 'None', 1, 1, 1, 1, 1);
+       (231, 231, 1, 'NONE', 'None', 1, 1, 1, 1, 1),
+       (232, 232, 1, 'LOCAL', 'Local Currency', 1, 1, 1, 1, 1);
 
 INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
     Party_VoucherTypeId, Item_VoucherTypeId, QtyPositve, StkLedgerEffect, FinancialEntries, StockEntries,
     LocationFromDefault_Id, DetailScreenAppearance, PartyName_Caption, Ref_Caption,
     CashCarryDiscountVouchertype_Id, CashCarryDiscount2Vouchertype_Id,
-    fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible)
+    fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible, Aging_Visible, Rep_Visible, UnitLevel_Default, DetailColumn_Sorting, CurrencyVoucherType_Id)
 VALUES
- (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0),
- (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0),
- (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0);
+ (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232),
+ (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232),
+ (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.
@@ -63,3 +66,11 @@ SELECT 1, v.vouchertype_id, o.Object_Id, o.l, o.t, o.w, o.h, '', ''
               UNION ALL SELECT 4, '790', '200', '230', '150'
               UNION ALL SELECT 5, '790', '360', '230', '300') o
  WHERE v.vouchertype_id IN (200, 201, 202);
+
+-- The invoice screen reads the captions and switches of its item list (Item_VoucherTypeId) from
+-- vouchertype_item and of its party list (Party_VoucherTypeId) from vouchertype_cust, and sets up
+-- its line grid only when both rows exist. These lists are not screens of their own here.
+INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
+VALUES (220, 1, 1, '', '');
+INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address)
+VALUES (210, 1, 1, '', '', '0'), (211, 1, 1, '', '', '0');

@@ -46,12 +46,12 @@ Partial Public Class Frm_SaleTaxInvoice4
         Dim ds As New DataSet
         Dim da As New MySqlDataAdapter
         da.SelectCommand = SqlCmd
-        ' The table is named "books" here, and the member paths below must use that same prefix
-        ' because the DataSource is the whole DataSet.
         da.Fill(ds, "books")
-        sender.DataSource = ds
-        sender.DisplayMember = "books.books_name"
-        sender.ValueMember = "books.coa_id"
+        ' The list is bound to the table itself (as Common.FillComboBox binds), so its items are
+        ' rows under Mono too.
+        sender.DataSource = ds.Tables("books")
+        sender.DisplayMember = "books_name"
+        sender.ValueMember = "coa_id"
         ' Preselects the first book so a value is always set when any book exists for the company
         ' and year.
         If sender.Items.Count > 0 Then sender.SelectedIndex = 0
