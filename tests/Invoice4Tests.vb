@@ -6,6 +6,7 @@ Imports System.Reflection
 Public Class Invoice4Tests
     ' A customer, a supplier, two items (Pcs, and Box of 12) and the ledger accounts the postings use.
     Public Shared Sub MakeData()
+        Scalar("update users set Logged_In=0 where user_name='admin'")
         Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks; " &
                "delete from customers where vouchertype_id in (210,211); delete from items where VoucherType_Id=220; " &
                "delete from items_unit where item_id in (901,902); delete from coa where coa_id between 9001 and 9010; " &
@@ -49,28 +50,142 @@ Public Class Invoice4Tests
                       If Item <> "" Then PickFrom(D.SlcMultiCombo_Item, Item)
                       D.Txt_Qty.Text = Qty
                       Leave(D.Txt_Qty)
-                      Console.WriteLine("SV: " & String.Join("|", {D.Cmb_Units, D.Cmb_UnitRate, D.Cmb_UnitCarry, D.Cmb_UnitZakat, D.Cmb_QtyType}.Select(Function(C) C.Name & "=" & Convert.ToString(C.SelectedValue) & "/" & C.Text)) & " lt=" & D.Txt_LineTotal.Text)
-                      Console.WriteLine("LINE: id=" & D.SlcMultiCombo_Item.MyId & " units=" & D.Cmb_Units.Items.Count & " lv=" & F.VisibleLevels & " " & D.SlcMultiCombo_Item.MyText & " unit=" & D.Cmb_Units.Text & " rate=" & D.Txt_Rate.Text & " total=" & D.Txt_LineTotalAfterTax.Text)
+                      Console.WriteLine("LINE: " & D.SlcMultiCombo_Item.MyText & " " & D.Txt_Qty.Text & " " & D.Cmb_Units.Text & " x " & D.Txt_Rate.Text & " = " & D.Txt_LineTotalAfterTax.Text)
                       ' Clicked without pumping messages here, so the dialog's own loop sees it close.
                       D.Cmd_Save.PerformClick()
+                      ' A line the editor refused stays on screen; the user closes it.
+                      If D.Visible Then D.Close()
                   End Sub)
         F.Tb_AddD.PerformClick()
         Pump(0.3)
     End Sub
 
-    Public Shared Sub NewSaleInvoice()
+    Public Shared Sub OpenScreen()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
-        Console.WriteLine("COLS: " & F.Grd_SaleTax.ColumnCount)
+        Console.WriteLine("SCREEN: " & F.Lbl_FormCaption.Text & " party=" & F.Lbl_PartyName.Text & " tabs=" & F.Tab_Main.Visible & " columns=" & F.Grd_SaleTax.ColumnCount & " add=" & F.Tb_Add.Visible)
+        Shot("open_" & F.Tag)
+    End Sub
+
+    ' An invoice for the party picked by Party with the lines Items (name:qty, ...), saved.
+    Public Shared Sub MakeInvoice(ByVal F As Frm_SaleTaxInvoice4, ByVal Party As String, ByVal Ref As String, ByVal ParamArray Lines As String())
         F.Tb_Add.PerformClick() : Pump()
-        Console.WriteLine("COLS: " & F.Grd_SaleTax.ColumnCount)
-        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
-        F.Txt_Ref.Text = "PO-77"
-        AddLine(F, "Widget", "3")
-        AddLine(F, "Gadget", "4")
+        If Party <> "" Then PickFrom(F.SlcMultiCombo_Customer, Party)
+        F.Txt_Ref.Text = Ref
+        For Each L As String In Lines
+            AddLine(F, L.Split(":"c)(0), L.Split(":"c)(1))
+        Next
         Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
-        Shot("lines")
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " no=" & F.Txt_DisplayId.Text & " mode=" & F.AddorEdit)
+    End Sub
+
+    Public Shared Sub PurchaseInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Beta", "B-12", "Widget:10")
+        Shot("purchase")
+    End Sub
+
+    Public Shared Sub RefusedEntries()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        AddLine(F, "", "2")
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("MODE: " & F.AddorEdit)
+    End Sub
+
+    Public Shared Sub EditRevertDelete()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-77", "Widget:3", "Gadget:4")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Ref.Text = "PO-78"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EDITED: ref=" & F.Txt_Ref.Text & " mode=" & F.AddorEdit & " db=" & Scalar("select concat(ref_no,'/',edited) from saletax_m")) 
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Ref.Text = "WRONG"
+        F.Tb_Revert.PerformClick() : Pump()
+        Console.WriteLine("REVERTED: ref=" & F.Txt_Ref.Text & " mode=" & F.AddorEdit)
+        Answers.Enqueue(MsgBoxResult.Yes)
+        F.Tb_Delete.PerformClick() : Pump()
+        Console.WriteLine("DELETED: id=" & F.Txt_Id.Text)
+    End Sub
+
+    Public Shared Sub Browse()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        MakeInvoice(F, "Alpha", "THIRD", "Gadget:3")
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+        F.Move_Next.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+        F.Move_Previous.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+    End Sub
+
+    Public Shared Sub NewSaleInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-77", "Widget:3", "Gadget:4")
         Shot("saved")
+    End Sub
+
+    <Fact>
+    Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
+        MakeData()
+        Dim Sale As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.OpenScreen", "quit")
+        Assert.Contains("SCREEN: Sale Invoice party=Customer tabs=True", Sale)
+        Assert.DoesNotContain("MSG:", Sale)
+        Assert.Contains("SCREEN: Purchase Invoice party=Supplier tabs=True", Run("login", "admin", "admin", "open", "Purchase Invoice", "call", "Invoice4Tests.OpenScreen", "quit"))
+    End Sub
+
+    <Fact>
+    Public Sub SaleInvoiceWithTwoLinesIsSavedWithItsPostings()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.NewSaleInvoice", "quit")
+        Assert.Contains("ROWS: 2 TOTAL: 600", Output)
+        Assert.Contains("SAVED: id=1 no=1 mode=" & vbLf, Output)
+        Assert.Equal("200/501/PO-77/600.0000", Scalar("select concat(vouchertype_id,'/',Customer_id,'/',ref_no,'/',GrandTotal) from saletax_m"))
+        Assert.Equal("-3.0000,-4.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
+        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-600.0000", Scalar("select Amount from financials where coa_id=9002").ToString)
+        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks where m_id=1").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LineWithoutItemAndInvoiceWithoutCustomerAreRefused()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.RefusedEntries", "quit")
+        Assert.Contains("MSG: Incomplete Data", Output)
+        Assert.Contains("ROWS: 0", Output)
+        Assert.Contains("MSG: Please select the proper Customer", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m")))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsEditedRevertedAndDeletedWithItsPostings()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditRevertDelete", "quit")
+        Assert.Contains("EDITED: ref=PO-78 mode= db=PO-78/1", Output)
+        Assert.Contains("REVERTED: ref=PO-78 mode=" & vbLf, Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m")) + CLng(Scalar("select count(*) from saletax_d")) + CLng(Scalar("select count(*) from financials")) + CLng(Scalar("select count(*) from stocks")))
+    End Sub
+
+    <Fact>
+    Public Sub InvoicesAreBrowsedFirstNextLastPrevious()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.Browse", "quit")
+        Assert.Contains("AT: 1 FIRST" & vbLf & "AT: 2 SECOND" & vbLf & "AT: 3 THIRD" & vbLf & "AT: 2 SECOND", Output)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseInvoiceTakesStockInAndCreditsTheSupplier()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Invoice", "call", "Invoice4Tests.PurchaseInvoice", "quit")
+        Assert.Contains("SAVED: id=1 no=1", Output)
+        Assert.Equal("10.0000", Scalar("select sum(Qty) from stocks").ToString)
+        Assert.Equal("-1200.0000", Scalar("select Amount from financials where coa_id=9004").ToString)
     End Sub
 End Class
