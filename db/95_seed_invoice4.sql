@@ -4,6 +4,7 @@
 --   200 Sale Invoice      (Sales)      stock out, ledger, customers
 --   201 Purchase Invoice  (Purchases)  stock in, ledger, suppliers
 --   202 Delivery Note     (Sales)      stock out only, customers
+-- Layouts (PrintType_Id): 4 the multi-product invoice, 6 the outward delivery note.
 -- Lists (rows of customers / items carry these as vouchertype_id): 210 Customers, 211 Suppliers,
 -- 220 Items; 230 and 231 the cash-and-carry discount choices the screen selects the first of when
 -- it blanks (each needs at least one row, 'None'); 232 the currencies (the local one; a line's
@@ -30,11 +31,11 @@ INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
     Party_VoucherTypeId, Item_VoucherTypeId, QtyPositve, StkLedgerEffect, FinancialEntries, StockEntries,
     LocationFromDefault_Id, DetailScreenAppearance, PartyName_Caption, Ref_Caption,
     CashCarryDiscountVouchertype_Id, CashCarryDiscount2Vouchertype_Id,
-    fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible, Aging_Visible, Rep_Visible, UnitLevel_Default, DetailColumn_Sorting, CurrencyVoucherType_Id)
+    fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible, Aging_Visible, Rep_Visible, UnitLevel_Default, DetailColumn_Sorting, CurrencyVoucherType_Id, PrintType_Id)
 VALUES
- (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232),
- (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232),
- (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232);
+ (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4),
+ (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4),
+ (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.

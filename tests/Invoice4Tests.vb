@@ -110,6 +110,18 @@ Public Class Invoice4Tests
         Console.WriteLine("DELETED: id=" & F.Txt_Id.Text)
     End Sub
 
+    Public Shared Sub PrintInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-90", "Widget:2")
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "temptest.pdf"))
+        Try
+            F.Tb_Print.PerformClick() : Pump()
+        Catch ex As ComponentModel.Win32Exception
+            Console.WriteLine("NO VIEWER: " & ex.Message)
+        End Try
+        Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
+    End Sub
+
     Public Shared Sub Browse()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
@@ -171,6 +183,13 @@ Public Class Invoice4Tests
         Assert.Contains("REVERTED: ref=PO-78 mode=" & vbLf, Output)
         Assert.Contains("MSG: Deleted successfully", Output)
         Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m")) + CLng(Scalar("select count(*) from saletax_d")) + CLng(Scalar("select count(*) from financials")) + CLng(Scalar("select count(*) from stocks")))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsPrintedInTheLayoutItsPrintTypePicks()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintInvoice", "quit")
+        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintMultiProducts | Parameters: |   id = 1", Output)
     End Sub
 
     <Fact>
