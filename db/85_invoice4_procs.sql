@@ -1,41 +1,9 @@
 -- Routines of the sale/purchase invoice screen (Frm_SaleTaxInvoice4).
--- func_itemMultiplier: how many of the item's smallest unit one unit holds (items_unit.multiplier
--- is per level, relative to the level below, so the levels up to the unit's own multiply).
+-- (func_itemMultiplier, which the screen uses throughout, is the items area's: 85_items_procs.sql.)
 -- proc_FinancialEntry / proc_StockEntry are the posting routines Common.update_financials and
 -- Common.update_StockEntries call; this file writes entry type 4 (ledger of a saletax_m voucher)
 -- and 2 (stock of a saletax_m voucher). Other entry types belong to the screens that post them,
 -- so these two are created only where no fuller copy exists yet.
-
-DROP FUNCTION IF EXISTS func_itemMultiplier;
-DELIMITER $$
-CREATE FUNCTION func_itemMultiplier(v_item_id BIGINT, v_unit_id BIGINT) RETURNS DECIMAL(18,6)
-READS SQL DATA
-BEGIN
-  DECLARE v_level INT DEFAULT NULL;
-  DECLARE v_result DECIMAL(18,6) DEFAULT 1;
-  DECLARE v_mult DECIMAL(18,6);
-  DECLARE done INT DEFAULT 0;
-  DECLARE cur CURSOR FOR
-    SELECT IFNULL(NULLIF(TRIM(multiplier), '') + 0, 1) FROM items_unit
-     WHERE item_id = v_item_id AND CAST(IFNULL(NULLIF(level, ''), 0) AS SIGNED) <= v_level;
-  DECLARE CONTINUE HANDLER FOR NOT FOUND SET done = 1;
-
-  SELECT CAST(IFNULL(NULLIF(level, ''), 1) AS SIGNED) INTO v_level
-    FROM items_unit WHERE itemunit_id = v_unit_id AND item_id = v_item_id LIMIT 1;
-  IF v_level IS NULL THEN
-    RETURN 1;
-  END IF;
-  SET done = 0;
-  OPEN cur;
-  read_loop: LOOP
-    FETCH cur INTO v_mult;
-    IF done = 1 THEN LEAVE read_loop; END IF;
-    IF v_mult <> 0 THEN SET v_result = v_result * v_mult; END IF;
-  END LOOP;
-  CLOSE cur;
-  RETURN v_result;
-END$$
-DELIMITER ;
 
 DELIMITER $$
 CREATE PROCEDURE IF NOT EXISTS proc_FinancialEntry(IN v_EntryType_Id INT, IN v_Entry_Id BIGINT, IN v_FinancialsTable_Name VARCHAR(64))
