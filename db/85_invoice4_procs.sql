@@ -1,0 +1,72 @@
+-- Routines of the sale/purchase invoice screen (Frm_SaleTaxInvoice4).
+-- (func_itemMultiplier, which the screen uses throughout, is the items area's: 85_items_procs.sql.)
+-- proc_FinancialEntry / proc_StockEntry are the posting routines Common.update_financials and
+-- Common.update_StockEntries call; this file writes entry type 4 (ledger of a saletax_m voucher)
+-- and 2 (stock of a saletax_m voucher). Other entry types belong to the screens that post them,
+-- so these two are created only where no fuller copy exists yet.
+
+DELIMITER $$
+CREATE PROCEDURE IF NOT EXISTS proc_FinancialEntry(IN v_EntryType_Id INT, IN v_Entry_Id BIGINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  -- Ledger of one invoice (saletax_m): the party carries the invoice value (net plus tax) less
+  -- what was settled at once (cash, cheque, card, discount tendered); the sales/purchase account
+  -- (ContraGainCoa_Id of the voucher type), the tax account (ContraGst1Coa_Id), the discount
+  -- account (ContraDiscCoa_Id) and the books take the other side. saletax_m keeps the amounts
+  -- signed by the voucher type's QtyPositve, so a purchase posts the mirror of a sale.
+  SET @t = v_FinancialsTable_Name;
+  SET @m = v_Entry_Id;
+  SET @e = v_EntryType_Id;
+  SET @sql = CONCAT('DELETE FROM `', REPLACE(@t, '`', ''), '` WHERE m_id = ? AND EntryType_Id = ?');
+  PREPARE st FROM @sql; EXECUTE st USING @m, @e; DEALLOCATE PREPARE st;
+
+  IF v_EntryType_Id = 4 THEN
+    SET @sql = CONCAT('INSERT INTO `', REPLACE(@t, '`', ''), '` (m_id, EntryType_Id, VoucherType_Id, Dated, coa_id, Narration, currency_Id, rep_id, tag_id, Amount, companies_id, fiscalyear_id) ',
+      'SELECT m.saletaxm_id, ?, m.vouchertype_id, m.dated, x.coa_id, CONCAT(vt.vouchertype_name, '' #'', m.display_id), m.currency_Id, m.rep_id, m.tag_id, x.amount, m.companies_id, m.fiscalyear_id ',
+      'FROM saletax_m m ',
+      'JOIN vouchertype vt ON vt.vouchertype_id = m.vouchertype_id ',
+      'JOIN (',
+      '  SELECT m1.saletaxm_id, IFNULL(c.customer_coaid, 0) AS coa_id, m1.saletaxm_total + m1.saletaxm_TaxTotal + m1.cash_adjusted + m1.chq_adjusted + m1.creditcard_adjusted + m1.disc_tendered AS amount ',
+      '    FROM saletax_m m1 LEFT JOIN customers c ON c.customer_id = m1.Customer_id ',
+      '  UNION ALL SELECT m2.saletaxm_id, IFNULL(s.ContraGainCoa_Id, 0), -m2.saletaxm_total FROM saletax_m m2 ',
+      '    LEFT JOIN vouchertype_trans s ON s.vouchertype_id = m2.vouchertype_id AND s.Company_Id = m2.companies_id AND s.FiscalYear_Id = m2.fiscalyear_id ',
+      '  UNION ALL SELECT m3.saletaxm_id, IFNULL(s.ContraGst1Coa_Id, 0), -m3.saletaxm_TaxTotal FROM saletax_m m3 ',
+      '    LEFT JOIN vouchertype_trans s ON s.vouchertype_id = m3.vouchertype_id AND s.Company_Id = m3.companies_id AND s.FiscalYear_Id = m3.fiscalyear_id ',
+      '  UNION ALL SELECT m4.saletaxm_id, m4.CashCoa_Id, -m4.cash_adjusted FROM saletax_m m4 ',
+      '  UNION ALL SELECT m5.saletaxm_id, m5.BankCoa_Id, -m5.chq_adjusted FROM saletax_m m5 ',
+      '  UNION ALL SELECT m6.saletaxm_id, m6.CreditCardCoa_Id, -m6.creditcard_adjusted FROM saletax_m m6 ',
+      '  UNION ALL SELECT m7.saletaxm_id, IFNULL(s.ContraDiscCoa_Id, 0), -m7.disc_tendered FROM saletax_m m7 ',
+      '    LEFT JOIN vouchertype_trans s ON s.vouchertype_id = m7.vouchertype_id AND s.Company_Id = m7.companies_id AND s.FiscalYear_Id = m7.fiscalyear_id ',
+      ') x ON x.saletaxm_id = m.saletaxm_id ',
+      'WHERE m.saletaxm_id = ? AND x.amount <> 0');
+    PREPARE st FROM @sql; EXECUTE st USING @e, @m; DEALLOCATE PREPARE st;
+  END IF;
+END$$
+DELIMITER ;
+
+DELIMITER $$
+CREATE PROCEDURE IF NOT EXISTS proc_StockEntry(IN v_EntryType_Id INT, IN v_Entry_Id BIGINT, IN v_StocksTable_Name VARCHAR(64))
+BEGIN
+  -- Stock of one invoice (saletax_d lines of a voucher whose StkLedgerEffect is 1): each line
+  -- moves qty x unit_equalto of the smallest unit at its location (qty is already signed by
+  -- QtyPositve); a line with another "to" location moves the same quantity in there.
+  SET @t = v_StocksTable_Name;
+  SET @m = v_Entry_Id;
+  SET @e = v_EntryType_Id;
+  SET @sql = CONCAT('DELETE FROM `', REPLACE(@t, '`', ''), '` WHERE m_id = ? AND EntryType_Id = ?');
+  PREPARE st FROM @sql; EXECUTE st USING @m, @e; DEALLOCATE PREPARE st;
+
+  IF v_EntryType_Id = 2 THEN
+    SET @sql = CONCAT('INSERT INTO `', REPLACE(@t, '`', ''), '` (m_id, d_id, EntryType_Id, VoucherType_Id, Dated, item_id, location_id, Serial, Qty, Rate, Amount, companies_id, fiscalyear_id) ',
+      'SELECT m.saletaxm_id, d.saletaxd_id, ?, m.vouchertype_id, m.dated, d.item_id, d.locationD_id, d.Serial, ',
+      '  d.qty * IF(d.unit_equalto = 0, 1, d.unit_equalto), d.rate, d.Amount, m.companies_id, m.fiscalyear_id ',
+      'FROM saletax_d d JOIN saletax_m m ON m.saletaxm_id = d.saletaxm_id ',
+      'WHERE m.saletaxm_id = ? AND m.StkLedgerEffect = 1 AND d.qty <> 0 ',
+      'UNION ALL ',
+      'SELECT m.saletaxm_id, d.saletaxd_id, ?, m.vouchertype_id, m.dated, d.item_id, d.locationDTo_id, d.Serial, ',
+      '  -d.qty * IF(d.unit_equalto = 0, 1, d.unit_equalto), d.rate, -d.Amount, m.companies_id, m.fiscalyear_id ',
+      'FROM saletax_d d JOIN saletax_m m ON m.saletaxm_id = d.saletaxm_id ',
+      'WHERE m.saletaxm_id = ? AND m.StkLedgerEffect = 1 AND d.qty <> 0 AND d.locationDTo_id <> 0 AND d.locationDTo_id <> d.locationD_id');
+    PREPARE st FROM @sql; EXECUTE st USING @e, @m, @e, @m; DEALLOCATE PREPARE st;
+  END IF;
+END$$
+DELIMITER ;

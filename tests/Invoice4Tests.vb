@@ -1,0 +1,210 @@
+Imports System.Reflection
+
+' Issue "Sale and purchase invoices": Frm_SaleTaxInvoice4 opened from the menu for its voucher
+' types (Sale Invoice 200, Purchase Invoice 201, Delivery Note 202), run as a user would, on a
+' customer, a supplier and two items made here.
+Public Class Invoice4Tests
+    ' A customer, a supplier, two items (Pcs, and Box of 12) and the ledger accounts the postings use.
+    Public Shared Sub MakeData()
+        Scalar("update users set Logged_In=0 where user_name='admin'")
+        Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks; " &
+               "delete from customers where vouchertype_id in (210,211); delete from items where VoucherType_Id=220; " &
+               "delete from items_unit where item_id in (901,902); delete from coa where coa_id between 9001 and 9010; " &
+               "delete from customer_type where customertype_id=241")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (241, 240, 1, 'Retail', 1, 1, 1)")
+        Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (9001,'Cash',1,1),(9002,'Sales',1,1),(9003,'Inv4 Alpha Stores',1,1),(9004,'Inv4 Beta Mills',1,1),(9005,'Sales Tax',1,1)")
+        Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id) values " &
+               "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',241,210,1,1,1,9003,1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',241,211,1,1,1,9004,1)")
+        Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',220,1,1,1,1,'0'),(902,'2','Inv4 Gadget',220,1,1,1,1,'0')")
+        Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price) values " &
+               "(9011,901,'1','Pcs',1,'1',0,100,120,70),(9012,901,'2','Box',1,'12',9011,1200,1440,840),(9021,902,'1','Pcs',1,'1',0,50,60,30)")
+        Scalar("update vouchertype_trans set ContraGainCoa_Id=9002, ContraGst1Coa_Id=9005 where vouchertype_id in (200,201,202)")
+    End Sub
+
+    ' Types Text into a multi-column combo and picks the first row listed, as a user does.
+    Public Shared Sub PickFrom(ByVal Combo As slcMultiCombo.slcMultiCombo, ByVal Text As String)
+        Combo.MyText = Text
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Combo, Nothing)
+        Pump(0.2)
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Combo, {0})
+        Pump(0.2)
+    End Sub
+
+    ' Leaves a box as the user does by tabbing on (its LostFocus runs).
+    Public Shared Sub Leave(ByVal Box As Control)
+        GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {EventArgs.Empty})
+        Pump(0.1)
+    End Sub
+
+    Public Shared Sub Shot(ByVal Name As String)
+        Pump(0.5)
+        Process.Start("import", "-window root /tmp/inv4_" & Name & ".png").WaitForExit()
+    End Sub
+
+    ' Adds one line through the line editor (the dialog Add opens): item, quantity, then Save.
+    Public Shared Sub AddLine(ByVal F As Frm_SaleTaxInvoice4, ByVal Item As String, ByVal Qty As String)
+        Dim Before As Integer = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Count
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Count > Before AndAlso Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Last.Visible,
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Last
+                      If Item <> "" Then PickFrom(D.SlcMultiCombo_Item, Item)
+                      D.Txt_Qty.Text = Qty
+                      Leave(D.Txt_Qty)
+                      Console.WriteLine("LINE: " & D.SlcMultiCombo_Item.MyText & " " & D.Txt_Qty.Text & " " & D.Cmb_Units.Text & " x " & D.Txt_Rate.Text & " = " & D.Txt_LineTotalAfterTax.Text)
+                      ' Clicked without pumping messages here, so the dialog's own loop sees it close.
+                      D.Cmd_Save.PerformClick()
+                      ' A line the editor refused stays on screen; the user closes it.
+                      If D.Visible Then D.Close()
+                  End Sub)
+        F.Tb_AddD.PerformClick()
+        Pump(0.3)
+    End Sub
+
+    Public Shared Sub OpenScreen()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        Console.WriteLine("SCREEN: " & F.Lbl_FormCaption.Text & " party=" & F.Lbl_PartyName.Text & " tabs=" & F.Tab_Main.Visible & " columns=" & F.Grd_SaleTax.ColumnCount & " add=" & F.Tb_Add.Visible)
+        Shot("open_" & F.Tag)
+    End Sub
+
+    ' An invoice for the party picked by Party with the lines Items (name:qty, ...), saved.
+    Public Shared Sub MakeInvoice(ByVal F As Frm_SaleTaxInvoice4, ByVal Party As String, ByVal Ref As String, ByVal ParamArray Lines As String())
+        F.Tb_Add.PerformClick() : Pump()
+        If Party <> "" Then PickFrom(F.SlcMultiCombo_Customer, Party)
+        F.Txt_Ref.Text = Ref
+        For Each L As String In Lines
+            AddLine(F, L.Split(":"c)(0), L.Split(":"c)(1))
+        Next
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " no=" & F.Txt_DisplayId.Text & " mode=" & F.AddorEdit)
+    End Sub
+
+    Public Shared Sub PurchaseInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Beta", "B-12", "Widget:10")
+        Shot("purchase")
+    End Sub
+
+    Public Shared Sub RefusedEntries()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        AddLine(F, "", "2")
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("MODE: " & F.AddorEdit)
+    End Sub
+
+    Public Shared Sub EditRevertDelete()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-77", "Widget:3", "Gadget:4")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Ref.Text = "PO-78"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EDITED: ref=" & F.Txt_Ref.Text & " mode=" & F.AddorEdit & " db=" & Scalar("select concat(ref_no,'/',edited) from saletax_m")) 
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Ref.Text = "WRONG"
+        F.Tb_Revert.PerformClick() : Pump()
+        Console.WriteLine("REVERTED: ref=" & F.Txt_Ref.Text & " mode=" & F.AddorEdit)
+        Answers.Enqueue(MsgBoxResult.Yes)
+        F.Tb_Delete.PerformClick() : Pump()
+        Console.WriteLine("DELETED: id=" & F.Txt_Id.Text)
+    End Sub
+
+    Public Shared Sub PrintInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-90", "Widget:2")
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "temptest.pdf"))
+        Try
+            F.Tb_Print.PerformClick() : Pump()
+        Catch ex As ComponentModel.Win32Exception
+            Console.WriteLine("NO VIEWER: " & ex.Message)
+        End Try
+        Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
+    End Sub
+
+    Public Shared Sub Browse()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        MakeInvoice(F, "Alpha", "THIRD", "Gadget:3")
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+        F.Move_Next.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+        F.Move_Previous.PerformClick() : Pump()
+        Console.WriteLine("AT: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text)
+    End Sub
+
+    Public Shared Sub NewSaleInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-77", "Widget:3", "Gadget:4")
+        Shot("saved")
+    End Sub
+
+    <Fact>
+    Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
+        MakeData()
+        Dim Sale As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.OpenScreen", "quit")
+        Assert.Contains("SCREEN: Sale Invoice party=Customer tabs=True", Sale)
+        Assert.DoesNotContain("MSG:", Sale)
+        Assert.Contains("SCREEN: Purchase Invoice party=Supplier tabs=True", Run("login", "admin", "admin", "open", "Purchase Invoice", "call", "Invoice4Tests.OpenScreen", "quit"))
+    End Sub
+
+    <Fact>
+    Public Sub SaleInvoiceWithTwoLinesIsSavedWithItsPostings()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.NewSaleInvoice", "quit")
+        Assert.Contains("ROWS: 2 TOTAL: 600", Output)
+        Assert.Contains("SAVED: id=1 no=1 mode=" & vbLf, Output)
+        Assert.Equal("200/501/PO-77/600.0000", Scalar("select concat(vouchertype_id,'/',Customer_id,'/',ref_no,'/',GrandTotal) from saletax_m"))
+        Assert.Equal("-3.0000,-4.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
+        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-600.0000", Scalar("select Amount from financials where coa_id=9002").ToString)
+        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks where m_id=1").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LineWithoutItemAndInvoiceWithoutCustomerAreRefused()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.RefusedEntries", "quit")
+        Assert.Contains("MSG: Incomplete Data", Output)
+        Assert.Contains("ROWS: 0", Output)
+        Assert.Contains("MSG: Please select the proper Customer", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m")))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsEditedRevertedAndDeletedWithItsPostings()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditRevertDelete", "quit")
+        Assert.Contains("EDITED: ref=PO-78 mode= db=PO-78/1", Output)
+        Assert.Contains("REVERTED: ref=PO-78 mode=" & vbLf, Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m")) + CLng(Scalar("select count(*) from saletax_d")) + CLng(Scalar("select count(*) from financials")) + CLng(Scalar("select count(*) from stocks")))
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsPrintedInTheLayoutItsPrintTypePicks()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintInvoice", "quit")
+        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintMultiProducts | Parameters: |   id = 1", Output)
+    End Sub
+
+    <Fact>
+    Public Sub InvoicesAreBrowsedFirstNextLastPrevious()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.Browse", "quit")
+        Assert.Contains("AT: 1 FIRST" & vbLf & "AT: 2 SECOND" & vbLf & "AT: 3 THIRD" & vbLf & "AT: 2 SECOND", Output)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseInvoiceTakesStockInAndCreditsTheSupplier()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Invoice", "call", "Invoice4Tests.PurchaseInvoice", "quit")
+        Assert.Contains("SAVED: id=1 no=1", Output)
+        Assert.Equal("10.0000", Scalar("select sum(Qty) from stocks").ToString)
+        Assert.Equal("-1200.0000", Scalar("select Amount from financials where coa_id=9004").ToString)
+    End Sub
+End Class
