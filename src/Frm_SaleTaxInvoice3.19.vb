@@ -217,12 +217,6 @@ Partial Public Class Frm_SaleTaxInvoice3
     Private Txt_ColorDisplayId, Txt_SizeDisplayId As Object
 
 #Region "Unit,Qty & Rate Textboxes settings"
-    ''' <summary>
-    ''' These are loosely typed objects. Assigned values, such as the retail price read from the
-    ''' database, are kept as returned.
-    ''' </summary>
-    Private UnitRateEqualTo As Object
-    Private Tb_TxtItemsRetailRateC As Object
 
 #End Region
 #Region "Barcode Scanning Setting"

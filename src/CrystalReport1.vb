@@ -1,0 +1,31 @@
+''' <summary>
+''' Typed wrapper over the embedded layout CrystalReport1.rpt (printed from the invoice screens).
+''' </summary>
+Public Class CrystalReport1
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "CrystalReport1.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+            ' Do nothing
+        End Set
+    End Property
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "DORNEMEX.CrystalReport1.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+End Class

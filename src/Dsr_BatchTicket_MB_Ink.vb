@@ -1,0 +1,31 @@
+''' <summary>
+''' Typed wrapper over the embedded layout Dsr_BatchTicket_MB_Ink.rpt (printed from the invoice screens).
+''' </summary>
+Public Class Dsr_BatchTicket_MB_Ink
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "Dsr_BatchTicket_MB_Ink.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return True
+        End Get
+        Set(ByVal value As Boolean)
+            ' Do nothing
+        End Set
+    End Property
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "DORNEMEX.Dsr_BatchTicket_MB_Ink.rpt"
+        End Get
+        Set(ByVal value As String)
+            ' Do nothing
+        End Set
+    End Property
+End Class
