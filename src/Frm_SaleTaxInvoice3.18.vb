@@ -191,11 +191,11 @@ Partial Public Class Frm_SaleTaxInvoice3
 
     Private Sub Cmd_ShowPartyLedger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowPartyLedger.Click
         Me.Cmd_ShowPartyLedger.Enabled = False
-        show_partybalance(Lbl_PartyBalance, Now, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), 0, FinancialEntries)
+        Common.show_partybalance(Lbl_PartyBalance, Now, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), 0, FinancialEntries)
         If FinancialEntries = 0 Then
-            Show_PartyLedger(Me.Grd_PartyLedger, Now, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), 0, 1)
+            Common.Show_PartyLedger(Me.Grd_PartyLedger, Now, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), 0, 1)
         Else
-            Show_PartyLedger(Me.Grd_PartyLedger, Now, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), 0, 4)
+            Common.Show_PartyLedger(Me.Grd_PartyLedger, Now, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), 0, 4)
         End If
         Me.Cmd_ShowPartyLedger.Enabled = True
     End Sub

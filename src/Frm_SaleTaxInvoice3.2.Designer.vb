@@ -1049,13 +1049,13 @@ Partial Class Frm_SaleTaxInvoice3
     Friend WithEvents Tb_TxtItemsTaxPercent As System.Windows.Forms.TextBox
     Friend WithEvents Tb_TxtItemsBalQtyCPL As System.Windows.Forms.Label
     Private WithEvents Tb_LBLItemsBalQtyCPL As System.Windows.Forms.Label
-    Friend WithEvents Tb_TxtItemsDisc2Value As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsDisc2Value As System.Windows.Forms.TextBox
     Friend WithEvents Label78 As System.Windows.Forms.Label
     Friend WithEvents Cmd_ScanCodesAdd As System.Windows.Forms.Button
-    Friend WithEvents Tb_TxtItemsDisc2Percent As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsDisc2Percent As System.Windows.Forms.TextBox
     Friend WithEvents Tb_LblItemsDisc2Value As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
-    Friend WithEvents Tb_TxtItemsTaxValue As System.Windows.Forms.Label
+    Friend WithEvents Tb_TxtItemsTaxValue As System.Windows.Forms.TextBox
     Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Tb_LBLItemsDiscPercent As System.Windows.Forms.Label

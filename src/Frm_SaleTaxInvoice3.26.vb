@@ -27,7 +27,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         Dim MyZero As String = StrDup((Decimals), "0")
         Dim DecimalZero As String
         DecimalZero = IIf(Decimals > 0, "." & MyZero, "")
-        MyConvertToCurrency = Format(Decimal.Parse(MyConvertToDecimal(DecimalFigure)), "###,###,###,###,##0" & DecimalZero)
+        MyConvertToCurrency = Strings.Format(Decimal.Parse(MyConvertToDecimal(DecimalFigure)), "###,###,###,###,##0" & DecimalZero)
         Exit Function
 ' Any error in parsing or formatting yields the text "0", not an exception.
 L0:     MyConvertToCurrency = 0
