@@ -210,7 +210,6 @@ Partial Public Class Frm_SaleTaxInvoice3
                 With MyDataSet.Tables(0).Rows(i)
                     Dim RowNumber As Integer = 0
 
-                    With Grd_PartyAgingSummary
                         Dim row As New DataGridViewRow()
                         row.CreateCells(Grd_PartyAgingSummary)
                         ' The summary query has no GROUP BY, so it returns one row even when the
@@ -227,7 +226,6 @@ Partial Public Class Frm_SaleTaxInvoice3
                         row.Cells(Grd_PartyAgingSummary.Columns("241~365 Days").Index).Value = MyConvertToCurrency_X(IIf(TypeOf .Item("241_365") Is DBNull, 0, .Item("241_365")), 0)
                         row.Cells(Grd_PartyAgingSummary.Columns(">365 Days").Index).Value = MyConvertToCurrency_X(IIf(TypeOf .Item("366_Above") Is DBNull, 0, .Item("366_Above")), 0)
                         Grd_PartyAgingSummary.Rows.Add(row)
-                    End With
                 End With
             Next
             Grd_PartyAgingDetail.RowCount = 0
@@ -236,7 +234,6 @@ Partial Public Class Frm_SaleTaxInvoice3
                 With MyDataSet.Tables(0).Rows(i)
                     Dim RowNumber As Integer = 0
 
-                    With Grd_PartyAgingDetail
                         Dim row As New DataGridViewRow()
                         row.CreateCells(Grd_PartyAgingDetail)
 
@@ -254,7 +251,6 @@ Partial Public Class Frm_SaleTaxInvoice3
                         row.Cells(Grd_PartyAgingDetail.Columns("241~365 Days").Index).Value = MyConvertToCurrency_X(.Item("241_365"), 0)
                         row.Cells(Grd_PartyAgingDetail.Columns(">365 Days").Index).Value = MyConvertToCurrency_X(.Item("366_Above"), 0)
                         Grd_PartyAgingDetail.Rows.Add(row)
-                    End With
                 End With
             Next
         End If
