@@ -178,6 +178,8 @@ Public Class Connect_to_Application
                     Consultant_Bounded = ds12.Tables(0).Rows(0)("Consultant_Bounded")
 
                     audituser_enabled = ds12.Tables(0).Rows(0)("audituser_enabled")
+                    FBR_POS_ID = MyConvertToDecimal(ds12.Tables(0).Rows(0)("FBR_POS_ID"))
+                    FBR_POS_CODE = ds12.Tables(0).Rows(0)("FBR_POS_Code")
 
 
                     ds = MyDataSet("select * from companies where companies_id=" & Company_Id, "companies")

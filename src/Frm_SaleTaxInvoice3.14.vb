@@ -63,7 +63,8 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                 Common.Log(Me.Tag, "Add Linked Item", "")
 
-                Dim MyChild As New Frm_SaleTaxInvoiceAddEdit_Dc3
+                Dim MyChild As Object = New_HelperForm("Frm_SaleTaxInvoiceAddEdit_Dc4")
+                If MyChild Is Nothing Then Exit Sub
                 ' DetailLinked_VoucherTypeId is placed in an IN list, so it may name several
                 ' types. Only the first name returned is used in the caption.
                 Dim ds_x As DataSet = Common.MyDataSet("SELECT vouchertype_name from vouchertype where vouchertype_id in (" & DetailLinked_VoucherTypeId & ")", "vouchertype")

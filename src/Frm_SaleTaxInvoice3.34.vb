@@ -107,12 +107,13 @@ Partial Public Class Frm_SaleTaxInvoice3
     '   Routine contains the code for Add Option in toolstip .
     ' **************************************************************************
     Private Sub Tb_AddSettlement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_AddSettlement.Click
-        Dim thisForm As Frm_SaleTaxInvoice3_Settlement
+        Dim thisForm As Object
         ' The action runs only while the button is visible, so hiding the button also blocks the
         ' action.
         If Not Tb_AddSettlement.Visible Then Exit Sub
 
-        thisForm = New Frm_SaleTaxInvoice3_Settlement()
+        thisForm = New_HelperForm("Frm_SaleTaxInvoice4_Settlement")
+        If thisForm Is Nothing Then Exit Sub
         thisForm.Text = "Add New " & Me.Text & " Settlement"
         thisForm.SourceForm = Me
         thisForm.ShowDialog()
@@ -143,12 +144,13 @@ Partial Public Class Frm_SaleTaxInvoice3
     '   Routine contains the code for Edit Option in toolstip .
     ' **************************************************************************
     Private Sub Tb_EditSettlement_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_EditSettlement.Click
-        Dim thisForm As Frm_SaleTaxInvoice3_Settlement
+        Dim thisForm As Object
         If Grd_Settlement.CurrentCellAddress.Y < 0 Then Exit Sub
 
         If Not Tb_EditSettlement.Visible Then Exit Sub
 
-        thisForm = New Frm_SaleTaxInvoice3_Settlement()
+        thisForm = New_HelperForm("Frm_SaleTaxInvoice4_Settlement")
+        If thisForm Is Nothing Then Exit Sub
         thisForm.Text = "Edit " & Me.Text & " Settlement"
 
         thisForm.SourceForm = Me

@@ -145,7 +145,8 @@ Partial Public Class Frm_SaleTaxInvoice3
     Private Sub Add_saletaxd_SizeColor()
         ' Lines can be added only while the Add/Delete/Edit toolbar is shown.
         If Not Tb_AddDeleteEditD.Visible Then Exit Sub
-        Dim txt As New Frm_SaleTaxInvoiceAddEdit3_SizeColor
+        Dim txt As Object = New_HelperForm("Frm_SaleTaxInvoiceAddEdit4_SizeColor")
+        If txt Is Nothing Then Exit Sub
         txt.SendToBack()
         txt.Text = "Add New " & Me.Text
         txt.Name = "Frm_Child"
@@ -161,7 +162,8 @@ Partial Public Class Frm_SaleTaxInvoice3
     End Sub
     Private Sub Edit_saletaxd_SizeColor()
         If Not Tb_AddDeleteEditD.Visible Then Exit Sub
-        Dim txt As New Frm_SaleTaxInvoiceAddEdit3_SizeColor
+        Dim txt As Object = New_HelperForm("Frm_SaleTaxInvoiceAddEdit4_SizeColor")
+        If txt Is Nothing Then Exit Sub
         txt.SendToBack()
         txt.Text = "Edit " & Me.Text
         txt.Name = "Frm_Child"
