@@ -1,31 +1,39 @@
+Imports CrystalDecisions.CrystalReports.Engine
+
 ''' <summary>
-''' Typed wrapper over the embedded layout Dsr_LedgerAccWOchqDate.rpt (printed from the invoice screens).
+''' Wraps the embedded report Dsr_LedgerAccWOchqDate.rpt, named by the finance screens.
 ''' </summary>
 Public Class Dsr_LedgerAccWOchqDate
-    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+    Inherits ReportClass
+
+    Public Sub New()
+        MyBase.New
+    End Sub
 
     Public Overrides Property ResourceName() As String
         Get
             Return "Dsr_LedgerAccWOchqDate.rpt"
         End Get
-        Set(ByVal value As String)
-            ' Do nothing
+        Set
+            'Do nothing
         End Set
     End Property
+
     Public Overrides Property NewGenerator() As Boolean
         Get
-            Return True
+            Return true
         End Get
-        Set(ByVal value As Boolean)
-            ' Do nothing
+        Set
+            'Do nothing
         End Set
     End Property
+
     Public Overrides Property FullResourceName() As String
         Get
             Return "DORNEMEX.Dsr_LedgerAccWOchqDate.rpt"
         End Get
-        Set(ByVal value As String)
-            ' Do nothing
+        Set
+            'Do nothing
         End Set
     End Property
 End Class

@@ -1,31 +1,44 @@
+Imports System
+Imports System.ComponentModel
+Imports CrystalDecisions.Shared
+Imports CrystalDecisions.ReportSource
+Imports CrystalDecisions.CrystalReports.Engine
+
+
 ''' <summary>
-''' Typed wrapper over the embedded layout Dsr_SaleInvoicePrintMelneToUndertaking.rpt (printed from the invoice screens).
+''' Typed handle on the Dsr_SaleInvoicePrintMelneToUndertaking layout, one of the invoice layouts PrintType_Id picks.
 ''' </summary>
 Public Class Dsr_SaleInvoicePrintMelneToUndertaking
-    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+    Inherits ReportClass
+
+    Public Sub New()
+        MyBase.New
+    End Sub
 
     Public Overrides Property ResourceName() As String
         Get
             Return "Dsr_SaleInvoicePrintMelneToUndertaking.rpt"
         End Get
-        Set(ByVal value As String)
-            ' Do nothing
+        Set
+            '. Do nothing
         End Set
     End Property
+
     Public Overrides Property NewGenerator() As Boolean
         Get
-            Return True
+            Return true
         End Get
-        Set(ByVal value As Boolean)
-            ' Do nothing
+        Set
+            '. Do nothing
         End Set
     End Property
+
     Public Overrides Property FullResourceName() As String
         Get
             Return "DORNEMEX.Dsr_SaleInvoicePrintMelneToUndertaking.rpt"
         End Get
-        Set(ByVal value As String)
-            ' Do nothing
+        Set
+            '. Do nothing
         End Set
     End Property
 End Class

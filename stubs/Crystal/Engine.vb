@@ -74,6 +74,13 @@ Namespace CrystalDecisions.CrystalReports.Engine
             File.WriteAllText(fileName, ReportText.Describe(Me, Nothing, Nothing, True))
         End Sub
 
+        ''' <summary>The database logon the report would read its rows with (kept, not used: no rows are read here).</summary>
+        Public ReadOnly Property LogonServer As String = ""
+
+        Public Sub SetDatabaseLogon(user As String, password As String, server As String, database As String)
+            _LogonServer = server
+        End Sub
+
         ''' <summary>There is no printer here; nothing is printed.</summary>
         Public Sub PrintToPrinter(nCopies As Integer, collated As Boolean, startPageN As Integer, endPageN As Integer)
         End Sub
