@@ -1555,4 +1555,19 @@ Partial Public Class Frm_SaleTaxInvoice3
 
     End Sub
 
+    ''' <summary>The exchange rate of the chosen currency (1 when it has no rate row).</summary>
+    Private Sub Cmb_Currency_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Currency.SelectedValueChanged
+        If Not IsNumeric(Cmb_Company.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Currency.SelectedValue) Then
+            Txt_ExchangeRate.Text = 1
+            Exit Sub
+        End If
+
+        Dim ds As DataSet = Common.MyDataSet("select * from currency_rate where company_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and currency_custtypeid=" & Cmb_Currency.SelectedValue, "currency_rate")
+        If ds.Tables(0).Rows.Count > 0 Then
+            Txt_ExchangeRate.Text = ds.Tables(0).Rows(0).Item("currency_rate")
+        Else
+            Txt_ExchangeRate.Text = 1
+        End If
+    End Sub
+
 End Class

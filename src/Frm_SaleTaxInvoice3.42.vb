@@ -96,32 +96,32 @@ Partial Public Class Frm_SaleTaxInvoice3
         AddM("SubList_EmpId", Txt_SubListEmpId.Text)
         AddM("SubList_EmpName", Txt_SubListEmpName.Text)
         AddM("SubList_EmpDetail", Txt_SubListEmpDetail.Text)
-        AddM("letterhead_id", MyConvertToDecimal(Cmb_LetterHead.SelectedValue))
-        AddM("currency_id", MyConvertToDecimal(Cmb_Currency.SelectedValue))
+        AddM("letterhead_id", ComboId(Cmb_LetterHead))
+        AddM("currency_id", ComboId(Cmb_Currency))
         AddM("ExchangeRate", MyConvertToDecimal(Txt_ExchangeRate.Text))
-        AddM("ExchangeRate_CurrId", MyConvertToDecimal(Cmb_CurrExchangeRate.SelectedValue))
-        AddM("Against_VoucherTypeId", MyConvertToDecimal(cmb_AgainstVoucher.SelectedValue))
+        AddM("ExchangeRate_CurrId", ComboId(Cmb_CurrExchangeRate))
+        AddM("Against_VoucherTypeId", ComboId(cmb_AgainstVoucher))
         AddM("Against_mId", MyConvertToDecimal(SlcMultiCombo_AgainstVoucher.MyId))
-        AddM("PaymentTerm_Id", MyConvertToDecimal(Cmb_PaymentTerms.SelectedValue))
-        AddM("middleman_id", MyConvertToDecimal(Cmb_Middleman.SelectedValue))
-        AddM("rep_id", MyConvertToDecimal(Cmb_Representative.SelectedValue))
-        AddM("driver_id", MyConvertToDecimal(Cmb_Driver.SelectedValue))
-        AddM("freightpaidby_Id", MyConvertToDecimal(Cmb_FreightAccount.SelectedValue))
+        AddM("PaymentTerm_Id", ComboId(Cmb_PaymentTerms))
+        AddM("middleman_id", ComboId(Cmb_Middleman))
+        AddM("rep_id", ComboId(Cmb_Representative))
+        AddM("driver_id", ComboId(Cmb_Driver))
+        AddM("freightpaidby_Id", ComboId(Cmb_FreightAccount))
         AddM("Freight", MyConvertToDecimal(Txt_FreightCharges.Text))
         AddM("FreightRebate", Sign * MyConvertToDecimal(Txt_FreightRebate.Text))
-        AddM("CashCarryDiscount_Id", MyConvertToDecimal(Cmb_CashCarryDiscount.SelectedValue))
+        AddM("CashCarryDiscount_Id", ComboId(Cmb_CashCarryDiscount))
         AddM("disc_tendered", Sign * MyConvertToDecimal(Txt_SpecialDiscount.Text))
-        AddM("CashCarryDiscount2_Id", MyConvertToDecimal(Cmb_CashCarryDiscount2.SelectedValue))
+        AddM("CashCarryDiscount2_Id", ComboId(Cmb_CashCarryDiscount2))
         AddM("disc2_tendered", Sign * MyConvertToDecimal(Txt_SpecialDiscount2.Text))
         AddM("Prev_Balance", MyConvertToDecimal(Txt_PreviousBal.Text))
         AddM("cash_tendered", Sign * MyConvertToDecimal(Txt_AmountTendered.Text))
-        AddM("CashCoa_Id", MyConvertToDecimal(Cmb_BooksCash.SelectedValue))
+        AddM("CashCoa_Id", ComboId(Cmb_BooksCash))
         AddM("cash_adjusted", Sign * MyConvertToDecimal(Txt_AmountAdjustedCash.Text))
-        AddM("BankCoa_Id", MyConvertToDecimal(Cmb_BooksChq.SelectedValue))
+        AddM("BankCoa_Id", ComboId(Cmb_BooksChq))
         AddM("chq_adjusted", Sign * MyConvertToDecimal(Txt_AmountAdjustedChq.Text))
         AddM("chq_Detail", Txt_ChqDetail.Text)
         AddM("chq_dated", Dt_ChqDated.Value)
-        AddM("CreditCardCoa_Id", MyConvertToDecimal(Cmb_BooksCreditCard.SelectedValue))
+        AddM("CreditCardCoa_Id", ComboId(Cmb_BooksCreditCard))
         AddM("CardType_Id", Math.Max(Cmb_CreditCardType.SelectedIndex, 0))
         AddM("creditcard_adjusted", Sign * MyConvertToDecimal(Txt_AmountAdjustedCreditCard.Text))
         AddM("card_detail", Txt_CreditCardNo.Text)
@@ -276,6 +276,12 @@ Partial Public Class Frm_SaleTaxInvoice3
         Next
     End Sub
 
+    ''' <summary>The id of a list's chosen row, 0 when none is chosen.</summary>
+    Private Function ComboId(ByVal Cmb As ComboBox) As Decimal
+        If IsNumeric(Cmb.SelectedValue) Then Return Cmb.SelectedValue
+        Return 0
+    End Function
+
     ''' <summary>The line types of the Type column as Fill_Detail reads Trans_Type back.</summary>
     Private Function Select_TransType(ByVal TypeText As Object) As Integer
         Select Case "" & TypeText
@@ -421,13 +427,13 @@ Partial Public Class Frm_SaleTaxInvoice3
 
     ''' <summary>As AddbyBarcode, for the size and colour picked in the strip.</summary>
     Private Sub AddbyBarcodebySizeColor(ByVal sender As Object)
-        AddbyBarcode_Line(MyConvertToDecimal(Cmb_Sizes.SelectedValue), MyConvertToDecimal(Cmb_Colors.SelectedValue))
+        AddbyBarcode_Line(ComboId(Cmb_Sizes), ComboId(Cmb_Colors))
     End Sub
 
     Private Sub AddbyBarcode_Line(ByVal Size_Id As Long, ByVal Color_Id As Long)
         If AddorEdit = "" Then Exit Sub
         If MyConvertToDecimal(SlcMultiCombo_ItemAddbyBarcode.MyId) = 0 Then Exit Sub
-        Dim Itm As iDetail = Item_Detail(Me, Item_VoucherTypeId, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), "", SlcMultiCombo_ItemAddbyBarcode.MyId, "", "01/01/1901", "", "", "", "", CInt(Cmb_Company.SelectedValue), CInt(Cmb_FiscalYear.SelectedValue), MyConvertToDecimal(Cmb_UnitRate.SelectedValue), 0)
+        Dim Itm As iDetail = Item_Detail(Me, Item_VoucherTypeId, MyConvertToDecimal(SlcMultiCombo_Customer.MyId), "", SlcMultiCombo_ItemAddbyBarcode.MyId, "", "01/01/1901", "", "", "", "", CInt(Cmb_Company.SelectedValue), CInt(Cmb_FiscalYear.SelectedValue), ComboId(Cmb_UnitRate), 0)
         Dim Qty As Decimal = IIf(MyConvertToDecimal(Tb_TxtItemsQtyC.Text) = 0, 1, MyConvertToDecimal(Tb_TxtItemsQtyC.Text))
         Dim Rate As Decimal = IIf(MyConvertToDecimal(Tb_TxtItemsRateC.Text) = 0, MyConvertToDecimal(Itm.discounted_price) * MyConvertToDecimal(Itm.UnitRateEqualTo), MyConvertToDecimal(Tb_TxtItemsRateC.Text))
 
@@ -450,9 +456,9 @@ Partial Public Class Frm_SaleTaxInvoice3
             .Cells(Qty_Caption).Value = Qty
             .Cells(Qty2_Caption).Value = 1
             .Cells(Qty3_Caption).Value = 1
-            .Cells("QtyUnit_id").Value = MyConvertToDecimal(Cmb_Units.SelectedValue)
+            .Cells("QtyUnit_id").Value = ComboId(Cmb_Units)
             .Cells(Qty_Caption & " Unit").Value = Cmb_Units.Text
-            .Cells("RateUnit_id(C)").Value = MyConvertToDecimal(Cmb_UnitRate.SelectedValue)
+            .Cells("RateUnit_id(C)").Value = ComboId(Cmb_UnitRate)
             .Cells("Rate Unit" & vbCrLf & "(C)").Value = Cmb_UnitRate.Text
             .Cells(DiscPrice_Caption).Value = MyConvertToCurrency_X(Rate, Decimals)
             .Cells(RetailPrice_Caption).Value = MyConvertToCurrency_X(MyConvertToDecimal(Itm.retail_price) * MyConvertToDecimal(Itm.UnitRateEqualTo), Decimals)
@@ -464,7 +470,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             .Cells(Tax_Caption & " %").Value = MyConvertToDecimal(IIf(MyConvertToDecimal(Tb_TxtItemsTaxPercent.Text) = 0, Itm.TaxPercent, Tb_TxtItemsTaxPercent.Text))
             .Cells(Tax2_Caption & " %").Value = MyConvertToDecimal(Itm.Tax2Percent)
             .Cells(WHT1_Caption & " %").Value = MyConvertToDecimal(Itm.Wht1Percent)
-            .Cells("CurrencyRate_id").Value = MyConvertToDecimal(Cmb_Currency.SelectedValue)
+            .Cells("CurrencyRate_id").Value = ComboId(Cmb_Currency)
         End With
         ' The calculators price the current line, the one just added.
         Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(Row).Cells("Item / Product Name")

@@ -390,9 +390,8 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
     End Sub
 
     ''' <summary>
-    ''' Matrix layout keeps the designer size. Compact layout first stretches the panel, then lets
-    ''' AutoSize shrink it to its contents and fits the form to it. Locate_Objects runs for every
-    ''' layout, after any resizing.
+    ''' Matrix layout keeps the designer positions; compact layout puts the flow panel of the
+    ''' editor's parts at the top-left corner (the Load then fits form and panel to the parts).
     ''' </summary>
     Private Sub Setup_Screen()
         Select Case SourceForm.DetailScreenAppearance
@@ -401,14 +400,6 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
             Case 2  'Compact
                 FlowLayoutPanel1.Top = 0
                 FlowLayoutPanel1.Left = 0
-                FlowLayoutPanel1.Height = 5000
-                FlowLayoutPanel1.Width = 525
-
-                FlowLayoutPanel1.AutoSize = True
-                ' The 100 and 20 pixels leave room for the form's title bar and borders around the
-                ' panel.
-                Me.Height = FlowLayoutPanel1.Height + 100
-                Me.Width = FlowLayoutPanel1.Width + 20
         End Select
     End Sub
 
@@ -544,8 +535,30 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
             Cmb_UnitCarry.SelectedIndex = SourceForm.UnitLevel_Default - 1
             Cmb_UnitZakat.SelectedIndex = SourceForm.UnitLevel_Default - 1
         End If
-        ' Rate, taxes, cost and balance of the item in the chosen rate unit.
-        Fill_ItemDetail(SlcMultiCombo_Item, "", MyConvertToDecimal(SlcMultiCombo_Item.MyId))
+        Get_ItemRates()
+    End Sub
+
+    ''' <summary>
+    ''' Rate, cost, weight and taxes of the picked item in the chosen rate unit (every value is
+    ''' multiplied by that unit's factor).
+    ''' </summary>
+    Private Sub Get_ItemRates()
+        Dim ItemDetail As Frm_SaleTaxInvoice3.iDetail = SourceForm.Item_Detail(SourceForm, SourceForm.Item_VoucherTypeId, MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId), "", MyConvertToDecimal(SlcMultiCombo_Item.MyId), "", "01/01/1901", "", "", "", "", CInt(SourceForm.Cmb_Company.SelectedValue), CInt(SourceForm.Cmb_FiscalYear.SelectedValue), MyConvertToDecimal(Cmb_UnitRate.SelectedValue), 0)
+        Dim UnitFactor As Decimal = MyConvertToDecimal(ItemDetail.UnitRateEqualTo)
+        If UnitFactor = 0 Then UnitFactor = 1
+        UnitRateEqualTo = UnitFactor
+        Txt_Weight.Text = MyConvertToCurrency_X(MyConvertToDecimal(ItemDetail.Weight) * UnitFactor, SourceForm.Decimals)
+        Txt_Barcode.Text = "" & ItemDetail.barcode
+        Txt_CostRateC.Text = MyConvertToDecimal(ItemDetail.Current_Cost) * UnitFactor
+        Txt_MinRateC.Text = MyConvertToDecimal(ItemDetail.MinSelling_price) * UnitFactor
+        Txt_RateMax.Text = MyConvertToCurrency_X(MyConvertToDecimal(ItemDetail.retail_price) * UnitFactor, SourceForm.Decimals)
+        Txt_Rate.Text = MyConvertToCurrency_X(MyConvertToDecimal(ItemDetail.discounted_price) * UnitFactor, SourceForm.Decimals)
+        ' Only the percentage tax methods take the item's tax percentages.
+        If MyConvertToDecimal(ItemDetail.TaxMethod_Id) = 0 Or MyConvertToDecimal(ItemDetail.TaxMethod_Id) = 3 Or MyConvertToDecimal(ItemDetail.TaxMethod_Id) = 4 Then
+            Txt_TaxPercent.Text = MyConvertToDecimal(ItemDetail.TaxPercent)
+            Txt_Tax2Percent.Text = MyConvertToDecimal(ItemDetail.Tax2Percent)
+        End If
+        calc_to_dd_sd()
     End Sub
 
     ''' <summary>
@@ -585,4 +598,24 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
         Calc_LineTotal()
     End Sub
 
+    ''' <summary>How many of the item's smallest unit the chosen quantity unit holds.</summary>
+    Private Sub Cmb_Unit_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Units.SelectedIndexChanged
+        UnitQtyEqualTo = UnitMultiplier(Cmb_Units.SelectedValue)
+        If IsNumeric(Cmb_Units.SelectedValue) Then Calc_LineTotal()
+    End Sub
+
+    ''' <summary>The rate unit: rate, cost and taxes are read again per that unit.</summary>
+    Private Sub Cmb_UnitRate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_UnitRate.SelectedIndexChanged
+        UnitRateEqualTo = UnitMultiplier(Cmb_UnitRate.SelectedValue)
+        If IsNumeric(Cmb_UnitRate.SelectedValue) And MyConvertToDecimal(SlcMultiCombo_Item.MyId) > 0 Then Get_ItemRates()
+    End Sub
+
+    Private Function UnitMultiplier(ByVal Unit_Id As Object) As Decimal
+        If Not IsNumeric(Unit_Id) Then Return 1
+        Dim cmd As New MySqlCommand("select func_itemMultiplier(@item, @unit)", Common.conn)
+        cmd.Parameters.AddWithValue("@item", MyConvertToDecimal(SlcMultiCombo_Item.MyId))
+        cmd.Parameters.AddWithValue("@unit", Unit_Id)
+        Dim Result As Decimal = MyConvertToDecimal(cmd.ExecuteScalar())
+        Return IIf(Result = 0, 1, Result)
+    End Function
 End Class

@@ -47,11 +47,11 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
     Private LineTotalBeforeDiscountMax As Decimal
 
     ''' <summary>
-    ''' Both unit fields are untyped, so they hold Object and start as Nothing. Code that reads them
-    ''' before they are assigned gets Nothing, not a number.
+    ''' Both unit fields are untyped (Object); they start at 1, the factor of the base unit, until
+    ''' a unit is chosen.
     ''' </summary>
-    Private UnitQtyEqualTo
-    Private UnitRateEqualTo
+    Private UnitQtyEqualTo = 1
+    Private UnitRateEqualTo = 1
 
     ''' <summary>
     ''' Decimal keeps percentage math exact in base ten. For example, 2.5 percent of 10.10 gives
