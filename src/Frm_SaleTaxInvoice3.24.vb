@@ -26,12 +26,11 @@ Partial Public Class Frm_SaleTaxInvoice3
         Dim ds As New DataSet
         Dim da As New MySqlDataAdapter
         da.SelectCommand = SqlCmd
-        ' The table is named "books" here, and the member paths below must use that same prefix
-        ' because the DataSource is the whole DataSet.
+        ' The list binds the books table itself, so the members below are its column names.
         da.Fill(ds, "books")
-        sender.DataSource = ds
-        sender.DisplayMember = "books.books_name"
-        sender.ValueMember = "books.coa_id"
+        sender.DataSource = ds.Tables(0)
+        sender.DisplayMember = "books_name"
+        sender.ValueMember = "coa_id"
         ' Preselects the first book so a value is always set when any book exists for the company
         ' and year.
         If sender.Items.Count > 0 Then sender.SelectedIndex = 0
