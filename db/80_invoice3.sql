@@ -45,3 +45,16 @@ ALTER TABLE saletax_d
   MODIFY COLUMN QtyIMEI_Id int NOT NULL DEFAULT 0,
   MODIFY COLUMN Qty_Type int NOT NULL DEFAULT 0,
   MODIFY COLUMN Trans_Type int NOT NULL DEFAULT 0;
+
+-- Names the invoice screens compute in their line queries (aliases of joins and functions:
+-- Fill_Detail's "... as multiplier_rate", "... as LocationD_Name"), which no code stores. As
+-- columns of saletax_d they come back twice from "select saletax_d.*, ..." and the stored copy
+-- (0 or '') hides the computed one, so a saved line loads with a rate factor of 0.
+ALTER TABLE saletax_d
+  DROP COLUMN IF EXISTS multiplier_rate,
+  DROP COLUMN IF EXISTS LinkedBalQty,
+  DROP COLUMN IF EXISTS ItemDisplay_Id,
+  DROP COLUMN IF EXISTS LocationD_Name,
+  DROP COLUMN IF EXISTS UomCarry_Name,
+  DROP COLUMN IF EXISTS UomRate_Name,
+  DROP COLUMN IF EXISTS UomZakat_Name;

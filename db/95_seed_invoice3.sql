@@ -17,13 +17,15 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
 
 -- The invoice screen: a sale (QtyPositve 0), lines entered in the line editor embedded in the
 -- screen (DetailScreenAppearance 1), first unit level by default, two decimals, no representative; the
--- line grid shows its item, quantity, rate and amount blocks in that order (IQRA).
+-- line grid shows its item, quantity, rate and amount blocks in that order (IQRA); no voucher
+-- types cross-check its lines ('0'); lines carry no job, order or contract.
 INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name,
   Party_VoucherTypeId, Item_VoucherTypeId, CurrencyVoucherType_Id, Location_VoucherTypeId,
   DetailScreenAppearance, UnitLevel_Default, Decimals, Rep_Visible, AutoRefreshAfterDataManipulation,
   PrintType_Id, CashCarryDiscountVouchertype_Id, CashCarryDiscount2Vouchertype_Id, LocationFromDefault_Id,
-  DetailColumn_Sorting, Aging_Visible)
-VALUES (250, 1, 1, 'Frm_SaleTaxInvoice3', 253, 254, 255, 101, 1, 1, 2, 0, 1, 4, 256, 257, 1, 'IQRA', 0);
+  DetailColumn_Sorting, Aging_Visible, DetailLinked_crosscheck_vouchertypeid, Job_Visible, Order_Visible,
+  Contract_Visible)
+VALUES (250, 1, 1, 'Frm_SaleTaxInvoice3', 253, 254, 255, 101, 1, 1, 2, 0, 1, 4, 256, 257, 1, 'IQRA', 0, '0', 0, 0, 0);
 
 -- The printing screen prints the invoices of voucher type 250 in layout 4.
 INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name,
@@ -70,7 +72,8 @@ VALUES (250, 1, 20, 0), (250, 1, 21, 0), (251, 1, 21, 0);
 -- The invoice screen reads the captions and switches of its item list (Item_VoucherTypeId) from
 -- vouchertype_item and of its party list (Party_VoucherTypeId) from vouchertype_cust, and sets up
 -- its line grid only when both rows exist. These lists are not screens of their own here.
-INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
-VALUES (254, 1, 1, '', '');
+-- The items here come in no sizes or colours.
+INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Size_Visible, color_visible)
+VALUES (254, 1, 1, '', '', 0, 0);
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address)
 VALUES (253, 1, 1, '', '', '0');

@@ -254,7 +254,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             AddD("Zakat", MyConvertToDecimal(r.Cells(Zakat_Caption).Value))
             AddD("Zakat_UnitId", MyConvertToDecimal(r.Cells("Zakat_UnitId").Value))
             AddD("DcD_id", MyConvertToDecimal(r.Cells("DC").Value))
-            AddD("contract_id", MyConvertToDecimal(r.Cells("Contract_Id").Value))
+            AddD("contract_id", MyConvertToDecimal(r.Cells("Contract_id").Value))
             AddD("Trans_Type", Select_TransType(r.Cells("Type").Value))
             AddD("Qty_Type", IIf(r.Cells("Qty. Type").Value = "FOC", Common.DcdQty_Type.FOC, Common.DcdQty_Type.Commercial))
             AddD("commission_percent", MyConvertToDecimal(r.Cells("Comm.%").Value))

@@ -448,7 +448,7 @@ Partial Public Class Frm_SaleTaxInvoice3
 
 
                 'contract ref
-                DGR.Cells(Grd.Columns("Contract_Id").Index).Value = .Item("contract_id")
+                DGR.Cells(Grd.Columns("Contract_id").Index).Value = .Item("contract_id")
 
                 DGR.Cells(Grd.Columns("QtyIMEI_Id").Index).Value = .Item("QtyIMEI_Id")
 

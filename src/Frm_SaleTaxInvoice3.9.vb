@@ -271,7 +271,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 dg.Cells(Grd.Columns("Order").Index).Value = ""
             End If
 
-            dg.Cells(Grd.Columns("Contract_Id").Index).Value = r("contract_id")
+            dg.Cells(Grd.Columns("Contract_id").Index).Value = r("contract_id")
             dg.Cells(Grd.Columns("QtyIMEI_Id").Index).Value = r("QtyIMEI_Id")
 
             ' This lookup runs for every row. When no contract matches, the cell is left empty.

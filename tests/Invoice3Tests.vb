@@ -6,6 +6,7 @@ Public Class Invoice3Tests
     ' A customer and two items of the lists the seeded invoice screen reads (253 customers,
     ' 254 items), each item with one unit.
     Private Shared Sub MakeData()
+        Scalar("update users set Logged_In=0 where user_name='admin'")
         Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where vouchertype_id=250)")
         Scalar("delete from saletax_m where vouchertype_id=250")
         Scalar("delete from customers where vouchertype_id=253")
@@ -83,5 +84,29 @@ Public Class Invoice3Tests
         Assert.Equal(2501L, CLng(Scalar("select Customer_id from saletax_m where vouchertype_id=250")))
         Assert.Equal(2L, CLng(Scalar("select count(*) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
         Assert.Equal(-5D, CDec(Scalar("select sum(qty) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
+    End Sub
+    ' Scenario: browse to the saved invoice, change its ref and save, then delete it.
+    Public Shared Sub EditAndDeleteInvoice()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Move_First)
+        Console.WriteLine("SHOWN: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text & " LINES: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+        Click(F.Tb_Edit)
+        F.Txt_Ref.Text = "R-2"
+        Click(F.Tb_Save)
+        Console.WriteLine("EDITED: " & CStr(Scalar("select concat(ref_no, ' ', edited) from saletax_m where vouchertype_id=250")))
+        Answers.Enqueue(MsgBoxResult.Yes)
+        Click(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub AnInvoiceIsBrowsedEditedAndDeleted()
+        MakeData()
+        Assert.Contains("SAVED: 1", Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddInvoice", "quit"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.EditAndDeleteInvoice", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SHOWN: 1 R-1 LINES: 2 TOTAL: 840.00", Output)
+        Assert.Contains("EDITED: R-2 1", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_d where saletaxm_id not in (select saletaxm_id from saletax_m)")))
     End Sub
 End Class
