@@ -27,10 +27,12 @@ INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
   Contract_Visible)
 VALUES (250, 1, 1, 'Frm_SaleTaxInvoice3', 253, 254, 255, 101, 1, 1, 2, 0, 1, 4, 256, 257, 1, 'IQRA', 0, '0', 0, 0, 0);
 
--- The printing screen prints the invoices of voucher type 250 in layout 4.
+-- The printing screen prints the invoices of voucher type 250 in layout 4; a sale's lines have
+-- no destination location and they are against no other voucher, so those columns are off.
 INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name,
-  Party_VoucherTypeId, Item_VoucherTypeId, Decimals, PrintType_Id, vouchertypeTrans_id2)
-VALUES (251, 1, 1, 'Frm_SaleTaxInvoice_Printing', 253, 254, 2, 4, 250);
+  Party_VoucherTypeId, Item_VoucherTypeId, Decimals, PrintType_Id, vouchertypeTrans_id2, ToLocationD_Visible,
+  AgainstVoucherType_Visible)
+VALUES (251, 1, 1, 'Frm_SaleTaxInvoice_Printing', 253, 254, 2, 4, 250, 0, 0);
 
 INSERT INTO vouchertype_trans_singlepage (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
 VALUES (252, 1, 1, 'Frm_SalePurchaseSinglePage', '');
@@ -77,3 +79,8 @@ INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObj
 VALUES (254, 1, 1, '', '', 0, 0);
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address)
 VALUES (253, 1, 1, '', '', '0');
+
+-- The payment term an invoice is on (the invoice takes the first of the list; the printing
+-- screen's compact search joins it), added only where missing.
+INSERT INTO paymentterms (PaymentTerm_Id, PaymentTerm_Name, defa)
+SELECT 1, 'Cash', 1 FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM paymentterms WHERE PaymentTerm_Id = 1);

@@ -150,8 +150,8 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
         Grd_Results.Columns("saletaxd_id").Visible = False
         Grd_Results.Columns("fiscalyear_id").Visible = False
         Grd_Results.Columns("companies_id").Visible = False
-        Grd_Results.Columns("vouchertype_id").Visible = False
-        Grd_Results.Columns("letterhead_id").Visible = False
+        Grd_Results.Columns("VoucherType_Id").Visible = False
+        Grd_Results.Columns("LetterHead_id").Visible = False
 
         Grd_Results.AlternatingRowsDefaultCellStyle.BackColor = Color.SkyBlue
         Grd_Results.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomCenter

@@ -7,7 +7,8 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
     ''' Reads this screen's settings from its vouchertype_trans row (company, fiscal year and
     ''' voucher type Me.Tag), as the invoice screen reads its own: the layout (PrintType_Id), the
     ''' print path, captions and shown filters, and the invoice voucher type it searches and prints
-    ''' (vouchertypeTrans_id2).
+    ''' (vouchertypeTrans_id2); captions of its item list and switches of its party list from
+    ''' vouchertype_item and vouchertype_cust.
     ''' </summary>
     Private Sub Setup_VoucherType()
         If Not Me.Created Then Exit Sub
@@ -36,10 +37,8 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                 Attrib5_Visible = .Item("Attrib5_Visible")
                 CashAdj_Visible = .Item("CashAdj_Visible")
                 CashTender_Visible = .Item("CashTender_Visible")
-                Cell_Visible = .Item("Cell_Visible")
                 CustomersLetterheadLink_Enabled = .Item("CustomersLetterheadLink_Enabled")
                 Decimals = .Item("Decimals")
-                DiscPrice_Caption = .Item("DiscPrice_Caption")
                 DiscTender_Visible = .Item("DiscTender_Visible")
                 Folio_Visible = .Item("Folio_Visible")
                 FreightAccount_Caption = .Item("FreightAccount_Caption")
@@ -48,7 +47,6 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                 FromLocationD_Visible = .Item("FromLocationD_Visible")
                 Item_VoucherTypeId = .Item("Item_VoucherTypeId")
                 Location_VoucherTypeId = .Item("Location_VoucherTypeId")
-                Multidimensional_Address = .Item("Multidimensional_Address")
                 PartyId_Visible = .Item("PartyId_Visible")
                 Party_Visible = .Item("Party_Visible")
                 Party_VoucherTypeId = .Item("Party_VoucherTypeId")
@@ -58,7 +56,6 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                 PrintWithoutPreview_Enabled = .Item("PrintWithoutPreview_Enabled")
                 RateColumnVisible = .Item("RateColumnVisible")
                 Rep_Visible = .Item("Rep_Visible")
-                RetailPrice_Caption = .Item("RetailPrice_Caption")
                 SavingColumn_Visible = .Item("SavingColumn_Visible")
                 SearchBy_CustCellNumber = .Item("SearchBy_CustCellNumber")
                 SerialNumber_Caption = .Item("SerialNumber_Caption")
@@ -70,6 +67,22 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                 ToLocationD_Visible = .Item("ToLocationD_Visible")
                 LetterHead_Id = .Item("LetterHead_Id")
                 vouchertypeTrans_id2 = .Item("vouchertypeTrans_id2")
+            End With
+        Next
+        ' Price captions come from the settings of the item list, address and cell switches from
+        ' those of the party list, as on the invoice screen.
+        Dim Ds_Item As DataSet = MyDataSet("select * from vouchertype_item where company_id=" & Me.Cmb_Company.SelectedValue & " and fiscalyear_id=" & Me.Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Item_VoucherTypeId & ")", "vouchertype_item")
+        For i = 0 To Ds_Item.Tables(0).Rows.Count - 1
+            With Ds_Item.Tables(0).Rows(i)
+                DiscPrice_Caption = .Item("DiscPrice_Caption")
+                RetailPrice_Caption = .Item("RetailPrice_Caption")
+            End With
+        Next
+        Dim Ds_Cust As DataSet = MyDataSet("select * from vouchertype_Cust where company_id=" & Me.Cmb_Company.SelectedValue & " and fiscalyear_id=" & Me.Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Party_VoucherTypeId & ")", "vouchertype_cust")
+        For i = 0 To Ds_Cust.Tables(0).Rows.Count - 1
+            With Ds_Cust.Tables(0).Rows(i)
+                Multidimensional_Address = .Item("Multidimensional_Address")
+                Cell_Visible = .Item("Cell_Visible")
             End With
         Next
     End Sub

@@ -109,4 +109,30 @@ Public Class Invoice3Tests
         Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_d where saletaxm_id not in (select saletaxm_id from saletax_m)")))
     End Sub
+    ' Scenario: search the invoices of the day, first for a number that does not exist, then all;
+    ' print the found one by double-clicking it.
+    Public Shared Sub PrintInvoice()
+        Dim F As Frm_SaleTaxInvoice_Printing = Screen(Of Frm_SaleTaxInvoice_Printing)()
+        F.Txt_VoucherIdFrom.Text = "99"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count)
+        F.Txt_VoucherIdFrom.Text = ""
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count)
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows(0).Cells("Trans Id")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Results, {EventArgs.Empty})
+        Pump(0.5)
+        Dim P As Frm_PrintPreview = App.Frm_PrintPreview
+        Console.WriteLine("PRINTED: " & P.Visible & " " & P.rpt_Viewer.ReportSource.GetType.Name & " id=" & CStr(CType(P.rpt_Viewer.ParameterFieldInfo(0).CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value))
+    End Sub
+
+    <Fact>
+    Public Sub ThePrintingScreenFindsTheDaysInvoicesAndPrintsOneInItsLayout()
+        MakeData()
+        Assert.Contains("SAVED: 1", Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddInvoice", "quit"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Invoice Printing", "call", "Invoice3Tests.PrintInvoice", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("FOUND: 0" & vbLf & "FOUND: 1", Output)
+        Assert.Matches("PRINTED: True Dsr_SaleTaxInvoicePrintRALTATIA id=\d+", Output)
+    End Sub
 End Class
