@@ -135,4 +135,44 @@ Public Class Invoice3Tests
         Assert.Contains("FOUND: 0" & vbLf & "FOUND: 1", Output)
         Assert.Matches("PRINTED: True Dsr_SaleTaxInvoicePrintRALTATIA id=\d+", Output)
     End Sub
+    ' Scenario: the tax authority's fiscal service answers on this machine (a stand-in listener);
+    ' a new invoice is saved and posted to it.
+    Public Shared Sub PostInvoiceToFiscalService()
+        Dim Listener As New Net.HttpListener
+        Listener.Prefixes.Add("http://127.0.0.1:28911/")
+        Listener.Start()
+        Dim Serve As New Threading.Thread(
+            Sub()
+                Dim C As Net.HttpListenerContext = Listener.GetContext()
+                Dim Body As String = New IO.StreamReader(C.Request.InputStream).ReadToEnd()
+                Console.WriteLine("POSTED: " & C.Request.Url.AbsolutePath & " " & Body)
+                Dim Answer As Byte() = Text.Encoding.UTF8.GetBytes("{""InvoiceNumber"":""FBR-0001"",""Code"":""100"",""Response"":""Invoice received"",""Errors"":null}")
+                C.Response.ContentType = "application/json"
+                C.Response.OutputStream.Write(Answer, 0, Answer.Length)
+                C.Response.Close()
+            End Sub)
+        Serve.Start()
+        Global.DORNEMEX.Common.FBR_API_URL = "127.0.0.1:28911"
+        AddInvoice()
+        Serve.Join(5000)
+        Listener.Stop()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Console.WriteLine("REF: " & F.Txt_Ref.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AFiscalVoucherTypePostsTheSavedInvoiceAndKeepsTheFiscalNumber()
+        MakeData()
+        Scalar("update vouchertype_trans set FBR_Integrated=1 where vouchertype_id=250")
+        Scalar("update users set FBR_POS_ID=77, FBR_POS_Code='POS-A' where user_name='admin'")
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.PostInvoiceToFiscalService", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Matches("POSTED: /api/IMSFiscal/GetInvoiceNumberByModel \\{""InvoiceNumber"":""1"",""POSID"":77,""USIN"":""POS-A"".*""TotalBillAmount"":840.*""ItemName"":""Green Tea"".*""ItemName"":""Sugar 1kg""", Output)
+            Assert.Contains("REF: FBR-0001", Output)
+            Assert.Equal("FBR-0001", CStr(Scalar("select ref_no from saletax_m where vouchertype_id=250")))
+        Finally
+            Scalar("update vouchertype_trans set FBR_Integrated=0 where vouchertype_id=250")
+        End Try
+    End Sub
 End Class
