@@ -168,11 +168,23 @@ Public Class Invoice3Tests
         Try
             Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.PostInvoiceToFiscalService", "quit")
             Assert.DoesNotContain("ERROR:", Output)
-            Assert.Matches("POSTED: /api/IMSFiscal/GetInvoiceNumberByModel \\{""InvoiceNumber"":""1"",""POSID"":77,""USIN"":""POS-A"".*""TotalBillAmount"":840.*""ItemName"":""Green Tea"".*""ItemName"":""Sugar 1kg""", Output)
+            Assert.Matches("POSTED: /api/IMSFiscal/GetInvoiceNumberByModel \{""InvoiceNumber"":""1"",""POSID"":77,""USIN"":""POS-A"".*""TotalBillAmount"":840.*""ItemName"":""Green Tea"".*""ItemName"":""Sugar 1kg""", Output)
             Assert.Contains("REF: FBR-0001", Output)
             Assert.Equal("FBR-0001", CStr(Scalar("select ref_no from saletax_m where vouchertype_id=250")))
         Finally
             Scalar("update vouchertype_trans set FBR_Integrated=0 where vouchertype_id=250")
         End Try
+    End Sub
+    Public Shared Sub ShowSinglePage()
+        Dim F As Frm_SalePurchaseSinglePage = Screen(Of Frm_SalePurchaseSinglePage)()
+        Console.WriteLine("SINGLE: " & F.Lbl_FormCaption.Text & " / " & F.Tb_CmbFiscalYear.Text & " / " & F.Tb_CmbCompany.Text & " / " & F.Tb_CmbCompany.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub TheSinglePageOpensOnTheUsersYearAndCompany()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale/Purchase Single Page", "call", "Invoice3Tests.ShowSinglePage", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SINGLE: Sale/Purchase Single Page / 2026-2027 / DORNEMEX / False", Output)
     End Sub
 End Class
