@@ -147,7 +147,7 @@ Public Class Frm_CustomerTypes
             ' The row or node is removed from whichever control had focus, so the view updates
             ' without a reload.
             If Tvw_COA.Focused = True Then
-                Tvw_COA.Nodes.Remove(Tvw_COA.SelectedNode)
+                Tvw_COA.SelectedNode.Remove()
             ElseIf DataGridView1.Focused = True Then
                 DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
             End If
@@ -370,8 +370,8 @@ Public Class Frm_CustomerTypes
         DataGridView1.Columns("customertype_nameUrdu").HeaderText = "Name (Urdu)"
         DataGridView1.Columns("customertype_nameUrdu").Width = 150
 
-        DataGridView1.Columns("Fiscalyear_id").Visible = False
-        DataGridView1.Columns("Company_id").Visible = False
+        DataGridView1.Columns("FiscalYear_Id").Visible = False
+        DataGridView1.Columns("Company_Id").Visible = False
 
 
         DataGridView1.AlternatingRowsDefaultCellStyle.BackColor = System.Drawing.Color.LightGray
