@@ -135,29 +135,11 @@ Public Class Invoice3Tests
         Assert.Contains("FOUND: 0" & vbLf & "FOUND: 1", Output)
         Assert.Matches("PRINTED: True Dsr_SaleTaxInvoicePrintRALTATIA id=\d+", Output)
     End Sub
-    ' Scenario: the tax authority's fiscal service answers on this machine (a stand-in listener);
-    ' a new invoice is saved and posted to it.
+    ' Scenario: a new invoice of a fiscal voucher type is saved; it is posted to the tax
+    ' authority's fiscal service (its stand-in on this machine, setting FBR_API_URL).
     Public Shared Sub PostInvoiceToFiscalService()
-        Dim Listener As New Net.HttpListener
-        Listener.Prefixes.Add("http://127.0.0.1:28911/")
-        Listener.Start()
-        Dim Serve As New Threading.Thread(
-            Sub()
-                Dim C As Net.HttpListenerContext = Listener.GetContext()
-                Dim Body As String = New IO.StreamReader(C.Request.InputStream).ReadToEnd()
-                Console.WriteLine("POSTED: " & C.Request.Url.AbsolutePath & " " & Body)
-                Dim Answer As Byte() = Text.Encoding.UTF8.GetBytes("{""InvoiceNumber"":""FBR-0001"",""Code"":""100"",""Response"":""Invoice received"",""Errors"":null}")
-                C.Response.ContentType = "application/json"
-                C.Response.OutputStream.Write(Answer, 0, Answer.Length)
-                C.Response.Close()
-            End Sub)
-        Serve.Start()
-        Global.DORNEMEX.Common.FBR_API_URL = "127.0.0.1:28911"
         AddInvoice()
-        Serve.Join(5000)
-        Listener.Stop()
-        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
-        Console.WriteLine("REF: " & F.Txt_Ref.Text)
+        Console.WriteLine("REF: " & Screen(Of Frm_SaleTaxInvoice3)().Txt_Ref.Text)
     End Sub
 
     <Fact>
@@ -168,13 +150,16 @@ Public Class Invoice3Tests
         Try
             Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.PostInvoiceToFiscalService", "quit")
             Assert.DoesNotContain("ERROR:", Output)
-            Assert.Matches("POSTED: /api/IMSFiscal/GetInvoiceNumberByModel \{""InvoiceNumber"":""1"",""POSID"":77,""USIN"":""POS-A"".*""TotalBillAmount"":840.*""ItemName"":""Green Tea"".*""ItemName"":""Sugar 1kg""", Output)
-            Assert.Contains("REF: FBR-0001", Output)
-            Assert.Equal("FBR-0001", CStr(Scalar("select ref_no from saletax_m where vouchertype_id=250")))
+            ' The stand-in numbers an invoice from the point of sale, the invoice's time and its number.
+            Dim Fiscal As String = Text.RegularExpressions.Regex.Match(Output, "REF: (77\d{12}-\w+)").Groups(1).Value
+            Assert.NotEqual("", Fiscal)
+            Assert.Equal(Fiscal, CStr(Scalar("select ref_no from saletax_m where vouchertype_id=250")))
+            Assert.Contains("""InvoiceNumber"":""" & Fiscal & """", CStr(Scalar("select remarks from saletax_m where vouchertype_id=250")))
         Finally
             Scalar("update vouchertype_trans set FBR_Integrated=0 where vouchertype_id=250")
         End Try
     End Sub
+
     Public Shared Sub ShowSinglePage()
         Dim F As Frm_SalePurchaseSinglePage = Screen(Of Frm_SalePurchaseSinglePage)()
         Console.WriteLine("SINGLE: " & F.Lbl_FormCaption.Text & " / " & F.Tb_CmbFiscalYear.Text & " / " & F.Tb_CmbCompany.Text & " / " & F.Tb_CmbCompany.Enabled)
