@@ -494,4 +494,24 @@ Partial Public Class Frm_SaleTaxInvoice3
         End If
         Return Activator.CreateInstance(T)
     End Function
+
+    Private Sub tb_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_Close.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Cmd_ShowMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click
+        If Not mdiMain.TableLayoutPanel1.Visible Then
+            Dim mypading As Padding
+            mypading.Left = 230
+            mdiMain.Padding = mypading
+            Cmd_ShowMenu.Text = "Hide &Menu"
+            mdiMain.Panel1.Visible = True
+        Else
+            Dim mypading As Padding
+            mypading.Left = 0
+            mdiMain.Padding = mypading
+            Cmd_ShowMenu.Text = "Show &Menu"
+            mdiMain.Panel1.Visible = False
+        End If
+    End Sub
 End Class
