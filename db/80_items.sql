@@ -7,3 +7,7 @@ ALTER TABLE items_maintenanceparam ADD COLUMN IF NOT EXISTS items_MaintenancePar
 -- and shows back as text; no code reads them as dates.
 ALTER TABLE items MODIFY COLUMN MajorServiceTime decimal(18,4) NOT NULL DEFAULT 0,
   MODIFY COLUMN MinorServiceTime decimal(18,4) NOT NULL DEFAULT 0;
+-- The recipe grids (Frm_Items3 Fill_All and Grd_Receipes2M_CellEnter) read seq_id of headers and
+-- lines; the line dialog writes it.
+ALTER TABLE items_receipe2_m ADD COLUMN IF NOT EXISTS seq_id int NOT NULL DEFAULT 0;
+ALTER TABLE items_receipe2_d ADD COLUMN IF NOT EXISTS seq_id int NOT NULL DEFAULT 0;

@@ -45,3 +45,12 @@ VALUES (15901, 159, 1, 1, 'Stock in Trade', 1, 0, 1, 1);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (15101, 1, 151, 1), (15102, 1, 151, 2), (15103, 1, 151, 3), (15104, 1, 151, 4),
  (15105, 1, 151, 5), (15106, 1, 151, 6), (15107, 1, 151, 7);
+
+-- Age units (162), the list a lab test parameter's age range is given in (Frm_ItemsTestParamAddEdit3).
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (162, 'Item Age Units', 2, 0, 1, 162);
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
+ (16201, 162, 1, 'Y', 'Years', 1, 1, 1, 1, 1), (16202, 162, 2, 'M', 'Months', 0, 1, 1, 1, 1),
+ (16203, 162, 3, 'D', 'Days', 0, 1, 1, 1, 1);
+UPDATE vouchertype_item SET AgeUnit_VoucherTypeId = 162 WHERE vouchertype_id = 151;

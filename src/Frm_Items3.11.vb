@@ -96,7 +96,7 @@ Partial Public Class Frm_Items3
         Next
     End Sub
 
-    Private Sub Tb_AddItemsd_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Tb_AddItemsd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_AddItemsOpeningD.Click
         Add_Itemsd()
     End Sub
     Private Sub Add_Itemsd()
@@ -136,7 +136,7 @@ Partial Public Class Frm_Items3
 
     End Sub
 
-    Private Sub Tb_EditItemsd_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Tb_EditItemsd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_EditItemsOpeningD.Click
         edit_Itemsd()
     End Sub
 
@@ -160,7 +160,7 @@ Partial Public Class Frm_Items3
 
     End Sub
 
-    Private Sub Tb_DeleteItemsd_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Tb_DeleteItemsd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_DeleteItemsOpeningD.Click
         delete_Itemsd()
     End Sub
     Private Sub delete_Itemsd()
@@ -181,7 +181,7 @@ Partial Public Class Frm_Items3
         Grd_ItemsOpening.Rows.Remove(Grd_ItemsOpening.CurrentRow)
 
     End Sub
-    Private Sub Grd_Items_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub Grd_Items_KeyUp(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Grd_ItemsOpening.KeyUp
         Select Case e.KeyCode
             ' Numpad minus and Delete both delete, numpad plus adds, and F2 edits.
             Case Keys.Subtract
@@ -195,7 +195,7 @@ Partial Public Class Frm_Items3
         End Select
     End Sub
 
-    Private Sub Grd_Items_DoubleClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Grd_Items_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Grd_ItemsOpening.DoubleClick
         edit_Itemsd()
     End Sub
 

@@ -72,6 +72,7 @@ Partial Public Class Frm_Items3
         Dim Item_Id As Long = MyConvertToDecimal(Mid(Tvw_COA.SelectedNode.Name, 2))
         If Ds_Coa.Tables(0).Select("item_id=" & Item_Id).Length = 0 Then Fill_Ds_Coa()
         Fill_All(Item_Id, 0, 0)
+        Fill_ItemCategory()
     End Sub
 
     Private Sub Tb_Add_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_Add.Click
@@ -338,5 +339,52 @@ Partial Public Class Frm_Items3
         For Each Row As DataRow In Ds.Tables(0).Rows
             Grd.Rows.Add(Row.ItemArray)
         Next
+    End Sub
+    ''' <summary>A lab test parameter of the item through its dialog (the dialog writes item_params).</summary>
+    Private Sub Tb_AddItemsTestParamD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_AddItemsTestParamD.Click
+        If Not Tb_AddItemsTestParamD.Visible Then Exit Sub
+        Log(Me.Tag, "ADD TEST PARAMETER", Txt_Name.Text & " [" & Txt_DisplayId.Text & "]")
+        Dim f As New Frm_ItemsTestParamAddEdit3
+        With f
+            .Text = "Add New " & Me.Text & " Parameter"
+            .SourceForm = Me
+            .ShowDialog()
+            .Dispose()
+        End With
+    End Sub
+
+    Private Sub Tb_EditItemsTestParamD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_EditItemsTestParamD.Click
+        If Grd_TestParams.CurrentCellAddress.Y < 0 Then Exit Sub
+        If Not Tb_EditItemsTestParamD.Visible Then Exit Sub
+        Log(Me.Tag, "EDIT TEST PARAMETER", Txt_Name.Text & " [" & Txt_DisplayId.Text & "]")
+        Dim f As New Frm_ItemsTestParamAddEdit3
+        With f
+            .Text = "Edit " & Me.Text & " Parameter"
+            .SourceForm = Me
+            .ShowDialog()
+            .Dispose()
+        End With
+    End Sub
+
+    Private Sub Tb_DeleteItemsTestParamD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_DeleteItemsTestParamD.Click
+        If Grd_TestParams.CurrentCellAddress.Y < 0 Then Exit Sub
+        If Not Tb_DeleteItemsTestParamD.Visible Then Exit Sub
+        Log(Me.Tag, "DELETE TEST PARAMETER", Txt_Name.Text & " [" & Txt_DisplayId.Text & "]")
+        If TestParam_visible = 1 Then
+            Dim Cmd As New MySqlCommand("delete from item_params where itemparam_id=@itemparam_id", conn)
+            Cmd.Parameters.AddWithValue("@itemparam_id", Grd_TestParams.Rows(Grd_TestParams.CurrentCellAddress.Y).Cells(0).Value)
+            Cmd.ExecuteNonQuery()
+        End If
+        Grd_TestParams.Rows.Remove(Grd_TestParams.CurrentRow)
+    End Sub
+
+    Private Sub Tb_DeleteMaintenanceParamD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_DeleteMaintenanceParamD.Click
+        If Grd_MaintenanceParameters.CurrentCellAddress.Y < 0 Then Exit Sub
+        If Not Tb_DeleteMaintenanceParamD.Visible Then Exit Sub
+        Log(Me.Tag, "DELETE MAINTENANCE PARAMETERS", Txt_Name.Text & " [" & Txt_DisplayId.Text & "]")
+        Dim Cmd As New MySqlCommand("delete from items_maintenanceparam where items_MaintenanceParam_id=@id", conn)
+        Cmd.Parameters.AddWithValue("@id", Grd_MaintenanceParameters.Rows(Grd_MaintenanceParameters.CurrentCellAddress.Y).Cells(0).Value)
+        Cmd.ExecuteNonQuery()
+        Grd_MaintenanceParameters.Rows.Remove(Grd_MaintenanceParameters.CurrentRow)
     End Sub
 End Class

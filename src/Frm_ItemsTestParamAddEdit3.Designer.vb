@@ -5,6 +5,10 @@ Partial Class Frm_ItemsTestParamAddEdit3
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' The dialog disposes itself from its own buttons while its ShowDialog runs; under Mono that
+        ' loop then waits for ever, so a modal dialog is closed first (ShowDialog returns) and the
+        ' caller's Dispose after ShowDialog frees it.
+        If disposing AndAlso Modal Then Close() : Return
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()

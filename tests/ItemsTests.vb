@@ -131,4 +131,205 @@ Public Class ItemsTests
         Assert.Equal(55D, CDec(Scalar("select s.retail_price from items_sizes s join items i on i.item_id=s.item_id where i.item_name='Soap' and s.size_id=16003")))
         Assert.Equal(16102L, CLng(Scalar("select c.color_id from items_colors c join items i on i.item_id=c.item_id where i.item_name='Soap'")))
     End Sub
+    ' The open dialog of the given class (a modal window the screen showed).
+    Private Shared Function Dialog(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).FirstOrDefault(Function(D) D.Visible)
+    End Function
+
+    ' Runs the action on the dialog of this class as soon as it shows.
+    Private Shared Sub OnDialog(Of T As Form)(ByVal Action As Action(Of T))
+        WhenReady(Function() Dialog(Of T)() IsNot Nothing, Sub() Action(Dialog(Of T)()))
+    End Sub
+
+    ' Refreshes the tree and selects the item, as a user picks it after saving.
+    Private Shared Sub Pick(ByVal F As Frm_Items3, ByVal Name As String)
+        Press(F.Cmd_Refresh) : Pump()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Cast(Of TreeNode).First(Function(N) N.Text.StartsWith(Name & " (")) : Pump()
+    End Sub
+
+    Private Shared Function Cells(ByVal Grd As DataGridView, ByVal ParamArray Columns As Integer()) As String
+        Return String.Join(";", Grd.Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Visible).Select(Function(R) String.Join(" ", Columns.Select(Function(C) Convert.ToString(R.Cells(C).Value)))))
+    End Function
+
+    ' Opening balances of a saved item: an empty line refused, two lines (in boxes and in pieces),
+    ' the first edited, the second deleted. Then, while the item is edited, two scheme lines, the
+    ' first edited, the second deleted.
+    Public Shared Sub OpeningsAndSchemes()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Flour", "80", True)
+        Pick(F, "Flour")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+        For Each Line As String() In {New String() {"10", "1"}, New String() {"5", "0"}}
+            Dim Qty As String = Line(0), Unit As Integer = CInt(Line(1))
+            OnDialog(Of Frm_ItemsAddEdit3)(Sub(D)
+                                               D.Txt_Qty.Text = ""
+                                               D.Cmd_Ok.PerformClick()
+                                               Console.WriteLine("NO QTY KEPT OPEN: " & D.Visible)
+                                               D.Txt_Qty.Text = Qty : D.Cmb_Unit.SelectedIndex = Unit
+                                               D.Txt_Rate.Text = "80" : D.Cmb_RateUnit.SelectedIndex = 0
+                                               D.Cmd_Ok.PerformClick()
+                                           End Sub)
+            F.Tb_AddItemsOpeningD.PerformClick() : Pump()
+        Next
+        Console.WriteLine("OPENINGS: " & Cells(F.Grd_ItemsOpening, 10, 12, 18))
+        F.Grd_ItemsOpening.CurrentCell = F.Grd_ItemsOpening.Rows(0).Cells(10)
+        OnDialog(Of Frm_ItemsAddEdit3)(Sub(D)
+                                           Console.WriteLine("EDITING: " & D.Txt_Qty.Text & " " & D.Cmb_Unit.Text)
+                                           D.Txt_Qty.Text = "20"
+                                           D.Cmd_Ok.PerformClick()
+                                       End Sub)
+        F.Tb_EditItemsOpeningD.PerformClick() : Pump()
+        F.Grd_ItemsOpening.CurrentCell = F.Grd_ItemsOpening.Rows(1).Cells(10)
+        F.Tb_DeleteItemsOpeningD.PerformClick() : Pump()
+        Console.WriteLine("OPENINGS: " & Cells(F.Grd_ItemsOpening, 10, 12, 18))
+
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_SchTO") : Pump()
+        For Each Qty As String In {"10", "24"}
+            Dim Base As String = Qty
+            OnDialog(Of Frm_ItemsSchemeAddEdit)(Sub(D)
+                                                    D.Cmd_Ok.PerformClick()
+                                                    Console.WriteLine("NO BASE QTY KEPT OPEN: " & D.Visible)
+                                                    D.Txt_Qty.Text = Base
+                                                    D.SlcMultiCombo_Item.MyId = F.Txt_ItemId.Text : D.SlcMultiCombo_Item.MyText = "Flour"
+                                                    D.Txt_FocQty.Text = "1"
+                                                    D.Cmd_Ok.PerformClick()
+                                                End Sub)
+            F.Tb_AddSchemeD.PerformClick() : Pump()
+        Next
+        F.Grd_Scheme.CurrentCell = F.Grd_Scheme.Rows(0).Cells(1)
+        OnDialog(Of Frm_ItemsSchemeAddEdit)(Sub(D)
+                                                Console.WriteLine("SCHEME EDITING: " & D.Txt_Qty.Text & " " & D.SlcMultiCombo_Item.MyText)
+                                                D.Txt_FocQty.Text = "2"
+                                                D.Cmd_Ok.PerformClick()
+                                            End Sub)
+        F.Tb_EditSchemeD.PerformClick() : Pump()
+        F.Grd_Scheme.CurrentCell = F.Grd_Scheme.Rows(1).Cells(1)
+        F.Tb_DeleteSchemeD.PerformClick() : Pump()
+        Console.WriteLine("SCHEMES: " & Cells(F.Grd_Scheme, 1, 11, 12))
+    End Sub
+
+    <Fact>
+    Public Sub OpeningBalancesAndSchemeLines()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.OpeningsAndSchemes", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("NO QTY KEPT OPEN: True", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Matches("EDITING: 10(\.0+)? Box", Output)
+        Assert.Contains("NO BASE QTY KEPT OPEN: True", Output)
+        Assert.Contains("SCHEME EDITING: 10 Flour", Output)
+        Assert.Contains("SCHEMES: 10 Flour 2" & vbLf, Output.Replace(vbCr, ""))
+        Dim Item As Long = CLng(Scalar("select item_id from items where item_name='Flour'"))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from items_opening where item_id=@p0", Item)))
+        Assert.Equal(20D, CDec(Scalar("select qty from items_opening where item_id=@p0", Item)))
+        Assert.Equal(19200D, CDec(Scalar("select Amount from items_opening where item_id=@p0", Item)))
+    End Sub
+
+    ' A recipe of a saved item: a header (a zero quantity refused, then 10), two ingredient lines,
+    ' the first edited, the second deleted; two maintenance parameters (one without a name refused),
+    ' the first edited, the second deleted; two lab test parameters, the first edited, the second
+    ' deleted.
+    Public Shared Sub RecipesAndParameters()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Yeast", "30", True)
+        Dim Yeast As String = F.Txt_ItemId.Text
+        AddItem(F, "Bread", "90", True)
+        Pick(F, "Bread")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_Receipes2") : Pump()
+        OnDialog(Of Frm_ItemsReceipeAddEdit3M)(Sub(D)
+                                                   D.Txt_Qty.Text = "0"
+                                                   D.Cmd_Ok.PerformClick()
+                                                   Console.WriteLine("ZERO QTY KEPT OPEN: " & D.Visible)
+                                                   D.Txt_Qty.Text = "10"
+                                                   D.Cmd_Ok.PerformClick()
+                                               End Sub)
+        F.Tb_AddReceipe2M.PerformClick() : Pump()
+        F.Grd_Receipes2M.CurrentCell = F.Grd_Receipes2M.Rows(0).Cells(3) : Pump()
+        For Each Line As String() In {New String() {"2", "0"}, New String() {"1", "1"}}
+            Dim Qty As String = Line(0), Unit As Integer = CInt(Line(1))
+            OnDialog(Of Frm_ItemsReceipeAddEdit3D)(Sub(D)
+                                                       D.SlcMultiCombo_Item.MyId = Yeast : D.SlcMultiCombo_Item.MyText = "Yeast"
+                                                       GetType(Frm_ItemsReceipeAddEdit3D).GetMethod("SlcMultiCombo_Item_AfterSelectEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D, Nothing)
+                                                       D.Cmb_Units.SelectedIndex = Unit
+                                                       D.Txt_Qty.Text = Qty
+                                                       D.Cmd_Ok.PerformClick()
+                                                   End Sub)
+            F.Tb_AddReceipe2D.PerformClick() : Pump()
+        Next
+        F.Grd_Receipes2D.CurrentCell = F.Grd_Receipes2D.Rows(0).Cells(6)
+        OnDialog(Of Frm_ItemsReceipeAddEdit3D)(Sub(D)
+                                                   Console.WriteLine("LINE EDITING: " & D.SlcMultiCombo_Item.MyText & " " & D.Txt_Qty.Text & " " & D.Cmb_Units.Text)
+                                                   D.Txt_Qty.Text = "3"
+                                                   D.Cmd_Ok.PerformClick()
+                                               End Sub)
+        F.Tb_EditReceipe2D.PerformClick() : Pump()
+        F.Grd_Receipes2D.CurrentCell = F.Grd_Receipes2D.Rows(1).Cells(6)
+        F.Tb_DeleteReceipe2D.PerformClick() : Pump()
+        Console.WriteLine("RECIPE LINES: " & Cells(F.Grd_Receipes2D, 5, 6, 8))
+
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_MaintenanceParameters") : Pump()
+        For Each Name As String In {"Oil level", "Filter"}
+            Dim Parameter As String = Name
+            OnDialog(Of Frm_ItemsMaintenanceParameters3)(Sub(D)
+                                                             D.Cmd_Ok.PerformClick()
+                                                             Console.WriteLine("NO NAME KEPT OPEN: " & D.Visible)
+                                                             D.Txt_Parameter.Text = Parameter
+                                                             D.Cmb_Status.Text = "R"
+                                                             D.Txt_Unit.Text = "ltr"
+                                                             D.Cmd_Ok.PerformClick()
+                                                         End Sub)
+            F.Tb_AddMaintenanceParamD.PerformClick() : Pump()
+        Next
+        F.Grd_MaintenanceParameters.CurrentCell = F.Grd_MaintenanceParameters.Rows(0).Cells(1)
+        OnDialog(Of Frm_ItemsMaintenanceParameters3)(Sub(D)
+                                                         Console.WriteLine("PARAM EDITING: " & D.Txt_Parameter.Text & " " & D.Cmb_Status.Text)
+                                                         D.Txt_Unit.Text = "ml"
+                                                         D.Cmd_Ok.PerformClick()
+                                                     End Sub)
+        F.Tb_EditMaintenanceParamD.PerformClick() : Pump()
+        F.Grd_MaintenanceParameters.CurrentCell = F.Grd_MaintenanceParameters.Rows(1).Cells(1)
+        F.Tb_DeleteMaintenanceParamD.PerformClick() : Pump()
+        Console.WriteLine("MAINTENANCE: " & Cells(F.Grd_MaintenanceParameters, 1, 2, 3))
+
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainEntry") : Pump()
+        For Each Name As String In {"Moisture", "Gluten"}
+            Dim Parameter As String = Name
+            OnDialog(Of Frm_ItemsTestParamAddEdit3)(Sub(D)
+                                                        D.Txt_ParamName.Text = Parameter
+                                                        D.Txt_Unit.Text = "%"
+                                                        D.Cmb_ResultType.SelectedIndex = 0
+                                                        D.Txt_NormalRange.Text = "10-14"
+                                                        D.Cmd_Ok.PerformClick()
+                                                    End Sub)
+            F.Tb_AddItemsTestParamD.PerformClick() : Pump()
+        Next
+        F.Grd_TestParams.CurrentCell = F.Grd_TestParams.Rows(0).Cells(1)
+        OnDialog(Of Frm_ItemsTestParamAddEdit3)(Sub(D)
+                                                    Console.WriteLine("TEST EDITING: " & D.Txt_ParamName.Text & " " & D.Txt_NormalRange.Text)
+                                                    D.Txt_NormalRange.Text = "11-14"
+                                                    D.Cmd_Ok.PerformClick()
+                                                End Sub)
+        F.Tb_EditItemsTestParamD.PerformClick() : Pump()
+        F.Grd_TestParams.CurrentCell = F.Grd_TestParams.Rows(1).Cells(1)
+        F.Tb_DeleteItemsTestParamD.PerformClick() : Pump()
+        Console.WriteLine("TESTS: " & Cells(F.Grd_TestParams, 1, 4))
+    End Sub
+
+    <Fact>
+    Public Sub RecipeLinesAndParameters()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.RecipesAndParameters", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("ZERO QTY KEPT OPEN: True", Output)
+        Assert.Contains("LINE EDITING: Yeast 2 Pc", Output)
+        Assert.Contains("RECIPE LINES: Yeast 3 Pc" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("NO NAME KEPT OPEN: True", Output)
+        Assert.Contains("PARAM EDITING: Oil level R", Output)
+        Assert.Contains("TEST EDITING: Moisture 10-14", Output)
+        Assert.Contains("TESTS: Moisture 11-14" & vbLf, Output.Replace(vbCr, ""))
+        Dim Item As Long = CLng(Scalar("select item_id from items where item_name='Bread'"))
+        Assert.Equal(10D, CDec(Scalar("select qty from items_receipe2_m where item_id=@p0", Item)))
+        Assert.Equal(3D, CDec(Scalar("select sum(d.qty) from items_receipe2_d d join items_receipe2_m m on m.items_receipem_id=d.items_receipem_id where m.item_id=@p0", Item)))
+        Assert.Equal("ml", Scalar("select group_concat(Unit) from items_maintenanceparam where item_id=@p0", Item))
+        Assert.Equal("11-14", Scalar("select group_concat(Normal_Range) from item_params where item_id=@p0", Item))
+    End Sub
 End Class
