@@ -393,9 +393,11 @@ Partial Module Common
 
     Public Sub FillComboBox(ByVal Cmbo As ComboBox, ByVal TblName As String, ByVal idField As String, ByVal NameField As String, Optional ByVal Where As String = "", Optional ByVal ItemTextToAdd As String = "")
         Dim DS As DataSet = MyDataSet("SELECT " & idField & "," & NameField & " FROM " & TblName & " " & Where & IIf(ItemTextToAdd = "", "", " union select 0,'" & MySqlHelper.EscapeString(If(ItemTextToAdd, "")) & "'"), TblName)
-        Cmbo.DataSource = DS
-        Cmbo.DisplayMember = NameField
-        Cmbo.ValueMember = idField
+        ' Bound to the table itself with plain column names: Mono's ComboBox does not follow a
+        ' "table.column" member path into a DataSet (its items would be the DataSet's tables).
+        Cmbo.DataSource = DS.Tables(0)
+        Cmbo.DisplayMember = Mid(NameField, InStrRev(NameField, ".") + 1)
+        Cmbo.ValueMember = Mid(idField, InStrRev(idField, ".") + 1)
     End Sub
 
     Public Sub FillListBox(ByVal obj As Object, ByVal TblName As String, ByVal idField As String, ByVal NameField As String, Optional ByVal Where As String = "", Optional ByVal ItemTextToAdd As String = "")

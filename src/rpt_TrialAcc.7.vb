@@ -115,7 +115,7 @@ Partial Public Class rpt_TrialAcc
         End If
     End Sub
 
-    Private Sub Setup_Cb2Col_tag(ByVal Rpt As Object)
+    Private Sub Setup_Cb2Col_v4_Tag(ByVal Rpt As Object)
         getSelectedTags(tvw_Tags)
         getSelectedItems(Tvw_COA)
         Dim cmd As MySqlCommand

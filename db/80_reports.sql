@@ -1,0 +1,140 @@
+-- Reports area (issues 15 and 16): the tables the report screens and their procedures read and
+-- the per-user tmp_* tables they fill, where the harvested schema does not hold them yet.
+-- Written to compose with the harvest and with other areas: each table is created with its key
+-- only when missing, and every column the reports use is added when missing.
+
+-- Chart of accounts and account types (fill_treeview, the trial and ledger procedures).
+CREATE TABLE IF NOT EXISTS coa_type (
+  coatype_id int NOT NULL,
+  PRIMARY KEY (coatype_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE coa_type
+  ADD COLUMN IF NOT EXISTS coatype_name varchar(150) NOT NULL DEFAULT '';
+
+CREATE TABLE IF NOT EXISTS coa (
+  coa_id int NOT NULL,
+  PRIMARY KEY (coa_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE coa
+  ADD COLUMN IF NOT EXISTS coa_name varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS coa_name_audit varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS ispostable int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS coatype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS head_coaid int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS head_coaid_audit int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Vouchertype_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS active int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS open_date datetime NULL,
+  ADD COLUMN IF NOT EXISTS open_amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS currency_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS coaCompare_id int NOT NULL DEFAULT 0;
+
+-- Journal, payment and receipt vouchers (the GL part of the trial: amount > 0 debit, < 0 credit).
+CREATE TABLE IF NOT EXISTS vouchers_m (
+  voucher_id int NOT NULL,
+  PRIMARY KEY (voucher_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE vouchers_m
+  ADD COLUMN IF NOT EXISTS display_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS description varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS fiscalYear_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vno_prefix varchar(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS vno_suffix varchar(20) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS posted int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Owner_Id int NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS vouchers_d (
+  voucher_id2 int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (voucher_id2)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE vouchers_d
+  ADD COLUMN IF NOT EXISTS voucher_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS seq_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS narration varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS currency_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rep_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tag_id int NOT NULL DEFAULT 0;
+
+-- The posting table the companies row names (FinancialsTable_Name): what the invoice and other
+-- screens post through proc_FinancialEntry (amount > 0 debit, < 0 credit).
+CREATE TABLE IF NOT EXISTS financials (
+  financials_id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (financials_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE financials
+  ADD COLUMN IF NOT EXISTS m_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS EntryType_Id decimal(8,2) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Narration varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS currency_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rep_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tag_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Amount decimal(18,4) NOT NULL DEFAULT 0;
+
+-- rpt_TrialAcc: per-user trial tables (the selection formula picks user_Id).
+CREATE TABLE IF NOT EXISTS tmp_acctrialclosingbalonly (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_acctrialclosingbalonly
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS currency_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tag_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Balance decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS User_Id int NOT NULL DEFAULT 0,
+  ADD INDEX IF NOT EXISTS ix_tmp_acctrialclosingbalonly_user (User_Id);
+
+CREATE TABLE IF NOT EXISTS tmp_acctrialclosingbalonly_comparitive (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_acctrialclosingbalonly_comparitive
+  ADD COLUMN IF NOT EXISTS Coa_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Currency_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Balance decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Balance_2 decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS User_Id int NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS tmp_acctrial4col (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_acctrial4col
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS currency_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS tag_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Opening decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Debit decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Credit decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS User_Id int NOT NULL DEFAULT 0,
+  ADD INDEX IF NOT EXISTS ix_tmp_acctrial4col_user (User_Id);
+
+CREATE TABLE IF NOT EXISTS tmp_acctrial4col_monthly (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_acctrial4col_monthly
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS currency_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Month_Start date NULL,
+  ADD COLUMN IF NOT EXISTS Opening decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Debit decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Credit decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS User_Id int NOT NULL DEFAULT 0;
+
+-- rpt_Worksheet: the ticked accounts under one random key (the layout's coaid_key parameter).
+CREATE TABLE IF NOT EXISTS tmp_coaids (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_coaids
+  ADD COLUMN IF NOT EXISTS `key` double NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0;

@@ -1,0 +1,179 @@
+-- Reports area: the stored procedures the report screens call. Each fills a per-user tmp_*
+-- table (rows tagged with v_UserId, the user's earlier rows removed first) and, when
+-- v_InsertIntoTempTable is 0, hands the rows back as a result set instead.
+--
+-- Account entries: amount > 0 is a debit, < 0 a credit. They come from
+--   * the opening balance of each account (coa.open_amount on coa.open_date),
+--   * the vouchers (vouchers_m / vouchers_d) when v_gl = 1,
+--   * the posting table the company names (companies.FinancialsTable_Name, where the invoice
+--     screens post through proc_FinancialEntry) when v_inventory = 1.
+-- Only accounts of the company and fiscal year asked for are counted.
+
+DELIMITER $$
+
+-- Collects the account entries up to v_dt_to into the session table tt_accentries.
+DROP PROCEDURE IF EXISTS proc_accEntries_Collect $$
+CREATE PROCEDURE proc_accEntries_Collect(IN v_companyid TEXT, IN v_fiscalyearid TEXT, IN v_dt_to DATETIME,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS tt_accentries;
+  CREATE TEMPORARY TABLE tt_accentries (
+    coa_id int NOT NULL, currency_id int NOT NULL, tag_id int NOT NULL, dated datetime NULL,
+    amount decimal(18,4) NOT NULL, posted int NOT NULL, KEY (coa_id)) ENGINE=MEMORY;
+
+  INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted)
+  SELECT coa.coa_id, coa.currency_id, 0, coa.open_date, coa.open_amount, 1
+    FROM coa
+   WHERE coa.companies_id = v_companyid AND coa.fiscalyear_id = v_fiscalyearid
+     AND coa.open_amount <> 0 AND (coa.open_date IS NULL OR coa.open_date <= v_dt_to);
+
+  IF v_gl = 1 THEN
+    INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted)
+    SELECT d.coa_id, d.currency_id, d.tag_id, m.dated, d.amount, m.posted
+      FROM vouchers_d d
+      INNER JOIN vouchers_m m ON m.voucher_id = d.voucher_id
+      INNER JOIN coa ON coa.coa_id = d.coa_id
+     WHERE coa.companies_id = v_companyid AND coa.fiscalyear_id = v_fiscalyearid
+       AND m.dated <= v_dt_to;
+  END IF;
+
+  IF v_inventory = 1 AND IFNULL(v_FinancialsTable_Name, '') <> '' THEN
+    SET @acc_sql = CONCAT('INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted) ',
+      'SELECT f.coa_id, f.currency_Id, f.tag_id, f.Dated, f.Amount, 1 FROM `',
+      REPLACE(v_FinancialsTable_Name, '`', ''), '` f INNER JOIN coa ON coa.coa_id = f.coa_id ',
+      'WHERE coa.companies_id = ? AND coa.fiscalyear_id = ? AND f.Dated <= ?');
+    SET @acc_company = v_companyid, @acc_fiscalyear = v_fiscalyearid, @acc_dt_to = v_dt_to;
+    PREPARE acc_stmt FROM @acc_sql;
+    EXECUTE acc_stmt USING @acc_company, @acc_fiscalyear, @acc_dt_to;
+    DEALLOCATE PREPARE acc_stmt;
+  END IF;
+END $$
+
+-- Closing balance of every account (and currency) at v_dt_to -> tmp_acctrialclosingbalonly.
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency_all_v4 $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency_all_v4(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  CALL proc_accEntries_Collect(v_companyid, v_fiscalyearid, v_dt_to, v_gl, v_inventory, v_FinancialsTable_Name);
+  DELETE FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  INSERT INTO tmp_acctrialclosingbalonly (coa_id, currency_id, tag_id, Balance, User_Id)
+  SELECT coa_id, currency_id, 0, SUM(amount), v_UserId FROM tt_accentries GROUP BY coa_id, currency_id;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT coa_id, currency_id, Balance FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+-- The same from the company's own settings (all sources the company includes).
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency_all $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency_all(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  DECLARE v_gl, v_inventory, v_subscription SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT GL_Included, Inventory_Included, Subscription_Included, FinancialsTable_Name
+    INTO v_gl, v_inventory, v_subscription, v_table
+    FROM companies WHERE companies_id = v_companyid;
+  CALL proc_acctrialClosingBalOnly_MultiCurrency_all_v4(v_companyid, v_fiscalyearid, v_dt_to,
+    v_InsertIntoTempTable, v_UserId, v_gl, v_inventory, v_subscription, v_table);
+END $$
+
+-- Closing balance per account, currency and tag -> tmp_acctrialclosingbalonly (tag_id set).
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency_all_tag $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency_all_tag(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  DECLARE v_gl, v_inventory SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT GL_Included, Inventory_Included, FinancialsTable_Name INTO v_gl, v_inventory, v_table
+    FROM companies WHERE companies_id = v_companyid;
+  CALL proc_accEntries_Collect(v_companyid, v_fiscalyearid, v_dt_to, v_gl, v_inventory, v_table);
+  DELETE FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  INSERT INTO tmp_acctrialclosingbalonly (coa_id, currency_id, tag_id, Balance, User_Id)
+  SELECT coa_id, currency_id, tag_id, SUM(amount), v_UserId FROM tt_accentries GROUP BY coa_id, currency_id, tag_id;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT coa_id, currency_id, tag_id, Balance FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+-- Opening (before v_dt_from), debits and credits (v_dt_from .. v_dt_to) of every account
+-- -> tmp_acctrial4col; the layouts derive the closing and the 6 columns from them.
+-- v_bytag = 1 keeps the tags apart.
+DROP PROCEDURE IF EXISTS proc_accTrial4Col_Fill $$
+CREATE PROCEDURE proc_accTrial4Col_Fill(IN v_companyid TEXT, IN v_fiscalyearid TEXT, IN v_dt_from DATETIME,
+    IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_FinancialsTable_Name VARCHAR(64), IN v_bytag SMALLINT)
+BEGIN
+  CALL proc_accEntries_Collect(v_companyid, v_fiscalyearid, v_dt_to, v_gl, v_inventory, v_FinancialsTable_Name);
+  DELETE FROM tmp_acctrial4col WHERE User_Id = v_UserId;
+  INSERT INTO tmp_acctrial4col (coa_id, currency_id, tag_id, Opening, Debit, Credit, User_Id)
+  SELECT coa_id, currency_id, IF(v_bytag = 1, tag_id, 0),
+         SUM(IF(dated IS NULL OR dated < v_dt_from, amount, 0)),
+         SUM(IF(dated >= v_dt_from AND amount > 0, amount, 0)),
+         SUM(IF(dated >= v_dt_from AND amount < 0, -amount, 0)),
+         v_UserId
+    FROM tt_accentries GROUP BY coa_id, currency_id, IF(v_bytag = 1, tag_id, 0);
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT coa_id, currency_id, tag_id, Opening, Debit, Credit FROM tmp_acctrial4col WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+DROP PROCEDURE IF EXISTS proc_accTrial4Col_Multicurrency_All_v4 $$
+CREATE PROCEDURE proc_accTrial4Col_Multicurrency_All_v4(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_from DATETIME, IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  CALL proc_accTrial4Col_Fill(v_companyid, v_fiscalyearid, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_FinancialsTable_Name, 0);
+END $$
+
+DROP PROCEDURE IF EXISTS proc_accTrial4Col_Multicurrency_All_v4_Tag $$
+CREATE PROCEDURE proc_accTrial4Col_Multicurrency_All_v4_Tag(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_from DATETIME, IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  CALL proc_accTrial4Col_Fill(v_companyid, v_fiscalyearid, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_FinancialsTable_Name, 1);
+END $$
+
+DROP PROCEDURE IF EXISTS proc_accTrial4Col_Multicurrency_All $$
+CREATE PROCEDURE proc_accTrial4Col_Multicurrency_All(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_from DATETIME, IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  DECLARE v_gl, v_inventory SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT GL_Included, Inventory_Included, FinancialsTable_Name INTO v_gl, v_inventory, v_table
+    FROM companies WHERE companies_id = v_companyid;
+  CALL proc_accTrial4Col_Fill(v_companyid, v_fiscalyearid, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_table, 0);
+END $$
+
+-- Month by month: for each account and each month from v_dt_from to v_dt_to, the balance
+-- brought forward and the month's debits and credits -> tmp_acctrial4col_monthly.
+DROP PROCEDURE IF EXISTS proc_accTrial4Col_Multicurrency_All_v4_Monthly $$
+CREATE PROCEDURE proc_accTrial4Col_Multicurrency_All_v4_Monthly(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_from DATETIME, IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  DECLARE v_month DATE;
+  DECLARE v_next DATE;
+  CALL proc_accEntries_Collect(v_companyid, v_fiscalyearid, v_dt_to, v_gl, v_inventory, v_FinancialsTable_Name);
+  DELETE FROM tmp_acctrial4col_monthly WHERE User_Id = v_UserId;
+  SET v_month = DATE_SUB(DATE(v_dt_from), INTERVAL DAYOFMONTH(v_dt_from) - 1 DAY);
+  WHILE v_month <= v_dt_to DO
+    SET v_next = DATE_ADD(v_month, INTERVAL 1 MONTH);
+    INSERT INTO tmp_acctrial4col_monthly (coa_id, currency_id, Month_Start, Opening, Debit, Credit, User_Id)
+    SELECT coa_id, currency_id, v_month,
+           SUM(IF(dated IS NULL OR dated < GREATEST(v_month, v_dt_from), amount, 0)),
+           SUM(IF(dated >= GREATEST(v_month, v_dt_from) AND dated < v_next AND amount > 0, amount, 0)),
+           SUM(IF(dated >= GREATEST(v_month, v_dt_from) AND dated < v_next AND amount < 0, -amount, 0)),
+           v_UserId
+      FROM tt_accentries GROUP BY coa_id, currency_id;
+    SET v_month = v_next;
+  END WHILE;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT coa_id, currency_id, Month_Start, Opening, Debit, Credit FROM tmp_acctrial4col_monthly WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+DELIMITER ;

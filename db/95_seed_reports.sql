@@ -1,0 +1,22 @@
+-- Reports area: the report screens in the menu (Reports), their settings rows and admin's rights
+-- (right_id = vouchertype_id * 100 + accesstype_id; 6 Open, 5 Search, 4 Print, 7 Setup).
+
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (400, 'Trial Balance', 8, 0, 1, 400),
+ (401, 'Worksheet', 8, 0, 1, 401);
+
+-- rpt_TrialAcc: 2-column (5), 4/6-column (3), comparative (2), monthly (2).
+INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name,
+    PrintType1_Id, PrintType1_caption, PrintType3_Id, PrintType3_caption,
+    PrintType5_Id, PrintType5_caption, PrintType6_Id, PrintType6_caption, tag_visible, Tag_VoucherTypeId)
+VALUES (400, 1, 1, 'rpt_TrialAcc', 5, 'Closing Balances', 3, '6 Columns', 2, 'Comparative', 2, 'Monthly', 0, 0);
+
+-- rpt_Worksheet reads no settings row; it is found in vouchertype_reports. Its layout comes
+-- from options.AccWS_Id (1 = Dsr_WorkSheetAcc, the only one).
+INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name)
+VALUES (401, 1, 1, 'rpt_Worksheet');
+UPDATE options SET AccWS_Id = 1 WHERE AccWS_Id = 0;
+
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (40006, 1, 400, 6), (40005, 1, 400, 5), (40007, 1, 400, 7),
+ (40106, 1, 401, 6), (40105, 1, 401, 5);

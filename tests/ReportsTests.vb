@@ -1,0 +1,114 @@
+Imports System.Reflection
+
+' Issues "Account and stock reports" and "Sales, receipts, costing and contract reports": the
+' report screens opened from the menu, their procedures' tmp_* rows and what they hand the viewer.
+' The chart of accounts, voucher and invoice screens are not in main yet, so the accounts,
+' vouchers and postings the reports read are entered here through SQL, as those screens store them.
+Public Class ReportsTests
+
+    ' Accounts (two heads, five postable accounts), an opening balance, two vouchers and one
+    ' invoice posting in the financials table:
+    '   opening 2026-01-01  Cash 200 Dr, Capital 200 Cr
+    '   voucher 2026-03-10  Cash 1000 Dr, Sales 1000 Cr
+    '   voucher 2026-04-05  Bank 300 Dr, Cash 300 Cr
+    '   posting 2026-04-20  Debtors 500 Dr, Sales 500 Cr
+    Private Shared Sub EnterAccounts()
+        For Each T As String In {"tmp_acctrialclosingbalonly", "tmp_acctrial4col", "tmp_acctrial4col_monthly",
+                                 "tmp_acctrialclosingbalonly_comparitive", "financials", "vouchers_d", "vouchers_m", "coa", "coa_type"}
+            Scalar("delete from " & T)
+        Next
+        Scalar("insert into coa_type (coatype_id, coatype_name) values (1, 'Assets'), (2, 'Liabilities and Income')")
+        ' Vouchertype_Id: the screen that made the account; the trial balance's own id stands in.
+        Dim Accounts As Object()() = {
+            New Object() {10, "Current Assets", 0, 1, 0, 0},
+            New Object() {11, "Cash", 1, 1, 10, 200},
+            New Object() {12, "Bank", 1, 1, 10, 0},
+            New Object() {13, "Debtors", 1, 1, 10, 0},
+            New Object() {20, "Capital and Income", 0, 2, 0, 0},
+            New Object() {21, "Capital", 1, 2, 20, -200},
+            New Object() {22, "Sales", 1, 2, 20, 0}}
+        For Each A As Object() In Accounts
+            Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) " &
+                   "values (@p0, @p1, @p2, @p3, @p4, @p5, '2026-01-01', 400, 1, 1, 1, @p0)", A)
+        Next
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id, posted) values (1, '2026-03-10', 1, 1, 300, 1), (2, '2026-04-05', 1, 1, 300, 0)")
+        Scalar("insert into vouchers_d (voucher_id, seq_id, coa_id, amount) values (1, 1, 11, 1000), (1, 2, 22, -1000), (2, 1, 12, 300), (2, 2, 11, -300)")
+        Scalar("insert into financials (m_id, EntryType_Id, Dated, coa_id, Amount) values (7, 4, '2026-04-20', 13, 500), (7, 4, '2026-04-20', 22, -500)")
+    End Sub
+
+    ' Prints what the viewer was handed: report class, formula, parameters.
+    Private Shared Sub PrintViewer()
+        With App.Frm_PrintPreview.rpt_Viewer
+            Console.WriteLine("VIEW: " & If(.ReportSource Is Nothing, "(none)", .ReportSource.GetType.Name) & " | " & .SelectionFormula &
+                              " | " & String.Join(",", .ParameterFieldInfo.Select(Function(P) P.ParameterFieldName & "=" & CType(P.CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value)))
+        End With
+    End Sub
+
+    Private Shared Sub PrintRows(ByVal Sql As String)
+        Using C = Connection(), Cmd As New MySql.Data.MySqlClient.MySqlCommand(Sql, C), R = Cmd.ExecuteReader
+            While R.Read
+                Dim Cells As New List(Of String)
+                For I As Integer = 0 To R.FieldCount - 1
+                    Cells.Add(If(TypeOf R(I) Is Decimal, CDec(R(I)).ToString("0.##", Globalization.CultureInfo.InvariantCulture), Convert.ToString(R(I))))
+                Next
+                Console.WriteLine("ROW: " & String.Join(" ", Cells))
+            End While
+        End Using
+    End Sub
+
+    ' The trial balance screen: accounts ticked in its tree, each layout the setup offers.
+    Public Shared Sub TrialBalance()
+        Dim F As rpt_TrialAcc = Screen(Of rpt_TrialAcc)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        ' A harmless mistake: nothing ticked.
+        Press(F.Cmd_Show2Col)
+        F.Tb_ActionSelectAll_Coa.PerformClick()
+        F.Tvw_COA.Nodes.Find("C21", True)(0).Checked = False
+        Press(F.Cmd_Show2Col)
+        PrintViewer()
+        PrintRows("select concat('2col ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 order by coa_id")
+        Press(F.Cmd_Show6Col)
+        PrintViewer()
+        PrintRows("select concat('6col ', coa_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 order by coa_id")
+        F.Dt_From.Value = #3/1/2026#
+        Press(F.Cmd_Show6Col_Monthly)
+        PrintViewer()
+        PrintRows("select concat('month ', coa_id, ' ', month(Month_Start)), Opening, Debit, Credit from tmp_acctrial4col_monthly where user_id=1 and coa_id=11 order by Month_Start")
+        F.Dt_To.Value = #3/31/2027 11:59:59 PM#
+        Press(F.Cmd_2ColComparitive)
+        PrintViewer()
+        PrintRows("select concat('compare ', coa_id), Balance, Balance_2 from tmp_acctrialclosingbalonly_comparitive where user_id=1 order by coa_id")
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceInEachLayoutFromVouchersAndPostings()
+        EnterAccounts()
+        Scalar("delete from vouchertype_coa where company_id=1 and fiscalyear_id=1")
+        Scalar("insert into vouchertype_coa (vouchertype_id, FiscalYear_Id, Company_Id, CompanyCompare_Id, FiscalYearCompare_Id) values (100, 1, 1, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Trial Balance", "call", "ReportsTests.TrialBalance", "quit")
+        Assert.Contains("MSG: Nothing selected to show", Output)
+        ' Closing balances at 30 April; Capital was not ticked.
+        Assert.Contains("VIEW: Dsr_TrialAccPortraitCBonly | ({tmp_acctrialclosingbalonly.balance} < -1 or {tmp_acctrialclosingbalonly.balance} > 1)  and {tmp_acctrialclosingbalonly.user_Id}=1 | dt_to=2026-4-30 23:59:59", Output)
+        Assert.Contains("ROW: 2col 11 900" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("ROW: 2col 12 300", Output)
+        Assert.Contains("ROW: 2col 13 500", Output)
+        Assert.Contains("ROW: 2col 22 -1500", Output)
+        Assert.DoesNotContain("ROW: 2col 21", Output)
+        ' Opening before 1 April, the month's debits and credits.
+        Assert.Contains("VIEW: Dsr_TrialAccFourColumn | ", Output)
+        Assert.Contains("ROW: 6col 11 1200 0 300", Output)
+        Assert.Contains("ROW: 6col 22 -1000 0 500", Output)
+        Assert.Contains("ROW: 6col 13 0 500 0", Output)
+        ' March and April for Cash.
+        Assert.Contains("VIEW: Dsr_TrialAcc_Monthly | {tmp_acctrial4col_monthly.user_Id}=1", Output)
+        Assert.Contains("ROW: month 11 3 200 1000 0", Output)
+        Assert.Contains("ROW: month 11 4 1200 0 300", Output)
+        ' 31 March 2027 against 31 March 2026.
+        Assert.Contains("VIEW: Dsr_TrialAccPortraitCBonly_Comparitive | ", Output)
+        Assert.Contains("ROW: compare 11 900 1200", Output)
+        Assert.Contains("ROW: compare 22 -1500 -1000", Output)
+        Assert.Contains("CALLED: ReportsTests.TrialBalance", Output)
+    End Sub
+End Class
