@@ -111,4 +111,28 @@ Public Class ReportsTests
         Assert.Contains("ROW: compare 22 -1500 -1000", Output)
         Assert.Contains("CALLED: ReportsTests.TrialBalance", Output)
     End Sub
+    ' The worksheet: the ticked heads under one key for the layout.
+    Public Shared Sub Worksheet()
+        Dim F As rpt_Worksheet = Screen(Of rpt_Worksheet)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C10", True)(0).Checked = True
+        Press(F.Cmd_ShowResults)
+        PrintViewer()
+        Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = App.Frm_PrintPreview.rpt_Viewer.ReportSource
+        Console.WriteLine("TEXT: " & CType(Report.ReportDefinition.ReportObjects("Txt_Companies"), CrystalDecisions.CrystalReports.Engine.TextObject).Text)
+        Dim Key As Object = App.Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo.First(Function(P) P.ParameterFieldName = "coaid_key").CurrentValues(0)
+        PrintRows("select concat('key ', coa_id) from tmp_coaids where abs(`key` - " & Convert.ToString(CType(Key, CrystalDecisions.Shared.ParameterDiscreteValue).Value, Globalization.CultureInfo.InvariantCulture) & ") < 0.00001 order by coa_id")
+    End Sub
+
+    <Fact>
+    Public Sub WorksheetHandsTheTickedAccountsToItsLayout()
+        EnterAccounts()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Worksheet", "call", "ReportsTests.Worksheet", "quit")
+        Assert.Matches("VIEW: Dsr_WorkSheetAcc \| [^|]*\| Posted=2,dt_from=2026-4-1 0:0:0,dt_to=2026-4-30 23:59:59,coaid_key=0[.,]\d+", Output)
+        Assert.Contains("TEXT: DORNEMEX", Output)
+        Assert.Contains("ROW: key 10", Output)
+        Assert.DoesNotContain("ROW: key 20", Output)
+    End Sub
 End Class
