@@ -138,3 +138,160 @@ CREATE TABLE IF NOT EXISTS tmp_coaids (
 ALTER TABLE tmp_coaids
   ADD COLUMN IF NOT EXISTS `key` double NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0;
+
+-- Invoices of every kind (sale, purchase, returns, claims, deliveries: saletax_m.vouchertype_id
+-- tells them apart) and their lines; a line that delivers or settles another names it in DcD_id.
+CREATE TABLE IF NOT EXISTS saletax_m (
+  saletaxm_id int NOT NULL,
+  PRIMARY KEY (saletaxm_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE saletax_m
+  ADD COLUMN IF NOT EXISTS display_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS letterhead_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rep_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS middleman_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ref_no varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS remarks varchar(500) NOT NULL DEFAULT '';
+
+CREATE TABLE IF NOT EXISTS saletax_d (
+  saletaxd_id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (saletaxd_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE saletax_d
+  ADD COLUMN IF NOT EXISTS saletaxm_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS seq_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS item_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS unit_equalto decimal(18,4) NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS rate decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rate_unitequalto decimal(18,4) NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS cost decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS DcD_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS locationD_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS locationDto_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Serial varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Attrib1 varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Attrib2 varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Attrib3 varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Attrib4 varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Attrib5 varchar(100) NOT NULL DEFAULT '',
+  ADD INDEX IF NOT EXISTS ix_saletax_d_m (saletaxm_id),
+  ADD INDEX IF NOT EXISTS ix_saletax_d_dcd (DcD_id);
+
+CREATE TABLE IF NOT EXISTS items (
+  item_id int NOT NULL,
+  PRIMARY KEY (item_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE items
+  ADD COLUMN IF NOT EXISTS item_name varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS head_Itemid int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS itemscategory_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0;
+
+-- rpt_PendingTransReport3: lines of the base transactions and their deliveries, per user.
+CREATE TABLE IF NOT EXISTS tmp_pendingtrans (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_pendingtrans
+  ADD COLUMN IF NOT EXISTS saletaxd_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS item_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS delivered_qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS bal_qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS user_id int NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS tmp_pendingtrans_d (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_pendingtrans_d
+  ADD COLUMN IF NOT EXISTS m_saletaxd_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS saletaxd_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS item_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS qty decimal(18,4) NOT NULL DEFAULT 0;
+
+-- The settings the pending transactions screen reads from its vouchertype_reports row.
+ALTER TABLE vouchertype_reports
+  ADD COLUMN IF NOT EXISTS Item_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PartyType_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ItemType_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS location_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rep_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS middleman_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS zone_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS DetailLinked_VoucherTypeId varchar(100) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS DetailLinked_crosscheck_vouchertypeid varchar(100) NOT NULL DEFAULT '0',
+  ADD COLUMN IF NOT EXISTS Serialized_Inventory int NOT NULL DEFAULT 0;
+
+-- Rpt_PnL_Poultry: one row per user and day (proc_PoultryPnL).
+CREATE TABLE IF NOT EXISTS tmp_poultrypnlm (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_poultrypnlm
+  ADD COLUMN IF NOT EXISTS User_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated date NULL,
+  ADD COLUMN IF NOT EXISTS Purchase_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Purchase_Amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Sale_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Sale_Amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS SaleReturn_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS SaleReturn_Amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Expenses decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS GrossProfit decimal(18,4) NOT NULL DEFAULT 0;
+
+-- rpt_PnL_Battery: one row per claim line and user, with the later stages of the claim.
+CREATE TABLE IF NOT EXISTS tmp_claim_gainloss (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_claim_gainloss
+  ADD COLUMN IF NOT EXISTS claimapproval_amount decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimapproval_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claimapproval_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimapproval_qty decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimapproval_rate decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimapprovald_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimcustreject_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claimcustreject_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimcustreject_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimissue_amount decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimissue_cost decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimissue_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claimissue_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimissue_qty decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimissued_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimissuetovendor_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claimissuetovendor_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimissuetovendor_qty decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimissuetovendord_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimpayment_amount decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimpayment_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claimpayment_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimpayment_qty decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimpayment_rate decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimpaymentd_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimreceipt_amount decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimreceipt_cost decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimreceipt_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claimreceipt_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimreceipt_qty decimal(18,4) NULL,
+  ADD COLUMN IF NOT EXISTS claimreceiptd_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimvendorreject_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claimvendorreject_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimvendorreject_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS user_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimd_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claim_displayid bigint NULL,
+  ADD COLUMN IF NOT EXISTS claim_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS claim_party_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimd_item_id bigint NULL,
+  ADD COLUMN IF NOT EXISTS claimd_qty decimal(18,4) NULL;

@@ -176,4 +176,38 @@ BEGIN
   END IF;
 END $$
 
+-- Rpt_PnL_Poultry: the day's purchases, sales and sale returns (quantity and amount of the
+-- invoice lines of the three vouchertypes) and the expenses posted to accounts of the expense
+-- account type, and the gross profit: sales - returns - purchases - expenses.
+DROP PROCEDURE IF EXISTS proc_PoultryPnL $$
+CREATE PROCEDURE proc_PoultryPnL(IN v_dt_from DATETIME, IN v_dt_to DATETIME, IN v_companyid BIGINT,
+    IN v_fiscalyearid BIGINT, IN v_PurchaseVoucherTypeId BIGINT, IN v_SaleVoucherTypeId BIGINT,
+    IN v_SaleReturnVoucherTypeId BIGINT, IN v_ExpenseCoaTypeId BIGINT, IN v_UserId BIGINT,
+    IN V_GL BIGINT, IN v_Inventory BIGINT, IN v_subscription BIGINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  DECLARE v_expenses DECIMAL(18,4) DEFAULT 0;
+  CALL proc_accEntries_Collect(v_companyid, v_fiscalyearid, v_dt_to, V_GL, v_Inventory, v_FinancialsTable_Name);
+  SELECT IFNULL(SUM(e.amount), 0) INTO v_expenses
+    FROM tt_accentries e INNER JOIN coa ON coa.coa_id = e.coa_id
+   WHERE coa.coatype_id = v_ExpenseCoaTypeId AND e.dated >= v_dt_from;
+
+  DELETE FROM tmp_poultrypnlm WHERE User_Id = v_UserId;
+  INSERT INTO tmp_poultrypnlm (User_Id, dated, Purchase_Qty, Purchase_Amount, Sale_Qty, Sale_Amount,
+                               SaleReturn_Qty, SaleReturn_Amount, Expenses)
+  SELECT v_UserId, DATE(v_dt_from),
+         IFNULL(SUM(IF(m.vouchertype_id = v_PurchaseVoucherTypeId, d.qty * d.unit_equalto, 0)), 0),
+         IFNULL(SUM(IF(m.vouchertype_id = v_PurchaseVoucherTypeId, d.amount, 0)), 0),
+         IFNULL(SUM(IF(m.vouchertype_id = v_SaleVoucherTypeId, d.qty * d.unit_equalto, 0)), 0),
+         IFNULL(SUM(IF(m.vouchertype_id = v_SaleVoucherTypeId, d.amount, 0)), 0),
+         IFNULL(SUM(IF(m.vouchertype_id = v_SaleReturnVoucherTypeId, d.qty * d.unit_equalto, 0)), 0),
+         IFNULL(SUM(IF(m.vouchertype_id = v_SaleReturnVoucherTypeId, d.amount, 0)), 0),
+         v_expenses
+    FROM saletax_m m INNER JOIN saletax_d d ON d.saletaxm_id = m.saletaxm_id
+   WHERE m.companies_id = v_companyid AND m.fiscalyear_id = v_fiscalyearid
+     AND m.dated BETWEEN v_dt_from AND v_dt_to
+     AND m.vouchertype_id IN (v_PurchaseVoucherTypeId, v_SaleVoucherTypeId, v_SaleReturnVoucherTypeId);
+  UPDATE tmp_poultrypnlm SET GrossProfit = Sale_Amount - SaleReturn_Amount - Purchase_Amount - Expenses
+   WHERE User_Id = v_UserId;
+END $$
+
 DELIMITER ;

@@ -20,3 +20,22 @@ UPDATE options SET AccWS_Id = 1 WHERE AccWS_Id = 0;
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40006, 1, 400, 6), (40005, 1, 400, 5), (40007, 1, 400, 7),
  (40106, 1, 401, 6), (40105, 1, 401, 5);
+
+-- rpt_PendingTransReport3 (general and brief: layout 1), rpt_PnL_Battery (the claim stages are
+-- vouchertypes of the invoice screens: set in its setup), Rpt_PnL_Poultry (its vouchertypes and
+-- the expense account type are set in its vouchertype_reversestock row).
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (402, 'Pending Transactions', 8, 0, 1, 402),
+ (403, 'Battery Claims Gain/Loss', 8, 0, 1, 403),
+ (404, 'Poultry Gross Profit', 8, 0, 1, 404);
+INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id, PrintType2_Id)
+VALUES (402, 1, 1, 'rpt_PendingTransReport3', 1, 1),
+       (404, 1, 1, 'Rpt_PnL_Poultry', 1, 0);
+INSERT INTO vouchertype_report_battclaim_gainloss (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id)
+VALUES (403, 1, 1, 'rpt_PnL_Battery', 1);
+INSERT INTO vouchertype_reversestock (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id)
+VALUES (404, 1, 1, 'Rpt_PnL_Poultry', 1);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (40206, 1, 402, 6), (40204, 1, 402, 4), (40207, 1, 402, 7),
+ (40306, 1, 403, 6), (40304, 1, 403, 4), (40307, 1, 403, 7),
+ (40406, 1, 404, 6), (40405, 1, 404, 5), (40407, 1, 404, 7);

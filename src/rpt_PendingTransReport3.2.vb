@@ -42,13 +42,13 @@ Partial Public Class rpt_PendingTransReport3
                 IIf(IsNumeric(Txt_InvTo.Text) = False, "", "{saletax_m.display_id} <= " & MyConvertToDecimal(Txt_InvTo.Text) & " and ") & _
                 IIf(Dt_From.Checked = True, "{saletax_m.dated} >= Datetime (" & Year(Dt_From.Value) & "," & _
                                                 Month(Dt_From.Value) & "," & _
-                                                Day(Dt_From.Value) & "," & _
+                                                DateAndTime.Day(Dt_From.Value) & "," & _
                                                 Hour(Dt_From.Value) & "," & _
                                                 Minute(Dt_From.Value) & "," & _
                                                 Second(Dt_From.Value) & ") and ", "") & _
                 IIf(Dt_To.Checked = True, "{saletax_m.dated} <= Datetime (" & Year(Dt_To.Value) & "," & _
                                                 Month(Dt_To.Value) & "," & _
-                                                Day(Dt_To.Value) & "," & _
+                                                DateAndTime.Day(Dt_To.Value) & "," & _
                                                 Hour(Dt_To.Value) & "," & _
                                                 Minute(Dt_To.Value) & "," & _
                                                 Second(Dt_To.Value) & ") and ", "") & _
@@ -74,10 +74,10 @@ Partial Public Class rpt_PendingTransReport3
                 IIf(Txt_Serial.Text = "", "", "{saletax_d.Serial} = '" & Strings.Replace(Txt_Serial.Text, "'", "''") & "' and  ") & _
                 IIf(Dt_ExpiryFrom.Checked = True, "{saletax_d.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & _
                                                 Month(Dt_ExpiryFrom.Value) & "," & _
-                                                Day(Dt_ExpiryFrom.Value) & ") and ", "") & _
+                                                DateAndTime.Day(Dt_ExpiryFrom.Value) & ") and ", "") & _
                 IIf(Dt_ExpiryTo.Checked = True, "{saletax_d.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & _
                                                 Month(Dt_ExpiryTo.Value) & "," & _
-                                                Day(Dt_ExpiryTo.Value) & ") and ", "") & _
+                                                DateAndTime.Day(Dt_ExpiryTo.Value) & ") and ", "") & _
                 IIf(Cmb_Attrib2.Text = "", "", "{saletax_d.Attrib2} = '" & Strings.Replace(Cmb_Attrib2.Text, "'", "''") & "' and  ") & _
                 IIf(Cmb_Attrib3.Text = "", "", "{saletax_d.Attrib3} = '" & Strings.Replace(Cmb_Attrib3.Text, "'", "''") & "' and  ") & _
                 IIf(Cmb_Attrib4.Text = "", "", "{saletax_d.Attrib4} = '" & Strings.Replace(Cmb_Attrib4.Text, "'", "''") & "' and  ") & _

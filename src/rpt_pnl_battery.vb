@@ -169,6 +169,7 @@ Public Class rpt_PnL_Battery
                     Case 1
                         Generate_Claim_GainLoss()
                         myreport = New Dsr_PnL_Battery_General
+                        Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{tmp_claim_gainloss.user_id}=" & CurrentUser_Id
                 End Select
         End Select
         Dim CrystalRepPara As String = ""

@@ -135,4 +135,92 @@ Public Class ReportsTests
         Assert.Contains("ROW: key 10", Output)
         Assert.DoesNotContain("ROW: key 20", Output)
     End Sub
+    ' Invoices as the invoice screens store them: header (id, number, vouchertype, date) and lines
+    ' (id, header, item, qty, amount, cost, line it delivers or settles).
+    Private Shared Sub EnterInvoices(ByVal Headers As Object()(), ByVal Lines As Object()())
+        Scalar("delete from saletax_d") : Scalar("delete from saletax_m")
+        For Each H As Object() In Headers
+            ' The invoice screens register their vouchertypes; they are not in main yet.
+            Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (@p0, concat('Invoices ', @p0))", H(2))
+            Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id) values (@p0, @p1, @p2, @p3, 1, 1, 1)", H)
+        Next
+        For Each L As Object() In Lines
+            Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, amount, cost, DcD_id, seq_id) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0)", L)
+        Next
+    End Sub
+
+    Public Shared Sub PendingTransactions()
+        Dim F As rpt_PendingTransReport3 = Screen(Of rpt_PendingTransReport3)()
+        Press(F.Cmd_General)
+        PrintViewer()
+        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 order by saletaxd_id")
+        PrintRows("select concat('delivery ', m_saletaxd_id), saletaxd_id, qty from tmp_pendingtrans_d")
+        Press(F.Cmd_Brief_Bal)
+        PrintViewer()
+    End Sub
+
+    <Fact>
+    Public Sub PendingTransactionsShowWhatIsNotYetDelivered()
+        ' An order (vouchertype 210) of two lines; a delivery (211) of 4 of the first line.
+        EnterInvoices({New Object() {1, 1, 210, "2026-04-02", 0}, New Object() {2, 1, 211, "2026-04-03", 0}},
+                      {New Object() {1, 1, 1, 10, 0, 0, 0}, New Object() {2, 1, 2, 5, 0, 0, 0}, New Object() {3, 2, 1, 4, 0, 0, 1}})
+        Scalar("delete from items")
+        Scalar("insert into items (item_id, item_name) values (1, 'Bolt'), (2, 'Nut')")
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=210, DetailLinked_VoucherTypeId='210', DetailLinked_crosscheck_vouchertypeid='211' where vouchertype_id=402")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Pending Transactions", "call", "ReportsTests.PendingTransactions", "quit")
+        Assert.Contains("VIEW: Dsr_PendingTransReportGeneral_NORTEVO | ", Output)
+        Assert.Contains("{saletax_m.vouchertype_id} in [210] and  True and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
+        Assert.Contains("ROW: pending 1 10 -4 6", Output)
+        Assert.Contains("ROW: pending 2 5 0 5", Output)
+        Assert.Contains("ROW: delivery 1 3 4", Output)
+        Assert.Contains("VIEW: Dsr_PendingTransReportBrief_NORTEVO | ", Output)
+        Assert.Contains("{tmp_pendingtrans.bal_qty}<>0  |", Output)
+    End Sub
+
+    Public Shared Sub PoultryGrossProfit()
+        Dim F As Rpt_PnL_Poultry = Screen(Of Rpt_PnL_Poultry)()
+        F.Dt_To.Value = #4/10/2026#
+        Press(F.Cmd_GrossProfitReport)
+        PrintViewer()
+        PrintRows("select 'poultry', Purchase_Qty, Purchase_Amount, Sale_Qty, Sale_Amount, SaleReturn_Qty, SaleReturn_Amount, Expenses, GrossProfit from tmp_poultrypnlm where user_id=1")
+    End Sub
+
+    <Fact>
+    Public Sub PoultryGrossProfitOfTheDay()
+        EnterAccounts()
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (31, 'Feed expense', 3, 20, 400, 1, 1)")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id) values (3, '2026-04-10 09:00', 1, 1), (4, '2026-04-11', 1, 1)")
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (3, 31, 500), (3, 11, -500), (4, 31, 70), (4, 11, -70)")
+        ' Purchase 220, sale 221, sale return 222; one sale on the next day is not counted.
+        EnterInvoices({New Object() {1, 1, 220, "2026-04-10 08:00", 0}, New Object() {2, 1, 221, "2026-04-10 12:00", 0},
+                       New Object() {3, 1, 222, "2026-04-10 16:00", 0}, New Object() {4, 2, 221, "2026-04-11 10:00", 0}},
+                      {New Object() {1, 1, 1, 100, 20000, 0, 0}, New Object() {2, 2, 1, 90, 22500, 0, 0},
+                       New Object() {3, 3, 1, 5, 1250, 0, 0}, New Object() {4, 4, 1, 10, 2500, 0, 0}})
+        Scalar("update vouchertype_reversestock set PurchaseVouchertype_id=220, SaleVoucherType_Id=221, SaleReturnVoucherType_Id=222, Expence_CoaTypeId=3 where vouchertype_id=404")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Poultry Gross Profit", "call", "ReportsTests.PoultryGrossProfit", "quit")
+        Assert.Contains("VIEW: Dsr_PnL_Poultry | {tmp_poultrypnlm.User_Id} = 1 | CriteriaText=Date: April 10, 2026,User_Id=1", Output)
+        Assert.Contains("ROW: poultry 100 20000 90 22500 5 1250 500 750", Output)
+    End Sub
+
+    Public Shared Sub BatteryClaims()
+        Dim F As rpt_PnL_Battery = Screen(Of rpt_PnL_Battery)()
+        Press(F.Cmd_General)
+        PrintViewer()
+        PrintRows("select concat('claim ', claimd_id), claimd_qty, claimissue_displayid, claimissue_amount, claimissuetovendor_displayid, claimapproval_amount, ifnull(claimreceipt_displayid, '-') from tmp_claim_gainloss where user_id=1 order by claimd_id")
+    End Sub
+
+    <Fact>
+    Public Sub BatteryClaimFollowedThroughItsStages()
+        ' Claim (230) of two batteries; the first was replaced from stock (issue 232, cost 3000),
+        ' sent to the vendor (233) and approved (234, 2500); the second is still open.
+        EnterInvoices({New Object() {1, 1, 230, "2026-04-02", 0}, New Object() {2, 7, 232, "2026-04-03", 0},
+                       New Object() {3, 8, 233, "2026-04-04", 0}, New Object() {4, 9, 234, "2026-04-20", 0}},
+                      {New Object() {1, 1, 5, 1, 0, 0, 0}, New Object() {2, 1, 5, 1, 0, 0, 0}, New Object() {3, 2, 5, 1, 0, 3000, 1},
+                       New Object() {4, 3, 5, 1, 0, 0, 1}, New Object() {5, 4, 5, 1, 2500, 0, 4}})
+        Scalar("update vouchertype_report_battclaim_gainloss set baseTrans_VoucherType_Id=230, PaymentOfClaimToCust_VoucherTypeId=231, IssueOfClaimBattToCust_VoucherTypeId=232, IssueOfClaimBattToVendor_VoucherTypeId=233, ApprovalOfClaimFromVendor_VoucherTypeId=234, ReceiptOfClaimBattFromVendor_VoucherTypeId=235, RejectCust_VoucherTypeId=236, RejectVendor_VoucherTypeId=237 where vouchertype_id=403")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Battery Claims Gain/Loss", "call", "ReportsTests.BatteryClaims", "quit")
+        Assert.Contains("VIEW: Dsr_PnL_Battery_General | {tmp_claim_gainloss.user_id}=1 | CriteriaText=", Output)
+        Assert.Contains("ROW: claim 1 1 7 3000 8 2500 -", Output)
+        Assert.Contains("ROW: claim 2 1     -", Output)
+    End Sub
 End Class
