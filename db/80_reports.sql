@@ -295,3 +295,89 @@ ALTER TABLE tmp_claim_gainloss
   ADD COLUMN IF NOT EXISTS claim_party_id bigint NULL,
   ADD COLUMN IF NOT EXISTS claimd_item_id bigint NULL,
   ADD COLUMN IF NOT EXISTS claimd_qty decimal(18,4) NULL;
+
+-- Ledgers (proc_accLedger_*): per user, an opening line (OB = 'OB') and the entries with the
+-- running balance; open_amount is the line's amount (> 0 debit).
+CREATE TABLE IF NOT EXISTS tmp_accledger (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_accledger
+  ADD COLUMN IF NOT EXISTS user_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS currency_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS Vouchertype_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS OB varchar(5) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS vno varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS voucher_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS voucher_id2 bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS narration varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS open_amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS debit decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS credit decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS balance decimal(18,4) NOT NULL DEFAULT 0,
+  ADD INDEX IF NOT EXISTS ix_tmp_accledger_user (user_id);
+
+-- The period's entries behind the 4/6-column balances with detail.
+CREATE TABLE IF NOT EXISTS tmp_acctrans (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_acctrans
+  ADD COLUMN IF NOT EXISTS user_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS currency_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS voucher_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vno varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS narration varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS amount decimal(18,4) NOT NULL DEFAULT 0;
+
+-- Parties (rpt_LedgerCust: finders, SMS and WhatsApp numbers); each has its own account.
+CREATE TABLE IF NOT EXISTS customers (
+  customer_id int NOT NULL,
+  PRIMARY KEY (customer_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE customers
+  ADD COLUMN IF NOT EXISTS Display_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_name varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_cellno varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_address varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_address1 varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS customer_coaid int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS LetterHead_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS zone_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rep_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0;
+
+-- The SMS queue the SMS engine sends from, and the message templates (@@1 balance, @@2 party,
+-- @@3 party number, @@4 date, @@5 company).
+CREATE TABLE IF NOT EXISTS sms (
+  sms_id int NOT NULL,
+  PRIMARY KEY (sms_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE sms
+  ADD COLUMN IF NOT EXISTS number varchar(50) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS message text NULL;
+
+CREATE TABLE IF NOT EXISTS sms_strings (
+  SmsString_id int NOT NULL,
+  PRIMARY KEY (SmsString_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE sms_strings
+  ADD COLUMN IF NOT EXISTS SmsString_Text varchar(500) NOT NULL DEFAULT '';
+
+-- The settings rpt_LedgerCust reads from its vouchertype_reports row.
+ALTER TABLE vouchertype_reports
+  ADD COLUMN IF NOT EXISTS PrintType7_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintType8_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fill_treeview_id int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS CustTypeVouchertype_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Detailed_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS ZeroValueTransInLedger_Visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS DevelopedBy_visible int NOT NULL DEFAULT 0;

@@ -19,17 +19,21 @@ BEGIN
   DROP TEMPORARY TABLE IF EXISTS tt_accentries;
   CREATE TEMPORARY TABLE tt_accentries (
     coa_id int NOT NULL, currency_id int NOT NULL, tag_id int NOT NULL, dated datetime NULL,
-    amount decimal(18,4) NOT NULL, posted int NOT NULL, KEY (coa_id)) ENGINE=MEMORY;
+    amount decimal(18,4) NOT NULL, posted int NOT NULL,
+    vouchertype_id int NOT NULL DEFAULT 0, m_id bigint NOT NULL DEFAULT 0, d_id bigint NOT NULL DEFAULT 0,
+    vno varchar(50) NOT NULL DEFAULT '', narration varchar(500) NOT NULL DEFAULT '',
+    KEY (coa_id)) ENGINE=MEMORY;
 
-  INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted)
-  SELECT coa.coa_id, coa.currency_id, 0, coa.open_date, coa.open_amount, 1
+  INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted, narration)
+  SELECT coa.coa_id, coa.currency_id, 0, coa.open_date, coa.open_amount, 1, 'Opening balance'
     FROM coa
    WHERE coa.companies_id = v_companyid AND coa.fiscalyear_id = v_fiscalyearid
      AND coa.open_amount <> 0 AND (coa.open_date IS NULL OR coa.open_date <= v_dt_to);
 
   IF v_gl = 1 THEN
-    INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted)
-    SELECT d.coa_id, d.currency_id, d.tag_id, m.dated, d.amount, m.posted
+    INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted, vouchertype_id, m_id, d_id, vno, narration)
+    SELECT d.coa_id, d.currency_id, d.tag_id, m.dated, d.amount, m.posted, m.vouchertype_id, m.voucher_id,
+           d.voucher_id2, CONCAT(m.vno_prefix, m.display_id, m.vno_suffix), d.narration
       FROM vouchers_d d
       INNER JOIN vouchers_m m ON m.voucher_id = d.voucher_id
       INNER JOIN coa ON coa.coa_id = d.coa_id
@@ -38,9 +42,11 @@ BEGIN
   END IF;
 
   IF v_inventory = 1 AND IFNULL(v_FinancialsTable_Name, '') <> '' THEN
-    SET @acc_sql = CONCAT('INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted) ',
-      'SELECT f.coa_id, f.currency_Id, f.tag_id, f.Dated, f.Amount, 1 FROM `',
+    SET @acc_sql = CONCAT('INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted, vouchertype_id, m_id, d_id, vno, narration) ',
+      'SELECT f.coa_id, f.currency_Id, f.tag_id, f.Dated, f.Amount, 1, IFNULL(s.vouchertype_id, 0), f.m_id, 0, ',
+      'IFNULL(s.display_id, f.m_id), f.Narration FROM `',
       REPLACE(v_FinancialsTable_Name, '`', ''), '` f INNER JOIN coa ON coa.coa_id = f.coa_id ',
+      'LEFT JOIN saletax_m s ON s.saletaxm_id = f.m_id AND FLOOR(f.EntryType_Id) = 4 ',
       'WHERE coa.companies_id = ? AND coa.fiscalyear_id = ? AND f.Dated <= ?');
     SET @acc_company = v_companyid, @acc_fiscalyear = v_fiscalyearid, @acc_dt_to = v_dt_to;
     PREPARE acc_stmt FROM @acc_sql;
@@ -113,6 +119,11 @@ BEGIN
          SUM(IF(dated >= v_dt_from AND amount < 0, -amount, 0)),
          v_UserId
     FROM tt_accentries GROUP BY coa_id, currency_id, IF(v_bytag = 1, tag_id, 0);
+  -- the period's entries themselves, for the layouts with detail
+  DELETE FROM tmp_acctrans WHERE user_id = v_UserId;
+  INSERT INTO tmp_acctrans (user_id, coa_id, currency_id, dated, vouchertype_id, voucher_id, vno, narration, amount)
+  SELECT v_UserId, coa_id, currency_id, dated, vouchertype_id, m_id, vno, narration, amount
+    FROM tt_accentries WHERE dated >= v_dt_from ORDER BY coa_id, dated, m_id;
   IF v_InsertIntoTempTable = 0 THEN
     SELECT coa_id, currency_id, tag_id, Opening, Debit, Credit FROM tmp_acctrial4col WHERE User_Id = v_UserId;
   END IF;
@@ -208,6 +219,124 @@ BEGIN
      AND m.vouchertype_id IN (v_PurchaseVoucherTypeId, v_SaleVoucherTypeId, v_SaleReturnVoucherTypeId);
   UPDATE tmp_poultrypnlm SET GrossProfit = Sale_Amount - SaleReturn_Amount - Purchase_Amount - Expenses
    WHERE User_Id = v_UserId;
+END $$
+
+-- Account ledger -> tmp_accledger: for each account an opening line (OB = 'OB': the balance
+-- before v_dt_from) and then every entry from v_dt_from to v_dt_to in date order, with the
+-- running balance. v_coa_ids: a comma separated list of account ids, or '' for all accounts of
+-- the company and year. Zero entries are kept only when v_ZeroTransInclude = 1.
+DROP PROCEDURE IF EXISTS proc_accLedger_Fill $$
+CREATE PROCEDURE proc_accLedger_Fill(IN v_coa_ids TEXT, IN v_companyid BIGINT, IN v_fiscalyearid BIGINT,
+    IN v_dt_from DATETIME, IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_FinancialsTable_Name VARCHAR(64), IN v_ZeroTransInclude SMALLINT)
+BEGIN
+  CALL proc_accEntries_Collect(v_companyid, v_fiscalyearid, v_dt_to, v_gl, v_inventory, v_FinancialsTable_Name);
+  IF v_coa_ids <> '' THEN
+    DELETE FROM tt_accentries WHERE FIND_IN_SET(coa_id, REPLACE(v_coa_ids, ' ', '')) = 0;
+  END IF;
+  DELETE FROM tmp_accledger WHERE user_id = v_UserId;
+  INSERT INTO tmp_accledger (user_id, coa_id, currency_id, Dated, Vouchertype_Id, OB, vno, voucher_id, voucher_id2, narration, open_amount, debit, credit)
+  SELECT v_UserId, coa_id, currency_id, v_dt_from, 0, 'OB', '', 0, 0, 'Opening balance', SUM(amount),
+         IF(SUM(amount) > 0, SUM(amount), 0), IF(SUM(amount) < 0, -SUM(amount), 0)
+    FROM tt_accentries WHERE dated IS NULL OR dated < v_dt_from GROUP BY coa_id, currency_id;
+  INSERT INTO tmp_accledger (user_id, coa_id, currency_id, Dated, Vouchertype_Id, OB, vno, voucher_id, voucher_id2, narration, open_amount, debit, credit)
+  SELECT v_UserId, coa_id, currency_id, dated, vouchertype_id, '', vno, m_id, d_id, narration, amount,
+         IF(amount > 0, amount, 0), IF(amount < 0, -amount, 0)
+    FROM tt_accentries
+   WHERE dated >= v_dt_from AND (amount <> 0 OR v_ZeroTransInclude = 1)
+   ORDER BY coa_id, dated, m_id, d_id;
+  -- running balance per account and currency, in the order the lines were written
+  SET @led_key = NULL, @led_bal = 0;
+  UPDATE tmp_accledger t
+    INNER JOIN (SELECT id, @led_bal := IF(@led_key = CONCAT(coa_id, '-', currency_id), @led_bal, 0) + open_amount AS bal,
+                       @led_key := CONCAT(coa_id, '-', currency_id) AS k
+                  FROM (SELECT id, coa_id, currency_id, open_amount FROM tmp_accledger
+                         WHERE user_id = v_UserId ORDER BY coa_id, currency_id, OB DESC, Dated, id) o) r ON r.id = t.id
+     SET t.balance = r.bal;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT * FROM tmp_accledger WHERE user_id = v_UserId ORDER BY coa_id, currency_id, OB DESC, Dated, id;
+  END IF;
+END $$
+
+DROP PROCEDURE IF EXISTS proc_accLedger_Multicurrency_SingleAcc_v4 $$
+CREATE PROCEDURE proc_accLedger_Multicurrency_SingleAcc_v4(IN v_coa_id TEXT, IN v_dt_to DATETIME,
+    IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT, IN v_dt_from DATETIME, IN v_Detailed BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64),
+    IN v_ZeroTransInclude SMALLINT)
+BEGIN
+  DECLARE v_company, v_fiscalyear BIGINT DEFAULT 0;
+  SELECT companies_id, fiscalyear_id INTO v_company, v_fiscalyear FROM coa WHERE coa_id = v_coa_id;
+  CALL proc_accLedger_Fill(v_coa_id, v_company, v_fiscalyear, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_FinancialsTable_Name, v_ZeroTransInclude);
+END $$
+
+DROP PROCEDURE IF EXISTS proc_accLedger_Multicurrency_v4 $$
+CREATE PROCEDURE proc_accLedger_Multicurrency_v4(IN v_coa_id TEXT, IN v_companyid BIGINT, IN v_fiscalyearid BIGINT,
+    IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT, IN v_dt_from DATETIME, IN v_Detailed BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64),
+    IN v_ZeroTransInclude SMALLINT)
+BEGIN
+  CALL proc_accLedger_Fill(v_coa_id, v_companyid, v_fiscalyearid, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_FinancialsTable_Name, v_ZeroTransInclude);
+END $$
+
+DROP PROCEDURE IF EXISTS proc_accLedger_Multicurrency_All_v4 $$
+CREATE PROCEDURE proc_accLedger_Multicurrency_All_v4(IN v_companyid BIGINT, IN v_fiscalyearid BIGINT,
+    IN v_dt_to DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT, IN v_dt_from DATETIME, IN v_Detailed BIGINT,
+    IN v_gl SMALLINT, IN v_inventory SMALLINT, IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64),
+    IN v_ZeroTransInclude SMALLINT)
+BEGIN
+  CALL proc_accLedger_Fill('', v_companyid, v_fiscalyearid, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_FinancialsTable_Name, v_ZeroTransInclude);
+END $$
+
+-- Closing balances of the accounts listed in v_coa_id at v_dt_to (the SMS of balances reads the
+-- result set when v_InsertIntoTempTable = 0).
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency(IN v_coa_id TEXT, IN v_dt_to DATETIME,
+    IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  DECLARE v_company, v_fiscalyear BIGINT DEFAULT 0;
+  DECLARE v_gl, v_inventory SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT coa.companies_id, coa.fiscalyear_id, c.GL_Included, c.Inventory_Included, c.FinancialsTable_Name
+    INTO v_company, v_fiscalyear, v_gl, v_inventory, v_table
+    FROM coa INNER JOIN companies c ON c.companies_id = coa.companies_id
+   WHERE FIND_IN_SET(coa.coa_id, REPLACE(v_coa_id, ' ', '')) > 0 LIMIT 1;
+  CALL proc_accEntries_Collect(v_company, v_fiscalyear, v_dt_to, v_gl, v_inventory, v_table);
+  DELETE FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  INSERT INTO tmp_acctrialclosingbalonly (coa_id, currency_id, tag_id, Balance, User_Id)
+  SELECT coa_id, currency_id, 0, SUM(amount), v_UserId FROM tt_accentries
+   WHERE FIND_IN_SET(coa_id, REPLACE(v_coa_id, ' ', '')) > 0 GROUP BY coa_id, currency_id;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT coa_id, currency_id, Balance AS balance FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+-- 4/6-column balances for the layout that groups the parties by their representative (the
+-- layout reads the rep of each party from customers): the same rows as
+-- proc_accTrial4Col_Multicurrency_All.
+DROP PROCEDURE IF EXISTS proc_accTrial4Col_Multicurrency_All_rep $$
+CREATE PROCEDURE proc_accTrial4Col_Multicurrency_All_rep(IN v_companyid TEXT, IN v_fiscalyearid TEXT,
+    IN v_dt_to DATETIME, IN v_dt_from DATETIME, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  CALL proc_accTrial4Col_Multicurrency_All(v_companyid, v_fiscalyearid, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId);
+END $$
+
+-- One account's ledger from its company's own settings; the bill-wise ledger layouts
+-- (Dsr_LedgerCustBill) read its result set (v_InsertIntoTempTable = 0).
+DROP PROCEDURE IF EXISTS proc_accLedger_Multicurrency_SingleAcc $$
+CREATE PROCEDURE proc_accLedger_Multicurrency_SingleAcc(IN v_coa_id TEXT, IN v_dt_from DATETIME, IN v_dt_to DATETIME,
+    IN v_Detailed INT, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  DECLARE v_company, v_fiscalyear BIGINT DEFAULT 0;
+  DECLARE v_gl, v_inventory SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT coa.companies_id, coa.fiscalyear_id, c.GL_Included, c.Inventory_Included, c.FinancialsTable_Name
+    INTO v_company, v_fiscalyear, v_gl, v_inventory, v_table
+    FROM coa INNER JOIN companies c ON c.companies_id = coa.companies_id WHERE coa.coa_id = v_coa_id;
+  CALL proc_accLedger_Fill(v_coa_id, v_company, v_fiscalyear, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_table, 0);
 END $$
 
 DELIMITER ;

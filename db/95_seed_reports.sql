@@ -39,3 +39,16 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40206, 1, 402, 6), (40204, 1, 402, 4), (40207, 1, 402, 7),
  (40306, 1, 403, 6), (40304, 1, 403, 4), (40307, 1, 403, 7),
  (40406, 1, 404, 6), (40405, 1, 404, 5), (40407, 1, 404, 7);
+
+-- rpt_LedgerCust: ledger (3, debit/credit sorted), balances (9), bills (1), SMS of balances (1),
+-- 4/6-column balances (4); the chart of accounts tree (fill_treeview_id 1).
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (405, 'Party Ledger', 8, 0, 1, 405);
+INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id, PrintType2_Id,
+    PrintType3_Id, PrintType4_Id, PrintType5_Id, fill_treeview_id)
+VALUES (405, 1, 1, 'rpt_LedgerCust', 3, 9, 1, 1, 4, 1);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (40506, 1, 405, 6), (40505, 1, 405, 5), (40507, 1, 405, 7);
+-- The balance SMS template the ledger screen's SMS button uses (PrintType4_Id 1).
+INSERT IGNORE INTO sms_strings (SmsString_id, SmsString_Text)
+VALUES (1, 'Dear @@2 (@@3), your balance is @@1 as of @@4.');

@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class rpt_LedgerCust
     Inherits System.Windows.Forms.Form
 
-    Private Sub Cmb_FiscalYear_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub Cmb_FiscalYear_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Cmb_FiscalYear.SelectedIndexChanged
         ' The dates change only once SelectedValue is numeric. Each date is read with its own
         ' query.
         If IsNumeric(Cmb_FiscalYear.SelectedValue) Then
@@ -74,7 +74,7 @@ Partial Public Class rpt_LedgerCust
         Next
     End Sub
 
-    Private Sub Cmd_Refresh_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_Refresh_Click(sender As Object, e As EventArgs) Handles Cmd_Refresh.Click
         ' The button text doubles as state. A click showing Refresh switches to Stop, refills the
         ' tree and sets Refresh again. A click showing Stop only flips the text back.
         If Cmd_Refresh.Text = "Stop" Then Cmd_Refresh.Text = "Refresh" Else Cmd_Refresh.Text = "Stop"
@@ -94,7 +94,7 @@ Partial Public Class rpt_LedgerCust
         End If
     End Sub
 
-    Private Sub Cmd_ShowMenu_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowMenu_Click(sender As Object, e As EventArgs) Handles Cmd_ShowMenu.Click
         ' Showing the menu sets a 230-pixel left padding on the main form, and hiding it sets 0.
         ' The button text on every open form is kept in step.
         If mdiMain.TableLayoutPanel1.Visible = False Then
@@ -136,7 +136,7 @@ Partial Public Class rpt_LedgerCust
         Next
     End Sub
 
-    Private Sub tb_Close_Click(sender As Object, e As EventArgs)
+    Private Sub tb_Close_Click(sender As Object, e As EventArgs) Handles tb_Close.Click
         ' OpenForms still counts this form here, so 2 means only the main form will be left. The
         ' menu panel and its 230-pixel padding are then restored.
         If My.Application.OpenForms.Count = 2 Then
@@ -148,7 +148,7 @@ Partial Public Class rpt_LedgerCust
         Me.Dispose()
     End Sub
 
-    Private Sub Cmd_ShowBalances_6Col_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowBalances_6Col_Click(sender As Object, e As EventArgs) Handles Cmd_ShowBalances_6Col.Click
 
         Dim cmd = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
@@ -317,7 +317,7 @@ Partial Public Class rpt_LedgerCust
     End Sub
 
 
-    Private Sub Cmd_ShowBalances_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowBalances_Click(sender As Object, e As EventArgs) Handles Cmd_ShowBalances.Click
         Dim cmd = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
 

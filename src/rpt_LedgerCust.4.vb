@@ -4,7 +4,7 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class rpt_LedgerCust
     Inherits System.Windows.Forms.Form
 
-    Private Sub Cmd_SendSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_SendSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_SendSMS.Click
         ' A user gets through only with a 'Search' right on this form's voucher type, which is
         ' held in Tag. A missing rights row converts to 0, the same as a null right_id.
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
@@ -113,7 +113,7 @@ Partial Public Class rpt_LedgerCust
         MsgBox("Sent to Sms-Engine Successfully")
         Exit Sub
     End Sub
-    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Barcode.KeyPress
         ' Acts on Enter only.
         If Asc(e.KeyChar) = 13 Then
             If Not IsNumeric(Cmb_Companies.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then
@@ -132,7 +132,7 @@ Partial Public Class rpt_LedgerCust
         End If
     End Sub
 
-    Private Sub SlcMultiCombo_Customer_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Customer_AfterSelectEvent() Handles SlcMultiCombo_Customer.AfterSelectEvent
         Dim Ds As DataSet = MyDataSet("select ifnull(customer_coaid,0) as coaid, ifnull(display_id,0) as display_id from customers where customer_id=" & MyConvertToDecimal(SlcMultiCombo_Customer.MyId), "customers")
         Tvw_COA.CollapseAll()
 
@@ -144,7 +144,7 @@ Partial Public Class rpt_LedgerCust
             End If
         End If
     End Sub
-    Private Sub SlcMultiCombo_Customer_Dropdown()
+    Private Sub SlcMultiCombo_Customer_Dropdown() Handles SlcMultiCombo_Customer.Dropdown
         ' Mode 0 lists customers with their type and letterhead. Mode 1 joins Building_id to
         ' customer_type and shows address1. Any other value leaves the list as it was.
         If Multidimensional_Address = 0 Then
@@ -191,7 +191,7 @@ Partial Public Class rpt_LedgerCust
         End If
     End Sub
 
-    Private Sub Tb_Setup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Setup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Setup.Click
         ' The setup panel is placed exactly over the main panel, so flipping both flags swaps
         ' which one shows.
         Panel_Setup.Location = Panel_Main.Location
@@ -200,7 +200,7 @@ Partial Public Class rpt_LedgerCust
         Panel_Setup.Visible = Not Panel_Setup.Visible
     End Sub
 
-    Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Setup.DoubleClick
         ' Column 0 holds the setting's column name, used as the prompt. Column 1 holds its current
         ' value.
         Dim NewValue As String = InputBox(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value, "Edit Setup", Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value)
@@ -223,7 +223,7 @@ Partial Public Class rpt_LedgerCust
     ''' <summary>
     ''' Each click moves 0 → 1 → 2 → 3 → 0: today, this month, this calendar year, fiscal year.
     ''' </summary>
-    Private Sub Label20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.Click, Label10.Click
         If DateCase = 0 Then
             DateCase = 1
             ToggleDateCase()

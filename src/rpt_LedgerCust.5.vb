@@ -19,11 +19,11 @@ Partial Public Class rpt_LedgerCust
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub SlcMultiCombo_Building_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Building_AfterSelectEvent() Handles SlcMultiCombo_Building.AfterSelectEvent
         CallRecursive_Building(Tvw_COA, SlcMultiCombo_Building.MyId)
     End Sub
 
-    Private Sub SlcMultiCombo_Building_Dropdown()
+    Private Sub SlcMultiCombo_Building_Dropdown() Handles SlcMultiCombo_Building.Dropdown
         ' When Multidimensional_Address is not 1, the combo's table is left unchanged.
         If Multidimensional_Address = 1 Then
             Dim cmd As New MySqlCommand("SELECT customer_type.customertype_id AS Id, customer_type.customertype_name AS Name FROM customer_type WHERE customer_type.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customer_type.company_id = " & Cmb_Companies.SelectedValue & " and customertype_name like concat('%', @search, '%') and vouchertype_id=" & BuildingVoucherType_Id, conn)
@@ -109,7 +109,7 @@ Partial Public Class rpt_LedgerCust
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub SlcMultiCombo_Rep_Dropdown()
+    Private Sub SlcMultiCombo_Rep_Dropdown() Handles SlcMultiCombo_Rep.Dropdown
 
         ' rep_VoucherTypeId goes inside IN (...), so it can hold a comma-separated list of voucher
         ' type ids.
@@ -125,7 +125,7 @@ Partial Public Class rpt_LedgerCust
     End Sub
 
 
-    Private Sub Cmd_ShowSummary2Col_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowSummary2Col_Click(sender As Object, e As EventArgs) Handles Cmd_ShowSummary2Col.Click
 
         ' Me.Tag must hold this screen's vouchertype_id. If no rights row exists, ExecuteScalar
         ' returns Nothing, which converts to 0 and is refused like a null right_id.
@@ -151,7 +151,7 @@ Partial Public Class rpt_LedgerCust
 
     End Sub
 
-    Private Sub Cmd_ShowBalancesWA_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowBalancesWA_Click(sender As Object, e As EventArgs) Handles Cmd_ShowBalancesWA.Click
 
 
         Dim cmd As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
@@ -268,7 +268,7 @@ Partial Public Class rpt_LedgerCust
         MsgBox("Done")
     End Sub
 
-    Private Sub Cmd_ShowLedgerWA_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowLedgerWA_Click(sender As Object, e As EventArgs) Handles Cmd_ShowLedgerWA.Click
 
         Dim cmd As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)

@@ -31,7 +31,7 @@ Public Class ReportsTests
             Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) " &
                    "values (@p0, @p1, @p2, @p3, @p4, @p5, '2026-01-01', 400, 1, 1, 1, @p0)", A)
         Next
-        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id, posted) values (1, '2026-03-10', 1, 1, 300, 1), (2, '2026-04-05', 1, 1, 300, 0)")
+        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalYear_id, companies_id, vouchertype_id, posted) values (1, 1, '2026-03-10', 1, 1, 300, 1), (2, 2, '2026-04-05', 1, 1, 300, 0)")
         Scalar("insert into vouchers_d (voucher_id, seq_id, coa_id, amount) values (1, 1, 11, 1000), (1, 2, 22, -1000), (2, 1, 12, 300), (2, 2, 11, -300)")
         Scalar("insert into financials (m_id, EntryType_Id, Dated, coa_id, Amount) values (7, 4, '2026-04-20', 13, 500), (7, 4, '2026-04-20', 22, -500)")
     End Sub
@@ -222,5 +222,48 @@ Public Class ReportsTests
         Assert.Contains("VIEW: Dsr_PnL_Battery_General | {tmp_claim_gainloss.user_id}=1 | CriteriaText=", Output)
         Assert.Contains("ROW: claim 1 1 7 3000 8 2500 -", Output)
         Assert.Contains("ROW: claim 2 1     -", Output)
+    End Sub
+    Public Shared Sub PartyLedger()
+        Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        ' A harmless mistake: no account ticked.
+        Press(F.Cmd_ShowLedger)
+        F.Tvw_COA.Nodes.Find("C11", True)(0).Checked = True
+        Press(F.Cmd_ShowLedger)
+        PrintViewer()
+        PrintRows("select concat('ledger ', coa_id), OB, date_format(Dated, '%m-%d'), vno, debit, credit, balance from tmp_accledger where user_id=1 order by id")
+        F.Tvw_COA.Nodes.Find("C13", True)(0).Checked = True
+        Press(F.Cmd_ShowBalances)
+        PrintViewer()
+        PrintRows("select concat('balance ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 order by coa_id")
+        Press(F.Cmd_ShowBalances_6Col)
+        PrintViewer()
+        Press(F.Cmd_SendSMS)
+        F.Tvw_COA.Nodes.Find("C11", True)(0).Checked = False
+        Press(F.Cmd_ShowBills)
+        PrintViewer()
+    End Sub
+
+    <Fact>
+    Public Sub PartyLedgerBalancesBillsAndSms()
+        EnterAccounts()
+        Scalar("delete from customers") : Scalar("delete from sms")
+        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (1, 5, 'Ali Traders', '03001234567', 13, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Party Ledger", "call", "ReportsTests.PartyLedger", "quit")
+        Assert.Contains("MSG: Please select the account to show", Output)
+        ' Cash in April: brought forward 1200, voucher 2 pays 300 to the bank.
+        Assert.Contains("VIEW: Dsr_LedgerAccDrCrSorted_YellowBlack | {tmp_accLedger.user_Id}=1 | v_dtto=2026-4-30 23:59:59,v_dtfrom=2026-4-1 0:0:0", Output)
+        Assert.Contains("ROW: ledger 11 OB 04-01  1200 0 1200", Output)
+        Assert.Contains("ROW: ledger 11  04-05 2 0 300 900", Output)
+        Assert.Contains("VIEW: Dsr_TrialCustCBonly_2 | ", Output)
+        Assert.Contains("ROW: balance 11 900", Output)
+        Assert.Contains("ROW: balance 13 500", Output)
+        Assert.Contains("VIEW: Dsr_TrialAccFourColumn | {@Closing}  <> 0 and {coa.active} = 1 and {tmp_acctrial4col.user_Id}=1", Output)
+        Assert.Contains("MSG: Sent to Sms-Engine Successfully", Output)
+        Assert.Equal("03001234567", Scalar("select number from sms"))
+        Assert.StartsWith("Dear Ali Traders (5), your balance is ", CStr(Scalar("select message from sms")))
+        Assert.Contains("VIEW: Dsr_LedgerCustBill |  | v_coa_id=13,v_dt_from=2026-4-1 0:0:0,v_dt_to=2026-4-30 23:59:59,v_Detailed=1,v_InsertIntoTempTable=0,v_UserId=1", Output)
     End Sub
 End Class
