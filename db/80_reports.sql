@@ -381,3 +381,59 @@ ALTER TABLE vouchertype_reports
   ADD COLUMN IF NOT EXISTS Detailed_Visible int NOT NULL DEFAULT 1,
   ADD COLUMN IF NOT EXISTS ZeroValueTransInLedger_Visible int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS DevelopedBy_visible int NOT NULL DEFAULT 0;
+
+-- The stock posting table the companies row names (StocksTable_Name): what the invoice and item
+-- screens post through proc_StockEntry (qty > 0 in, < 0 out; m_id the invoice, d_id its line).
+CREATE TABLE IF NOT EXISTS stocks (
+  stocks_id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (stocks_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE stocks
+  ADD COLUMN IF NOT EXISTS m_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS d_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS EntryType_Id decimal(8,2) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS item_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rate decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS locationd_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS serial varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS companies_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS fiscalyear_id int NOT NULL DEFAULT 0,
+  ADD INDEX IF NOT EXISTS ix_stocks_item (item_id);
+
+ALTER TABLE items
+  ADD COLUMN IF NOT EXISTS display_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ispostable int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS active int NOT NULL DEFAULT 1;
+
+-- rpt_LedgerStock3: the stock ledger per user (opening line OB = 'OB', then the movements with
+-- the running quantity; values when asked for).
+CREATE TABLE IF NOT EXISTS tmp_stkledgerserial (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_stkledgerserial
+  ADD COLUMN IF NOT EXISTS user_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS item_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS locationd_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS saletaxM_id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS OB varchar(5) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS serial varchar(100) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS qty_in decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS qty_out decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS balance decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS rate decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS value_in decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS value_out decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS attrib2 varchar(500) NOT NULL DEFAULT '';
+
+ALTER TABLE vouchertype_reports
+  ADD COLUMN IF NOT EXISTS location_visible int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS location_defaultId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS WithValue_Visible int NOT NULL DEFAULT 1,
+  ADD COLUMN IF NOT EXISTS WithValue_DefaultId int NOT NULL DEFAULT 0;

@@ -339,4 +339,46 @@ BEGIN
     v_gl, v_inventory, v_table, 0);
 END $$
 
+-- rpt_LedgerStock3: the stock ledger of the items listed in v_itemid (comma separated) from the
+-- company's stock table: per item (and location) an opening line with the quantity before
+-- v_dt_from, then each movement up to v_dt_to with the running quantity; with v_ShowValue = 1
+-- the values (qty x rate) too. v_LocationId 0 and v_serial '' take all.
+DROP PROCEDURE IF EXISTS proc_stkLedgerSerial_v3 $$
+CREATE PROCEDURE proc_stkLedgerSerial_v3(IN v_companyid INT, IN v_fiscalyearid INT, IN v_LocationId BIGINT,
+    IN v_itemid TEXT, IN v_serial VARCHAR(100), IN v_dt_from DATETIME, IN v_dt_to DATETIME,
+    IN v_InsertIntoTempTable INT, IN v_UserId INT, IN v_StocksTable_Name VARCHAR(64), IN v_ShowValue INT)
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS tt_stkentries;
+  CREATE TEMPORARY TABLE tt_stkentries (item_id int, locationd_id int, m_id bigint, d_id bigint, vouchertype_id int,
+    dated datetime, qty decimal(18,4), rate decimal(18,4), serial varchar(100)) ENGINE=MEMORY;
+  SET @stk_sql = CONCAT('INSERT INTO tt_stkentries SELECT item_id, locationd_id, m_id, d_id, vouchertype_id, dated, qty, rate, serial FROM `',
+    REPLACE(v_StocksTable_Name, '`', ''), '` WHERE companies_id = ? AND fiscalyear_id = ? AND dated <= ? ',
+    'AND FIND_IN_SET(item_id, ?) > 0 AND (? = 0 OR locationd_id = ?) AND (? = '''' OR serial = ?)');
+  SET @stk_company = v_companyid, @stk_fiscalyear = v_fiscalyearid, @stk_dt_to = v_dt_to,
+      @stk_items = REPLACE(v_itemid, ' ', ''), @stk_location = v_LocationId, @stk_serial = IFNULL(v_serial, '');
+  PREPARE stk_stmt FROM @stk_sql;
+  EXECUTE stk_stmt USING @stk_company, @stk_fiscalyear, @stk_dt_to, @stk_items, @stk_location, @stk_location, @stk_serial, @stk_serial;
+  DEALLOCATE PREPARE stk_stmt;
+
+  DELETE FROM tmp_stkledgerserial WHERE user_id = v_UserId;
+  INSERT INTO tmp_stkledgerserial (user_id, item_id, locationd_id, dated, OB, qty_in, qty_out, value_in, value_out)
+  SELECT v_UserId, item_id, locationd_id, v_dt_from, 'OB', IF(SUM(qty) > 0, SUM(qty), 0), IF(SUM(qty) < 0, -SUM(qty), 0),
+         IF(v_ShowValue = 1, GREATEST(SUM(qty * rate), 0), 0), IF(v_ShowValue = 1, GREATEST(-SUM(qty * rate), 0), 0)
+    FROM tt_stkentries WHERE dated < v_dt_from GROUP BY item_id, locationd_id;
+  INSERT INTO tmp_stkledgerserial (user_id, item_id, locationd_id, saletaxM_id, vouchertype_id, dated, serial, qty_in, qty_out, rate, value_in, value_out)
+  SELECT v_UserId, item_id, locationd_id, m_id, vouchertype_id, dated, serial, IF(qty > 0, qty, 0), IF(qty < 0, -qty, 0),
+         IF(v_ShowValue = 1, rate, 0), IF(v_ShowValue = 1 AND qty > 0, qty * rate, 0), IF(v_ShowValue = 1 AND qty < 0, -qty * rate, 0)
+    FROM tt_stkentries WHERE dated >= v_dt_from ORDER BY item_id, locationd_id, dated, m_id, d_id;
+  SET @stk_key = NULL, @stk_bal = 0;
+  UPDATE tmp_stkledgerserial t
+    INNER JOIN (SELECT id, @stk_bal := IF(@stk_key = CONCAT(item_id, '-', locationd_id), @stk_bal, 0) + qty_in - qty_out AS bal,
+                       @stk_key := CONCAT(item_id, '-', locationd_id) AS k
+                  FROM (SELECT id, item_id, locationd_id, qty_in, qty_out FROM tmp_stkledgerserial
+                         WHERE user_id = v_UserId ORDER BY item_id, locationd_id, OB DESC, dated, id) o) r ON r.id = t.id
+     SET t.balance = r.bal;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT * FROM tmp_stkledgerserial WHERE user_id = v_UserId ORDER BY item_id, locationd_id, OB DESC, dated, id;
+  END IF;
+END $$
+
 DELIMITER ;

@@ -62,3 +62,11 @@ INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, Base
 VALUES (406, 1, 1, 'rpt_LedgerCust', 3, 9, 4, 1);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40606, 1, 406, 6), (40605, 1, 406, 5), (40607, 1, 406, 7);
+
+-- rpt_LedgerStock3: stock ledger (layout 3: without serials, with or without values).
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (407, 'Stock Ledger', 8, 0, 1, 407);
+INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id)
+VALUES (407, 1, 1, 'rpt_LedgerStock3', 3);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (40706, 1, 407, 6), (40705, 1, 407, 5), (40707, 1, 407, 7);

@@ -13,7 +13,7 @@ Partial Public Class rpt_LedgerStock3
     ''' items, dates and locations, then previews the chosen layout. For layouts 20 and 21 it
     ''' instead exports to PDF, uploads and sends by WhatsApp when the sender is Cmd_WA.
     ''' </summary>
-    Private Sub Cmd_ShowResults_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_ShowResults_Click(sender As Object, e As EventArgs) Handles Cmd_ShowResults.Click, Cmd_WA.Click
 
         ' Looks up the Search right for this screen's voucher type (Me.Tag) and the logged-in user
         ' name. When there is no matching row, ExecuteScalar returns Nothing, which converts to 0,

@@ -83,7 +83,7 @@ Partial Public Class rpt_LedgerStock3
         End If
     End Sub
 
-    Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_COA.AfterCheck
         ' Only the descendants of the changed node are visited, so the node itself does not change
         ' the count.
         OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
@@ -168,12 +168,12 @@ Partial Public Class rpt_LedgerStock3
         Next
     End Sub
 
-    Private Sub SlcMultiCombo_Item_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Item_AfterSelectEvent() Handles SlcMultiCombo_Item.AfterSelectEvent
         Tvw_COA.CollapseAll()
         Call CallRecursive(Tvw_COA, SlcMultiCombo_Item.MyId)
     End Sub
 
-    Private Sub SlcMultiCombo_Item_Dropdown()
+    Private Sub SlcMultiCombo_Item_Dropdown() Handles SlcMultiCombo_Item.Dropdown
         If Not IsNumeric(Cmb_Companies.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
         Dim SqlString As String
         SqlString = "SELECT item_id as 'Id', item_name as Name, barcode as Barcode, discounted_price AS 'Disc Price' FROM items WHERE VoucherType_Id in (" & Item_VoucherTypeId & ") " & " and companies_id=@companies_id and fiscalyear_id=@fiscalyear_id and (item_name like @search_text or items.ref like @search_text)" & IIf(Cmb_Active.SelectedIndex = 2, "", " and items.active=" & Cmb_Active.SelectedIndex)
@@ -191,7 +191,7 @@ Partial Public Class rpt_LedgerStock3
         SlcMultiCombo_Item.DisplayMember = "id"
         SlcMultiCombo_Item.ColumnsToDisplay = New String() {"Id", "Name", "Barcode", "Disc Price"}
     End Sub
-    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Barcode.KeyPress
         If Asc(e.KeyChar) = Keys.Enter Then
             If Not IsNumeric(Cmb_Companies.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
             Dim dear As System.Data.DataSet
@@ -227,15 +227,15 @@ Partial Public Class rpt_LedgerStock3
         Next
     End Sub
 
-    Private Sub Cmb_Companies_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_Companies_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Companies.DropDown
         FillComboBox(Cmb_Companies, "companies", "companies.companies_id", "companies.companies_name", "", "")
     End Sub
 
-    Private Sub Cmb_FiscalYear_DropDown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_FiscalYear_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_FiscalYear.DropDown
         FillComboBox(Cmb_FiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", "fiscalyear.fiscalyear_name", "", "")
     End Sub
 
-    Private Sub Cmb_CompanyAndFiscalyear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_CompanyAndFiscalyear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Companies.SelectedIndexChanged, Cmb_FiscalYear.SelectedIndexChanged
         Call Setup_VoucherType()
         If IsNumeric(Cmb_FiscalYear.SelectedValue) Then
             Dim sqGetDate As New MySql.Data.MySqlClient.MySqlCommand("select dt_from from fiscalyear where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, conn)
@@ -248,7 +248,7 @@ Partial Public Class rpt_LedgerStock3
     End Sub
 
 
-    Private Sub Cmd_Refresh_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_Refresh_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_Refresh.Click
         If Me.Cmd_Refresh.Text = "Stop" Then
             Me.Cmd_Refresh.Text = "&Refresh"
         Else
@@ -259,7 +259,7 @@ Partial Public Class rpt_LedgerStock3
         If Me.Cmd_Refresh.Text = "Stop" Then Call fill_treeview()
         Me.Cmd_Refresh.Text = "&Refresh"
     End Sub
-    Private Sub Cmd_ShowMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_ShowMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click
         If mdiMain.TableLayoutPanel1.Visible = False Then
             Dim paddings As Padding
             ' 230 pixels of left padding leaves room for the menu panel when it is shown.
@@ -300,7 +300,7 @@ Partial Public Class rpt_LedgerStock3
             End If
         Next
     End Sub
-    Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Close.Click
         ' A count of 2 means only the MDI parent and this form are open, so the menu is restored
         ' before the last child closes.
         If My.Application.OpenForms.Count = 2 Then

@@ -68,10 +68,10 @@ Partial Public Class rpt_LedgerStock3
                 End If
         End Select
     End Sub
-    Private Sub Label9_Click(sender As Object, e As EventArgs)
+    Private Sub Label9_Click(sender As Object, e As EventArgs) Handles Label9.Click
         ShowPeriodsList(Label9)
     End Sub
-    Private Sub Tb_ActionSelectAll_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_ActionSelectAll_Click(sender As Object, e As EventArgs) Handles Tb_ActionSelectAll.Click
         Tb_StatusSelectedCount.Text = "0"
         ' Only root nodes are visited; child nodes are left as they are.
         For Each Node In Tvw_COA.Nodes
@@ -80,14 +80,14 @@ Partial Public Class rpt_LedgerStock3
         Next
 
     End Sub
-    Private Sub Tb_ActionSelectNone_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_ActionSelectNone_Click(sender As Object, e As EventArgs) Handles Tb_ActionSelectNone.Click
         For Each Node In Tvw_COA.Nodes
             Node.Checked = False
 
         Next
         Tb_StatusSelectedCount.Text = "0"
     End Sub
-    Private Sub Tb_Setup_Click(sender As Object, e As EventArgs)
+    Private Sub Tb_Setup_Click(sender As Object, e As EventArgs) Handles Tb_Setup.Click
         ' The setup panel takes the main panel's bounds, and toggling both keeps exactly one
         ' visible if exactly one was visible before.
         Panel_Setup.Location = Panel_Main.Location
@@ -97,7 +97,7 @@ Partial Public Class rpt_LedgerStock3
     End Sub
 
 
-    Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs)
+    Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Setup.DoubleClick
         ' Column 0 holds a vouchertype_reports column name and column 1 its stored value.
         Dim input As String = InputBox(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value, "Edit Setup", CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value))
         ' InputBox returns an empty string on Cancel, and VB compares Nothing equal to "", so
@@ -115,22 +115,22 @@ Partial Public Class rpt_LedgerStock3
 
         End If
     End Sub
-    Private Sub Pic_Party_Click(sender As Object, e As EventArgs)
+    Private Sub Pic_Party_Click(sender As Object, e As EventArgs) Handles Pic_Location.Click
         Tlp_Location_n.Visible = True
         Tlp_Location.Visible = False
         ' Fills the list at once with the current filter text.
         Txt_Party_n_TextChanged(sender, e)
     End Sub
 
-    Private Sub Pic_Party_n_Click(sender As Object, e As EventArgs)
+    Private Sub Pic_Party_n_Click(sender As Object, e As EventArgs) Handles Pic_Location_n.Click
         Tlp_Location.Visible = True
         Tlp_Location_n.Visible = False
     End Sub
 
-    Private Sub Txt_Party_n_TextChanged(sender As Object, e As EventArgs)
+    Private Sub Txt_Party_n_TextChanged(sender As Object, e As EventArgs) Handles Txt_Location_n.TextChanged
         FillListBox(Lst_Location_n, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " WHERE  customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & LocationVoucherType_Id & ") and customertype_name like '%" & MySqlHelper.EscapeString(Replace(Txt_Location_n.Text, "'", "", 1, -1, CompareMethod.Binary)) & "%' order by customertype_name", "")
     End Sub
-    Private Sub SlcMultiCombo_Location_Dropdown()
+    Private Sub SlcMultiCombo_Location_Dropdown() Handles SlcMultiCombo_Location.Dropdown
         ' Unlike the checked list, this query returns only postable types. An empty MyText gives
         ' "%%", which matches every name.
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & LocationVoucherType_Id & ") and customertype_name like @customertype_name", conn)

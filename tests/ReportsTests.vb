@@ -266,4 +266,38 @@ Public Class ReportsTests
         Assert.StartsWith("Dear Ali Traders (5), your balance is ", CStr(Scalar("select message from sms")))
         Assert.Contains("VIEW: Dsr_LedgerCustBill |  | v_coa_id=13,v_dt_from=2026-4-1 0:0:0,v_dt_to=2026-4-30 23:59:59,v_Detailed=1,v_InsertIntoTempTable=0,v_UserId=1", Output)
     End Sub
+    Public Shared Sub StockLedger()
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        ' A harmless mistake: no item ticked.
+        Press(F.Cmd_ShowResults)
+        F.Tvw_COA.Nodes.Find("C1", True)(0).Checked = True
+        F.Cmb_WithValue.SelectedIndex = 1
+        Press(F.Cmd_ShowResults)
+        PrintViewer()
+        PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 order by id")
+    End Sub
+
+    <Fact>
+    Public Sub StockLedgerOfTheTickedItem()
+        Scalar("delete from items") : Scalar("delete from stocks") : Scalar("delete from customer_type where customertype_id=50")
+        ' An item category (a list of the items area, vouchertype 151) and two items (150).
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id, ispostable) values (50, 151, 'Hardware', 1, 1, 1)")
+        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (1, 1, 'Bolt', 50, 150, 1, 1), (2, 2, 'Nut', 50, 150, 1, 1)")
+        EnterInvoices({New Object() {11, 3, 221, "2026-04-05", 0}}, {})
+        Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=11")
+        ' Stock postings as the invoice screens make them: Bolt bought 100, sold 30 and 20; Nut bought 50.
+        Scalar("insert into stocks (m_id, EntryType_Id, vouchertype_id, item_id, dated, qty, rate, companies_id, fiscalyear_id) values " &
+               "(10, 2, 220, 1, '2026-03-01', 100, 5, 1, 1), (11, 2, 221, 1, '2026-04-05', -30, 5, 1, 1), (12, 2, 221, 1, '2026-04-20', -20, 5, 1, 1), (10, 2, 220, 2, '2026-04-02', 50, 2, 1, 1)")
+        Scalar("update vouchertype_reports set Item_VoucherTypeId=150, ItemType_VoucherTypeId=151 where vouchertype_id=407")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Stock Ledger", "call", "ReportsTests.StockLedger", "quit")
+        Assert.Contains("MSG: Please select atleast one article", Output)
+        Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerial_Landscape | {tmp_stkledgerserial.user_Id}=1 | v_dtfrom=2026-4-1 0:0:0,v_dtto=2026-4-30 23:59:59", Output)
+        Assert.Contains("ROW: stock 1 OB 04-01 100 0 100 0 ", Output)
+        Assert.Contains("ROW: stock 1  04-05 0 30 70 150 Cash sale", Output)
+        Assert.Contains("ROW: stock 1  04-20 0 20 50 100 ", Output)
+        Assert.DoesNotContain("ROW: stock 2", Output)
+    End Sub
 End Class
