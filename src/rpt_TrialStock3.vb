@@ -38,8 +38,8 @@ Partial Public Class rpt_TrialStock3
 
         ' The date is built from year, month and day parts, so the formula does not depend on the
         ' locale's date format.
-        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & Day(Dt_ExpiryFrom.Value) & ") and ")
-        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & Day(Dt_ExpiryTo.Value) & ") and ")
+        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & DateAndTime.Day(Dt_ExpiryFrom.Value) & ") and ")
+        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & DateAndTime.Day(Dt_ExpiryTo.Value) & ") and ")
         ' Each clause ends in "and", and the final "True" closes the chain. With no filter set the
         ' result is just "True". With only Attrib2 = "A" it is "{proc_stkTrialClosingOnly.Attrib2}
         ' = 'A' and  True".
@@ -57,8 +57,8 @@ Partial Public Class rpt_TrialStock3
     ''' </summary>
     Private Function MakeCriteria6Col() As String
 
-        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrial4Col.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & Day(Dt_ExpiryFrom.Value) & ") and ")
-        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrial4Col.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & Day(Dt_ExpiryTo.Value) & ") and ")
+        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrial4Col.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & DateAndTime.Day(Dt_ExpiryFrom.Value) & ") and ")
+        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrial4Col.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & DateAndTime.Day(Dt_ExpiryTo.Value) & ") and ")
         MakeCriteria6Col = ExFrm & ExTo _
                     & IIf(Cmb_Attrib2.Text = "", "", "{proc_stkTrial4Col.Attrib2} = '" & Cmb_Attrib2.Text & "' and  ") _
                     & IIf(Cmb_Attrib3.Text = "", "", "{proc_stkTrial4Col.Attrib3} = '" & Cmb_Attrib3.Text & "' and  ") _
