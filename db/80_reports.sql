@@ -437,3 +437,39 @@ ALTER TABLE vouchertype_reports
   ADD COLUMN IF NOT EXISTS location_defaultId int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS WithValue_Visible int NOT NULL DEFAULT 1,
   ADD COLUMN IF NOT EXISTS WithValue_DefaultId int NOT NULL DEFAULT 0;
+
+-- Rpt_ContractProduction: per party (processing department) the quantities of the two raw
+-- materials and four finished materials of its setup row, in total and line by line.
+CREATE TABLE IF NOT EXISTS tmp_proddeptbalance (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_proddeptbalance
+  ADD COLUMN IF NOT EXISTS User_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_name varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS RawMaterial01_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS RawMaterial02_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial01_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial02_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial03_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial04_Qty decimal(18,4) NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS tmp_proddeptledger (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_proddeptledger
+  ADD COLUMN IF NOT EXISTS User_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS customer_name varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS saletaxm_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS display_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS vouchertype_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS RawMaterial01_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS RawMaterial02_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial01_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial02_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial03_Qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS FinishedMaterial04_Qty decimal(18,4) NOT NULL DEFAULT 0;

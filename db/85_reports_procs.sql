@@ -381,4 +381,50 @@ BEGIN
   END IF;
 END $$
 
+-- Rpt_ContractProduction: the invoice lines of the parties of v_party_VouchertypeId (the
+-- processing departments) for the six materials of the setup row, as one column per material:
+-- line by line (proc_ProdDeptLedger) or summed per party (proc_ProdDeptBalance).
+DROP PROCEDURE IF EXISTS proc_ProdDeptLedger $$
+CREATE PROCEDURE proc_ProdDeptLedger(IN v_companyid BIGINT, IN v_fiscalyearid BIGINT, IN v_UserId BIGINT,
+    IN v_party_VouchertypeId BIGINT, IN v_RawMaterial01_ItemId BIGINT, IN v_RawMaterial02_ItemId BIGINT,
+    IN v_FinishedMaterial01_ItemId BIGINT, IN v_FinishedMaterial02_ItemId BIGINT,
+    IN v_FinishedMaterial03_ItemId BIGINT, IN v_FinishedMaterial04_ItemId BIGINT)
+BEGIN
+  DELETE FROM tmp_proddeptledger WHERE User_Id = v_UserId;
+  INSERT INTO tmp_proddeptledger (User_Id, customer_id, customer_name, saletaxm_id, display_id, vouchertype_id, dated,
+      RawMaterial01_Qty, RawMaterial02_Qty, FinishedMaterial01_Qty, FinishedMaterial02_Qty, FinishedMaterial03_Qty, FinishedMaterial04_Qty)
+  SELECT v_UserId, c.customer_id, c.customer_name, m.saletaxm_id, m.display_id, m.vouchertype_id, m.dated,
+         SUM(IF(d.item_id = v_RawMaterial01_ItemId, d.qty * d.unit_equalto, 0)),
+         SUM(IF(d.item_id = v_RawMaterial02_ItemId, d.qty * d.unit_equalto, 0)),
+         SUM(IF(d.item_id = v_FinishedMaterial01_ItemId, d.qty * d.unit_equalto, 0)),
+         SUM(IF(d.item_id = v_FinishedMaterial02_ItemId, d.qty * d.unit_equalto, 0)),
+         SUM(IF(d.item_id = v_FinishedMaterial03_ItemId, d.qty * d.unit_equalto, 0)),
+         SUM(IF(d.item_id = v_FinishedMaterial04_ItemId, d.qty * d.unit_equalto, 0))
+    FROM saletax_m m
+    INNER JOIN saletax_d d ON d.saletaxm_id = m.saletaxm_id
+    INNER JOIN customers c ON c.customer_id = m.customer_id
+   WHERE m.companies_id = v_companyid AND m.fiscalyear_id = v_fiscalyearid AND c.vouchertype_id = v_party_VouchertypeId
+     AND d.item_id IN (v_RawMaterial01_ItemId, v_RawMaterial02_ItemId, v_FinishedMaterial01_ItemId,
+                       v_FinishedMaterial02_ItemId, v_FinishedMaterial03_ItemId, v_FinishedMaterial04_ItemId)
+   GROUP BY c.customer_id, m.saletaxm_id
+   ORDER BY c.customer_name, m.dated, m.display_id;
+END $$
+
+DROP PROCEDURE IF EXISTS proc_ProdDeptBalance $$
+CREATE PROCEDURE proc_ProdDeptBalance(IN v_companyid BIGINT, IN v_fiscalyearid BIGINT, IN v_UserId BIGINT,
+    IN v_party_VouchertypeId BIGINT, IN v_RawMaterial01_ItemId BIGINT, IN v_RawMaterial02_ItemId BIGINT,
+    IN v_FinishedMaterial01_ItemId BIGINT, IN v_FinishedMaterial02_ItemId BIGINT,
+    IN v_FinishedMaterial03_ItemId BIGINT, IN v_FinishedMaterial04_ItemId BIGINT)
+BEGIN
+  CALL proc_ProdDeptLedger(v_companyid, v_fiscalyearid, v_UserId, v_party_VouchertypeId, v_RawMaterial01_ItemId,
+    v_RawMaterial02_ItemId, v_FinishedMaterial01_ItemId, v_FinishedMaterial02_ItemId, v_FinishedMaterial03_ItemId,
+    v_FinishedMaterial04_ItemId);
+  DELETE FROM tmp_proddeptbalance WHERE User_Id = v_UserId;
+  INSERT INTO tmp_proddeptbalance (User_Id, customer_id, customer_name, RawMaterial01_Qty, RawMaterial02_Qty,
+      FinishedMaterial01_Qty, FinishedMaterial02_Qty, FinishedMaterial03_Qty, FinishedMaterial04_Qty)
+  SELECT v_UserId, customer_id, customer_name, SUM(RawMaterial01_Qty), SUM(RawMaterial02_Qty), SUM(FinishedMaterial01_Qty),
+         SUM(FinishedMaterial02_Qty), SUM(FinishedMaterial03_Qty), SUM(FinishedMaterial04_Qty)
+    FROM tmp_proddeptledger WHERE User_Id = v_UserId GROUP BY customer_id, customer_name;
+END $$
+
 DELIMITER ;

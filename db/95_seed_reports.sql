@@ -70,3 +70,26 @@ INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, Base
 VALUES (407, 1, 1, 'rpt_LedgerStock3', 3);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40706, 1, 407, 6), (40705, 1, 407, 5), (40707, 1, 407, 7);
+
+-- Issue "Sales, receipts, costing and contract reports".
+-- Rpt_ContractProduction (its materials and party list are set in its vouchertype_contprod row),
+-- Rpt_PurchaseContractReport, Rpt_RepairOrderReport, rpt_SaleReceiptReport (general 1; party,
+-- job and sub-job 3). The vouchertypes of the contracts, repair orders and receipts they list
+-- are set in their rows (baseTrans_VoucherType_Id) once those screens are registered.
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (408, 'Contract Production', 8, 0, 1, 408),
+ (409, 'Purchase Contracts Report', 8, 0, 1, 409),
+ (410, 'Repair Orders Report', 8, 0, 1, 410),
+ (411, 'Sale Receipts Report', 8, 0, 1, 411);
+INSERT INTO vouchertype_contprod (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id)
+VALUES (408, 1, 1, 'Rpt_ContractProduction', 1);
+INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id, PrintType2_Id, PrintType3_Id, PrintType4_Id)
+VALUES (409, 1, 1, 'Rpt_PurchaseContractReport', 1, 1, 1, 0),
+       (411, 1, 1, 'rpt_SaleReceiptReport', 1, 3, 3, 3);
+INSERT INTO vouchertype_reportrepairorder (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id, PrintType2_Id)
+VALUES (410, 1, 1, 'Rpt_RepairOrderReport', 1, 1);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (40806, 1, 408, 6), (40805, 1, 408, 5), (40807, 1, 408, 7),
+ (40906, 1, 409, 6), (40904, 1, 409, 4), (40907, 1, 409, 7),
+ (41006, 1, 410, 6), (41004, 1, 410, 4), (41007, 1, 410, 7),
+ (41106, 1, 411, 6), (41104, 1, 411, 4), (41107, 1, 411, 7);

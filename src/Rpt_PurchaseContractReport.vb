@@ -11,8 +11,8 @@ Public Class Rpt_PurchaseContractReport
         Dim str As String = ""
         str = IIf(Not IsNumeric(Txt_InvFrom.Text), "", "{qry_contract_bal.display_id} >= " & MyConvertToDecimal(Txt_InvFrom.Text) & " and ") & _
                 IIf(Not IsNumeric(Txt_InvTo.Text), "", "{qry_contract_bal.display_id} <= " & MyConvertToDecimal(Txt_InvTo.Text) & " and ") & _
-                IIf(Dt_From.Checked, "{qry_contract_bal.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & ") and ", "") & _
-                IIf(Dt_To.Checked, "{qry_contract_bal.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & ") and ", "") & _
+                IIf(Dt_From.Checked, "{qry_contract_bal.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ") and ", "") & _
+                IIf(Dt_To.Checked, "{qry_contract_bal.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ") and ", "") & _
                 IIf(SlcMultiCombo_Customer.MyId = "", "", "{qry_contract_bal.party_id} = " & SlcMultiCombo_Customer.MyId & " and  ") & _
                 "{qry_contract_bal.fiscalyear_id} = " & Cmb_FiscalYear.SelectedValue & " and  " & _
                 "{qry_contract_bal.company_id} = " & Cmb_Companies.SelectedValue & " and  " & _

@@ -31,12 +31,12 @@ Public Class rpt_SaleReceiptReport
         Return IIf(Not IsNumeric(Txt_VoucherIdFrom.Text), "", "{salereceipt_m.display_id} >= " & Common.MyConvertToDecimal(Txt_VoucherIdFrom.Text) & " and ") &
                IIf(Not IsNumeric(Txt_VoucherIdTo.Text), "", "{salereceipt_m.display_id} <= " & Common.MyConvertToDecimal(Txt_VoucherIdTo.Text) & " and ") &
             IIf(Not IsNumeric(SlcMultiCombo_ZoneFind.MyId), "", "{customers.zone_id} = " & Common.MyConvertToDecimal(SlcMultiCombo_ZoneFind.MyId) & " and ") &
-               IIf(Dt_From.Checked = True, "{salereceipt_m.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & ") and ", "") &
-               IIf(Dt_To.Checked = True, "{salereceipt_m.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & ") and ", "") &
-               IIf(ChqClearanceStatus_Visible = 1 And Dt_FromChq.Checked = True, "{salereceipt_m.Chq_Dated} >= Date (" & Year(Dt_FromChq.Value) & "," & Month(Dt_FromChq.Value) & "," & Day(Dt_FromChq.Value) & ") and ", "") &
-               IIf(ChqClearanceStatus_Visible = 1 And Dt_ToChq.Checked = True, "{salereceipt_m.Chq_Dated} <= Date (" & Year(Dt_ToChq.Value) & "," & Month(Dt_ToChq.Value) & "," & Day(Dt_ToChq.Value) & ") and ", "") &
-               IIf(ChqClearanceStatus_Visible = 1 And Dt_FromIssue.Checked = True, "{salereceipt_m.Clearing_Dated} >= Date (" & Year(Dt_FromIssue.Value) & "," & Month(Dt_FromIssue.Value) & "," & Day(Dt_FromIssue.Value) & ") and ", "") &
-               IIf(ChqClearanceStatus_Visible = 1 And Dt_ToIssue.Checked = True, "{salereceipt_m.Clearing_Dated} <= Date (" & Year(Dt_ToIssue.Value) & "," & Month(Dt_ToIssue.Value) & "," & Day(Dt_ToIssue.Value) & ") and ", "") &
+               IIf(Dt_From.Checked = True, "{salereceipt_m.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ") and ", "") &
+               IIf(Dt_To.Checked = True, "{salereceipt_m.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ") and ", "") &
+               IIf(ChqClearanceStatus_Visible = 1 And Dt_FromChq.Checked = True, "{salereceipt_m.Chq_Dated} >= Date (" & Year(Dt_FromChq.Value) & "," & Month(Dt_FromChq.Value) & "," & DateAndTime.Day(Dt_FromChq.Value) & ") and ", "") &
+               IIf(ChqClearanceStatus_Visible = 1 And Dt_ToChq.Checked = True, "{salereceipt_m.Chq_Dated} <= Date (" & Year(Dt_ToChq.Value) & "," & Month(Dt_ToChq.Value) & "," & DateAndTime.Day(Dt_ToChq.Value) & ") and ", "") &
+               IIf(ChqClearanceStatus_Visible = 1 And Dt_FromIssue.Checked = True, "{salereceipt_m.Clearing_Dated} >= Date (" & Year(Dt_FromIssue.Value) & "," & Month(Dt_FromIssue.Value) & "," & DateAndTime.Day(Dt_FromIssue.Value) & ") and ", "") &
+               IIf(ChqClearanceStatus_Visible = 1 And Dt_ToIssue.Checked = True, "{salereceipt_m.Clearing_Dated} <= Date (" & Year(Dt_ToIssue.Value) & "," & Month(Dt_ToIssue.Value) & "," & DateAndTime.Day(Dt_ToIssue.Value) & ") and ", "") &
                IIf(Common.MyConvertToDecimal(SlcMultiCombo_Customer.MyId) = 0, "", "{salereceipt_m.customer_id} = " & SlcMultiCombo_Customer.MyId & " and  ") &
                IIf(ChqClearanceStatus_Visible = 1 And Common.MyConvertToDecimal(SlcMultiCombo_ForwardToAnotherAccountFind.MyId) <> 0, "{salereceipt_m.Clearing_CoaId} = " & SlcMultiCombo_ForwardToAnotherAccountFind.MyId & " and  ", "") &
                IIf(ChqClearanceStatus_Visible = 1 And Cmb_ChqStatusFind.Text <> "" And Cmb_ChqStatusFind.Text <> "-All-", "{salereceipt_m.ClearingStatus_Id}  = " & Common.MyConvertToDecimal(Cmb_ChqStatusFind.SelectedValue) & " and  ", "") &

@@ -36,11 +36,18 @@ Public Class ReportsTests
         Scalar("insert into financials (m_id, EntryType_Id, Dated, coa_id, Amount) values (7, 4, '2026-04-20', 13, 500), (7, 4, '2026-04-20', 22, -500)")
     End Sub
 
+    ' Logs in as admin and runs the steps; a run that ended in an error leaves admin marked as
+    ' logged in, which the login refuses, so that mark is cleared first.
+    Private Shared Function RunAsAdmin(ParamArray Steps As String()) As String
+        Scalar("update users set Logged_In=0 where user_name='admin'")
+        Return Run({"login", "admin", "admin"}.Concat(Steps).ToArray())
+    End Function
+
     ' Prints what the viewer was handed: report class, formula, parameters.
     Private Shared Sub PrintViewer()
         With App.Frm_PrintPreview.rpt_Viewer
             Console.WriteLine("VIEW: " & If(.ReportSource Is Nothing, "(none)", .ReportSource.GetType.Name) & " | " & .SelectionFormula &
-                              " | " & String.Join(",", .ParameterFieldInfo.Select(Function(P) P.ParameterFieldName & "=" & CType(P.CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value)))
+                              " | " & If(.ParameterFieldInfo Is Nothing, "", String.Join(",", .ParameterFieldInfo.Select(Function(P) P.ParameterFieldName & "=" & CType(P.CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value))))
         End With
     End Sub
 
@@ -87,7 +94,7 @@ Public Class ReportsTests
         EnterAccounts()
         Scalar("delete from vouchertype_coa where company_id=1 and fiscalyear_id=1")
         Scalar("insert into vouchertype_coa (vouchertype_id, FiscalYear_Id, Company_Id, CompanyCompare_Id, FiscalYearCompare_Id) values (100, 1, 1, 1, 1)")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Trial Balance", "call", "ReportsTests.TrialBalance", "quit")
+        Dim Output As String = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalance", "quit")
         Assert.Contains("MSG: Nothing selected to show", Output)
         ' Closing balances at 30 April; Capital was not ticked.
         Assert.Contains("VIEW: Dsr_TrialAccPortraitCBonly | ({tmp_acctrialclosingbalonly.balance} < -1 or {tmp_acctrialclosingbalonly.balance} > 1)  and {tmp_acctrialclosingbalonly.user_Id}=1 | dt_to=2026-4-30 23:59:59", Output)
@@ -129,7 +136,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub WorksheetHandsTheTickedAccountsToItsLayout()
         EnterAccounts()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Worksheet", "call", "ReportsTests.Worksheet", "quit")
+        Dim Output As String = RunAsAdmin("open", "Worksheet", "call", "ReportsTests.Worksheet", "quit")
         Assert.Matches("VIEW: Dsr_WorkSheetAcc \| [^|]*\| Posted=2,dt_from=2026-4-1 0:0:0,dt_to=2026-4-30 23:59:59,coaid_key=0[.,]\d+", Output)
         Assert.Contains("TEXT: DORNEMEX", Output)
         Assert.Contains("ROW: key 10", Output)
@@ -167,7 +174,7 @@ Public Class ReportsTests
         Scalar("delete from items")
         Scalar("insert into items (item_id, item_name) values (1, 'Bolt'), (2, 'Nut')")
         Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=210, DetailLinked_VoucherTypeId='210', DetailLinked_crosscheck_vouchertypeid='211' where vouchertype_id=402")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Pending Transactions", "call", "ReportsTests.PendingTransactions", "quit")
+        Dim Output As String = RunAsAdmin("open", "Pending Transactions", "call", "ReportsTests.PendingTransactions", "quit")
         Assert.Contains("VIEW: Dsr_PendingTransReportGeneral_NORTEVO | ", Output)
         Assert.Contains("{saletax_m.vouchertype_id} in [210] and  True and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
         Assert.Contains("ROW: pending 1 10 -4 6", Output)
@@ -197,7 +204,7 @@ Public Class ReportsTests
                       {New Object() {1, 1, 1, 100, 20000, 0, 0}, New Object() {2, 2, 1, 90, 22500, 0, 0},
                        New Object() {3, 3, 1, 5, 1250, 0, 0}, New Object() {4, 4, 1, 10, 2500, 0, 0}})
         Scalar("update vouchertype_reversestock set PurchaseVouchertype_id=220, SaleVoucherType_Id=221, SaleReturnVoucherType_Id=222, Expence_CoaTypeId=3 where vouchertype_id=404")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Poultry Gross Profit", "call", "ReportsTests.PoultryGrossProfit", "quit")
+        Dim Output As String = RunAsAdmin("open", "Poultry Gross Profit", "call", "ReportsTests.PoultryGrossProfit", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Poultry | {tmp_poultrypnlm.User_Id} = 1 | CriteriaText=Date: April 10, 2026,User_Id=1", Output)
         Assert.Contains("ROW: poultry 100 20000 90 22500 5 1250 500 750", Output)
     End Sub
@@ -218,7 +225,7 @@ Public Class ReportsTests
                       {New Object() {1, 1, 5, 1, 0, 0, 0}, New Object() {2, 1, 5, 1, 0, 0, 0}, New Object() {3, 2, 5, 1, 0, 3000, 1},
                        New Object() {4, 3, 5, 1, 0, 0, 1}, New Object() {5, 4, 5, 1, 2500, 0, 4}})
         Scalar("update vouchertype_report_battclaim_gainloss set baseTrans_VoucherType_Id=230, PaymentOfClaimToCust_VoucherTypeId=231, IssueOfClaimBattToCust_VoucherTypeId=232, IssueOfClaimBattToVendor_VoucherTypeId=233, ApprovalOfClaimFromVendor_VoucherTypeId=234, ReceiptOfClaimBattFromVendor_VoucherTypeId=235, RejectCust_VoucherTypeId=236, RejectVendor_VoucherTypeId=237 where vouchertype_id=403")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Battery Claims Gain/Loss", "call", "ReportsTests.BatteryClaims", "quit")
+        Dim Output As String = RunAsAdmin("open", "Battery Claims Gain/Loss", "call", "ReportsTests.BatteryClaims", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Battery_General | {tmp_claim_gainloss.user_id}=1 | CriteriaText=", Output)
         Assert.Contains("ROW: claim 1 1 7 3000 8 2500 -", Output)
         Assert.Contains("ROW: claim 2 1     -", Output)
@@ -251,7 +258,7 @@ Public Class ReportsTests
         EnterAccounts()
         Scalar("delete from customers") : Scalar("delete from sms")
         Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (1, 5, 'Ali Traders', '03001234567', 13, 1, 1)")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Party Ledger", "call", "ReportsTests.PartyLedger", "quit")
+        Dim Output As String = RunAsAdmin("open", "Party Ledger", "call", "ReportsTests.PartyLedger", "quit")
         Assert.Contains("MSG: Please select the account to show", Output)
         ' Cash in April: brought forward 1200, voucher 2 pays 300 to the bank.
         Assert.Contains("VIEW: Dsr_LedgerAccDrCrSorted_YellowBlack | {tmp_accLedger.user_Id}=1 | v_dtto=2026-4-30 23:59:59,v_dtfrom=2026-4-1 0:0:0", Output)
@@ -292,12 +299,93 @@ Public Class ReportsTests
         Scalar("insert into stocks (m_id, EntryType_Id, vouchertype_id, item_id, dated, qty, rate, companies_id, fiscalyear_id) values " &
                "(10, 2, 220, 1, '2026-03-01', 100, 5, 1, 1), (11, 2, 221, 1, '2026-04-05', -30, 5, 1, 1), (12, 2, 221, 1, '2026-04-20', -20, 5, 1, 1), (10, 2, 220, 2, '2026-04-02', 50, 2, 1, 1)")
         Scalar("update vouchertype_reports set Item_VoucherTypeId=150, ItemType_VoucherTypeId=151 where vouchertype_id=407")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Stock Ledger", "call", "ReportsTests.StockLedger", "quit")
+        Dim Output As String = RunAsAdmin("open", "Stock Ledger", "call", "ReportsTests.StockLedger", "quit")
         Assert.Contains("MSG: Please select atleast one article", Output)
         Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerial_Landscape | {tmp_stkledgerserial.user_Id}=1 | v_dtfrom=2026-4-1 0:0:0,v_dtto=2026-4-30 23:59:59", Output)
         Assert.Contains("ROW: stock 1 OB 04-01 100 0 100 0 ", Output)
         Assert.Contains("ROW: stock 1  04-05 0 30 70 150 Cash sale", Output)
         Assert.Contains("ROW: stock 1  04-20 0 20 50 100 ", Output)
         Assert.DoesNotContain("ROW: stock 2", Output)
+    End Sub
+    Private Shared Sub PrintTexts()
+        Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = App.Frm_PrintPreview.rpt_Viewer.ReportSource
+        For Each T As CrystalDecisions.CrystalReports.Engine.TextObject In Report.ReportDefinition.ReportObjects.OfType(Of CrystalDecisions.CrystalReports.Engine.TextObject)()
+            Console.WriteLine("TEXT: " & T.Name & "=" & Replace(T.Text, vbNewLine, "|"))
+        Next
+    End Sub
+
+    Public Shared Sub ContractProduction()
+        Dim F As Rpt_ContractProduction = Screen(Of Rpt_ContractProduction)()
+        Press(F.Cmd_ProdDeptBalanceReport)
+        PrintViewer()
+        PrintRows("select concat('dept ', customer_name), RawMaterial01_Qty, RawMaterial02_Qty, FinishedMaterial01_Qty, FinishedMaterial02_Qty from tmp_proddeptbalance where user_id=1 order by customer_id")
+        Press(F.Cmd_ProdDeptLedgerReport)
+        PrintViewer()
+        PrintRows("select concat('line ', customer_name, ' ', display_id), RawMaterial01_Qty, FinishedMaterial01_Qty from tmp_proddeptledger where user_id=1 order by id")
+    End Sub
+
+    <Fact>
+    Public Sub ContractProductionBalancesAndLedgerPerDepartment()
+        ' Two processing departments (parties of list 160); cotton (1) and polyester (2) sent,
+        ' yarn (3) and waste (4) received back. A third party of another list is not counted.
+        Scalar("delete from customers")
+        Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id) values (1, 'Spinning A', 160, 1, 1), (2, 'Spinning B', 160, 1, 1), (3, 'Buyer', 161, 1, 1)")
+        EnterInvoices({New Object() {1, 1, 240, "2026-04-02", 0}, New Object() {2, 2, 241, "2026-04-09", 0}, New Object() {3, 3, 240, "2026-04-03", 0}, New Object() {4, 4, 240, "2026-04-04", 0}},
+                      {New Object() {1, 1, 1, 500, 0, 0, 0}, New Object() {2, 1, 2, 100, 0, 0, 0}, New Object() {3, 2, 3, 450, 0, 0, 0},
+                       New Object() {4, 2, 4, 40, 0, 0, 0}, New Object() {5, 3, 1, 200, 0, 0, 0}, New Object() {6, 4, 1, 999, 0, 0, 0}})
+        Scalar("update saletax_m set customer_id=2 where saletaxm_id=3")
+        Scalar("update saletax_m set customer_id=3 where saletaxm_id=4")
+        Scalar("update vouchertype_contprod set party_VouchertypeId=160, RawMaterial01_ItemId=1, RawMaterial02_ItemId=2, FinishedMaterial01_ItemId=3, FinishedMaterial02_ItemId=4 where vouchertype_id=408")
+        Dim Output As String = RunAsAdmin("open", "Contract Production", "call", "ReportsTests.ContractProduction", "quit")
+        Assert.Contains("VIEW: Dsr_ContractProduction | {tmp_proddeptbalance.User_Id} = 1 | CriteriaText=Date: ", Output)
+        Assert.Contains("ROW: dept Spinning A 500 100 450 40", Output)
+        Assert.Contains("ROW: dept Spinning B 200 0 0 0", Output)
+        Assert.DoesNotContain("Buyer", Output)
+        Assert.Contains("VIEW: Dsr_ContractProductionLedger | {tmp_proddeptledger.User_Id} = 1 | ", Output)
+        Assert.Contains("ROW: line Spinning A 1 500 0", Output)
+        Assert.Contains("ROW: line Spinning A 2 0 450", Output)
+    End Sub
+
+    Public Shared Sub RegisterButtons()
+        ' Presses each report button of the open register screen named in Ui's argument order.
+        For Each F As Form In App.mdiMain.MdiChildren.Where(Function(X) X.Visible)
+            For Each Name As String In {"Cmd_BalanceSummary", "Cmd_BalanceDetail_Invoice", "Cmd_BalanceDetail_Item", "Cmd_General", "Cmd_PartyWise", "Cmd_Party", "Cmd_Job", "Cmd_SubJob"}
+                Dim Found As Control() = F.Controls.Find(Name, True)
+                If Found.Length = 0 OrElse Not Found(0).Visible Then Continue For
+                Press(Found(0))
+                PrintViewer()
+                PrintTexts()
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseContractReportsInThreeLayouts()
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=250 where vouchertype_id=409")
+        Dim Output As String = RunAsAdmin("open", "Purchase Contracts Report", "call", "ReportsTests.RegisterButtons", "quit")
+        For Each Layout As String In {"Dsr_PurchaseContract_BalanceSummary", "Dsr_PurchaseContract_BalanceDetail_Invoice", "Dsr_PurchaseContract_BalanceDetail_Item"}
+            Assert.Contains("VIEW: " & Layout & " | {qry_contract_bal.fiscalyear_id} = 1 and  {qry_contract_bal.company_id} = 1 and  {qry_contract_bal.vouchertype_id} in [250] and  ", Output)
+        Next
+        Assert.Contains("TEXT: Txt_Heading1=Purchase Contracts Report", Output)
+    End Sub
+
+    <Fact>
+    Public Sub RepairOrderReportGeneralAndPartyWise()
+        Scalar("update vouchertype_reportrepairorder set baseTrans_VoucherType_Id=260 where vouchertype_id=410")
+        Dim Output As String = RunAsAdmin("open", "Repair Orders Report", "call", "ReportsTests.RegisterButtons", "quit")
+        Assert.Equal(2, Output.Split({"VIEW: Dsr_RepairOrderReportGeneral | "}, StringSplitOptions.None).Length - 1)
+        Assert.Matches("VIEW: Dsr_RepairOrderReportGeneral \| [^|]*\{repairorder\.", Output)
+    End Sub
+
+    <Fact>
+    Public Sub SaleReceiptsReportGeneralAndByParty()
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=320 where vouchertype_id=411")
+        Dim Output As String = RunAsAdmin("open", "Sale Receipts Report", "call", "ReportsTests.RegisterButtons", "quit")
+        For Each Layout As String In {"Dsr_SaleReceiptReportGeneral", "Dsr_SaleReceiptReportParty_OneTen", "Dsr_SaleReceiptReportJob_OneTen", "Dsr_SaleReceiptReportSubJob_OneTen"}
+            Assert.Contains("VIEW: " & Layout & " | ", Output)
+        Next
+        Assert.Contains("{salereceipt_m.fiscalyear_id} = 1 and  {salereceipt_m.companies_id} = 1 and  {salereceipt_m.letterhead_id} = 1 and  {salereceipt_m.vouchertype_id} in [320] and  True", Output)
+        Assert.Contains("TEXT: Txt_Heading1=Sale Receipts Report - ", Output)
+        Assert.Contains("TEXT: Txt_filter=Fiscal Year: 2026-2027|Company Name: DORNEMEX|Head: DORNEMEX", Output)
     End Sub
 End Class
