@@ -473,3 +473,28 @@ ALTER TABLE tmp_proddeptledger
   ADD COLUMN IF NOT EXISTS FinishedMaterial02_Qty decimal(18,4) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS FinishedMaterial03_Qty decimal(18,4) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS FinishedMaterial04_Qty decimal(18,4) NOT NULL DEFAULT 0;
+
+-- rpt_TravelReport (the sale/purchase register): its settings row, and the import landed cost
+-- rows (proc_importTrans).
+ALTER TABLE vouchertype_reports
+  ADD COLUMN IF NOT EXISTS PrintType0_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS PrintText2 varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS PendingTrans_VoucherType_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS LocationTo_VoucherTypeId int NOT NULL DEFAULT 0;
+
+ALTER TABLE saletax_m
+  ADD COLUMN IF NOT EXISTS against_mid int NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS tmp_importtrans (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_importtrans
+  ADD COLUMN IF NOT EXISTS user_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS saletaxm_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS saletaxd_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS item_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS qty decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS services_amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS landed_cost decimal(18,4) NOT NULL DEFAULT 0;

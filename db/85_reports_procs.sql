@@ -427,4 +427,55 @@ BEGIN
     FROM tmp_proddeptledger WHERE User_Id = v_UserId GROUP BY customer_id, customer_name;
 END $$
 
+-- rpt_TravelReport, pending layouts: every line of the invoices of v_vouchertype_id with the
+-- quantity delivered against it (the lines that name it in DcD_id, counted negative) and the
+-- balance -> tmp_pendingtrans (as Common.Pending_TransQry computes it for the pending screen).
+DROP PROCEDURE IF EXISTS proc_pendingtrans $$
+CREATE PROCEDURE proc_pendingtrans(IN v_company_id BIGINT, IN v_fiscalyear_id BIGINT, IN v_vouchertype_id BIGINT, IN v_user_id BIGINT)
+BEGIN
+  DELETE FROM tmp_pendingtrans WHERE user_id = v_user_id;
+  INSERT INTO tmp_pendingtrans (saletaxd_id, item_id, qty, delivered_qty, bal_qty, user_id)
+  SELECT d.saletaxd_id, d.item_id, d.qty, -IFNULL(x.delivered, 0), d.qty - IFNULL(x.delivered, 0), v_user_id
+    FROM saletax_m m
+    INNER JOIN saletax_d d ON d.saletaxm_id = m.saletaxm_id
+    LEFT JOIN (SELECT d1.DcD_id, SUM(ABS(d1.qty)) AS delivered
+                 FROM saletax_d d1 INNER JOIN saletax_m m1 ON m1.saletaxm_id = d1.saletaxm_id
+                WHERE m1.companies_id = v_company_id AND m1.fiscalyear_id = v_fiscalyear_id AND d1.DcD_id <> 0
+                GROUP BY d1.DcD_id) x ON x.DcD_id = d.saletaxd_id
+   WHERE m.companies_id = v_company_id AND m.fiscalyear_id = v_fiscalyear_id AND m.vouchertype_id = v_vouchertype_id
+   ORDER BY m.display_id, d.seq_id;
+END $$
+
+-- The job-wise pending layout reads the same rows (it groups them by the invoice's job).
+DROP PROCEDURE IF EXISTS proc_pendingtrans_job $$
+CREATE PROCEDURE proc_pendingtrans_job(IN v_company_id BIGINT, IN v_fiscalyear_id BIGINT, IN v_vouchertype_id BIGINT, IN v_user_id BIGINT)
+BEGIN
+  CALL proc_pendingtrans(v_company_id, v_fiscalyear_id, v_vouchertype_id, v_user_id);
+END $$
+
+-- rpt_TravelReport, import landed cost: each line of the import invoices (v_import_vouchertype_id)
+-- with its share, by amount, of the service invoices (v_serices_vouchertype_id: freight, duty,
+-- clearing) raised against that import (saletax_m.against_mid) -> tmp_importtrans.
+DROP PROCEDURE IF EXISTS proc_importTrans $$
+CREATE PROCEDURE proc_importTrans(IN v_company_id BIGINT, IN v_fiscalyear_id BIGINT, IN v_import_vouchertype_id BIGINT,
+    IN v_serices_vouchertype_id BIGINT, IN v_user_id BIGINT)
+BEGIN
+  DELETE FROM tmp_importtrans WHERE user_id = v_user_id;
+  INSERT INTO tmp_importtrans (user_id, saletaxm_id, saletaxd_id, item_id, qty, amount)
+  SELECT v_user_id, m.saletaxm_id, d.saletaxd_id, d.item_id, d.qty, d.amount
+    FROM saletax_m m INNER JOIN saletax_d d ON d.saletaxm_id = m.saletaxm_id
+   WHERE m.companies_id = v_company_id AND m.fiscalyear_id = v_fiscalyear_id AND m.vouchertype_id = v_import_vouchertype_id;
+  UPDATE tmp_importtrans t
+    INNER JOIN (SELECT saletaxm_id, SUM(amount) AS total FROM tmp_importtrans WHERE user_id = v_user_id GROUP BY saletaxm_id) imp
+            ON imp.saletaxm_id = t.saletaxm_id
+    INNER JOIN (SELECT sm.against_mid, SUM(sd.amount) AS services
+                  FROM saletax_m sm INNER JOIN saletax_d sd ON sd.saletaxm_id = sm.saletaxm_id
+                 WHERE sm.companies_id = v_company_id AND sm.fiscalyear_id = v_fiscalyear_id
+                   AND sm.vouchertype_id = v_serices_vouchertype_id GROUP BY sm.against_mid) srv
+            ON srv.against_mid = t.saletaxm_id
+     SET t.services_amount = IF(imp.total = 0, 0, srv.services * t.amount / imp.total)
+   WHERE t.user_id = v_user_id;
+  UPDATE tmp_importtrans SET landed_cost = amount + services_amount WHERE user_id = v_user_id;
+END $$
+
 DELIMITER ;

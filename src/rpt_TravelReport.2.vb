@@ -45,8 +45,8 @@ Partial Public Class rpt_TravelReport
         ' case-insensitive "contains" match.
         Return IIf(Not IsNumeric(Txt_InvFrom.Text), "", "{saletax_m.display_id} >= " & MyConvertToDecimal(Txt_InvFrom.Text) & " and ") & _
 IIf(Not IsNumeric(Txt_InvTo.Text), "", "{saletax_m.display_id} <= " & MyConvertToDecimal(Txt_InvTo.Text) & " and ") & _
-IIf(Dt_From.Checked = True, "{saletax_m.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & ") " & "and ", "") & _
-IIf(Dt_To.Checked = True, "{saletax_m.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & ") " & "and ", "") & _
+IIf(Dt_From.Checked = True, "{saletax_m.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ") " & "and ", "") & _
+IIf(Dt_To.Checked = True, "{saletax_m.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ") " & "and ", "") & _
 IIf(SlcMultiCombo_Item.MyId = "", "", "{saletax_d.item_id} = " & SlcMultiCombo_Item.MyId & " and  ") & IIf(StrIds = "", "", "{saletax_d.item_id} in [" & StrIds & "] and  ") & _
 IIf(SlcMultiCombo_ItemClass.MyId = "", "", "{items.head_Itemid} = " & SlcMultiCombo_ItemClass.MyId & " and  ") & _
 IIf(SlcMultiCombo_Customer.MyId = "", "", "{saletax_m.customer_id} = " & SlcMultiCombo_Customer.MyId & " and  ") & IIf(strid_party = "", "", "{saletax_m.customer_id} in [" & strid_party & "] and  ") & _
@@ -64,8 +64,8 @@ IIf(Not stritemTypeid = "" And Tlp_ItemType_n.Visible = True, "{items.itemscateg
    IIf(Cmb_LetterHeads.SelectedValue = 0, "", "{saletax_m.letterhead_id} = " & Cmb_LetterHeads.SelectedValue & " and  ") & _
             "{saletax_m.vouchertype_id} in [" & baseTrans_VoucherType_Id & "] and  " & _
  IIf(Txt_Serial.Text = "", "", "{saletax_d.Serial} = '" & Replace(Txt_Serial.Text, "'", "''") & "' and  ") & _
-IIf(Dt_ExpiryFrom.Checked = True, "{saletax_d.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & Day(Dt_ExpiryFrom.Value) & ") " & "and ", "") & _
-IIf(Dt_ExpiryTo.Checked = True, "{saletax_d.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & Day(Dt_ExpiryTo.Value) & ") " & "and ", "") & _
+IIf(Dt_ExpiryFrom.Checked = True, "{saletax_d.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & DateAndTime.Day(Dt_ExpiryFrom.Value) & ") " & "and ", "") & _
+IIf(Dt_ExpiryTo.Checked = True, "{saletax_d.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & DateAndTime.Day(Dt_ExpiryTo.Value) & ") " & "and ", "") & _
 IIf(Cmb_Attrib2.Text = "", "", "{saletax_d.Attrib2} = '" & Replace(Cmb_Attrib2.Text, "'", "''") & "' and  ") & _
       IIf(Cmb_Attrib3.Text = "", "", "{saletax_d.Attrib3} = '" & Replace(Cmb_Attrib3.Text, "'", "''") & "' and  ") & _
                   IIf(Cmb_Attrib4.Text = "", "", "{saletax_d.Attrib4} = '" & Replace(Cmb_Attrib4.Text, "'", "''") & "' and  ") & _
@@ -89,8 +89,8 @@ IIf(Cmb_Attrib2.Text = "", "", "{saletax_d.Attrib2} = '" & Replace(Cmb_Attrib2.T
 
         Return IIf(Not IsNumeric(Txt_InvFrom.Text), "", "{qry_pendingtrans.id} >= " & MyConvertToDecimal(Txt_InvFrom.Text) & " and ") & _
 IIf(Not IsNumeric(Txt_InvTo.Text), "", "{qry_pendingtrans.id} <= " & MyConvertToDecimal(Txt_InvTo.Text) & " and ") & _
-IIf(Dt_From.Checked = True, "{qry_pendingtrans.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & ") " & "and ", "") & _
-IIf(Dt_To.Checked = True, "{qry_pendingtrans.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & ") " & "and ", "") & _
+IIf(Dt_From.Checked = True, "{qry_pendingtrans.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ") " & "and ", "") & _
+IIf(Dt_To.Checked = True, "{qry_pendingtrans.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ") " & "and ", "") & _
          IIf(SlcMultiCombo_Item.MyId = "", "", "{qry_pendingtrans.item_id} = " & SlcMultiCombo_Item.MyId & " and  ") & _
           IIf(SlcMultiCombo_Customer.MyId = "", "", "{qry_pendingtrans.customer_id} = " & SlcMultiCombo_Customer.MyId & " and  ") & _
          IIf(SlcMultiCombo_Representative.MyId = "", "", "{qry_pendingtrans.rep_id} = " & SlcMultiCombo_Representative.MyId & " and  ") & _

@@ -347,9 +347,11 @@ Public Class ReportsTests
     End Sub
 
     Public Shared Sub RegisterButtons()
-        ' Presses each report button of the open register screen named in Ui's argument order.
+        ' Presses each report button the open register screen shows, and prints what the viewer got.
         For Each F As Form In App.mdiMain.MdiChildren.Where(Function(X) X.Visible)
-            For Each Name As String In {"Cmd_BalanceSummary", "Cmd_BalanceDetail_Invoice", "Cmd_BalanceDetail_Item", "Cmd_General", "Cmd_PartyWise", "Cmd_Party", "Cmd_Job", "Cmd_SubJob"}
+            For Each Name As String In {"Cmd_BalanceSummary", "Cmd_BalanceDetail_Invoice", "Cmd_BalanceDetail_Item", "Cmd_General", "Cmd_PartyWise", "Cmd_Party", "Cmd_Job", "Cmd_SubJob",
+                                          "Cmd_Brief", "Cmd_DayWise", "Cmd_ItemWiseDetail", "Cmd_PartyWiseDetail", "Cmd_ItemWiseBrief", "Cmd_ItemClassWiseBrief", "Cmd_ItemDayWise",
+                                          "Cmd_PartyWiseBrief", "Cmd_MonthlyRepWise", "Cmd_AgainstVoucherDetail"}
                 Dim Found As Control() = F.Controls.Find(Name, True)
                 If Found.Length = 0 OrElse Not Found(0).Visible Then Continue For
                 Press(Found(0))
@@ -387,5 +389,36 @@ Public Class ReportsTests
         Assert.Contains("{salereceipt_m.fiscalyear_id} = 1 and  {salereceipt_m.companies_id} = 1 and  {salereceipt_m.letterhead_id} = 1 and  {salereceipt_m.vouchertype_id} in [320] and  True", Output)
         Assert.Contains("TEXT: Txt_Heading1=Sale Receipts Report - ", Output)
         Assert.Contains("TEXT: Txt_filter=Fiscal Year: 2026-2027|Company Name: DORNEMEX|Head: DORNEMEX", Output)
+    End Sub
+    <Fact>
+    Public Sub SalesRegisterInEachFamily()
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=221 where vouchertype_id=412")
+        Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.RegisterButtons", "quit")
+        For Each Layout As String In {"GarderioGeneral", "GarderioBrief", "GarderioDayWise", "GarderioItemGeneral", "GarderioPartyGeneral", "GarderioItemSummary",
+                                      "GarderioItemClassSummary", "GarderioDayItem", "GarderioPartySummary", "GarderioRepMonthlyCrossTab", "GarderioAgainstVoucherDetailed"}
+            Assert.Contains("VIEW: Dsr_SaleTaxInvoiceReport" & Layout & " | ", Output)
+        Next
+        Assert.Contains("{saletax_m.vouchertype_id} in [221]", Output)
+        Assert.Contains("TEXT: Txt_Heading1=Sales Register", Output)
+    End Sub
+
+    Public Shared Sub PendingOrdersInTheRegister()
+        Dim F As rpt_TravelReport = Screen(Of rpt_TravelReport)()
+        Press(F.Cmd_General)
+        PrintViewer()
+        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 order by saletaxd_id")
+    End Sub
+
+    <Fact>
+    Public Sub SalesRegisterPendingLayoutStagesTheOrders()
+        EnterInvoices({New Object() {1, 1, 210, "2026-04-02", 0}, New Object() {2, 1, 211, "2026-04-03", 0}},
+                      {New Object() {1, 1, 1, 10, 0, 0, 0}, New Object() {2, 1, 2, 5, 0, 0, 0}, New Object() {3, 2, 1, 4, 0, 0, 1}})
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=210, PrintType1_Id=24 where vouchertype_id=412")
+        Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.PendingOrdersInTheRegister", "quit")
+        Scalar("update vouchertype_reports set PrintType1_Id=1 where vouchertype_id=412")
+        Assert.Contains("VIEW: Dsr_PendingTransReportGeneral | ", Output)
+        Assert.Contains(" and {tmp_pendingtrans.bal_qty}<>0  and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
+        Assert.Contains("ROW: pending 1 10 -4 6", Output)
+        Assert.Contains("ROW: pending 2 5 0 5", Output)
     End Sub
 End Class
