@@ -9,8 +9,8 @@ Partial Public Class rpt_SaleTaxReport
           "" _
           & IIf(IsNumeric(Txt_InvFrom.Text), "{qry_pendingtrans.id} >= " & MyConvertToDecimal(Txt_InvFrom.Text) & " and ", "") _
           & IIf(IsNumeric(Txt_InvTo.Text), "{qry_pendingtrans.id} <= " & MyConvertToDecimal(Txt_InvTo.Text) & " and ", "") _
-          & IIf(Dt_From.Checked, "{qry_pendingtrans.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & ") and ", "") _
-          & IIf(Dt_To.Checked, "{qry_pendingtrans.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & ") and ", "") _
+          & IIf(Dt_From.Checked, "{qry_pendingtrans.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ") and ", "") _
+          & IIf(Dt_To.Checked, "{qry_pendingtrans.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ") and ", "") _
           & IIf(SlcMultiCombo_Item.MyId = "", "", "{qry_pendingtrans.item_id} = " & SlcMultiCombo_Item.MyId & " and  ") _
           & IIf(SlcMultiCombo_Customer.MyId = "", "", "{qry_pendingtrans.customer_id} = " & SlcMultiCombo_Customer.MyId & " and  ") _
           & IIf(SlcMultiCombo_Representative.MyId = "", "", "{qry_pendingtrans.rep_id} = " & SlcMultiCombo_Representative.MyId & " and  ") _

@@ -54,11 +54,11 @@ Partial Public Class rpt_SaleTaxReport3
         ' picked, and an earlier one is raised to the opening date. If Dt_From exactly equals it,
         ' none of these branches runs and Y stays empty.
         If Dt_From.Checked And Dt_From.Value > AgingStarting_Date Then
-            Y = "{saletax_m.dated} >= Datetime (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Day(Dt_From.Value) & "," & Hour(Dt_From.Value) & "," & Minute(Dt_From.Value) & "," & Second(Dt_From.Value) & ") and "
+            Y = "{saletax_m.dated} >= Datetime (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & "," & Hour(Dt_From.Value) & "," & Minute(Dt_From.Value) & "," & Second(Dt_From.Value) & ") and "
         ElseIf Dt_From.Checked And Dt_From.Value < AgingStarting_Date Then
-            Y = "{saletax_m.dated} >= Datetime (" & Year(AgingStarting_Date) & "," & Month(AgingStarting_Date) & "," & Day(AgingStarting_Date) & "," & Hour(AgingStarting_Date) & "," & Minute(AgingStarting_Date) & "," & Second(AgingStarting_Date) & ") and "
+            Y = "{saletax_m.dated} >= Datetime (" & Year(AgingStarting_Date) & "," & Month(AgingStarting_Date) & "," & DateAndTime.Day(AgingStarting_Date) & "," & Hour(AgingStarting_Date) & "," & Minute(AgingStarting_Date) & "," & Second(AgingStarting_Date) & ") and "
         ElseIf Dt_From.Checked = False Then
-            Y = "{saletax_m.dated} >= Datetime (" & Year(AgingStarting_Date) & "," & Month(AgingStarting_Date) & "," & Day(AgingStarting_Date) & "," & Hour(AgingStarting_Date) & "," & Minute(AgingStarting_Date) & "," & Second(AgingStarting_Date) & ") and "
+            Y = "{saletax_m.dated} >= Datetime (" & Year(AgingStarting_Date) & "," & Month(AgingStarting_Date) & "," & DateAndTime.Day(AgingStarting_Date) & "," & Hour(AgingStarting_Date) & "," & Minute(AgingStarting_Date) & "," & Second(AgingStarting_Date) & ") and "
         End If
 
         ' Each optional clause ends in " and ", so the closing "True" completes the chain. With no
@@ -68,7 +68,7 @@ Partial Public Class rpt_SaleTaxReport3
                 IIf(IsNumeric(Txt_InvFrom.Text) = False, "", "{saletax_m.display_id} >= " & MyConvertToDecimal(Txt_InvFrom.Text) & " and ") &
                 IIf(IsNumeric(Txt_InvTo.Text) = False, "", "{saletax_m.display_id} <= " & MyConvertToDecimal(Txt_InvTo.Text) & " and ") &
                 IIf(Dt_From.Checked = False, "", Y) &
-                IIf(Dt_To.Checked = False, "", "{saletax_m.dated} <= Datetime (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Day(Dt_To.Value) & "," & Hour(Dt_To.Value) & "," & Minute(Dt_To.Value) & "," & Second(Dt_To.Value) & ") and ") &
+                IIf(Dt_To.Checked = False, "", "{saletax_m.dated} <= Datetime (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & "," & Hour(Dt_To.Value) & "," & Minute(Dt_To.Value) & "," & Second(Dt_To.Value) & ") and ") &
                 IIf(SlcMultiCombo_Item.MyId = "", "", "{items.item_name} = '" & Replace(SlcMultiCombo_Item.MyText, "'", "''") & "' and  ") &
                 IIf(Item = "", "", "{saletax_d.item_id} in [" & Item & "] and  ") &
                 IIf(SlcMultiCombo_ItemClass.MyId = "", "", "{items.head_Itemid} = " & SlcMultiCombo_ItemClass.MyId & " and  ") &
@@ -89,8 +89,8 @@ Partial Public Class rpt_SaleTaxReport3
                 IIf(Cmb_LetterHeads.SelectedValue = 0, "", "{saletax_m.letterhead_id} = " & Cmb_LetterHeads.SelectedValue & " and  ") &
                 "{saletax_m.vouchertype_id} in [" & baseTrans_VoucherType_Id & "] and  " &
                 IIf(Txt_Serial.Text = "", "", "{saletax_d.Serial} = '" & Replace(Txt_Serial.Text, "'", "''") & "' and  ") &
-                        IIf(Dt_ExpiryFrom.Checked = True, "{saletax_d.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & Day(Dt_ExpiryFrom.Value) & ") and ", "") &
-                        IIf(Dt_ExpiryTo.Checked = True, "{saletax_d.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & Day(Dt_ExpiryTo.Value) & ") and ", "") &
+                        IIf(Dt_ExpiryFrom.Checked = True, "{saletax_d.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & DateAndTime.Day(Dt_ExpiryFrom.Value) & ") and ", "") &
+                        IIf(Dt_ExpiryTo.Checked = True, "{saletax_d.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & DateAndTime.Day(Dt_ExpiryTo.Value) & ") and ", "") &
                 IIf(Cmb_Attrib2.Text = "", "", "{saletax_d.Attrib2} = '" & Replace(Cmb_Attrib2.Text, "'", "''") & "' and  ") &
                         IIf(Cmb_Attrib3.Text = "", "", "{saletax_d.Attrib3} = '" & Replace(Cmb_Attrib3.Text, "'", "''") & "' and  ") &
                         IIf(Cmb_Attrib4.Text = "", "", "{saletax_d.Attrib4} = '" & Replace(Cmb_Attrib4.Text, "'", "''") & "' and  ") &
