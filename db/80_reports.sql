@@ -498,3 +498,29 @@ ALTER TABLE tmp_importtrans
   ADD COLUMN IF NOT EXISTS amount decimal(18,4) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS services_amount decimal(18,4) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS landed_cost decimal(18,4) NOT NULL DEFAULT 0;
+
+-- rpt_UpdateCost_Seq, income statement (Proc_NetGainLoss_GLInventory): heads (M) and their
+-- accounts (D) per user; Result > 0 is a gain.
+CREATE TABLE IF NOT EXISTS tmp_netgainlossm (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_netgainlossm
+  ADD COLUMN IF NOT EXISTS NetGainLossM_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Name varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Result decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS v_userid int NOT NULL DEFAULT 0;
+
+CREATE TABLE IF NOT EXISTS tmp_netgainlossd (
+  id int NOT NULL AUTO_INCREMENT,
+  PRIMARY KEY (id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE tmp_netgainlossd
+  ADD COLUMN IF NOT EXISTS NetGainLossM_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS coa_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Name varchar(255) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Result decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS v_userid int NOT NULL DEFAULT 0;
+
+ALTER TABLE saletax_m
+  ADD COLUMN IF NOT EXISTS grandtotal decimal(18,4) NOT NULL DEFAULT 0;

@@ -478,4 +478,41 @@ BEGIN
   UPDATE tmp_importtrans SET landed_cost = amount + services_amount WHERE user_id = v_user_id;
 END $$
 
+-- rpt_UpdateCost_Seq, income statement from v_StartDate to v_EndDate: the accounts of the
+-- income and expense account types of the screen's vouchertype_reversestock row, as details
+-- under three heads (1 income, 2 other income, 3 expenses; a credit balance is a gain) and the
+-- net gain or loss (head 16) -> tmp_netgainlossm / tmp_netgainlossd. v_gl and v_inventory say
+-- whether the vouchers and the posting table count.
+DROP PROCEDURE IF EXISTS Proc_NetGainLoss_GLInventory $$
+CREATE PROCEDURE Proc_NetGainLoss_GLInventory(IN v_StartDate DATETIME, IN v_EndDate DATETIME, IN v_vouchertypeid BIGINT,
+    IN v_fiscalyearid BIGINT, IN v_companyid BIGINT, IN v_InsertIntoTempTable BIGINT, IN v_userid BIGINT,
+    IN v_gl BIGINT, IN v_inventory BIGINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  DECLARE v_income1, v_income2, v_expense INT DEFAULT 0;
+  SELECT Income1_CoaTypeId, Income2_CoaTypeId, Expence_CoaTypeId INTO v_income1, v_income2, v_expense
+    FROM vouchertype_reversestock
+   WHERE vouchertype_id = v_vouchertypeid AND Company_Id = v_companyid AND FiscalYear_Id = v_fiscalyearid LIMIT 1;
+  CALL proc_accEntries_Collect(v_companyid, v_fiscalyearid, v_EndDate, v_gl, v_inventory, v_FinancialsTable_Name);
+
+  DELETE d FROM tmp_netgainlossd d WHERE d.v_userid = v_userid;
+  DELETE m FROM tmp_netgainlossm m WHERE m.v_userid = v_userid;
+  INSERT INTO tmp_netgainlossd (NetGainLossM_Id, coa_id, Name, Result, v_userid)
+  SELECT CASE coa.coatype_id WHEN v_income1 THEN 1 WHEN v_income2 THEN 2 ELSE 3 END,
+         coa.coa_id, coa.coa_name, -SUM(e.amount), v_userid
+    FROM tt_accentries e INNER JOIN coa ON coa.coa_id = e.coa_id
+   WHERE e.dated >= v_StartDate AND coa.coatype_id IN (v_income1, v_income2, v_expense) AND coa.coatype_id <> 0
+   GROUP BY coa.coa_id, coa.coa_name, coa.coatype_id;
+  INSERT INTO tmp_netgainlossm (NetGainLossM_Id, Name, Result, v_userid) VALUES
+    (1, 'Income', 0, v_userid), (2, 'Other income', 0, v_userid), (3, 'Expenses', 0, v_userid);
+  UPDATE tmp_netgainlossm m
+     SET m.Result = IFNULL((SELECT SUM(d.Result) FROM tmp_netgainlossd d
+                             WHERE d.v_userid = m.v_userid AND d.NetGainLossM_Id = m.NetGainLossM_Id), 0)
+   WHERE m.v_userid = v_userid;
+  INSERT INTO tmp_netgainlossm (NetGainLossM_Id, Name, Result, v_userid)
+  SELECT 16, 'Net gain/loss', IFNULL(SUM(d.Result), 0), v_userid FROM tmp_netgainlossd d WHERE d.v_userid = v_userid;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT m.* FROM tmp_netgainlossm m WHERE m.v_userid = v_userid ORDER BY m.NetGainLossM_Id;
+  END IF;
+END $$
+
 DELIMITER ;

@@ -103,3 +103,12 @@ INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, Base
 VALUES (412, 1, 1, 'rpt_TravelReport', 1, 1, 1, 1, 1, 1, 1, 1, 1, 'Sales Register');
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41206, 1, 412, 6), (41204, 1, 412, 4), (41207, 1, 412, 7);
+
+-- rpt_UpdateCost_Seq: income statement (layout 3); its income and expense account types and the
+-- costing method are set in its vouchertype_reversestock row (costing off: PrintType4_Id 0).
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (413, 'Income Statement', 8, 0, 1, 413);
+INSERT INTO vouchertype_reversestock (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType3_Id, PrintType4_Id)
+VALUES (413, 1, 1, 'rpt_UpdateCost_Seq', 3, 0);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (41306, 1, 413, 6), (41305, 1, 413, 5), (41307, 1, 413, 7);

@@ -421,4 +421,32 @@ Public Class ReportsTests
         Assert.Contains("ROW: pending 1 10 -4 6", Output)
         Assert.Contains("ROW: pending 2 5 0 5", Output)
     End Sub
+    Public Shared Sub IncomeStatement()
+        Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026#
+        Press(F.Cmd_ShowIncomeStatement)
+        PrintViewer()
+        PrintTexts()
+        PrintRows("select concat('head ', NetGainLossM_Id), Result from tmp_netgainlossm where v_userid=1 order by NetGainLossM_Id")
+        PrintRows("select concat('account ', NetGainLossM_Id, ' ', Name), Result from tmp_netgainlossd where v_userid=1 order by coa_id")
+    End Sub
+
+    <Fact>
+    Public Sub IncomeStatementOfApril()
+        ' Sales (type 2 here: income) 1000 in March and 500 in April; feed expense (type 3) 500
+        ' and 70 in April.
+        EnterAccounts()
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (31, 'Feed expense', 3, 20, 400, 1, 1)")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id) values (3, '2026-04-10 09:00', 1, 1), (4, '2026-04-11', 1, 1)")
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (3, 31, 500), (3, 11, -500), (4, 31, 70), (4, 11, -70)")
+        Scalar("update vouchertype_reversestock set Income1_CoaTypeId=2, Expence_CoaTypeId=3 where vouchertype_id=413")
+        Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.IncomeStatement", "quit")
+        Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
+        Assert.Contains("| user_Id=1", Output)
+        Assert.Contains("TEXT: TxtFrom=2026-4-1 0:0:0", Output)
+        Assert.Contains("ROW: account 1 Sales 500", Output)
+        Assert.Contains("ROW: account 3 Feed expense -570", Output)
+        Assert.Contains("ROW: head 16 -70", Output)
+    End Sub
 End Class

@@ -1,0 +1,38 @@
+''' <summary>
+''' Wraps the embedded report Dsr_NetGainLossDetailed_GLInventory.rpt, a layout that rpt_UpdateCost_Seq hands to the viewer. The report reads
+''' its rows itself; the screen gives it the selection formula and the parameters.
+''' </summary>
+Public Class Dsr_NetGainLossDetailed_GLInventory
+    Inherits Global.CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Sub New()
+        MyBase.New
+    End Sub
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "Dsr_NetGainLossDetailed_GLInventory.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property NewGenerator() As Boolean
+        Get
+            Return true
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+
+    Public Overrides Property FullResourceName() As String
+        Get
+            Return "DORNEMEX.Dsr_NetGainLossDetailed_GLInventory.rpt"
+        End Get
+        Set
+            'Do nothing
+        End Set
+    End Property
+End Class
