@@ -515,4 +515,73 @@ BEGIN
   END IF;
 END $$
 
+-- rpt_TrialStock3: the stock movements up to v_dt_to of one item (v_itemid) or of all items
+-- (v_itemid 0) of the company's stock table, at one location (v_LocationId) or all (0), for one
+-- serial or all ('') -> session table tt_stktrial.
+DROP PROCEDURE IF EXISTS proc_stkTrial_Collect $$
+CREATE PROCEDURE proc_stkTrial_Collect(IN v_companyid INT, IN v_fiscalyearid INT, IN v_LocationId BIGINT, IN v_itemid TEXT,
+    IN v_serial VARCHAR(100), IN v_dt_to DATETIME, IN v_StocksTable_Name VARCHAR(64))
+BEGIN
+  DROP TEMPORARY TABLE IF EXISTS tt_stktrial;
+  CREATE TEMPORARY TABLE tt_stktrial (item_id int, locationd_id int, dated datetime, qty decimal(18,4), rate decimal(18,4)) ENGINE=MEMORY;
+  SET @stt_sql = CONCAT('INSERT INTO tt_stktrial SELECT item_id, locationd_id, dated, qty, rate FROM `',
+    REPLACE(v_StocksTable_Name, '`', ''), '` WHERE companies_id = ? AND fiscalyear_id = ? AND dated <= ? ',
+    'AND (? = ''0'' OR item_id = ?) AND (? = 0 OR locationd_id = ?) AND (? = '''' OR serial = ?)');
+  SET @stt_company = v_companyid, @stt_fiscalyear = v_fiscalyearid, @stt_dt_to = v_dt_to, @stt_item = IFNULL(v_itemid, '0'),
+      @stt_location = v_LocationId, @stt_serial = IFNULL(v_serial, '');
+  PREPARE stt_stmt FROM @stt_sql;
+  EXECUTE stt_stmt USING @stt_company, @stt_fiscalyear, @stt_dt_to, @stt_item, @stt_item, @stt_location, @stt_location, @stt_serial, @stt_serial;
+  DEALLOCATE PREPARE stt_stmt;
+END $$
+
+-- Closing stock at v_dt_to per item and location: balance (BalQtyC), quantity received (QtyC),
+-- average rate of what was received (AvgRateC) and, with v_ShowValue = 1, the value of the
+-- balance at that rate (CostC). Zero balances are left out unless v_ShowZeroBalance = 1.
+DROP PROCEDURE IF EXISTS proc_stkTrialClosingOnly_v3 $$
+CREATE PROCEDURE proc_stkTrialClosingOnly_v3(IN v_companyid INT, IN v_fiscalyearid INT, IN v_LocationId BIGINT, IN v_itemid TEXT,
+    IN v_serial VARCHAR(100), IN v_ShowZeroBalance INT, IN v_dt_to DATETIME, IN v_InsertIntoTempTable INT, IN v_UserId INT,
+    IN v_StocksTable_Name VARCHAR(64), IN v_ShowValue INT)
+BEGIN
+  CALL proc_stkTrial_Collect(v_companyid, v_fiscalyearid, v_LocationId, v_itemid, v_serial, v_dt_to, v_StocksTable_Name);
+  DELETE FROM tmp_stktrialclosingonly WHERE User_Id = v_UserId;
+  INSERT INTO tmp_stktrialclosingonly (Item_id, item_name, ItemsCategory_id, locationd_id, BalQtyC, QtyC, AvgRateC, CostC, User_Id)
+  SELECT t.item_id, IFNULL(i.item_name, ''), IFNULL(i.itemscategory_id, 0), t.locationd_id, SUM(t.qty),
+         SUM(IF(t.qty > 0, t.qty, 0)),
+         IFNULL(SUM(IF(t.qty > 0, t.qty * t.rate, 0)) / NULLIF(SUM(IF(t.qty > 0, t.qty, 0)), 0), 0),
+         IF(v_ShowValue = 1, SUM(t.qty) * IFNULL(SUM(IF(t.qty > 0, t.qty * t.rate, 0)) / NULLIF(SUM(IF(t.qty > 0, t.qty, 0)), 0), 0), 0),
+         v_UserId
+    FROM tt_stktrial t LEFT JOIN items i ON i.item_id = t.item_id
+   GROUP BY t.item_id, t.locationd_id
+  HAVING v_ShowZeroBalance = 1 OR SUM(t.qty) <> 0;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT * FROM tmp_stktrialclosingonly WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+-- Opening (before v_dt_from), received, issued (v_dt_from .. v_dt_to) and closing per item and
+-- location -> tmp_stktrial_4col.
+DROP PROCEDURE IF EXISTS proc_stkTrial4Col_v3 $$
+CREATE PROCEDURE proc_stkTrial4Col_v3(IN v_companyid INT, IN v_fiscalyearid INT, IN v_LocationId BIGINT, IN v_itemid TEXT,
+    IN v_serial VARCHAR(100), IN v_ShowZeroBalance INT, IN v_dt_to DATETIME, IN v_InsertIntoTempTable INT, IN v_UserId INT,
+    IN v_StocksTable_Name VARCHAR(64), IN v_ShowValue INT, IN v_dt_from DATETIME)
+BEGIN
+  CALL proc_stkTrial_Collect(v_companyid, v_fiscalyearid, v_LocationId, v_itemid, v_serial, v_dt_to, v_StocksTable_Name);
+  DELETE FROM tmp_stktrial_4col WHERE user_id = v_UserId;
+  INSERT INTO tmp_stktrial_4col (item_id, item_name, ItemsCategory_id, locationd_id, OpQty, InQty, OutQty, BalQtyC, AvgRateC, CostC, user_id)
+  SELECT t.item_id, IFNULL(i.item_name, ''), IFNULL(i.itemscategory_id, 0), t.locationd_id,
+         SUM(IF(t.dated < v_dt_from, t.qty, 0)),
+         SUM(IF(t.dated >= v_dt_from AND t.qty > 0, t.qty, 0)),
+         SUM(IF(t.dated >= v_dt_from AND t.qty < 0, -t.qty, 0)),
+         SUM(t.qty),
+         IFNULL(SUM(IF(t.qty > 0, t.qty * t.rate, 0)) / NULLIF(SUM(IF(t.qty > 0, t.qty, 0)), 0), 0),
+         IF(v_ShowValue = 1, SUM(t.qty) * IFNULL(SUM(IF(t.qty > 0, t.qty * t.rate, 0)) / NULLIF(SUM(IF(t.qty > 0, t.qty, 0)), 0), 0), 0),
+         v_UserId
+    FROM tt_stktrial t LEFT JOIN items i ON i.item_id = t.item_id
+   GROUP BY t.item_id, t.locationd_id
+  HAVING v_ShowZeroBalance = 1 OR SUM(t.qty) <> 0 OR SUM(IF(t.dated >= v_dt_from, ABS(t.qty), 0)) <> 0;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT * FROM tmp_stktrial_4col WHERE user_id = v_UserId;
+  END IF;
+END $$
+
 DELIMITER ;

@@ -112,3 +112,11 @@ INSERT INTO vouchertype_reversestock (vouchertype_id, FiscalYear_Id, Company_Id,
 VALUES (413, 1, 1, 'rpt_UpdateCost_Seq', 3, 0);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41306, 1, 413, 6), (41305, 1, 413, 5), (41307, 1, 413, 7);
+
+-- rpt_TrialStock3: stock balance (2 and 6 columns); its item lists are set in its row.
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (414, 'Stock Balance', 8, 0, 1, 414);
+INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name)
+VALUES (414, 1, 1, 'rpt_TrialStock3');
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (41406, 1, 414, 6), (41405, 1, 414, 5), (41407, 1, 414, 7);

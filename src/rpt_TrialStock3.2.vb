@@ -29,17 +29,17 @@ Partial Public Class rpt_TrialStock3
             LoopThruSelectedItems(lNode)
         Next
     End Sub
-    Private Sub Cmb_Companies_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_Companies_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Companies.DropDown
         FillComboBox(Cmb_Companies, "companies", "companies.companies_id", "companies.companies_name", "", "")
         ' The list is reloaded every time it opens, and the selection is cleared, so a value must
         ' be picked again.
         Cmb_Companies.SelectedIndex = -1
     End Sub
-    Private Sub Cmb_FiscalYear_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_FiscalYear_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_FiscalYear.DropDown
         FillComboBox(Cmb_FiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", "fiscalyear.fiscalyear_name", "", "")
         Cmb_FiscalYear.SelectedIndex = -1
     End Sub
-    Private Sub Cmb_CompanyAndFiscalyear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_CompanyAndFiscalyear_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Companies.SelectedIndexChanged, Cmb_FiscalYear.SelectedIndexChanged
         Call Setup_VoucherType()
         ' Setup_VoucherType always runs. The dates change only when a fiscal year value is
         ' selected.
@@ -52,7 +52,7 @@ Partial Public Class rpt_TrialStock3
             Dt_To.Value = CDate(command.ExecuteScalar)
         End If
     End Sub
-    Private Sub Cmd_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_Refresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Refresh.Click
         ' A click while the caption reads "Stop" only resets the caption. Otherwise fill_treeview
         ' runs. In both cases the caption ends as "&Refresh".
         If Cmd_Refresh.Text = "Stop" Then
@@ -65,7 +65,7 @@ Partial Public Class rpt_TrialStock3
         End If
         Cmd_Refresh.Text = "&Refresh"
     End Sub
-    Private Sub Cmb_Attrib_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmb_Attrib_DropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Attrib2.DropDown, Cmb_Attrib3.DropDown, Cmb_Attrib4.DropDown, Cmb_Attrib5.DropDown
         sender.Items.Clear()
         Dim mysqlconn As MySqlConnection
         mysqlconn = New MySqlConnection(myConnectionString)
@@ -87,7 +87,7 @@ Partial Public Class rpt_TrialStock3
         ' reader returned.
         sender.Sorted = True
     End Sub
-    Private Sub Cmd_ShowMenu_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Cmd_ShowMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_ShowMenu.Click
         If mdiMain.TableLayoutPanel1.Visible = False Then
             Dim p As New Padding
             p.Left = 230
@@ -126,7 +126,7 @@ Partial Public Class rpt_TrialStock3
             End If
         Next
     End Sub
-    Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Close.Click
         ' A count of 2 means only the main form and this one are open, so the menu is shown again
         ' before the last child closes.
         If My.Application.OpenForms.Count = 2 Then
@@ -198,24 +198,24 @@ Partial Public Class rpt_TrialStock3
                 End If
         End Select
     End Sub
-    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label9.Click
         ShowPeriodsList(Label9)
     End Sub
 
-    Private Sub Tb_ActionSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ActionSelectAll.Click
         Tb_StatusSelectedCount.Text = "0"
         ' Only root nodes are checked here. Child nodes are left as they are.
         For Each node As Object In Tvw_COA.Nodes
             node.Checked = True
         Next
     End Sub
-    Private Sub Tb_ActionSelectNone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionSelectNone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ActionSelectNone.Click
         For Each node As Object In Tvw_COA.Nodes
             node.Checked = False
         Next
         Tb_StatusSelectedCount.Text = "0"
     End Sub
-    Private Sub Tb_Setup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Setup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Setup.Click
         ' The setup panel takes the main panel's bounds, so flipping both Visible flags swaps them
         ' in place.
         Panel_Setup.Location = Panel_Main.Location
@@ -224,7 +224,7 @@ Partial Public Class rpt_TrialStock3
         Panel_Main.Visible = Not Panel_Main.Visible
         Panel_Setup.Visible = Not Panel_Setup.Visible
     End Sub
-    Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Setup.DoubleClick
         Dim Tmp As String
         ' The prompt is the setting name from column 0, and the default text is its current value
         ' from column 1.

@@ -139,7 +139,7 @@ Partial Public Class rpt_TrialStock3
     ''' The caption toggles to "Stop" while a fill runs and is set back afterwards. Because the fill
     ''' is synchronous, it always ends as "&amp;Refresh".
     ''' </summary>
-    Private Sub Cmd_RefreshParty_Click(sender As Object, e As EventArgs)
+    Private Sub Cmd_RefreshParty_Click(sender As Object, e As EventArgs) Handles Cmd_RefreshParty.Click
         If Cmd_RefreshParty.Text = "Stop" Then
             Cmd_RefreshParty.Text = "&Refresh"
         Else

@@ -66,11 +66,11 @@ Partial Public Class rpt_TrialStock3
         Cursor = Cursors.Arrow
 
     End Sub
-    Private Sub SlcMultiCombo_Party_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Party_AfterSelectEvent() Handles SlcMultiCombo_Party.AfterSelectEvent
         Tvw_Party.CollapseAll()
         CallRecursive_Party(Tvw_Party, SlcMultiCombo_Party.MyId)
     End Sub
-    Private Sub SlcMultiCombo_Party_Dropdown()
+    Private Sub SlcMultiCombo_Party_Dropdown() Handles SlcMultiCombo_Party.Dropdown
         If Not IsNumeric(Cmb_Companies.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
 
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT customer_id as 'Id', customer_name as Name " & _
@@ -112,7 +112,7 @@ Partial Public Class rpt_TrialStock3
             PrintRecursive_Party(aNode, txt)
         Next
     End Sub
-    Private Sub Tvw_Party_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub Tvw_Party_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_Party.AfterCheck
         ' Checking or unchecking a node applies the same state to every node below it.
         OuterSelectRecursive_Party(e.Node.Nodes, e.Node.Checked)
     End Sub
@@ -160,17 +160,17 @@ Partial Public Class rpt_TrialStock3
             LoopThruSelectedParties(aNode)
         Next
     End Sub
-    Private Sub Pic_Party_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Pic_Party_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Location.Click
         ' Which location panel is visible decides which location source the report run uses.
         Tlp_Location_n.Visible = True
         Tlp_Location.Visible = False
         Txt_Party_n_TextChanged(sender, e)
     End Sub
-    Private Sub Pic_Party_n_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Pic_Party_n_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Pic_Location_n.Click
         Tlp_Location.Visible = True
         Tlp_Location_n.Visible = False
     End Sub
-    Private Sub Txt_Party_n_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Txt_Party_n_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Location_n.TextChanged
         FillListBox(Lst_Location_n, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " WHERE  customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & LocationVoucherType_Id & ") and customertype_name like '%" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Replace(Txt_Location_n.Text, "'", "")) & "%' order by customertype_name", "")
 
     End Sub
@@ -178,7 +178,7 @@ Partial Public Class rpt_TrialStock3
 
 #Region "Afermath"
 
-    Private Sub SlcMultiCombo_Location_Dropdown()
+    Private Sub SlcMultiCombo_Location_Dropdown() Handles SlcMultiCombo_Location.Dropdown
 
         Dim cmd As New MySql.Data.MySqlClient.MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name " & _
                                                                     "FROM customer_type " & _

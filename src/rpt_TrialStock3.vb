@@ -184,7 +184,7 @@ Partial Public Class rpt_TrialStock3
         End If
     End Sub
 
-    Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_COA.AfterCheck
         OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
     End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class rpt_TrialStock3
         Next
     End Sub
 
-    Private Sub rpt_LedgerAcc_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rpt_LedgerAcc_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         Dim sql As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ")" _
                          & " AND (rights.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "')" & " )" _
@@ -279,12 +279,12 @@ Partial Public Class rpt_TrialStock3
         Next
     End Sub
 
-    Private Sub SlcMultiCombo_Item_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Item_AfterSelectEvent() Handles SlcMultiCombo_Item.AfterSelectEvent
         Tvw_COA.CollapseAll()
         CallRecursive(Tvw_COA, SlcMultiCombo_Item.MyId)
     End Sub
 
-    Private Sub SlcMultiCombo_Item_Dropdown()
+    Private Sub SlcMultiCombo_Item_Dropdown() Handles SlcMultiCombo_Item.Dropdown
         ' Exit if either combo has no numeric selection, because both values are concatenated into
         ' the SQL below.
         If Not IsNumeric(Cmb_Companies.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
@@ -301,7 +301,7 @@ Partial Public Class rpt_TrialStock3
         SlcMultiCombo_Item.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 
-    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Barcode.KeyPress
         ' The lookup runs only on Enter (character code 13).
         If Asc(e.KeyChar) <> 13 Then Exit Sub
 

@@ -287,8 +287,9 @@ Public Class ReportsTests
         PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 order by id")
     End Sub
 
-    <Fact>
-    Public Sub StockLedgerOfTheTickedItem()
+    ' Items and their stock postings as the item and invoice screens store them: Bolt bought 100
+    ' on 1 March, sold 30 and 20 in April; Nut bought 50 in April.
+    Private Shared Sub EnterStock(ByVal VoucherTypeId As Integer)
         Scalar("delete from items") : Scalar("delete from stocks") : Scalar("delete from customer_type where customertype_id=50")
         ' An item category (a list of the items area, vouchertype 151) and two items (150).
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id, ispostable) values (50, 151, 'Hardware', 1, 1, 1)")
@@ -298,7 +299,12 @@ Public Class ReportsTests
         ' Stock postings as the invoice screens make them: Bolt bought 100, sold 30 and 20; Nut bought 50.
         Scalar("insert into stocks (m_id, EntryType_Id, vouchertype_id, item_id, dated, qty, rate, companies_id, fiscalyear_id) values " &
                "(10, 2, 220, 1, '2026-03-01', 100, 5, 1, 1), (11, 2, 221, 1, '2026-04-05', -30, 5, 1, 1), (12, 2, 221, 1, '2026-04-20', -20, 5, 1, 1), (10, 2, 220, 2, '2026-04-02', 50, 2, 1, 1)")
-        Scalar("update vouchertype_reports set Item_VoucherTypeId=150, ItemType_VoucherTypeId=151 where vouchertype_id=407")
+        Scalar("update vouchertype_reports set Item_VoucherTypeId=150, ItemType_VoucherTypeId=151 where vouchertype_id=@p0", VoucherTypeId)
+    End Sub
+
+    <Fact>
+    Public Sub StockLedgerOfTheTickedItem()
+        EnterStock(407)
         Dim Output As String = RunAsAdmin("open", "Stock Ledger", "call", "ReportsTests.StockLedger", "quit")
         Assert.Contains("MSG: Please select atleast one article", Output)
         Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerial_Landscape | {tmp_stkledgerserial.user_Id}=1 | v_dtfrom=2026-4-1 0:0:0,v_dtto=2026-4-30 23:59:59", Output)
@@ -448,5 +454,35 @@ Public Class ReportsTests
         Assert.Contains("ROW: account 1 Sales 500", Output)
         Assert.Contains("ROW: account 3 Feed expense -570", Output)
         Assert.Contains("ROW: head 16 -70", Output)
+    End Sub
+    Public Shared Sub StockBalance()
+        Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        ' A harmless mistake: no item ticked.
+        Press(F.Cmd_Level0Report)
+        F.Tvw_COA.Nodes.Find("C1", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C2", True)(0).Checked = True
+        F.Cmb_ShowValues.SelectedIndex = 1
+        Press(F.Cmd_Level0Report)
+        PrintViewer()
+        PrintRows("select concat('closing ', item_name), BalQtyC, QtyC, AvgRateC, CostC from tmp_stktrialclosingonly where user_id=1 order by item_id")
+        Press(F.Cmd_Level0Report6Col)
+        PrintViewer()
+        PrintRows("select concat('period ', item_name), OpQty, InQty, OutQty, BalQtyC from tmp_stktrial_4col where user_id=1 order by item_id")
+    End Sub
+
+    <Fact>
+    Public Sub StockBalanceInTwoAndSixColumns()
+        EnterStock(414)
+        Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalance", "quit")
+        Assert.Contains("MSG: Please select atleast one article", Output)
+        Assert.Contains("VIEW: Dsr_TrialStkPortrait2Col_NameQty | {tmp_stktrialclosingonly.user_Id}=1 | v_dtto=2026-4-30 23:59:59", Output)
+        Assert.Contains("ROW: closing Bolt 50 100 5 250", Output)
+        Assert.Contains("ROW: closing Nut 50 50 2 100", Output)
+        Assert.Contains("VIEW: Dsr_TrialStkPortrait4Col_WithoutValues | {tmp_stktrial_4col.user_Id}=1 | v_dtto=2026-4-30 23:59:59,v_dtfrom=2026-4-1 0:0:0", Output)
+        Assert.Contains("ROW: period Bolt 100 0 50 50", Output)
+        Assert.Contains("ROW: period Nut 0 50 0 50", Output)
     End Sub
 End Class
