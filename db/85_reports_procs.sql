@@ -235,26 +235,18 @@ BEGIN
     DELETE FROM tt_accentries WHERE FIND_IN_SET(coa_id, REPLACE(v_coa_ids, ' ', '')) = 0;
   END IF;
   DELETE FROM tmp_accledger WHERE user_id = v_UserId;
-  INSERT INTO tmp_accledger (user_id, coa_id, currency_id, Dated, Vouchertype_Id, OB, vno, voucher_id, voucher_id2, narration, open_amount, debit, credit)
-  SELECT v_UserId, coa_id, currency_id, v_dt_from, 0, 'OB', '', 0, 0, 'Opening balance', SUM(amount),
-         IF(SUM(amount) > 0, SUM(amount), 0), IF(SUM(amount) < 0, -SUM(amount), 0)
-    FROM tt_accentries WHERE dated IS NULL OR dated < v_dt_from GROUP BY coa_id, currency_id;
-  INSERT INTO tmp_accledger (user_id, coa_id, currency_id, Dated, Vouchertype_Id, OB, vno, voucher_id, voucher_id2, narration, open_amount, debit, credit)
-  SELECT v_UserId, coa_id, currency_id, dated, vouchertype_id, '', vno, m_id, d_id, narration, amount,
-         IF(amount > 0, amount, 0), IF(amount < 0, -amount, 0)
-    FROM tt_accentries
-   WHERE dated >= v_dt_from AND (amount <> 0 OR v_ZeroTransInclude = 1)
-   ORDER BY coa_id, dated, m_id, d_id;
-  -- running balance per account and currency, in the order the lines were written
-  SET @led_key = NULL, @led_bal = 0;
-  UPDATE tmp_accledger t
-    INNER JOIN (SELECT id, @led_bal := IF(@led_key = CONCAT(coa_id, '-', currency_id), @led_bal, 0) + open_amount AS bal,
-                       @led_key := CONCAT(coa_id, '-', currency_id) AS k
-                  FROM (SELECT id, coa_id, currency_id, open_amount FROM tmp_accledger
-                         WHERE user_id = v_UserId ORDER BY coa_id, currency_id, OB DESC, Dated, id) o) r ON r.id = t.id
-     SET t.balance = r.bal;
+  INSERT INTO tmp_accledger (user_id, coa_id, currency_id, Dated, Vouchertype_Id, OB, vno, voucher_id, voucher_id2, narration, open_amount, debit, credit, balance)
+  SELECT v_UserId, coa_id, currency_id, dated, vouchertype_id, OB, vno, m_id, d_id, narration, amount,
+         IF(amount > 0, amount, 0), IF(amount < 0, -amount, 0),
+         SUM(amount) OVER (PARTITION BY coa_id, currency_id ORDER BY OB DESC, dated, m_id, d_id ROWS UNBOUNDED PRECEDING)
+    FROM (SELECT coa_id, currency_id, v_dt_from AS dated, 0 AS vouchertype_id, 'OB' AS OB, '' AS vno, 0 AS m_id, 0 AS d_id,
+                 'Opening balance' AS narration, SUM(amount) AS amount
+            FROM tt_accentries WHERE dated IS NULL OR dated < v_dt_from GROUP BY coa_id, currency_id
+          UNION ALL
+          SELECT coa_id, currency_id, dated, vouchertype_id, '', vno, m_id, d_id, narration, amount
+            FROM tt_accentries WHERE dated >= v_dt_from AND (amount <> 0 OR v_ZeroTransInclude = 1)) x;
   IF v_InsertIntoTempTable = 0 THEN
-    SELECT * FROM tmp_accledger WHERE user_id = v_UserId ORDER BY coa_id, currency_id, OB DESC, Dated, id;
+    SELECT * FROM tmp_accledger WHERE user_id = v_UserId ORDER BY coa_id, currency_id, OB DESC, Dated, voucher_id, voucher_id2;
   END IF;
 END $$
 
@@ -361,23 +353,18 @@ BEGIN
   DEALLOCATE PREPARE stk_stmt;
 
   DELETE FROM tmp_stkledgerserial WHERE user_id = v_UserId;
-  INSERT INTO tmp_stkledgerserial (user_id, item_id, locationd_id, dated, OB, qty_in, qty_out, value_in, value_out)
-  SELECT v_UserId, item_id, locationd_id, v_dt_from, 'OB', IF(SUM(qty) > 0, SUM(qty), 0), IF(SUM(qty) < 0, -SUM(qty), 0),
-         IF(v_ShowValue = 1, GREATEST(SUM(qty * rate), 0), 0), IF(v_ShowValue = 1, GREATEST(-SUM(qty * rate), 0), 0)
-    FROM tt_stkentries WHERE dated < v_dt_from GROUP BY item_id, locationd_id;
-  INSERT INTO tmp_stkledgerserial (user_id, item_id, locationd_id, saletaxM_id, vouchertype_id, dated, serial, qty_in, qty_out, rate, value_in, value_out)
-  SELECT v_UserId, item_id, locationd_id, m_id, vouchertype_id, dated, serial, IF(qty > 0, qty, 0), IF(qty < 0, -qty, 0),
-         IF(v_ShowValue = 1, rate, 0), IF(v_ShowValue = 1 AND qty > 0, qty * rate, 0), IF(v_ShowValue = 1 AND qty < 0, -qty * rate, 0)
-    FROM tt_stkentries WHERE dated >= v_dt_from ORDER BY item_id, locationd_id, dated, m_id, d_id;
-  SET @stk_key = NULL, @stk_bal = 0;
-  UPDATE tmp_stkledgerserial t
-    INNER JOIN (SELECT id, @stk_bal := IF(@stk_key = CONCAT(item_id, '-', locationd_id), @stk_bal, 0) + qty_in - qty_out AS bal,
-                       @stk_key := CONCAT(item_id, '-', locationd_id) AS k
-                  FROM (SELECT id, item_id, locationd_id, qty_in, qty_out FROM tmp_stkledgerserial
-                         WHERE user_id = v_UserId ORDER BY item_id, locationd_id, OB DESC, dated, id) o) r ON r.id = t.id
-     SET t.balance = r.bal;
+  INSERT INTO tmp_stkledgerserial (user_id, item_id, locationd_id, saletaxM_id, vouchertype_id, dated, OB, serial, qty_in, qty_out, balance, rate, value_in, value_out)
+  SELECT v_UserId, item_id, locationd_id, m_id, vouchertype_id, dated, OB, serial, IF(qty > 0, qty, 0), IF(qty < 0, -qty, 0),
+         SUM(qty) OVER (PARTITION BY item_id, locationd_id ORDER BY OB DESC, dated, m_id, d_id ROWS UNBOUNDED PRECEDING),
+         IF(v_ShowValue = 1, rate, 0), IF(v_ShowValue = 1 AND value > 0, value, 0), IF(v_ShowValue = 1 AND value < 0, -value, 0)
+    FROM (SELECT item_id, locationd_id, 0 AS m_id, 0 AS d_id, 0 AS vouchertype_id, v_dt_from AS dated, 'OB' AS OB, '' AS serial,
+                 SUM(qty) AS qty, 0 AS rate, SUM(qty * rate) AS value
+            FROM tt_stkentries WHERE dated < v_dt_from GROUP BY item_id, locationd_id
+          UNION ALL
+          SELECT item_id, locationd_id, m_id, d_id, vouchertype_id, dated, '', serial, qty, rate, qty * rate
+            FROM tt_stkentries WHERE dated >= v_dt_from) x;
   IF v_InsertIntoTempTable = 0 THEN
-    SELECT * FROM tmp_stkledgerserial WHERE user_id = v_UserId ORDER BY item_id, locationd_id, OB DESC, dated, id;
+    SELECT * FROM tmp_stkledgerserial WHERE user_id = v_UserId ORDER BY item_id, locationd_id, OB DESC, dated;
   END IF;
 END $$
 

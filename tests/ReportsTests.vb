@@ -152,7 +152,7 @@ Public Class ReportsTests
             Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id) values (@p0, @p1, @p2, @p3, 1, 1, 1)", H)
         Next
         For Each L As Object() In Lines
-            Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, amount, cost, DcD_id, seq_id) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0)", L)
+            Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, amount, cost, DcD_id, seq_id, unit_equalto, rate_unitequalto) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0, 1, 1)", L)
         Next
     End Sub
 
@@ -240,7 +240,7 @@ Public Class ReportsTests
         F.Tvw_COA.Nodes.Find("C11", True)(0).Checked = True
         Press(F.Cmd_ShowLedger)
         PrintViewer()
-        PrintRows("select concat('ledger ', coa_id), OB, date_format(Dated, '%m-%d'), vno, debit, credit, balance from tmp_accledger where user_id=1 order by id")
+        PrintRows("select concat('ledger ', coa_id), OB, date_format(Dated, '%m-%d'), vno, debit, credit, balance from tmp_accledger where user_id=1 order by coa_id, OB desc, Dated")
         F.Tvw_COA.Nodes.Find("C13", True)(0).Checked = True
         Press(F.Cmd_ShowBalances)
         PrintViewer()
@@ -284,7 +284,7 @@ Public Class ReportsTests
         F.Cmb_WithValue.SelectedIndex = 1
         Press(F.Cmd_ShowResults)
         PrintViewer()
-        PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 order by id")
+        PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 order by item_id, OB desc, dated")
     End Sub
 
     ' Items and their stock postings as the item and invoice screens store them: Bolt bought 100
@@ -327,7 +327,7 @@ Public Class ReportsTests
         PrintRows("select concat('dept ', customer_name), RawMaterial01_Qty, RawMaterial02_Qty, FinishedMaterial01_Qty, FinishedMaterial02_Qty from tmp_proddeptbalance where user_id=1 order by customer_id")
         Press(F.Cmd_ProdDeptLedgerReport)
         PrintViewer()
-        PrintRows("select concat('line ', customer_name, ' ', display_id), RawMaterial01_Qty, FinishedMaterial01_Qty from tmp_proddeptledger where user_id=1 order by id")
+        PrintRows("select concat('line ', customer_name, ' ', display_id), RawMaterial01_Qty, FinishedMaterial01_Qty from tmp_proddeptledger where user_id=1 order by display_id")
     End Sub
 
     <Fact>
