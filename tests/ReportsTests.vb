@@ -485,4 +485,48 @@ Public Class ReportsTests
         Assert.Contains("ROW: period Bolt 100 0 50 50", Output)
         Assert.Contains("ROW: period Nut 0 50 0 50", Output)
     End Sub
+    Public Shared Sub TrialBalanceByTag()
+        Dim F As rpt_TrialAcc = Screen(Of rpt_TrialAcc)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tb_ActionSelectAll_Coa.PerformClick()
+        F.Txt_TagName.Text = "Shop"
+        Key(F.Txt_TagName, Chr(13))
+        Console.WriteLine("TAGS: " & String.Join(",", F.tvw_Tags.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
+        F.tvw_Tags.Nodes.Find("G71", True)(0).Checked = True
+        Press(F.Cmd_Show2Col)
+        PrintViewer()
+        PrintRows("select concat('tag2 ', coa_id, ' ', tag_id), Balance from tmp_acctrialclosingbalonly where user_id=1 order by coa_id, tag_id")
+        Press(F.Cmd_Show6Col)
+        PrintViewer()
+        PrintRows("select concat('tag6 ', coa_id, ' ', tag_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 order by coa_id, tag_id")
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceByTagWithTagSelection()
+        ' Two shop tags (a list, vouchertype 170) and an unrelated one; the April voucher's bank
+        ' line is tagged Shop B, its cash line Shop A.
+        EnterAccounts()
+        Scalar("delete from customer_type where VoucherType_Id=170")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (70, 170, 'Shop A', 1, 1), (71, 170, 'Shop B', 1, 1), (72, 170, 'Warehouse', 1, 1)")
+        Scalar("update vouchers_d set tag_id=71 where voucher_id=2 and coa_id=12")
+        Scalar("update vouchers_d set tag_id=70 where voucher_id=2 and coa_id=11")
+        Scalar("update vouchertype_reports set PrintType1_Id=7, PrintType3_Id=4, tag_visible=1, Tag_VoucherTypeId=170 where vouchertype_id=400")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalanceByTag", "quit")
+        Finally
+            Scalar("update vouchertype_reports set PrintType1_Id=5, PrintType3_Id=3, tag_visible=0, Tag_VoucherTypeId=0 where vouchertype_id=400")
+        End Try
+        Assert.Contains("TAGS: Shop A,Shop B", Output)
+        Assert.Contains("VIEW: Dsr_TrialTagPortraitCBonly_Tag | ", Output)
+        Assert.Contains("ROW: tag2 11 0 1200", Output)
+        Assert.Contains("ROW: tag2 11 70 -300", Output)
+        Assert.Contains("ROW: tag2 12 71 300", Output)
+        ' 4/6 columns by tag keep only the ticked tag.
+        Assert.Contains("VIEW: Dsr_TrialAccFourColumn_Tag | ", Output)
+        Assert.Contains("ROW: tag6 12 71 0 300 0", Output)
+        Assert.DoesNotContain("ROW: tag6 11", Output)
+    End Sub
 End Class
