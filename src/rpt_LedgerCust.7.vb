@@ -19,7 +19,8 @@ Partial Public Class rpt_LedgerCust
         Else
             ShowComboText(Cmb_Companies, Global_CompanyId)
         End If
-        Dt_To.Value = DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, Today))
+        ' The year's dates, as a change of year loads them.
+        Cmb_FiscalYear_SelectedIndexChanged(Me, e)
         Setup_VoucherType()
     End Sub
 
