@@ -9,6 +9,11 @@
 --     screens post through proc_FinancialEntry) when v_inventory = 1.
 -- Only accounts of the company and fiscal year asked for are counted.
 
+-- The program's backup (mysqldump --routines, run as its database user, which create.sh makes)
+-- must read the text of these procedures, which root defines; MariaDB 10 lets a user who is not
+-- the definer do so with SELECT on mysql.proc.
+GRANT SELECT ON mysql.proc TO 'dornemex'@'localhost', 'dornemex'@'127.0.0.1';
+
 DELIMITER $$
 
 -- Collects the account entries up to v_dt_to into the session table tt_accentries.
