@@ -13,27 +13,31 @@ Public Class ReportsTests
     '   voucher 2026-04-05  Bank 300 Dr, Cash 300 Cr
     '   posting 2026-04-20  Debtors 500 Dr, Sales 500 Cr
     Private Shared Sub EnterAccounts()
-        For Each T As String In {"tmp_acctrialclosingbalonly", "tmp_acctrial4col", "tmp_acctrial4col_monthly",
-                                 "tmp_acctrialclosingbalonly_comparitive", "financials", "vouchers_d", "vouchers_m", "coa", "coa_type"}
-            Scalar("delete from " & T)
+        ' The reports' own rows (ids 4000-4099); other areas' rows stay.
+        Scalar("delete from vouchers_d where voucher_id between 4000 and 4099")
+        Scalar("delete from vouchers_m where voucher_id between 4000 and 4099")
+        Scalar("delete from financials where m_id between 4000 and 4099")
+        Scalar("delete from coa where coa_id between 4000 and 4099")
+        ' The account groups of the seed (the table has no key: each is added only when missing).
+        For Each T As Object() In {New Object() {1, "Assets"}, New Object() {3, "Capital"}, New Object() {4, "Revenue"}, New Object() {5, "Expenses"}}
+            Scalar("insert into coa_type (coatype_id, coatype_name) select @p0, @p1 from dual where not exists (select 1 from coa_type where coatype_id=@p0)", T)
         Next
-        Scalar("insert into coa_type (coatype_id, coatype_name) values (1, 'Assets'), (2, 'Liabilities and Income')")
         ' Vouchertype_Id: the screen that made the account; the trial balance's own id stands in.
         Dim Accounts As Object()() = {
-            New Object() {10, "Current Assets", 0, 1, 0, 0},
-            New Object() {11, "Cash", 1, 1, 10, 200},
-            New Object() {12, "Bank", 1, 1, 10, 0},
-            New Object() {13, "Debtors", 1, 1, 10, 0},
-            New Object() {20, "Capital and Income", 0, 2, 0, 0},
-            New Object() {21, "Capital", 1, 2, 20, -200},
-            New Object() {22, "Sales", 1, 2, 20, 0}}
+            New Object() {4010, "Current Assets", 0, 1, 0, 0},
+            New Object() {4011, "Cash", 1, 1, 4010, 200},
+            New Object() {4012, "Bank", 1, 1, 4010, 0},
+            New Object() {4013, "Debtors", 1, 1, 4010, 0},
+            New Object() {4020, "Capital and Income", 0, 3, 0, 0},
+            New Object() {4021, "Capital", 1, 3, 4020, -200},
+            New Object() {4022, "Sales", 1, 4, 4020, 0}}
         For Each A As Object() In Accounts
             Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) " &
                    "values (@p0, @p1, @p2, @p3, @p4, @p5, '2026-01-01', 400, 1, 1, 1, @p0)", A)
         Next
-        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalYear_id, companies_id, vouchertype_id, posted) values (1, 1, '2026-03-10', 1, 1, 300, 1), (2, 2, '2026-04-05', 1, 1, 300, 0)")
-        Scalar("insert into vouchers_d (voucher_id, seq_id, coa_id, amount) values (1, 1, 11, 1000), (1, 2, 22, -1000), (2, 1, 12, 300), (2, 2, 11, -300)")
-        Scalar("insert into financials (m_id, EntryType_Id, Dated, coa_id, Amount) values (7, 4, '2026-04-20', 13, 500), (7, 4, '2026-04-20', 22, -500)")
+        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalYear_id, companies_id, vouchertype_id, posted) values (4001, 1, '2026-03-10', 1, 1, 499, 1), (4002, 2, '2026-04-05', 1, 1, 499, 0)")
+        Scalar("insert into vouchers_d (voucher_id, seq_id, coa_id, amount) values (4001, 1, 4011, 1000), (4001, 2, 4022, -1000), (4002, 1, 4012, 300), (4002, 2, 4011, -300)")
+        Scalar("insert into financials (m_id, EntryType_Id, Dated, coa_id, Amount) values (4007, 4, '2026-04-20', 4013, 500), (4007, 4, '2026-04-20', 4022, -500)")
     End Sub
 
     ' Logs in as admin and runs the steps; a run that ended in an error leaves admin marked as
@@ -72,50 +76,64 @@ Public Class ReportsTests
         ' A harmless mistake: nothing ticked.
         Press(F.Cmd_Show2Col)
         F.Tb_ActionSelectAll_Coa.PerformClick()
-        F.Tvw_COA.Nodes.Find("C21", True)(0).Checked = False
+        F.Tvw_COA.Nodes.Find("C4021", True)(0).Checked = False
         Press(F.Cmd_Show2Col)
         PrintViewer()
-        PrintRows("select concat('2col ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 order by coa_id")
+        PrintRows("select concat('2col ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
         Press(F.Cmd_Show6Col)
         PrintViewer()
-        PrintRows("select concat('6col ', coa_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 order by coa_id")
+        PrintRows("select concat('6col ', coa_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
         F.Dt_From.Value = #3/1/2026#
         Press(F.Cmd_Show6Col_Monthly)
         PrintViewer()
-        PrintRows("select concat('month ', coa_id, ' ', month(Month_Start)), Opening, Debit, Credit from tmp_acctrial4col_monthly where user_id=1 and coa_id=11 order by Month_Start")
+        PrintRows("select concat('month ', coa_id, ' ', month(Month_Start)), Opening, Debit, Credit from tmp_acctrial4col_monthly where user_id=1 and coa_id=4011 order by Month_Start")
         F.Dt_To.Value = #3/31/2027 11:59:59 PM#
         Press(F.Cmd_2ColComparitive)
         PrintViewer()
-        PrintRows("select concat('compare ', coa_id), Balance, Balance_2 from tmp_acctrialclosingbalonly_comparitive where user_id=1 order by coa_id")
+        PrintRows("select concat('compare ', coa_id), Balance, Balance_2 from tmp_acctrialclosingbalonly_comparitive where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
     End Sub
 
     <Fact>
     Public Sub TrialBalanceInEachLayoutFromVouchersAndPostings()
         EnterAccounts()
-        Scalar("delete from vouchertype_coa where company_id=1 and fiscalyear_id=1")
-        Scalar("insert into vouchertype_coa (vouchertype_id, FiscalYear_Id, Company_Id, CompanyCompare_Id, FiscalYearCompare_Id) values (100, 1, 1, 1, 1)")
-        Dim Output As String = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalance", "quit")
+        ' The comparison company and year come from the first vouchertype_coa row of the company
+        ' and year (the chart of accounts screen's); this year is compared with itself here.
+        ' (Open_Voucher searches vouchertype_coa before vouchertype_reports: the stand-in row takes an
+        ' id no menu item has.)
+        Scalar("insert ignore into vouchertype_coa (vouchertype_id, FiscalYear_Id, Company_Id) values (499, 1, 1)")
+        Dim Saved As String = Scalar("select group_concat(concat(vouchertype_id, ':', CompanyCompare_Id, ':', FiscalYearCompare_Id)) from vouchertype_coa where company_id=1 and fiscalyear_id=1")
+        Scalar("update vouchertype_coa set CompanyCompare_Id=1, FiscalYearCompare_Id=1 where company_id=1 and fiscalyear_id=1")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalance", "quit")
+        Finally
+            For Each Row As String In Saved.Split(","c)
+                Dim V As String() = Row.Split(":"c)
+                Scalar("update vouchertype_coa set CompanyCompare_Id=@p1, FiscalYearCompare_Id=@p2 where vouchertype_id=@p0 and company_id=1 and fiscalyear_id=1", V(0), V(1), V(2))
+            Next
+            Scalar("delete from vouchertype_coa where vouchertype_id=499")
+        End Try
         Assert.Contains("MSG: Nothing selected to show", Output)
         ' Closing balances at 30 April; Capital was not ticked.
         Assert.Contains("VIEW: Dsr_TrialAccPortraitCBonly | ({tmp_acctrialclosingbalonly.balance} < -1 or {tmp_acctrialclosingbalonly.balance} > 1)  and {tmp_acctrialclosingbalonly.user_Id}=1 | dt_to=2026-4-30 23:59:59", Output)
-        Assert.Contains("ROW: 2col 11 900" & vbLf, Output.Replace(vbCr, ""))
-        Assert.Contains("ROW: 2col 12 300", Output)
-        Assert.Contains("ROW: 2col 13 500", Output)
-        Assert.Contains("ROW: 2col 22 -1500", Output)
-        Assert.DoesNotContain("ROW: 2col 21", Output)
+        Assert.Contains("ROW: 2col 4011 900" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("ROW: 2col 4012 300", Output)
+        Assert.Contains("ROW: 2col 4013 500", Output)
+        Assert.Contains("ROW: 2col 4022 -1500", Output)
+        Assert.DoesNotContain("ROW: 2col 4021", Output)
         ' Opening before 1 April, the month's debits and credits.
         Assert.Contains("VIEW: Dsr_TrialAccFourColumn | ", Output)
-        Assert.Contains("ROW: 6col 11 1200 0 300", Output)
-        Assert.Contains("ROW: 6col 22 -1000 0 500", Output)
-        Assert.Contains("ROW: 6col 13 0 500 0", Output)
+        Assert.Contains("ROW: 6col 4011 1200 0 300", Output)
+        Assert.Contains("ROW: 6col 4022 -1000 0 500", Output)
+        Assert.Contains("ROW: 6col 4013 0 500 0", Output)
         ' March and April for Cash.
         Assert.Contains("VIEW: Dsr_TrialAcc_Monthly | {tmp_acctrial4col_monthly.user_Id}=1", Output)
-        Assert.Contains("ROW: month 11 3 200 1000 0", Output)
-        Assert.Contains("ROW: month 11 4 1200 0 300", Output)
+        Assert.Contains("ROW: month 4011 3 200 1000 0", Output)
+        Assert.Contains("ROW: month 4011 4 1200 0 300", Output)
         ' 31 March 2027 against 31 March 2026.
         Assert.Contains("VIEW: Dsr_TrialAccPortraitCBonly_Comparitive | ", Output)
-        Assert.Contains("ROW: compare 11 900 1200", Output)
-        Assert.Contains("ROW: compare 22 -1500 -1000", Output)
+        Assert.Contains("ROW: compare 4011 900 1200", Output)
+        Assert.Contains("ROW: compare 4022 -1500 -1000", Output)
         Assert.Contains("CALLED: ReportsTests.TrialBalance", Output)
     End Sub
     ' The worksheet: the ticked heads under one key for the layout.
@@ -124,13 +142,13 @@ Public Class ReportsTests
         F.Dt_From.Value = #4/1/2026#
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C10", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C4010", True)(0).Checked = True
         Press(F.Cmd_ShowResults)
         PrintViewer()
         Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = App.Frm_PrintPreview.rpt_Viewer.ReportSource
         Console.WriteLine("TEXT: " & CType(Report.ReportDefinition.ReportObjects("Txt_Companies"), CrystalDecisions.CrystalReports.Engine.TextObject).Text)
         Dim Key As Object = App.Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo.First(Function(P) P.ParameterFieldName = "coaid_key").CurrentValues(0)
-        PrintRows("select concat('key ', coa_id) from tmp_coaids where abs(`key` - " & Convert.ToString(CType(Key, CrystalDecisions.Shared.ParameterDiscreteValue).Value, Globalization.CultureInfo.InvariantCulture) & ") < 0.00001 order by coa_id")
+        PrintRows("select concat('key ', coa_id) from tmp_coaids where coa_id between 4000 and 4099 and abs(`key` - " & Convert.ToString(CType(Key, CrystalDecisions.Shared.ParameterDiscreteValue).Value, Globalization.CultureInfo.InvariantCulture) & ") < 0.00001 order by coa_id")
     End Sub
 
     <Fact>
@@ -139,17 +157,19 @@ Public Class ReportsTests
         Dim Output As String = RunAsAdmin("open", "Worksheet", "call", "ReportsTests.Worksheet", "quit")
         Assert.Matches("VIEW: Dsr_WorkSheetAcc \| [^|]*\| Posted=2,dt_from=2026-4-1 0:0:0,dt_to=2026-4-30 23:59:59,coaid_key=0[.,]\d+", Output)
         Assert.Contains("TEXT: DORNEMEX", Output)
-        Assert.Contains("ROW: key 10", Output)
-        Assert.DoesNotContain("ROW: key 20", Output)
+        Assert.Contains("ROW: key 4010", Output)
+        Assert.DoesNotContain("ROW: key 4020", Output)
     End Sub
     ' Invoices as the invoice screens store them: header (id, number, vouchertype, date) and lines
     ' (id, header, item, qty, amount, cost, line it delivers or settles).
     Private Shared Sub EnterInvoices(ByVal Headers As Object()(), ByVal Lines As Object()())
-        Scalar("delete from saletax_d") : Scalar("delete from saletax_m")
+        ' The reports' own invoices (ids 4000-4999); other areas' invoices stay.
+        Scalar("delete from saletax_d where saletaxd_id between 4000 and 4999 or saletaxm_id between 4000 and 4999")
+        Scalar("delete from saletax_m where saletaxm_id between 4000 and 4999")
         For Each H As Object() In Headers
-            ' The invoice screens register their vouchertypes; they are not in main yet.
-            Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (@p0, concat('Invoices ', @p0))", H(2))
-            Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id) values (@p0, @p1, @p2, @p3, 1, 1, 1)", H)
+            ' The pending lists join vouchertype: the test's stand-in vouchertypes (481, 482) get a row.
+            If H(2) >= 400 AndAlso H(2) <= 499 Then Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (@p0, concat('Invoices ', @p0))", H(2))
+            Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id) values (@p0, @p1, @p2, @p3, 1, 1, 4011)", H)
         Next
         For Each L As Object() In Lines
             Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, amount, cost, DcD_id, seq_id, unit_equalto, rate_unitequalto) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0, 1, 1)", L)
@@ -160,26 +180,26 @@ Public Class ReportsTests
         Dim F As rpt_PendingTransReport3 = Screen(Of rpt_PendingTransReport3)()
         Press(F.Cmd_General)
         PrintViewer()
-        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 order by saletaxd_id")
-        PrintRows("select concat('delivery ', m_saletaxd_id), saletaxd_id, qty from tmp_pendingtrans_d")
+        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id between 4000 and 4999 order by saletaxd_id")
+        PrintRows("select concat('delivery ', m_saletaxd_id), saletaxd_id, qty from tmp_pendingtrans_d where m_saletaxd_id between 4000 and 4999")
         Press(F.Cmd_Brief_Bal)
         PrintViewer()
     End Sub
 
     <Fact>
     Public Sub PendingTransactionsShowWhatIsNotYetDelivered()
-        ' An order (vouchertype 210) of two lines; a delivery (211) of 4 of the first line.
-        EnterInvoices({New Object() {1, 1, 210, "2026-04-02", 0}, New Object() {2, 1, 211, "2026-04-03", 0}},
-                      {New Object() {1, 1, 1, 10, 0, 0, 0}, New Object() {2, 1, 2, 5, 0, 0, 0}, New Object() {3, 2, 1, 4, 0, 0, 1}})
-        Scalar("delete from items")
-        Scalar("insert into items (item_id, item_name) values (1, 'Bolt'), (2, 'Nut')")
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=210, DetailLinked_VoucherTypeId='210', DetailLinked_crosscheck_vouchertypeid='211' where vouchertype_id=402")
+        ' An order (vouchertype 481) of two lines; a delivery (482) of 4 of the first line.
+        EnterInvoices({New Object() {4001, 1, 481, "2026-04-02", 0}, New Object() {4002, 1, 482, "2026-04-03", 0}},
+                      {New Object() {4001, 4001, 4001, 10, 0, 0, 0}, New Object() {4002, 4001, 4002, 5, 0, 0, 0}, New Object() {4003, 4002, 4001, 4, 0, 0, 4001}})
+        Scalar("delete from items where item_id between 4000 and 4099")
+        Scalar("insert into items (item_id, item_name) values (4001, 'Bolt'), (4002, 'Nut')")
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=481, DetailLinked_VoucherTypeId='481', DetailLinked_crosscheck_vouchertypeid='482' where vouchertype_id=402")
         Dim Output As String = RunAsAdmin("open", "Pending Transactions", "call", "ReportsTests.PendingTransactions", "quit")
         Assert.Contains("VIEW: Dsr_PendingTransReportGeneral_NORTEVO | ", Output)
-        Assert.Contains("{saletax_m.vouchertype_id} in [210] and  True and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
-        Assert.Contains("ROW: pending 1 10 -4 6", Output)
-        Assert.Contains("ROW: pending 2 5 0 5", Output)
-        Assert.Contains("ROW: delivery 1 3 4", Output)
+        Assert.Contains("{saletax_m.vouchertype_id} in [481] and  True and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
+        Assert.Contains("ROW: pending 4001 10 -4 6", Output)
+        Assert.Contains("ROW: pending 4002 5 0 5", Output)
+        Assert.Contains("ROW: delivery 4001 4003 4", Output)
         Assert.Contains("VIEW: Dsr_PendingTransReportBrief_NORTEVO | ", Output)
         Assert.Contains("{tmp_pendingtrans.bal_qty}<>0  |", Output)
     End Sub
@@ -195,15 +215,15 @@ Public Class ReportsTests
     <Fact>
     Public Sub PoultryGrossProfitOfTheDay()
         EnterAccounts()
-        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (31, 'Feed expense', 3, 20, 400, 1, 1)")
-        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id) values (3, '2026-04-10 09:00', 1, 1), (4, '2026-04-11', 1, 1)")
-        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (3, 31, 500), (3, 11, -500), (4, 31, 70), (4, 11, -70)")
-        ' Purchase 220, sale 221, sale return 222; one sale on the next day is not counted.
-        EnterInvoices({New Object() {1, 1, 220, "2026-04-10 08:00", 0}, New Object() {2, 1, 221, "2026-04-10 12:00", 0},
-                       New Object() {3, 1, 222, "2026-04-10 16:00", 0}, New Object() {4, 2, 221, "2026-04-11 10:00", 0}},
-                      {New Object() {1, 1, 1, 100, 20000, 0, 0}, New Object() {2, 2, 1, 90, 22500, 0, 0},
-                       New Object() {3, 3, 1, 5, 1250, 0, 0}, New Object() {4, 4, 1, 10, 2500, 0, 0}})
-        Scalar("update vouchertype_reversestock set PurchaseVouchertype_id=220, SaleVoucherType_Id=221, SaleReturnVoucherType_Id=222, Expence_CoaTypeId=3 where vouchertype_id=404")
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
+        ' Purchase 483, sale 484, sale return 485; one sale on the next day is not counted.
+        EnterInvoices({New Object() {4001, 1, 483, "2026-04-10 08:00", 0}, New Object() {4002, 1, 484, "2026-04-10 12:00", 0},
+                       New Object() {4003, 1, 485, "2026-04-10 16:00", 0}, New Object() {4004, 2, 484, "2026-04-11 10:00", 0}},
+                      {New Object() {4001, 4001, 4001, 100, 20000, 0, 0}, New Object() {4002, 4002, 4001, 90, 22500, 0, 0},
+                       New Object() {4003, 4003, 4001, 5, 1250, 0, 0}, New Object() {4004, 4004, 4001, 10, 2500, 0, 0}})
+        Scalar("update vouchertype_reversestock set PurchaseVouchertype_id=483, SaleVoucherType_Id=484, SaleReturnVoucherType_Id=485, Expence_CoaTypeId=5 where vouchertype_id=404")
         Dim Output As String = RunAsAdmin("open", "Poultry Gross Profit", "call", "ReportsTests.PoultryGrossProfit", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Poultry | {tmp_poultrypnlm.User_Id} = 1 | CriteriaText=Date: April 10, 2026,User_Id=1", Output)
         Assert.Contains("ROW: poultry 100 20000 90 22500 5 1250 500 750", Output)
@@ -213,22 +233,22 @@ Public Class ReportsTests
         Dim F As rpt_PnL_Battery = Screen(Of rpt_PnL_Battery)()
         Press(F.Cmd_General)
         PrintViewer()
-        PrintRows("select concat('claim ', claimd_id), claimd_qty, claimissue_displayid, claimissue_amount, claimissuetovendor_displayid, claimapproval_amount, ifnull(claimreceipt_displayid, '-') from tmp_claim_gainloss where user_id=1 order by claimd_id")
+        PrintRows("select concat('claim ', claimd_id), claimd_qty, claimissue_displayid, claimissue_amount, claimissuetovendor_displayid, claimapproval_amount, ifnull(claimreceipt_displayid, '-') from tmp_claim_gainloss where user_id=1 and claimd_id between 4000 and 4999 order by claimd_id")
     End Sub
 
     <Fact>
     Public Sub BatteryClaimFollowedThroughItsStages()
-        ' Claim (230) of two batteries; the first was replaced from stock (issue 232, cost 3000),
-        ' sent to the vendor (233) and approved (234, 2500); the second is still open.
-        EnterInvoices({New Object() {1, 1, 230, "2026-04-02", 0}, New Object() {2, 7, 232, "2026-04-03", 0},
-                       New Object() {3, 8, 233, "2026-04-04", 0}, New Object() {4, 9, 234, "2026-04-20", 0}},
-                      {New Object() {1, 1, 5, 1, 0, 0, 0}, New Object() {2, 1, 5, 1, 0, 0, 0}, New Object() {3, 2, 5, 1, 0, 3000, 1},
-                       New Object() {4, 3, 5, 1, 0, 0, 1}, New Object() {5, 4, 5, 1, 2500, 0, 4}})
-        Scalar("update vouchertype_report_battclaim_gainloss set baseTrans_VoucherType_Id=230, PaymentOfClaimToCust_VoucherTypeId=231, IssueOfClaimBattToCust_VoucherTypeId=232, IssueOfClaimBattToVendor_VoucherTypeId=233, ApprovalOfClaimFromVendor_VoucherTypeId=234, ReceiptOfClaimBattFromVendor_VoucherTypeId=235, RejectCust_VoucherTypeId=236, RejectVendor_VoucherTypeId=237 where vouchertype_id=403")
+        ' Claim (486) of two batteries; the first was replaced from stock (issue 488, cost 3000),
+        ' sent to the vendor (489) and approved (490, 2500); the second is still open.
+        EnterInvoices({New Object() {4001, 1, 486, "2026-04-02", 0}, New Object() {4002, 7, 488, "2026-04-03", 0},
+                       New Object() {4003, 8, 489, "2026-04-04", 0}, New Object() {4004, 9, 490, "2026-04-20", 0}},
+                      {New Object() {4001, 4001, 4005, 1, 0, 0, 0}, New Object() {4002, 4001, 4005, 1, 0, 0, 0}, New Object() {4003, 4002, 4005, 1, 0, 3000, 4001},
+                       New Object() {4004, 4003, 4005, 1, 0, 0, 4001}, New Object() {4005, 4004, 4005, 1, 2500, 0, 4004}})
+        Scalar("update vouchertype_report_battclaim_gainloss set baseTrans_VoucherType_Id=486, PaymentOfClaimToCust_VoucherTypeId=487, IssueOfClaimBattToCust_VoucherTypeId=488, IssueOfClaimBattToVendor_VoucherTypeId=489, ApprovalOfClaimFromVendor_VoucherTypeId=490, ReceiptOfClaimBattFromVendor_VoucherTypeId=491, RejectCust_VoucherTypeId=492, RejectVendor_VoucherTypeId=493 where vouchertype_id=403")
         Dim Output As String = RunAsAdmin("open", "Battery Claims Gain/Loss", "call", "ReportsTests.BatteryClaims", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Battery_General | {tmp_claim_gainloss.user_id}=1 | CriteriaText=", Output)
-        Assert.Contains("ROW: claim 1 1 7 3000 8 2500 -", Output)
-        Assert.Contains("ROW: claim 2 1     -", Output)
+        Assert.Contains("ROW: claim 4001 1 7 3000 8 2500 -", Output)
+        Assert.Contains("ROW: claim 4002 1     -", Output)
     End Sub
     Public Shared Sub PartyLedger()
         Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
@@ -237,18 +257,18 @@ Public Class ReportsTests
         Press(F.Cmd_Refresh)
         ' A harmless mistake: no account ticked.
         Press(F.Cmd_ShowLedger)
-        F.Tvw_COA.Nodes.Find("C11", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C4011", True)(0).Checked = True
         Press(F.Cmd_ShowLedger)
         PrintViewer()
-        PrintRows("select concat('ledger ', coa_id), OB, date_format(Dated, '%m-%d'), vno, debit, credit, balance from tmp_accledger where user_id=1 order by coa_id, OB desc, Dated")
-        F.Tvw_COA.Nodes.Find("C13", True)(0).Checked = True
+        PrintRows("select concat('ledger ', coa_id), OB, date_format(Dated, '%m-%d'), vno, debit, credit, balance from tmp_accledger where user_id=1 and coa_id between 4000 and 4099 order by coa_id, OB desc, Dated")
+        F.Tvw_COA.Nodes.Find("C4013", True)(0).Checked = True
         Press(F.Cmd_ShowBalances)
         PrintViewer()
-        PrintRows("select concat('balance ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 order by coa_id")
+        PrintRows("select concat('balance ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
         Press(F.Cmd_ShowBalances_6Col)
         PrintViewer()
         Press(F.Cmd_SendSMS)
-        F.Tvw_COA.Nodes.Find("C11", True)(0).Checked = False
+        F.Tvw_COA.Nodes.Find("C4011", True)(0).Checked = False
         Press(F.Cmd_ShowBills)
         PrintViewer()
     End Sub
@@ -256,22 +276,22 @@ Public Class ReportsTests
     <Fact>
     Public Sub PartyLedgerBalancesBillsAndSms()
         EnterAccounts()
-        Scalar("delete from customers") : Scalar("delete from sms")
-        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (1, 5, 'Ali Traders', '03001234567', 13, 1, 1)")
+        Scalar("delete from customers where customer_id between 4000 and 4099") : Scalar("delete from sms where number='03001234567'")
+        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 5, 'Ali Traders', '03001234567', 4013, 1, 1)")
         Dim Output As String = RunAsAdmin("open", "Party Ledger", "call", "ReportsTests.PartyLedger", "quit")
         Assert.Contains("MSG: Please select the account to show", Output)
         ' Cash in April: brought forward 1200, voucher 2 pays 300 to the bank.
         Assert.Contains("VIEW: Dsr_LedgerAccDrCrSorted_YellowBlack | {tmp_accLedger.user_Id}=1 | v_dtto=2026-4-30 23:59:59,v_dtfrom=2026-4-1 0:0:0", Output)
-        Assert.Contains("ROW: ledger 11 OB 04-01  1200 0 1200", Output)
-        Assert.Contains("ROW: ledger 11  04-05 2 0 300 900", Output)
+        Assert.Contains("ROW: ledger 4011 OB 04-01  1200 0 1200", Output)
+        Assert.Contains("ROW: ledger 4011  04-05 2 0 300 900", Output)
         Assert.Contains("VIEW: Dsr_TrialCustCBonly_2 | ", Output)
-        Assert.Contains("ROW: balance 11 900", Output)
-        Assert.Contains("ROW: balance 13 500", Output)
+        Assert.Contains("ROW: balance 4011 900", Output)
+        Assert.Contains("ROW: balance 4013 500", Output)
         Assert.Contains("VIEW: Dsr_TrialAccFourColumn | {@Closing}  <> 0 and {coa.active} = 1 and {tmp_acctrial4col.user_Id}=1", Output)
         Assert.Contains("MSG: Sent to Sms-Engine Successfully", Output)
-        Assert.Equal("03001234567", Scalar("select number from sms"))
-        Assert.StartsWith("Dear Ali Traders (5), your balance is ", CStr(Scalar("select message from sms")))
-        Assert.Contains("VIEW: Dsr_LedgerCustBill |  | v_coa_id=13,v_dt_from=2026-4-1 0:0:0,v_dt_to=2026-4-30 23:59:59,v_Detailed=1,v_InsertIntoTempTable=0,v_UserId=1", Output)
+        Assert.Equal("03001234567", Scalar("select number from sms where message like 'Dear Ali Traders%'"))
+        Assert.StartsWith("Dear Ali Traders (5), your balance is ", CStr(Scalar("select message from sms where number='03001234567'")))
+        Assert.Contains("VIEW: Dsr_LedgerCustBill |  | v_coa_id=4013,v_dt_from=2026-4-1 0:0:0,v_dt_to=2026-4-30 23:59:59,v_Detailed=1,v_InsertIntoTempTable=0,v_UserId=1", Output)
     End Sub
     Public Shared Sub StockLedger()
         Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
@@ -280,26 +300,26 @@ Public Class ReportsTests
         Press(F.Cmd_Refresh)
         ' A harmless mistake: no item ticked.
         Press(F.Cmd_ShowResults)
-        F.Tvw_COA.Nodes.Find("C1", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
         F.Cmb_WithValue.SelectedIndex = 1
         Press(F.Cmd_ShowResults)
         PrintViewer()
-        PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 order by item_id, OB desc, dated")
+        PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 and item_id between 4000 and 4099 order by item_id, OB desc, dated")
     End Sub
 
     ' Items and their stock postings as the item and invoice screens store them: Bolt bought 100
     ' on 1 March, sold 30 and 20 in April; Nut bought 50 in April.
     Private Shared Sub EnterStock(ByVal VoucherTypeId As Integer)
-        Scalar("delete from items") : Scalar("delete from stocks") : Scalar("delete from customer_type where customertype_id=50")
-        ' An item category (a list of the items area, vouchertype 151) and two items (150).
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id, ispostable) values (50, 151, 'Hardware', 1, 1, 1)")
-        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (1, 1, 'Bolt', 50, 150, 1, 1), (2, 2, 'Nut', 50, 150, 1, 1)")
-        EnterInvoices({New Object() {11, 3, 221, "2026-04-05", 0}}, {})
-        Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=11")
+        Scalar("delete from items where item_id between 4000 and 4099") : Scalar("delete from stocks where item_id between 4000 and 4099") : Scalar("delete from customer_type where customertype_id=4050")
+        ' An item category (a row of the test's item-category list 9151) and two items (list 9150).
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id, ispostable) values (4050, 9151, 'Hardware', 1, 1, 1)")
+        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 4050, 9150, 1, 1), (4002, 2, 'Nut', 4050, 9150, 1, 1)")
+        EnterInvoices({New Object() {4011, 3, 484, "2026-04-05", 0}}, {})
+        Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=4011")
         ' Stock postings as the invoice screens make them: Bolt bought 100, sold 30 and 20; Nut bought 50.
         Scalar("insert into stocks (m_id, EntryType_Id, vouchertype_id, item_id, dated, qty, rate, companies_id, fiscalyear_id) values " &
-               "(10, 2, 220, 1, '2026-03-01', 100, 5, 1, 1), (11, 2, 221, 1, '2026-04-05', -30, 5, 1, 1), (12, 2, 221, 1, '2026-04-20', -20, 5, 1, 1), (10, 2, 220, 2, '2026-04-02', 50, 2, 1, 1)")
-        Scalar("update vouchertype_reports set Item_VoucherTypeId=150, ItemType_VoucherTypeId=151 where vouchertype_id=@p0", VoucherTypeId)
+               "(4010, 2, 483, 4001, '2026-03-01', 100, 5, 1, 1), (4011, 2, 484, 4001, '2026-04-05', -30, 5, 1, 1), (4012, 2, 484, 4001, '2026-04-20', -20, 5, 1, 1), (4010, 2, 483, 4002, '2026-04-02', 50, 2, 1, 1)")
+        Scalar("update vouchertype_reports set Item_VoucherTypeId=9150, ItemType_VoucherTypeId=9151 where vouchertype_id=@p0", VoucherTypeId)
     End Sub
 
     <Fact>
@@ -308,10 +328,10 @@ Public Class ReportsTests
         Dim Output As String = RunAsAdmin("open", "Stock Ledger", "call", "ReportsTests.StockLedger", "quit")
         Assert.Contains("MSG: Please select atleast one article", Output)
         Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerial_Landscape | {tmp_stkledgerserial.user_Id}=1 | v_dtfrom=2026-4-1 0:0:0,v_dtto=2026-4-30 23:59:59", Output)
-        Assert.Contains("ROW: stock 1 OB 04-01 100 0 100 0 ", Output)
-        Assert.Contains("ROW: stock 1  04-05 0 30 70 150 Cash sale", Output)
-        Assert.Contains("ROW: stock 1  04-20 0 20 50 100 ", Output)
-        Assert.DoesNotContain("ROW: stock 2", Output)
+        Assert.Contains("ROW: stock 4001 OB 04-01 100 0 100 0 ", Output)
+        Assert.Contains("ROW: stock 4001  04-05 0 30 70 150 Cash sale", Output)
+        Assert.Contains("ROW: stock 4001  04-20 0 20 50 100 ", Output)
+        Assert.DoesNotContain("ROW: stock 4002", Output)
     End Sub
     Private Shared Sub PrintTexts()
         Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = App.Frm_PrintPreview.rpt_Viewer.ReportSource
@@ -324,24 +344,24 @@ Public Class ReportsTests
         Dim F As Rpt_ContractProduction = Screen(Of Rpt_ContractProduction)()
         Press(F.Cmd_ProdDeptBalanceReport)
         PrintViewer()
-        PrintRows("select concat('dept ', customer_name), RawMaterial01_Qty, RawMaterial02_Qty, FinishedMaterial01_Qty, FinishedMaterial02_Qty from tmp_proddeptbalance where user_id=1 order by customer_id")
+        PrintRows("select concat('dept ', customer_name), RawMaterial01_Qty, RawMaterial02_Qty, FinishedMaterial01_Qty, FinishedMaterial02_Qty from tmp_proddeptbalance where user_id=1 and customer_id between 4000 and 4099 order by customer_id")
         Press(F.Cmd_ProdDeptLedgerReport)
         PrintViewer()
-        PrintRows("select concat('line ', customer_name, ' ', display_id), RawMaterial01_Qty, FinishedMaterial01_Qty from tmp_proddeptledger where user_id=1 order by display_id")
+        PrintRows("select concat('line ', customer_name, ' ', display_id), RawMaterial01_Qty, FinishedMaterial01_Qty from tmp_proddeptledger where user_id=1 and customer_id between 4000 and 4099 order by display_id")
     End Sub
 
     <Fact>
     Public Sub ContractProductionBalancesAndLedgerPerDepartment()
-        ' Two processing departments (parties of list 160); cotton (1) and polyester (2) sent,
-        ' yarn (3) and waste (4) received back. A third party of another list is not counted.
-        Scalar("delete from customers")
-        Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id) values (1, 'Spinning A', 160, 1, 1), (2, 'Spinning B', 160, 1, 1), (3, 'Buyer', 161, 1, 1)")
-        EnterInvoices({New Object() {1, 1, 240, "2026-04-02", 0}, New Object() {2, 2, 241, "2026-04-09", 0}, New Object() {3, 3, 240, "2026-04-03", 0}, New Object() {4, 4, 240, "2026-04-04", 0}},
-                      {New Object() {1, 1, 1, 500, 0, 0, 0}, New Object() {2, 1, 2, 100, 0, 0, 0}, New Object() {3, 2, 3, 450, 0, 0, 0},
-                       New Object() {4, 2, 4, 40, 0, 0, 0}, New Object() {5, 3, 1, 200, 0, 0, 0}, New Object() {6, 4, 1, 999, 0, 0, 0}})
-        Scalar("update saletax_m set customer_id=2 where saletaxm_id=3")
-        Scalar("update saletax_m set customer_id=3 where saletaxm_id=4")
-        Scalar("update vouchertype_contprod set party_VouchertypeId=160, RawMaterial01_ItemId=1, RawMaterial02_ItemId=2, FinishedMaterial01_ItemId=3, FinishedMaterial02_ItemId=4 where vouchertype_id=408")
+        ' Two processing departments (parties of list 9160); cotton and polyester sent,
+        ' yarn and waste received back. A third party of another list is not counted.
+        Scalar("delete from customers where customer_id between 4000 and 4099")
+        Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id) values (4011, 'Spinning A', 9160, 1, 1), (4012, 'Spinning B', 9160, 1, 1), (4013, 'Buyer', 9161, 1, 1)")
+        EnterInvoices({New Object() {4001, 1, 494, "2026-04-02", 0}, New Object() {4002, 2, 495, "2026-04-09", 0}, New Object() {4003, 3, 494, "2026-04-03", 0}, New Object() {4004, 4, 494, "2026-04-04", 0}},
+                      {New Object() {4001, 4001, 4001, 500, 0, 0, 0}, New Object() {4002, 4001, 4002, 100, 0, 0, 0}, New Object() {4003, 4002, 4003, 450, 0, 0, 0},
+                       New Object() {4004, 4002, 4004, 40, 0, 0, 0}, New Object() {4005, 4003, 4001, 200, 0, 0, 0}, New Object() {4006, 4004, 4001, 999, 0, 0, 0}})
+        Scalar("update saletax_m set customer_id=4012 where saletaxm_id=4003")
+        Scalar("update saletax_m set customer_id=4013 where saletaxm_id=4004")
+        Scalar("update vouchertype_contprod set party_VouchertypeId=9160, RawMaterial01_ItemId=4001, RawMaterial02_ItemId=4002, FinishedMaterial01_ItemId=4003, FinishedMaterial02_ItemId=4004 where vouchertype_id=408")
         Dim Output As String = RunAsAdmin("open", "Contract Production", "call", "ReportsTests.ContractProduction", "quit")
         Assert.Contains("VIEW: Dsr_ContractProduction | {tmp_proddeptbalance.User_Id} = 1 | CriteriaText=Date: ", Output)
         Assert.Contains("ROW: dept Spinning A 500 100 450 40", Output)
@@ -369,17 +389,17 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub PurchaseContractReportsInThreeLayouts()
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=250 where vouchertype_id=409")
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=496 where vouchertype_id=409")
         Dim Output As String = RunAsAdmin("open", "Purchase Contracts Report", "call", "ReportsTests.RegisterButtons", "quit")
         For Each Layout As String In {"Dsr_PurchaseContract_BalanceSummary", "Dsr_PurchaseContract_BalanceDetail_Invoice", "Dsr_PurchaseContract_BalanceDetail_Item"}
-            Assert.Contains("VIEW: " & Layout & " | {qry_contract_bal.fiscalyear_id} = 1 and  {qry_contract_bal.company_id} = 1 and  {qry_contract_bal.vouchertype_id} in [250] and  ", Output)
+            Assert.Contains("VIEW: " & Layout & " | {qry_contract_bal.fiscalyear_id} = 1 and  {qry_contract_bal.company_id} = 1 and  {qry_contract_bal.vouchertype_id} in [496] and  ", Output)
         Next
         Assert.Contains("TEXT: Txt_Heading1=Purchase Contracts Report", Output)
     End Sub
 
     <Fact>
     Public Sub RepairOrderReportGeneralAndPartyWise()
-        Scalar("update vouchertype_reportrepairorder set baseTrans_VoucherType_Id=260 where vouchertype_id=410")
+        Scalar("update vouchertype_reportrepairorder set baseTrans_VoucherType_Id=497 where vouchertype_id=410")
         Dim Output As String = RunAsAdmin("open", "Repair Orders Report", "call", "ReportsTests.RegisterButtons", "quit")
         Assert.Equal(2, Output.Split({"VIEW: Dsr_RepairOrderReportGeneral | "}, StringSplitOptions.None).Length - 1)
         Assert.Matches("VIEW: Dsr_RepairOrderReportGeneral \| [^|]*\{repairorder\.", Output)
@@ -387,24 +407,24 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub SaleReceiptsReportGeneralAndByParty()
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=320 where vouchertype_id=411")
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=498 where vouchertype_id=411")
         Dim Output As String = RunAsAdmin("open", "Sale Receipts Report", "call", "ReportsTests.RegisterButtons", "quit")
         For Each Layout As String In {"Dsr_SaleReceiptReportGeneral", "Dsr_SaleReceiptReportParty_OneTen", "Dsr_SaleReceiptReportJob_OneTen", "Dsr_SaleReceiptReportSubJob_OneTen"}
             Assert.Contains("VIEW: " & Layout & " | ", Output)
         Next
-        Assert.Contains("{salereceipt_m.fiscalyear_id} = 1 and  {salereceipt_m.companies_id} = 1 and  {salereceipt_m.letterhead_id} = 1 and  {salereceipt_m.vouchertype_id} in [320] and  True", Output)
+        Assert.Contains("{salereceipt_m.fiscalyear_id} = 1 and  {salereceipt_m.companies_id} = 1 and  {salereceipt_m.letterhead_id} = 1 and  {salereceipt_m.vouchertype_id} in [498] and  True", Output)
         Assert.Contains("TEXT: Txt_Heading1=Sale Receipts Report - ", Output)
         Assert.Contains("TEXT: Txt_filter=Fiscal Year: 2026-2027|Company Name: DORNEMEX|Head: DORNEMEX", Output)
     End Sub
     <Fact>
     Public Sub SalesRegisterInEachFamily()
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=221 where vouchertype_id=412")
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=484 where vouchertype_id=412")
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.RegisterButtons", "quit")
         For Each Layout As String In {"GarderioGeneral", "GarderioBrief", "GarderioDayWise", "GarderioItemGeneral", "GarderioPartyGeneral", "GarderioItemSummary",
                                       "GarderioItemClassSummary", "GarderioDayItem", "GarderioPartySummary", "GarderioRepMonthlyCrossTab", "GarderioAgainstVoucherDetailed"}
             Assert.Contains("VIEW: Dsr_SaleTaxInvoiceReport" & Layout & " | ", Output)
         Next
-        Assert.Contains("{saletax_m.vouchertype_id} in [221]", Output)
+        Assert.Contains("{saletax_m.vouchertype_id} in [484]", Output)
         Assert.Contains("TEXT: Txt_Heading1=Sales Register", Output)
     End Sub
 
@@ -412,20 +432,20 @@ Public Class ReportsTests
         Dim F As rpt_TravelReport = Screen(Of rpt_TravelReport)()
         Press(F.Cmd_General)
         PrintViewer()
-        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 order by saletaxd_id")
+        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id between 4000 and 4999 order by saletaxd_id")
     End Sub
 
     <Fact>
     Public Sub SalesRegisterPendingLayoutStagesTheOrders()
-        EnterInvoices({New Object() {1, 1, 210, "2026-04-02", 0}, New Object() {2, 1, 211, "2026-04-03", 0}},
-                      {New Object() {1, 1, 1, 10, 0, 0, 0}, New Object() {2, 1, 2, 5, 0, 0, 0}, New Object() {3, 2, 1, 4, 0, 0, 1}})
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=210, PrintType1_Id=24 where vouchertype_id=412")
+        EnterInvoices({New Object() {4001, 1, 481, "2026-04-02", 0}, New Object() {4002, 1, 482, "2026-04-03", 0}},
+                      {New Object() {4001, 4001, 4001, 10, 0, 0, 0}, New Object() {4002, 4001, 4002, 5, 0, 0, 0}, New Object() {4003, 4002, 4001, 4, 0, 0, 4001}})
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=481, PrintType1_Id=24 where vouchertype_id=412")
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.PendingOrdersInTheRegister", "quit")
         Scalar("update vouchertype_reports set PrintType1_Id=1 where vouchertype_id=412")
         Assert.Contains("VIEW: Dsr_PendingTransReportGeneral | ", Output)
         Assert.Contains(" and {tmp_pendingtrans.bal_qty}<>0  and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
-        Assert.Contains("ROW: pending 1 10 -4 6", Output)
-        Assert.Contains("ROW: pending 2 5 0 5", Output)
+        Assert.Contains("ROW: pending 4001 10 -4 6", Output)
+        Assert.Contains("ROW: pending 4002 5 0 5", Output)
     End Sub
     Public Shared Sub IncomeStatement()
         Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
@@ -435,18 +455,18 @@ Public Class ReportsTests
         PrintViewer()
         PrintTexts()
         PrintRows("select concat('head ', NetGainLossM_Id), Result from tmp_netgainlossm where v_userid=1 order by NetGainLossM_Id")
-        PrintRows("select concat('account ', NetGainLossM_Id, ' ', Name), Result from tmp_netgainlossd where v_userid=1 order by coa_id")
+        PrintRows("select concat('account ', NetGainLossM_Id, ' ', Name), Result from tmp_netgainlossd where v_userid=1 and coa_id between 4000 and 4099 order by coa_id")
     End Sub
 
     <Fact>
     Public Sub IncomeStatementOfApril()
-        ' Sales (type 2 here: income) 1000 in March and 500 in April; feed expense (type 3) 500
+        ' Sales (Revenue, type 4) 1000 in March and 500 in April; feed expense (Expenses, type 5) 500
         ' and 70 in April.
         EnterAccounts()
-        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (31, 'Feed expense', 3, 20, 400, 1, 1)")
-        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id) values (3, '2026-04-10 09:00', 1, 1), (4, '2026-04-11', 1, 1)")
-        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (3, 31, 500), (3, 11, -500), (4, 31, 70), (4, 11, -70)")
-        Scalar("update vouchertype_reversestock set Income1_CoaTypeId=2, Expence_CoaTypeId=3 where vouchertype_id=413")
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
+        Scalar("update vouchertype_reversestock set Income1_CoaTypeId=4, Expence_CoaTypeId=5 where vouchertype_id=413")
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.IncomeStatement", "quit")
         Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
         Assert.Contains("| user_Id=1", Output)
@@ -462,15 +482,15 @@ Public Class ReportsTests
         Press(F.Cmd_Refresh)
         ' A harmless mistake: no item ticked.
         Press(F.Cmd_Level0Report)
-        F.Tvw_COA.Nodes.Find("C1", True)(0).Checked = True
-        F.Tvw_COA.Nodes.Find("C2", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C4002", True)(0).Checked = True
         F.Cmb_ShowValues.SelectedIndex = 1
         Press(F.Cmd_Level0Report)
         PrintViewer()
-        PrintRows("select concat('closing ', item_name), BalQtyC, QtyC, AvgRateC, CostC from tmp_stktrialclosingonly where user_id=1 order by item_id")
+        PrintRows("select concat('closing ', item_name), BalQtyC, QtyC, AvgRateC, CostC from tmp_stktrialclosingonly where user_id=1 and item_id between 4000 and 4099 order by item_id")
         Press(F.Cmd_Level0Report6Col)
         PrintViewer()
-        PrintRows("select concat('period ', item_name), OpQty, InQty, OutQty, BalQtyC from tmp_stktrial_4col where user_id=1 order by item_id")
+        PrintRows("select concat('period ', item_name), OpQty, InQty, OutQty, BalQtyC from tmp_stktrial_4col where user_id=1 and item_id between 4000 and 4099 order by item_id")
     End Sub
 
     <Fact>
@@ -494,25 +514,25 @@ Public Class ReportsTests
         F.Txt_TagName.Text = "Shop"
         Key(F.Txt_TagName, Chr(13))
         Console.WriteLine("TAGS: " & String.Join(",", F.tvw_Tags.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
-        F.tvw_Tags.Nodes.Find("G71", True)(0).Checked = True
+        F.tvw_Tags.Nodes.Find("G4071", True)(0).Checked = True
         Press(F.Cmd_Show2Col)
         PrintViewer()
-        PrintRows("select concat('tag2 ', coa_id, ' ', tag_id), Balance from tmp_acctrialclosingbalonly where user_id=1 order by coa_id, tag_id")
+        PrintRows("select concat('tag2 ', coa_id, ' ', tag_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and coa_id between 4000 and 4099 order by coa_id, tag_id")
         Press(F.Cmd_Show6Col)
         PrintViewer()
-        PrintRows("select concat('tag6 ', coa_id, ' ', tag_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 order by coa_id, tag_id")
+        PrintRows("select concat('tag6 ', coa_id, ' ', tag_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 and coa_id between 4000 and 4099 order by coa_id, tag_id")
     End Sub
 
     <Fact>
     Public Sub TrialBalanceByTagWithTagSelection()
-        ' Two shop tags (a list, vouchertype 170) and an unrelated one; the April voucher's bank
+        ' Two shop tags (rows of the test's tag list 9170) and an unrelated one; the April voucher's bank
         ' line is tagged Shop B, its cash line Shop A.
         EnterAccounts()
-        Scalar("delete from customer_type where VoucherType_Id=170")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (70, 170, 'Shop A', 1, 1), (71, 170, 'Shop B', 1, 1), (72, 170, 'Warehouse', 1, 1)")
-        Scalar("update vouchers_d set tag_id=71 where voucher_id=2 and coa_id=12")
-        Scalar("update vouchers_d set tag_id=70 where voucher_id=2 and coa_id=11")
-        Scalar("update vouchertype_reports set PrintType1_Id=7, PrintType3_Id=4, tag_visible=1, Tag_VoucherTypeId=170 where vouchertype_id=400")
+        Scalar("delete from customer_type where customertype_id between 4070 and 4079")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (4070, 9170, 'Shop A', 1, 1), (4071, 9170, 'Shop B', 1, 1), (4072, 9170, 'Warehouse', 1, 1)")
+        Scalar("update vouchers_d set tag_id=4071 where voucher_id=4002 and coa_id=4012")
+        Scalar("update vouchers_d set tag_id=4070 where voucher_id=4002 and coa_id=4011")
+        Scalar("update vouchertype_reports set PrintType1_Id=7, PrintType3_Id=4, tag_visible=1, Tag_VoucherTypeId=9170 where vouchertype_id=400")
         Dim Output As String
         Try
             Output = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalanceByTag", "quit")
@@ -521,12 +541,12 @@ Public Class ReportsTests
         End Try
         Assert.Contains("TAGS: Shop A,Shop B", Output)
         Assert.Contains("VIEW: Dsr_TrialTagPortraitCBonly_Tag | ", Output)
-        Assert.Contains("ROW: tag2 11 0 1200", Output)
-        Assert.Contains("ROW: tag2 11 70 -300", Output)
-        Assert.Contains("ROW: tag2 12 71 300", Output)
+        Assert.Contains("ROW: tag2 4011 0 1200", Output)
+        Assert.Contains("ROW: tag2 4011 4070 -300", Output)
+        Assert.Contains("ROW: tag2 4012 4071 300", Output)
         ' 4/6 columns by tag keep only the ticked tag.
         Assert.Contains("VIEW: Dsr_TrialAccFourColumn_Tag | ", Output)
-        Assert.Contains("ROW: tag6 12 71 0 300 0", Output)
-        Assert.DoesNotContain("ROW: tag6 11", Output)
+        Assert.Contains("ROW: tag6 4012 4071 0 300 0", Output)
+        Assert.DoesNotContain("ROW: tag6 4011", Output)
     End Sub
 End Class
