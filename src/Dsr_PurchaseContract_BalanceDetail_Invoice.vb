@@ -1,38 +1,28 @@
-''' <summary>
-''' Wraps the embedded report Dsr_PurchaseContract_BalanceDetail_Invoice.rpt, a layout that Rpt_PurchaseContractReport hands to the viewer. The report reads
-''' its rows itself; the screen gives it the selection formula and the parameters.
-''' </summary>
-Public Class Dsr_PurchaseContract_BalanceDetail_Invoice
-    Inherits Global.CrystalDecisions.CrystalReports.Engine.ReportClass
-
-    Public Sub New()
-        MyBase.New
-    End Sub
+Partial Public Class Dsr_PurchaseContract_BalanceDetail_Invoice
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
 
     Public Overrides Property ResourceName() As String
         Get
             Return "Dsr_PurchaseContract_BalanceDetail_Invoice.rpt"
         End Get
-        Set
-            'Do nothing
+        Set(ByVal value As String)
+            ' Do nothing
         End Set
     End Property
-
     Public Overrides Property NewGenerator() As Boolean
         Get
-            Return true
+            Return True
         End Get
-        Set
-            'Do nothing
+        Set(ByVal value As Boolean)
+            ' Do nothing
         End Set
     End Property
-
     Public Overrides Property FullResourceName() As String
         Get
             Return "DORNEMEX.Dsr_PurchaseContract_BalanceDetail_Invoice.rpt"
         End Get
-        Set
-            'Do nothing
+        Set(ByVal value As String)
+            ' Do nothing
         End Set
     End Property
 End Class

@@ -1,0 +1,876 @@
+Imports System.Reflection
+
+' Issues 17, 18, 19: the trade screens (hotel, transport, shipments, complaints, repair orders,
+' tenders, purchase contracts, sizing/yarn/beam, vehicles, rice mill).
+Public Class TradesTests
+
+    ' Clicks a tool strip button as the user does.
+    Private Shared Sub Tap(ByVal Item As ToolStripItem)
+        GetType(ToolStripItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Item, {EventArgs.Empty})
+        Pump(0.1)
+    End Sub
+
+    ' Opens a combo's list as the user does (its DropDown event fills it).
+    Private Shared Sub Drop(ByVal Box As ComboBox)
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {EventArgs.Empty})
+        Pump(0.1)
+    End Sub
+
+    ' Picks the item with this text in a combo, as the user does.
+    Private Shared Sub Pick(ByVal Box As ComboBox, ByVal Text As String)
+        Box.SelectedIndex = Box.FindStringExact(Text)
+        Pump(0.1)
+    End Sub
+
+    ' Answers the next InputBox the program shows with the given text.
+    Private Shared Sub AnswerInput(ByVal Text As String)
+        WhenReady(Function() InputForm() IsNot Nothing,
+                  Sub()
+                      Dim F As Form = InputForm()
+                      Dim Box As TextBox = AllControls(F).OfType(Of TextBox).First
+                      Box.Text = Text
+                      Console.WriteLine("INPUT: " & Text)
+                      F.DialogResult = DialogResult.OK
+                  End Sub)
+    End Sub
+
+    Private Shared Function InputForm() As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(F) F.Visible AndAlso F.Modal AndAlso F.GetType.Name <> "MessageBoxForm" AndAlso AllControls(F).OfType(Of TextBox).Any)
+    End Function
+
+    Private Shared Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
+    End Function
+
+    Private Shared Sub Party(ByVal Id As Integer, ByVal VoucherType As Integer, ByVal Name As String)
+        Scalar("delete from customers where customer_id=@p0", Id)
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active) values (@p0, @p1, 1, 1, @p2, '0300', 1)", Id, VoucherType, Name)
+    End Sub
+
+    Private Shared Function Report() As String
+        Dim V = App.Frm_PrintPreview.rpt_Viewer
+        Return If(V.ReportSource Is Nothing, "", V.ReportSource.GetType.Name) & " | " & V.SelectionFormula
+    End Function
+
+    Public Shared Sub Probe()
+        Dim F As Form = App.mdiMain.MdiChildren.First(Function(X) X.Visible)
+        For Each C In AllControls(F).OfType(Of ComboBox)
+            Console.WriteLine("COMBO " & C.Name & " n=" & C.Items.Count & " v=" & If(C.SelectedValue, "null").ToString & " t=" & C.Text & " first=" & If(C.Items.Count > 0, C.Items(0).GetType.Name, ""))
+        Next
+    End Sub
+
+    ' Leaves the screen up for a while (to look at it).
+    Public Shared Sub Look()
+        Pump(15)
+    End Sub
+
+    ' ---- Hotel services (issue 17 job 1) ----
+    Public Shared Sub HotelBookings()
+        Dim F As Frm_HotelService_Trans = Screen(Of Frm_HotelService_Trans)()
+        ' A booking without a room type is refused.
+        Tap(F.Tb_Add)
+        F.Txt_GuestName.Text = "Mr. A"
+        Tap(F.Tb_Save)
+        ' Two bookings.
+        For Each B In {New With {.Guest = "Mr. A", .Qty = "2", .Rate = "100", .Room = "5021"},
+                       New With {.Guest = "Ms. B", .Qty = "1", .Rate = "250", .Room = "5022"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_TravelAgent.MyId = "5501" : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.Cmb_Hotel.SelectedValue = 5011
+            F.SlcMultiCombo_RoomType.MyId = B.Room : F.SlcMultiCombo_RoomType.MyText = "Room"
+            F.Cmb_Currency.SelectedValue = 5002
+            F.Txt_GuestName.Text = B.Guest
+            F.Txt_ConfirmationCode.Text = "CC-" & B.Guest
+            F.Dt_StayFrom.Value = #2026-03-01#
+            F.Dt_StayTo.Value = #2026-03-04#
+            F.Txt_HotelRoomQty.Text = B.Qty
+            F.Txt_HotelRate.Text = B.Rate
+            Tap(F.Tb_Save)
+        Next
+        Console.WriteLine("AMOUNT: " & F.Txt_HotelAmount.Text)
+        ' Edit the second one.
+        Tap(F.Tb_Edit)
+        F.Txt_HotelRate.Text = "300"
+        Tap(F.Tb_Save)
+        ' Browse and find.
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_GuestName.Text)
+        Tap(F.Move_Last)
+        Console.WriteLine("LAST: " & F.Txt_GuestName.Text)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GuestName.Text)
+        ' Search all.
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        F.Dt_CheckinFrom.Checked = False : F.Dt_CheckinTo.Checked = False
+        F.Dt_CheckoutFrom.Checked = False : F.Dt_CheckoutTo.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        ' Print the guest copy.
+        AnswerInput("2")
+        Tap(F.Tb_Print)
+        Pump(0.5)
+        Console.WriteLine("REPORT: " & Report())
+        ' Delete the first one.
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Tap(F.Tb_Delete)
+        Pump(0.5)
+    End Sub
+
+    <Fact>
+    Public Sub HotelBookingIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from hotelroom_trans")
+        Party(5501, 550, "Agent One")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Hotel Services", "call", "TradesTests.HotelBookings", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("AMOUNT: 750.00", Output)
+        Assert.Contains("FIRST: Mr. A", Output)
+        Assert.Contains("LAST: Ms. B", Output)
+        Assert.Contains("FOUND: Mr. A", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("REPORT: Dsr_HotelService_Sale_Guest_Colored | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans")))
+        Assert.Equal(3, CInt(Scalar("select RoomDays from hotelroom_trans where Guest_Name='Ms. B'")))
+        Assert.Equal(900D, CDec(Scalar("select RoomAmount from hotelroom_trans where Guest_Name='Ms. B'")))
+    End Sub
+    ' ---- Transport services (issue 17 job 2) ----
+    Public Shared Sub TransportServices()
+        Dim F As Frm_TransportService_Trans = Screen(Of Frm_TransportService_Trans)()
+        For Each T In {New With {.Guest = "Mr. C", .Dest = "Airport", .Rate = "1500"},
+                       New With {.Guest = "Ms. D", .Dest = "Harbour", .Rate = "2000"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_TravelAgent.MyId = "5501" : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
+            F.Txt_GuestName.Text = T.Guest : F.Txt_GuestContact.Text = "0301"
+            F.Txt_Destination.Text = T.Dest : F.Txt_Vehicle.Text = "LEA-1" : F.Txt_DriverName.Text = "Driver"
+            F.Txt_TransportRate.Text = T.Rate
+            F.Cmb_Currency.SelectedIndex = -1
+            ' No currency: refused.
+            Tap(F.Tb_Save)
+            F.Cmb_Currency.SelectedValue = 5001
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Destination.Text = "Railway Station"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_GuestName.Text)
+        Tap(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_Destination.Text)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GuestName.Text)
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        F.Dt_TransportFrom.Checked = False : F.Dt_TransportTo.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        AnswerInput("1")
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        Tap(F.Tb_AutoAddSave)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub TransportServiceIsAddedEditedFoundPrintedResavedAndDeleted()
+        Scalar("delete from hotelroom_trans")
+        Party(5501, 550, "Agent One")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Transport Services", "call", "TradesTests.TransportServices", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Invalid Currency", Output)
+        Assert.Contains("FIRST: Mr. C", Output)
+        Assert.Contains("NEXT: Railway Station", Output)
+        Assert.Contains("FOUND: Mr. C", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("REPORT: Dsr_TransportService_Sale_Agent | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
+        Assert.Contains("MSG: Finished Auto-Correction", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where VoucherType_Id=501")))
+        Assert.Equal("Mr. C", Scalar("select Guest_Name from hotelroom_trans"))
+    End Sub
+    ' ---- Purchase contracts (issue 17 job 7) ----
+    Public Shared Sub PurchaseContracts()
+        Dim F As Frm_PurchaseContract = Screen(Of Frm_PurchaseContract)()
+        ' Without a party the contract is not saved: the screen stays open for entry.
+        Tap(F.Tb_Add)
+        F.Txt_Wt.Text = "1000" : F.Txt_Rate.Text = "55"
+        Tap(F.Tb_Save)
+        Console.WriteLine("STILL EDITING: " & F.Tb_Save.Visible)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5512" : F.SlcMultiCombo_Party.MyText = "Party Two"
+        F.Txt_Wt.Text = "2500" : F.Txt_Rate.Text = "60" : F.Txt_Remarks.Text = "second"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Edit)
+        F.Txt_Rate.Text = "62"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Wt.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.SlcMultiCombo_Party.MyText & " " & F.Txt_Rate.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        F.SlcMultiCombo_PartyFind.MyId = "5512"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub PurchaseContractIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from contract")
+        Party(5511, 551, "Party One")
+        Party(5512, 551, "Party Two")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Contracts", "call", "TradesTests.PurchaseContracts", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("STILL EDITING: True", Output)
+        Assert.Contains("FIRST: 1000.0000", Output)
+        Assert.Contains("FOUND: Party Two 62.0000", Output)
+        Assert.Contains("REPORT: Dsr_PurchaseContract_BalanceDetail_Invoice | {qry_contract_bal.display_id} = 2", Output)
+        Assert.Contains("RESULTS: 1", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from contract")))
+        Assert.Equal(62D, CDec(Scalar("select Contracted_Rate from contract where Party_Id=5512")))
+    End Sub
+    ' ---- Repair orders and bills (issue 17 job 5) ----
+    Private Shared Sub Source(ByVal F As Frm_RepairOrder, ByVal Repairer As String, ByVal Detail As String, ByVal Cost As String, Optional ByVal FirstWithoutRepairer As Boolean = False)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_RepairOrderSourcing).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_RepairOrderSourcing = Application.OpenForms.OfType(Of Frm_RepairOrderSourcing).First
+                      D.Txt_Detail.Text = Detail : D.Txt_Cost.Text = Cost
+                      If FirstWithoutRepairer Then D.Cmd_Ok.PerformClick()
+                      D.SlcMultiCombo_Repairer.MyId = Repairer : D.SlcMultiCombo_Repairer.MyText = "Repairer " & Repairer
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        Tap(F.Tb_Add_RepairSourcing)
+        Pump(0.3)
+    End Sub
+
+    Public Shared Sub RepairOrders()
+        Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
+        For Each O In {New With {.Cust = "5511", .Product = "Laptop A", .Estimate = "5000"},
+                       New With {.Cust = "5512", .Product = "Laptop B", .Estimate = "3000"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_SelectCustomer.MyId = O.Cust : F.SlcMultiCombo_SelectCustomer.MyText = "Party"
+            F.Txt_CustName.Text = "Walk in" : F.Txt_CustCell.Text = "0302"
+            F.Txt_ProductName.Text = O.Product : F.Txt_Problem.Text = "no power"
+            F.Txt_RepairingEstimate.Text = O.Estimate : F.Txt_PaidAdvance.Text = "1000"
+            ' A sourcing line without a repairer is refused by the dialog.
+            Source(F, "5551", "board repair", "1200", True)
+            Source(F, "5551", "screen", "800")
+            Tap(F.Tb_Save)
+        Next
+        Console.WriteLine("SOURCED: " & F.Txt_RepairSourcingTotal.Text)
+        Tap(F.Tb_Edit)
+        F.Txt_Problem.Text = "no power, fan noise"
+        F.Grd_RepairSourcing.CurrentCell = F.Grd_RepairSourcing.Rows(1).Cells("Detail")
+        Tap(F.Tb_Delete_RepairSourcing)
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_ProductName.Text & " " & F.Txt_Balance.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_ProductName.Text & " " & F.Txt_RepairSourcingTotal.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    Public Shared Sub RepairBill()
+        Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
+        Tap(F.Tb_Add)
+        F.Txt_RO_No.Text = "2"
+        Key(F.Txt_RO_No, Chr(13))
+        Console.WriteLine("RO: " & F.Txt_ProductName.Text & " " & F.Txt_PaidAdvance.Text)
+        F.Txt_PaidFinal.Text = "2000"
+        Tap(F.Tb_Save)
+        Console.WriteLine("BALANCE: " & F.Txt_Balance.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RepairOrderWithSourcingIsSavedFoundPrintedDeletedAndBilled()
+        Scalar("delete from repairorder") : Scalar("delete from repairorder_d")
+        Party(5511, 551, "Party One")
+        Party(5512, 551, "Party Two")
+        Party(5551, 555, "Repairer One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Repair Orders", "call", "TradesTests.RepairOrders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("SOURCED: 2,000.00", Output)
+        Assert.Contains("FOUND: Laptop B 1,200.00", Output)
+        Assert.Contains("REPORT: Dsr_SaleTaxInvoicePrint_CW_RO", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder_d")))
+        Assert.Equal("no power, fan noise", Scalar("select problem from repairorder"))
+        Output = Run("login", "admin", "admin", "open", "Repair Bills", "call", "TradesTests.RepairBill", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("RO: Laptop B", Output)
+        Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505")))
+    End Sub
+    ' ---- Shipments (issue 17 job 3) ----
+    Public Shared Sub Shipments()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        For Each P In {New With {.Packet = "1001", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
+                       New With {.Packet = "1002", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_Shipper.MyId = "5621" : F.SlcMultiCombo_Shipper.MyText = "Shop One"
+            F.Txt_ShipperName.Text = "Shop One" : F.Txt_ShipperPhone.Text = "03001234567"
+            F.SlcMultiCombo_ShipperCity.MyId = "5051" : F.SlcMultiCombo_ShipperCity.MyText = "Karachi"
+            F.Txt_ConsigneeName.Text = P.Consignee : F.Txt_ConsigneePhone.Text = "03017654321"
+            F.Txt_ConsigneeAddress.Text = "Street 1"
+            F.SlcMultiCombo_ConsigneeCity.MyId = "5052" : F.SlcMultiCombo_ConsigneeCity.MyText = "Lahore"
+            F.SlcMultiCombo_ConsigneeCountry.MyId = "5061" : F.SlcMultiCombo_ConsigneeCountry.MyText = "Pakistan"
+            F.Txt_PacketId.Text = P.Packet : F.Txt_BookedPacketCollectAmount.Text = P.Amount
+            F.Txt_BookedPacketWeight.Text = P.Wt : F.Txt_Pieces.Text = "1"
+            F.Cmb_ShipmentType.SelectedValue = 5031
+            Pick(F.Cmb_CourierCompanySentVia, "Courier One")
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "fragile"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_PacketId.Text & " " & F.SlcMultiCombo_ConsigneeCity.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_ConsigneeName.Text & " " & F.Txt_Remarks.Text)
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+        Console.WriteLine("AFTER DELETE: " & F.Txt_PacketId.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentIsAddedEditedFoundSearchedAndDeleted()
+        Scalar("delete from couriershipments")
+        Party(5621, 562, "Shop One")
+        Party(5571, 557, "Courier One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.Shipments", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("FIRST: 1001 Lahore", Output)
+        Assert.Contains("FOUND: Sara fragile", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments")))
+        Assert.Equal(1002, CInt(Scalar("select CollectPacket_Id from couriershipments")))
+        Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
+    End Sub
+    ' ---- Complaints (issue 17 job 4) ----
+    Public Shared Sub Complaints()
+        Dim F As Frm_Complain = Screen(Of Frm_Complain)()
+        ' Saving without a customer is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each C In {New With {.Cust = "5513", .Nature = 5071, .Detail = "AC not starting"},
+                       New With {.Cust = "5514", .Nature = 5072, .Detail = "Fan noise"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Customer.MyId = C.Cust : F.SlcMultiCombo_Customer.MyText = "Customer " & C.Cust
+            Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
+            Drop(F.Cmb_NatureOfComplain) : F.Cmb_NatureOfComplain.SelectedValue = C.Nature
+            Drop(F.Cmb_Technician1) : Pick(F.Cmb_Technician1, "Tech One")
+            Drop(F.Cmb_Technician2) : Pick(F.Cmb_Technician2, "Tech Two")
+            Drop(F.Cmb_HowComplainSolved) : F.Cmb_HowComplainSolved.SelectedValue = 5081
+            F.Cmb_Priority.Text = "High"
+            F.Txt_ComplainDetail.Text = C.Detail
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "not kept"
+        Tap(F.Tb_Revert)
+        Console.WriteLine("REVERTED: [" & F.Txt_Remarks.Text & "]")
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "call first"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_ComplainDetail.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Tab_Main.SelectedTab = F.TabMain_List
+        F.Cmb_ComplainSolvedFind.Text = "ALL"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = 1
+        Tap(F.Tb_ActionVisited)
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(1).Cells("Selected").Value = 1
+        Tap(F.Tb_ActionSolved)
+        Console.WriteLine("PANEL: " & F.Panel_Solved.Visible)
+        Drop(F.Cmb_HowComplainSolvedList)
+        F.Cmb_HowComplainSolvedList.SelectedValue = 5082
+        Tap(F.Tb_SolvedOK)
+        Console.WriteLine("PANEL: " & F.Panel_Solved.Visible)
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = 1
+        Tap(F.Tb_ActionSMS)
+    End Sub
+
+    <Fact>
+    Public Sub ComplaintIsRegisteredRevertedVisitedSolvedAndQueuedForSms()
+        Scalar("delete from complain_m") : Scalar("delete from sms")
+        For Each P In {New With {.Id = 5513, .Name = "Customer A", .Cell = "03001112223"}, New With {.Id = 5514, .Name = "Customer B", .Cell = "03004445556"}}
+            Party(P.Id, 551, P.Name)
+            Scalar("update customers set building_id=5091, customer_cellno=@p1 where customer_id=@p0", P.Id, P.Cell)
+        Next
+        Party(5641, 564, "Tech One")
+        Party(5642, 564, "Tech Two")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Complaints", "call", "TradesTests.Complaints", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Select a customer", Output)
+        Assert.Contains("REVERTED: []", Output)
+        Assert.Contains("FIRST: AC not starting", Output)
+        Assert.Contains("REPORT: Dsr_ComplainTokenGARRETO", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("PANEL: True", Output)
+        Assert.Contains("PANEL: False", Output)
+        Assert.Equal(2, CInt(Scalar("select count(*) from complain_m")))
+        Assert.Equal("call first", Scalar("select Remarks from complain_m where customer_id=5514"))
+        Assert.Equal(1, CInt(Scalar("select Visited from complain_m where customer_id=5513")))
+        Assert.Equal(1, CInt(Scalar("select Solved from complain_m where customer_id=5514")))
+        Assert.Equal(2, CInt(Scalar("select count(*) from sms")))
+    End Sub
+    ' ---- Tenders (issue 17 job 6) ----
+    Public Shared Sub Tenders()
+        Dim F As Frm_Tender = Screen(Of Frm_Tender)()
+        ' A tender without a customer and number is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each T In {New With {.No = "T-100", .Cost = "1000", .Freight = "100"}, New With {.No = "T-200", .Cost = "2000", .Freight = "300"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+            F.Txt_TenderNo.Text = T.No : F.Txt_Ref.Text = "F-" & T.No : F.Txt_ItemDetail.Text = "Pumps"
+            F.Txt_EstiCost.Text = T.Cost : F.Txt_EstiFreight.Text = T.Freight : F.Txt_ForexRate.Text = "280"
+            F.Txt_CustomValuation.Text = "300000" : F.Txt_CustomDuty.Text = "30000" : F.Txt_SalesTax.Text = "54000"
+            F.Txt_ContractPriceInclGST.Text = "500000" : F.Txt_ContractPriceGST.Text = "76271"
+            Tap(F.Tb_Save)
+        Next
+        Console.WriteLine("COSTING: " & F.Txt_CF_Forex.Text & " | " & F.Txt_CF_Local.Text & " | " & F.Txt_LandedCost.Text & " | " & F.Txt_LandedCostExGST.Text & " | " & F.Txt_ContractPriceExclGST.Text)
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "revised"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_TenderNo.Text)
+        Tap(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_TenderNo.Text & " " & F.Txt_Remarks.Text)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_TenderNo.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub TenderIsEnteredCostedFoundPrintedAndDeleted()
+        Scalar("delete from tenders")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Tenders", "call", "TradesTests.Tenders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Enter customer and tender no.", Output)
+        Assert.Contains("COSTING: 2,300.00 | 644,000.00 | 728,000.00 | 674,000.00 | 423,729.00", Output)
+        Assert.Contains("FIRST: T-100", Output)
+        Assert.Contains("NEXT: T-200 revised", Output)
+        Assert.Contains("FOUND: T-100", Output)
+        Assert.Contains("REPORT: Dsr_Tender | {tenders.tender_id} = 1", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from tenders")))
+        Assert.Equal(728000D, CDec(Scalar("select LandedCost from tenders where tender_no='T-200'")))
+    End Sub
+    ' ---- Vehicle calibration charts (issue 18 job 5) ----
+    Public Shared Sub CalibrationCharts()
+        Dim F As Frm_Veh_CalibrationChart = Screen(Of Frm_Veh_CalibrationChart)()
+        ' A chart without a vehicle is refused.
+        Tap(F.Tb_Add)
+        F.Txt_Calibration_Ref.Text = "C-1"
+        Tap(F.Tb_Save)
+        For Each C In {New With {.Vehicle = "5101", .Ref = "C-1", .Capacity = "40000"}, New With {.Vehicle = "5102", .Ref = "C-2", .Capacity = "25000"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Vehicle.MyId = C.Vehicle : F.SlcMultiCombo_Vehicle.MyText = "Vehicle " & C.Vehicle
+            Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
+            F.Txt_Calibration_Ref.Text = C.Ref : F.Txt_Calibration_At.Text = "Depot"
+            F.Txt_calibrated_capacity.Text = C.Capacity : F.Txt_length_of_tank.Text = "9.5"
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Move_First)
+        Tap(F.Tb_Edit)
+        F.Txt_calibrated_capacity.Text = "99999"
+        Tap(F.Tb_Revert)
+        Console.WriteLine("REVERTED: " & F.Txt_calibrated_capacity.Text)
+        Tap(F.Tb_Edit)
+        F.Txt_Vendor_Code.Text = "V-9"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_Last)
+        Console.WriteLine("LAST: " & F.Txt_Calibration_Ref.Text & " " & F.SlcMultiCombo_Vehicle.MyText)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_Calibration_Ref.Text & " " & F.Txt_Vendor_Code.Text)
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub CalibrationChartIsEnteredRevertedBrowsedFoundAndDeleted()
+        Scalar("delete from veh_calibration_chart")
+        Scalar("delete from vehicle where Vehicle_Id in (5101, 5102)")
+        Scalar("insert into vehicle (Vehicle_Id, Reg, Make, Model, company_id, fiscalyear_id) values (5101, 'TLA-101', 'Hino', '2020', 1, 1), (5102, 'TLB-202', 'Isuzu', '2021', 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Vehicle Calibration Charts", "call", "TradesTests.CalibrationCharts", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("REVERTED: 40000.0000", Output)
+        Assert.Contains("LAST: C-2 TLB-202 Isuzu 2021", Output)
+        Assert.Contains("FOUND: C-1 V-9", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from veh_calibration_chart")))
+        Assert.Equal("C-2", Scalar("select Calibration_Ref from veh_calibration_chart"))
+    End Sub
+    ' ---- Vehicles (issue 18 job 4) ----
+    Public Shared Sub Vehicles()
+        Dim F As Frm_Vehicles = Screen(Of Frm_Vehicles)()
+        ' A vehicle without a registration number is refused.
+        Tap(F.Tb_Add)
+        F.Txt_Make.Text = "Hino"
+        Tap(F.Tb_Save)
+        For Each V In {New With {.Reg = "TLA-101", .Make = "Hino", .Model = "2020"}, New With {.Reg = "TLB-202", .Make = "Isuzu", .Model = "2021"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.Txt_Reg.Text = V.Reg : F.Txt_Make.Text = V.Make : F.Txt_Model.Text = V.Model
+            F.Txt_Chassis.Text = "CH-" & V.Reg : F.Txt_Loading_Capacity.Text = "40000"
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Ownership_Name.Text = "Fleet Co."
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Reg.Text)
+        Tap(F.Move_Next)
+        Console.WriteLine("NEXT: " & F.Txt_Reg.Text & " " & F.Txt_Ownership_Name.Text)
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Move_First)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub VehicleIsAddedEditedBrowsedAndDeleted()
+        Scalar("delete from vehicle")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Vehicles", "call", "TradesTests.Vehicles", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("FIRST: TLA-101", Output)
+        Assert.Contains("NEXT: TLB-202 Fleet Co.", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from vehicle")))
+        Assert.Equal("Isuzu", Scalar("select Make from vehicle"))
+    End Sub
+    ' ---- Beam inward (issue 18 job 3) ----
+    Public Shared Sub BeamInward()
+        Dim F As Frm_BeamInward = Screen(Of Frm_BeamInward)()
+        ' Without a beam the inward is refused.
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        For Each B In {New With {.Beam = "5671", .Width = "72", .Weight = "310.5", .Qty = "2"}, New With {.Beam = "5672", .Width = "60", .Weight = "280", .Qty = "3"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_Beam.MyId = B.Beam : F.SlcMultiCombo_Beam.MyText = "Beam " & B.Beam
+            F.Txt_BeamWidth.Text = B.Width : F.Txt_BeamWeight.Text = B.Weight : F.Txt_BeamQty.Text = B.Qty
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_BeamQty.Text = "4"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_BeamWidth.Text & " " & F.SlcMultiCombo_Beam.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_BeamQty.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub BeamInwardIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from beaminward")
+        Party(5511, 551, "Party One")
+        Scalar("delete from items where item_id in (5671, 5672)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5671, 'Beam 72in', 1, 1, 567, 1, 1), (5672, 'Beam 60in', 1, 1, 567, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Beam Inward", "call", "TradesTests.BeamInward", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("FIRST: 72.0000 Beam 72in", Output)
+        Assert.Contains("FOUND: 4.0000", Output)
+        Assert.Contains("REPORT: Dsr_BeamInward | {beaminward.beaminward_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from beaminward")))
+        Assert.Equal(72D, CDec(Scalar("select beam_width from beaminward")))
+    End Sub
+    ' ---- Yarn inward (issue 18 job 3) ----
+    Public Shared Sub YarnInward()
+        Dim F As Frm_YarnInward = Screen(Of Frm_YarnInward)()
+        ' Without a yarn count the inward is refused.
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        For Each Y In {New With {.Yarn = "5681", .Cone = "1.5", .Packing = "24", .Bags = "10"}, New With {.Yarn = "5682", .Cone = "2", .Packing = "20", .Bags = "5"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_YarnCount.MyId = Y.Yarn : F.SlcMultiCombo_YarnCount.MyText = "Yarn " & Y.Yarn
+            F.SlcMultiCombo_YarnBrand.MyId = "5101" : F.SlcMultiCombo_YarnBrand.MyText = "Kohinoor"
+            F.Cmb_Unit.SelectedIndex = 0
+            F.Txt_ConeWt.Text = Y.Cone : F.Txt_BagPacking.Text = Y.Packing : F.Txt_Bags.Text = Y.Bags
+            Console.WriteLine("TOTAL: " & F.Txt_TotalWeight.Text)
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Bags.Text = "6"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Bags.Text & " " & F.SlcMultiCombo_YarnBrand.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_TotalWeight.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub YarnInwardIsWeighedAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from yarninward")
+        Party(5511, 551, "Party One")
+        Scalar("delete from items where item_id in (5681, 5682)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5681, '20s Cotton', 1, 1, 568, 1, 1), (5682, '30s Cotton', 1, 1, 568, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Yarn Inward", "call", "TradesTests.YarnInward", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("TOTAL: 360", Output)
+        Assert.Contains("FIRST: 10.0000 Kohinoor", Output)
+        Assert.Contains("FOUND: 240", Output)
+        Assert.Contains("REPORT: Dsr_YarnInward | {yarninward.yarninward_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from yarninward")))
+        Assert.Equal(360D, CDec(Scalar("select total_weight from yarninward")))
+    End Sub
+    ' ---- Sizing work orders (issue 18 job 2) ----
+    Public Shared Sub SizingWorkOrders()
+        Dim F As Frm_SizingWorkOrder = Screen(Of Frm_SizingWorkOrder)()
+        ' Without a beam stock the order is refused.
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        Tap(F.Tb_Save)
+        For Each W In {New With {.Length = "1200", .Ends = "3600"}, New With {.Length = "1500", .Ends = "4200"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_BeamStock.MyId = "1" : F.SlcMultiCombo_BeamStock.MyText = "Beam 1"
+            F.SlcMultiCombo_YarnStock.MyId = "1" : F.SlcMultiCombo_YarnStock.MyText = "Yarn 1"
+            F.Txt_SizingLength.Text = W.Length : F.Txt_SizingEnds.Text = W.Ends : F.Txt_SizingWidth.Text = "72" : F.Txt_BeamQty.Text = "2"
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_BeamQty.Text = "3"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_SizingEnds.Text & " | " & F.SlcMultiCombo_BeamStock.MyText & " | " & F.SlcMultiCombo_YarnStock.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_BeamQty.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub SizingWorkOrderIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from sizingworkorder") : Scalar("delete from beaminward") : Scalar("delete from yarninward")
+        Party(5511, 551, "Party One")
+        Scalar("delete from items where item_id in (5671, 5681)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5671, 'Beam 72in', 1, 1, 567, 1, 1), (5681, '20s Cotton', 1, 1, 568, 1, 1)")
+        Scalar("insert into beaminward (beaminward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, beam_id, beam_qty) values (1, 509, 1, 1, 1, 5511, 5671, 2)")
+        Scalar("insert into yarninward (yarninward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, yarn_id, bags) values (1, 508, 1, 1, 1, 5511, 5681, 10)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sizing Work Orders", "call", "TradesTests.SizingWorkOrders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("FIRST: 3600.0000 | 1 Beam 72in | 1 20s Cotton", Output)
+        Assert.Contains("FOUND: 3.0000", Output)
+        Assert.Contains("REPORT: Dsr_SizingWorkOrder | {sizingworkorder.sizingworkorder_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from sizingworkorder")))
+    End Sub
+    ' ---- Sizing orders (issue 18 job 1) ----
+    Public Shared Sub SizingOrders()
+        Dim F As Frm_SizingOrder = Screen(Of Frm_SizingOrder)()
+        ' Without a customer the order is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each O In {New With {.Quality = "Poplin", .Ends = "3600", .Weight = "450"}, New With {.Quality = "Lawn", .Ends = "4800", .Weight = "520"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+            F.Txt_RequiredQuality.Text = O.Quality : F.Txt_Ends.Text = O.Ends
+            F.SlcMultiCombo_YarnBrand.MyId = "5101" : F.SlcMultiCombo_YarnBrand.MyText = "Kohinoor"
+            F.SlcMultiCombo_YarnCount.MyId = "5111" : F.SlcMultiCombo_YarnCount.MyText = "20s"
+            F.Txt_YarnBags.Text = "10" : F.Cmb_YarnBags.SelectedIndex = 0
+            F.Txt_YarnWeight.Text = O.Weight : F.Cmb_YarnWeight.SelectedIndex = 0
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "urgent"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_RequiredQuality.Text & " " & F.SlcMultiCombo_YarnCount.MyText & " " & F.Txt_YarnWeight.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_RequiredQuality.Text & " " & F.Txt_Remarks.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub SizingOrderIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from sizingorder")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sizing Orders", "call", "TradesTests.SizingOrders", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("FIRST: Poplin 20s 450.0000", Output)
+        Assert.Contains("FOUND: Lawn urgent", Output)
+        Assert.Contains("REPORT: Dsr_SizingOrder | {sizingorder.sizingorder_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from sizingorder")))
+        Assert.Equal("Poplin", Scalar("select RequiredQuality from sizingorder"))
+    End Sub
+    ' ---- Rice stock transfer (issue 19 job 3) ----
+    Public Shared Sub RiceStockTransfer()
+        Dim F As Frm_StockTransferRice = Screen(Of Frm_StockTransferRice)()
+        For Each T In {New With {.Bags = "100", .Packing = "50", .Bardana = "20"}, New With {.Bags = "40", .Packing = "25", .Bardana = "8"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_Article.MyId = "5751" : F.SlcMultiCombo_Article.MyText = "Super Basmati"
+            F.SlcMultiCombo_BagType.MyId = "5761" : F.SlcMultiCombo_BagType.MyText = "PP Bag"
+            Pick(F.Cmb_Crop, "Crop 2026") : Pick(F.Cmb_Brand, "Golden")
+            Pick(F.Cmb_LocationFrom, "Godown One") : Pick(F.Cmb_LocationTo, "Godown Two")
+            F.Txt_Bags.Text = T.Bags : F.Txt_BagPacking.Text = T.Packing : F.Txt_BardanaWeight.Text = T.Bardana
+            Console.WriteLine("WEIGHTS: " & F.Txt_GrossWeight.Text & " " & F.Txt_NetWeight.Text)
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Bags.Text = "50"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_Bags.Text & " " & F.Cmb_LocationTo.Text)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GrossWeight.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub RiceStockTransferIsAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from transferrice")
+        Scalar("delete from items where item_id in (5751, 5761)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5761, 'PP Bag', 1, 1, 576, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Stock Transfer", "call", "TradesTests.RiceStockTransfer", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("WEIGHTS: 5,000.00 4,980.00", Output)
+        Assert.Contains("FIRST: 100.0000 Godown Two", Output)
+        Assert.Contains("FOUND: 1250.0000", Output)
+        Assert.Contains("REPORT: Dsr_StockTransferRice | {transferrice.transferrice_Id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from transferrice")))
+        Assert.Equal(4980D, CDec(Scalar("select net_wt from transferrice")))
+    End Sub
+    ' ---- Rice purchase (issue 19 job 1) ----
+    Public Shared Sub RicePurchase()
+        Dim F As Frm_PurchaseRice = Screen(Of Frm_PurchaseRice)()
+        ' Without a supplier and article the purchase is refused.
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        For Each P In {New With {.Gp = "GP-1", .Bags = "100", .Gross = "8050", .Rate = "3500"}, New With {.Gp = "GP-2", .Bags = "50", .Gross = "4025", .Rate = "3600"}}
+            If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
+            F.Txt_GpNo.Text = P.Gp : F.Txt_VehicleNo.Text = "TLA-101"
+            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_CommissionAgent.MyId = "5781" : F.SlcMultiCombo_CommissionAgent.MyText = "Agent"
+            F.SlcMultiCombo_Article.MyId = "5751" : F.SlcMultiCombo_Article.MyText = "Super Basmati"
+            F.SlcMultiCombo_BagType.MyId = "5761" : F.SlcMultiCombo_BagType.MyText = "PP Bag"
+            Pick(F.Cmb_CropYear, "Crop 2026") : Pick(F.Cmb_Location, "Godown One") : Pick(F.Cmb_Brand, "Golden")
+            F.Txt_Bags.Text = P.Bags : F.Txt_GrossWeight.Text = P.Gross : F.Txt_BagWeight.Text = "0.5"
+            F.Txt_ArticleRate.Text = P.Rate : F.Txt_BagRate.Text = "40"
+            F.Txt_FreightAmount.Text = "5000" : F.Txt_Brokery.Text = "1000"
+            Console.WriteLine("WEIGHTS: " & F.Txt_NetWeightKg.Text & " | " & F.Txt_NetWeightMnd.Text & " | " & F.Txt_ArticleAmount.Text & " | " & F.Txt_NetAmount.Text)
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Tb_Edit)
+        F.Txt_Remarks.Text = "moist"
+        Tap(F.Tb_Save)
+        Tap(F.Tb_Refresh)
+        Tap(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_GpNo.Text & " " & F.Cmb_Location.Text & " " & F.SlcMultiCombo_Article.MyText)
+        AnswerInput("2")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_GpNo.Text & " " & F.Txt_Remarks.Text)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub RicePurchaseIsWeighedAddedEditedFoundPrintedAndDeleted()
+        Scalar("delete from purchaserice")
+        Party(5511, 551, "Party One")
+        Party(5781, 578, "Agent")
+        Scalar("delete from items where item_id in (5751, 5761)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5761, 'PP Bag', 1, 1, 576, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Purchase", "call", "TradesTests.RicePurchase", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("WEIGHTS: 8,000.00 | 200.000 | 700,000.00 | 704,000.00", Output)
+        Assert.Contains("FIRST: GP-1 Godown One Super Basmati", Output)
+        Assert.Contains("FOUND: GP-2 moist", Output)
+        Assert.Contains("REPORT: Dsr_PurchaseRice | {purchaserice.purchaserice_id} = 2", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from purchaserice")))
+        Assert.Equal(8000D, CDec(Scalar("select net_weight from purchaserice")))
+    End Sub
+End Class
