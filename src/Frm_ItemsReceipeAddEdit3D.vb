@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Recipe line (Frm_Items3, Grd_Receipes2D) of the recipe selected in Grd_Receipes2M: the article
+''' Recipe line (Frm_Items3, Grd_ReceipesD or Grd_Receipes2D) of the recipe selected above it: the article
 ''' used, its quantity and unit (one of that article's units) and order, in the table
 ''' Receipe_TableName & "_d". "Add New ..." inserts a row, "Edit ..." updates the current one.
 ''' </summary>
@@ -11,6 +11,15 @@ Public Class Frm_ItemsReceipeAddEdit3D
     Public SourceForm As Frm_Items3
     Public Receipe_TableName As String
     Public SourceReceipe As String
+
+    ''' <summary>The recipe grids of the caller: "R1" the first recipe tab (Grd_ReceipesM/D), else the second.</summary>
+    Private Function GridM() As DataGridView
+        Return IIf(SourceReceipe = "R1", SourceForm.Grd_ReceipesM, SourceForm.Grd_Receipes2M)
+    End Function
+
+    Private Function GridD() As DataGridView
+        Return IIf(SourceReceipe = "R1", SourceForm.Grd_ReceipesD, SourceForm.Grd_Receipes2D)
+    End Function
 
     Friend WithEvents SlcMultiCombo_Item As New slcMultiCombo.slcMultiCombo
     Friend WithEvents Txt_Qty As New System.Windows.Forms.TextBox
@@ -74,8 +83,8 @@ Public Class Frm_ItemsReceipeAddEdit3D
     End Sub
 
     Private Sub Frm_ItemsReceipeAddEdit3D_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        If Me.Text.StartsWith("Edit") And SourceForm.Grd_Receipes2D.CurrentCellAddress.Y >= 0 Then
-            With SourceForm.Grd_Receipes2D.Rows(SourceForm.Grd_Receipes2D.CurrentCellAddress.Y)
+        If Me.Text.StartsWith("Edit") And GridD().CurrentCellAddress.Y >= 0 Then
+            With GridD().Rows(GridD().CurrentCellAddress.Y)
                 SlcMultiCombo_Item.MyId = .Cells(4).Value
                 SlcMultiCombo_Item.MyText = .Cells(5).Value
                 Txt_Qty.Text = MyConvertToDecimal(.Cells(6).Value)
@@ -85,7 +94,7 @@ Public Class Frm_ItemsReceipeAddEdit3D
             End With
         Else
             Txt_Qty.Text = 1
-            Txt_Seq.Text = SourceForm.Grd_Receipes2D.RowCount + 1
+            Txt_Seq.Text = GridD().RowCount + 1
         End If
     End Sub
 
@@ -113,8 +122,8 @@ Public Class Frm_ItemsReceipeAddEdit3D
     End Sub
 
     Private Sub Cmd_Ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Ok.Click
-        Dim GrdM As DataGridView = SourceForm.Grd_Receipes2M
-        Dim Grd As DataGridView = SourceForm.Grd_Receipes2D
+        Dim GrdM As DataGridView = GridM()
+        Dim Grd As DataGridView = GridD()
         If GrdM.CurrentCellAddress.Y < 0 Or MyConvertToDecimal(SlcMultiCombo_Item.MyId) = 0 Or MyConvertToDecimal(Txt_Qty.Text) = 0 Or Not IsNumeric(Cmb_Units.SelectedValue) Then
             MsgBox("Invalid Data", MsgBoxStyle.Critical)
             Exit Sub

@@ -1,7 +1,7 @@
 Imports MySql.Data.MySqlClient
 
 ''' <summary>
-''' Recipe header of an item (Frm_Items3, Grd_Receipes2M): quantity made, its unit (one of the
+''' Recipe header of an item (Frm_Items3, Grd_ReceipesM or Grd_Receipes2M): quantity made, its unit (one of the
 ''' item's units) and validity, in the table Receipe_TableName & "_m". "Add New ..." inserts a
 ''' row, "Edit ..." updates the current one; the grid row follows.
 ''' </summary>
@@ -11,6 +11,11 @@ Public Class Frm_ItemsReceipeAddEdit3M
     Public SourceForm As Frm_Items3
     Public Receipe_TableName As String
     Public SourceReceipe As String
+
+    ''' <summary>The recipe grids of the caller: "R1" the first recipe tab (Grd_ReceipesM/D), else the second.</summary>
+    Private Function GridM() As DataGridView
+        Return IIf(SourceReceipe = "R1", SourceForm.Grd_ReceipesM, SourceForm.Grd_Receipes2M)
+    End Function
 
     Friend WithEvents Txt_Qty As New System.Windows.Forms.TextBox
     Friend WithEvents Cmb_Units As New System.Windows.Forms.ComboBox
@@ -76,7 +81,7 @@ Public Class Frm_ItemsReceipeAddEdit3M
     Private Sub Frm_ItemsReceipeAddEdit3M_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         FillComboBox(Cmb_Units, "items_unit", "items_unit.itemunit_id", "items_unit.uom_name", " where item_id=" & MyConvertToDecimal(SourceForm.Txt_ItemId.Text) & " order by itemunit_id", "")
         If Me.Text.StartsWith("Edit") Then
-            With SourceForm.Grd_Receipes2M.Rows(SourceForm.Grd_Receipes2M.CurrentCellAddress.Y)
+            With GridM().Rows(GridM().CurrentCellAddress.Y)
                 If IsDate(.Cells(1).Value) Then Dt_From.Value = CDate(.Cells(1).Value)
                 If IsDate(.Cells(2).Value) Then Dt_To.Value = CDate(.Cells(2).Value)
                 Txt_Qty.Text = MyConvertToDecimal(.Cells(3).Value)
@@ -99,7 +104,7 @@ Public Class Frm_ItemsReceipeAddEdit3M
             MsgBox("Invalid Data", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Dim Grd As DataGridView = SourceForm.Grd_Receipes2M
+        Dim Grd As DataGridView = GridM()
         Dim Id As Long
         Dim RowNo As Integer
         Dim cmd As MySqlCommand

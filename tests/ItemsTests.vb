@@ -267,6 +267,23 @@ Public Class ItemsTests
         F.Tb_DeleteReceipe2D.PerformClick() : Pump()
         Console.WriteLine("RECIPE LINES: " & Cells(F.Grd_Receipes2D, 5, 6, 8))
 
+        ' The first recipe tab: a header and one line, through the same dialogs.
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_Receipes") : Pump()
+        OnDialog(Of Frm_ItemsReceipeAddEdit3M)(Sub(D)
+                                                   D.Txt_Qty.Text = "5"
+                                                   D.Cmd_Ok.PerformClick()
+                                               End Sub)
+        F.Tb_AddReceipeM.PerformClick() : Pump()
+        F.Grd_ReceipesM.CurrentCell = F.Grd_ReceipesM.Rows(0).Cells(3) : Pump()
+        OnDialog(Of Frm_ItemsReceipeAddEdit3D)(Sub(D)
+                                                   D.SlcMultiCombo_Item.MyId = Yeast : D.SlcMultiCombo_Item.MyText = "Yeast"
+                                                   GetType(Frm_ItemsReceipeAddEdit3D).GetMethod("SlcMultiCombo_Item_AfterSelectEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D, Nothing)
+                                                   D.Txt_Qty.Text = "4"
+                                                   D.Cmd_Ok.PerformClick()
+                                               End Sub)
+        F.Tb_AddReceipeD.PerformClick() : Pump()
+        Console.WriteLine("FIRST RECIPE: " & Cells(F.Grd_ReceipesM, 3, 5) & " | " & Cells(F.Grd_ReceipesD, 5, 6, 8) & " | " & F.Txt_SumOfQty.Text)
+
         F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_MaintenanceParameters") : Pump()
         For Each Name As String In {"Oil level", "Filter"}
             Dim Parameter As String = Name
@@ -322,6 +339,8 @@ Public Class ItemsTests
         Assert.Contains("ZERO QTY KEPT OPEN: True", Output)
         Assert.Contains("LINE EDITING: Yeast 2 Pc", Output)
         Assert.Contains("RECIPE LINES: Yeast 3 Pc" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("FIRST RECIPE: 5 Pc | Yeast 4 Pc | 4", Output)
+        Assert.Equal(4D, CDec(Scalar("select d.qty from items_receipe_d d join items_receipe_m m on m.items_receipem_id=d.items_receipem_id where m.item_id=(select item_id from items where item_name='Bread')")))
         Assert.Contains("NO NAME KEPT OPEN: True", Output)
         Assert.Contains("PARAM EDITING: Oil level R", Output)
         Assert.Contains("TEST EDITING: Moisture 10-14", Output)
