@@ -177,32 +177,6 @@ BEGIN
   CLOSE cur;
 END $$
 
-DROP PROCEDURE IF EXISTS tmp_grant_routine_reading $$
--- The program's backup (Frm_GenerateBackupAndEmail) dumps the database with its routines as the
--- database user; reading a routine's body needs SELECT on mysql.proc for a user that did not
--- define it. Every account with rights on this database gets it.
-CREATE PROCEDURE tmp_grant_routine_reading()
-BEGIN
-  DECLARE v_done INT DEFAULT 0;
-  DECLARE v_user VARCHAR(128);
-  DECLARE v_host VARCHAR(255);
-  DECLARE cur CURSOR FOR SELECT DISTINCT User, Host FROM mysql.db WHERE Db = DATABASE() AND User <> '';
-  DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
-  OPEN cur;
-  grant_loop: LOOP
-    FETCH cur INTO v_user, v_host;
-    IF v_done = 1 THEN
-      LEAVE grant_loop;
-    END IF;
-    SET @grant_sql = CONCAT('GRANT SELECT ON mysql.proc TO ', QUOTE(v_user), '@', QUOTE(v_host));
-    PREPARE stmt FROM @grant_sql;
-    EXECUTE stmt;
-    DEALLOCATE PREPARE stmt;
-  END LOOP;
-  CLOSE cur;
-END $$
 
 DELIMITER ;
 
-CALL tmp_grant_routine_reading();
-DROP PROCEDURE tmp_grant_routine_reading;

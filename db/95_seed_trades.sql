@@ -78,7 +78,8 @@ INSERT INTO vouchertype_complain (vouchertype_id, FiscalYear_Id, Company_Id, Bas
   PrintType_Id, TechnicianEnabled, TechnicianVoucherType_Id) VALUES
  (503, 1, 1, 'Frm_Complain', '', 503, 566, 0, 565, 1, 1, 101, 1, 563, 551, 1, 1, 564);
 
-INSERT INTO tmp_selected (Selected) VALUES (0);
+-- tmp_selected holds one row (the finance seed may have put it there already).
+INSERT INTO tmp_selected (Selected) SELECT 0 FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM tmp_selected);
 
 INSERT INTO vouchertype_tenders (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   Party_VoucherTypeId, fileattachment_visible, ftpServer_address, currency_vouchertypeid, LedgerAccHead_CoaId, GST_CoaId) VALUES

@@ -61,6 +61,10 @@ GRANT ALL PRIVILEGES ON \`$MAIN_DB\`.* TO '$APP_USER'@'localhost';
 GRANT ALL PRIVILEGES ON \`$MAIN_DB\`.* TO '$APP_USER'@'127.0.0.1';
 GRANT ALL PRIVILEGES ON \`$LOG_DB\`.* TO '$APP_USER'@'localhost';
 GRANT ALL PRIVILEGES ON \`$LOG_DB\`.* TO '$APP_USER'@'127.0.0.1';
+-- The backup (Frm_GenerateBackupAndEmail) dumps the database with its routines as this user;
+-- reading the body of a routine it did not define needs SELECT on mysql.proc.
+GRANT SELECT ON mysql.proc TO '$APP_USER'@'localhost';
+GRANT SELECT ON mysql.proc TO '$APP_USER'@'127.0.0.1';
 FLUSH PRIVILEGES;
 SQL
 
