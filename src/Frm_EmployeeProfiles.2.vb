@@ -77,6 +77,7 @@ Partial Public Class Frm_EmployeeProfiles
             Amount_visible = row("Amount_visible")
             Amount_caption = row("Amount_caption")
         Next
+        Fill_Setup(ds)
         ' The employee is picked in the Employee row (its settings are the EmployeeId_ ones).
         Tlp_Employee.Visible = False
         Tb_Navigation.Visible = IIf(NavigationBar_Visible = 1, True, False)
@@ -379,5 +380,76 @@ Partial Public Class Frm_EmployeeProfiles
             mdiMain.Panel1.Visible = True
         End If
         Me.Dispose()
+    End Sub
+
+    Private Sub Cmb_Company_DropDown(sender As Object, e As EventArgs) Handles Cmb_Company.DropDown
+        FillComboBox(Cmb_Company, "companies", "companies.companies_id", "companies.companies_name", "", "")
+    End Sub
+
+    Private Sub Cmb_FiscalYear_DropDown(sender As Object, e As EventArgs) Handles Cmb_FiscalYear.DropDown
+        FillComboBox(Cmb_FiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", "fiscalyear.fiscalyear_name", "", "")
+    End Sub
+
+    Private Sub Tab_List_Click(sender As Object, e As EventArgs) Handles Tab_List.Click
+        If Not HasRight("Search") Then Tab_Main.SelectedTab = Tab_Entry
+    End Sub
+
+    Private Sub Grd_Results_KeyPress(sender As Object, e As KeyPressEventArgs) Handles Grd_Results.KeyPress
+        If e.KeyChar = ChrW(Keys.Space) Then Grd_Results_DoubleClick(sender, e)
+    End Sub
+
+    ' The settings row, one setting a line, for the Setup tab.
+    Private Sub Fill_Setup(ByVal ds As DataSet)
+        Grd_Setup.Rows.Clear()
+        Grd_Setup.ColumnCount = 2
+        Grd_Setup.Columns(0).HeaderText = "Setting"
+        Grd_Setup.Columns(1).HeaderText = "Value"
+        If ds.Tables(0).Rows.Count = 0 Then Exit Sub
+        For Each Col As DataColumn In ds.Tables(0).Columns
+            Grd_Setup.Rows.Add(Col.ColumnName, ds.Tables(0).Rows(0)(Col) & "")
+        Next
+    End Sub
+
+    Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Setup.DoubleClick
+        If Grd_Setup.CurrentCellAddress.Y < 0 Then Exit Sub
+        Dim myvalue As String = InputBox(CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value), "Edit Setup", CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value))
+        If myvalue <> Nothing Then
+            Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = myvalue
+            Dim cmd As New MySqlCommand("update vouchertype_employeeprofile set `" & CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value).Replace("`", "``") & "`=@value where company_id=@company_id and fiscalyear_id=@fiscalyear_id and vouchertype_id=@vouchertype_id", conn)
+            cmd.Parameters.AddWithValue("@value", myvalue)
+            cmd.Parameters.AddWithValue("@company_id", Cmb_Company.SelectedValue)
+            cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
+            cmd.Parameters.AddWithValue("@vouchertype_id", CStr(Me.Tag))
+            cmd.ExecuteNonQuery()
+        End If
+    End Sub
+
+    ' The move and resize buttons sit above the panel: a drag moves the panel (with both its
+    ' buttons), or widens and lengthens it, by how far the mouse has travelled.
+    Private Sub Cmd_MoveFlpMaster_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseDown, Cmd_ResizeFlpMaster.MouseDown
+        dragging = True
+        beginX = e.X
+        beginY = e.Y
+    End Sub
+
+    Private Sub Cmd_MoveFlpMaster_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseUp, Cmd_ResizeFlpMaster.MouseUp
+        dragging = False
+    End Sub
+
+    Private Sub Cmd_MoveFlpMaster_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseMove
+        If dragging Then
+            For Each C As Control In {Cmd_MoveFlpMaster, Cmd_ResizeFlpMaster, Flp_Master}
+                C.Location = New Point(C.Left + e.X - beginX, C.Top + e.Y - beginY)
+            Next
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub Cmd_ResizeFlpMaster_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_ResizeFlpMaster.MouseMove
+        If dragging Then
+            Cmd_ResizeFlpMaster.Location = New Point(Cmd_ResizeFlpMaster.Left + e.X - beginX, Cmd_ResizeFlpMaster.Top + e.Y - beginY)
+            Flp_Master.Size = New Size(Flp_Master.Width + e.X - beginX, Flp_Master.Height + e.Y - beginY)
+            Me.Refresh()
+        End If
     End Sub
 End Class

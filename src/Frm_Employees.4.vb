@@ -66,6 +66,7 @@ Partial Public Class Frm_Employees
             ReasonForLeaving_VoucherTypeId = row("ReasonForLeaving_VoucherTypeId")
             ftpServer_address = row("ftpServer_address")
         Next
+        Fill_Setup(ds)
         Tb_Navigation.Visible = IIf(NavigationBar_Visible = 1, True, False)
         FillComboBox(Cmb_Gender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where VoucherType_Id=" & Gender_VoucherTypeId & " order by customertype_name", "")
         If StartupTab_Name <> "" AndAlso Tab_Main.TabPages.ContainsKey(StartupTab_Name) Then Tab_Main.SelectedTab = Tab_Main.TabPages(StartupTab_Name)
@@ -448,4 +449,78 @@ Partial Public Class Frm_Employees
         End If
         Me.Dispose()
     End Sub
+
+#Region "Setup and layout"
+    ' The settings row, one setting a line, for the Setup tab.
+    Private Sub Fill_Setup(ByVal ds As DataSet)
+        Grd_Setup.Rows.Clear()
+        Grd_Setup.ColumnCount = 2
+        Grd_Setup.Columns(0).HeaderText = "Setting"
+        Grd_Setup.Columns(1).HeaderText = "Value"
+        If ds.Tables(0).Rows.Count = 0 Then Exit Sub
+        For Each Col As DataColumn In ds.Tables(0).Columns
+            Grd_Setup.Rows.Add(Col.ColumnName, ds.Tables(0).Rows(0)(Col) & "")
+        Next
+    End Sub
+
+    Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Setup.DoubleClick
+        If Grd_Setup.CurrentCellAddress.Y < 0 Then Exit Sub
+        Dim myvalue As String = InputBox(CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value), "Edit Setup", CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value))
+        If myvalue <> Nothing Then
+            Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = myvalue
+            Dim cmd As New MySqlCommand("update vouchertype_emp set `" & CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value).Replace("`", "``") & "`=@value where company_id=@company_id and fiscalyear_id=@fiscalyear_id and vouchertype_id=@vouchertype_id", conn)
+            cmd.Parameters.AddWithValue("@value", myvalue)
+            cmd.Parameters.AddWithValue("@company_id", Cmb_Company.SelectedValue)
+            cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
+            cmd.Parameters.AddWithValue("@vouchertype_id", CStr(Me.Tag))
+            cmd.ExecuteNonQuery()
+        End If
+    End Sub
+
+    ' The move and resize buttons sit above their panel: a drag moves the panel (with both its
+    ' buttons), or widens and lengthens it, by how far the mouse has travelled.
+    Private Sub Cmd_MoveFlpMaster_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseDown, Cmd_ResizeFlpMaster.MouseDown, Cmd_MovePanelDetail.MouseDown, Cmd_ResizeDetailPanel.MouseDown
+        dragging = True
+        beginX = e.X
+        beginY = e.Y
+    End Sub
+
+    Private Sub Cmd_MoveFlpMaster_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseUp, Cmd_ResizeFlpMaster.MouseUp, Cmd_MovePanelDetail.MouseUp, Cmd_ResizeDetailPanel.MouseUp
+        dragging = False
+    End Sub
+
+    Private Sub Cmd_MoveFlpMaster_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseMove
+        If dragging Then
+            For Each C As Control In {Cmd_MoveFlpMaster, Cmd_ResizeFlpMaster, Flp_Master}
+                C.Location = New Point(C.Left + e.X - beginX, C.Top + e.Y - beginY)
+            Next
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub Cmd_ResizeFlpMaster_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_ResizeFlpMaster.MouseMove
+        If dragging Then
+            Cmd_ResizeFlpMaster.Location = New Point(Cmd_ResizeFlpMaster.Left + e.X - beginX, Cmd_ResizeFlpMaster.Top + e.Y - beginY)
+            Flp_Master.Size = New Size(Flp_Master.Width + e.X - beginX, Flp_Master.Height + e.Y - beginY)
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub Cmd_MovePanelDetail_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_MovePanelDetail.MouseMove
+        If dragging Then
+            For Each C As Control In {Cmd_MovePanelDetail, Cmd_ResizeDetailPanel, Tab_Detail}
+                C.Location = New Point(C.Left + e.X - beginX, C.Top + e.Y - beginY)
+            Next
+            Me.Refresh()
+        End If
+    End Sub
+
+    Private Sub Cmd_ResizeDetailPanel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Cmd_ResizeDetailPanel.MouseMove
+        If dragging Then
+            Cmd_ResizeDetailPanel.Location = New Point(Cmd_ResizeDetailPanel.Left + e.X - beginX, Cmd_ResizeDetailPanel.Top + e.Y - beginY)
+            Tab_Detail.Size = New Size(Tab_Detail.Width + e.X - beginX, Tab_Detail.Height + e.Y - beginY)
+            Me.Refresh()
+        End If
+    End Sub
+#End Region
 End Class

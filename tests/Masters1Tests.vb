@@ -214,6 +214,15 @@ Public Class Masters1Tests
         Assert.Equal(0L, CLng(Scalar("select count(*) from employees_m where FirstName='Zubair' and SecondName='E'")))
     End Sub
 
+    <Fact>
+    Public Sub EmployeesSetupGridEditWritesSettingsRow()
+        Scalar("update vouchertype_emp set ftpServer_address='' where company_id=1 and fiscalyear_id=1")
+        Dim Output As String = RunAsAdmin("Employees", "EmployeesSetup")
+        Assert.Contains("SETTING: ftpServer_address", Output)
+        Assert.Equal("ftp://127.0.0.1/hr/", Scalar("select ftpServer_address from vouchertype_emp where company_id=1 and fiscalyear_id=1 and vouchertype_id=63"))
+        Scalar("update vouchertype_emp set ftpServer_address='' where company_id=1 and fiscalyear_id=1")
+    End Sub
+
 #Region "Chart of accounts"
     Public Shared Sub Hold() ' TEMP
         Pump(10)
@@ -532,6 +541,29 @@ Public Class Masters1Tests
         Raise(F.Grd_Results, "OnDoubleClick", EventArgs.Empty)
         Console.WriteLine("OPENED: " & F.Txt_FirstName.Text)
         Click(F.Tb_Delete)
+    End Sub
+    ' Double-clicks the ftpServer_address line of the Setup tab and answers the prompt.
+    Public Shared Sub EmployeesSetup()
+        Dim F As Frm_Employees = Screen(Of Frm_Employees)()
+        F.Tab_Main.SelectedTab = F.Tab_Setup
+        Pump(0.2)
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "ftpServer_address").Cells(1)
+        Console.WriteLine("SETTING: " & F.Grd_Setup.CurrentRow.Cells(0).Value)
+        WhenReady(Function() Application.OpenForms.Cast(Of Form).Any(Function(D) D.Visible AndAlso D.Modal AndAlso D.Text = "Edit Setup"),
+                  Sub()
+                      Dim D As Form = Application.OpenForms.Cast(Of Form).First(Function(X) X.Visible AndAlso X.Modal AndAlso X.Text = "Edit Setup")
+                      Dim All As New List(Of Control)
+                      Dim Walk As Action(Of Control) = Sub(P)
+                                                           For Each C As Control In P.Controls
+                                                               All.Add(C)
+                                                               Walk(C)
+                                                           Next
+                                                       End Sub
+                      Walk(D)
+                      All.OfType(Of TextBox).First.Text = "ftp://127.0.0.1/hr/"
+                      All.OfType(Of Button).First(Function(B) B.DialogResult = DialogResult.OK OrElse B Is D.AcceptButton).PerformClick()
+                  End Sub)
+        Raise(F.Grd_Setup, "OnDoubleClick", EventArgs.Empty)
     End Sub
 #End Region
 End Class
