@@ -409,9 +409,11 @@ Partial Module Common
         da.SelectCommand = MyCmd
         da.Fill(ds, TblName)
 
-        obj.DataSource = ds
-        obj.DisplayMember = NameField
-        obj.ValueMember = idField
+        ' Bound to the table itself with plain column names, as in FillComboBox (Mono's lists do
+        ' not follow a "table.column" member path into a DataSet).
+        obj.DataSource = ds.Tables(0)
+        obj.DisplayMember = Mid(NameField, InStrRev(NameField, ".") + 1)
+        obj.ValueMember = Mid(idField, InStrRev(idField, ".") + 1)
     End Sub
 
     Private Function SplitStringIntoArray(ByVal StringToSplit As String)

@@ -329,7 +329,7 @@ Public Class AdminTests
     End Sub
     <Fact>
     Public Sub ScheduledBackupDumpsZipsAndSavesToTheUsersFolder()
-        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex_backup_test")
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex_backup_test_" & Database)
         If IO.Directory.Exists(Folder) Then IO.Directory.Delete(Folder, True)
         MakeUser("t_backup", "pw", Today.AddDays(30), ", BackupEmailSending_Enabled=1, BackupEmailSending_Time=if(second(now()) < 40, now(), now() + interval 30 second), PingTime_Backup=1000, BackupSendingMethod_Id=2, BackupLocalFolderName='" & Folder & "'")
         Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_FOLDER", Folder}}, "login", "t_backup", "pw", "call", "AdminTests.WaitForBackup", "quit")
