@@ -25,3 +25,10 @@ ALTER TABLE salerice_articles_d
   DROP COLUMN IF EXISTS location_name,
   DROP COLUMN IF EXISTS crop_name,
   DROP COLUMN IF EXISTS brand_name;
+
+-- Shipments (Frm_ShipmentCollection): the courier's tracking numbers are alphanumeric and the
+-- screen tells an unbooked packet by "0"; its payment status is the courier's word ("Paid"),
+-- which the search filters on.
+ALTER TABLE couriershipments
+  MODIFY COLUMN CourierTracking_Id varchar(50) NOT NULL DEFAULT '0',
+  MODIFY COLUMN receipt_status varchar(50) NOT NULL DEFAULT '';

@@ -418,7 +418,7 @@ Partial Public Class Frm_ShipmentCollection
         Txt_ConsigneeAddress.Text = ""
         Txt_PacketId.Text = ""
         Txt_ProductDescription.Text = ""
-        Txt_CourierTrackingId.Text = ""
+        Txt_CourierTrackingId.Text = "0"
         Txt_ShipperCNIC.Text = ""
         Txt_ConsigneePhone2.Text = ""
         Txt_BookedPacketCollectAmount.Text = "0"

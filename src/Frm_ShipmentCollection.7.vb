@@ -171,7 +171,7 @@ err:
         Dim mydata As Object = Jser.Deserialize(Of Object)(responseFromServer)
         Dim TrackingDetail As String = ""
         Dim i As Integer
-        For i = 0 To UBound(mydata("packet_list")(0)("Tracking Detail"))
+        For i = 0 To CType(mydata("packet_list")(0)("Tracking Detail"), System.Collections.ICollection).Count - 1
             TrackingDetail = TrackingDetail & IIf(TrackingDetail.Length = 0, "", vbNewLine) _
                         & mydata("packet_list")(0)("Tracking Detail")(i)("Activity_datetime") & vbTab _
                         & mydata("packet_list")(0)("Tracking Detail")(i)("Status")

@@ -92,8 +92,8 @@ Partial Public Class Frm_ShipmentCollection
         Else
             Return False
         End If
-        consignee_city = 592
-        shipper_city = 592
+        consignee_city = Get_CityID_Leopard(API_Key, API_Password, ConsigneeCity, shipment_type)
+        shipper_city = Get_CityID_Leopard(API_Key, API_Password, ShipperCity, shipment_type)
         Dim shipper_Ref As Integer = 0
         Dim ds_customer As DataSet = MyDataSet("select ref from customers where customer_id='" & MySqlHelper.EscapeString(Shipper & "") & "'", "customers")
         If ds_customer.Tables(0).Rows.Count > 0 Then shipper_Ref = ds_customer.Tables(0).Rows(0).Item(0)

@@ -1,0 +1,94 @@
+Imports System.Reflection
+
+' Issue 17 job 3 (the courier's web service of Shipments) and issue 19 (the rice purchase report,
+' rice processing).
+Public Class Rice2Tests
+
+    ' Clicks a tool strip button as the user does.
+    Private Shared Sub Tap(ByVal Item As ToolStripItem)
+        GetType(ToolStripItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Item, {EventArgs.Empty})
+        Pump(0.1)
+    End Sub
+
+    ' Picks the item with this text in a combo, as the user does.
+    Private Shared Sub Pick(ByVal Box As ComboBox, ByVal Text As String)
+        Box.SelectedIndex = Box.FindStringExact(Text)
+        Pump(0.1)
+    End Sub
+
+    Private Shared Sub Party(ByVal Id As Integer, ByVal VoucherType As Integer, ByVal Name As String)
+        Scalar("delete from customers where customer_id=@p0", Id)
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active) values (@p0, @p1, 1, 1, @p2, '0300', 1)", Id, VoucherType, Name)
+    End Sub
+
+    ' The courier stand-in keeps its packets in this file (stubs/Services/Serve.vb).
+    Private Shared ReadOnly CourierPackets As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "courier", "packets.json")
+
+    ' The courier delivers a packet: its status at the courier becomes "Delivered".
+    Private Shared Sub CourierDelivers(ByVal TrackNumber As String)
+        Dim Pattern As String = "(""track_number"":""" & TrackNumber & """[^}]*""status"":)""[^""]*"""
+        IO.File.WriteAllText(CourierPackets, Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(CourierPackets), Pattern, "$1""Delivered"""))
+    End Sub
+
+    ' ---- Shipments: book with the courier, track, payments and charges (issue 17 job 3) ----
+    Public Shared Sub CourierJobs()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Shipper.MyId = "5623" : F.SlcMultiCombo_Shipper.MyText = "Rice2 Shop"
+        F.Txt_ShipperName.Text = "Rice2 Shop" : F.Txt_ShipperPhone.Text = "03001234567"
+        F.SlcMultiCombo_ShipperCity.MyId = "5051" : F.SlcMultiCombo_ShipperCity.MyText = "Karachi"
+        F.Txt_ConsigneeName.Text = "Bilal" : F.Txt_ConsigneePhone.Text = "03017654321"
+        F.Txt_ConsigneeAddress.Text = "Street 9"
+        F.SlcMultiCombo_ConsigneeCity.MyId = "5052" : F.SlcMultiCombo_ConsigneeCity.MyText = "Lahore"
+        F.SlcMultiCombo_ConsigneeCountry.MyId = "5061" : F.SlcMultiCombo_ConsigneeCountry.MyText = "Pakistan"
+        F.Txt_PacketId.Text = "2501" : F.Txt_BookedPacketCollectAmount.Text = "3000"
+        F.Txt_BookedPacketWeight.Text = "1.2" : F.Txt_Pieces.Text = "1"
+        F.Cmb_ShipmentType.SelectedValue = 5031
+        Pick(F.Cmb_CourierCompanySentVia, "Rice2 Courier")
+        Tap(F.Tb_Save)
+        Tap(F.tb_Upload)
+        Dim TrackNumber As String = F.Txt_CourierTrackingId.Text
+        Console.WriteLine("BOOKED: " & TrackNumber)
+        Tap(F.tb_Upload)
+        Tap(F.Tb_UpdateDeliveryStatus)
+        Console.WriteLine("STATUS: " & F.Txt_DeliveryStatus.Text)
+        CourierDelivers(TrackNumber)
+        Tap(F.Tb_UpdateDeliveryStatus)
+        Console.WriteLine("STATUS: " & F.Txt_DeliveryStatus.Text)
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        Tap(F.Tb_SelectedUpdateCourierChq)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentIsBookedTrackedAndItsCourierPaymentAndChargesFetched()
+        Scalar("delete from couriershipments")
+        Party(5623, 562, "Rice2 Shop")
+        Party(5573, 557, "Rice2 Courier")
+        Scalar("update customers set ref='77' where customer_id=5623")
+        Scalar("update users set Logged_In=0 where user_name='admin'")
+        Scalar("update customers set API_Key='rice2-key', API_Password='rice2-pass', API_ManualConnected=1 where customer_id=5573")
+        Scalar("delete from customer_type where customertype_id=5251")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name, defa, fiscalyear_id, company_id, owner_Id, ispostable) values (5251, 558, 9, 'CBK', 'Consignment Booked', 0, 1, 1, 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "Rice2Tests.CourierJobs", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Uploaded successfully", Output)
+        Assert.Contains("MSG: Tracking-number already present", Output)
+        Assert.Contains("STATUS: Consignment Booked", Output)
+        Assert.Contains("STATUS: Delivered", Output)
+        Dim TrackNumber As String = CStr(Scalar("select CourierTracking_Id from couriershipments"))
+        Assert.Matches("^LE\d+$", TrackNumber)
+        Assert.Contains("BOOKED: " & TrackNumber, Output)
+        Assert.Equal(5042, CInt(Scalar("select DeliveryStatus_Id from couriershipments")))
+        Assert.EndsWith("Delivered", CStr(Scalar("select TrackingDetail from couriershipments")))
+        Assert.Equal("Paid", CStr(Scalar("select receipt_status from couriershipments")))
+        Assert.Equal("INV-" & TrackNumber, CStr(Scalar("select receipt_invoice_cheque_no from couriershipments")))
+        ' 1.2 kg is charged as 1.5 kg: 150 + 2 x 90 = 330, cash handling 1% of 3000, fuel 12%.
+        Assert.Equal(1.5D, CDec(Scalar("select weight_charged from couriershipments")))
+        Assert.Equal(330D, CDec(Scalar("select shipment_charges from couriershipments")))
+        Assert.Equal(30D, CDec(Scalar("select cash_handling_charges from couriershipments")))
+        Assert.Equal(399.6D, CDec(Scalar("select net_charges from couriershipments")))
+        Assert.Equal(463.54D, CDec(Scalar("select gross_charges from couriershipments")))
+    End Sub
+End Class
