@@ -54,7 +54,7 @@ Partial Public Class rpt_PurchaseRiceReport
     ''' The fiscal-year and company combos must be filled and positioned before the date lookup and
     ''' Setup_VoucherType, because both read their SelectedValue.
     ''' </summary>
-    Private Sub rpt_VoucherRegister_Load(sender As Object, e As EventArgs)
+    Private Sub rpt_VoucherRegister_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Common.FillComboBox(Cmb_Companies, "companies", "companies.companies_id", "companies.companies_name", "", "")
         Common.FillComboBox(Cmb_FiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", "fiscalyear.fiscalyear_name", "", "")
 

@@ -16,6 +16,19 @@ Public Class Rice2Tests
         Pump(0.1)
     End Sub
 
+    ' Opens a picker's list (its Dropdown event fills it) and picks its first row, as the user does.
+    Private Shared Sub PickFirst(ByVal Picker As slcMultiCombo.slcMultiCombo)
+        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Flags).Invoke(Picker, Nothing)
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", Flags).Invoke(Picker, {0})
+        Pump(0.1)
+    End Sub
+
+    Private Shared Function Report() As String
+        Dim V = App.Frm_PrintPreview.rpt_Viewer
+        Return If(V.ReportSource Is Nothing, "", V.ReportSource.GetType.Name) & " | " & V.SelectionFormula
+    End Function
+
     Private Shared Sub Party(ByVal Id As Integer, ByVal VoucherType As Integer, ByVal Name As String)
         Scalar("delete from customers where customer_id=@p0", Id)
         Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active) values (@p0, @p1, 1, 1, @p2, '0300', 1)", Id, VoucherType, Name)
@@ -90,5 +103,36 @@ Public Class Rice2Tests
         Assert.Equal(30D, CDec(Scalar("select cash_handling_charges from couriershipments")))
         Assert.Equal(399.6D, CDec(Scalar("select net_charges from couriershipments")))
         Assert.Equal(463.54D, CDec(Scalar("select gross_charges from couriershipments")))
+    End Sub
+
+    ' ---- Rice purchase report: general, item-wise, party-wise (issue 19 job 5) ----
+    Public Shared Sub PurchaseRiceReport()
+        Dim F As rpt_PurchaseRiceReport = Screen(Of rpt_PurchaseRiceReport)()
+        Console.WriteLine("BUTTONS: " & F.Cmd_General.Visible & " " & F.Cmd_ItemWise.Visible & " " & F.Cmd_PartyWise.Visible)
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_General)
+        Console.WriteLine("GENERAL: " & Report())
+        PickFirst(F.SlcMultiCombo_Customer)
+        F.Txt_Vehicle.Text = "lhr-1"
+        Press(F.Cmd_PartyWise)
+        Console.WriteLine("PARTYWISE: " & Report())
+        F.SlcMultiCombo_Customer.MyId = "" : F.SlcMultiCombo_Customer.MyText = ""
+        PickFirst(F.SlcMultiCombo_Item)
+        Press(F.Cmd_ItemWise)
+        Console.WriteLine("ITEMWISE: " & Report())
+    End Sub
+
+    <Fact>
+    Public Sub RicePurchaseReportPrintsGeneralPartyWiseAndItemWise()
+        Scalar("update users set Logged_In=0 where user_name='admin'")
+        Party(5515, 551, "Rice2 Supplier")
+        Scalar("delete from items where item_id=5751")
+        Scalar("insert into items (item_id, vouchertype_id, item_name) values (5751, 575, 'Rice2 Paddy')")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Purchase Report", "call", "Rice2Tests.PurchaseRiceReport", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("BUTTONS: True True True", Output)
+        Assert.Contains("GENERAL: Dsr_PurchaseRiceReportGeneral | {purchaserice.fiscalyear_id} = 1 and  {purchaserice.company_id} = 1 and  {purchaserice.vouchertype_id} in [521] and  True", Output)
+        Assert.Contains("PARTYWISE: Dsr_PurchaseRiceReportPartyWise | UCASE({purchaserice.vehicle_no}) like '*LHR-1*' and  {purchaserice.supplier_id} = 5515 and", Output)
+        Assert.Contains("ITEMWISE: Dsr_PurchaseRiceReportItemWise | UCASE({purchaserice.vehicle_no}) like '*LHR-1*' and  {purchaserice.article_id} = 5751 and", Output)
     End Sub
 End Class
