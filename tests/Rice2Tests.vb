@@ -112,11 +112,13 @@ Public Class Rice2Tests
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
         Press(F.Cmd_General)
         Console.WriteLine("GENERAL: " & Report())
+        F.SlcMultiCombo_Customer.MyText = "Rice2 Supplier"
         PickFirst(F.SlcMultiCombo_Customer)
         F.Txt_Vehicle.Text = "lhr-1"
         Press(F.Cmd_PartyWise)
         Console.WriteLine("PARTYWISE: " & Report())
         F.SlcMultiCombo_Customer.MyId = "" : F.SlcMultiCombo_Customer.MyText = ""
+        F.SlcMultiCombo_Item.MyText = "Rice2 Paddy"
         PickFirst(F.SlcMultiCombo_Item)
         Press(F.Cmd_ItemWise)
         Console.WriteLine("ITEMWISE: " & Report())
@@ -126,13 +128,13 @@ Public Class Rice2Tests
     Public Sub RicePurchaseReportPrintsGeneralPartyWiseAndItemWise()
         Scalar("update users set Logged_In=0 where user_name='admin'")
         Party(5515, 551, "Rice2 Supplier")
-        Scalar("delete from items where item_id=5751")
-        Scalar("insert into items (item_id, vouchertype_id, item_name) values (5751, 575, 'Rice2 Paddy')")
+        Scalar("delete from items where item_id=5759")
+        Scalar("insert into items (item_id, vouchertype_id, item_name) values (5759, 575, 'Rice2 Paddy')")
         Dim Output As String = Run("login", "admin", "admin", "open", "Rice Purchase Report", "call", "Rice2Tests.PurchaseRiceReport", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("BUTTONS: True True True", Output)
         Assert.Contains("GENERAL: Dsr_PurchaseRiceReportGeneral | {purchaserice.fiscalyear_id} = 1 and  {purchaserice.company_id} = 1 and  {purchaserice.vouchertype_id} in [521] and  True", Output)
         Assert.Contains("PARTYWISE: Dsr_PurchaseRiceReportPartyWise | UCASE({purchaserice.vehicle_no}) like '*LHR-1*' and  {purchaserice.supplier_id} = 5515 and", Output)
-        Assert.Contains("ITEMWISE: Dsr_PurchaseRiceReportItemWise | UCASE({purchaserice.vehicle_no}) like '*LHR-1*' and  {purchaserice.article_id} = 5751 and", Output)
+        Assert.Contains("ITEMWISE: Dsr_PurchaseRiceReportItemWise | UCASE({purchaserice.vehicle_no}) like '*LHR-1*' and  {purchaserice.article_id} = 5759 and", Output)
     End Sub
 End Class
