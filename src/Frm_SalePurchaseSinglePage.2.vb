@@ -43,5 +43,6 @@ Partial Public Class Frm_SalePurchaseSinglePage
         Else
             ShowComboText(Tb_CmbCompany, Global_CompanyId)
         End If
+        Setup_Screen()
     End Sub
 End Class

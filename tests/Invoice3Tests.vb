@@ -172,4 +172,114 @@ Public Class Invoice3Tests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("SINGLE: Sale/Purchase Single Page / 2026-2027 / DORNEMEX / False", Output)
     End Sub
+    ' Scenario: on the List tab, search the day's invoices, first for a number that does not
+    ' exist, then all; open the found one by double-clicking it.
+    Public Shared Sub SearchInvoices()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        F.Tab_Main.SelectedTab = F.Tab_List
+        Pump()
+        F.Txt_VoucherIdFrom.Text = "99"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count)
+        F.Txt_VoucherIdFrom.Text = ""
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count & " #" & CStr(F.Grd_Results.Rows(0).Cells("Trans Id").Value) & " " & CStr(F.Grd_Results.Rows(0).Cells("Item").Value))
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows(0).Cells("Trans Id")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Results, {EventArgs.Empty})
+        Pump(0.5)
+        Console.WriteLine("OPENED: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text & " LINES: " & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheListTabFindsTheDaysInvoicesAndOpensOne()
+        MakeData()
+        Assert.Contains("SAVED: 1", Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddInvoice", "quit"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.SearchInvoices", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("FOUND: 0" & vbLf & "FOUND: 2 #1 Green Tea", Output)
+        Assert.Contains("OPENED: 1 R-1 LINES: 2", Output)
+    End Sub
+
+    ' Scenario: an invoice with the customer's cell number is saved and printed; the voucher type
+    ' sends its SMS through the HTTP gateway at print.
+    Public Shared Sub PrintInvoiceWithSms()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Tb_Add)
+        AddLine(F, "Green", "2")
+        Pick(F.SlcMultiCombo_Customer, "Test")
+        F.Txt_CellNumber.Text = "03001234567"
+        Click(F.Tb_Save)
+        Click(F.Tb_Print)
+        WaitFor(Function() Not F.Bw_SmsHttp.IsBusy, 15)
+        Console.WriteLine("PRINTED: " & F.Txt_DisplayId.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PrintingAnInvoiceSendsItsSmsThroughTheGateway()
+        MakeData()
+        Scalar("delete from sms_strings where smsString_id=2580")
+        Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (2580, 'Invoice @@2 of Rs @@3 is ready')")
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsToSend_Id=2580, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2' where vouchertype_id=250")
+        Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
+        Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.PrintInvoiceWithSms", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("PRINTED: 1", Output)
+            Dim Sent As String() = IO.File.ReadAllLines(LogFile).Skip(Before).ToArray()
+            Assert.Contains(Sent, Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240.00 is ready"))
+        Finally
+            Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='' where vouchertype_id=250")
+        End Try
+    End Sub
+
+    ' Enters one transaction on the single page: Sale (0) or Purchase (1), party, item, qty, rate.
+    Private Shared Sub EnterSinglePage(ByVal F As Frm_SalePurchaseSinglePage, ByVal TransType As Integer, ByVal Party As String, ByVal Item As String, ByVal Qty As String, ByVal Rate As String)
+        Click(F.Tb_Add)
+        F.Cmb_TransType.SelectedIndex = TransType
+        F.Cmb_Party.SelectedIndex = F.Cmb_Party.FindString(Party)
+        Pick(F.SlcMultiCombo_Item, Item)
+        F.Txt_Qty.Text = Qty
+        F.Txt_Rate.Text = Rate
+        Pump(0.1)
+    End Sub
+
+    ' Scenario: two purchases of one item, then a sale of it, first without its quantity (refused);
+    ' the sale shows the avg. cost, balance and gain; the results list both kinds with totals.
+    Public Shared Sub EnterSalesAndPurchases()
+        Dim F As Frm_SalePurchaseSinglePage = Screen(Of Frm_SalePurchaseSinglePage)()
+        EnterSinglePage(F, 1, "Test", "Green", "10", "100")
+        Click(F.Tb_Save)
+        EnterSinglePage(F, 1, "Test", "Green", "5", "130")
+        Click(F.Tb_Save)
+        EnterSinglePage(F, 0, "Test", "Green", "", "150")
+        Click(F.Tb_Save)
+        F.Txt_Qty.Text = "4"
+        Console.WriteLine("SALE: avg=" & F.Txt_AvgCost.Text & " bal=" & F.Txt_BalQty.Text & " amount=" & F.Txt_Amount.Text & " gain=" & F.Txt_GainLoss.Text)
+        Click(F.Tb_Save)
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: sale=" & F.Grd_ResultsSale.Rows.Count & " purchase=" & F.Grd_ResultsPurchase.Rows.Count)
+        For Each R As DataGridViewRow In F.Grd_Totals.Rows
+            Console.WriteLine("TOTAL: " & CStr(R.Cells("Type").Value) & " " & CDec(R.Cells("Qty").Value).ToString("0.00") & " " & CDec(R.Cells("Amount").Value).ToString("0.00"))
+        Next
+        Click(F.Move_First)
+        Console.WriteLine("FIRST: " & F.Txt_DisplayId.Text & " " & F.Cmb_TransType.Text & " " & F.Cmb_Party.Text & " " & F.Txt_Qty.Text)
+    End Sub
+
+    <Fact>
+    Public Sub TheSinglePageEntersSalesAndPurchasesAndShowsTheirResults()
+        MakeData()
+        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where vouchertype_id=252)")
+        Scalar("delete from saletax_m where vouchertype_id=252")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale/Purchase Single Page", "call", "Invoice3Tests.EnterSalesAndPurchases", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please enter the Qty.", Output)
+        Assert.Contains("SALE: avg=110.00 bal=15.00 amount=600.00 gain=160.00", Output)
+        Assert.Contains("RESULTS: sale=1 purchase=2", Output)
+        Assert.Contains("TOTAL: Sale 4.00 600.00" & vbLf & "TOTAL: Purchase 15.00 1650.00", Output)
+        Assert.Contains("FIRST: 1 Purchase Test Customer 10.00", Output)
+        Assert.Equal(3L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=252")))
+        Assert.Equal(11D, CDec(Scalar("select sum(qty) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=252")))
+        Assert.Equal(0L, CLng(Scalar("select QtyPositve from saletax_m where vouchertype_id=252 and Display_Id='3'")))
+    End Sub
 End Class

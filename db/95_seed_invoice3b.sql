@@ -1,0 +1,8 @@
+-- Area invoice3b (issue 11, continued): the single-page sale/purchase screen (252, registered
+-- by the invoice3 seed) takes its customers and suppliers from the invoice customer list (253)
+-- and its items from the invoice item list (254), shows avg. cost and balance quantity, and
+-- refreshes its results after a save.
+UPDATE vouchertype_trans_singlepage
+   SET Cust_VoucherTypeId = 253, Supp_VoucherTypeId = 253, Item_VouchertypeId = 254,
+       AvgCost_Visible = 1, BalQty_Visible = 1, AutoRefreshAfterDataManipulation = 1
+ WHERE vouchertype_id = 252;
