@@ -6,3 +6,7 @@ UPDATE vouchertype_trans_singlepage
    SET Cust_VoucherTypeId = 253, Supp_VoucherTypeId = 253, Item_VouchertypeId = 254,
        AvgCost_Visible = 1, BalQty_Visible = 1, AutoRefreshAfterDataManipulation = 1
  WHERE vouchertype_id = 252;
+
+-- The sale invoice's lines (250) carry no destination location (the line editor fills only the
+-- source location), so the List tab's detailed search joins no destination location either.
+UPDATE vouchertype_trans SET ToLocationD_Visible = 0 WHERE vouchertype_id = 250;

@@ -219,7 +219,7 @@ Public Class Invoice3Tests
         MakeData()
         Scalar("delete from sms_strings where smsString_id=2580")
         Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (2580, 'Invoice @@2 of Rs @@3 is ready')")
-        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsToSend_Id=2580, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2' where vouchertype_id=250")
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsToSend_Id=2580, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=250")
         Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
         Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
         Try
@@ -229,7 +229,7 @@ Public Class Invoice3Tests
             Dim Sent As String() = IO.File.ReadAllLines(LogFile).Skip(Before).ToArray()
             Assert.Contains(Sent, Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240.00 is ready"))
         Finally
-            Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='' where vouchertype_id=250")
+            Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=250")
         End Try
     End Sub
 
