@@ -38,8 +38,8 @@ Partial Public Class rpt_TrialStock3
 
         ' The date is built from year, month and day parts, so the formula does not depend on the
         ' locale's date format.
-        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & Day(Dt_ExpiryFrom.Value) & ") and ")
-        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & Day(Dt_ExpiryTo.Value) & ") and ")
+        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & DateAndTime.Day(Dt_ExpiryFrom.Value) & ") and ")
+        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrialClosingOnly.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & DateAndTime.Day(Dt_ExpiryTo.Value) & ") and ")
         ' Each clause ends in "and", and the final "True" closes the chain. With no filter set the
         ' result is just "True". With only Attrib2 = "A" it is "{proc_stkTrialClosingOnly.Attrib2}
         ' = 'A' and  True".
@@ -57,8 +57,8 @@ Partial Public Class rpt_TrialStock3
     ''' </summary>
     Private Function MakeCriteria6Col() As String
 
-        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrial4Col.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & Day(Dt_ExpiryFrom.Value) & ") and ")
-        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrial4Col.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & Day(Dt_ExpiryTo.Value) & ") and ")
+        Dim ExFrm As Object = IIf(Dt_ExpiryFrom.Checked = False, "", "{proc_stkTrial4Col.Attrib1} >= Date (" & Year(Dt_ExpiryFrom.Value) & "," & Month(Dt_ExpiryFrom.Value) & "," & DateAndTime.Day(Dt_ExpiryFrom.Value) & ") and ")
+        Dim ExTo As Object = IIf(Dt_ExpiryTo.Checked = False, "", "{proc_stkTrial4Col.Attrib1} <= Date (" & Year(Dt_ExpiryTo.Value) & "," & Month(Dt_ExpiryTo.Value) & "," & DateAndTime.Day(Dt_ExpiryTo.Value) & ") and ")
         MakeCriteria6Col = ExFrm & ExTo _
                     & IIf(Cmb_Attrib2.Text = "", "", "{proc_stkTrial4Col.Attrib2} = '" & Cmb_Attrib2.Text & "' and  ") _
                     & IIf(Cmb_Attrib3.Text = "", "", "{proc_stkTrial4Col.Attrib3} = '" & Cmb_Attrib3.Text & "' and  ") _
@@ -184,7 +184,7 @@ Partial Public Class rpt_TrialStock3
         End If
     End Sub
 
-    Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_COA.AfterCheck
         OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
     End Sub
 
@@ -224,7 +224,7 @@ Partial Public Class rpt_TrialStock3
         Next
     End Sub
 
-    Private Sub rpt_LedgerAcc_Shown(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub rpt_LedgerAcc_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
 
         Dim sql As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ")" _
                          & " AND (rights.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "')" & " )" _
@@ -279,12 +279,12 @@ Partial Public Class rpt_TrialStock3
         Next
     End Sub
 
-    Private Sub SlcMultiCombo_Item_AfterSelectEvent()
+    Private Sub SlcMultiCombo_Item_AfterSelectEvent() Handles SlcMultiCombo_Item.AfterSelectEvent
         Tvw_COA.CollapseAll()
         CallRecursive(Tvw_COA, SlcMultiCombo_Item.MyId)
     End Sub
 
-    Private Sub SlcMultiCombo_Item_Dropdown()
+    Private Sub SlcMultiCombo_Item_Dropdown() Handles SlcMultiCombo_Item.Dropdown
         ' Exit if either combo has no numeric selection, because both values are concatenated into
         ' the SQL below.
         If Not IsNumeric(Cmb_Companies.SelectedValue) Or Not IsNumeric(Cmb_FiscalYear.SelectedValue) Then Exit Sub
@@ -301,7 +301,7 @@ Partial Public Class rpt_TrialStock3
         SlcMultiCombo_Item.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 
-    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub Txt_Barcode_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Barcode.KeyPress
         ' The lookup runs only on Enter (character code 13).
         If Asc(e.KeyChar) <> 13 Then Exit Sub
 
