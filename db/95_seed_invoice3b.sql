@@ -8,5 +8,6 @@ UPDATE vouchertype_trans_singlepage
  WHERE vouchertype_id = 252;
 
 -- The sale invoice's lines (250) carry no destination location (the line editor fills only the
--- source location), so the List tab's detailed search joins no destination location either.
-UPDATE vouchertype_trans SET ToLocationD_Visible = 0 WHERE vouchertype_id = 250;
+-- source location), so the List tab's detailed search, and the printing screen's (251) that finds
+-- them, join no destination location either.
+UPDATE vouchertype_trans SET ToLocationD_Visible = 0 WHERE vouchertype_id IN (250, 251);
