@@ -27,15 +27,18 @@ VALUES (230, 230, 1, 'NONE', 'None', 1, 1, 1, 1, 1),
        (231, 231, 1, 'NONE', 'None', 1, 1, 1, 1, 1),
        (232, 232, 1, 'LOCAL', 'Local Currency', 1, 1, 1, 1, 1);
 
+-- A line keeps one location (locationD_id) and no invoice is against another voucher, so the
+-- To-location and Against columns are off (the list search joins them when they are on).
 INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
     Party_VoucherTypeId, Item_VoucherTypeId, QtyPositve, StkLedgerEffect, FinancialEntries, StockEntries,
     LocationFromDefault_Id, DetailScreenAppearance, PartyName_Caption, Ref_Caption,
     CashCarryDiscountVouchertype_Id, CashCarryDiscount2Vouchertype_Id,
-    fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible, Aging_Visible, Rep_Visible, UnitLevel_Default, DetailColumn_Sorting, CurrencyVoucherType_Id, PrintType_Id)
+    fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible, Aging_Visible, Rep_Visible, UnitLevel_Default, DetailColumn_Sorting, CurrencyVoucherType_Id, PrintType_Id,
+    ToLocationD_Visible, AgainstVoucherType_Visible)
 VALUES
- (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4),
- (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4),
- (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6);
+ (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4, 0, 0),
+ (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4, 0, 0),
+ (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6, 0, 0);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.
@@ -44,9 +47,9 @@ SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accessty
   FROM vouchertype v CROSS JOIN access_types a
  WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id NOT IN (18, 19);
 
--- Limits: 0 = no limit on edits and prints; Excel import shown (1).
+-- Limits: 0 = no limit on edits and prints; approval and Excel import allowed (1).
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value)
-SELECT v.vouchertype_id, 1, a.accesstype_id, CASE a.accesstype_id WHEN 11 THEN 1 ELSE 0 END
+SELECT v.vouchertype_id, 1, a.accesstype_id, CASE a.accesstype_id WHEN 9 THEN 1 WHEN 11 THEN 1 ELSE 0 END
   FROM vouchertype v CROSS JOIN access_types a
  WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id IN (9, 11, 20, 21);
 

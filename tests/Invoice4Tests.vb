@@ -143,6 +143,29 @@ Public Class Invoice4Tests
         Shot("saved")
     End Sub
 
+    ' Two invoices, then the list tab: a compact search of today's invoices, one narrowed by
+    ' reference, and the found invoice approved through the action on selected rows.
+    Public Shared Sub SearchAndApprove()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count & " " & F.Grd_Results.Columns(0).Name & "," & F.Grd_Results.Columns(2).Name & "," & F.Grd_Results.Columns(3).Name)
+        F.Txt_RefFind.Text = "sec"
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count & " ref=" & F.Grd_Results.Rows(0).Cells("Ref").Value & " total=" & F.Grd_Results.Rows(0).Cells("Total Bill").Value)
+        Shot("list")
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        Answers.Enqueue(MsgBoxResult.Yes)
+        F.Tb_ActionApproveSelected.PerformClick() : Pump()
+        F.Chk_CompactSearch.Checked = False
+        F.Txt_RefFind.Text = ""
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("LINES: " & F.Grd_Results.Rows.Count)
+    End Sub
+
     <Fact>
     Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
         MakeData()
@@ -206,5 +229,17 @@ Public Class Invoice4Tests
         Assert.Contains("SAVED: id=1 no=1", Output)
         Assert.Equal("10.0000", Scalar("select sum(Qty) from stocks").ToString)
         Assert.Equal("-1200.0000", Scalar("select Amount from financials where coa_id=9004").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub ListSearchFindsInvoicesAndApprovesTheSelected()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SearchAndApprove", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("FOUND: 2 Selected,saletaxm_id,saletaxd_id", Output)
+        Assert.Contains("FOUND: 1 ref=SECOND", Output)
+        Assert.Contains("LINES: 2", Output)
+        Assert.Equal("1", Scalar("select approved from saletax_m where ref_no='SECOND'").ToString)
+        Assert.Equal("", Scalar("select approved from saletax_m where ref_no='FIRST'").ToString)
     End Sub
 End Class
