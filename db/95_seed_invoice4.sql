@@ -74,7 +74,8 @@ SELECT 1, v.vouchertype_id, o.Object_Id, o.l, o.t, o.w, o.h, '', ''
 -- The invoice screen reads the captions and switches of its item list (Item_VoucherTypeId) from
 -- vouchertype_item and of its party list (Party_VoucherTypeId) from vouchertype_cust, and sets up
 -- its line grid only when both rows exist. These lists are not screens of their own here.
+-- Parties are not kept by job (Job_Visible 0), so lines need no job picked first.
 INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
 VALUES (220, 1, 1, '', '');
-INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address)
-VALUES (210, 1, 1, '', '', '0'), (211, 1, 1, '', '', '0');
+INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address, Job_Visible)
+VALUES (210, 1, 1, '', '', '0', 0), (211, 1, 1, '', '', '0', 0);

@@ -253,7 +253,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
             If Job_Visible = 1 Then
                 x.Rows(row_index).Cells("Job_SaleTaxD_id").Value = 0
-                x.Rows(row_index).Cells(job_caption).Value = ""
+                x.Rows(row_index).Cells(job_caption & " Item").Value = ""
             End If
 
             ' The order link is cleared on every fill, edits included.
@@ -572,7 +572,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 x.Rows(row_index).Cells("Edit_Status").Value = Common.Detail_EditStatus.Edited
             End If
 
-            x.Rows(row_index).Cells("Type").Value = Tb_CmbTransType.Text
+            x.Rows(row_index).Cells("Type").Value = IIf(Tb_CmbTransType.Text = "", "Normal", Tb_CmbTransType.Text)
             Select Case LineAddedorEdited
                 Case 1
                     If (Grd_SaleTax.RowCount > 0) Then

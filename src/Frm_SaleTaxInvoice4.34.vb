@@ -151,7 +151,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
 				If Job_Visible = 1 Then
 					v.Rows(i).Cells("Job_SaleTaxD_id").Value = 0
-					v.Rows(i).Cells(job_caption).Value = ""
+					v.Rows(i).Cells(job_caption & " Item").Value = ""
 				End If
 				v.Rows(i).Cells("Order_SaleTaxD_id").Value = 0
 				v.Rows(i).Cells("Order").Value = ""
@@ -383,7 +383,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 					v.Rows(i).Cells("Edit_Status").Value = Common.Detail_EditStatus.Edited
 				End If
 
-				v.Rows(i).Cells("Type").Value = Tb_CmbTransType.Text
+				v.Rows(i).Cells("Type").Value = IIf(Tb_CmbTransType.Text = "", "Normal", Tb_CmbTransType.Text)
 
 
 				' A new line selects the last row; an edit keeps the edited row selected.

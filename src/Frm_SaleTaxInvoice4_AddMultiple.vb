@@ -18,6 +18,7 @@ Public Class Frm_SaleTaxInvoice4_AddMultiple
                 Next
             End If
         Next
+        SourceForm.Update_net()
         DialogResult = DialogResult.OK
         Me.Close()
     End Sub
@@ -206,7 +207,7 @@ Public Class Frm_SaleTaxInvoice4_AddMultiple
                 iQty = 0
                 .Rows(r).Cells("Trans #").Value = Rnd()
                 .Rows(r).Cells("Job_SaleTaxD_id").Value = 0
-                .Rows(r).Cells("Job").Value = ""
+                .Rows(r).Cells(SourceForm.job_caption & " Item").Value = ""
                 .Rows(r).Cells("Order_SaleTaxD_id").Value = 0
                 .Rows(r).Cells("Order").Value = ""
 

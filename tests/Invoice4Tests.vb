@@ -166,6 +166,39 @@ Public Class Invoice4Tests
         Console.WriteLine("LINES: " & F.Grd_Results.Rows.Count)
     End Sub
 
+    ' Lines by scan code (Enter in the barcode box of the entry strip), then several at once:
+    ' the Add Multiple dialog lists the items, a quantity is typed on one row, OK copies it.
+    Public Shared Sub ScanAndAddMultiple()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Txt_Ref.Text = "SCAN"
+        F.Tb_TxtItemsBarcode.Text = "8964000000011"
+        Key(F.Tb_TxtItemsBarcode, ChrW(13))
+        F.Tb_TxtItemsBarcode.Text = "8964000000011"
+        Key(F.Tb_TxtItemsBarcode, ChrW(13))
+        F.Tb_TxtItemsBarcode.Text = "NOSUCHCODE"
+        Key(F.Tb_TxtItemsBarcode, ChrW(13))
+        Console.WriteLine("SCANNED: " & F.Grd_SaleTax.Rows.Count & " qty=" & F.Grd_SaleTax.Rows(0).Cells(F.Qty_Caption).Value)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoice4_AddMultiple = Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).First
+                      D.Cmd_Show.PerformClick()
+                      Console.WriteLine("LISTED: " & D.Grd_UnInvoicedDCs.Rows.Count)
+                      ' The user enters the quantity cell, types into the box laid over it and presses Enter.
+                      D.Grd_UnInvoicedDCs.CurrentCell = D.Grd_UnInvoicedDCs.Rows(D.Grd_UnInvoicedDCs.Rows.Count - 1).Cells(F.Qty_Caption)
+                      Dim Box As TextBox = D.Controls.Find("Holder_TxtBox", True).First.Controls.OfType(Of TextBox).First
+                      Box.Text = "5"
+                      GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyEventArgs(Keys.Enter)})
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        F.Tb_AddMultipleD.PerformClick() : Pump()
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+        Shot("scan")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
+    End Sub
+
     <Fact>
     Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
         MakeData()
@@ -241,5 +274,23 @@ Public Class Invoice4Tests
         Assert.Contains("LINES: 2", Output)
         Assert.Equal("1", Scalar("select approved from saletax_m where ref_no='SECOND'").ToString)
         Assert.Equal("", Scalar("select approved from saletax_m where ref_no='FIRST'").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LinesAreAddedByScanCodeAndSeveralAtOnce()
+        MakeData()
+        Scalar("update items_unit set packing='1' where item_id in (901,902)")
+        Scalar("delete from items_unit_scancodes where itemunit_id=9011")
+        Scalar("insert into items_unit_scancodes (itemunitscancode_id, itemunit_id, scancode) values (9011, 9011, '8964000000011')")
+        Scalar("update vouchertype_trans set BarcodeActive=1, ItemReScan_Action=1, AskOnQtyIncrement=1 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ScanAndAddMultiple", "quit")
+        Scalar("update vouchertype_trans set BarcodeActive=0, ItemReScan_Action=0, AskOnQtyIncrement=0 where vouchertype_id=200")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("MSG: Not Found", Output)
+        Assert.Contains("SCANNED: 1 qty=2", Output)
+        Assert.Contains("SAVED: id=1 mode=", Output)
+        Assert.Equal("2", Scalar("select count(*) from saletax_d").ToString)
+        Assert.Equal("-2.0000", Scalar("select qty from saletax_d where item_id=901").ToString)
+        Assert.Equal("450.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
     End Sub
 End Class
