@@ -14,11 +14,12 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
 -- Frm_Customers3 reads vouchertype_cust (Setup_VoucherType): numbering per year and company,
 -- folio left blank, a ledger account made under account 1 for a new customer, the customer list
 -- as the print (PrintType_Id 3), the list in display id order; the subscription
--- tab off (its screen, Frm_Subscription, is not in the build yet).
+-- tab on, its subscriptions opened in Frm_Subscription (voucher type 308); the list's cell column
+-- captioned 'Cell No.', the name its SMS action reads.
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   ZoneVoucherType_Id, CustTypeVouchertype_Id, CurrencyVoucherType_Id, Coa_VouchertypeId,
-  DisplayNumberType_Id, FolioType_Id, AutoCreateCoa_Enabled, LedgerAccHead_CoaId, PrintType_Id, Subscription_visible, OrderBy)
-VALUES (140, 1, 1, 'Frm_Customers3', '', 141, 112, 114, 110, 1, 1, 1, 1, 3, 0, 'customers.display_id');
+  DisplayNumberType_Id, FolioType_Id, AutoCreateCoa_Enabled, LedgerAccHead_CoaId, PrintType_Id, Subscription_visible, Subscription_VoucherTypeId, OrderBy, Cell_Caption)
+VALUES (140, 1, 1, 'Frm_Customers3', '', 141, 112, 114, 110, 1, 1, 1, 1, 3, 1, 308, 'customers.display_id', 'Cell No.');
 
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES

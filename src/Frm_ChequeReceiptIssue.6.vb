@@ -233,7 +233,7 @@ Partial Public Class Frm_ChequeReceiptIssue
                 ' count.
                 .ColumnCount = 16
                 .RowHeadersVisible = False
-                .Columns(0).HeaderText = "Trans #" : .Columns(0).Width = 0
+                .Columns(0).HeaderText = "Trans #" : .Columns(0).Width = .Columns(0).MinimumWidth
                 .Columns(1).HeaderText = "Item #"
 
                 .Columns(2).HeaderText = "Barcode"

@@ -35,6 +35,7 @@ Partial Public Class Frm_Customers3
         If FiscalYear_Bounded = 1 Then ShowComboText(Tb_CmbFiscalYear, FiscalYear_id) : Tb_CmbFiscalYear.Enabled = False
         If Company_Bounded = 1 Then ShowComboText(Tb_CmbCompany, Company_Id) : Tb_CmbCompany.Enabled = False
 
+        CreateCheckBoxCol(Grd_Results, "Selected", True)
         Tb_Refresh_Click(Me, e)
         RowPosition = ds_customer.Tables(0).DefaultView.Count - 1
         If DefaultTransactionToOpen_Id > 0 Then

@@ -3,7 +3,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_Customers3
     Inherits System.Windows.Forms.Form
 
-    Private Sub Tb_ActionSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionSMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ActionSMS.Click
         If Panel_SMS.Visible = True Then Exit Sub
         Panel_SMS.Parent = Tab_mainList
         Panel_SMS.Top = tb_ResultActions.Top - Panel_SMS.Height
@@ -15,13 +15,13 @@ Partial Public Class Frm_Customers3
         tb_ResultActions.Enabled = False
     End Sub
 
-    Private Sub Tb_SmsCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_SmsCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_SmsCancel.Click
         If Panel_SMS.Visible = False Then Exit Sub
         Panel_SMS.Visible = False
         tb_ResultActions.Enabled = True
     End Sub
 
-    Private Sub Tb_SmsOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_SmsOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_SmsOk.Click
 
         ' Sending needs the 'Print' right on this form's voucher type (Me.Tag) for the user named
         ' in Connect_to_Application.Txt_Id. If no rights row matches, ExecuteScalar returns
@@ -59,7 +59,7 @@ Partial Public Class Frm_Customers3
         MessageBox.Show("SMS Sent to SMS-Engine successfully", "Bluefield Ledger", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub Tb_ActionDeleteSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_ActionDeleteSelected_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_ActionDeleteSelected.Click
         ' Deleting needs the 'Delete' access type on this form's voucher type.
         Dim cmd_rights As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Delete'))", conn)
         cmd_rights.Parameters.AddWithValue("@vouchertype_id", Me.Tag)
@@ -98,7 +98,7 @@ Partial Public Class Frm_Customers3
         MessageBox.Show("Deleted successfully", "Bluefield Ledger", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub TbActionActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TbActionActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbActionActivate.Click
         ' Activating uses the same 'Delete' right as deleting.
         Dim cmd_rights As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Delete'))", conn)
         cmd_rights.Parameters.AddWithValue("@vouchertype_id", Me.Tag)
@@ -124,7 +124,7 @@ Partial Public Class Frm_Customers3
         MessageBox.Show("Activated successfully", "Bluefield Ledger", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub TbActionDeActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TbActionDeActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TbActionDeActivate.Click
         ' Deactivating also uses the 'Delete' right.
         Dim cmd_rights As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Delete'))", conn)
         cmd_rights.Parameters.AddWithValue("@vouchertype_id", Me.Tag)
@@ -150,11 +150,11 @@ Partial Public Class Frm_Customers3
         MessageBox.Show("De-activated successfully", "Bluefield Ledger", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub Grd_Subscription_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_Subscription_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Subscription.DoubleClick
         Tb_SubscriptionEdit_Click(Grd_Subscription, e)
     End Sub
 
-    Private Sub Tb_SubscriptionEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_SubscriptionEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_SubscriptionEdit.Click
         ' CurrentCellAddress.Y is -1 when the grid has no current cell. Exiting here keeps
         ' Rows(-1) from being read.
         If Grd_Subscription.CurrentCellAddress.Y < 0 Then Exit Sub
@@ -198,7 +198,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Tb_SubscriptionAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_SubscriptionAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_SubscriptionAdd.Click
         Dim FillDs As DataSet = Common.MyDataSet("select * from vouchertype where vouchertype_id=" & Subscription_VoucherTypeId, "vouchertype")
 
         If FillDs.Tables(0).Rows.Count > 0 Then
@@ -236,7 +236,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Tb_SubscriptionDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_SubscriptionDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_SubscriptionDelete.Click
         ' Same guard as editing: with no current row there is no subscription id to load.
         If Grd_Subscription.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim FillDs As DataSet = Common.MyDataSet("select * from vouchertype where vouchertype_id=" & Subscription_VoucherTypeId, "vouchertype")
@@ -274,7 +274,7 @@ Partial Public Class Frm_Customers3
         End If
     End Sub
 
-    Private Sub Cmd_ShowMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_ShowMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click
         If mdiMain.TableLayoutPanel1.Visible = False Then
             Dim P As New Padding
             ' This reserves 230 pixels on the left of the main window for the menu panel. Setting
@@ -320,7 +320,7 @@ Partial Public Class Frm_Customers3
         Next CForm
     End Sub
 
-    Private Sub Txt_VoucherIdFrom_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Txt_VoucherIdFrom_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_VoucherIdFrom.TextChanged
         ' Created is False while the form is still being built. This skips text changes raised
         ' when initial values are set.
         If Me.Created = False Then Exit Sub
@@ -340,7 +340,7 @@ Partial Public Class Frm_Customers3
     ''' Opening the list tab needs the 'Search' right. Without it the user is sent back to the tab
     ''' keyed "Tab_mainEntry".
     ''' </summary>
-    Private Sub Tab_mainList_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Tab_mainList_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tab_mainList.Enter
         Dim cmd_rights As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         cmd_rights.Parameters.AddWithValue("@vouchertype_id", Me.Tag)
         cmd_rights.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
@@ -354,14 +354,14 @@ Partial Public Class Frm_Customers3
         If ShowResult_Auto = 1 Then Cmd_ShowResults_Click(sender, e)
     End Sub
 
-    Private Sub Grd_PartyHistory_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_PartyHistory_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_PartyHistory.DoubleClick
         ' The transaction id is set before Open_Voucher, which receives only the voucher type id
         ' from the same row.
         DefaultTransactionToOpen_Id = Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("m_id").Value
         Common.Open_Voucher(Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("vType_Id").Value)
     End Sub
 
-    Private Sub Cmd_PrintPartyLedger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_PrintPartyLedger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_PrintPartyLedger.Click
 
         Setup_Ledger(sender, New Dsr_LedgerAccWOchqDate)
     End Sub
@@ -396,12 +396,12 @@ Partial Public Class Frm_Customers3
         Frm_PrintPreview.Show()
     End Sub
 
-    Private Sub Tb_Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Copy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Copy.Click
         ' Text that does not convert is stored as whatever MyConvertToDecimal returns.
         CustIdM_Clipboard = MyConvertToDecimal(Txt_CustomerId.Text)
     End Sub
 
-    Private Sub Tb_Paste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Paste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Paste.Click
         ' Comparing a numeric value with Nothing tests for zero, so a copied id of 0 pastes
         ' nothing.
         If CustIdM_Clipboard = Nothing Then Exit Sub

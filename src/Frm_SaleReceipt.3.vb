@@ -272,7 +272,7 @@ Partial Public Class Frm_SaleReceipt
 
 
                 .Columns(0).HeaderText = "Trans #"
-                .Columns(0).Width = 0
+                .Columns(0).Width = .Columns(0).MinimumWidth
 
                 .Columns(1).HeaderText = "Item #"
                 .Columns(2).HeaderText = "Barcode"

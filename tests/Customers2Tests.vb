@@ -1,0 +1,176 @@
+Imports System.Reflection
+Imports Xunit
+
+' Area customers2: the list actions of the customer screen (Frm_Customers3.9.vb: SMS, bulk delete,
+' activate/deactivate) and opening a customer's subscription in Frm_Subscription.
+Public Class Customers2Tests
+    Private Shared Sub AddCustomer(ByVal F As Frm_Customers3, ByVal Name As String, ByVal Cell As String)
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = Name
+        F.Txt_Address.Text = Name & " Road"
+        F.Txt_Cellno.Text = Cell
+        F.Cmb_BusinessCategory.Text = "Individual"
+        F.Txt_LicienceNumber.Text = "CNIC-" & Name
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' The list tab, searched by the start of the name, every row ticked.
+    Private Shared Sub ListAndSelect(ByVal F As Frm_Customers3, ByVal Name As String)
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_LetterHeadFind, {EventArgs.Empty})
+        F.Cmb_LetterHeadFind.SelectedIndex = 0
+        F.Txt_Name.Text = Name
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        F.Tb_ActionSelectAll.PerformClick() : Pump()
+        Console.WriteLine("LISTED: " & F.Grd_Results.RowCount)
+    End Sub
+
+    ' Two customers with mobile numbers and one with a land line (not sent to); the text is queued.
+    Public Shared Sub ListSms()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        AddCustomer(F, "Sms One", "03001112233")
+        AddCustomer(F, "Sms Two", "03004445566")
+        AddCustomer(F, "Sms Landline", "0421234567")
+        ListAndSelect(F, "Sms ")
+        F.Tb_ActionSMS.PerformClick() : Pump()
+        F.Txt_SMS.Text = "Bill due 'today'"
+        F.Tb_SmsOk.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub BulkDelete()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        AddCustomer(F, "Bulk Del One", "03001000001")
+        AddCustomer(F, "Bulk Del Two", "03001000002")
+        ListAndSelect(F, "Bulk Del ")
+        F.Tb_ActionDeleteSelected.PerformClick() : Pump()
+    End Sub
+
+    ' Both deactivated, then only the first row activated again.
+    Public Shared Sub ActivateDeactivate()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        AddCustomer(F, "Act One", "03002000001")
+        AddCustomer(F, "Act Two", "03002000002")
+        ListAndSelect(F, "Act ")
+        F.TbActionDeActivate.PerformClick() : Pump()
+        Console.WriteLine("DEACTIVATED: " & Scalar("select sum(active) from customers where customer_name like 'Act %'").ToString)
+        F.Tb_ActionSelectNone.PerformClick()
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.TbActionActivate.PerformClick() : Pump()
+    End Sub
+
+    ' The customer's subscription lines show on its tab; Edit opens the subscription with the line.
+    Public Shared Sub OpenSubscription()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("CUSTOMER: " & F.Txt_CustomerName.Text & " LINES: " & F.Grd_Subscription.RowCount)
+        EditSecondLine(F.Grd_Subscription, F.Tb_SubscriptionEdit)
+    End Sub
+
+    ' A customer of the given list with two subscription lines (19501, 19502), and a later
+    ' subscription of another customer (the one a blank subscription screen shows last).
+    Private Shared Sub MakeSubscription(ByVal VoucherTypeId As Integer, ByVal DisplayId As Integer)
+        Scalar("delete from subscription_d where subscriptionm_id in (19501, 19502)")
+        Scalar("delete from subscription_m where subscriptionm_id in (19501, 19502)")
+        Scalar("delete from customers where customer_id=19501")
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header, active) values (19501, @p0, @p1, 'Zeta Subscriber', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1, 1)", VoucherTypeId, DisplayId)
+        Scalar("insert into subscribables (subscribable_id, VoucherType_Id, Display_Id, subscribable_name, itemscategory_id, BillingMethod_Id, subscription, active, fiscalyear_id, companies_id, subscribable_coaid) select 19501, 309, 19501, 'Zeta Internet', 397, 3, 1000, 1, 1, 1, 1 from dual where not exists (select 1 from subscribables where subscribable_id=19501)")
+        Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id, Owner_Id) values " &
+               "(19501, 308, 1, 1, 19501, '2026-01-01', '', 19501, 'Zeta services', 1, 1, 390, 1), (19502, 308, 1, 1, 19502, '2026-02-01', '', 1, 'Other services', 1, 1, 390, 1)")
+        Scalar("insert into subscription_d (subscriptiond_id, subscriptionm_id, subscribable_id, Subscription_StartingDate, Subscription_EndingDate, qty, rate, seq_Id) values " &
+               "(19501, 19501, 19501, '2026-01-01', '2026-12-31', 1, 1000, 0), (19502, 19501, 19501, '2027-01-01', '2027-12-31', 1, 1100, 1), (19503, 19502, 19501, '2026-02-01', '2026-12-31', 1, 900, 0)")
+    End Sub
+
+    ' Edits the second subscription line of a grid (its line dialog is closed unchanged) and
+    ' prints what the subscription screen then shows.
+    Private Shared Sub EditSecondLine(ByVal Grid As DataGridView, ByVal Edit As ToolStripItem)
+        Grid.CurrentCell = Grid.Rows(1).Cells(0)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SubscriptionAddEdit).Any(Function(D) D.Visible),
+                  Sub() Application.OpenForms.OfType(Of Frm_SubscriptionAddEdit).First.Cmd_Cancel.PerformClick())
+        Edit.PerformClick() : Pump(1)
+        Dim S As Frm_Subscription = Screen(Of Frm_Subscription)()
+        Console.WriteLine("SUBSCRIPTION: " & S.Txt_Id.Text & " CUSTOMER: " & S.Txt_CustId.Text & " LINES: " & S.Grd_Subscription.RowCount &
+                          " AT: " & S.Grd_Subscription.Rows(S.Grd_Subscription.CurrentCellAddress.Y).Cells(0).Value.ToString)
+    End Sub
+
+    ' The receipt screen: the party's subscriptions are listed, and one opens.
+    Public Shared Sub ReceiptSubscription()
+        Dim F As Frm_SaleReceipt = Screen(Of Frm_SaleReceipt)()
+        F.SlcMultiCombo_Customer.MyId = "19501"
+        F.SlcMultiCombo_Customer.MyText = "Zeta Subscriber"
+        Press(F.Cmd_ShowSubscription)
+        Console.WriteLine("LINES: " & F.Grd_Subscription.RowCount)
+        EditSecondLine(F.Grd_Subscription, F.Tb_SubscriptionEdit)
+    End Sub
+
+    ' The cheque screen: the same.
+    Public Shared Sub ChequeSubscription()
+        Dim F As Frm_ChequeReceiptIssue = Screen(Of Frm_ChequeReceiptIssue)()
+        F.SlcMultiCombo_Customer.MyId = "19501"
+        F.SlcMultiCombo_Customer.MyText = "Zeta Subscriber"
+        Press(F.Cmd_ShowSubscription)
+        Console.WriteLine("LINES: " & F.Grd_Subscription.RowCount)
+        EditSecondLine(F.Grd_Subscription, F.Tb_SubscriptionEdit)
+    End Sub
+
+    ' Customers a scenario adds are removed first, with their accounts (a test run again on the same database).
+    Private Shared Sub Forget(ByVal Name As String)
+        Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name like @p0)", Name)
+        Scalar("delete from customers where customer_name like @p0", Name)
+    End Sub
+
+    <Fact>
+    Public Sub TheListQueuesAnSmsToTheTickedMobileNumbers()
+        Forget("Sms %")
+        Scalar("delete from sms where message='Bill due `today`'")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.ListSms", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LISTED: 3", Output)
+        Assert.Contains("MSG: SMS Sent to SMS-Engine successfully", Output)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from sms where message='Bill due `today`' and number in ('03001112233','03004445566')")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from sms where number='0421234567'")))
+    End Sub
+
+    <Fact>
+    Public Sub BulkDeleteRemovesTheTickedCustomersWithTheirAccounts()
+        Forget("Bulk Del %")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.BulkDelete", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LISTED: 2", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name like 'Bulk Del %'")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from coa where coa_name like 'Bulk Del %'")))
+    End Sub
+
+    <Fact>
+    Public Sub TickedCustomersAreDeactivatedAndActivated()
+        Forget("Act %")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.ActivateDeactivate", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("DEACTIVATED: 0", Output)
+        Assert.Contains("MSG: Activated successfully", Output)
+        Assert.Equal(1L, CLng(Scalar("select sum(active) from customers where customer_name like 'Act %'")))
+    End Sub
+
+    <Fact>
+    Public Sub ACustomersSubscriptionOpensFromItsTab()
+        MakeSubscription(140, 99000)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.OpenSubscription", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("CUSTOMER: Zeta Subscriber LINES: 2", Output)
+        Assert.DoesNotContain("MSG: Record ownership conflict", Output)
+        Assert.Contains("SUBSCRIPTION: 19501 CUSTOMER: 99000 LINES: 2 AT: 19502", Output)
+    End Sub
+
+    <Fact>
+    Public Sub ASubscriptionOpensFromTheReceiptAndChequeScreens()
+        MakeSubscription(394, 99001)
+        For Each Screen As String() In {New String() {"Sale Receipts", "ReceiptSubscription"}, New String() {"Cheque Receipts", "ChequeSubscription"}}
+            Dim Output As String = Run("login", "admin", "admin", "open", Screen(0), "call", "Customers2Tests." & Screen(1), "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Contains("LINES: 2" & vbLf, Output)
+            Assert.Contains("SUBSCRIPTION: 19501 CUSTOMER: 99001 LINES: 2 AT: 19502", Output)
+        Next
+    End Sub
+End Class
