@@ -982,3 +982,7 @@ CREATE TABLE IF NOT EXISTS purchaserice_pic (
   original_filename varchar(255) NOT NULL DEFAULT '',
   PRIMARY KEY (purchaserice_pic_id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+
+-- Shipments: our invoice numbers are counted on (NextAvailableID) and an unbilled shipment
+-- holds 0 (Frm_ShipmentCollection.10.vb).
+ALTER TABLE couriershipments MODIFY COLUMN Invoice_No int NOT NULL DEFAULT 0;

@@ -134,7 +134,7 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (5022, 553, 2, 'DBL', 'Double Room', 0, 1, 1, 1, 1),
  (5031, 556, 1, 'OVN', 'Overnight', 0, 1, 1, 1, 1),
  (5032, 556, 2, 'DTD', 'Detain', 0, 1, 1, 1, 1),
- (5041, 558, 1, 'BKD', 'Booked', 0, 1, 1, 1, 1),
+ (5041, 558, 1, 'BKD', 'Consignment Booked', 0, 1, 1, 1, 1),
  (5042, 558, 2, 'DLV', 'Delivered', 0, 1, 1, 1, 1),
  (5043, 558, 3, 'RTN', 'Returned', 0, 1, 1, 1, 1),
  (5051, 559, 1, 'KHI', 'Karachi', 0, 1, 1, 1, 1),

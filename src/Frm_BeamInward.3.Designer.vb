@@ -270,6 +270,7 @@ Partial Class Frm_BeamInward
         Me.Controls.Add(Me.Tb_Navigation)
         Me.Controls.Add(Me.Tb_Main)
         Me.Controls.Add(Me.Panel1)
+        Me.KeyPreview = True
         Me.Name = "Frm_BeamInward"
         Me.Text = "Beam Inward"
         Me.ResumeLayout(False)

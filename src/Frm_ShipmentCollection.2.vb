@@ -235,6 +235,7 @@ Partial Public Class Frm_ShipmentCollection
     End Sub
 
     Private Sub SlcMultiCombo_ShipperCity_AfterSelectEvent() Handles SlcMultiCombo_ShipperCity.AfterSelectEvent, SlcMultiCombo_ConsigneeCity.AfterSelectEvent
+        Lookup_Rates()
     End Sub
 
     ' Sends the shipment's details by WhatsApp to its shipper and its consignee (numbers that

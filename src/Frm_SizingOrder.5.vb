@@ -495,4 +495,12 @@ Partial Public Class Frm_SizingOrder
     Private Sub SlcMultiCombo_CustomerFind_Dropdown() Handles SlcMultiCombo_CustomerFind.Dropdown
         Fill_CustomerPicker(SlcMultiCombo_CustomerFind)
     End Sub
+
+    ' Enter moves to the next field (the screen previews the keys).
+    Private Sub Frm_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Chr(Keys.Enter) And Not TypeOf Me.ActiveControl Is DataGridView And Not Me.ActiveControl Is Nothing Then
+            Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
+            e.Handled = True
+        End If
+    End Sub
 End Class

@@ -423,4 +423,44 @@ Partial Public Class Frm_SizingWorkOrder
         Fill_StockPicker(SlcMultiCombo_YarnStockFind, "yarninward", YarnInwardVoucherType_Id)
     End Sub
 
+    ' Enter moves to the next field (the screen previews the keys).
+    Private Sub Frm_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Chr(Keys.Enter) And Not TypeOf Me.ActiveControl Is DataGridView And Not Me.ActiveControl Is Nothing Then
+            Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub Tb_CmbFiscalYear_DropDown(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_CmbFiscalYear.DropDown
+        FillComboBox(Tb_CmbFiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", "fiscalyear.fiscalyear_name", "", "")
+    End Sub
+
+    Private Sub Tb_CmbCompany_DropDown(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_CmbCompany.DropDown
+        FillComboBox(Tb_CmbCompany, "companies", "companies.companies_id", "companies.companies_name", "", "")
+    End Sub
+
+    ' Another year or company: its settings and records, nothing on screen.
+    Private Sub Tb_CmbCompany_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_CmbCompany.SelectedIndexChanged, Tb_CmbFiscalYear.SelectedIndexChanged
+        If Loading Or Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
+        Setup_VoucherType()
+        Tb_Refresh_Click(sender, e)
+        Blank_All()
+    End Sub
+
+    Private Sub Tab_mainList_Enter(ByVal sender As Object, ByVal e As EventArgs) Handles Tab_mainList.Enter, Tab_mainList.Click
+        If Not HasRight("Search") Then Tab_Main.SelectedTab = Tab_mainEntry
+    End Sub
+
+    ' Space opens the row, as a double click does.
+    Private Sub Grd_Results_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Grd_Results.KeyPress
+        If e.KeyChar = ChrW(Keys.Space) Then Grd_Results_DoubleClick(sender, e)
+    End Sub
+
+    Private Sub Txt_Id_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Txt_IdFrom.KeyPress, Txt_IdTo.KeyPress
+        If Asc(e.KeyChar) <> 8 And Not Char.IsDigit(e.KeyChar) Then e.Handled = True
+    End Sub
+
+    Private Sub Txt_Sizing_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Txt_SizingEnds.KeyPress, Txt_SizingWidth.KeyPress
+        If Asc(e.KeyChar) <> 8 And "0123456789.".IndexOf(e.KeyChar) = -1 Then e.Handled = True
+    End Sub
 End Class

@@ -312,6 +312,7 @@ Partial Class Frm_SizingWorkOrder
         Me.Controls.Add(Me.Tb_Navigation)
         Me.Controls.Add(Me.Tb_Main)
         Me.Controls.Add(Me.Panel1)
+        Me.KeyPreview = True
         Me.Name = "Frm_SizingWorkOrder"
         Me.Text = "Sizing Work Order"
         Me.ResumeLayout(False)

@@ -557,7 +557,7 @@ Partial Public Class Frm_Tender
         Txt_ContractPriceGST_Percent.Text = MyConvertToCurrency_X(IIf(ExclGST = 0, 0, MyConvertToDecimal(Txt_ContractPriceGST.Text) / IIf(ExclGST = 0, 1, ExclGST) * 100), 2)
     End Sub
 
-    Private Sub Txt_Costing_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Txt_EstiCost.TextChanged, Txt_EstiFreight.TextChanged, Txt_ForexRate.TextChanged
+    Private Sub Txt_Costing_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Txt_EstiCost.TextChanged, Txt_EstiFreight.TextChanged, Txt_ForexRate.TextChanged, Cmb_EstiCost.SelectedIndexChanged
         Update_Costing()
     End Sub
 

@@ -429,4 +429,59 @@ Partial Public Class Frm_Vehicles
         wc.DownloadFile(ftpServer_address & Grd_Attachment.Rows(Grd_Attachment.CurrentCellAddress.Y).Cells("pic_filename").Value, saveit.FileName)
         MsgBox("Downloaded Successfully", MsgBoxStyle.Information)
     End Sub
+
+    ' Enter moves to the next field (the screen previews the keys).
+    Private Sub Frm_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Chr(Keys.Enter) And Not TypeOf Me.ActiveControl Is DataGridView And Not Me.ActiveControl Is Nothing Then
+            Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
+            e.Handled = True
+        End If
+    End Sub
+
+    Private Sub Tab_List_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tab_List.Click
+        If Not HasRight("Search") Then Tab_Main.SelectedTab = Tab_Entry
+    End Sub
+
+    Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Grd_Setup.DoubleClick
+        If Grd_Setup.CurrentCellAddress.Y < 0 Then Exit Sub
+        Dim obj As String = InputBox(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value, "Edit Setup", Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value)
+        If obj <> Nothing Then
+            Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = obj
+            Dim ObjCmd As New MySqlCommand("update vouchertype_veh set `" & CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value).Replace("`", "``") & "`=@Value where company_id=@company_id and fiscalyear_id=@fiscalyear_id and vouchertype_id=@vouchertype_id", conn)
+            ObjCmd.Parameters.AddWithValue("@Value", obj)
+            ObjCmd.Parameters.AddWithValue("@company_id", Cmb_Company.SelectedValue)
+            ObjCmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
+            ObjCmd.Parameters.AddWithValue("@vouchertype_id", CStr(Me.Tag))
+            ObjCmd.ExecuteNonQuery()
+        End If
+    End Sub
+
+    ' The move and resize buttons sit above their panel: a drag moves the panel (with both its
+    ' buttons), or widens and lengthens it, by how far the mouse has travelled.
+    Private Sub Cmd_MoveFlpMaster_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseDown, Cmd_ResizeFlpMaster.MouseDown, Cmd_MovePanelDetail.MouseDown, Cmd_ResizeDetailPanel.MouseDown
+        dragging = True
+        beginX = e.X
+        beginY = e.Y
+    End Sub
+
+    Private Sub Cmd_MoveFlpMaster_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseUp, Cmd_ResizeFlpMaster.MouseUp, Cmd_MovePanelDetail.MouseUp, Cmd_ResizeDetailPanel.MouseUp
+        dragging = False
+    End Sub
+
+    Private Sub Cmd_MovePanel_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Cmd_MoveFlpMaster.MouseMove, Cmd_MovePanelDetail.MouseMove
+        If Not dragging Then Exit Sub
+        Dim Group As Control() = If(sender Is Cmd_MoveFlpMaster, New Control() {Cmd_MoveFlpMaster, Cmd_ResizeFlpMaster, Flp_Master}, New Control() {Cmd_MovePanelDetail, Cmd_ResizeDetailPanel, Tab_Detail})
+        For Each C As Control In Group
+            C.Location = New Point(C.Left + e.X - beginX, C.Top + e.Y - beginY)
+        Next
+        Me.Refresh()
+    End Sub
+
+    Private Sub Cmd_ResizePanel_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Cmd_ResizeFlpMaster.MouseMove, Cmd_ResizeDetailPanel.MouseMove
+        If Not dragging Then Exit Sub
+        Dim Panel As Control = If(sender Is Cmd_ResizeFlpMaster, CType(Flp_Master, Control), Tab_Detail)
+        sender.Location = New Point(sender.Left + e.X - beginX, sender.Top + e.Y - beginY)
+        Panel.Size = New Size(Panel.Width + e.X - beginX, Panel.Height + e.Y - beginY)
+        Me.Refresh()
+    End Sub
 End Class

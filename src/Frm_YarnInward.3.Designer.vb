@@ -312,6 +312,7 @@ Partial Class Frm_YarnInward
         Me.Controls.Add(Me.Tb_Navigation)
         Me.Controls.Add(Me.Tb_Main)
         Me.Controls.Add(Me.Panel1)
+        Me.KeyPreview = True
         Me.Name = "Frm_YarnInward"
         Me.Text = "Yarn Inward"
         Me.ResumeLayout(False)

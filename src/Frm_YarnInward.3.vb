@@ -404,4 +404,11 @@ Partial Public Class Frm_YarnInward
         SlcMultiCombo_YarnBrand.ColumnsToDisplay = New String() {"Id", "Name"}
     End Sub
 
+    ' Enter moves to the next field (the screen previews the keys).
+    Private Sub Frm_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles Me.KeyPress
+        If e.KeyChar = Chr(Keys.Enter) And Not TypeOf Me.ActiveControl Is DataGridView And Not Me.ActiveControl Is Nothing Then
+            Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
+            e.Handled = True
+        End If
+    End Sub
 End Class

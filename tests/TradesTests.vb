@@ -341,6 +341,10 @@ Public Class TradesTests
         Tap(F.Tb_Edit)
         F.Txt_Remarks.Text = "fragile"
         Tap(F.Tb_Save)
+        ' Book the shown packet with the courier and sync its status.
+        Tap(F.tb_Upload)
+        Tap(F.Tb_UpdateDeliveryStatus)
+        Console.WriteLine("BOOKED: " & F.Txt_CourierTrackingId.Text.StartsWith("LE") & " " & F.Txt_DeliveryStatus.Text)
         Tap(F.Move_First)
         Console.WriteLine("FIRST: " & F.Txt_PacketId.Text & " " & F.SlcMultiCombo_ConsigneeCity.MyText)
         AnswerInput("2")
@@ -349,6 +353,9 @@ Public Class TradesTests
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        ' Invoice the ticked shipments.
+        Tap(F.Tb_ActionSelectAll)
+        Tap(F.Tb_ActionMakeInvoiceSelected)
         Tap(F.Move_First)
         Tap(F.Tb_Delete)
         Console.WriteLine("AFTER DELETE: " & F.Txt_PacketId.Text)
@@ -359,8 +366,13 @@ Public Class TradesTests
         Scalar("delete from couriershipments")
         Party(5621, 562, "Shop One")
         Party(5571, 557, "Courier One")
+        Scalar("update customers set ref='7' where customer_id=5621")
+        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=5571")
         Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.Shipments", "quit")
         Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Uploaded successfully", Output)
+        Assert.Contains("BOOKED: True Consignment Booked", Output)
+        Assert.Equal(1, CInt(Scalar("select Invoice_No from couriershipments")))
         Assert.Contains("FIRST: 1001 Lahore", Output)
         Assert.Contains("FOUND: Sara fragile", Output)
         Assert.Contains("RESULTS: 2", Output)
@@ -407,6 +419,9 @@ Public Class TradesTests
         Press(F.Cmd_ShowResults)
         F.Grd_Results.Rows(1).Cells("Selected").Value = 1
         Tap(F.Tb_ActionSolved)
+        Tap(F.Tb_SolvedCancel)
+        Console.WriteLine("CANCELLED: " & F.Panel_Solved.Visible & " " & F.tb_ResultActions.Enabled)
+        Tap(F.Tb_ActionSolved)
         Console.WriteLine("PANEL: " & F.Panel_Solved.Visible)
         Drop(F.Cmb_HowComplainSolvedList)
         F.Cmb_HowComplainSolvedList.SelectedValue = 5082
@@ -433,6 +448,7 @@ Public Class TradesTests
         Assert.Contains("FIRST: AC not starting", Output)
         Assert.Contains("REPORT: Dsr_ComplainTokenGARRETO", Output)
         Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("CANCELLED: False True", Output)
         Assert.Contains("PANEL: True", Output)
         Assert.Contains("PANEL: False", Output)
         Assert.Equal(2, CInt(Scalar("select count(*) from complain_m")))
