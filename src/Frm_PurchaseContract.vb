@@ -769,4 +769,21 @@ Public Class Frm_PurchaseContract
         Frm_PrintPreview.Show()
     End Sub
 
+    ' The party's ledger up to now, as the receipt screens print it: the ledger is built first
+    ' (tmp_accledger, rows of this user), then the report reads it.
+    Private Sub Cmd_PrintPartyLedger_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Cmd_PrintPartyLedger.Click
+        Cmd_ShowPartyLedger_Click(Me, Nothing)
+        Dim PF As New CrystalDecisions.Shared.ParameterFields
+        For Each P In {New Object() {"v_dtto", MySqlDateTime(Now)}, New Object() {"v_dtfrom", MySqlDateTime(CDate("1/1/1901"))}}
+            Dim Field As New CrystalDecisions.Shared.ParameterField With {.ParameterFieldName = P(0)}
+            Field.CurrentValues.Add(New CrystalDecisions.Shared.ParameterDiscreteValue With {.Value = P(1)})
+            PF.Add(Field)
+        Next
+        Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo = PF
+        Frm_PrintPreview.rpt_Viewer.ReportSource = New Dsr_LedgerAccWOchqDate
+        Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{tmp_accledger.user_id}=" & CurrentUser_Id
+        Frm_PrintPreview.MdiParent = mdiMain
+        Frm_PrintPreview.Show()
+    End Sub
+
 End Class

@@ -216,6 +216,8 @@ Public Class TradesTests
         Console.WriteLine("FOUND: " & F.SlcMultiCombo_Party.MyText & " " & F.Txt_Rate.Text)
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
+        Press(F.Cmd_PrintPartyLedger)
+        Console.WriteLine("LEDGER: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
         F.SlcMultiCombo_PartyFind.MyId = "5512"
         Press(F.Cmd_ShowResults)
@@ -235,6 +237,7 @@ Public Class TradesTests
         Assert.Contains("FIRST: 1000.0000", Output)
         Assert.Contains("FOUND: Party Two 62.0000", Output)
         Assert.Contains("REPORT: Dsr_PurchaseContract_BalanceDetail_Invoice | {qry_contract_bal.display_id} = 2", Output)
+        Assert.Contains("LEDGER: Dsr_LedgerAccWOchqDate | {tmp_accledger.user_id}=", Output)
         Assert.Contains("RESULTS: 1", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from contract")))
         Assert.Equal(62D, CDec(Scalar("select Contracted_Rate from contract where Party_Id=5512")))
