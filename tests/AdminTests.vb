@@ -317,7 +317,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub UnlinkedDataListsInvoicesWithoutPostingsAndPostingsWithoutInvoices()
-        Scalar("delete from saletax_m; delete from financials; delete from stocks")
+        Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks")
         Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, Display_Id, dated, companies_id, fiscalyear_id) values (501, 1, 71, now(), 1, 1), (502, 1, 72, now(), 1, 1)")
         Scalar("insert into financials (m_id, Dated, Amount) values (501, now(), 10), (909, now(), 5)")
         Scalar("insert into stocks (m_id, Dated) values (502, now())")

@@ -134,6 +134,7 @@ Public Class Hr2Tests
         F.Txt_CandidateName.Text = "Akram C"
         F.Txt_CandidateCNIC.Text = "35202-1"
         F.Rb_Agent.Checked = True
+        F.Cmb_Agents.SelectedIndex = F.Cmb_Agents.FindStringExact("Agent C")
         F.Cmb_TradeAppliedFor.Text = "Mason"
         PickFirst(F.SlcMultiCombo_Permission, "PTN-C")
         Click(F.Tb_Save)

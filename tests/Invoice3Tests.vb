@@ -7,8 +7,8 @@ Public Class Invoice3Tests
     ' 254 items), each item with one unit.
     Private Shared Sub MakeData()
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where vouchertype_id=250)")
-        Scalar("delete from saletax_m where vouchertype_id=250")
+        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where vouchertype_id in (250, 252))")
+        Scalar("delete from saletax_m where vouchertype_id in (250, 252)")
         Scalar("delete from customers where vouchertype_id=253")
         Scalar("delete from items_unit where item_id in (select item_id from items where vouchertype_id=254)")
         Scalar("delete from items where vouchertype_id=254")

@@ -76,7 +76,7 @@ Public Class Masters2Tests
                       Dim D As Frm_CustomerAddEdit3 = Application.OpenForms.OfType(Of Frm_CustomerAddEdit3).First
                       D.Cmd_Ok.PerformClick()
                       Pump()
-                      PickFirst(D.SlcMultiCombo_Item, "Soap")
+                      PickFirst(D.SlcMultiCombo_Item, "Soap Bar")
                       D.Txt_Price.Text = "12.5"
                       D.Txt_Discount.Text = "2"
                       D.Cmd_Ok.PerformClick()
