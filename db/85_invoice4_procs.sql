@@ -56,7 +56,7 @@ BEGIN
   PREPARE st FROM @sql; EXECUTE st USING @m, @e; DEALLOCATE PREPARE st;
 
   IF v_EntryType_Id = 2 THEN
-    SET @sql = CONCAT('INSERT INTO `', REPLACE(@t, '`', ''), '` (m_id, d_id, EntryType_Id, VoucherType_Id, Dated, item_id, location_id, Serial, Qty, Rate, Amount, companies_id, fiscalyear_id) ',
+    SET @sql = CONCAT('INSERT INTO `', REPLACE(@t, '`', ''), '` (m_id, d_id, EntryType_Id, VoucherType_Id, Dated, item_id, locationd_id, Serial, Qty, Rate, Amount, companies_id, fiscalyear_id) ',
       'SELECT m.saletaxm_id, d.saletaxd_id, ?, m.vouchertype_id, m.dated, d.item_id, d.locationD_id, d.Serial, ',
       '  d.qty * IF(d.unit_equalto = 0, 1, d.unit_equalto), d.rate, d.Amount, m.companies_id, m.fiscalyear_id ',
       'FROM saletax_d d JOIN saletax_m m ON m.saletaxm_id = d.saletaxm_id ',
