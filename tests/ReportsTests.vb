@@ -549,4 +549,52 @@ Public Class ReportsTests
         Assert.Contains("ROW: tag6 4012 4071 0 300 0", Output)
         Assert.DoesNotContain("ROW: tag6 4011", Output)
     End Sub
+    ' Costing (issue 16 job 3). Presses a costing button and waits for the screen's "Finished".
+    Private Shared Sub Costing(ByVal Button As Control)
+        Dim Before As Integer = Messages.Count
+        Press(Button)
+        WaitFor(Function() Messages.Skip(Before).Any(Function(M) M.Contains("Finished")), 30)
+    End Sub
+
+    Public Shared Sub ProcessCosting()
+        Dim F As rpt_UpdateCost_FE = Screen(Of rpt_UpdateCost_FE)()
+        Costing(F.Cmd_UpdateMaterialCosting)
+        Costing(F.Cmd_UpdateOilProcessCost)
+        Costing(F.Cmd_UpdateFinishedStockPerpetualAvgCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026#
+        For Each Button As Button In {F.Cmd_ProcessStockReport_Daily, F.Cmd_GrossProfitReport, F.Cmd_FinishedStockReport}
+            If Button Is F.Cmd_GrossProfitReport Then F.Dt_From.Value = #5/1/2026# : F.Dt_To.Value = #5/31/2026#
+            Press(Button)
+            For Each Row As DataGridViewRow In F.Grd_Results.Rows
+                Console.WriteLine("GRID: " & Button.Name & " " & String.Join(" ", Row.Cells.Cast(Of DataGridViewCell).Select(Function(C) If(TypeOf C.Value Is Decimal, CDec(C.Value).ToString("0.##", Globalization.CultureInfo.InvariantCulture), Convert.ToString(C.Value)))))
+            Next
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ProcessCostingFromMaterialToOilAndItsProfit()
+        ' Seed (raw material, list 9180) bought 100 at 10 and 100 at 14, 150 debited to the oil
+        ' process, 30 still in the process at the month end; 60 oil (list 9181) produced, 40 sold in May.
+        Scalar("delete from items where item_id in (4101, 4102)") : Scalar("delete from items_internalmap where target_itemid=4102")
+        Scalar("insert into items (item_id, item_name, vouchertype_id, companies_id, fiscalyear_id) values (4101, 'Seed', 9180, 1, 1), (4102, 'Oil', 9181, 1, 1)")
+        Scalar("insert into items_internalmap (source_itemid, target_itemid, processtype_id) values (4101, 4102, 1)")
+        EnterInvoices({New Object() {4101, 1, 471, "2026-04-01", 0}, New Object() {4102, 2, 471, "2026-04-03", 0}, New Object() {4103, 1, 472, "2026-04-05", 0},
+                       New Object() {4104, 1, 473, "2026-04-30", 0}, New Object() {4105, 1, 474, "2026-04-30", 0}, New Object() {4106, 1, 475, "2026-05-02", 0}},
+                      {New Object() {4101, 4101, 4101, 100, 1000, 0, 0}, New Object() {4102, 4102, 4101, 100, 1400, 0, 0}, New Object() {4103, 4103, 4101, -150, 0, 0, 0},
+                       New Object() {4104, 4104, 4101, 30, 0, 0, 0}, New Object() {4105, 4105, 4102, 60, 0, 0, 0}, New Object() {4106, 4106, 4102, -40, 2000, 0, 0}})
+        Scalar("update saletax_d set rate=abs(amount/qty) where saletaxd_id between 4101 and 4106")
+        Scalar("update saletax_m set StkLedgerEffect=(vouchertype_id<>473) where saletaxm_id between 4101 and 4106")
+        Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, DebitType_VoucherTypeId=472, ClosingBalType_VoucherTypeId=473, ProductionType_VoucherTypeId=474, SaleVoucherType_Id=475 where vouchertype_id=415")
+        Dim Output As String = RunAsAdmin("open", "Process Costing", "call", "ReportsTests.ProcessCosting", "quit")
+        Assert.Contains("MSG: Update Material Cost - Finished: 1 items", Output)
+        ' Material at the average 12; April's oil: 1800 debited less 360 still in process = 1440 for 60.
+        Assert.Contains("ROW: line 4103 12 0 50", Output)
+        Assert.Contains("ROW: line 4105 0 24 60", Output)
+        Assert.Contains("ROW: line 4106 24 50 20", Output)
+        Assert.Contains("GRID: Cmd_ProcessStockReport_Daily 2026-04 0 0 150 1800 0 0 30 360 60 1440 24", Output)
+        Assert.Contains("GRID: Cmd_GrossProfitReport Oil 40 2000 960 1040", Output)
+        Assert.Contains("GRID: Cmd_FinishedStockReport Oil 20 480", Output)
+    End Sub
 End Class
