@@ -573,20 +573,25 @@ Public Class ReportsTests
         Next
     End Sub
 
-    <Fact>
-    Public Sub ProcessCostingFromMaterialToOilAndItsProfit()
-        ' Seed (raw material, list 9180) bought 100 at 10 and 100 at 14, 150 debited to the oil
-        ' process, 30 still in the process at the month end; 60 oil (list 9181) produced, 40 sold in May.
+    ' Seed (raw material, list 9180) bought 100 at 10 and 100 at 14, 150 debited to the oil
+    ' process (consumed by the production line), 30 still in the process at the month end; 60 oil
+    ' (list 9181) produced, 40 sold in May.
+    Private Shared Sub EnterOilProcess()
         Scalar("delete from items where item_id in (4101, 4102)") : Scalar("delete from items_internalmap where target_itemid=4102")
-        Scalar("insert into items (item_id, item_name, vouchertype_id, companies_id, fiscalyear_id) values (4101, 'Seed', 9180, 1, 1), (4102, 'Oil', 9181, 1, 1)")
+        Scalar("insert into items (item_id, item_name, vouchertype_id, companies_id, fiscalyear_id, ispostable) values (4101, 'Seed', 9180, 1, 1, 1), (4102, 'Oil', 9181, 1, 1, 1)")
         Scalar("insert into items_internalmap (source_itemid, target_itemid, processtype_id) values (4101, 4102, 1)")
         EnterInvoices({New Object() {4101, 1, 471, "2026-04-01", 0}, New Object() {4102, 2, 471, "2026-04-03", 0}, New Object() {4103, 1, 472, "2026-04-05", 0},
                        New Object() {4104, 1, 473, "2026-04-30", 0}, New Object() {4105, 1, 474, "2026-04-30", 0}, New Object() {4106, 1, 475, "2026-05-02", 0}},
-                      {New Object() {4101, 4101, 4101, 100, 1000, 0, 0}, New Object() {4102, 4102, 4101, 100, 1400, 0, 0}, New Object() {4103, 4103, 4101, -150, 0, 0, 0},
+                      {New Object() {4101, 4101, 4101, 100, 1000, 0, 0}, New Object() {4102, 4102, 4101, 100, 1400, 0, 0}, New Object() {4103, 4103, 4101, -150, 0, 0, 4105},
                        New Object() {4104, 4104, 4101, 30, 0, 0, 0}, New Object() {4105, 4105, 4102, 60, 0, 0, 0}, New Object() {4106, 4106, 4102, -40, 2000, 0, 0}})
         Scalar("update saletax_d set rate=abs(amount/qty) where saletaxd_id between 4101 and 4106")
         Scalar("update saletax_m set StkLedgerEffect=(vouchertype_id<>473) where saletaxm_id between 4101 and 4106")
         Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, DebitType_VoucherTypeId=472, ClosingBalType_VoucherTypeId=473, ProductionType_VoucherTypeId=474, SaleVoucherType_Id=475 where vouchertype_id=415")
+    End Sub
+
+    <Fact>
+    Public Sub ProcessCostingFromMaterialToOilAndItsProfit()
+        EnterOilProcess()
         Dim Output As String = RunAsAdmin("open", "Process Costing", "call", "ReportsTests.ProcessCosting", "quit")
         Assert.Contains("MSG: Update Material Cost - Finished: 1 items", Output)
         ' Material at the average 12; April's oil: 1800 debited less 360 still in process = 1440 for 60.
@@ -596,5 +601,30 @@ Public Class ReportsTests
         Assert.Contains("GRID: Cmd_ProcessStockReport_Daily 2026-04 0 0 150 1800 0 0 30 360 60 1440 24", Output)
         Assert.Contains("GRID: Cmd_GrossProfitReport Oil 40 2000 960 1040", Output)
         Assert.Contains("GRID: Cmd_FinishedStockReport Oil 20 480", Output)
+    End Sub
+
+    Public Shared Sub SequenceCosting()
+        Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
+        Costing(F.Cmd_UpdateAverageCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+        PrintRows("select concat('stock ', item_id), sum(qty) from stocks where item_id in (4101, 4102) group by item_id order by item_id")
+    End Sub
+
+    <Fact>
+    Public Sub CostingSequenceAveragesMaterialThenCostsProduction()
+        ' Seed at its average, the oil produced at the Seed it consumed, then the oil at its average.
+        EnterOilProcess()
+        Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (9180, 'Raw materials'), (9181, 'Oils')")
+        Scalar("delete from updatecosting_seq where vouchertype_id=413")
+        Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 1, 1, 9180), (413, 1, 1, 2, 2, 474), (413, 1, 1, 3, 1, 9181)")
+        Scalar("update vouchertype_reversestock set PrintType4_Id=1, UpdateMethod_id=10 where vouchertype_id=413")
+        Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.SequenceCosting", "quit")
+        Scalar("update vouchertype_reversestock set PrintType4_Id=0, UpdateMethod_id=0 where vouchertype_id=413")
+        Assert.Contains("MSG: Started at: ", Output)
+        Assert.Contains("ROW: line 4103 12 0 50", Output)
+        Assert.Contains("ROW: line 4105 0 30 60", Output)
+        Assert.Contains("ROW: line 4106 30 50 20", Output)
+        Assert.Contains("ROW: stock 4101 50", Output)
+        Assert.Contains("ROW: stock 4102 20", Output)
     End Sub
 End Class
