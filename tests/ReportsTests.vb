@@ -627,4 +627,29 @@ Public Class ReportsTests
         Assert.Contains("ROW: stock 4101 50", Output)
         Assert.Contains("ROW: stock 4102 20", Output)
     End Sub
+
+    Public Shared Sub BomCosting()
+        Dim F As rpt_BOMupdateCosting = Screen(Of rpt_BOMupdateCosting)()
+        ' A harmless mistake: cost of sales with no sale vouchertype picked.
+        Costing(F.Cmd_UpdateAverageCostofSales)
+        Costing(F.Cmd_UpdateAverageCosting)
+        Costing(F.Cmd_UpdateProductionCosting)
+        Costing(F.Cmd_UpdateAverageCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+    End Sub
+
+    <Fact>
+    Public Sub BomCostingCostsProductionAtTheMaterialsIssuedAgainstIt()
+        ' The Seed debited (voucher 4103) is issued against the oil production voucher 4105.
+        EnterOilProcess()
+        Scalar("update saletax_m set Against_mId=4105 where saletaxm_id=4103")
+        Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, ProductionType_VoucherTypeId=474 where vouchertype_id=416")
+        Dim Output As String = RunAsAdmin("open", "BOM Costing", "call", "ReportsTests.BomCosting", "quit")
+        Assert.Contains("MSG: Update Average Cost of Sales - Finished: 0 items", Output)
+        Assert.Contains("MSG: Update Production Costing - Finished: 1 vouchers", Output)
+        ' 150 Seed at 12 for 60 oil: 30 a unit, the oil sold at that cost.
+        Assert.Contains("ROW: line 4103 12 0 50", Output)
+        Assert.Contains("ROW: line 4105 0 30 60", Output)
+        Assert.Contains("ROW: line 4106 30 50 20", Output)
+    End Sub
 End Class
