@@ -12,3 +12,7 @@ VALUES (415, 1, 1, 'rpt_UpdateCost_FE', 1, 1, 1, 1, 10),
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41506, 1, 415, 6), (41505, 1, 415, 5), (41507, 1, 415, 7),
  (41606, 1, 416, 6), (41605, 1, 416, 5), (41607, 1, 416, 7);
+
+-- The sales register: rpt_SaleTaxReport3 (rpt_TravelReport's controls and its report handler, plus
+-- the WA buttons and the delivery-route and parent-voucher filters) is the menu's screen.
+UPDATE vouchertype_reports SET BaseObject_Name = 'rpt_SaleTaxReport3' WHERE vouchertype_id = 412;

@@ -429,7 +429,7 @@ Public Class ReportsTests
     End Sub
 
     Public Shared Sub PendingOrdersInTheRegister()
-        Dim F As rpt_TravelReport = Screen(Of rpt_TravelReport)()
+        Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
         Press(F.Cmd_General)
         PrintViewer()
         PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id between 4000 and 4999 order by saletaxd_id")
@@ -651,5 +651,97 @@ Public Class ReportsTests
         Assert.Contains("ROW: line 4103 12 0 50", Output)
         Assert.Contains("ROW: line 4105 0 30 60", Output)
         Assert.Contains("ROW: line 4106 30 50 20", Output)
+    End Sub
+
+    ' WhatsApp-PDF variants: answers the number the screen asks for (InputBox), presses the button,
+    ' prints the PDF names exported beside the program.
+    Private Shared Sub SendByWhatsApp(ByVal Button As Control)
+        WhenReady(Function() Application.OpenForms.Cast(Of Form).Any(Function(F) F.Modal AndAlso F.Visible AndAlso F.GetType.Name <> "MessageBoxForm"),
+                  Sub()
+                      Dim F As Form = Application.OpenForms.Cast(Of Form).First(Function(X) X.Modal AndAlso X.Visible AndAlso X.GetType.Name <> "MessageBoxForm")
+                      F.Controls.OfType(Of TextBox).First.Text = "3001234567"
+                      F.DialogResult = DialogResult.OK
+                  End Sub)
+        Dim Started As Date = Now.AddSeconds(-1)
+        Press(Button)
+        Pump(1)
+        For Each Pdf As String In IO.Directory.GetFiles(Application.StartupPath, "*.pdf").Where(Function(P) IO.File.GetLastWriteTime(P) >= Started)
+            Console.WriteLine("PDF: " & IO.Path.GetFileName(Pdf) & " " & IO.File.ReadAllText(Pdf).Split({vbLf}, StringSplitOptions.None)(0))
+        Next
+    End Sub
+
+    Public Shared Sub TrialBalanceWA()
+        Dim F As rpt_TrialAcc = Screen(Of rpt_TrialAcc)()
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tb_ActionSelectAll_Coa.PerformClick()
+        SendByWhatsApp(F.Cmd_Show2ColWA)
+        SendByWhatsApp(F.Cmd_Show6ColWA)
+    End Sub
+
+    Public Shared Sub PartyLedgerWA()
+        Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C4013", True)(0).Checked = True
+        SendByWhatsApp(F.Cmd_ShowLedgerWA)
+    End Sub
+
+    Public Shared Sub StockLedgerWA()
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        SendByWhatsApp(F.Cmd_WA)
+    End Sub
+
+    Public Shared Sub SalesRegisterWA()
+        Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
+        SendByWhatsApp(F.Cmd_GeneralWA)
+        SendByWhatsApp(F.Cmd_PartyWiseBriefWA)
+    End Sub
+
+    ' Sends as the company's messaging account (WA_api_TypeId 1) and puts the company back.
+    Private Shared Function RunWithWhatsApp(ParamArray Steps As String()) As String
+        Scalar("update companies set WA_api_TypeId=1, WA_api_Param1='WHATSAPP_API_KEY' where companies_id=1")
+        Try
+            Return RunAsAdmin(Steps)
+        Finally
+            Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub AccountAndStockReportsSentAsPdfStopAtTheMessagingAccount()
+        ' The party's number as the senders take it (ten digits); the stock ledger's WA layout (20).
+        EnterAccounts()
+        EnterStock(407)
+        Scalar("delete from customers where customer_id between 4000 and 4099")
+        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 5, 'Ali Traders', '3001234567', 4013, 1, 1)")
+        Scalar("update vouchertype_reports set PrintType1_Id=20 where vouchertype_id=407")
+        Dim Output As String
+        Try
+            Output = RunWithWhatsApp("open", "Trial Balance", "call", "ReportsTests.TrialBalanceWA", "open", "Party Ledger", "call", "ReportsTests.PartyLedgerWA",
+                                     "open", "Stock Ledger", "call", "ReportsTests.StockLedgerWA", "quit")
+        Finally
+            Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
+        End Try
+        Assert.Contains("PDF: 400-1-1-1.pdf Report: Dsr_TrialAccPortraitCBonly", Output)
+        Assert.Contains("PDF: 400-1-1-1.pdf Report: Dsr_TrialAccFourColumn", Output)
+        Assert.Contains("PDF: 405-1-1-5.pdf Report: Dsr_LedgerAccDrCrSorted_YellowBlack", Output)
+        Assert.Matches("PDF: 407-1-1-1-\w+\.pdf Report: Dsr_LedgerStkMultiWithoutSerialAndValue_Potrait_WithDecimals", Output)
+        Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
+        Assert.DoesNotContain("ERROR", Output)
+    End Sub
+
+    <Fact>
+    Public Sub SalesRegisterSentAsPdfStopsAtTheMessagingAccount()
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=484 where vouchertype_id=412")
+        Dim Output As String = RunWithWhatsApp("open", "Sales Register", "call", "ReportsTests.SalesRegisterWA", "quit")
+        Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioGeneral", Output)
+        Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioPartySummary", Output)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
     End Sub
 End Class

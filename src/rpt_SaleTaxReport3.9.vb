@@ -1,5 +1,5 @@
 Imports MySql.Data.MySqlClient
-Partial Public Class rpt_TravelReport
+Partial Public Class rpt_SaleTaxReport3
     Inherits System.Windows.Forms.Form
 
 #Region "Generate Report"
@@ -7,7 +7,8 @@ Partial Public Class rpt_TravelReport
     ''' This one handler serves every report button. The clicked button's Name picks the report
     ''' family, and that family's PrintTypeN_Id picks the layout.
     ''' </summary>
-    Private Sub Generate_Report(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Brief.Click, Cmd_General.Click, Cmd_ItemWiseDetail.Click, Cmd_PartyWiseDetail.Click, Cmd_PartyWiseBrief.Click, Cmd_ItemWiseBrief.Click, Cmd_MonthlyRepWise.Click, Cmd_AgainstVoucherDetail.Click, Cmd_DayWise.Click, Cmd_ItemClassWiseBrief.Click, Cmd_ItemDayWise.Click
+    Private Sub Generate_Report(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Brief.Click, Cmd_General.Click, Cmd_ItemWiseDetail.Click, Cmd_PartyWiseDetail.Click, Cmd_PartyWiseBrief.Click, Cmd_ItemWiseBrief.Click, Cmd_MonthlyRepWise.Click, Cmd_AgainstVoucherDetail.Click, Cmd_DayWise.Click, Cmd_ItemClassWiseBrief.Click, Cmd_ItemDayWise.Click,
+        Cmd_GeneralWA.Click, Cmd_BriefWA.Click, Cmd_DayWiseWA.Click, Cmd_ItemWiseDetailWA.Click, Cmd_ItemWiseBriefWA.Click, Cmd_ItemClassWiseBriefWA.Click, Cmd_ItemDayWiseWA.Click, Cmd_PartyWiseDetailWA.Click, Cmd_PartyWiseBriefWA.Click, Cmd_MonthlyRepWiseWA.Click, Cmd_AgainstVoucherDetailWA.Click
         ' A missing row makes ExecuteScalar return Nothing, which becomes 0 in the Integer, so no
         ' row and a null right_id both count as having no print right.
         Dim cmd_Right As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @vouchertype_id) AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Print'))", conn)
@@ -25,7 +26,8 @@ Partial Public Class rpt_TravelReport
         ' The formula is set before the layout is picked so that cases 12, 24 and 30 can add their
         ' staging-table filters to it.
         Frm_PrintPreview.rpt_Viewer.SelectionFormula = MakeCriteria()
-        Select Case sender.name
+        ' A WA button makes the report of the button it is named after, then sends it.
+        Select Case Replace(sender.name, "WA", "")
             Case Cmd_General.Name
                 Select Case PrintType1_Id
                     Case 1
@@ -488,7 +490,7 @@ Partial Public Class rpt_TravelReport
         Frm_PrintPreview.rpt_Viewer.ReportSource = I_Print
         ' The preview opens as a child of the main MDI window.
         Frm_PrintPreview.MdiParent = mdiMain
-        Frm_PrintPreview.Show()
+        If sender.name.EndsWith("WA") Then Send_WA(I_Print, Trim(_Criteria)) Else Frm_PrintPreview.Show()
         ' The button is enabled again only after the preview has been shown.
         sender.Enabled = True
     End Sub
