@@ -16,3 +16,12 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
 -- The sales register: rpt_SaleTaxReport3 (rpt_TravelReport's controls and its report handler, plus
 -- the WA buttons and the delivery-route and parent-voucher filters) is the menu's screen.
 UPDATE vouchertype_reports SET BaseObject_Name = 'rpt_SaleTaxReport3' WHERE vouchertype_id = 412;
+
+-- rpt_TrialReverseStock (issue 15): income statement (layout 3, also sent by WhatsApp) and the
+-- perpetual average costing of its raw-material list.
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (417, 'Reverse Stock Balance', 8, 0, 1, 417);
+INSERT INTO vouchertype_reversestock (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType3_Id, PrintType4_Id, UpdateMethod_id)
+VALUES (417, 1, 1, 'rpt_TrialReverseStock', 3, 1, 10);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (41706, 1, 417, 6), (41705, 1, 417, 5), (41707, 1, 417, 7);

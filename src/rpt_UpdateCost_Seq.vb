@@ -8,6 +8,7 @@ Public Class rpt_UpdateCost_Seq
     Private PrintType3_Id = Nothing
     Private PrintType4_Id = Nothing
     Private RawMaterialVoucherType_Id = Nothing
+    Private ClosingBalType_VoucherTypeId = Nothing
     Dim MyFiscalyear_id As Integer
     Dim MyCompanies_id As Integer
     Dim StartTime As DateTime
@@ -103,7 +104,8 @@ Public Class rpt_UpdateCost_Seq
         IncomeStatementCmd.CommandTimeout = 0
         IncomeStatementCmd.ExecuteNonQuery()
 
-        Dim vouchertypeid_Opening As Object
+        ' The stock value at the month ends is on the closing-balance vouchers.
+        Dim vouchertypeid_Opening As Object = ClosingBalType_VoucherTypeId
         If OB_CB_Value = 1 Then
             Common.ExecuteQuery("insert into tmp_netgainlossd (NetGainLossM_Id,Name,Result,v_userid) select 14,'C/B',(select grandtotal from saletax_m where companies_id=" & Me.Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Me.Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & vouchertypeid_Opening & " and dated>='" & Common.MySqlDateTime(CDate(Common.GetLastDayOfMonth(Me.Dt_To.Value).ToShortDateString & " 23:59:59")) & "' order by dated asc limit 1 )," & Common.CurrentUser_Id)
             Common.ExecuteQuery("insert into tmp_netgainlossd (NetGainLossM_Id,Name,Result,v_userid) select 14,'O/B',(select 0-grandtotal from saletax_m where companies_id=" & Me.Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Me.Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & vouchertypeid_Opening & " and dated<='" & Common.MySqlDateTime(CDate(Common.GetFirstDayOfMonth(Me.Dt_From.Value).ToShortDateString & " 23:59:59")) & "' order by dated desc limit 1 )," & Common.CurrentUser_Id)
@@ -518,6 +520,7 @@ Public Class rpt_UpdateCost_Seq
                 PrintType4_Id = dr("PrintType4_Id")
                 UpdateMethod_id = dr("UpdateMethod_id")
                 RawMaterialVoucherType_Id = dr("RawMaterialVoucherType_Id")
+                ClosingBalType_VoucherTypeId = dr("ClosingBalType_VoucherTypeId")
                 dr = Nothing
             Next
         End If

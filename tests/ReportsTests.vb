@@ -744,4 +744,35 @@ Public Class ReportsTests
         Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioPartySummary", Output)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
     End Sub
+
+    Public Shared Sub ReverseStock()
+        Dim F As rpt_TrialReverseStock = Screen(Of rpt_TrialReverseStock)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026#
+        Press(F.Cmd_ShowIncomeStatement)
+        PrintViewer()
+        PrintRows("select concat('account ', Name), Result from tmp_netgainlossd where v_userid=1 and coa_id between 4000 and 4099 order by coa_id")
+        SendByWhatsApp(F.Cmd_ShowIncomeStatementWA)
+        Costing(F.Cmd_UpdateAverageCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, balqty from saletax_d where saletaxd_id=4103")
+    End Sub
+
+    <Fact>
+    Public Sub ReverseStockBalanceIncomeStatementSentAndMaterialCosted()
+        ' April's sales 500 and feed expense 570 (as in the income statement test); Seed's average 12.
+        EnterAccounts()
+        EnterOilProcess()
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
+        Scalar("update vouchertype_reversestock set Income1_CoaTypeId=4, Expence_CoaTypeId=5, RawMaterialVoucherType_Id=9180 where vouchertype_id=417")
+        Dim Output As String = RunWithWhatsApp("open", "Reverse Stock Balance", "call", "ReportsTests.ReverseStock", "quit")
+        Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
+        Assert.Contains("ROW: account Sales 500", Output)
+        Assert.Contains("ROW: account Feed expense -570", Output)
+        Assert.Contains("PDF: 417-1-1-1.pdf Report: Dsr_NetGainLossDetailed_GLInventory", Output)
+        Assert.Contains("MSG: WA-Account Expired", Output)
+        Assert.Contains("MSG: Update Average Costing - Finished: 1 items", Output)
+        Assert.Contains("ROW: line 4103 12 50", Output)
+    End Sub
 End Class
