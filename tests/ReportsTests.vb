@@ -666,7 +666,7 @@ Public Class ReportsTests
         Press(Button)
         Pump(1)
         For Each Pdf As String In IO.Directory.GetFiles(Application.StartupPath, "*.pdf").Where(Function(P) IO.File.GetLastWriteTime(P) >= Started)
-            Console.WriteLine("PDF: " & IO.Path.GetFileName(Pdf) & " " & IO.File.ReadAllText(Pdf).Split({vbLf}, StringSplitOptions.None)(0))
+            Console.WriteLine("PDF: " & IO.Path.GetFileName(Pdf) & " " & String.Join(" | ", IO.File.ReadAllLines(Pdf).Take(2)))
         Next
     End Sub
 
@@ -699,6 +699,9 @@ Public Class ReportsTests
 
     Public Shared Sub SalesRegisterWA()
         Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
+        F.Dt_From.Checked = True : F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Checked = True : F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        F.Txt_InvFrom.Text = "2" : F.Txt_InvTo.Text = "x"
         SendByWhatsApp(F.Cmd_GeneralWA)
         SendByWhatsApp(F.Cmd_PartyWiseBriefWA)
     End Sub
@@ -740,7 +743,8 @@ Public Class ReportsTests
     Public Sub SalesRegisterSentAsPdfStopsAtTheMessagingAccount()
         Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=484 where vouchertype_id=412")
         Dim Output As String = RunWithWhatsApp("open", "Sales Register", "call", "ReportsTests.SalesRegisterWA", "quit")
-        Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioGeneral", Output)
+        ' The invoice and date range chosen (a To number that is no number is left out).
+        Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioGeneral | Record selection formula: {saletax_m.display_id} >= 2 and {saletax_m.dated} >= Datetime (2026,4,1,0,0,0) and {saletax_m.dated} <= Datetime (2026,4,30,23,59,59) and {saletax_m.fiscalyear_id} = 1 and ", Output)
         Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioPartySummary", Output)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
     End Sub
