@@ -779,4 +779,25 @@ Public Class ReportsTests
         Assert.Contains("MSG: Update Average Costing - Finished: 1 items", Output)
         Assert.Contains("ROW: line 4103 12 50", Output)
     End Sub
+
+    Public Shared Sub StockBalanceAtLocation()
+        Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C4002", True)(0).Checked = True
+        F.SlcMultiCombo_Location.MyId = "1"
+        Press(F.Cmd_Level0Report)
+        PrintRows("select concat('closing ', item_name, ' ', locationd_id), BalQtyC from tmp_stktrialclosingonly where user_id=1 and item_id between 4000 and 4099 order by item_id")
+    End Sub
+
+    <Fact>
+    Public Sub StockBalanceOfOneLocation()
+        ' Bolt bought and first sold at the Main Store (location 1); the rest has no location.
+        EnterStock(414)
+        Scalar("update stocks set locationd_id=1 where item_id=4001 and dated<'2026-04-10'")
+        Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalanceAtLocation", "quit")
+        Assert.Contains("ROW: closing Bolt 1 70", Output)
+        Assert.DoesNotContain("ROW: closing Nut", Output)
+    End Sub
 End Class
