@@ -1,7 +1,9 @@
 -- Reports area, costing (issue 16 job 3): the costing screens in the menu (Reports), their
 -- vouchertype_reversestock rows and admin's rights (right_id = vouchertype_id * 100 + accesstype_id;
 -- 6 Open, 5 Search, 4 Print, 7 Setup). The item lists and vouchertypes they cost are set in their
--- rows (Setup); the costing method is 10 (perpetual average, proc_ItemPerpetualAVCO_v3).
+-- rows (Setup); the costing method is 10 (perpetual average, proc_ItemPerpetualAVCO_v3). On
+-- rpt_UpdateCost_FE PrintType1_Id shows the oil process reports, 2 the tin and plastic ones, 3 the
+-- finished stock and gross profit reports.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (415, 'Process Costing', 8, 0, 1, 415),
  (416, 'BOM Costing', 8, 0, 1, 416);

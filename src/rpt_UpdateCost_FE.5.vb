@@ -22,6 +22,15 @@ Partial Public Class rpt_UpdateCost_FE
         Setup_VoucherType()
         If IsNumeric(Cmb_FiscalYear.SelectedValue) Then MyFiscalyear_id = CInt(Cmb_FiscalYear.SelectedValue)
         If IsNumeric(Cmb_Companies.SelectedValue) Then MyCompanies_id = CInt(Cmb_Companies.SelectedValue)
+        ' The setup shows the reports: 1 the oil process's, 2 the tin and plastic processes', 3 the
+        ' finished stock and gross profit.
+        For Each Button As Button In {Cmd_ProcessStockReport_Daily, Cmd_ProcessStockReport_Monthly, Cmd_OilProcessStockReport_Item}
+            Button.Visible = Val(PrintType1_Id) <> 0
+        Next
+        Cmd_TinProcessStockReport_Daily.Visible = Val(PrintType2_Id) <> 0
+        Cmd_PlasticProcessStockReport_Daily.Visible = Val(PrintType2_Id) <> 0
+        Cmd_FinishedStockReport.Visible = Val(PrintType3_Id) <> 0
+        Cmd_GrossProfitReport.Visible = Val(PrintType3_Id) <> 0
     End Sub
 
     Private Sub rpt_UpdateCost_FE_Shown(sender As Object, e As EventArgs) Handles Me.Shown

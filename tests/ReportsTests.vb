@@ -558,6 +558,7 @@ Public Class ReportsTests
 
     Public Shared Sub ProcessCosting()
         Dim F As rpt_UpdateCost_FE = Screen(Of rpt_UpdateCost_FE)()
+        Console.WriteLine("BUTTONS: " & String.Join(",", F.FlowLayoutPanel1.Controls.Cast(Of Control).Where(Function(C) C.Visible).Select(Function(C) C.Text)))
         Costing(F.Cmd_UpdateMaterialCosting)
         Costing(F.Cmd_UpdateOilProcessCost)
         Costing(F.Cmd_UpdateFinishedStockPerpetualAvgCosting)
@@ -593,6 +594,7 @@ Public Class ReportsTests
     Public Sub ProcessCostingFromMaterialToOilAndItsProfit()
         EnterOilProcess()
         Dim Output As String = RunAsAdmin("open", "Process Costing", "call", "ReportsTests.ProcessCosting", "quit")
+        Assert.Contains("Oil Process Report,Oil Process Report (Single),Oil Process Report (Itemized),Tin Process Report,Plastic Process Report,Finished Stock Report,Show Profit/Loss Report", Output)
         Assert.Contains("MSG: Update Material Cost - Finished: 1 items", Output)
         ' Material at the average 12; April's oil: 1800 debited less 360 still in process = 1440 for 60.
         Assert.Contains("ROW: line 4103 12 0 50", Output)
