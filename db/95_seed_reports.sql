@@ -94,13 +94,13 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41006, 1, 410, 6), (41004, 1, 410, 4), (41007, 1, 410, 7),
  (41106, 1, 411, 6), (41104, 1, 411, 4), (41107, 1, 411, 7);
 
--- rpt_TravelReport, the sale/purchase register (rpt_SaleTaxReport3 and rpt_SaleTaxReport are the
--- same screen without the report code): layout 1 of each button.
+-- rpt_SaleTaxReport3, the sale/purchase register (rpt_TravelReport has its controls less the WA
+-- buttons and two filters; rpt_SaleTaxReport is an older copy): layout 1 of each button.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (412, 'Sales Register', 8, 0, 1, 412);
 INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType0_Id, PrintType1_Id,
     PrintType2_Id, PrintType3_Id, PrintType4_Id, PrintType5_Id, PrintType6_Id, PrintType7_Id, PrintType8_Id, PrintText1)
-VALUES (412, 1, 1, 'rpt_TravelReport', 1, 1, 1, 1, 1, 1, 1, 1, 1, 'Sales Register');
+VALUES (412, 1, 1, 'rpt_SaleTaxReport3', 1, 1, 1, 1, 1, 1, 1, 1, 1, 'Sales Register');
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41206, 1, 412, 6), (41204, 1, 412, 4), (41207, 1, 412, 7);
 

@@ -15,10 +15,6 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41506, 1, 415, 6), (41505, 1, 415, 5), (41507, 1, 415, 7),
  (41606, 1, 416, 6), (41605, 1, 416, 5), (41607, 1, 416, 7);
 
--- The sales register: rpt_SaleTaxReport3 (rpt_TravelReport's controls and its report handler, plus
--- the WA buttons and the delivery-route and parent-voucher filters) is the menu's screen.
-UPDATE vouchertype_reports SET BaseObject_Name = 'rpt_SaleTaxReport3' WHERE vouchertype_id = 412;
-
 -- rpt_TrialReverseStock (issue 15): income statement (layout 3, also sent by WhatsApp) and the
 -- perpetual average costing of its raw-material list.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
