@@ -429,7 +429,7 @@ Public Class ReportsTests
     End Sub
 
     Public Shared Sub PendingOrdersInTheRegister()
-        Dim F As rpt_TravelReport = Screen(Of rpt_TravelReport)()
+        Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
         Press(F.Cmd_General)
         PrintViewer()
         PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id between 4000 and 4999 order by saletaxd_id")
@@ -548,5 +548,258 @@ Public Class ReportsTests
         Assert.Contains("VIEW: Dsr_TrialAccFourColumn_Tag | ", Output)
         Assert.Contains("ROW: tag6 4012 4071 0 300 0", Output)
         Assert.DoesNotContain("ROW: tag6 4011", Output)
+    End Sub
+    ' Costing (issue 16 job 3). Presses a costing button and waits for the screen's "Finished".
+    Private Shared Sub Costing(ByVal Button As Control)
+        Dim Before As Integer = Messages.Count
+        Press(Button)
+        WaitFor(Function() Messages.Skip(Before).Any(Function(M) M.Contains("Finished")), 30)
+    End Sub
+
+    Public Shared Sub ProcessCosting()
+        Dim F As rpt_UpdateCost_FE = Screen(Of rpt_UpdateCost_FE)()
+        Console.WriteLine("BUTTONS: " & String.Join(",", F.FlowLayoutPanel1.Controls.Cast(Of Control).Where(Function(C) C.Visible).Select(Function(C) C.Text)))
+        Costing(F.Cmd_UpdateMaterialCosting)
+        Costing(F.Cmd_UpdateOilProcessCost)
+        Costing(F.Cmd_UpdateFinishedStockPerpetualAvgCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026#
+        For Each Button As Button In {F.Cmd_ProcessStockReport_Daily, F.Cmd_GrossProfitReport, F.Cmd_FinishedStockReport}
+            If Button Is F.Cmd_GrossProfitReport Then F.Dt_From.Value = #5/1/2026# : F.Dt_To.Value = #5/31/2026#
+            Press(Button)
+            For Each Row As DataGridViewRow In F.Grd_Results.Rows
+                Console.WriteLine("GRID: " & Button.Name & " " & String.Join(" ", Row.Cells.Cast(Of DataGridViewCell).Select(Function(C) If(TypeOf C.Value Is Decimal, CDec(C.Value).ToString("0.##", Globalization.CultureInfo.InvariantCulture), Convert.ToString(C.Value)))))
+            Next
+        Next
+    End Sub
+
+    ' Seed (raw material, list 9180) bought 100 at 10 and 100 at 14, 150 debited to the oil
+    ' process (consumed by the production line), 30 still in the process at the month end; 60 oil
+    ' (list 9181) produced, 40 sold in May.
+    Private Shared Sub EnterOilProcess()
+        Scalar("delete from items where item_id in (4101, 4102)") : Scalar("delete from items_internalmap where target_itemid=4102")
+        Scalar("insert into items (item_id, item_name, vouchertype_id, companies_id, fiscalyear_id, ispostable) values (4101, 'Seed', 9180, 1, 1, 1), (4102, 'Oil', 9181, 1, 1, 1)")
+        Scalar("insert into items_internalmap (source_itemid, target_itemid, processtype_id) values (4101, 4102, 1)")
+        EnterInvoices({New Object() {4101, 1, 471, "2026-04-01", 0}, New Object() {4102, 2, 471, "2026-04-03", 0}, New Object() {4103, 1, 472, "2026-04-05", 0},
+                       New Object() {4104, 1, 473, "2026-04-30", 0}, New Object() {4105, 1, 474, "2026-04-30", 0}, New Object() {4106, 1, 475, "2026-05-02", 0}},
+                      {New Object() {4101, 4101, 4101, 100, 1000, 0, 0}, New Object() {4102, 4102, 4101, 100, 1400, 0, 0}, New Object() {4103, 4103, 4101, -150, 0, 0, 4105},
+                       New Object() {4104, 4104, 4101, 30, 0, 0, 0}, New Object() {4105, 4105, 4102, 60, 0, 0, 0}, New Object() {4106, 4106, 4102, -40, 2000, 0, 0}})
+        Scalar("update saletax_d set rate=abs(amount/qty) where saletaxd_id between 4101 and 4106")
+        Scalar("update saletax_m set StkLedgerEffect=(vouchertype_id<>473) where saletaxm_id between 4101 and 4106")
+        Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, DebitType_VoucherTypeId=472, ClosingBalType_VoucherTypeId=473, ProductionType_VoucherTypeId=474, SaleVoucherType_Id=475 where vouchertype_id=415")
+    End Sub
+
+    <Fact>
+    Public Sub ProcessCostingFromMaterialToOilAndItsProfit()
+        EnterOilProcess()
+        Dim Output As String = RunAsAdmin("open", "Process Costing", "call", "ReportsTests.ProcessCosting", "quit")
+        Assert.Contains("Oil Process Report,Oil Process Report (Single),Oil Process Report (Itemized),Tin Process Report,Plastic Process Report,Finished Stock Report,Show Profit/Loss Report", Output)
+        Assert.Contains("MSG: Update Material Cost - Finished: 1 items", Output)
+        ' Material at the average 12; April's oil: 1800 debited less 360 still in process = 1440 for 60.
+        Assert.Contains("ROW: line 4103 12 0 50", Output)
+        Assert.Contains("ROW: line 4105 0 24 60", Output)
+        Assert.Contains("ROW: line 4106 24 50 20", Output)
+        Assert.Contains("GRID: Cmd_ProcessStockReport_Daily 2026-04 0 0 150 1800 0 0 30 360 60 1440 24", Output)
+        Assert.Contains("GRID: Cmd_GrossProfitReport Oil 40 2000 960 1040", Output)
+        Assert.Contains("GRID: Cmd_FinishedStockReport Oil 20 480", Output)
+    End Sub
+
+    Public Shared Sub SequenceCosting()
+        Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
+        Costing(F.Cmd_UpdateAverageCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+        PrintRows("select concat('stock ', item_id), sum(qty) from stocks where item_id in (4101, 4102) group by item_id order by item_id")
+    End Sub
+
+    <Fact>
+    Public Sub CostingSequenceAveragesMaterialThenCostsProduction()
+        ' Seed at its average, the oil produced at the Seed it consumed, then the oil at its average.
+        EnterOilProcess()
+        Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (9180, 'Raw materials'), (9181, 'Oils')")
+        Scalar("delete from updatecosting_seq where vouchertype_id=413")
+        Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 1, 1, 9180), (413, 1, 1, 2, 2, 474), (413, 1, 1, 3, 1, 9181)")
+        Scalar("update vouchertype_reversestock set PrintType4_Id=1, UpdateMethod_id=10 where vouchertype_id=413")
+        Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.SequenceCosting", "quit")
+        Scalar("update vouchertype_reversestock set PrintType4_Id=0, UpdateMethod_id=0 where vouchertype_id=413")
+        Assert.Contains("MSG: Started at: ", Output)
+        Assert.Contains("ROW: line 4103 12 0 50", Output)
+        Assert.Contains("ROW: line 4105 0 30 60", Output)
+        Assert.Contains("ROW: line 4106 30 50 20", Output)
+        Assert.Contains("ROW: stock 4101 50", Output)
+        Assert.Contains("ROW: stock 4102 20", Output)
+    End Sub
+
+    Public Shared Sub BomCosting()
+        Dim F As rpt_BOMupdateCosting = Screen(Of rpt_BOMupdateCosting)()
+        ' A harmless mistake: cost of sales with no sale vouchertype picked.
+        Costing(F.Cmd_UpdateAverageCostofSales)
+        Costing(F.Cmd_UpdateAverageCosting)
+        Costing(F.Cmd_UpdateProductionCosting)
+        Costing(F.Cmd_UpdateAverageCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+    End Sub
+
+    <Fact>
+    Public Sub BomCostingCostsProductionAtTheMaterialsIssuedAgainstIt()
+        ' The Seed debited (voucher 4103) is issued against the oil production voucher 4105.
+        EnterOilProcess()
+        Scalar("update saletax_m set Against_mId=4105 where saletaxm_id=4103")
+        Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, ProductionType_VoucherTypeId=474 where vouchertype_id=416")
+        Dim Output As String = RunAsAdmin("open", "BOM Costing", "call", "ReportsTests.BomCosting", "quit")
+        Assert.Contains("MSG: Update Average Cost of Sales - Finished: 0 items", Output)
+        Assert.Contains("MSG: Update Production Costing - Finished: 1 vouchers", Output)
+        ' 150 Seed at 12 for 60 oil: 30 a unit, the oil sold at that cost.
+        Assert.Contains("ROW: line 4103 12 0 50", Output)
+        Assert.Contains("ROW: line 4105 0 30 60", Output)
+        Assert.Contains("ROW: line 4106 30 50 20", Output)
+    End Sub
+
+    ' WhatsApp-PDF variants: answers the number the screen asks for (InputBox), presses the button,
+    ' prints the PDF names exported beside the program.
+    Private Shared Sub SendByWhatsApp(ByVal Button As Control)
+        WhenReady(Function() Application.OpenForms.Cast(Of Form).Any(Function(F) F.Modal AndAlso F.Visible AndAlso F.GetType.Name <> "MessageBoxForm"),
+                  Sub()
+                      Dim F As Form = Application.OpenForms.Cast(Of Form).First(Function(X) X.Modal AndAlso X.Visible AndAlso X.GetType.Name <> "MessageBoxForm")
+                      F.Controls.OfType(Of TextBox).First.Text = "3001234567"
+                      F.DialogResult = DialogResult.OK
+                  End Sub)
+        Dim Started As Date = Now.AddSeconds(-1)
+        Press(Button)
+        Pump(1)
+        For Each Pdf As String In IO.Directory.GetFiles(Application.StartupPath, "*.pdf").Where(Function(P) IO.File.GetLastWriteTime(P) >= Started)
+            Console.WriteLine("PDF: " & IO.Path.GetFileName(Pdf) & " " & String.Join(" | ", IO.File.ReadAllLines(Pdf).Take(2)))
+        Next
+    End Sub
+
+    Public Shared Sub TrialBalanceWA()
+        Dim F As rpt_TrialAcc = Screen(Of rpt_TrialAcc)()
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tb_ActionSelectAll_Coa.PerformClick()
+        SendByWhatsApp(F.Cmd_Show2ColWA)
+        SendByWhatsApp(F.Cmd_Show6ColWA)
+    End Sub
+
+    Public Shared Sub PartyLedgerWA()
+        Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C4013", True)(0).Checked = True
+        SendByWhatsApp(F.Cmd_ShowLedgerWA)
+    End Sub
+
+    Public Shared Sub StockLedgerWA()
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        SendByWhatsApp(F.Cmd_WA)
+    End Sub
+
+    Public Shared Sub SalesRegisterWA()
+        Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
+        F.Dt_From.Checked = True : F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Checked = True : F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        F.Txt_InvFrom.Text = "2" : F.Txt_InvTo.Text = "x"
+        SendByWhatsApp(F.Cmd_GeneralWA)
+        SendByWhatsApp(F.Cmd_PartyWiseBriefWA)
+    End Sub
+
+    ' Sends as the company's messaging account (WA_api_TypeId 1) and puts the company back.
+    Private Shared Function RunWithWhatsApp(ParamArray Steps As String()) As String
+        Scalar("update companies set WA_api_TypeId=1, WA_api_Param1='WHATSAPP_API_KEY' where companies_id=1")
+        Try
+            Return RunAsAdmin(Steps)
+        Finally
+            Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub AccountAndStockReportsSentAsPdfStopAtTheMessagingAccount()
+        ' The party's number as the senders take it (ten digits); the stock ledger's WA layout (20).
+        EnterAccounts()
+        EnterStock(407)
+        Scalar("delete from customers where customer_id between 4000 and 4099")
+        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 5, 'Ali Traders', '3001234567', 4013, 1, 1)")
+        Scalar("update vouchertype_reports set PrintType1_Id=20 where vouchertype_id=407")
+        Dim Output As String
+        Try
+            Output = RunWithWhatsApp("open", "Trial Balance", "call", "ReportsTests.TrialBalanceWA", "open", "Party Ledger", "call", "ReportsTests.PartyLedgerWA",
+                                     "open", "Stock Ledger", "call", "ReportsTests.StockLedgerWA", "quit")
+        Finally
+            Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
+        End Try
+        Assert.Contains("PDF: 400-1-1-1.pdf Report: Dsr_TrialAccPortraitCBonly", Output)
+        Assert.Contains("PDF: 400-1-1-1.pdf Report: Dsr_TrialAccFourColumn", Output)
+        Assert.Contains("PDF: 405-1-1-5.pdf Report: Dsr_LedgerAccDrCrSorted_YellowBlack", Output)
+        Assert.Matches("PDF: 407-1-1-1-\w+\.pdf Report: Dsr_LedgerStkMultiWithoutSerialAndValue_Potrait_WithDecimals", Output)
+        Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
+        Assert.DoesNotContain("ERROR", Output)
+    End Sub
+
+    <Fact>
+    Public Sub SalesRegisterSentAsPdfStopsAtTheMessagingAccount()
+        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=484 where vouchertype_id=412")
+        Dim Output As String = RunWithWhatsApp("open", "Sales Register", "call", "ReportsTests.SalesRegisterWA", "quit")
+        ' The invoice and date range chosen (a To number that is no number is left out).
+        Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioGeneral | Record selection formula: {saletax_m.display_id} >= 2 and {saletax_m.dated} >= Datetime (2026,4,1,0,0,0) and {saletax_m.dated} <= Datetime (2026,4,30,23,59,59) and {saletax_m.fiscalyear_id} = 1 and ", Output)
+        Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioPartySummary", Output)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
+    End Sub
+
+    Public Shared Sub ReverseStock()
+        Dim F As rpt_TrialReverseStock = Screen(Of rpt_TrialReverseStock)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026#
+        Press(F.Cmd_ShowIncomeStatement)
+        PrintViewer()
+        PrintRows("select concat('account ', Name), Result from tmp_netgainlossd where v_userid=1 and coa_id between 4000 and 4099 order by coa_id")
+        SendByWhatsApp(F.Cmd_ShowIncomeStatementWA)
+        Costing(F.Cmd_UpdateAverageCosting)
+        PrintRows("select concat('line ', saletaxd_id), cost, balqty from saletax_d where saletaxd_id=4103")
+    End Sub
+
+    <Fact>
+    Public Sub ReverseStockBalanceIncomeStatementSentAndMaterialCosted()
+        ' April's sales 500 and feed expense 570 (as in the income statement test); Seed's average 12.
+        EnterAccounts()
+        EnterOilProcess()
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
+        Scalar("update vouchertype_reversestock set Income1_CoaTypeId=4, Expence_CoaTypeId=5, RawMaterialVoucherType_Id=9180 where vouchertype_id=417")
+        Dim Output As String = RunWithWhatsApp("open", "Reverse Stock Balance", "call", "ReportsTests.ReverseStock", "quit")
+        Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
+        Assert.Contains("ROW: account Sales 500", Output)
+        Assert.Contains("ROW: account Feed expense -570", Output)
+        Assert.Contains("PDF: 417-1-1-1.pdf Report: Dsr_NetGainLossDetailed_GLInventory", Output)
+        Assert.Contains("MSG: WA-Account Expired", Output)
+        Assert.Contains("MSG: Update Average Costing - Finished: 1 items", Output)
+        Assert.Contains("ROW: line 4103 12 50", Output)
+    End Sub
+
+    Public Shared Sub StockBalanceAtLocation()
+        Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C4002", True)(0).Checked = True
+        F.SlcMultiCombo_Location.MyId = "1"
+        Press(F.Cmd_Level0Report)
+        PrintRows("select concat('closing ', item_name, ' ', locationd_id), BalQtyC from tmp_stktrialclosingonly where user_id=1 and item_id between 4000 and 4099 order by item_id")
+    End Sub
+
+    <Fact>
+    Public Sub StockBalanceOfOneLocation()
+        ' Bolt bought and first sold at the Main Store (location 1); the rest has no location.
+        EnterStock(414)
+        Scalar("update stocks set locationd_id=1 where item_id=4001 and dated<'2026-04-10'")
+        Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalanceAtLocation", "quit")
+        Assert.Contains("ROW: closing Bolt 1 70", Output)
+        Assert.DoesNotContain("ROW: closing Nut", Output)
     End Sub
 End Class
