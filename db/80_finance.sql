@@ -99,6 +99,9 @@ ALTER TABLE vouchers_d
   MODIFY COLUMN seq_id int NOT NULL DEFAULT 0,
   MODIFY COLUMN approved int NOT NULL DEFAULT 0;
 ALTER TABLE vouchers_m MODIFY COLUMN display_id int NOT NULL DEFAULT 0, MODIFY COLUMN posted int NOT NULL DEFAULT 0;
+-- Narrations are the text of each line (typed in the line dialogs, searched with LIKE).
+ALTER TABLE vouchers_d MODIFY COLUMN narration varchar(500) NOT NULL DEFAULT '', MODIFY COLUMN narration_audit varchar(500) NOT NULL DEFAULT '', MODIFY COLUMN narration_urdu varchar(500) NOT NULL DEFAULT '';
+ALTER TABLE vouchers_d_pending MODIFY COLUMN narration varchar(500) NOT NULL DEFAULT '';
 ALTER TABLE vouchers_d_settlement MODIFY COLUMN seq_id int NOT NULL DEFAULT 0;
 ALTER TABLE vouchers_m_pending MODIFY COLUMN display_id int NOT NULL DEFAULT 0, MODIFY COLUMN posted int NOT NULL DEFAULT 0;
 ALTER TABLE vouchers_d_pending MODIFY COLUMN voucher_id2 int NOT NULL DEFAULT 0, MODIFY COLUMN seq_id int NOT NULL DEFAULT 0;

@@ -178,5 +178,32 @@ BEGIN
 END $$
 
 
+-- The closing balance of one account at v_dt_to, for the party balance of the finance screens
+-- (Common.show_partybalance): rows into tmp_acctrialclosingbalonly for v_UserId, which the caller
+-- then sums by coa_id and user_id. Without _v4 the sources are the account's company's own.
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency_SingleAcc $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency_SingleAcc(IN v_coa_id BIGINT, IN v_dt_to DATETIME,
+    IN v_UserId BIGINT, IN v_InsertIntoTempTable SMALLINT)
+BEGIN
+  CALL proc_acctrialClosingBalOnly_MultiCurrency(v_coa_id, v_dt_to, v_InsertIntoTempTable, v_UserId);
+END $$
+
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency_SingleAcc_v4 $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency_SingleAcc_v4(IN v_coa_id BIGINT, IN v_dt_to DATETIME,
+    IN v_UserId BIGINT, IN v_InsertIntoTempTable SMALLINT, IN V_GL SMALLINT, IN v_Inventory SMALLINT,
+    IN v_subscription SMALLINT, IN v_FinancialsTable_Name VARCHAR(64))
+BEGIN
+  DECLARE v_company, v_fiscalyear BIGINT DEFAULT 0;
+  SELECT companies_id, fiscalyear_id INTO v_company, v_fiscalyear FROM coa WHERE coa_id = v_coa_id;
+  CALL proc_accEntries_Collect(v_company, v_fiscalyear, v_dt_to, V_GL, v_Inventory, v_FinancialsTable_Name);
+  DELETE FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  INSERT INTO tmp_acctrialclosingbalonly (coa_id, currency_id, tag_id, Balance, User_Id)
+  SELECT coa_id, currency_id, 0, SUM(amount), v_UserId FROM tt_accentries WHERE coa_id = v_coa_id GROUP BY coa_id, currency_id;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT coa_id, currency_id, Balance AS balance FROM tmp_acctrialclosingbalonly WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+
 DELIMITER ;
 

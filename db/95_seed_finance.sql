@@ -8,7 +8,7 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (392, 'Tags', 2, 0, 1, 92),
  (393, 'Cheque Statuses', 2, 0, 1, 93),
  (394, 'Finance Parties', 2, 0, 1, 94),
- (395, 'Middlemen', 2, 0, 1, 95),
+ (395, 'Middleman', 2, 0, 1, 95),
  (396, 'Party Types', 2, 0, 1, 96),
  (397, 'Subscription Categories', 2, 0, 1, 97);
 
@@ -54,12 +54,12 @@ INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, Bas
  (303, 1, 1, 'Frm_JV_Pending', 1, '2026-01-01', 390, 390, 1, 2);
 
 -- Payment (amounts leave the book: stored negative on the book side) and receipt vouchers, with
--- cheque details, rep, tag and settlement against invoices and vouchers.
+-- cheque details, rep, tag and settlement: payments against receipts, receipts against sale invoices.
 INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType_Id, AgingStarting_Date,
                                   CurrencyVoucherType_Id, CurrencyDefault_Id, Decimals, AmountPositive, Voucher_Prefix,
                                   Rep_VoucherTypeId, Tag_VoucherTypeId, Against_VoucherTypeId, Approval_Required, DisplayType_Id, Rep_DefaultId) VALUES
  (301, 1, 1, 'Frm_PaymentReceiptVoucher3', 2, '2026-01-01', 390, 390, 2, 0, 'PV', 391, 392, 302, 1, 1, 391),
- (302, 1, 1, 'Frm_PaymentReceiptVoucher3', 2, '2026-01-01', 390, 390, 2, 1, 'RV', 391, 392, 301, 1, 1, 391);
+ (302, 1, 1, 'Frm_PaymentReceiptVoucher3', 2, '2026-01-01', 390, 390, 2, 1, 'RV', 391, 392, 200, 1, 1, 391);
 
 -- The general journal (Frm_JV): lines are debits and credits that must balance.
 INSERT INTO vouchertype_transacc (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType_Id, AgingStarting_Date,
@@ -78,19 +78,19 @@ INSERT INTO vouchertype_schtrans (vouchertype_id, FiscalYear_Id, Company_Id, Bas
                                   Against_VoucherTypeId, CurrencyVoucherType_Id, CurrencyDefault_Id, PrintType_Id) VALUES
  (306, 1, 1, 'Frm_Schedule_PaymentReceipt', 394, 302, 390, 390, 1);
 
--- Receipts from customers (cheque or cash) with their clearing status.
+-- Receipts from customers (cheque or cash) with their clearing status, adjusted against sale invoices.
 INSERT INTO vouchertype_receipt (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, Party_VoucherTypeId, PrintType_Id,
                                  ChequeStatus_VoucherTypeId, ChqStatusId_Default, CurrencyVoucherType_Id, rep_VoucherTypeId,
                                  middleman_VoucherTypeId, location_VoucherTypeId, AmountPositve, LetterHeadEnabled, LetterHead_Id,
-                                 SchTrans_Visible, Job_Visible, Candidate_Visible, Tag_VoucherTypeId) VALUES
- (307, 1, 1, 'Frm_SaleReceipt', 394, 1, 393, 3931, 390, 391, 395, 101, 1, 1, 1, 0, 0, 0, 392);
+                                 SchTrans_Visible, Job_Visible, Candidate_Visible, Tag_VoucherTypeId, DetailGrid_Visible, ReceiptAgainst_VoucherTypeId) VALUES
+ (307, 1, 1, 'Frm_SaleReceipt', 394, 1, 393, 3931, 390, 391, 395, 101, 1, 1, 1, 0, 0, 0, 392, 1, 200);
 
 -- Subscriptions of customers to the subscribables of type 309.
 INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, Party_VoucherTypeId, Item_VoucherTypeId,
                                RateColumnVisible, TaxColumnVisible, QtyPositve, PrintType_Id, LetterHead_Id, LetterHeadEnabled,
                                Location_Id, LocationEnabled, Location_VoucherTypeId, CurrencyVoucherType_Id, Middleman_VoucherTypeId,
-                               Rep_VoucherTypeId) VALUES
- (308, 1, 1, 'Frm_Subscription', 394, 309, 1, 1, 1, 15, 1, 1, 1, 1, 101, 390, 395, 391);
+                               Rep_VoucherTypeId, ClipBoard_Enabled) VALUES
+ (308, 1, 1, 'Frm_Subscription', 394, 309, 1, 1, 1, 15, 1, 1, 1, 1, 101, 390, 395, 391, 1);
 
 INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, CategoryVoucherType_Id) VALUES
  (309, 1, 1, 'Frm_Subscribables', 397);

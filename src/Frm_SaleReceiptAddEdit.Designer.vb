@@ -5,6 +5,9 @@ Partial Class Frm_SaleReceiptAddEdit
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Its Save disposes it inside its own ShowDialog, which waits for ever under Mono: a modal
+        ' dialog is closed instead, and the caller's Dispose after ShowDialog frees it.
+        If disposing AndAlso Modal Then Close() : Return
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()

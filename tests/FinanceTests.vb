@@ -119,6 +119,16 @@ Public Class FinanceTests
         F.Tb_EditJvd.PerformClick() : Pump()
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("EDITED TOTAL: " & F.Txt_AmountTotal.Text)
+        ' Settle Alpha's line against Alpha's sale invoice 95.
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3Settlement)(
+            Sub(D)
+                D.SlcMultiCombo_AgainstVoucher.MyId = "3995"
+                D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: 95"
+                D.Txt_Amount.Text = "1200"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddSettlementd.PerformClick() : Pump()
         ' Find, tick all and approve.
         F.Tb_find.PerformClick() : Pump()
         Press(F.Cmd_ShowResults)
@@ -128,11 +138,17 @@ Public Class FinanceTests
         ' Print the voucher.
         F.Tb_Print.PerformClick() : Pump()
         Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        ' The party ledger and balance of Alpha's line.
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
+        Press(F.Cmd_ShowPartyLedger)
+        Console.WriteLine("LEDGER: " & F.Grd_PartyLedger.Rows.Count & " BALANCE: " & F.Lbl_PartyBalance.Text)
     End Sub
 
     <Fact>
     Public Sub ReceiptVoucherWithTwoLinesSavesEditsFindsApprovesAndPrints()
         MakeAccounts()
+        Scalar("delete from saletax_m where saletaxm_id='3995'")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id) values ('3995', 200, 95, 3911, now(), 1, 1)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.ReceiptVoucherScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select Account", Output)
@@ -140,6 +156,7 @@ Public Class FinanceTests
         Assert.Contains("EDITED TOTAL: 2,050.00", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("PRINTED: Dsr_VoucherInWords", Output)
+        Assert.Matches("LEDGER: [1-9]\d* BALANCE: -[1-9]", Output)
         Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=302")
         Assert.Equal("Receipts of the day", CStr(Scalar("select description from vouchers_m where voucher_id=@p0", Id)))
         Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
@@ -147,6 +164,7 @@ Public Class FinanceTests
         Assert.Equal("556677", CStr(Scalar("select chq_detail from vouchers_d where voucher_id=@p0 and coa_id=3902", Id)))
         Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
         Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0 and approved=1", Id)))
+        Assert.Equal(1200D, CDec(Scalar("select amount from vouchers_d_settlement where Against_VoucherTypeId=200 and Against_mId=3995 and voucherd_id in (select voucher_id2 from vouchers_d where voucher_id=@p0)", Id)))
     End Sub
     Public Shared Sub PaymentSettlementScenario()
         Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
@@ -199,6 +217,54 @@ Public Class FinanceTests
         Assert.Equal(Before, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=39802")))
         Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where voucher_id=398")))
+    End Sub
+    ' --- Frm_PaymentReceiptVoucher3 list (issue 12, job 2) ---
+    Public Shared Sub VoucherListScenario()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        F.Tb_find.PerformClick() : Pump()
+        F.Txt_Narration.Text = "Listed"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_ActionUnApproveSelected.PerformClick() : Pump()
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionUnApproveSelected.PerformClick() : Pump()
+        F.Tb_ActionChangeAccount.PerformClick() : Pump()
+        F.SlcMultiCombo_ChangeAccount.MyId = "3912"
+        F.SlcMultiCombo_ChangeAccount.MyText = "Customer Beta"
+        F.Tb_ChangeAccountOK.PerformClick() : Pump()
+        F.Tb_ActionChangeRep.PerformClick() : Pump()
+        F.SlcMultiCombo_ChangeRep.MyId = "3991"
+        F.SlcMultiCombo_ChangeRep.MyText = "Field rep"
+        F.Tb_ChangeRepOK.PerformClick() : Pump()
+        F.Tb_ActionChangeTag.PerformClick() : Pump()
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_ChangeTag, 3992)
+        F.Tb_ChangeTagOK.PerformClick() : Pump()
+        F.Tb_ActionPrintSelected.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        F.Tb_ActionSelectNone.PerformClick()
+        F.Grd_Results.Rows(1).Cells("Selected").Value = True
+        F.Tb_ActionDeleteSelected.PerformClick() : Pump()
+        Console.WriteLine("LEFT: " & F.Grd_Results.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub VoucherListActsOnTheTickedVouchers()
+        MakeAccounts()
+        Scalar("delete from customer_type where customertype_id in (3991, 3992)")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name, fiscalyear_id, company_id, ispostable) values (3991, 391, 2, 'FLD', 'Field rep', 1, 1, 1), (3992, 392, 1, 'EID', 'Eid sale', 1, 1, 1)")
+        Scalar("delete from vouchers_d where voucher_id in (393, 394)")
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (393, 93, 'L1', now(), 1, 1, 302, 'RV', 93), (394, 94, 'L2', now(), 1, 1, 302, 'RV', 94) on duplicate key update description=values(description)")
+        Scalar("insert into vouchers_d (voucher_id2, voucher_id, seq_id, parent_voucherid2, coa_id, currency_id, amount, rep_id, narration, approved, chq_dated) values " &
+               "(39301, 393, 0, 0, 3901, 390, 100, 391, 'Listed', 1, now()), (39302, 393, 0, 39301, 3911, 390, -100, 391, 'Listed', 1, now()), (39401, 394, 0, 0, 3901, 390, 200, 391, 'Listed', 1, now()), (39402, 394, 0, 39401, 3911, 390, -200, 391, 'Listed', 1, now())")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.VoucherListScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("MSG: Nothing selected", Output)
+        Assert.Contains("PRINTED: Dsr_VoucherRegAccPaymentReceipt_Outlined_PrintResults", Output)
+        Assert.Contains("LEFT: 1", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=394")))
+        Assert.Equal(2L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=393 and approved=0 and rep_id=3991 and tag_id=3992")))
+        Assert.Equal(3912L, CLng(Scalar("select coa_id from vouchers_d where voucher_id2=39302")))
     End Sub
     ' Types a value into a cell of the journal grid, as a user does.
     Private Shared Sub Cell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String)
@@ -328,6 +394,8 @@ Public Class FinanceTests
                                                                     End Sub)
         F.Tb_EditD.PerformClick() : Pump()
         F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
         ' Find the cheques, deposit both in the bank, then revert the first to not cleared.
         F.Dt_FromChq.Checked = False
         F.Dt_ToChq.Checked = False
@@ -341,6 +409,15 @@ Public Class FinanceTests
         Press(F.Cmd_ShowResults)
         F.Grd_Results.Rows(0).Cells("Selected").Value = True
         F.Tb_ActionRevertToNotCleared.PerformClick() : Pump()
+        ' The first is then cleared and voided; the second issued to Beta.
+        F.TbActionCleared.PerformClick() : Pump()
+        F.TbActionVoidCancelled.PerformClick() : Pump()
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(1).Cells("Selected").Value = True
+        F.Tb_ActionIssueToAnotherAccount.PerformClick() : Pump()
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3912"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "Customer Beta"
+        F.Tb_ForwardOK.PerformClick() : Pump()
     End Sub
 
     <Fact>
@@ -354,8 +431,10 @@ Public Class FinanceTests
         Assert.Equal(4250D, CDec(Scalar("select sum(abs(Chq_Amount)) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Id)))
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("MSG: Transaction(s) deposited / encashed", Output)
-        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3933 and Clearing_CoaId=3902", Id)))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3931", Id)))
+        Assert.Contains("MSG: Transaction(s) set to [Cleared] status", Output)
+        Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3932 and Clearing_CoaId=3912", Id)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3934", Id)))
     End Sub
     ' --- Frm_Schedule_PaymentReceipt (issue 13, job 4) ---
     Public Shared Sub ScheduleScenario()
@@ -429,6 +508,17 @@ Public Class FinanceTests
         F.Txt_ChqDetail.Text = "ALPHA-12"
         F.Txt_ChqAmount.Text = "400"
         F.Txt_Remarks.Text = "Second receipt"
+        ' Adjusted against Alpha's sale invoice 96.
+        OnDialog(Of Global.DORNEMEX.Frm_SaleReceiptAddEdit)(
+            Sub(D)
+                GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D.Cmb_VoucherType, {EventArgs.Empty})
+                Global.DORNEMEX.Common.ShowComboText(D.Cmb_VoucherType, 200)
+                D.Txt_DisplayId.Text = "96"
+                GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D.Txt_DisplayId, {EventArgs.Empty})
+                D.Txt_AmountAdj.Text = "400"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
         F.Tb_Save.PerformClick() : Pump()
         F.Tb_Edit.PerformClick() : Pump()
         F.Txt_ChqAmount.Text = "450"
@@ -454,21 +544,45 @@ Public Class FinanceTests
         Press(F.Cmd_ShowResults)
         F.Grd_Results.Rows(0).Cells("Selected").Value = True
         F.Tb_ActionRevertToNotCleared.PerformClick() : Pump()
+        ' Only the not-cleared one: open it, then delete it from the list.
+        GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_ChqStatusFind, {EventArgs.Empty})
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_ChqStatusFind, 3931)
+        F.Dt_FromIssue.Checked = False
+        F.Dt_ToIssue.Checked = False
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("NOT CLEARED: " & F.Grd_Results.Rows.Count)
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows(0).Cells("Trans Id")
+        F.Tb_ActionOpen.PerformClick() : Pump()
+        Console.WriteLine("OPENED: " & F.Txt_Remarks.Text)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.Tb_ActionDeleteSelected.PerformClick() : Pump()
+        ' A receipt by scanning "<party no.> <amount>".
+        F.Txt_ScanCodeEntry.Text = "2 300"
+        Key(F.Txt_ScanCodeEntry, Chr(13))
+        Press(F.Cmd_ScanCodeSave)
+        Console.WriteLine("SCANNED: " & F.Txt_ScancodeDisplayId.Text)
     End Sub
 
     <Fact>
     Public Sub SaleReceiptIsSavedForACustomer()
         MakeParties()
+        Scalar("delete from saletax_m where saletaxm_id='3996'")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id) values ('3996', 200, 96, 3911, now(), 1, 1)")
+        Scalar("delete from saletax_d where saletaxd_id=39961")
+        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, qty, rate, unit_equalto) values (39961, '3996', 1, 1000, 1)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select Party Search", Output)
-        Assert.Equal(900D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='First receipt'")))
         Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
+        Assert.Equal(400D, CDec(Scalar("select sum(AmountAdjusted) from salereceipt_d where AgainstSaleTaxM_Id=3996")))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where customer_id=3912 and Chq_Amount=300")))
         Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("MSG: Forwarded successfully", Output)
         Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and Clearing_CoaId=3902 and ClearingStatus_Id=3932")))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
+        Assert.Contains("NOT CLEARED: 1", Output)
+        Assert.Contains("OPENED: First receipt", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
         Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
     End Sub
     Private Shared Sub MakeSubscribables()
@@ -541,12 +655,66 @@ Public Class FinanceTests
     Private Shared Function MakeSubscription() As Long
         MakeSubscribables()
         Dim M As Long = CLng(Scalar("select ifnull(max(subscriptionm_id),0)+1 from subscription_m"))
-        Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id) values (@p0, 308, 1, 1, @p0, '2026-01-01', '', 3912, 'Beta services', 1, 1, 390)", M)
+        Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id, middleman_id, rep_id) values (@p0, 308, 1, 1, @p0, '2026-01-01', '', 3912, 'Beta services', 1, 1, 390, 395, 391)", M)
         Scalar("insert into subscription_d (subscriptionm_id, subscribable_id, Subscription_StartingDate, Subscription_EndingDate, qty, rate, seq_Id) values " &
                "(@p0, 3951, '2026-01-01', '2026-12-31', 1, 12000, 0), (@p0, 3952, '2026-01-01', '2026-06-30', 1, 3000, 1), (@p0, 3953, '2026-01-01', '2026-12-31', 1, 500, 2)", M)
         Return M
     End Function
 
+    ' --- Frm_Subscription list: bulk actions, copy and paste (issue 14, job 1) ---
+    Public Shared Sub SubscriptionBulkScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
+        F.Tb_find.PerformClick() : Pump()
+        For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_StartingFrom, F.Dt_StartingTo, F.Dt_EndingFrom, F.Dt_EndingTo, F.Dt_ValidOn}
+            Picker.Checked = False
+        Next
+        F.Txt_VoucherIdFrom.Text = CStr(Scalar("select max(display_id) from subscription_m where remarks='Beta services'"))
+        F.Txt_VoucherIdTo.Text = F.Txt_VoucherIdFrom.Text
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        F.Tb_TvwSelectAll.PerformClick()
+        F.Tb_ActionUpdateRateSelected.PerformClick()
+        F.Rb_PreviousRatePlus_UpdateRate.Checked = True
+        F.Txt_PreviousRatePlus_UpdateRate.Text = "100"
+        F.Cmd_UpdateRateOK.PerformClick() : Pump()
+        F.Tb_ActionUpdateEndingDateSelected.PerformClick()
+        F.Rb_EndingDatePlus.Checked = True
+        F.Txt_EndingDatePlusYear.Text = "1"
+        F.Tb_UpdateEndingDateOk.PerformClick() : Pump()
+        F.Tb_TvwSelectNone.PerformClick()
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.Tb_ActionExtendSubscriptionSelected.PerformClick()
+        F.Rb_EndingDatePlusExtendSubscription.Checked = True
+        F.Txt_EndingDatePlusYearExtendSubscription.Text = "1"
+        F.Tb_ExtendSubscriptionOk.PerformClick() : Pump()
+        F.Tb_TvwSelectNone.PerformClick()
+        F.Grd_Results.Rows(2).Cells("Selected").Value = True
+        F.Tb_ActionDeleteSelected.PerformClick() : Pump()
+        ' Open the subscription, copy it and paste it into a new one.
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows(0).Cells("Trans Id")
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Results, {EventArgs.Empty})
+        Pump()
+        F.Tb_Copy.PerformClick() : Pump()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Paste.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("PASTED LINES: " & F.Grd_Subscription.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub SubscriptionListUpdatesExtendsDeletesAndCopiesTheTickedLines()
+        Dim M As Long = MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionBulkScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("RESULTS: 3", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953", M)))
+        Assert.Equal(3100D, CDec(Scalar("select rate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
+        Assert.Equal(CDate("2027-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
+        Assert.Equal(CDate("2028-12-31"), CDate(Scalar("select max(Subscription_EndingDate) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951 and rate=12100", M)))
+        Dim Copy As Long = CLng(Scalar("select max(subscriptionm_id) from subscription_m"))
+        Assert.Contains("PASTED LINES: 3", Output)
+        Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0", Copy)))
+    End Sub
     ' --- closure screens (issue 14, job 2) ---
     Public Shared Sub MonthlyClosureScenario()
         Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtension = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtension)()
