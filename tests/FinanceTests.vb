@@ -41,6 +41,20 @@ Public Class FinanceTests
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         Press(F.Cmd_PrintSummary)
         Pump(0.5)
+        Press(F.Cmd_PrintDetail) : Pump(0.5)
+        Console.WriteLine("DETAIL: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        ' Edit the first cheque's amount, print the register, then add a wrong one and delete it.
+        F.Tab_Main.SelectedIndex = 0
+        F.Tb_Edit.PerformClick() : Pump()
+        TypeInCell(F.Grd_JV, 0, "Amount", "1600", Keys.Down)
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
+        F.Txt_Description.Text = "Wrong register"
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Wrong register"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
     <Fact>
@@ -50,7 +64,11 @@ Public Class FinanceTests
         Assert.Contains("RESULTS: 1", Output)
         Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m_pending where vouchertype_id=303")
         Assert.Equal(2L, CLng(Scalar("select count(*) from vouchers_d_pending where voucher_id=@p0", Id)))
-        Assert.Equal(4000D, CDec(Scalar("select sum(amount) from vouchers_d_pending where voucher_id=@p0", Id)))
+        Assert.Equal(4100D, CDec(Scalar("select sum(amount) from vouchers_d_pending where voucher_id=@p0", Id)))
+        Assert.Contains("DETAIL: Dsr_VoucherRegAcc_Outlined_PrintResults_Pending", Output)
+        Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
+        Assert.Contains("MSG: Voucher deleted successfully", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_m_pending where description='Wrong register'")))
         Assert.Equal("City Bank", CStr(Scalar("select Bank_Name from vouchers_d_pending where voucher_id=@p0 and chq_detail='100202'", Id)))
     End Sub
     ' The open dialog of the given class, once it shows.
@@ -560,7 +578,16 @@ Public Class FinanceTests
         F.Txt_ScanCodeEntry.Text = "2 300"
         Key(F.Txt_ScanCodeEntry, Chr(13))
         Press(F.Cmd_ScanCodeSave)
-        Console.WriteLine("SCANNED: " & F.Txt_ScancodeDisplayId.Text)
+        Console.WriteLine("SCANNED: " & F.Txt_ScancodeDisplayId.Text & " " & Scalar("select count(*) from salereceipt_m where customer_id=3912 and Chq_Amount=300"))
+        ' Void it from the list; edit it and revert; then delete it.
+        Press(F.Cmd_ShowResults)
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.TbActionVoidCancelled.PerformClick() : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_ChqAmount.Text = "999"
+        F.Tb_Revert.PerformClick() : Pump()
+        Console.WriteLine("REVERTED: " & F.Txt_ChqAmount.Text)
+        F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
     <Fact>
@@ -575,7 +602,10 @@ Public Class FinanceTests
         Assert.Contains("MSG: Select Party Search", Output)
         Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
         Assert.Equal(400D, CDec(Scalar("select sum(AmountAdjusted) from salereceipt_d where AgainstSaleTaxM_Id=3996")))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where customer_id=3912 and Chq_Amount=300")))
+        Assert.Matches("SCANNED: \d+ 1", Output)
+        Assert.Contains("MSG: Transaction(s) set to [Void / Cancelled] status", Output)
+        Assert.Contains("REVERTED: 300", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where customer_id=3912 and Chq_Amount=300")))
         Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("MSG: Forwarded successfully", Output)
