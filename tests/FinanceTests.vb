@@ -657,6 +657,15 @@ Public Class FinanceTests
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("SAVED: " & F.Txt_Id.Text & " LINES: " & F.Grd_Subscription.Rows.Count)
         Hold()
+        ' Cable TV for three connections.
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_Subscription.CurrentCell = F.Grd_Subscription.Rows(1).Cells(3)
+        OnDialog(Of Global.DORNEMEX.Frm_SubscriptionAddEdit)(Sub(D)
+                                                                  D.Txt_Qty.Text = "3"
+                                                                  Press(D.Cmd_Save)
+                                                              End Sub)
+        F.Tb_EditD.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
         F.Tb_find.PerformClick() : Pump()
         For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_StartingFrom, F.Dt_StartingTo, F.Dt_EndingFrom, F.Dt_EndingTo}
             Picker.Checked = False
@@ -677,9 +686,9 @@ Public Class FinanceTests
         Assert.Matches("RESULTS: ([2-9]|\d\d)", Output)
         Dim Id As Object = Scalar("select max(subscriptionm_id) from subscription_m where remarks='Alpha services'")
         Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0", Id)))
-        ' Yearly internet: one due date of 12000; half-yearly cable TV x2: two of 6000.
+        ' Yearly internet: one due date of 12000; half-yearly cable TV x3: two of 9000.
         Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
-        Assert.Equal(24000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
+        Assert.Equal(30000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
     End Sub
     ' A subscription of Beta to the three subscribables for 2026, made directly (test data).
     Private Shared Function MakeSubscription() As Long
@@ -728,7 +737,13 @@ Public Class FinanceTests
         F.Tb_Add.PerformClick() : Pump()
         F.Tb_Paste.PerformClick() : Pump()
         F.Tb_Save.PerformClick() : Pump()
-        Console.WriteLine("PASTED LINES: " & F.Grd_Subscription.Rows.Count)
+        Dim Copy As Object = Scalar("select max(subscriptionm_id) from subscription_m")
+        Console.WriteLine("PASTED LINES: " & Scalar("select count(*) from subscription_d where subscriptionm_id=@p0", Copy))
+        ' The copy is the last one: delete it.
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("LAST: " & F.Txt_Id.Text & " COPY: " & CStr(Copy))
+        F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
     <Fact>
@@ -741,9 +756,10 @@ Public Class FinanceTests
         Assert.Equal(3100D, CDec(Scalar("select rate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
         Assert.Equal(CDate("2027-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
         Assert.Equal(CDate("2028-12-31"), CDate(Scalar("select max(Subscription_EndingDate) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951 and rate=12100", M)))
-        Dim Copy As Long = CLng(Scalar("select max(subscriptionm_id) from subscription_m"))
         Assert.Contains("PASTED LINES: 3", Output)
-        Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0", Copy)))
+        Assert.Matches("LAST: (\d+) COPY: \1", Output)
+        Assert.Contains("MSG: Item deleted successfully", Output)
+        Assert.Equal(M, CLng(Scalar("select max(subscriptionm_id) from subscription_m")))
     End Sub
     ' --- closure screens (issue 14, job 2) ---
     Public Shared Sub MonthlyClosureScenario()
