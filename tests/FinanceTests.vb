@@ -436,6 +436,8 @@ Public Class FinanceTests
         F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3912"
         F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "Customer Beta"
         F.Tb_ForwardOK.PerformClick() : Pump()
+        Console.WriteLine("STATES: " & Scalar("select group_concat(concat(ClearingStatus_Id, '/', Clearing_CoaId, '/', abs(Chq_Amount)) order by ChequeReceiveIssueD_id) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", F.Txt_Id.Text))
+        F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
     <Fact>
@@ -444,15 +446,13 @@ Public Class FinanceTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Cheque Receipts", "call", "FinanceTests.ChequeReceiptScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Enter Amount", Output)
-        Dim Id As Object = Scalar("select max(ChequeReceiveIssueM_id) from chequereceiveissue_m where VoucherType_Id=305")
-        Assert.Equal(2L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Id)))
-        Assert.Equal(4250D, CDec(Scalar("select sum(abs(Chq_Amount)) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Id)))
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("MSG: Transaction(s) deposited / encashed", Output)
         Assert.Contains("MSG: Transaction(s) set to [Cleared] status", Output)
         Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
-        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3932 and Clearing_CoaId=3912", Id)))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0 and ClearingStatus_Id=3934", Id)))
+        Assert.Contains("STATES: 3934/0/2500.0000,3932/3912/1750.0000", Output)
+        Assert.Contains("MSG: Item deleted successfully", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from chequereceiveissue_d where Chq_Detail in ('CHQ-1001', 'CHQ-1002')")))
     End Sub
     ' --- Frm_Schedule_PaymentReceipt (issue 13, job 4) ---
     Public Shared Sub ScheduleScenario()
