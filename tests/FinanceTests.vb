@@ -160,6 +160,8 @@ Public Class FinanceTests
         F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
         Press(F.Cmd_ShowPartyLedger)
         Console.WriteLine("LEDGER: " & F.Grd_PartyLedger.Rows.Count & " BALANCE: " & F.Lbl_PartyBalance.Text)
+        Press(F.Cmd_PrintPartyLedger)
+        Console.WriteLine("LEDGER PRINT: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
     End Sub
 
     <Fact>
@@ -175,6 +177,7 @@ Public Class FinanceTests
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("PRINTED: Dsr_VoucherInWords", Output)
         Assert.Matches("LEDGER: [1-9]\d* BALANCE: -[1-9]", Output)
+        Assert.Contains("LEDGER PRINT: Dsr_LedgerAccWOchqDate", Output)
         Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=302")
         Assert.Equal("Receipts of the day", CStr(Scalar("select description from vouchers_m where voucher_id=@p0", Id)))
         Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
@@ -854,6 +857,10 @@ Public Class FinanceTests
         Pump(1)
         Dim Opened As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).FirstOrDefault
         Console.WriteLine("OPENED: " & If(Opened Is Nothing, "", Opened.Txt_Description.Text))
+        ' Only case 2: none.
+        F.Cmb_Case.Text = "2"
+        Press(F.Cmd_ShowResult)
+        Console.WriteLine("CASE 2 ROWS: " & F.Grd_Log.Rows.Count)
     End Sub
 
     <Fact>
@@ -866,6 +873,7 @@ Public Class FinanceTests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Matches("LOG ROWS: [1-9]", Output)
         Assert.Contains("OPENED: Logged receipt", Output)
+        Assert.Contains("CASE 2 ROWS: 0", Output)
     End Sub
     ' --- Frm_Subscribables (issue 14, job 3) ---
     Public Shared Sub SubscribablesScenario()
