@@ -11,3 +11,17 @@ ALTER TABLE items MODIFY COLUMN MajorServiceTime decimal(18,4) NOT NULL DEFAULT 
 -- lines; the line dialog writes it.
 ALTER TABLE items_receipe2_m ADD COLUMN IF NOT EXISTS seq_id int NOT NULL DEFAULT 0;
 ALTER TABLE items_receipe2_d ADD COLUMN IF NOT EXISTS seq_id int NOT NULL DEFAULT 0;
+-- frm_ItemsCommission: a commission rule (date range, by percent or by value, the rate, and
+-- whether it holds for all items, reps and customers or for those linked in
+-- items_commission_item/_rep/_cust), and the lists its settings row names.
+CREATE TABLE IF NOT EXISTS items_commission (
+  ItemCommission_Id int NOT NULL, Display_Id int NOT NULL DEFAULT 0, VoucherType_Id int NOT NULL DEFAULT 0,
+  FiscalYear_Id int NOT NULL DEFAULT 0, Company_Id int NOT NULL DEFAULT 0, Owner_Id int NOT NULL DEFAULT 0,
+  Starting_Date datetime NULL, Ending_Date datetime NULL, ByPercentByValue int NOT NULL DEFAULT 0,
+  PercentValue decimal(18,4) NOT NULL DEFAULT 0, Items_All int NOT NULL DEFAULT 1, Reps_All int NOT NULL DEFAULT 1,
+  Cust_All int NOT NULL DEFAULT 1, PRIMARY KEY (ItemCommission_Id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+ALTER TABLE vouchertype_itemcommission ADD COLUMN IF NOT EXISTS Item_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ItemCategory_VoucherTypeId int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS Rep_VoucherTypeId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Cust_VouchertypeId int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS CustTypeVouchertype_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ZoneVoucherType_Id int NOT NULL DEFAULT 0;

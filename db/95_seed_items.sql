@@ -54,3 +54,14 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (16201, 162, 1, 'Y', 'Years', 1, 1, 1, 1, 1), (16202, 162, 2, 'M', 'Months', 0, 1, 1, 1, 1),
  (16203, 162, 3, 'D', 'Days', 0, 1, 1, 1, 1);
 UPDATE vouchertype_item SET AgeUnit_VoucherTypeId = 162 WHERE vouchertype_id = 151;
+
+-- frm_ItemsCommission (163) reads vouchertype_itemcommission: items (151) under their categories
+-- (152), the representatives (391), customers (140) under their zones (141) and types (112).
+INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
+ (163, 'Item Commission', 3, 0, 1, 163);
+INSERT INTO vouchertype_itemcommission (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
+  Item_VoucherTypeId, ItemCategory_VoucherTypeId, Rep_VoucherTypeId, Cust_VouchertypeId, CustTypeVouchertype_Id, ZoneVoucherType_Id)
+VALUES (163, 1, 1, 'frm_ItemsCommission', '', 151, 152, 391, 140, 112, 141);
+INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
+ (16301, 1, 163, 1), (16302, 1, 163, 2), (16303, 1, 163, 3), (16304, 1, 163, 4),
+ (16305, 1, 163, 5), (16306, 1, 163, 6), (16307, 1, 163, 7);

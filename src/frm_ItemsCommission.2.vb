@@ -179,7 +179,7 @@ Partial Public Class frm_ItemsCommission
 
 #Region "Cust selected"
 
-    Private Sub Radio_SelectedCust_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Radio_SelectedCust_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Radio_SelectedCust.CheckedChanged, Radio_AllCust.CheckedChanged
         Flp_Cust.Visible = Radio_SelectedCust.Checked
         Flp_Cust.Height = FlowLayoutPanel1.Height - Flp_Cust.Top - 5
         Tvw_CustSelected.Height = Flp_Cust.Height - Lbl_SelectedCust.Top - Lbl_SelectedCust.Height - 5
@@ -187,7 +187,7 @@ Partial Public Class frm_ItemsCommission
 
     End Sub
 
-    Private Sub Cmd_SelectedRefreshCust_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_SelectedRefreshCust_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_SelectedRefreshCust.Click
         fill_tvwCust("", "", Tvw_CustSelected)
     End Sub
 
@@ -248,13 +248,13 @@ Partial Public Class frm_ItemsCommission
     ''' <summary>
     ''' Only top-level nodes are set here. Child nodes change only through the AfterCheck handling.
     ''' </summary>
-    Private Sub Cmd_SelectedCustSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_SelectedCustSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_SelectedCustSelectAll.Click
         For Each rw As TreeNode In Tvw_CustSelected.Nodes
             rw.Checked = True
         Next
     End Sub
 
-    Private Sub Cmd_SelectedCustSelectNone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Cmd_SelectedCustSelectNone_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_SelectedCustSelectNone.Click
         For Each rw As TreeNode In Tvw_CustSelected.Nodes
             rw.Checked = False
         Next
@@ -308,7 +308,7 @@ Partial Public Class frm_ItemsCommission
     End Sub
 
 
-    Private Sub Tvw_CustSelected_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs)
+    Private Sub Tvw_CustSelected_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_CustSelected.AfterCheck
         ' Copies the checked state of a node to its children.
         OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
 

@@ -351,4 +351,53 @@ Public Class ItemsTests
         Assert.Equal("ml", Scalar("select group_concat(Unit) from items_maintenanceparam where item_id=@p0", Item))
         Assert.Equal("11-14", Scalar("select group_concat(Normal_Range) from item_params where item_id=@p0", Item))
     End Sub
+    ' Two items for the commission rules (the item screen), then the rules: one without a rate
+    ' refused, one by percent for a selected item, one by value for a selected rep; the first
+    ' browsed to and edited, the last deleted.
+    Public Shared Sub CommissionItems()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Tea", "500", True)
+        AddItem(F, "Rice", "200", True)
+    End Sub
+
+    Public Shared Sub Commissions()
+        Dim F As frm_ItemsCommission = Screen(Of frm_ItemsCommission)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("NO RATE: mode=" & F.AddorEdit)
+        F.Txt_PercentValue.Text = "5"
+        F.Radio_SelectedItems.Checked = True : Pump()
+        F.Tvw_ItemsSelected.Nodes.Find("C" & Scalar("select item_id from items where item_name='Tea'"), True).First.Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Cmb_ByPercentByValue.SelectedIndex = 1 : F.Txt_PercentValue.Text = "20"
+        F.Radio_SelectedReps.Checked = True : Pump()
+        F.Tvw_RepsSelected.Nodes(0).Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("FIRST: " & F.Txt_DisplayId.Text & " " & F.Txt_PercentValue.Text & " items " & String.Join(",", F.Tvw_ItemsSelected.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).Where(Function(N) N.Checked).Select(Function(N) N.Text)))
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_PercentValue.Text = "7.5"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("LAST: " & F.Txt_DisplayId.Text & " " & F.Cmb_ByPercentByValue.Text & " reps " & F.Tvw_RepsSelected.Nodes.Cast(Of TreeNode).Count(Function(N) N.Checked))
+        Answers.Enqueue(MsgBoxResult.Yes)
+        F.Tb_Delete.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Txt_DisplayId.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CommissionRulesAddEditDeleteList()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.CommissionItems", "open", "Item Commission", "call", "ItemsTests.Commissions", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("NO RATE: mode=Add", Output)
+        Assert.Contains("FIRST: 1 5.0000 items Tea", Output)
+        Assert.Contains("LAST: 2 By Value reps 1", Output)
+        Assert.Contains("SHOWN: 1", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from items_commission")))
+        Assert.Equal(7.5D, CDec(Scalar("select PercentValue from items_commission where Items_All=0")))
+        Assert.Equal("Tea", Scalar("select i.item_name from items_commission_item c join items i on i.item_id=c.Item_Id"))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from items_commission_rep")))
+    End Sub
 End Class
