@@ -65,3 +65,8 @@ VALUES (163, 1, 1, 'frm_ItemsCommission', '', 151, 152, 391, 140, 112, 141);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (16301, 1, 163, 1), (16302, 1, 163, 2), (16303, 1, 163, 3), (16304, 1, 163, 4),
  (16305, 1, 163, 5), (16306, 1, 163, 6), (16307, 1, 163, 7);
+
+-- A second entry of the item group list, for moving items between groups.
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
+ (15602, 156, 2, 'G1P', 'Premium', 0, 1, 1, 1, 1);

@@ -306,7 +306,7 @@ Partial Public Class Frm_Items3
 #End Region
 
 #Region "Chart of Accounts"
-    Private Sub SlcMultiCombo_Coa_Dropdown()
+    Private Sub SlcMultiCombo_Coa_Dropdown() Handles SlcMultiCombo_Coa.Dropdown
         ' Both selections must be numeric, because they are concatenated straight into the query
         ' below.
         If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Companies.SelectedValue) Then Exit Sub

@@ -156,14 +156,8 @@ Partial Public Class Frm_Items3
         Txt_Name.Focus()
     End Sub
 
-    ''' <summary>
-    ''' Deletes the shown item with its units, scan codes, sizes and colours, after asking; a
-    ''' head with items under it, or an item used in an opening balance or a transaction, stays.
-    ''' </summary>
-    Private Sub Delete_Items()
-        If Not HasRight("Delete") Then Exit Sub
-        Dim Item_Id As Long = MyConvertToDecimal(Txt_ItemId.Text)
-        If Item_Id = 0 Then Exit Sub
+    ''' <summary>False (with the reason shown) for a head with items under it, an item in an opening balance or in transactions.</summary>
+    Private Function CanDeleteItem(ByVal Item_Id As Long) As Boolean
         For Each Check As String() In New String()() {
                 New String() {"items", "head_Itemid", "Items found under this head"},
                 New String() {"items_opening", "item_id", "Opening balance found"},
@@ -172,10 +166,14 @@ Partial Public Class Frm_Items3
             cmd.Parameters.AddWithValue("@item_id", Item_Id)
             If MyConvertToDecimal(cmd.ExecuteScalar) > 0 Then
                 MsgBox("Cannot delete" & vbCrLf & Check(2), MsgBoxStyle.Critical)
-                Exit Sub
+                Return False
             End If
         Next
-        If MsgBox("Delete " & Txt_Name.Text & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
+        Return True
+    End Function
+
+    ''' <summary>Deletes the item with its units, scan codes, sizes and colours.</summary>
+    Private Sub RemoveItem(ByVal Item_Id As Long)
         For Each Sql As String In New String() {
                 "delete from items_unit_scancodes where itemunit_id in (select itemunit_id from items_unit where item_id=@item_id)",
                 "delete from items_unit where item_id=@item_id",
@@ -186,6 +184,19 @@ Partial Public Class Frm_Items3
             cmd.Parameters.AddWithValue("@item_id", Item_Id)
             cmd.ExecuteNonQuery()
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the shown item with its units, scan codes, sizes and colours, after asking; a
+    ''' head with items under it, or an item used in an opening balance or a transaction, stays.
+    ''' </summary>
+    Private Sub Delete_Items()
+        If Not HasRight("Delete") Then Exit Sub
+        Dim Item_Id As Long = MyConvertToDecimal(Txt_ItemId.Text)
+        If Item_Id = 0 Then Exit Sub
+        If Not CanDeleteItem(Item_Id) Then Exit Sub
+        If MsgBox("Delete " & Txt_Name.Text & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
+        RemoveItem(Item_Id)
         Log(Me.Tag, "DELETED", Txt_Name.Text & " [" & Txt_DisplayId.Text & "]")
         Dim Found() As TreeNode = Tvw_COA.Nodes.Find("C" & Item_Id, True)
         If Found.Length > 0 Then Found(0).Remove()
@@ -195,7 +206,7 @@ Partial Public Class Frm_Items3
 
     ''' <summary>
     ''' Writes the up to four units of the item as a chain in items_unit (each unit's head is the
-    ''' unit before it, the first has head 0). An edit updates the units it shows (Lbl_UnitN holds
+    ''' unit before it, the first has head 0; level 1 to 4 by its place). An edit updates the units it shows (Lbl_UnitN holds
     ''' their ids), inserts the new ones and removes a unit whose name was cleared.
     ''' </summary>
     Private Sub Save_ItemsUnit(ByVal AddorEdit As String)
@@ -206,7 +217,9 @@ Partial Public Class Frm_Items3
             New Control() {Lbl_Unit4, Txt_UoM4, Txt_Multiplier4, Txt_KgRatio4, Txt_RetailPrice4, Txt_DiscPrice4, Txt_MinPrice4, Txt_MaxPrice4, Txt_CostPrice4, Txt_WeightGross4, Txt_WeightNet4, Txt_WeightTare4, Txt_ReOrderQty4, Txt_Packing4}}
         Dim Fields() As String = {"itemunit_id", "uom_name", "multiplier", "kg_ratio", "retail_price", "discounted_price", "min_price", "max_price", "cost_price", "weight", "weight_net", "weight_tare", "ReOrder_Qty", "packing"}
         Dim Head_ItemUnitId As Long = 0
+        Dim Level As Integer = 0
         For Each Unit As Control() In Units
+            Level += 1
             ' A unit not saved yet holds a stand-in below 1 (Rnd), not an id.
             Dim ItemUnit_Id As Long = IIf(AddorEdit = "Edit", Fix(MyConvertToDecimal(Unit(0).Text)), 0)
             If Trim(Unit(1).Text) = "" Then
@@ -220,16 +233,17 @@ Partial Public Class Frm_Items3
             End If
             Dim cmd As MySqlCommand
             If ItemUnit_Id > 0 Then
-                cmd = New MySqlCommand("update items_unit set head_itemunitid=@head_itemunitid,currency_id=@currency_id,uom_name=@uom_name,multiplier=@multiplier,kg_ratio=@kg_ratio,retail_price=@retail_price,discounted_price=@discounted_price,min_price=@min_price,max_price=@max_price,cost_price=@cost_price,weight=@weight,weight_net=@weight_net,weight_tare=@weight_tare,ReOrder_Qty=@ReOrder_Qty,packing=@packing where itemunit_id=@itemunit_id", conn)
+                cmd = New MySqlCommand("update items_unit set head_itemunitid=@head_itemunitid,currency_id=@currency_id,uom_name=@uom_name,multiplier=@multiplier,kg_ratio=@kg_ratio,retail_price=@retail_price,discounted_price=@discounted_price,min_price=@min_price,max_price=@max_price,cost_price=@cost_price,weight=@weight,weight_net=@weight_net,weight_tare=@weight_tare,ReOrder_Qty=@ReOrder_Qty,packing=@packing,level=@level where itemunit_id=@itemunit_id", conn)
             Else
                 ItemUnit_Id = NextAvailableID("items_unit", "itemunit_id", "")
-                cmd = New MySqlCommand("insert into items_unit (itemunit_id,item_id,head_itemunitid,currency_id,uom_name,multiplier,kg_ratio,retail_price,discounted_price,min_price,max_price,cost_price,weight,weight_net,weight_tare,ReOrder_Qty,packing) values (@itemunit_id,@item_id,@head_itemunitid,@currency_id,@uom_name,@multiplier,@kg_ratio,@retail_price,@discounted_price,@min_price,@max_price,@cost_price,@weight,@weight_net,@weight_tare,@ReOrder_Qty,@packing)", conn)
+                cmd = New MySqlCommand("insert into items_unit (itemunit_id,item_id,head_itemunitid,currency_id,uom_name,multiplier,kg_ratio,retail_price,discounted_price,min_price,max_price,cost_price,weight,weight_net,weight_tare,ReOrder_Qty,packing,level) values (@itemunit_id,@item_id,@head_itemunitid,@currency_id,@uom_name,@multiplier,@kg_ratio,@retail_price,@discounted_price,@min_price,@max_price,@cost_price,@weight,@weight_net,@weight_tare,@ReOrder_Qty,@packing,@level)", conn)
             End If
             cmd.Parameters.AddWithValue("@itemunit_id", ItemUnit_Id)
             cmd.Parameters.AddWithValue("@item_id", MyConvertToDecimal(Txt_ItemId.Text))
             cmd.Parameters.AddWithValue("@head_itemunitid", Head_ItemUnitId)
             cmd.Parameters.AddWithValue("@currency_id", MyConvertToDecimal(Cmb_Curr.SelectedValue))
             cmd.Parameters.AddWithValue("@uom_name", Unit(1).Text)
+            cmd.Parameters.AddWithValue("@level", Level)
             For f As Integer = 2 To Fields.Length - 1
                 cmd.Parameters.AddWithValue("@" & Fields(f), MyConvertToDecimal(Unit(f).Text))
             Next

@@ -400,4 +400,67 @@ Public Class ItemsTests
         Assert.Equal("Tea", Scalar("select i.item_name from items_commission_item c join items i on i.item_id=c.Item_Id"))
         Assert.Equal(0L, CLng(Scalar("select count(*) from items_commission_rep")))
     End Sub
+    ' Ticks the listed rows of the named items (all their units) and applies one bulk action.
+    Private Shared Sub Bulk(ByVal F As Frm_Items3, ByVal Names As String(), ByVal Action As ToolStripButton, Optional ByVal Ok As ToolStripButton = Nothing, Optional ByVal Fill As Action = Nothing)
+        Press(F.Cmd_ShowResults) : Pump()
+        For Each R As DataGridViewRow In F.Grd_Results.Rows
+            R.Cells("Selected").Value = Names.Contains(CStr(R.Cells("Name").Value))
+        Next
+        Action.PerformClick() : Pump()
+        If Fill IsNot Nothing Then Fill()
+        If Ok IsNot Nothing Then Ok.PerformClick() : Pump()
+    End Sub
+
+    ' Three items and a head; on the list tab: the price of two up 10%, the disc. price of one set
+    ' back to its retail price, their head, box multiplier, tax, group and second name changed; a
+    ' percent change with no percent does nothing; the third deleted.
+    Public Shared Sub BulkActions()
+        Dim F As Frm_Items3 = Items()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Cmb_IsPostable.SelectedIndex = 0 : F.Txt_Name.Text = "Toiletries" : F.Txt_UoM1.Text = "Pc"
+        F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+        F.Tb_Save.PerformClick() : Pump()
+        AddItem(F, "Soap", "50", True)
+        AddItem(F, "Shampoo", "300", True)
+        AddItem(F, "Lotion", "100", True)
+        Scalar("update items_unit set discounted_price=1 where item_id=(select item_id from items where item_name='Soap')")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
+        Dim Two As String() = {"Soap", "Shampoo"}
+        Bulk(F, Two, F.Tb_ActionUpdateRateByPercent, F.Tb_RateChangeByPercentOK, Sub() F.Txt_RateChangeByPercent.Text = "")
+        Bulk(F, Two, F.Tb_ActionUpdateRateByPercent, F.Tb_RateChangeByPercentOK, Sub()
+                                                                                     F.Cmb_RateChangeByPercent.SelectedIndex = 0 : F.Txt_RateChangeByPercent.Text = "10"
+                                                                                 End Sub)
+        Bulk(F, {"Soap"}, F.Tb_ActionSetDiscRateAsMrpRate)
+        Bulk(F, Two, F.Tb_ActionChangeHead, F.Tb_HeadChangeOK, Sub()
+                                                                   F.SlcMultiCombo_HeadofAccountChange.MyText = "Toilet"
+                                                                   GetType(Frm_Items3).GetMethod("SlcMultiCombo_HeadofAccountChange_Dropdown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+                                                                   F.SlcMultiCombo_HeadofAccountChange.MyId = F.SlcMultiCombo_HeadofAccountChange.Table.Rows(0)("Id")
+                                                               End Sub)
+        Bulk(F, Two, F.Tb_ActionChangeMultiplier, F.Tb_MultiplierChangeOk, Sub()
+                                                                               F.Cmb_MultiplierChange.SelectedIndex = 1 : F.Txt_MultiplierChange.Text = "24"
+                                                                           End Sub)
+        Bulk(F, Two, F.Tb_ActionChangeTax, F.Tb_TaxChangeOk, Sub()
+                                                                 F.Cmb_TaxMethodChange.SelectedIndex = 0 : F.Txt_TaxRateChange.Text = "17"
+                                                             End Sub)
+        Bulk(F, Two, F.Tb_ActionUpdateGroup1, F.Tb_Group1ChangeOK, Sub()
+                                                                       GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Group1Change, {EventArgs.Empty})
+                                                                       F.Cmb_Group1Change.SelectedValue = 15602
+                                                                   End Sub)
+        Bulk(F, Two, F.Tb_ActionUpdateName2, F.Tb_Name2ChangeOK, Sub() F.Txt_Name2Change.Text = "Care")
+        Answers.Enqueue(MsgBoxResult.Yes)
+        Bulk(F, {"Lotion"}, F.Tb_ActionDeleteSelected)
+        Console.WriteLine("LISTED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Name").Value).Distinct))
+    End Sub
+
+    <Fact>
+    Public Sub BulkActionsOnSelectedItems()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.BulkActions", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("MSG: Delete selected ?", Output)
+        Assert.Contains("LISTED: Shampoo,Soap" & vbLf, Output.Replace(vbCr, ""))
+        Dim Units As String = "select group_concat(concat(u.uom_name,' ',0+u.retail_price,' ',0+u.discounted_price,' ',0+u.multiplier) order by i.item_name, u.level) from items_unit u join items i on i.item_id=u.item_id where i.item_name in ('Soap','Shampoo')"
+        Assert.Equal("Pc 330 330 1,Box 3960 3960 24,Pc 55 55 1,Box 660 660 24", Scalar(Units))
+        Assert.Equal("Toiletries 0 17 15602 Care", Scalar("select group_concat(distinct concat(h.item_name,' ',i.TaxMethod_Id,' ',0+i.Tax_Multiplier,' ',i.Group1_Id,' ',i.item_name2)) from items i join items h on h.item_id=i.head_Itemid where i.item_name in ('Soap','Shampoo')"))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from items where item_name='Lotion'")))
+    End Sub
 End Class
