@@ -326,11 +326,12 @@ Partial Public Class Frm_Items3
     End Function
     ''' <summary>
     ''' The stock ledger of one item at one location (the balance row double-clicked) up to Dated,
-    ''' through proc_stkLedgerSerial_v3 as the stock ledger report runs it, shown in Grd.
+    ''' through proc_stkLedgerSerial_v3 as the stock ledger report runs it (from the entries
+    ''' themselves when StockEntries is 0), shown in Grd.
     ''' </summary>
     Private Sub Show_ItemHistory(ByVal Grd As DataGridView, ByVal Location_Id As Long, ByVal Item_Id As Long, ByVal Serial As String, ByVal Dated As Date, ByVal Serialized_Inventory As Integer, ByVal SerialNumber_Caption As String, ByVal Attrib1_Caption As String, ByVal Attrib2_Caption As String, ByVal Attrib3_Caption As String, ByVal Attrib4_Caption As String, ByVal Attrib5_Caption As String, ByVal StockEntries As Integer, ByVal ShowValue As Integer, ByVal CPL As Boolean)
         If Item_Id = 0 Then Grd.RowCount = 0 : Exit Sub
-        Dim cmd As New MySqlCommand("proc_stkLedgerSerial_v3", conn)
+        Dim cmd As New MySqlCommand(IIf(StockEntries = 0, "proc_stkLedgerSerial_SingleItem", "proc_stkLedgerSerial_v3"), conn)
         cmd.CommandType = CommandType.StoredProcedure
         cmd.Parameters.AddWithValue("v_companyid", Company_Id)
         cmd.Parameters.AddWithValue("v_fiscalyearid", FiscalYear_id)
@@ -344,7 +345,7 @@ Partial Public Class Frm_Items3
         cmd.Parameters.AddWithValue("v_StocksTable_Name", StocksTable_Name)
         cmd.Parameters.AddWithValue("v_ShowValue", ShowValue)
         cmd.ExecuteNonQuery()
-        Dim Ds As DataSet = MyDataSet("select * from tmp_stkledgerserial where user_id=" & CurrentUser_Id, "tmp_stkledgerserial")
+        Dim Ds As DataSet = MyDataSet("select dated, OB, vouchertype_id, saletaxM_id, serial, qty_in, qty_out, balance, rate, value_in, value_out from tmp_stkledgerserial where user_id=" & CurrentUser_Id & " order by OB desc, dated", "tmp_stkledgerserial")
         Grd.RowCount = 0
         Grd.ColumnCount = Ds.Tables(0).Columns.Count
         For c As Integer = 0 To Ds.Tables(0).Columns.Count - 1

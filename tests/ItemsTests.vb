@@ -463,4 +463,38 @@ Public Class ItemsTests
         Assert.Equal("Toiletries 0 17 15602 Care", Scalar("select group_concat(distinct concat(h.item_name,' ',i.TaxMethod_Id,' ',0+i.Tax_Multiplier,' ',i.Group1_Id,' ',i.item_name2)) from items i join items h on h.item_id=i.head_Itemid where i.item_name in ('Soap','Shampoo')"))
         Assert.Equal(0L, CLng(Scalar("select count(*) from items where item_name='Lotion'")))
     End Sub
+    ' An item with two opening-balance lines (10 boxes and 5 pieces): its stock balance, then the
+    ' ledger of the balance row double-clicked.
+    Public Shared Sub StockBalanceAndLedger()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Salt", "40", True)
+        Pick(F, "Salt")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+        For Each Line As String() In {New String() {"10", "1"}, New String() {"5", "0"}}
+            Dim Qty As String = Line(0), Unit As Integer = CInt(Line(1))
+            OnDialog(Of Frm_ItemsAddEdit3)(Sub(D)
+                                               D.Txt_Qty.Text = Qty : D.Cmb_Unit.SelectedIndex = Unit
+                                               D.Txt_Rate.Text = "40" : D.Cmb_RateUnit.SelectedIndex = 0
+                                               D.Cmd_Ok.PerformClick()
+                                           End Sub)
+            F.Tb_AddItemsOpeningD.PerformClick() : Pump()
+        Next
+        Press(F.Cmd_ShowItemHistory) : Pump()
+        Console.WriteLine("BALANCE: " & Cells(F.Grd_ItemStockBalance, 1, 2) & " total " & F.Txt_ItemBalanceC.Text)
+        F.Grd_ItemStockBalance.CurrentCell = F.Grd_ItemStockBalance.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_ItemStockBalance, {EventArgs.Empty})
+        Pump()
+        Console.WriteLine("LEDGER: " & F.Grd_ItemStockLedger.RowCount & " | " & String.Join(",", F.Grd_ItemStockLedger.Columns.Cast(Of DataGridViewColumn).Select(Function(C) C.HeaderText)))
+        For Each R As DataGridViewRow In F.Grd_ItemStockLedger.Rows
+            Console.WriteLine("ROW: " & String.Join(" ", R.Cells.Cast(Of DataGridViewCell).Select(Function(C) Convert.ToString(C.Value))))
+        Next
+    End Sub
+    <Fact>
+    Public Sub StockBalanceAndLedgerOfAnItem()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.StockBalanceAndLedger", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("BALANCE: Main Store 125.0000 total 125", Output)
+        Assert.Contains("LEDGER: 2 |", Output)
+        Assert.Matches("ROW: .* 151 \d+  5\.0000 0\.0000 125\.0000", Output)
+    End Sub
 End Class
