@@ -25,3 +25,13 @@ ALTER TABLE vouchertype_itemcommission ADD COLUMN IF NOT EXISTS Item_VoucherType
   ADD COLUMN IF NOT EXISTS ItemCategory_VoucherTypeId int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS Rep_VoucherTypeId int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS Cust_VouchertypeId int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS CustTypeVouchertype_Id int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS ZoneVoucherType_Id int NOT NULL DEFAULT 0;
+-- Frm_Items2 (the older item screen) shows and saves an item's prices, costs and re-order
+-- quantity on the item row itself, each with its currency and unit; its process mapping names the
+-- process of each source item.
+ALTER TABLE items ADD COLUMN IF NOT EXISTS retail_price decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS discounted_price decimal(18,4) NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS ReOrderQtyC decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS MinSelling_price decimal(18,4) NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS MinSellingPriceCurrency_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS retailPriceUnit_Id int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS discountedPriceUnit_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Current_CostUnitId int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS MinSellingPriceUnit_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS ReOrderQtyC_UnitId int NOT NULL DEFAULT 0;
+ALTER TABLE items_internalmap ADD COLUMN IF NOT EXISTS ProcessType_Id int NOT NULL DEFAULT 0;

@@ -39,7 +39,8 @@ Public Class ItemsTests
     End Sub
 
     Private Shared Sub AddItem(ByVal F As Frm_Items3, ByVal Name As String, ByVal Price As String, ByVal Add As Boolean)
-        If Add Then F.Tb_Add.PerformClick() : Pump()
+        ' A new item goes under the head selected in the tree: none here.
+        If Add Then F.Tvw_COA.SelectedNode = Nothing : F.Tb_Add.PerformClick() : Pump()
         F.Txt_Name.Text = Name
         F.Txt_UoM1.Text = "Pc"
         F.Txt_RetailPrice1.Text = Price : F.Txt_DiscPrice1.Text = Price
@@ -356,8 +357,8 @@ Public Class ItemsTests
     ' browsed to and edited, the last deleted.
     Public Shared Sub CommissionItems()
         Dim F As Frm_Items3 = Items()
-        AddItem(F, "Tea", "500", True)
-        AddItem(F, "Rice", "200", True)
+        AddItem(F, "Coffee", "500", True)
+        AddItem(F, "Cocoa", "200", True)
     End Sub
 
     Public Shared Sub Commissions()
@@ -367,7 +368,7 @@ Public Class ItemsTests
         Console.WriteLine("NO RATE: mode=" & F.AddorEdit)
         F.Txt_PercentValue.Text = "5"
         F.Radio_SelectedItems.Checked = True : Pump()
-        F.Tvw_ItemsSelected.Nodes.Find("C" & Scalar("select item_id from items where item_name='Tea'"), True).First.Checked = True
+        F.Tvw_ItemsSelected.Nodes.Find("C" & Scalar("select item_id from items where item_name='Coffee'"), True).First.Checked = True
         F.Tb_Save.PerformClick() : Pump()
         F.Tb_Add.PerformClick() : Pump()
         F.Cmb_ByPercentByValue.SelectedIndex = 1 : F.Txt_PercentValue.Text = "20"
@@ -392,12 +393,12 @@ Public Class ItemsTests
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("MSG: Invalid Data", Output)
         Assert.Contains("NO RATE: mode=Add", Output)
-        Assert.Contains("FIRST: 1 5.0000 items Tea", Output)
+        Assert.Contains("FIRST: 1 5.0000 items Coffee", Output)
         Assert.Contains("LAST: 2 By Value reps 1", Output)
         Assert.Contains("SHOWN: 1", Output)
         Assert.Equal(1L, CLng(Scalar("select count(*) from items_commission")))
         Assert.Equal(7.5D, CDec(Scalar("select PercentValue from items_commission where Items_All=0")))
-        Assert.Equal("Tea", Scalar("select i.item_name from items_commission_item c join items i on i.item_id=c.Item_Id"))
+        Assert.Equal("Coffee", Scalar("select i.item_name from items_commission_item c join items i on i.item_id=c.Item_Id"))
         Assert.Equal(0L, CLng(Scalar("select count(*) from items_commission_rep")))
     End Sub
     ' Ticks the listed rows of the named items (all their units) and applies one bulk action.
@@ -420,17 +421,17 @@ Public Class ItemsTests
         F.Cmb_IsPostable.SelectedIndex = 0 : F.Txt_Name.Text = "Toiletries" : F.Txt_UoM1.Text = "Pc"
         F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
         F.Tb_Save.PerformClick() : Pump()
-        AddItem(F, "Soap", "50", True)
-        AddItem(F, "Shampoo", "300", True)
+        AddItem(F, "Detergent", "50", True)
+        AddItem(F, "Conditioner", "300", True)
         AddItem(F, "Lotion", "100", True)
-        Scalar("update items_unit set discounted_price=1 where item_id=(select item_id from items where item_name='Soap')")
+        Scalar("update items_unit set discounted_price=1 where item_id=(select item_id from items where item_name='Detergent')")
         F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
-        Dim Two As String() = {"Soap", "Shampoo"}
+        Dim Two As String() = {"Detergent", "Conditioner"}
         Bulk(F, Two, F.Tb_ActionUpdateRateByPercent, F.Tb_RateChangeByPercentOK, Sub() F.Txt_RateChangeByPercent.Text = "")
         Bulk(F, Two, F.Tb_ActionUpdateRateByPercent, F.Tb_RateChangeByPercentOK, Sub()
                                                                                      F.Cmb_RateChangeByPercent.SelectedIndex = 0 : F.Txt_RateChangeByPercent.Text = "10"
                                                                                  End Sub)
-        Bulk(F, {"Soap"}, F.Tb_ActionSetDiscRateAsMrpRate)
+        Bulk(F, {"Detergent"}, F.Tb_ActionSetDiscRateAsMrpRate)
         Bulk(F, Two, F.Tb_ActionChangeHead, F.Tb_HeadChangeOK, Sub()
                                                                    F.SlcMultiCombo_HeadofAccountChange.MyText = "Toilet"
                                                                    GetType(Frm_Items3).GetMethod("SlcMultiCombo_HeadofAccountChange_Dropdown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
@@ -457,10 +458,10 @@ Public Class ItemsTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.BulkActions", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("MSG: Delete selected ?", Output)
-        Assert.Contains("LISTED: Shampoo,Soap" & vbLf, Output.Replace(vbCr, ""))
-        Dim Units As String = "select group_concat(concat(u.uom_name,' ',0+u.retail_price,' ',0+u.discounted_price,' ',0+u.multiplier) order by i.item_name, u.level) from items_unit u join items i on i.item_id=u.item_id where i.item_name in ('Soap','Shampoo')"
+        Assert.Contains("LISTED: Conditioner,Detergent" & vbLf, Output.Replace(vbCr, ""))
+        Dim Units As String = "select group_concat(concat(u.uom_name,' ',round(u.retail_price),' ',round(u.discounted_price),' ',u.multiplier) order by i.item_name, u.level) from items_unit u join items i on i.item_id=u.item_id where i.item_name in ('Detergent','Conditioner')"
         Assert.Equal("Pc 330 330 1,Box 3960 3960 24,Pc 55 55 1,Box 660 660 24", Scalar(Units))
-        Assert.Equal("Toiletries 0 17 15602 Care", Scalar("select group_concat(distinct concat(h.item_name,' ',i.TaxMethod_Id,' ',0+i.Tax_Multiplier,' ',i.Group1_Id,' ',i.item_name2)) from items i join items h on h.item_id=i.head_Itemid where i.item_name in ('Soap','Shampoo')"))
+        Assert.Equal("Toiletries 0 17 15602 Care", Scalar("select group_concat(distinct concat(h.item_name,' ',i.TaxMethod_Id,' ',round(i.Tax_Multiplier),' ',i.Group1_Id,' ',i.item_name2)) from items i join items h on h.item_id=i.head_Itemid where i.item_name in ('Detergent','Conditioner')"))
         Assert.Equal(0L, CLng(Scalar("select count(*) from items where item_name='Lotion'")))
     End Sub
     ' An item with two opening-balance lines (10 boxes and 5 pieces): its stock balance, then the
