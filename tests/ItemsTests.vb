@@ -39,7 +39,8 @@ Public Class ItemsTests
     End Sub
 
     Private Shared Sub AddItem(ByVal F As Frm_Items3, ByVal Name As String, ByVal Price As String, ByVal Add As Boolean)
-        If Add Then F.Tb_Add.PerformClick() : Pump()
+        ' A new item goes under the head selected in the tree: none here.
+        If Add Then F.Tvw_COA.SelectedNode = Nothing : F.Tb_Add.PerformClick() : Pump()
         F.Txt_Name.Text = Name
         F.Txt_UoM1.Text = "Pc"
         F.Txt_RetailPrice1.Text = Price : F.Txt_DiscPrice1.Text = Price
@@ -350,5 +351,151 @@ Public Class ItemsTests
         Assert.Equal(3D, CDec(Scalar("select sum(d.qty) from items_receipe2_d d join items_receipe2_m m on m.items_receipem_id=d.items_receipem_id where m.item_id=@p0", Item)))
         Assert.Equal("ml", Scalar("select group_concat(Unit) from items_maintenanceparam where item_id=@p0", Item))
         Assert.Equal("11-14", Scalar("select group_concat(Normal_Range) from item_params where item_id=@p0", Item))
+    End Sub
+    ' Two items for the commission rules (the item screen), then the rules: one without a rate
+    ' refused, one by percent for a selected item, one by value for a selected rep; the first
+    ' browsed to and edited, the last deleted.
+    Public Shared Sub CommissionItems()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Coffee", "500", True)
+        AddItem(F, "Cocoa", "200", True)
+    End Sub
+
+    Public Shared Sub Commissions()
+        Dim F As frm_ItemsCommission = Screen(Of frm_ItemsCommission)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("NO RATE: mode=" & F.AddorEdit)
+        F.Txt_PercentValue.Text = "5"
+        F.Radio_SelectedItems.Checked = True : Pump()
+        F.Tvw_ItemsSelected.Nodes.Find("C" & Scalar("select item_id from items where item_name='Coffee'"), True).First.Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Cmb_ByPercentByValue.SelectedIndex = 1 : F.Txt_PercentValue.Text = "20"
+        F.Radio_SelectedReps.Checked = True : Pump()
+        F.Tvw_RepsSelected.Nodes(0).Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("FIRST: " & F.Txt_DisplayId.Text & " " & F.Txt_PercentValue.Text & " items " & String.Join(",", F.Tvw_ItemsSelected.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).Where(Function(N) N.Checked).Select(Function(N) N.Text)))
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_PercentValue.Text = "7.5"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("LAST: " & F.Txt_DisplayId.Text & " " & F.Cmb_ByPercentByValue.Text & " reps " & F.Tvw_RepsSelected.Nodes.Cast(Of TreeNode).Count(Function(N) N.Checked))
+        Answers.Enqueue(MsgBoxResult.Yes)
+        F.Tb_Delete.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Txt_DisplayId.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CommissionRulesAddEditDeleteList()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.CommissionItems", "open", "Item Commission", "call", "ItemsTests.Commissions", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("NO RATE: mode=Add", Output)
+        Assert.Contains("FIRST: 1 5.0000 items Coffee", Output)
+        Assert.Contains("LAST: 2 By Value reps 1", Output)
+        Assert.Contains("SHOWN: 1", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from items_commission")))
+        Assert.Equal(7.5D, CDec(Scalar("select PercentValue from items_commission where Items_All=0")))
+        Assert.Equal("Coffee", Scalar("select i.item_name from items_commission_item c join items i on i.item_id=c.Item_Id"))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from items_commission_rep")))
+    End Sub
+    ' Ticks the listed rows of the named items (all their units) and applies one bulk action.
+    Private Shared Sub Bulk(ByVal F As Frm_Items3, ByVal Names As String(), ByVal Action As ToolStripButton, Optional ByVal Ok As ToolStripButton = Nothing, Optional ByVal Fill As Action = Nothing)
+        Press(F.Cmd_ShowResults) : Pump()
+        For Each R As DataGridViewRow In F.Grd_Results.Rows
+            R.Cells("Selected").Value = Names.Contains(CStr(R.Cells("Name").Value))
+        Next
+        Action.PerformClick() : Pump()
+        If Fill IsNot Nothing Then Fill()
+        If Ok IsNot Nothing Then Ok.PerformClick() : Pump()
+    End Sub
+
+    ' Three items and a head; on the list tab: the price of two up 10%, the disc. price of one set
+    ' back to its retail price, their head, box multiplier, tax, group and second name changed; a
+    ' percent change with no percent does nothing; the third deleted.
+    Public Shared Sub BulkActions()
+        Dim F As Frm_Items3 = Items()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Cmb_IsPostable.SelectedIndex = 0 : F.Txt_Name.Text = "Toiletries" : F.Txt_UoM1.Text = "Pc"
+        F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+        F.Tb_Save.PerformClick() : Pump()
+        AddItem(F, "Detergent", "50", True)
+        AddItem(F, "Conditioner", "300", True)
+        AddItem(F, "Lotion", "100", True)
+        Scalar("update items_unit set discounted_price=1 where item_id=(select item_id from items where item_name='Detergent')")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
+        Dim Two As String() = {"Detergent", "Conditioner"}
+        Bulk(F, Two, F.Tb_ActionUpdateRateByPercent, F.Tb_RateChangeByPercentOK, Sub() F.Txt_RateChangeByPercent.Text = "")
+        Bulk(F, Two, F.Tb_ActionUpdateRateByPercent, F.Tb_RateChangeByPercentOK, Sub()
+                                                                                     F.Cmb_RateChangeByPercent.SelectedIndex = 0 : F.Txt_RateChangeByPercent.Text = "10"
+                                                                                 End Sub)
+        Bulk(F, {"Detergent"}, F.Tb_ActionSetDiscRateAsMrpRate)
+        Bulk(F, Two, F.Tb_ActionChangeHead, F.Tb_HeadChangeOK, Sub()
+                                                                   F.SlcMultiCombo_HeadofAccountChange.MyText = "Toilet"
+                                                                   GetType(Frm_Items3).GetMethod("SlcMultiCombo_HeadofAccountChange_Dropdown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+                                                                   F.SlcMultiCombo_HeadofAccountChange.MyId = F.SlcMultiCombo_HeadofAccountChange.Table.Rows(0)("Id")
+                                                               End Sub)
+        Bulk(F, Two, F.Tb_ActionChangeMultiplier, F.Tb_MultiplierChangeOk, Sub()
+                                                                               F.Cmb_MultiplierChange.SelectedIndex = 1 : F.Txt_MultiplierChange.Text = "24"
+                                                                           End Sub)
+        Bulk(F, Two, F.Tb_ActionChangeTax, F.Tb_TaxChangeOk, Sub()
+                                                                 F.Cmb_TaxMethodChange.SelectedIndex = 0 : F.Txt_TaxRateChange.Text = "17"
+                                                             End Sub)
+        Bulk(F, Two, F.Tb_ActionUpdateGroup1, F.Tb_Group1ChangeOK, Sub()
+                                                                       GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Group1Change, {EventArgs.Empty})
+                                                                       F.Cmb_Group1Change.SelectedValue = 15602
+                                                                   End Sub)
+        Bulk(F, Two, F.Tb_ActionUpdateName2, F.Tb_Name2ChangeOK, Sub() F.Txt_Name2Change.Text = "Care")
+        Answers.Enqueue(MsgBoxResult.Yes)
+        Bulk(F, {"Lotion"}, F.Tb_ActionDeleteSelected)
+        Console.WriteLine("LISTED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Name").Value).Distinct))
+    End Sub
+
+    <Fact>
+    Public Sub BulkActionsOnSelectedItems()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.BulkActions", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("MSG: Delete selected ?", Output)
+        Assert.Contains("LISTED: Conditioner,Detergent" & vbLf, Output.Replace(vbCr, ""))
+        Dim Units As String = "select group_concat(concat(u.uom_name,' ',round(u.retail_price),' ',round(u.discounted_price),' ',u.multiplier) order by i.item_name, u.level) from items_unit u join items i on i.item_id=u.item_id where i.item_name in ('Detergent','Conditioner')"
+        Assert.Equal("Pc 330 330 1,Box 3960 3960 24,Pc 55 55 1,Box 660 660 24", Scalar(Units))
+        Assert.Equal("Toiletries 0 17 15602 Care", Scalar("select group_concat(distinct concat(h.item_name,' ',i.TaxMethod_Id,' ',round(i.Tax_Multiplier),' ',i.Group1_Id,' ',i.item_name2)) from items i join items h on h.item_id=i.head_Itemid where i.item_name in ('Detergent','Conditioner')"))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from items where item_name='Lotion'")))
+    End Sub
+    ' An item with two opening-balance lines (10 boxes and 5 pieces): its stock balance, then the
+    ' ledger of the balance row double-clicked.
+    Public Shared Sub StockBalanceAndLedger()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Salt", "40", True)
+        Pick(F, "Salt")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+        For Each Line As String() In {New String() {"10", "1"}, New String() {"5", "0"}}
+            Dim Qty As String = Line(0), Unit As Integer = CInt(Line(1))
+            OnDialog(Of Frm_ItemsAddEdit3)(Sub(D)
+                                               D.Txt_Qty.Text = Qty : D.Cmb_Unit.SelectedIndex = Unit
+                                               D.Txt_Rate.Text = "40" : D.Cmb_RateUnit.SelectedIndex = 0
+                                               D.Cmd_Ok.PerformClick()
+                                           End Sub)
+            F.Tb_AddItemsOpeningD.PerformClick() : Pump()
+        Next
+        Press(F.Cmd_ShowItemHistory) : Pump()
+        Console.WriteLine("BALANCE: " & Cells(F.Grd_ItemStockBalance, 1, 2) & " total " & F.Txt_ItemBalanceC.Text)
+        F.Grd_ItemStockBalance.CurrentCell = F.Grd_ItemStockBalance.Rows(0).Cells(1)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_ItemStockBalance, {EventArgs.Empty})
+        Pump()
+        Console.WriteLine("LEDGER: " & F.Grd_ItemStockLedger.RowCount & " | " & String.Join(",", F.Grd_ItemStockLedger.Columns.Cast(Of DataGridViewColumn).Select(Function(C) C.HeaderText)))
+        For Each R As DataGridViewRow In F.Grd_ItemStockLedger.Rows
+            Console.WriteLine("ROW: " & String.Join(" ", R.Cells.Cast(Of DataGridViewCell).Select(Function(C) Convert.ToString(C.Value))))
+        Next
+    End Sub
+    <Fact>
+    Public Sub StockBalanceAndLedgerOfAnItem()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.StockBalanceAndLedger", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("BALANCE: Main Store 125.0000 total 125", Output)
+        Assert.Contains("LEDGER: 2 |", Output)
+        Assert.Matches("ROW: .* 151 \d+  5\.0000 0\.0000 125\.0000", Output)
     End Sub
 End Class
