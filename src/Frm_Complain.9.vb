@@ -15,17 +15,12 @@ Partial Public Class Frm_Complain
         Return dt
     End Function
 
-    ' The buildings whose name holds the typed text; the customer list then keeps to the building.
+    ' The buildings whose name holds the typed text (the customer list keeps to the chosen one).
     Private Sub SlcMultiCombo_Building_Dropdown() Handles SlcMultiCombo_Building.Dropdown
         If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
         SlcMultiCombo_Building.Table = ListOf("SELECT customertype_id as 'Id', customertype_name as 'Name' FROM customer_type WHERE fiscalyear_id=@p0 and company_id=@p1 and vouchertype_id=@p2 and customertype_name like @p3", Cmb_FiscalYear.SelectedValue, Cmb_Company.SelectedValue, BuildingVoucherType_Id, "%" & SlcMultiCombo_Building.MyText & "%")
         SlcMultiCombo_Building.DisplayMember = "Id"
         SlcMultiCombo_Building.ColumnsToDisplay = {"Id", "Name"}
-    End Sub
-
-    ' Another building: the customer picked from the former one is cleared.
-    Private Sub SlcMultiCombo_Building_AfterSelectEvent() Handles SlcMultiCombo_Building.AfterSelectEvent
-        SlcMultiCombo_Customer.MyId = "" : SlcMultiCombo_Customer.MyText = ""
     End Sub
 
     Private Sub Cmb_AssetItemCategory_DropDown(ByVal sender As Object, ByVal e As EventArgs) Handles Cmb_AssetItemCategory.DropDown
@@ -35,22 +30,12 @@ Partial Public Class Frm_Complain
         Cmb_AssetItemCategory.ValueMember = "customertype_id"
     End Sub
 
-    ' Another category: the asset picked from the former one is cleared.
-    Private Sub Cmb_AssetItemCategory_SelectedValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Cmb_AssetItemCategory.SelectedValueChanged
-        If Tb_Save.Visible Then SlcMultiCombo_Asset.MyId = "" : SlcMultiCombo_Asset.MyText = ""
-    End Sub
-
     ' The assets (items of the asset list) of the chosen category whose name holds the typed text.
     Private Sub SlcMultiCombo_Asset_Dropdown() Handles SlcMultiCombo_Asset.Dropdown
         Dim Category As Decimal = MyConvertToDecimal(Cmb_AssetItemCategory.SelectedValue & "")
         SlcMultiCombo_Asset.Table = ListOf("SELECT item_id as 'Id', item_name as 'Name' FROM items WHERE active=1 and VoucherType_Id=@p0 and (@p1=0 or itemscategory_id=@p1) and item_name like @p2 order by item_name", ComplainOfAsset_VoucherTypeId, Category, "%" & SlcMultiCombo_Asset.MyText & "%")
         SlcMultiCombo_Asset.DisplayMember = "Id"
         SlcMultiCombo_Asset.ColumnsToDisplay = {"Id", "Name"}
-    End Sub
-
-    ' A second technician who is the first one as well is taken back.
-    Private Sub Cmb_Technician2_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Cmb_Technician2.SelectedIndexChanged
-        If Tb_Save.Visible And Cmb_Technician2.SelectedIndex <> -1 And Cmb_Technician1.Text = Cmb_Technician2.Text Then Cmb_Technician2.SelectedIndex = -1
     End Sub
 
     Private Sub Lbl_CustomerCellNo_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles Lbl_CustomerCellNo.DoubleClick
