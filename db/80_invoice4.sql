@@ -204,4 +204,20 @@ ALTER TABLE saletax_d
   MODIFY COLUMN Order_SaleTaxdId bigint NOT NULL DEFAULT 0,
   MODIFY COLUMN QtyIMEI_Id int NOT NULL DEFAULT 0,
   MODIFY COLUMN Qty_Type int NOT NULL DEFAULT 0,
+  MODIFY COLUMN TaxMethod_Id int NOT NULL DEFAULT 0,
+  MODIFY COLUMN serial_Print int NOT NULL DEFAULT 0,
+  MODIFY COLUMN attrib1_Print int NOT NULL DEFAULT 0,
+  MODIFY COLUMN attrib2_Print int NOT NULL DEFAULT 0,
+  MODIFY COLUMN attrib3_Print int NOT NULL DEFAULT 0,
+  MODIFY COLUMN attrib4_Print int NOT NULL DEFAULT 0,
+  MODIFY COLUMN attrib5_Print int NOT NULL DEFAULT 0,
   MODIFY COLUMN Trans_Type int NOT NULL DEFAULT 0;
+
+-- The open documents a settlement or a line can be set against (proc_saletax_adj_1 fills them per
+-- user; the dialogs list Id, Detail, Amount, Paid and Bal).
+ALTER TABLE tmp_saletax_adj
+  ADD COLUMN IF NOT EXISTS Id bigint NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Detail varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Amount decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Paid decimal(18,4) NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Bal decimal(18,4) NOT NULL DEFAULT 0;

@@ -70,3 +70,47 @@ BEGIN
   END IF;
 END$$
 DELIMITER ;
+
+-- Open documents of one voucher type on one party account, to settle against (settlement dialog,
+-- against-voucher lists of the line editor and job lines): invoices (saletax_m, Id = saletaxm_id)
+-- and voucher lines on the account (vouchers_d, Id = voucher_id2, as Fill_Settlement joins them).
+-- Amount is the document's value, Paid what settlements (saletax_m_settlement,
+-- vouchers_d_settlement) already take of it, Bal = Amount - Paid. A party type or zone of 0 means
+-- all. With v_InsertIntoTempTable 1 the rows go to tmp_saletax_adj under v_UserId; else returned.
+DROP PROCEDURE IF EXISTS proc_saletax_adj_1;
+DELIMITER $$
+CREATE PROCEDURE proc_saletax_adj_1(IN v_companies_id BIGINT, IN v_fiscalyear_id BIGINT, IN v_coa_id BIGINT,
+    IN v_vouchertype_id BIGINT, IN v_partytype_id BIGINT, IN v_zone_id BIGINT, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  DELETE FROM tmp_saletax_adj WHERE user_id = v_UserId;
+  INSERT INTO tmp_saletax_adj (user_id, companies_id, fiscalyear_id, vouchertype_id, coa_id, dated, Id, Detail, Amount, Paid, Bal)
+  SELECT v_UserId, d.companies_id, d.fiscalyear_id, d.vouchertype_id, d.coa_id, d.dated, d.Id, d.Detail, d.Amount, d.Paid, d.Amount - d.Paid
+    FROM (SELECT m.companies_id, m.fiscalyear_id, m.VoucherType_Id AS vouchertype_id, c.customer_coaid AS coa_id, m.dated,
+                 m.saletaxm_id AS Id,
+                 CONCAT('# [', m.Display_Id, '] Dt: [', DATE_FORMAT(m.dated, '%d %b %y'), '] ', c.customer_name, ' ', m.ref_no) AS Detail,
+                 ABS(m.saletaxm_total) + ABS(m.saletaxm_TaxTotal) AS Amount,
+                 (SELECT IFNULL(SUM(ABS(s.amount)), 0) FROM saletax_m_settlement s
+                   WHERE s.Against_VoucherTypeId = m.VoucherType_Id AND s.Against_mId = m.saletaxm_id)
+               + (SELECT IFNULL(SUM(ABS(s.amount)), 0) FROM vouchers_d_settlement s
+                   WHERE s.Against_VoucherTypeId = m.VoucherType_Id AND s.Against_mId = m.saletaxm_id) AS Paid
+            FROM saletax_m m JOIN customers c ON c.customer_id = m.customer_id
+           WHERE m.VoucherType_Id = v_vouchertype_id AND m.companies_id = v_companies_id AND m.fiscalyear_id = v_fiscalyear_id
+             AND (v_coa_id = 0 OR c.customer_coaid = v_coa_id)
+             AND (v_partytype_id = 0 OR c.customertype_id = v_partytype_id) AND (v_zone_id = 0 OR c.zone_id = v_zone_id)
+          UNION ALL
+          SELECT vm.companies_id, vm.fiscalyear_id, vm.vouchertype_id, vd.coa_id, vm.dated, vd.voucher_id2,
+                 CONCAT('# [', vm.display_id, '] Dt: [', DATE_FORMAT(vm.dated, '%d %b %y'), '] ', coa.coa_name, ' ', vd.coa_memo),
+                 ABS(vd.amount),
+                 (SELECT IFNULL(SUM(ABS(s.amount)), 0) FROM saletax_m_settlement s
+                   WHERE s.Against_VoucherTypeId = vm.vouchertype_id AND s.Against_mId = vd.voucher_id2)
+               + (SELECT IFNULL(SUM(ABS(s.amount)), 0) FROM vouchers_d_settlement s WHERE s.voucherd_id = vd.voucher_id2)
+            FROM vouchers_m vm JOIN vouchers_d vd ON vd.voucher_id = vm.voucher_id JOIN coa ON coa.coa_id = vd.coa_id
+           WHERE vm.vouchertype_id = v_vouchertype_id AND vm.companies_id = v_companies_id AND vm.fiscalyear_id = v_fiscalyear_id
+             AND (v_coa_id = 0 OR vd.coa_id = v_coa_id)
+             AND (v_partytype_id = 0 AND v_zone_id = 0 OR EXISTS (SELECT 1 FROM customers c WHERE c.customer_coaid = vd.coa_id
+                  AND (v_partytype_id = 0 OR c.customertype_id = v_partytype_id) AND (v_zone_id = 0 OR c.zone_id = v_zone_id)))) d;
+  IF v_InsertIntoTempTable <> 1 THEN
+    SELECT * FROM tmp_saletax_adj WHERE user_id = v_UserId;
+  END IF;
+END$$
+DELIMITER ;

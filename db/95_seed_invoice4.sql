@@ -40,6 +40,10 @@ VALUES
  (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4, 0, 0),
  (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6, 0, 0);
 
+-- Aging, and the documents a settlement is set against, count from this date (the lists filter
+-- dated >= AgingStarting_Date).
+UPDATE vouchertype_trans SET AgingStarting_Date = '2000-01-01' WHERE vouchertype_id IN (200, 201, 202);
+
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
@@ -74,8 +78,9 @@ SELECT 1, v.vouchertype_id, o.Object_Id, o.l, o.t, o.w, o.h, '', ''
 -- The invoice screen reads the captions and switches of its item list (Item_VoucherTypeId) from
 -- vouchertype_item and of its party list (Party_VoucherTypeId) from vouchertype_cust, and sets up
 -- its line grid only when both rows exist. These lists are not screens of their own here.
--- Parties are not kept by job (Job_Visible 0), so lines need no job picked first.
-INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
-VALUES (220, 1, 1, '', '');
+-- Parties are not kept by job (Job_Visible 0), so lines need no job picked first. Items have no
+-- sizes or colours (Size_Visible/color_visible 0): lines are read back without joining them.
+INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Size_Visible, color_visible)
+VALUES (220, 1, 1, '', '', 0, 0);
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address, Job_Visible)
 VALUES (210, 1, 1, '', '', '0', 0), (211, 1, 1, '', '', '0', 0);

@@ -249,7 +249,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Else
                     Row.Cells(Grd.Columns("Order").Index).Value = ""
                 End If
-                Row.Cells(Grd.Columns("Contract_Id").Index).Value = .Item("contract_id")
+                Row.Cells(Grd.Columns("Contract_id").Index).Value = .Item("contract_id")
                 Row.Cells(Grd.Columns("QtyIMEI_Id").Index).Value = .Item("QtyIMEI_Id")
                 Dim ds_contract As DataSet
                 ' The contract caption is optional. With no contract row, the cell stays empty.
@@ -277,11 +277,11 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Row.Cells(Grd.Columns("Item / Product Name").Index).Value = ItemName
                 If Size_Visible = 1 Then
                     Row.Cells(Grd.Columns("size_id").Index).Value = .Item("size_id")
-                    Row.Cells(Grd.Columns("size").Index).Value = .Item("size_name")
+                    Row.Cells(Grd.Columns("Size").Index).Value = .Item("size_name")
                 End If
                 If color_visible = 1 Then
                     Row.Cells(Grd.Columns("color_id").Index).Value = .Item("color_id")
-                    Row.Cells(Grd.Columns("color").Index).Value = .Item("color_name")
+                    Row.Cells(Grd.Columns("Color").Index).Value = .Item("color_name")
                 End If
                 Row.Cells(Grd.Columns(LineRemark_Caption).Index).Value = .Item("Line_Remarks")
                 Row.Cells(Grd.Columns(LineRemark2_Caption).Index).Value = .Item("Line_Remarks2")

@@ -636,7 +636,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             Else
                 eg.Cells(Grd.Columns("Order").Index).Value = ""
             End If
-            eg.Cells(Grd.Columns("Contract_Id").Index).Value = ds_QL.Tables(0).Rows(I)("contract_id")
+            eg.Cells(Grd.Columns("Contract_id").Index).Value = ds_QL.Tables(0).Rows(I)("contract_id")
             eg.Cells(Grd.Columns("QtyIMEI_Id").Index).Value = ds_QL.Tables(0).Rows(I)("QtyIMEI_Id")
             If party2trans_visible = 1 Then
                 eg.Cells(Grd.Columns("customer2_saletaxdId").Index).Value = ds_QL.Tables(0).Rows(I)("customer2_saletaxdId")
@@ -674,7 +674,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             Else
                 ' On a hit the tag_id cell is not written here; it is set to 0 only when the tag
                 ' is not found.
-                eg.Cells(Grd.Columns("tag_id").Index).Value = 0
+                eg.Cells(Grd.Columns("Tag_id").Index).Value = 0
                 eg.Cells(Grd.Columns("Tag").Index).Value = ""
             End If
 
@@ -695,11 +695,11 @@ Partial Public Class Frm_SaleTaxInvoice4
 
             If Size_Visible = 1 Then
                 eg.Cells(Grd.Columns("size_id").Index).Value = ds_QL.Tables(0).Rows(I)("size_id")
-                eg.Cells(Grd.Columns("size").Index).Value = ds_QL.Tables(0).Rows(I)("size_name")
+                eg.Cells(Grd.Columns("Size").Index).Value = ds_QL.Tables(0).Rows(I)("size_name")
             End If
             If color_visible = 1 Then
                 eg.Cells(Grd.Columns("color_id").Index).Value = ds_QL.Tables(0).Rows(I)("color_id")
-                eg.Cells(Grd.Columns("color").Index).Value = ds_QL.Tables(0).Rows(I)("color_name")
+                eg.Cells(Grd.Columns("Color").Index).Value = ds_QL.Tables(0).Rows(I)("color_name")
             End If
 
 

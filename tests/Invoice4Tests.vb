@@ -16,8 +16,8 @@ Public Class Invoice4Tests
         Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id) values " &
                "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',241,210,1,1,1,9003,1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',241,211,1,1,1,9004,1)")
         Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',220,1,1,1,1,'0'),(902,'2','Inv4 Gadget',220,1,1,1,1,'0')")
-        Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price) values " &
-               "(9011,901,'1','Pcs',1,'1',0,100,120,70),(9012,901,'2','Box',1,'12',9011,1200,1440,840),(9021,902,'1','Pcs',1,'1',0,50,60,30)")
+        Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price, packing) values " &
+               "(9011,901,'1','Pcs',1,'1',0,100,120,70,'1'),(9012,901,'2','Box',1,'12',9011,1200,1440,840,'12'),(9021,902,'1','Pcs',1,'1',0,50,60,30,'1')")
         Scalar("update vouchertype_trans set ContraGainCoa_Id=9002, ContraGst1Coa_Id=9005 where vouchertype_id in (200,201,202)")
     End Sub
 
@@ -199,6 +199,54 @@ Public Class Invoice4Tests
         Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
     End Sub
 
+    ' A delivery note of two lines, closed again.
+    Public Shared Sub DeliveryNote()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "DN-1", "Widget:3", "Gadget:4")
+        F.Close() : Pump()
+    End Sub
+
+    ' A sale invoice whose line is taken from the delivery note in the linked-document dialog:
+    ' the notes' lines listed, one added by Space (twice: the second is refused), then closed.
+    Public Shared Sub LinesFromDeliveryNote()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit_Dc4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit_Dc4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit_Dc4).First
+                      D.Cmd_ShowResults.PerformClick()
+                      Console.WriteLine("LISTED: " & D.Grd_UnInvoicedDCs.Rows.Count)
+                      D.Grd_UnInvoicedDCs.CurrentCell = D.Grd_UnInvoicedDCs.Rows(1).Cells(F.Qty_Caption)
+                      Key(D.Grd_UnInvoicedDCs, " "c)
+                      Key(D.Grd_UnInvoicedDCs, " "c)
+                      D.Cancel.PerformClick()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
+    End Sub
+
+    ' An invoice, then a settlement against the party's receipt: the receipt is listed with its
+    ' open balance, which the dialog takes as the amount.
+    Public Shared Sub SettleAgainstReceipt()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "SET-1", "Widget:5")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoice4_Settlement = Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).First
+                      D.cmb_AgainstVoucher.SelectedIndex = 0
+                      PickFrom(D.SlcMultiCombo_AgainstVoucher, "")
+                      Console.WriteLine("AGAINST: " & D.cmb_AgainstVoucher.Text & " " & D.SlcMultiCombo_AgainstVoucher.MyText & " = " & D.Txt_Amount.Text)
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        F.Tb_AddSettlement.PerformClick() : Pump()
+        Console.WriteLine("SETTLED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("RELOADED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
+    End Sub
+
     <Fact>
     Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
         MakeData()
@@ -292,5 +340,33 @@ Public Class Invoice4Tests
         Assert.Equal("2", Scalar("select count(*) from saletax_d").ToString)
         Assert.Equal("-2.0000", Scalar("select qty from saletax_d where item_id=901").ToString)
         Assert.Equal("450.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LinesAreTakenFromADeliveryNote()
+        MakeData()
+        Scalar("update vouchertype_trans set DetailLinked=1, DetailLinked_VoucherTypeId=202, StockEntries=0 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote", "open", "Sale Invoice", "call", "Invoice4Tests.LinesFromDeliveryNote", "quit")
+        Scalar("update vouchertype_trans set DetailLinked=0, DetailLinked_VoucherTypeId=0, StockEntries=1 where vouchertype_id=200")
+        Assert.Contains("LISTED: 2", Output)
+        Assert.Contains("MSG: Already found", Output)
+        Assert.Contains("ROWS: 1 TOTAL: 240", Output)
+        Assert.Equal("902/-4.0000", Scalar("select concat(d.item_id,'/',d.qty) from saletax_d d join saletax_d n on n.saletaxd_id=d.DcD_id where d.saletaxm_id=2"))
+        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsSettledAgainstTheReceiptOfItsParty()
+        MakeData()
+        Scalar("delete from saletax_m_settlement; delete from vouchers_d where voucher_id=7001; delete from vouchers_m where voucher_id=7001")
+        Scalar("insert into vouchers_m (voucher_id, vouchertype_id, display_id, dated, companies_id, fiscalyear_id) values (7001, 302, 1, now(), 1, 1)")
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount, seq_id) values (7001, 70011, 9003, -500, 1), (7001, 70012, 9001, 500, 2)")
+        Scalar("update vouchertype_trans set Against_VoucherTypeId=302, Against_DropdownDetailTypeId=1, AgainstCoaLink=1 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SettleAgainstReceipt", "quit")
+        Scalar("update vouchertype_trans set Against_VoucherTypeId=0, Against_DropdownDetailTypeId=0, AgainstCoaLink=0 where vouchertype_id=200")
+        Assert.Contains("AGAINST: Receipt Voucher # [1]", Output)
+        Assert.Contains("= 500.00", Output)
+        Assert.Contains("RELOADED: 1 500", Output)
+        Assert.Equal("1/302/70011/500.0000", Scalar("select concat(saletaxm_id,'/',Against_VoucherTypeId,'/',Against_mId,'/',amount) from saletax_m_settlement"))
     End Sub
 End Class
