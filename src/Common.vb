@@ -346,7 +346,7 @@ Partial Module Common
     End Sub
 
     Public Function NextAvailableID_AutoIncre(ByVal tbl_Name As String) As Long
-        Dim ds As DataSet = MyDataSet("SELECT AUTO_INCREMENT FROM information_schema.TABLES WHERE TABLE_NAME = '" & MySqlHelper.EscapeString(If(tbl_Name, "")) & "'", tbl_Name)
+        Dim ds As DataSet = MyDataSet("SELECT AUTO_INCREMENT FROM information_schema.TABLES WHERE TABLE_SCHEMA = DATABASE() AND TABLE_NAME = '" & MySqlHelper.EscapeString(If(tbl_Name, "")) & "'", tbl_Name)
 
         If ds.Tables(0).Rows.Count > 0 Then
             Dim ID As Long = ds.Tables(0).Rows(ds.Tables(0).Rows.Count - 1)(0)

@@ -90,7 +90,7 @@ Partial Class Frm_SaleTaxInvoice4
         ReDim Preserve SqlCol(2, ColumnCount)
         ' Apostrophes become backticks before escaping, so saved remarks never contain an
         ' apostrophe.
-        SqlCol(0, ColumnCount) = "remarks" : SqlCol(1, ColumnCount) = "'" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(Replace(Txt_Remarks.Text, "'", "`")) & "'"
+        SqlCol(0, ColumnCount) = "remarks" : SqlCol(1, ColumnCount) = "'" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(If(Replace(Txt_Remarks.Text, "'", "`"), "")) & "'"
         ColumnCount = ColumnCount + 1
 
         ReDim Preserve SqlCol(2, ColumnCount)

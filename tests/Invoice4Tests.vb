@@ -247,6 +247,82 @@ Public Class Invoice4Tests
         Console.WriteLine("RELOADED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
     End Sub
 
+    ' Answers the next InputBox with Text.
+    Public Shared Sub AnswerInput(ByVal Text As String)
+        Dim Box As Func(Of TextBox) = Function() Application.OpenForms.Cast(Of Form).Where(Function(D) D.Visible AndAlso D.Modal AndAlso D.GetType.Name <> "MessageBoxForm").SelectMany(Function(D) D.Controls.OfType(Of TextBox)).FirstOrDefault
+        WhenReady(Function() Box() IsNot Nothing, Sub()
+                                                     Box().Text = Text
+                                                     Box().FindForm.DialogResult = DialogResult.OK
+                                                 End Sub)
+    End Sub
+
+    ' Two invoices listed; the first renumbered and given a tag, the second deleted, each by
+    ' ticking its row and pressing the action.
+    Public Shared Sub ListActions()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        AnswerInput("7")
+        F.Tb_ActionChangeId.PerformClick() : Pump()
+        F.Tb_ActionChangeTag.PerformClick() : Pump()
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_ChangeTag, {EventArgs.Empty})
+        F.Cmb_ChangeTag.SelectedIndex = 0
+        F.Tb_ChangeTagOK.PerformClick() : Pump()
+        F.Grd_Results.Rows(0).Cells("Selected").Value = False
+        F.Grd_Results.Rows(1).Cells("Selected").Value = True
+        F.Tb_ActionDeleteSelected.PerformClick() : Pump()
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("LEFT: " & F.Grd_Results.Rows.Count & " " & F.Grd_Results.Rows(0).Cells("Ref").Value)
+    End Sub
+
+    ' An invoice held (its postings taken off) and unheld (posted again).
+    Public Shared Sub HoldAndUnhold()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "HOLD", "Widget:2")
+        F.Tb_HoldTrans.PerformClick() : Pump()
+        Console.WriteLine("HELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials")) & "/" & CStr(Scalar("select count(*) from stocks")))
+        F.Tb_HoldTrans.PerformClick() : Pump()
+        Console.WriteLine("UNHELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials")) & "/" & CStr(Scalar("select count(*) from stocks")))
+    End Sub
+
+    ' Point-of-sale entry: new sale, item buttons pressed (one twice), saved, printed.
+    Public Shared Sub TouchSale()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_AddTouch.PerformClick() : Pump()
+        Dim Buttons As List(Of Button) = F.Tab_TouchItems.TabPages(0).Controls(0).Controls.OfType(Of Button).ToList
+        Console.WriteLine("BUTTONS: " & String.Join(",", Buttons.Select(Function(B) B.Text)))
+        Buttons(0).PerformClick() : Buttons(1).PerformClick() : Buttons(1).PerformClick() : Pump()
+        Console.WriteLine("TOUCH: " & F.Grd_SaleTax_Touch.Rows.Count & " " & F.Txt_TouchTotalAfterDisc.Text & " " & F.Cmb_Customer_Touch.Text)
+        F.Tb_SaveTouch.PerformClick() : Pump()
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "temptest.pdf"))
+        Try
+            F.Tb_PrintTouch.PerformClick() : Pump()
+        Catch ex As ComponentModel.Win32Exception
+        End Try
+        Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
+    End Sub
+
+    ' Two invoices of a party; then its ledger and balance, and the history of a line's item.
+    Public Shared Sub SidePanels()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "P-1", "Widget:2", "Gadget:1")
+        MakeInvoice(F, "Alpha", "P-2", "Widget:3")
+        Press(F.Cmd_ShowPartyLedger)
+        Console.WriteLine("LEDGER: " & F.Grd_PartyLedger.Rows.Count & " balance=" & F.Lbl_PartyBalance.Text)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ShowItemDetails4 = Application.OpenForms.OfType(Of Frm_ShowItemDetails4).First
+                      Console.WriteLine("HISTORY: " & D.Text & " " & String.Join(",", D.Tab_History.TabPages.Cast(Of TabPage).Select(Function(T) T.Text & "=" & T.Controls.OfType(Of DataGridView).Sum(Function(G) G.Rows.Count))))
+                      D.Close()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_ItemHistory1.PerformClick() : Pump()
+    End Sub
+
     <Fact>
     Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
         MakeData()
@@ -368,5 +444,47 @@ Public Class Invoice4Tests
         Assert.Contains("= 500.00", Output)
         Assert.Contains("RELOADED: 1 500", Output)
         Assert.Equal("1/302/70011/500.0000", Scalar("select concat(saletaxm_id,'/',Against_VoucherTypeId,'/',Against_mId,'/',amount) from saletax_m_settlement"))
+    End Sub
+
+    <Fact>
+    Public Sub SelectedInvoicesAreRenumberedTaggedAndDeleted()
+        MakeData()
+        Scalar("delete from customer_type where customertype_id=2331")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2331, 233, 1, 'Urgent', 1, 1, 1)")
+        Scalar("update vouchertype_trans set Tag_VouchertypeId=233 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ListActions", "quit")
+        Scalar("update vouchertype_trans set Tag_VouchertypeId=0 where vouchertype_id=200")
+        Assert.Contains("MSG: Done", Output)
+        Assert.Contains("MSG: Changed successfully", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Contains("LEFT: 1 FIRST", Output)
+        Assert.Equal("FIRST/7/2331", Scalar("select concat(ref_no,'/',display_id,'/',tag_id) from saletax_m"))
+        Assert.Equal("7", Scalar("select distinct ref from financials where m_id=1").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub HeldInvoiceLosesItsPostingsUntilUnheld()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.HoldAndUnhold", "quit")
+        Assert.Contains("HELD: Crimson 0/0", Output)
+        Assert.Contains("UNHELD: DarkGray 2/1", Output)
+        Assert.Equal("0", Scalar("select hold_id from saletax_m").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub TouchEntryAddsItemsByButtonsSavesAndPrints()
+        MakeData()
+        Scalar("delete from customer_type where customertype_id in (2341, 2351)")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2341, 234, 1, 'Counter', 1, 1, 1), (2351, 235, 1, 'Table 1', 1, 1, 1)")
+        Scalar("update items set touch=1, itemscategory_id=2341 where item_id in (901,902)")
+        Const Touch As String = "TouchScreen_Visible=1, EntryTab_Visible=0, Touch_FontName='Segoe UI', Touch_FontSize=10, Touch_ButtonWidth=120, Touch_ButtonHeight=50, ItemReScan_Action=1, AskOnQtyIncrement=1, SaveDirect_Enabled=1, Middleman_VoucherTypeId=235"
+        Scalar("update vouchertype_trans set " & Touch & " where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.TouchSale", "quit")
+        Scalar("update vouchertype_trans set TouchScreen_Visible=0, EntryTab_Visible=1, ItemReScan_Action=0, AskOnQtyIncrement=0, SaveDirect_Enabled=0, Middleman_VoucherTypeId=0 where vouchertype_id=200")
+        Assert.Contains("TOUCH: 2 200 Inv4 Alpha Stores", Output)
+        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintMultiProducts", Output)
+        Assert.Equal("-1.0000,-2.0000", Scalar("select group_concat(qty order by item_id) from saletax_d"))
+        Assert.Equal("200.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-3.0000", Scalar("select sum(Qty) from stocks").ToString)
     End Sub
 End Class
