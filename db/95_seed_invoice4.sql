@@ -41,8 +41,8 @@ VALUES
  (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6, 0, 0);
 
 -- Aging, and the documents a settlement is set against, count from this date (the lists filter
--- dated >= AgingStarting_Date).
-UPDATE vouchertype_trans SET AgingStarting_Date = '2000-01-01' WHERE vouchertype_id IN (200, 201, 202);
+-- dated >= AgingStarting_Date). These trade documents carry no value addition (landed cost).
+UPDATE vouchertype_trans SET AgingStarting_Date = '2000-01-01', ValueAddition_Visible = 0 WHERE vouchertype_id IN (200, 201, 202);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.

@@ -256,7 +256,7 @@ Public Class Invoice4Tests
                                                  End Sub)
     End Sub
 
-    ' Two invoices listed; the first renumbered and given a tag, the second deleted, each by
+    ' Two invoices listed; the first renumbered, given a tag and a rep, the second deleted, each by
     ' ticking its row and pressing the action.
     Public Shared Sub ListActions()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -272,6 +272,9 @@ Public Class Invoice4Tests
         GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_ChangeTag, {EventArgs.Empty})
         F.Cmb_ChangeTag.SelectedIndex = 0
         F.Tb_ChangeTagOK.PerformClick() : Pump()
+        F.Tb_ActionChangeRep.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_ChangeRep, "Ali")
+        F.Tb_ChangeRepOK.PerformClick() : Pump()
         F.Grd_Results.Rows(0).Cells("Selected").Value = False
         F.Grd_Results.Rows(1).Cells("Selected").Value = True
         F.Tb_ActionDeleteSelected.PerformClick() : Pump()
@@ -306,13 +309,11 @@ Public Class Invoice4Tests
         Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
     End Sub
 
-    ' Two invoices of a party; then its ledger and balance, and the history of a line's item.
+    ' Two invoices of a party; then the history of a line's item.
     Public Shared Sub SidePanels()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "P-1", "Widget:2", "Gadget:1")
         MakeInvoice(F, "Alpha", "P-2", "Widget:3")
-        Press(F.Cmd_ShowPartyLedger)
-        Console.WriteLine("LEDGER: " & F.Grd_PartyLedger.Rows.Count & " balance=" & F.Lbl_PartyBalance.Text)
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible),
                   Sub()
                       Dim D As Frm_ShowItemDetails4 = Application.OpenForms.OfType(Of Frm_ShowItemDetails4).First
@@ -321,6 +322,20 @@ Public Class Invoice4Tests
                   End Sub)
         F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
         F.Tb_ItemHistory1.PerformClick() : Pump()
+    End Sub
+
+    ' An invoice with the customer's cell number, printed where the voucher type sends its SMS at
+    ' print through the HTTP gateway.
+    Public Shared Sub PrintWithSms()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Txt_CellNumber.Text = "03001234567"
+        AddLine(F, "Widget", "2")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Print.PerformClick() : Pump()
+        WaitFor(Function() Not F.Bw_SmsHttp.IsBusy, 15)
+        Console.WriteLine("PRINTED: " & F.Txt_CellNumber.Text)
     End Sub
 
     <Fact>
@@ -447,18 +462,20 @@ Public Class Invoice4Tests
     End Sub
 
     <Fact>
-    Public Sub SelectedInvoicesAreRenumberedTaggedAndDeleted()
+    Public Sub SelectedInvoicesAreRenumberedTaggedGivenARepAndDeleted()
         MakeData()
         Scalar("delete from customer_type where customertype_id=2331")
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2331, 233, 1, 'Urgent', 1, 1, 1)")
-        Scalar("update vouchertype_trans set Tag_VouchertypeId=233 where vouchertype_id=200")
+        Scalar("delete from customer_type where customertype_id=2361")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2361, 236, 1, 'Rep Ali', 1, 1, 1)")
+        Scalar("update vouchertype_trans set Tag_VouchertypeId=233, Rep_VoucherTypeId=236 where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ListActions", "quit")
-        Scalar("update vouchertype_trans set Tag_VouchertypeId=0 where vouchertype_id=200")
+        Scalar("update vouchertype_trans set Tag_VouchertypeId=0, Rep_VoucherTypeId=0 where vouchertype_id=200")
         Assert.Contains("MSG: Done", Output)
         Assert.Contains("MSG: Changed successfully", Output)
         Assert.Contains("MSG: Deleted successfully", Output)
         Assert.Contains("LEFT: 1 FIRST", Output)
-        Assert.Equal("FIRST/7/2331", Scalar("select concat(ref_no,'/',display_id,'/',tag_id) from saletax_m"))
+        Assert.Equal("FIRST/7/2331/2361", Scalar("select concat(ref_no,'/',display_id,'/',tag_id,'/',rep_id) from saletax_m"))
         Assert.Equal("7", Scalar("select distinct ref from financials where m_id=1").ToString)
     End Sub
 
@@ -486,5 +503,27 @@ Public Class Invoice4Tests
         Assert.Equal("-1.0000,-2.0000", Scalar("select group_concat(qty order by item_id) from saletax_d"))
         Assert.Equal("200.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
         Assert.Equal("-3.0000", Scalar("select sum(Qty) from stocks").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub ItemHistoryListsTheItemsLinesOfThisVoucherType()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SidePanels", "quit")
+        Assert.Contains("HISTORY: Inv4 Widget TabPage1=0,Sale Invoice=2", Output)
+        Assert.DoesNotContain("MSG:", Output)
+    End Sub
+
+    <Fact>
+    Public Sub PrintingSendsTheInvoiceSmsThroughTheGateway()
+        MakeData()
+        Scalar("delete from sms_strings where smsString_id=2080")
+        Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (2080, 'Invoice @@2 of Rs @@3 is ready')")
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsToSend_Id=2080, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
+        Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
+        Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintWithSms", "quit")
+        Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
+        Assert.Contains("PRINTED: 03001234567", Output)
+        Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240 is ready"))
     End Sub
 End Class
