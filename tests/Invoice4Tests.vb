@@ -16,8 +16,8 @@ Public Class Invoice4Tests
         Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id) values " &
                "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',241,210,1,1,1,9003,1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',241,211,1,1,1,9004,1)")
         Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',220,1,1,1,1,'0'),(902,'2','Inv4 Gadget',220,1,1,1,1,'0')")
-        Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price) values " &
-               "(9011,901,'1','Pcs',1,'1',0,100,120,70),(9012,901,'2','Box',1,'12',9011,1200,1440,840),(9021,902,'1','Pcs',1,'1',0,50,60,30)")
+        Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price, packing) values " &
+               "(9011,901,'1','Pcs',1,'1',0,100,120,70,'1'),(9012,901,'2','Box',1,'12',9011,1200,1440,840,'12'),(9021,902,'1','Pcs',1,'1',0,50,60,30,'1')")
         Scalar("update vouchertype_trans set ContraGainCoa_Id=9002, ContraGst1Coa_Id=9005 where vouchertype_id in (200,201,202)")
     End Sub
 
@@ -199,6 +199,145 @@ Public Class Invoice4Tests
         Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
     End Sub
 
+    ' A delivery note of two lines, closed again.
+    Public Shared Sub DeliveryNote()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "DN-1", "Widget:3", "Gadget:4")
+        F.Close() : Pump()
+    End Sub
+
+    ' A sale invoice whose line is taken from the delivery note in the linked-document dialog:
+    ' the notes' lines listed, one added by Space (twice: the second is refused), then closed.
+    Public Shared Sub LinesFromDeliveryNote()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit_Dc4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit_Dc4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit_Dc4).First
+                      D.Cmd_ShowResults.PerformClick()
+                      Console.WriteLine("LISTED: " & D.Grd_UnInvoicedDCs.Rows.Count)
+                      D.Grd_UnInvoicedDCs.CurrentCell = D.Grd_UnInvoicedDCs.Rows(1).Cells(F.Qty_Caption)
+                      Key(D.Grd_UnInvoicedDCs, " "c)
+                      Key(D.Grd_UnInvoicedDCs, " "c)
+                      D.Cancel.PerformClick()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
+    End Sub
+
+    ' An invoice, then a settlement against the party's receipt: the receipt is listed with its
+    ' open balance, which the dialog takes as the amount.
+    Public Shared Sub SettleAgainstReceipt()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "SET-1", "Widget:5")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoice4_Settlement = Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).First
+                      D.cmb_AgainstVoucher.SelectedIndex = 0
+                      PickFrom(D.SlcMultiCombo_AgainstVoucher, "")
+                      Console.WriteLine("AGAINST: " & D.cmb_AgainstVoucher.Text & " " & D.SlcMultiCombo_AgainstVoucher.MyText & " = " & D.Txt_Amount.Text)
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        F.Tb_AddSettlement.PerformClick() : Pump()
+        Console.WriteLine("SETTLED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("RELOADED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
+    End Sub
+
+    ' Answers the next InputBox with Text.
+    Public Shared Sub AnswerInput(ByVal Text As String)
+        Dim Box As Func(Of TextBox) = Function() Application.OpenForms.Cast(Of Form).Where(Function(D) D.Visible AndAlso D.Modal AndAlso D.GetType.Name <> "MessageBoxForm").SelectMany(Function(D) D.Controls.OfType(Of TextBox)).FirstOrDefault
+        WhenReady(Function() Box() IsNot Nothing, Sub()
+                                                     Box().Text = Text
+                                                     Box().FindForm.DialogResult = DialogResult.OK
+                                                 End Sub)
+    End Sub
+
+    ' Two invoices listed; the first renumbered, given a tag and a rep, the second deleted, each by
+    ' ticking its row and pressing the action.
+    Public Shared Sub ListActions()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        AnswerInput("7")
+        F.Tb_ActionChangeId.PerformClick() : Pump()
+        F.Tb_ActionChangeTag.PerformClick() : Pump()
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_ChangeTag, {EventArgs.Empty})
+        F.Cmb_ChangeTag.SelectedIndex = 0
+        F.Tb_ChangeTagOK.PerformClick() : Pump()
+        F.Tb_ActionChangeRep.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_ChangeRep, "Ali")
+        F.Tb_ChangeRepOK.PerformClick() : Pump()
+        F.Grd_Results.Rows(0).Cells("Selected").Value = False
+        F.Grd_Results.Rows(1).Cells("Selected").Value = True
+        F.Tb_ActionDeleteSelected.PerformClick() : Pump()
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("LEFT: " & F.Grd_Results.Rows.Count & " " & F.Grd_Results.Rows(0).Cells("Ref").Value)
+    End Sub
+
+    ' An invoice held (its postings taken off) and unheld (posted again).
+    Public Shared Sub HoldAndUnhold()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "HOLD", "Widget:2")
+        F.Tb_HoldTrans.PerformClick() : Pump()
+        Console.WriteLine("HELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials")) & "/" & CStr(Scalar("select count(*) from stocks")))
+        F.Tb_HoldTrans.PerformClick() : Pump()
+        Console.WriteLine("UNHELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials")) & "/" & CStr(Scalar("select count(*) from stocks")))
+    End Sub
+
+    ' Point-of-sale entry: new sale, item buttons pressed (one twice), saved, printed.
+    Public Shared Sub TouchSale()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_AddTouch.PerformClick() : Pump()
+        Dim Buttons As List(Of Button) = F.Tab_TouchItems.TabPages(0).Controls(0).Controls.OfType(Of Button).ToList
+        Console.WriteLine("BUTTONS: " & String.Join(",", Buttons.Select(Function(B) B.Text)))
+        Buttons(0).PerformClick() : Buttons(1).PerformClick() : Buttons(1).PerformClick() : Pump()
+        Console.WriteLine("TOUCH: " & F.Grd_SaleTax_Touch.Rows.Count & " " & F.Txt_TouchTotalAfterDisc.Text & " " & F.Cmb_Customer_Touch.Text)
+        F.Tb_SaveTouch.PerformClick() : Pump()
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "temptest.pdf"))
+        Try
+            F.Tb_PrintTouch.PerformClick() : Pump()
+        Catch ex As ComponentModel.Win32Exception
+        End Try
+        Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
+    End Sub
+
+    ' Two invoices of a party; then the history of a line's item.
+    Public Shared Sub SidePanels()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "P-1", "Widget:2", "Gadget:1")
+        MakeInvoice(F, "Alpha", "P-2", "Widget:3")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ShowItemDetails4 = Application.OpenForms.OfType(Of Frm_ShowItemDetails4).First
+                      Console.WriteLine("HISTORY: " & D.Text & " " & String.Join(",", D.Tab_History.TabPages.Cast(Of TabPage).Select(Function(T) T.Text & "=" & T.Controls.OfType(Of DataGridView).Sum(Function(G) G.Rows.Count))))
+                      D.Close()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_ItemHistory1.PerformClick() : Pump()
+    End Sub
+
+    ' An invoice with the customer's cell number, printed where the voucher type sends its SMS at
+    ' print through the HTTP gateway.
+    Public Shared Sub PrintWithSms()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Txt_CellNumber.Text = "03001234567"
+        AddLine(F, "Widget", "2")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Print.PerformClick() : Pump()
+        WaitFor(Function() Not F.Bw_SmsHttp.IsBusy, 15)
+        Console.WriteLine("PRINTED: " & F.Txt_CellNumber.Text)
+    End Sub
+
     <Fact>
     Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
         MakeData()
@@ -292,5 +431,99 @@ Public Class Invoice4Tests
         Assert.Equal("2", Scalar("select count(*) from saletax_d").ToString)
         Assert.Equal("-2.0000", Scalar("select qty from saletax_d where item_id=901").ToString)
         Assert.Equal("450.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LinesAreTakenFromADeliveryNote()
+        MakeData()
+        Scalar("update vouchertype_trans set DetailLinked=1, DetailLinked_VoucherTypeId=202, StockEntries=0 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote", "open", "Sale Invoice", "call", "Invoice4Tests.LinesFromDeliveryNote", "quit")
+        Scalar("update vouchertype_trans set DetailLinked=0, DetailLinked_VoucherTypeId=0, StockEntries=1 where vouchertype_id=200")
+        Assert.Contains("LISTED: 2", Output)
+        Assert.Contains("MSG: Already found", Output)
+        Assert.Contains("ROWS: 1 TOTAL: 240", Output)
+        Assert.Equal("902/-4.0000", Scalar("select concat(d.item_id,'/',d.qty) from saletax_d d join saletax_d n on n.saletaxd_id=d.DcD_id where d.saletaxm_id=2"))
+        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsSettledAgainstTheReceiptOfItsParty()
+        MakeData()
+        Scalar("delete from saletax_m_settlement; delete from vouchers_d where voucher_id=7001; delete from vouchers_m where voucher_id=7001")
+        Scalar("insert into vouchers_m (voucher_id, vouchertype_id, display_id, dated, companies_id, fiscalyear_id) values (7001, 302, 1, now(), 1, 1)")
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount, seq_id) values (7001, 70011, 9003, -500, 1), (7001, 70012, 9001, 500, 2)")
+        Scalar("update vouchertype_trans set Against_VoucherTypeId=302, Against_DropdownDetailTypeId=1, AgainstCoaLink=1 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SettleAgainstReceipt", "quit")
+        Scalar("update vouchertype_trans set Against_VoucherTypeId=0, Against_DropdownDetailTypeId=0, AgainstCoaLink=0 where vouchertype_id=200")
+        Assert.Contains("AGAINST: Receipt Voucher # [1]", Output)
+        Assert.Contains("= 500.00", Output)
+        Assert.Contains("RELOADED: 1 500", Output)
+        Assert.Equal("1/302/70011/500.0000", Scalar("select concat(saletaxm_id,'/',Against_VoucherTypeId,'/',Against_mId,'/',amount) from saletax_m_settlement"))
+    End Sub
+
+    <Fact>
+    Public Sub SelectedInvoicesAreRenumberedTaggedGivenARepAndDeleted()
+        MakeData()
+        Scalar("delete from customer_type where customertype_id=2331")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2331, 233, 1, 'Urgent', 1, 1, 1)")
+        Scalar("delete from customer_type where customertype_id=2361")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2361, 236, 1, 'Rep Ali', 1, 1, 1)")
+        Scalar("update vouchertype_trans set Tag_VouchertypeId=233, Rep_VoucherTypeId=236 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ListActions", "quit")
+        Scalar("update vouchertype_trans set Tag_VouchertypeId=0, Rep_VoucherTypeId=0 where vouchertype_id=200")
+        Assert.Contains("MSG: Done", Output)
+        Assert.Contains("MSG: Changed successfully", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Contains("LEFT: 1 FIRST", Output)
+        Assert.Equal("FIRST/7/2331/2361", Scalar("select concat(ref_no,'/',display_id,'/',tag_id,'/',rep_id) from saletax_m"))
+        Assert.Equal("7", Scalar("select distinct ref from financials where m_id=1").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub HeldInvoiceLosesItsPostingsUntilUnheld()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.HoldAndUnhold", "quit")
+        Assert.Contains("HELD: Crimson 0/0", Output)
+        Assert.Contains("UNHELD: DarkGray 2/1", Output)
+        Assert.Equal("0", Scalar("select hold_id from saletax_m").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub TouchEntryAddsItemsByButtonsSavesAndPrints()
+        MakeData()
+        Scalar("delete from customer_type where customertype_id in (2341, 2351)")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2341, 234, 1, 'Counter', 1, 1, 1), (2351, 235, 1, 'Table 1', 1, 1, 1)")
+        Scalar("update items set touch=1, itemscategory_id=2341 where item_id in (901,902)")
+        Const Touch As String = "TouchScreen_Visible=1, EntryTab_Visible=0, Touch_FontName='Segoe UI', Touch_FontSize=10, Touch_ButtonWidth=120, Touch_ButtonHeight=50, ItemReScan_Action=1, AskOnQtyIncrement=1, SaveDirect_Enabled=1, Middleman_VoucherTypeId=235"
+        Scalar("update vouchertype_trans set " & Touch & " where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.TouchSale", "quit")
+        Scalar("update vouchertype_trans set TouchScreen_Visible=0, EntryTab_Visible=1, ItemReScan_Action=0, AskOnQtyIncrement=0, SaveDirect_Enabled=0, Middleman_VoucherTypeId=0 where vouchertype_id=200")
+        Assert.Contains("TOUCH: 2 200 Inv4 Alpha Stores", Output)
+        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintMultiProducts", Output)
+        Assert.Equal("-1.0000,-2.0000", Scalar("select group_concat(qty order by item_id) from saletax_d"))
+        Assert.Equal("200.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-3.0000", Scalar("select sum(Qty) from stocks").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub ItemHistoryListsTheItemsLinesOfThisVoucherType()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SidePanels", "quit")
+        Assert.Contains("HISTORY: Inv4 Widget TabPage1=0,Sale Invoice=2", Output)
+        Assert.DoesNotContain("MSG:", Output)
+    End Sub
+
+    <Fact>
+    Public Sub PrintingSendsTheInvoiceSmsThroughTheGateway()
+        MakeData()
+        Scalar("delete from sms_strings where smsString_id=2080")
+        Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (2080, 'Invoice @@2 of Rs @@3 is ready')")
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsToSend_Id=2080, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
+        Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
+        Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintWithSms", "quit")
+        Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
+        Assert.Contains("PRINTED: 03001234567", Output)
+        Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240 is ready"))
     End Sub
 End Class
