@@ -508,6 +508,42 @@ Public Class FinanceTests
         Assert.Equal(3000D, CDec(Scalar("select sum(Amount) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
         Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
     End Sub
+
+    ' A sale invoice of the party (type 200, listed from saletax_m) split into one instalment
+    ' and two more.
+    Public Shared Sub ScheduleInvoiceScenario()
+        Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
+        F.Tb_Add.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Party, "Alpha")
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 200)
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Voucher, "")
+        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceipt_AddEdit)(Sub(D)
+                                                                               D.Txt_Description.Text = "Advance"
+                                                                               D.Txt_Amount.Text = "1500"
+                                                                               Press(D.Cmd_Save)
+                                                                           End Sub)
+        F.Tb_AddJVd.PerformClick() : Pump()
+        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceiptMultiple_AddEdit)(Sub(D)
+                                                                                       D.Txt_Instalments.Text = "2"
+                                                                                       Press(D.Cmd_Save)
+                                                                                   End Sub)
+        F.Tb_AddJvMultipleD.PerformClick() : Pump()
+        Console.WriteLine("ENTRY: " & F.Cmb_VoucherType.Text & " " & F.SlcMultiCombo_Voucher.MyId & " " & F.Txt_EntryAmountTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Hold()
+    End Sub
+
+    <Fact>
+    Public Sub ScheduleSplitsASaleInvoice()
+        MakeParties()
+        Scalar("delete from saletax_m where saletaxm_id='3997'")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, ref, TotalAfterSpecialDiscount, dated, fiscalyear_id, companies_id) values ('3997', 200, 97, 3911, 'INV-97', 4500, now(), 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Payment Schedules", "call", "FinanceTests.ScheduleInvoiceScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("ENTRY: Sale Invoice 3997 4,500.00", Output)
+        Dim Id As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m where Entry_VoucherTypeId=200 and Entry_Id=3997")
+        Assert.Equal("1500.0000,1500.0000,1500.0000", CStr(Scalar("select group_concat(Amount order by SchTransD_Id) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
+    End Sub
     ' --- Frm_SaleReceipt (issue 13, jobs 1-2) ---
     Public Shared Sub SaleReceiptScenario()
         Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
