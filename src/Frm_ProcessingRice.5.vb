@@ -250,26 +250,23 @@ Partial Public Class Frm_ProcessingRice
         End If
     End Sub
 
-    ''' <summary>
-    ''' There is no Handles clause, so this runs only if it is attached with AddHandler.
-    ''' </summary>
-    Private Sub Tb_Add_DustPowder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Add_DustPowder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Add_DustPowder.Click
         Add_DustPowder()
         Update_Net()
         Update_DustPowder_Height()
     End Sub
-    Private Sub Tb_Delete_DustPowder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Delete_DustPowder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Delete_DustPowder.Click
         delete_DustPowder()
         Update_Net()
         Update_DustPowder_Height()
     End Sub
 
-    Private Sub Tb_Edit_DustPowder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Edit_DustPowder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Edit_DustPowder.Click
         edit_DustPowder()
         Update_Net()
         Update_DustPowder_Height()
     End Sub
-    Private Sub Grd_DustPowder_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_DustPowder_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_DustPowder.DoubleClick
         edit_DustPowder()
     End Sub
 #End Region
@@ -330,16 +327,12 @@ Partial Public Class Frm_ProcessingRice
         Update_Services_Height()
     End Sub
 
-    ''' <summary>
-    ''' There is no Handles clause, unlike the add and delete buttons of this section, so it runs
-    ''' only if attached with AddHandler.
-    ''' </summary>
-    Private Sub Tb_Edit_Services_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Tb_Edit_Services_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_Edit_Services.Click
         edit_Service()
         Update_Net()
         Update_Services_Height()
     End Sub
-    Private Sub Grd_Services_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Grd_Services_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Services.DoubleClick
         edit_Service()
     End Sub
 #End Region

@@ -5,6 +5,9 @@ Partial Class Frm_ProcessingRiceInput
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        ' Under Mono a dialog that disposes itself inside its own ShowDialog waits for ever, so a
+        ' modal dialog is closed first (ShowDialog returns) and the caller's Dispose frees it.
+        If disposing AndAlso Modal Then Close() : Return
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()

@@ -69,6 +69,9 @@ Public Class Frm_ProcessingRiceInput
                 ' In edit mode the cap is the line's saved bag count, so an edit can lower the
                 ' bags but not raise them.
                 Txt_Bags.Tag = .Grd_Input.Rows(.Grd_Input.CurrentCellAddress.Y).Cells("Bag").Value
+                ' The per-bag bardana weight the weight handlers read, from the line's own figures
+                ' (as the loading dialog does), before the texts below set them off.
+                Txt_BardanaWeight.Tag = MyConvertToDecimal(.Grd_Input.Rows(.Grd_Input.CurrentCellAddress.Y).Cells("Bardana Wt. (Kg.)").Value) / MyConvertToDecimal(.Grd_Input.Rows(.Grd_Input.CurrentCellAddress.Y).Cells("Bag").Value)
                 Txt_WeightPerBag.Text = .Grd_Input.Rows(.Grd_Input.CurrentCellAddress.Y).Cells("Weight/Bag (Kg.)").Value
                 Txt_GrossWeight.Text = .Grd_Input.Rows(.Grd_Input.CurrentCellAddress.Y).Cells("Gross Wt. (Kg.)").Value
                 Txt_BardanaWeight.Text = .Grd_Input.Rows(.Grd_Input.CurrentCellAddress.Y).Cells("Bardana Wt. (Kg.)").Value
@@ -105,9 +108,9 @@ Public Class Frm_ProcessingRiceInput
             With SourceForm.Grd_Input
                 .Rows.Add()
 
-                ' Rnd gives a value in [0, 1). The update branch uses d_id as processriceinput_id
-                ' in its where clause.
-                .Rows(.Rows.Count - 1).Cells("d_id").Value = Rnd()
+                ' The update branch and the parent's delete use d_id as processriceinput_id, so the
+                ' new line takes the id the insert below writes.
+                .Rows(.Rows.Count - 1).Cells("d_id").Value = NextAvailableID("processrice_input", "processriceinput_id", "")
 
                 .Rows(.Rows.Count - 1).Cells("From Location #").Value = Txt_Location.Tag
                 .Rows(.Rows.Count - 1).Cells("From Location").Value = Txt_Location.Text
@@ -134,8 +137,8 @@ Public Class Frm_ProcessingRiceInput
 
                 ' The insert reads the cell values just written, so the grid row and the table get
                 ' the same numbers. Net weight in maunds is not stored.
-                Call ExecuteQuery("insert into processrice_input (processrice_id,locationfrom_id,item_id,crop_id,brand_id,bags,bagweight,weight,emptybag_weight,net_weight,Milling,Milling_Amount,seq_id) values " & _
-                                  "(" & Val(SourceForm.Txt_Id.Text) & "," & _
+                Call ExecuteQuery("insert into processrice_input (processriceinput_id,processrice_id,locationfrom_id,item_id,crop_id,brand_id,bags,bagweight,weight,emptybag_weight,net_weight,Milling,Milling_Amount,seq_id) values " & _
+                                  "(" & .Rows(.Rows.Count - 1).Cells("d_id").Value & "," & Val(SourceForm.Txt_Id.Text) & "," & _
                                         .Rows(.Rows.Count - 1).Cells("From Location #").Value & "," & _
                                         .Rows(.Rows.Count - 1).Cells("item_id").Value & "," & _
                                         .Rows(.Rows.Count - 1).Cells("crop_id").Value & "," & _

@@ -132,8 +132,8 @@ Public Class Frm_ProcessingRiceLoadingAddEdit
                 Case "Add New " & SourceForm.Lbl_HeadingLoading.Text
                     With .Grd_Loading
                         .Rows.Add()
-                        ' d_id holds a Rnd() value in [0, 1) for the new grid row.
-                        .Rows(.Rows.Count - 1).Cells("d_id").Value = Rnd()
+                        ' d_id is the id the insert below writes, which edit and delete look for.
+                        .Rows(.Rows.Count - 1).Cells("d_id").Value = NextAvailableID("processrice_loading", "processriceloading_id", "")
 
                         .Rows(.Rows.Count - 1).Cells("linked_salerice_vouchertype_id").Value = Cmb_LinkWith.SelectedValue
                         .Rows(.Rows.Count - 1).Cells("Trans. Type").Value = Cmb_LinkWith.Text
@@ -168,7 +168,7 @@ Public Class Frm_ProcessingRiceLoadingAddEdit
                         ' parent's save. Text fields are escaped and quoted. Ids and weights go in
                         ' unquoted, and Val turns an empty link id into 0. The stored seq_id is
                         ' the new row's grid index.
-                        ExecuteQuery("insert into processrice_loading (processrice_id,linked_vouchertype_id,linked_salerice_articles_id,locationto_id,item_id,crop_id,brand_id,gp_no,vehicle,bags,bagweight,gross_weight,emptybag_weight,net_weight,seq_id) values (" & Val(SourceForm.Txt_Id.Text) & "," & Val(.Rows(.Rows.Count - 1).Cells("linked_salerice_vouchertype_id").Value) & "," & Val(.Rows(.Rows.Count - 1).Cells("linked_salerice_articles_id").Value) & "," & .Rows(.Rows.Count - 1).Cells("From Location #").Value & "," & .Rows(.Rows.Count - 1).Cells("item_id").Value & "," & .Rows(.Rows.Count - 1).Cells("crop_id").Value & "," & .Rows(.Rows.Count - 1).Cells("brand_id").Value & ",'" & MySqlHelper.EscapeString(CStr(.Rows(.Rows.Count - 1).Cells("G.P.No.").Value)) & "'" & ",'" & MySqlHelper.EscapeString(CStr(.Rows(.Rows.Count - 1).Cells("Vehicle").Value)) & "'" & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Bag").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Wt.(Kg.) /Bag").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Gross Wt. (Kg.)").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Bardana Wt. (Kg.)").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Net Wt. (Kg.)").Value) & "," & .Rows.Count - 1 & ")")
+                        ExecuteQuery("insert into processrice_loading (processriceloading_id,processrice_id,linked_vouchertype_id,linked_salerice_articles_id,locationto_id,item_id,crop_id,brand_id,gp_no,vehicle,bags,bagweight,gross_weight,emptybag_weight,net_weight,seq_id) values (" & .Rows(.Rows.Count - 1).Cells("d_id").Value & "," & Val(SourceForm.Txt_Id.Text) & "," & Val(.Rows(.Rows.Count - 1).Cells("linked_salerice_vouchertype_id").Value) & "," & Val(.Rows(.Rows.Count - 1).Cells("linked_salerice_articles_id").Value) & "," & .Rows(.Rows.Count - 1).Cells("From Location #").Value & "," & .Rows(.Rows.Count - 1).Cells("item_id").Value & "," & .Rows(.Rows.Count - 1).Cells("crop_id").Value & "," & .Rows(.Rows.Count - 1).Cells("brand_id").Value & ",'" & MySqlHelper.EscapeString(CStr(.Rows(.Rows.Count - 1).Cells("G.P.No.").Value)) & "'" & ",'" & MySqlHelper.EscapeString(CStr(.Rows(.Rows.Count - 1).Cells("Vehicle").Value)) & "'" & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Bag").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Wt.(Kg.) /Bag").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Gross Wt. (Kg.)").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Bardana Wt. (Kg.)").Value) & "," & MyConvertToDecimal(.Rows(.Rows.Count - 1).Cells("Net Wt. (Kg.)").Value) & "," & .Rows.Count - 1 & ")")
                     End With
                 Case "Edit " & SourceForm.Lbl_HeadingLoading.Text
                     With .Grd_Loading

@@ -5,19 +5,19 @@ Imports System.Reflection
 Public Class RiceTests
 
     ' Clicks a tool strip button as the user does.
-    Private Shared Sub Tap(ByVal Item As ToolStripItem)
+    Friend Shared Sub Tap(ByVal Item As ToolStripItem)
         GetType(ToolStripItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Item, {EventArgs.Empty})
         Pump(0.1)
     End Sub
 
     ' Picks the item with this text in a combo, as the user does.
-    Private Shared Sub Pick(ByVal Box As ComboBox, ByVal Text As String)
+    Friend Shared Sub Pick(ByVal Box As ComboBox, ByVal Text As String)
         Box.SelectedIndex = Box.FindStringExact(Text)
         Pump(0.1)
     End Sub
 
     ' Opens a picker's list (its Dropdown event fills it) and picks its first row, as the user does.
-    Private Shared Sub PickFirst(ByVal Picker As slcMultiCombo.slcMultiCombo)
+    Friend Shared Sub PickFirst(ByVal Picker As slcMultiCombo.slcMultiCombo)
         Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Flags).Invoke(Picker, Nothing)
         GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", Flags).Invoke(Picker, {0})
@@ -25,7 +25,7 @@ Public Class RiceTests
     End Sub
 
     ' Fills the next dialog of this class that the program shows, from inside its modal loop.
-    Private Shared Sub OnDialog(Of T As Form)(ByVal Action As Action(Of T))
+    Friend Shared Sub OnDialog(Of T As Form)(ByVal Action As Action(Of T))
         WhenReady(Function() Application.OpenForms.OfType(Of T).Any(Function(D) D.Visible),
                   Sub() Action(Application.OpenForms.OfType(Of T).First(Function(D) D.Visible)))
     End Sub
@@ -48,7 +48,7 @@ Public Class RiceTests
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
     End Function
 
-    Private Shared Function Report() As String
+    Friend Shared Function Report() As String
         Dim V = App.Frm_PrintPreview.rpt_Viewer
         Return If(V.ReportSource Is Nothing, "", V.ReportSource.GetType.Name) & " | " & String.Join(",", V.ParameterFieldInfo.Cast(Of CrystalDecisions.Shared.ParameterField).Select(Function(P) P.ParameterFieldName & "=" & P.CurrentValues.Cast(Of CrystalDecisions.Shared.ParameterDiscreteValue).First.Value.ToString))
     End Function

@@ -1,0 +1,143 @@
+Imports System.Reflection
+Imports DORNEMEX.Tests.RiceTests
+
+' Issue 19, job 2: rice processing (Frm_ProcessingRice and its line dialogs).
+Public Class Rice3Tests
+
+    Private Shared Sub DoubleClick(ByVal Grid As DataGridView, ByVal Row As Integer)
+        Grid.CurrentCell = Grid.Rows(Row).Cells.Cast(Of DataGridViewCell).First(Function(C) C.Visible)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Grid, {EventArgs.Empty})
+    End Sub
+
+    ' Paddy in two godowns (two purchases), the parties, the articles, and a sale order of Party
+    ' One for 100 bags of Super Basmati that the milled rice is loaded against.
+    Public Shared Sub Lookups()
+        Scalar("delete from customers where customer_id in (5511, 5791)")
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customer_coaid) values (5511, 551, 1, 1, 'Party One', '0300', 1, 0), (5791, 579, 1, 1, 'Mill Contractor', '0301', 1, 5791)")
+        Scalar("delete from coa where coa_id=5791")
+        Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) values (5791, 'Mill Contractor', 1, 3, 0, -7500, '2026-01-01', 579, 1, 1, 1, 5791)")
+        Scalar("delete from items where item_id in (5751, 5753, 5754)")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5753, 'Rice Bran', 1, 1, 575, 1, 1), (5754, 'Paddy', 1, 1, 575, 1, 1)")
+        For Each T In {"processrice", "processrice_input", "processrice_output_core", "processrice_output_by", "processrice_loading", "processrice_output_dustpowder", "processrice_output_service", "purchaserice", "salerice_m", "salerice_articles_d"}
+            Scalar("delete from " & T)
+        Next
+        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, brand_id, bags, bag_packing, gross_weight, bag_weight, net_weight) values (1, 521, 1, 1, 1, now(), 5161, 5754, 5141, 5151, 100, 49.5, 5000, 0.5, 4950), (2, 521, 2, 1, 1, now(), 5162, 5754, 5141, 5151, 40, 49.5, 2000, 0.5, 1980)")
+        Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (1, 1, 522, 1, 1, 5511, now())")
+        Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight) values (1, 1, 5161, 5751, 5141, 5151, 100, 50, 5000, 50, 4950)")
+    End Sub
+
+    Private Shared Sub Totals(ByVal F As Frm_ProcessingRice)
+        Console.WriteLine("TOTALS: " & String.Join(" | ", {F.Txt_InputWeight, F.Txt_OutputCoreProduct_Weight, F.Txt_OutputCoreProduct_Percent, F.Txt_OutputByProduct_Weight, F.Txt_Loss_Weight, F.Txt_Loss_Percent, F.Txt_RiceMillingCharges, F.Txt_RiceMillingExtraCharges, F.Txt_RiceMillingDustPowderValue, F.Txt_RiceMillingContBill}.Select(Function(L) L.Text)))
+    End Sub
+
+    ' A processing contract: header, then its input lots, core output, by-product, dust/powder,
+    ' services and loading lines through their dialogs; edit, browse, find, print, party history.
+    Public Shared Sub Processing()
+        Dim F As Frm_ProcessingRice = Screen(Of Frm_ProcessingRice)()
+        Tap(F.Tb_Add)
+        Tap(F.Tb_Save)
+        F.SlcMultiCombo_ProcessingCont.MyId = "5791" : F.SlcMultiCombo_ProcessingCont.MyText = "Mill Contractor"
+        F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+        Pick(F.Cmb_ProcessJobType, "Milling")
+        Tap(F.Tb_Save)
+        For Each Lot In {0, 0}
+            OnDialog(Of Frm_ProcessingRiceInput)(Sub(D)
+                                                     DoubleClick(D.Grd_Stock, 0)
+                                                     D.Txt_Bags.Text = "500"
+                                                     D.Cmd_Ok.PerformClick()
+                                                     D.Txt_Bags.Text = D.Txt_Bags.Tag
+                                                     D.Txt_MillingRatePerBag.Text = "100"
+                                                     D.Cmd_Ok.PerformClick()
+                                                 End Sub)
+            Tap(F.Tb_Add_Input)
+        Next
+        ' The second lot is edited straight away: 30 of its 40 bags.
+        OnDialog(Of Frm_ProcessingRiceInput)(Sub(D)
+                                                 D.Txt_Bags.Text = "30"
+                                                 D.Cmd_Ok.PerformClick()
+                                             End Sub)
+        F.Grd_Input.CurrentCell = F.Grd_Input.Rows(1).Cells("Item Name")
+        Tap(F.Tb_Edit_Input)
+        OnDialog(Of Frm_ProcessingRiceOutputCoreAddEdit)(Sub(D)
+                                                              Pick(D.Cmb_Location, "Godown One") : Pick(D.Cmb_Article, "Super Basmati") : Pick(D.Cmb_Crop, "Crop 2026") : Pick(D.Cmb_Brand, "Golden")
+                                                              D.Txt_Bags.Text = "60" : D.Txt_WeightPerBag.Text = "50" : D.Txt_BardanaWeight.Text = "30"
+                                                              D.Cmd_Ok.PerformClick()
+                                                          End Sub)
+        Tap(F.Tb_Add_OutputCore)
+        OnDialog(Of Frm_ProcessingRiceOutputByAddEdit)(Sub(D)
+                                                            Pick(D.Cmb_Location, "Godown Two") : Pick(D.Cmb_Article, "Rice Bran") : Pick(D.Cmb_Crop, "Crop 2026")
+                                                            D.Txt_Bags.Text = "20" : D.Txt_WeightPerBag.Text = "40" : D.Txt_BardanaWeight.Text = "10" : D.Txt_Rate.Text = "1000"
+                                                            D.Cmd_Ok.PerformClick()
+                                                        End Sub)
+        Tap(F.Tb_Add_OutputBy)
+        OnDialog(Of Frm_ProcessingRiceDustPowderAddEdit)(Sub(D)
+                                                              Pick(D.Cmb_Article, "Rice Bran") : D.Txt_Weight.Text = "100" : D.Txt_Rate.Text = "800"
+                                                              D.Cmd_Ok.PerformClick()
+                                                          End Sub)
+        Tap(F.Tb_Add_DustPowder)
+        OnDialog(Of Frm_ProcessingRiceServicesAddEdit)(Sub(D)
+                                                            D.Txt_Service.Text = "Sortex" : D.Txt_Amount.Text = "1500"
+                                                            D.Cmd_Ok.PerformClick()
+                                                        End Sub)
+        Tap(F.Tb_Add_Services)
+        ' The loading dialog fills its output, then its stock grid, as it loads.
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ProcessingRiceLoadingAddEdit).Any(Function(L) L.Grd_Stock.RowCount > 0),
+                  Sub()
+                      Dim D = Application.OpenForms.OfType(Of Frm_ProcessingRiceLoadingAddEdit).First
+                      PickFirst(D.SlcMultiCombo_LinkedWith)
+                      DoubleClick(D.Grd_Output, 0)
+                      D.Txt_GP_No.Text = "GP-7" : D.Txt_Vehicle.Text = "TLA-1" : D.Txt_Bags.Text = "40"
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        Tap(F.Tb_Add_Loading)
+        Totals(F)
+        ' Edit: the service's amount through its dialog, the job type on the header.
+        OnDialog(Of Frm_ProcessingRiceServicesAddEdit)(Sub(D)
+                                                            D.Txt_Amount.Text = "2500"
+                                                            D.Cmd_Ok.PerformClick()
+                                                        End Sub)
+        F.Grd_Services.CurrentCell = F.Grd_Services.Rows(0).Cells("Services")
+        Tap(F.Tb_Edit_Services)
+        Tap(F.Tb_Edit)
+        Pick(F.Cmb_ProcessJobType, "Sortex Cleaning")
+        Tap(F.Tb_Save)
+        ' A second job, then browse back to the first.
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_ProcessingCont.MyId = "5791" : F.SlcMultiCombo_Customer.MyId = "5511"
+        Tap(F.Tb_Save)
+        Tap(F.Move_First)
+        Totals(F)
+        Console.WriteLine("LINES: " & String.Join(" ", {F.Grd_Input, F.Grd_OutputCore, F.Grd_OutputBy, F.Grd_DustPowder, F.Grd_Services, F.Grd_Loading}.Select(Function(G) G.Rows.Count)) & " | " & F.Cmb_ProcessJobType.Text & " | " & F.Grd_Loading.Rows(0).Cells("Trans. # / Detail").Value)
+        Tap(F.Tb_Print)
+        Console.WriteLine("REPORT: " & Report())
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        F.SlcMultiCombo_FindProcessingCont.MyId = "5791"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        Press(F.Cmd_ShowPartyHistory)
+        Console.WriteLine("HISTORY: " & F.Lbl_PartyNameAddressStatus.Text & " | " & F.Lbl_PartyBalance.Text & " | " & F.Grd_PartyHistory.Rows.Count)
+        Tap(F.Move_Last)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub RiceProcessingContractWithItsLinesIsSavedEditedBrowsedPrintedAndDeleted()
+        Lookups()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "Rice3Tests.Processing", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Please select proper value from dropdown list", Output)
+        Assert.Contains("MSG: Enter bags are more than present balance", Output)
+        ' Input 4950 + 1485 kg; core 2970, by-product 790; milling 100 a bag; bill = milling +
+        ' services - dust (100 kg at 800 a maund).
+        Assert.Contains("TOTALS: 6,435.00 | 2,970.00 | 46.15 | 790.00 | 2,675.00 | 41.57 | 14,000.00 | 1,500.00 | 2,000.00 | 13,500.00", Output)
+        Assert.Contains("TOTALS: 6,435.00 | 2,970.00 | 46.15 | 790.00 | 2,675.00 | 41.57 | 14,000.00 | 2,500.00 | 2,000.00 | 14,500.00", Output)
+        Assert.Contains("LINES: 2 1 1 1 1 1 | Sortex Cleaning | 1/Godown One/Super Basmati/Golden", Output)
+        Assert.Contains("REPORT: Dsr_ProcessRice | Id=1", Output)
+        Assert.Contains("RESULTS: 2", Output)
+        Assert.Contains("HISTORY: Mill Contractor | ", Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from processrice")))
+        Assert.Equal(14500D, CDec(Scalar("select contractor_bill from processrice where processrice_Id=1")))
+        Assert.Equal(15D, CDec(Scalar("select emptybag_weight from processrice_input where bags=30")))
+        Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=1 and processrice_id=1")))
+    End Sub
+End Class
