@@ -22,8 +22,8 @@ Public Class Rice3Tests
             Scalar("delete from " & T)
         Next
         Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, brand_id, bags, bag_packing, gross_weight, bag_weight, net_weight) values (1, 521, 1, 1, 1, now(), 5161, 5754, 5141, 5151, 100, 49.5, 5000, 0.5, 4950), (2, 521, 2, 1, 1, now(), 5162, 5754, 5141, 5151, 40, 49.5, 2000, 0.5, 1980)")
-        Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (1, 1, 522, 1, 1, 5511, now())")
-        Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight) values (1, 1, 5161, 5751, 5141, 5151, 100, 50, 5000, 50, 4950)")
+        Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (19001, 1, 522, 1, 1, 5511, now())")
+        Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight) values (19001, 19001, 5161, 5751, 5141, 5151, 100, 50, 5000, 50, 4950)")
     End Sub
 
     Private Shared Sub Totals(ByVal F As Frm_ProcessingRice)
@@ -138,6 +138,6 @@ Public Class Rice3Tests
         Assert.Equal(1, CInt(Scalar("select count(*) from processrice")))
         Assert.Equal(14500D, CDec(Scalar("select contractor_bill from processrice where processrice_Id=1")))
         Assert.Equal(15D, CDec(Scalar("select emptybag_weight from processrice_input where bags=30")))
-        Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=1 and processrice_id=1")))
+        Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=19001 and processrice_id=1")))
     End Sub
 End Class
