@@ -19,15 +19,6 @@ Partial Public Class Frm_ProcessingRice
         Me.Height = mdiMain.DisplayRectangle.Height - 7
     End Sub
 
-    Private Sub Frm_ProcessingRice_Resize(sender As Object, e As EventArgs) Handles Me.Resize
-        For Each x As Control In Tab_mainEntry.Controls
-            If InStr(x.Name, "ROPanel") > 0 Then
-                x.Size = Tlp_1.Size
-                Exit For
-            End If
-        Next
-    End Sub
-
     Private Sub Frm_ProcessingRice_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If Not Created Then Exit Sub
         Application.DoEvents()
@@ -206,7 +197,8 @@ Partial Public Class Frm_ProcessingRice
     End Function
 
     ''' <summary>
-    ''' "lock" shows a saved record read-only under an overlay, with the detail toolbars that add,
+    ''' "lock" shows a saved record read-only (its header disabled, as the purchase and transfer
+    ''' screens do), with the detail toolbars that add,
     ''' edit and delete its lines; "unlock" opens the header for entry and hides the lines.
     ''' </summary>
     Private Sub SetRecordStatus(ByVal Status As String)
@@ -226,33 +218,11 @@ Partial Public Class Frm_ProcessingRice
         For Each Tb In {Tb_AddDeleteEdit_Input, Tb_AddDeleteEdit_OutputCore, Tb_AddDeleteEdit_OutputBy, Tb_AddDeleteEdit_Loading, Tb_AddDeleteEdit_DustPowder, Tb_AddDeleteEdit_Services}
             Tb.Visible = Locked And MyConvertToDecimal(Txt_Id.Text) > 0
         Next
-        For Each ctrl As Control In Tlp_1.Controls
-            ctrl.TabStop = Not Locked
-        Next
-        If Locked Then
-            dispose_ROPanel()
-            Dim pnlRO As New iGreen.Controls.uControls.uLabelX.uLabelX
-            pnlRO.Parent = Tlp_1.Parent
-            pnlRO.Size = Tlp_1.Size
-            pnlRO.Top = Tlp_1.Top
-            pnlRO.Left = Tlp_1.Left
-            pnlRO.Text = ""
-            pnlRO.Name = "ROPanel"
-            pnlRO.BringToFront()
-        Else
-            dispose_ROPanel()
-        End If
+        Dt_Main.Enabled = Not Locked
+        SlcMultiCombo_ProcessingCont.Enabled = Not Locked
+        SlcMultiCombo_Customer.Enabled = Not Locked
+        Cmb_ProcessJobType.Enabled = Not Locked
         Flp_Detail.Visible = Locked
-    End Sub
-
-    Private Sub dispose_ROPanel()
-        For Each ctrl As Control In Tab_mainEntry.Controls
-            If InStr(ctrl.Name, "ROPanel") > 0 Then
-                ctrl.Dispose()
-                dispose_ROPanel()
-                Exit For
-            End If
-        Next
     End Sub
 
     Private Sub Tb_Refresh_Click(sender As System.Object, e As System.EventArgs) Handles Tb_Refresh.Click
