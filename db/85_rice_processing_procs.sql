@@ -78,14 +78,4 @@ BEGIN
   ) moves
   GROUP BY location_id, article_id, crop_id, brand_id, bag_packing;
 END $$
-
--- One party's closing balance (Common.show_partybalance, without financial entries), as the
--- party history of the processing screen shows the contractor's: the closing balances of
--- db/85_reports_procs.sql for that one account.
-DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency_SingleAcc $$
-CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency_SingleAcc(IN v_coa_id BIGINT, IN v_dt_to DATETIME,
-    IN v_UserId BIGINT, IN v_InsertIntoTempTable SMALLINT)
-BEGIN
-  CALL proc_acctrialClosingBalOnly_MultiCurrency(v_coa_id, v_dt_to, v_InsertIntoTempTable, v_UserId);
-END $$
 DELIMITER ;
