@@ -87,3 +87,20 @@ ALTER TABLE vouchertype_oep
   ADD COLUMN IF NOT EXISTS Embassy_VoucherTypeId int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS CaseStatus_VoucherTypeId int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS LedgerAccHead_CoaId bigint NOT NULL DEFAULT 0;
+
+-- The files attached to a candidate and to a permission (Tb_AddAttachment), one row a file, as
+-- vehicle_pic keeps the vehicle screen's.
+CREATE TABLE IF NOT EXISTS oep_candidates_pic (
+  candpic_id bigint NOT NULL,
+  candidate_id bigint NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (candpic_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
+CREATE TABLE IF NOT EXISTS oep_permissions_pic (
+  permpic_id bigint NOT NULL,
+  permission_id bigint NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (permpic_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -31,6 +31,19 @@ Public Class Hr2Tests
         Pump(0.1)
     End Sub
 
+    ' Answers the next file dialog (open or save) with this path, as the user types it and
+    ' presses its Open/Save button.
+    Friend Shared Sub AnswerFileDialog(ByVal Path As String)
+        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        WhenReady(Function() Application.OpenForms.Cast(Of Form).Any(Function(F) F.Visible AndAlso F.GetType.Name = "DialogForm"),
+                  Sub()
+                      Dim D As Form = Application.OpenForms.Cast(Of Form).First(Function(F) F.Visible AndAlso F.GetType.Name = "DialogForm")
+                      Dim Owner As Object = D.GetType.GetField("owner", Flags).GetValue(D)
+                      CType(GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(Owner), ComboBox).Text = Path
+                      CType(GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(Owner), Button).PerformClick()
+                  End Sub)
+    End Sub
+
     ' Opens the listed row whose column holds this text, as a double click on it does.
     Private Shared Sub OpenListed(ByVal Grid As DataGridView, ByVal Column As String, ByVal Text As String)
         Grid.CurrentCell = Grid.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(Column).Value) = Text).Cells(Column)
@@ -40,7 +53,14 @@ Public Class Hr2Tests
     <Fact>
     Public Sub PermissionsEnterEditBrowseListDelete()
         Scalar("delete from oep_permissions where Employer_Name like '% X' or Employer_Name='Agency C'")
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "demand letter " & Database & ".txt")
+        IO.File.WriteAllText(File, "demand letter")
+        Environment.SetEnvironmentVariable("T_FILE", File)
         Dim Output As String = RunAsAdmin("OEP Permissions", "Permissions")
+        Assert.Contains("MSG: Attached Successfully", Output)
+        Assert.Contains("ATTACHED: " & IO.Path.GetFileName(File), Output)
+        Dim Stored As String = Scalar("select pic_filename from oep_permissions_pic p join oep_permissions o on o.permission_id=p.permission_id where o.PTN='PTN-1' and o.Employer_Name like '% X'")
+        Assert.Equal("demand letter", New Net.WebClient With {.Credentials = New Net.NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")}.DownloadString("ftp://127.0.0.1/attachments/" & Stored))
         Assert.Contains("MSG: Enter PTN No.", Output)
         Assert.Contains("STILL EDITING: True", Output)
         Assert.Contains("FIRST: PTN-1 Al Noor X Driver 10 Yes Yes", Output)
@@ -84,6 +104,10 @@ Public Class Hr2Tests
         Click(F.Tb_Edit)
         F.Txt_employment_salary.Text = "1500"
         Click(F.Tb_Save)
+        ' Attach a file to it (uploaded to the FTP server of the settings row).
+        AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        Click(F.Tb_AddAttachment)
+        Console.WriteLine("ATTACHED: " & F.Grd_Attachment.Rows(0).Cells(2).Value)
         ' List, open from the list, delete.
         Click(F.Tb_find)
         F.Txt_NameFind.Text = " X"
@@ -102,6 +126,10 @@ Public Class Hr2Tests
         Scalar("delete from customers where customer_name='Agent C'")
         Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id, Display_id) select ifnull(max(customer_id),0)+1, 'Agent C', 140, 1, 1, ifnull(max(customer_id),0)+1 from customers")
         Scalar("insert into oep_permissions (permission_id, vouchertype_id, display_id, fiscalyear_id, company_id, PTN, Employer_Name, Employer_Country, employment_trade_category) select ifnull(max(permission_id),0)+1, 68, ifnull(max(permission_id),0)+1, 1, 1, 'PTN-C', 'Agency C', 'Qatar', 'Mason' from oep_permissions")
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "passport " & Database & ".txt")
+        IO.File.WriteAllText(File, "passport scan")
+        IO.File.Delete(File & ".back")
+        Environment.SetEnvironmentVariable("T_FILE", File)
         Dim Output As String
         Try
             Output = RunAsAdmin("Candidates", "Candidates")
@@ -115,6 +143,11 @@ Public Class Hr2Tests
         Assert.Contains("NEXT: Bashir C True", Output)
         Assert.Contains("LISTED DIRECT: 1", Output)
         Assert.Contains("OPENED: Akram C", Output)
+        Assert.Contains("ATTACHED: 1 " & IO.Path.GetFileName(File) & " 1", Output)
+        Assert.Equal("passport scan", IO.File.ReadAllText(File & ".back"))
+        Assert.Contains("MSG: Deleted Successfully", Output)
+        Assert.Contains("AFTER DELETE: 0", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from oep_candidates_pic")))
         ' The direct passenger got his own account under the head, renamed with his name.
         Dim Coa As Long = CLng(Scalar("select Candidate_CoaId from oep_candidates where CandidateName='Bashir Khan C'"))
         Assert.Equal("Bashir Khan C-P-200", Scalar("select coa_name from coa where coa_id=@p0", Coa))
@@ -134,6 +167,7 @@ Public Class Hr2Tests
         F.Txt_CandidateName.Text = "Akram C"
         F.Txt_CandidateCNIC.Text = "35202-1"
         F.Rb_Agent.Checked = True
+        F.Cmb_Agents.SelectedIndex = F.Cmb_Agents.FindStringExact("Agent C")
         F.Cmb_TradeAppliedFor.Text = "Mason"
         PickFirst(F.SlcMultiCombo_Permission, "PTN-C")
         Click(F.Tb_Save)
@@ -153,6 +187,15 @@ Public Class Hr2Tests
         Click(F.Tb_Edit)
         F.Txt_CandidateName.Text = "Bashir Khan C"
         Click(F.Tb_Save)
+        ' Attach his passport scan, download it again, then delete it.
+        AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        Click(F.Tb_AddAttachment)
+        Console.WriteLine("ATTACHED: " & F.Grd_Attachment.RowCount & " " & F.Grd_Attachment.Rows(0).Cells(2).Value & " " & CLng(Scalar("select count(*) from oep_candidates_pic where pic_filename=@p0", F.Grd_Attachment.Rows(0).Cells(1).Value)))
+        F.Grd_Attachment.CurrentCell = F.Grd_Attachment.Rows(0).Cells(2)
+        AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE") & ".back")
+        Click(F.Tb_DownloadAttachment)
+        Click(F.Tb_DeleteAttachment)
+        Console.WriteLine("AFTER DELETE: " & F.Grd_Attachment.RowCount)
         ' List the direct passengers, then all, open the first candidate from the list and delete him.
         Click(F.Tb_find)
         F.Txt_CandidateNameFind.Text = " C"
