@@ -215,6 +215,20 @@ Public Class AdminTests
     End Sub
 
 
+    ' Configuration: deletes the row of the screen T_VT in the table T_TABLE.
+    Public Shared Sub ConfigDelete()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        Dim Table As TreeNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE"))
+        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_VT"))
+        Pump()
+        F.Tb_Delete.PerformClick()
+        Pump()
+        Console.WriteLine("AFTER DELETE: " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Name)))
+    End Sub
+
+
     ' Excel migration: shows the column map of the items module T_VT; the first double-click
     ' makes the module's map row.
     Public Shared Sub MigrationColumnMap()
@@ -388,6 +402,10 @@ Public Class AdminTests
             Assert.Contains("EDITED: DeliveryRoute_Caption=Route", Output)
             Assert.Equal("Route", CStr(Scalar("select DeliveryRoute_Caption from vouchertype_users where vouchertype_id=10")))
             Assert.Equal("Frm_UserRights|Route", CStr(Scalar("select concat(BaseObject_Name,'|',DeliveryRoute_Caption) from vouchertype_users where vouchertype_id=12")))
+            ' Then the copy is deleted.
+            Output = RunWith(New Dictionary(Of String, String) From {{"T_VT", "12"}}, "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigDelete", "quit")
+            Assert.Contains("AFTER DELETE: 1,10,11" & vbLf, Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=12")))
         Finally
             Scalar("delete from vouchertype_users where vouchertype_id=12")
             Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")
