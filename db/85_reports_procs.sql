@@ -124,6 +124,8 @@ BEGIN
          SUM(IF(dated >= v_dt_from AND amount < 0, -amount, 0)),
          v_UserId
     FROM tt_accentries GROUP BY coa_id, currency_id, IF(v_bytag = 1, tag_id, 0);
+  -- the screens (dashboard, party balances) read the same figures as ob, dr and cr
+  UPDATE tmp_acctrial4col SET ob = Opening, dr = Debit, cr = Credit WHERE User_Id = v_UserId;
   -- the period's entries themselves, for the layouts with detail
   DELETE FROM tmp_acctrans WHERE user_id = v_UserId;
   INSERT INTO tmp_acctrans (user_id, coa_id, currency_id, dated, vouchertype_id, voucher_id, vno, narration, amount)

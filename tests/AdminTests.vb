@@ -186,6 +186,21 @@ Public Class AdminTests
     End Sub
 
 
+    ' Dashboard: every label its panels show (panel captions, tile values and names).
+    Public Shared Sub DashboardLabels()
+        Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
+        Pump(1)
+        Dim Walk As Action(Of Control) = Nothing
+        Walk = Sub(C As Control)
+                   For Each Child As Control In C.Controls
+                       If TypeOf Child Is Label AndAlso Child.Text <> "" Then Console.WriteLine("LABEL: " & Child.Text.Replace(vbCrLf, " | "))
+                       Walk(Child)
+                   Next
+               End Sub
+        Walk(F.Flp_Main)
+    End Sub
+
+
     ' Configuration: loads the settings tree for admin's company and year, shows the row of the
     ' screen T_VT in the table T_TABLE, edits its field T_FIELD to T_VALUE and copies the row.
     Public Shared Sub ConfigEditCopyDelete()
@@ -371,6 +386,26 @@ Public Class AdminTests
         Assert.Contains("NOW OPEN: Frm_ChangePassword", Output)
         Assert.DoesNotContain("ERROR", Output)
     End Sub
+    <Fact>
+    Public Sub DashboardBalancePanelsShowTheAccountsBalances()
+        Scalar("delete from dashboard")
+        Scalar("delete from coa where coa_id=99001")
+        Scalar("insert into coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, open_amount) values (99001, 1, 1, 1, 'Cash Tile', 1, 0, 1500)")
+        For Each Panel As String In {"3201", "3203"}
+            Scalar("insert into dashboard (vouchertype_id, company_id, fiscalyear_id, owner_id, active, Panel_Id, Panel_TypeId, Panel_PeriodId, Tile_Id, Tile_BG_Color, Tile_FG_Color, Tile_Height, Tile_Width, Panel_BG_Color, Panel_FG_Color, Refresh_Time, seq_id) " &
+                   "values (16, 1, 1, 1, 1, 3102, @p0, 3309, '99001', '-16744448', '-1', '60', '140', '-8355712', '-1', 30, @p0)", Panel)
+        Next
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardLabels", "quit")
+            Assert.Matches("LABEL: 1,500\.00\s+LABEL: Cash Tile", Output)
+            Assert.Contains("LABEL: [=] 1,500", Output)
+            Assert.DoesNotContain("MSG:", Output)
+        Finally
+            Scalar("delete from dashboard")
+            Scalar("delete from coa where coa_id=99001")
+        End Try
+    End Sub
+
     ' Configuration, data import and Excel migration read information_schema under the database
     ' name their SQL names ('retailer-basic', the program's database): their tests run against
     ' that database only (the README's test command), and do nothing against another one.
