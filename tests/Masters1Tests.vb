@@ -40,12 +40,14 @@ Public Class Masters1Tests
         Scalar("delete from coa where coa_name like '% D'")
         Dim Head As Long = NewAccount("Cash Head D", 0, 0)
         NewAccount("Other Head D", 0, 0)
-        NewAccount("Petty Cash D", Head, 1)
+        Scalar("update coa set open_amount=700 where coa_id=@p0", NewAccount("Petty Cash D", Head, 1))
         Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaDragFindPrint")
         Assert.Contains("MOVED UNDER: Other Head D", Output)
         Assert.Contains("FOUND: Petty Cash D / Assets\Other Head D\Petty Cash D", Output)
         Assert.Contains("REPORT: Dsr_Coa {fiscalyear.fiscalyear_id} = 1 and  {companies.companies_id} = 1", Output)
         Assert.Equal(CLng(Scalar("select coa_id from coa where coa_name='Other Head D'")), CLng(Scalar("select head_coaid from coa where coa_name='Petty Cash D'")))
+        Assert.Matches("HISTORY: 1 700\.00 / .*700", Output)
+        Assert.Contains("LEDGER: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
     End Sub
 
     <Fact>
@@ -291,6 +293,12 @@ Public Class Masters1Tests
         ' Print the chart.
         Click(F.Tb_Print)
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        ' The ledger's party history, then its printed ledger.
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Petty Cash D")
+        Press(F.Cmd_ShowPartyHistory)
+        Console.WriteLine("HISTORY: " & F.Grd_PartyHistory.RowCount & " " & F.Grd_PartyHistory.Rows(0).Cells("Amount").Value & " / " & F.Lbl_PartyBalance.Text)
+        Press(F.Cmd_PrintPartyLedger)
+        Console.WriteLine("LEDGER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
     End Sub
 
     Public Shared Sub CoaOpenings()
