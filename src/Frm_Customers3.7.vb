@@ -197,7 +197,7 @@ Partial Public Class Frm_Customers3
 #Region "Party Ledger Tab Code"
    Private Sub Cmd_ShowPartyHistory_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowPartyHistory.Click
        ' 0 means no account is chosen.
-       If SlcMultiCombo_Coa.MyId = 0 Then Exit Sub
+       If Val(SlcMultiCombo_Coa.MyId) = 0 Then Exit Sub
 
        ' The button stays disabled while the balance and ledger load, so repeated clicks cannot
        ' start another load.

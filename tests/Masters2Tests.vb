@@ -117,6 +117,23 @@ Public Class Masters2Tests
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
     End Sub
 
+    ' Each print type of the screen's settings (1-7) for a new customer, then (browsed to it) its
+    ' ledger.
+    Public Shared Sub PrintsAndLedger()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Eta Foods")
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        For Each Type As Integer In {1, 2, 3, 4, 5, 6, 7}
+            GetType(Frm_Customers3).GetField("PrintType_Id", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(F, Type)
+            F.Tb_Print.PerformClick() : Pump()
+            Console.WriteLine("PRINT " & Type & ": " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        Next
+        Press(F.Cmd_PrintPartyLedger)
+        Console.WriteLine("HISTORY: " & F.Grd_PartyHistory.RowCount & " / " & F.Lbl_PartyBalance.Text)
+        Console.WriteLine("LEDGER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
     ' Re-index: the company and year come from the chosen user; Start renumbers the ids out of
     ' int range to the lowest free ids, with the rows that refer to them.
     Public Shared Sub Reindex()
@@ -237,6 +254,21 @@ Public Class Masters2Tests
         Assert.Contains("CALLED: Masters2Tests.ListAndPrint", Output)
         Assert.Matches("LISTED ROWS: [1-9]", Output)
         Assert.Contains("REPORT: Dsr_Customers {Customers.VoucherType_Id} = 140", Output)
+    End Sub
+
+    <Fact>
+    Public Sub EachPrintTypeShowsItsReportAndTheLedgerPrints()
+        Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name='Eta Foods')")
+        Scalar("delete from customers where customer_name='Eta Foods'")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PrintsAndLedger", "quit")
+        Assert.Contains("CALLED: Masters2Tests.PrintsAndLedger", Output)
+        Assert.Contains("PRINT 1: Dsr_CustomersWithPriceList_", Output)
+        Assert.Contains("PRINT 2: Dsr_CustomerToken", Output)
+        Assert.Matches("PRINT 5: Dsr_Customer_Single_PriceList \{tmp_pricelist.Party_Id\} = [1-9]", Output)
+        Assert.Contains("PRINT 7: Dsr_Customers_Zone {Customers.VoucherType_Id} = 140", Output)
+        Assert.Matches("HISTORY: [0-9]+ / [0-9.,-]+", Output)
+        Assert.Contains("LEDGER: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
+        Assert.DoesNotContain("MSG:", Output)
     End Sub
 
     <Fact>
