@@ -146,11 +146,10 @@ Public Class AdminTests
     End Sub
 
 
-    ' Waits (up to 90 s) for mdiMain's backup timer to make the user's backup in its folder.
+    ' Waits (up to 90 s) for mdiMain's backup timer to make and send the user's backup.
     Public Shared Sub WaitForBackup()
         Console.WriteLine("TIMER: " & App.mdiMain.Timer_BackupPing.Enabled)
-        Dim Folder As String = Environment.GetEnvironmentVariable("T_FOLDER")
-        WaitFor(Function() IO.Directory.Exists(Folder) AndAlso IO.Directory.GetFiles(Folder, "*.zip").Length > 0, 90)
+        WaitFor(Function() App.mdiMain.Lst_Alerts.Items.Cast(Of String).Any(Function(L) L.Contains(": Backup ")), 90)
         Pump(1)
         For Each Line As String In App.mdiMain.Lst_Alerts.Items
             Console.WriteLine("ALERT: " & Line)
@@ -374,6 +373,25 @@ Public Class AdminTests
             Assert.Contains("backup.sql", New IO.StreamReader(Zip("restore.bat").OpenReader()).ReadToEnd())
         End Using
     End Sub
+    <Fact>
+    Public Sub ScheduledBackupGoesByMailAndByFtp()
+        Dim Mails As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "mail")
+        Dim Recipient As String = "backup-" & Database & "@example.com"
+        Dim Timing As String = ", BackupEmailSending_Enabled=1, BackupEmailSending_Time=if(second(now()) < 40, now(), now() + interval 30 second), PingTime_Backup=1000"
+        MakeUser("t_bkmail", "pw", Today.AddDays(30), Timing & ", BackupSendingMethod_Id=0, BackupEmailSending_GmailId='office@example.com', BackupEmailSending_SendToEmailAddress='" & Recipient & "', BackupEmailSending_GmailPassword='" & Global.DORNEMEX.AES_Encrypt("mailpw", "YOUR_AES_KEY") & "'")
+        MakeUser("t_bkftp", "pw", Today.AddDays(30), Timing & ", BackupSendingMethod_Id=1, BackupFtp_Path='ftp://127.0.0.1/backup/', BackupFtpUser_Id='backup', BackupFtpPassword='backup'")
+        Dim Output As String = Run("login", "t_bkmail", "pw", "call", "AdminTests.WaitForBackup", "quit")
+        Assert.Contains(": Backup sent: " & Database & "_", Output)
+        Dim Mail As String = IO.Directory.GetFiles(Mails, "*.eml").Select(Function(M) IO.File.ReadAllText(M)).Last(Function(M) M.Contains(Recipient))
+        Assert.Contains("X-Auth-User: office@example.com", Mail)
+        Assert.Contains(Database & "_", Mail)
+        Output = Run("login", "t_bkftp", "pw", "call", "AdminTests.WaitForBackup", "quit")
+        Dim Zip As String = Text.RegularExpressions.Regex.Match(Output, "Backup sent: (\S+\.zip)").Groups(1).Value
+        Assert.NotEqual("", Zip)
+        Dim Bytes As Byte() = New Net.WebClient With {.Credentials = New Net.NetworkCredential("backup", "backup")}.DownloadData("ftp://127.0.0.1/backup/" & Zip)
+        Assert.True(Bytes.Length > 1000)
+    End Sub
+
     <Fact>
     Public Sub DashboardDrawsTheMenuPanelAndItsTileOpensTheScreen()
         Scalar("delete from dashboard")
