@@ -185,6 +185,16 @@ Public Class AdminTests
     End Sub
 
 
+    ' Restore: the screen's file dialog (shown as it loads) is answered with the zip T_ZIP; the
+    ' screen extracts it beside the program, then runs its restore.bat (Windows only).
+    Public Shared Sub RestoreZip()
+        AddHandler Application.ThreadException, Sub(S, E) Console.WriteLine("UNHANDLED: " & E.Exception.Message)
+        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_ZIP"))
+        App.mdiMain.Tvw_Menu.SelectedNode = App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).First(Function(N) N.Text = "Restore from Zip")
+        Key(App.mdiMain.Tvw_Menu, Chr(13))
+    End Sub
+
+
     ' Dashboard: every label its panels show (panel captions, tile values and names).
     Public Shared Sub DashboardLabels()
         Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
@@ -390,6 +400,26 @@ Public Class AdminTests
         Assert.NotEqual("", Zip)
         Dim Bytes As Byte() = New Net.WebClient With {.Credentials = New Net.NetworkCredential("backup", "backup")}.DownloadData("ftp://127.0.0.1/backup/" & Zip)
         Assert.True(Bytes.Length > 1000)
+    End Sub
+
+    <Fact>
+    Public Sub RestoreExtractsTheChosenZipBesideTheProgram()
+        Scalar("insert ignore into rights (right_id, user_id, module_id, accesstype_id) values (2206, 1, 22, 6)")
+        Dim Zip As String = IO.Path.Combine(IO.Path.GetTempPath(), "restore_" & Database & ".zip")
+        Using Z As New Ionic.Zip.ZipFile()
+            Z.AddEntry("backup.sql", "-- dump " & Database)
+            Z.AddEntry("restore.bat", "mysql < backup.sql")
+            Z.Save(Zip)
+        End Using
+        Dim Extracted As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AdminTests).Assembly.Location), "backup.sql")
+        IO.File.Delete(Extracted)
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_ZIP", Zip}}, "login", "admin", "admin", "call", "AdminTests.RestoreZip", "quit")
+            Assert.Equal("-- dump " & Database, IO.File.ReadAllText(Extracted))
+            Assert.Contains("DONE", Output)
+        Finally
+            Scalar("delete from rights where right_id=2206")
+        End Try
     End Sub
 
     <Fact>
