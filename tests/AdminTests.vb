@@ -416,7 +416,7 @@ Public Class AdminTests
         Try
             Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_ZIP", Zip}}, "login", "admin", "admin", "call", "AdminTests.RestoreZip", "quit")
             Assert.Equal("-- dump " & Database, IO.File.ReadAllText(Extracted))
-            Assert.Contains("DONE", Output)
+            Assert.Contains("CALLED: AdminTests.RestoreZip", Output)
         Finally
             Scalar("delete from rights where right_id=2206")
         End Try
