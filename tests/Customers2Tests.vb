@@ -114,6 +114,16 @@ Public Class Customers2Tests
     End Sub
 
     ' Customers a scenario adds are removed first, with their accounts (a test run again on the same database).
+    ' The shipment charges of the shipper 9300 copied to a listed, ticked customer.
+    Public Shared Sub BulkShipmentCharges()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        AddCustomer(F, "Ship One", "03003000001")
+        ListAndSelect(F, "Ship One")
+        F.Tb_ActionApplyShipmentCharges.PerformClick() : Pump()
+        F.SlcMultiCombo_ShipmentSourceShipper.MyId = "9300" : F.SlcMultiCombo_ShipmentSourceShipper.MyText = "Ship Source"
+        F.Tb_PanelShipmentOK.PerformClick() : Pump()
+    End Sub
+
     Private Shared Sub Forget(ByVal Name As String)
         Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name like @p0)", Name)
         Scalar("delete from customers where customer_name like @p0", Name)
@@ -129,6 +139,18 @@ Public Class Customers2Tests
         Assert.Contains("MSG: SMS Sent to SMS-Engine successfully", Output)
         Assert.Equal(2L, CLng(Scalar("select count(*) from sms where message='Bill due `today`' and number in ('03001112233','03004445566')")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from sms where number='0421234567'")))
+    End Sub
+
+    <Fact>
+    Public Sub BulkShipmentChargesAreCopiedFromTheChosenShipper()
+        Forget("Ship One")
+        Scalar("delete from customer_shipmentcharges where customer_id in ('9300', '')")
+        Scalar("insert into customer_shipmentcharges (customer_id, ShipmentType_CustTypeId, GeoDist_CustTypeId, WeightSlap_CustTypeId, WeightFrom, WeightTo, DeliveryChg, ReturnChg) values ('9300', 1, 2, 3, 0, 5, '150', '75'), ('9300', 1, 2, 4, 5, 10, '250', '95')")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.BulkShipmentCharges", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LISTED: 1", Output)
+        Assert.Contains("MSG: Done successfully", Output)
+        Assert.Equal("150,250", CStr(Scalar("select group_concat(DeliveryChg order by WeightFrom) from customer_shipmentcharges where customer_id=(select customer_id from customers where customer_name='Ship One')")))
     End Sub
 
     <Fact>

@@ -118,7 +118,7 @@ Public Class Masters2Tests
     End Sub
 
     ' Each print type of the screen's settings (1-7) for a new customer, then (browsed to it) its
-    ' ledger.
+    ' ledger and an attachment.
     Public Shared Sub PrintsAndLedger()
         Dim F As Frm_Customers3 = Customers()
         AddCustomer(F, "Eta Foods")
@@ -132,6 +132,11 @@ Public Class Masters2Tests
         Press(F.Cmd_PrintPartyLedger)
         Console.WriteLine("HISTORY: " & F.Grd_PartyHistory.RowCount & " / " & F.Lbl_PartyBalance.Text)
         Console.WriteLine("LEDGER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        ' An attachment, uploaded to the FTP server of the settings row.
+        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        GetType(ToolStripItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Tb_PicsAdd, {EventArgs.Empty})
+        Pump()
+        Console.WriteLine("ATTACHED: " & F.Grd_Pics.Rows(F.Grd_Pics.RowCount - 1).Cells(1).Value)
     End Sub
 
     ' Re-index: the company and year come from the chosen user; Start renumbers the ids out of
@@ -260,6 +265,9 @@ Public Class Masters2Tests
     Public Sub EachPrintTypeShowsItsReportAndTheLedgerPrints()
         Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name='Eta Foods')")
         Scalar("delete from customers where customer_name='Eta Foods'")
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "licence " & Database & ".txt")
+        IO.File.WriteAllText(File, "licence scan")
+        Environment.SetEnvironmentVariable("T_FILE", File)
         Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PrintsAndLedger", "quit")
         Assert.Contains("CALLED: Masters2Tests.PrintsAndLedger", Output)
         Assert.Contains("PRINT 1: Dsr_CustomersWithPriceList_", Output)
@@ -268,7 +276,9 @@ Public Class Masters2Tests
         Assert.Contains("PRINT 7: Dsr_Customers_Zone {Customers.VoucherType_Id} = 140", Output)
         Assert.Matches("HISTORY: [0-9]+ / [0-9.,-]+", Output)
         Assert.Contains("LEDGER: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
-        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("MSG: Attached Successfully", Output)
+        Dim Stored As String = Text.RegularExpressions.Regex.Match(Output, "ATTACHED: (\S+)").Groups(1).Value
+        Assert.Equal("licence scan", New Net.WebClient With {.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")}.DownloadString("ftp://127.0.0.1/attachments/" & Stored))
     End Sub
 
     <Fact>
