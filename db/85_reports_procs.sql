@@ -3,7 +3,8 @@
 -- v_InsertIntoTempTable is 0, hands the rows back as a result set instead.
 --
 -- Account entries: amount > 0 is a debit, < 0 a credit. They come from
---   * the opening balance of each account (coa.open_amount on coa.open_date),
+--   * the opening balance of each account (coa.open_amount on coa.open_date) and its opening
+--     lines (coa_d, customer_opening),
 --   * the vouchers (vouchers_m / vouchers_d) when v_gl = 1,
 --   * the posting table the company names (companies.FinancialsTable_Name, where the invoice
 --     screens post through proc_FinancialEntry) when v_inventory = 1.
@@ -34,6 +35,20 @@ BEGIN
     FROM coa
    WHERE coa.companies_id = v_companyid AND coa.fiscalyear_id = v_fiscalyearid
      AND coa.open_amount <> 0 AND (coa.open_date IS NULL OR coa.open_date <= v_dt_to);
+
+  -- the opening lines kept per currency and tag (Frm_COA: coa_d) and per customer (Frm_Customers3:
+  -- customer_opening, on the customer's account)
+  INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted, narration)
+  SELECT d.coa_id, d.currency_id, d.tag_id, coa.open_date, d.open_amount, 1, 'Opening balance'
+    FROM coa_d d INNER JOIN coa ON coa.coa_id = d.coa_id
+   WHERE coa.companies_id = v_companyid AND coa.fiscalyear_id = v_fiscalyearid
+     AND (coa.open_date IS NULL OR coa.open_date <= v_dt_to);
+  INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted, narration)
+  SELECT coa.coa_id, o.currency_id, 0, o.open_date, o.open_amount, 1, 'Opening balance'
+    FROM customer_opening o INNER JOIN customers c ON c.customer_id = o.customer_Id
+    INNER JOIN coa ON coa.coa_id = c.customer_coaid
+   WHERE coa.companies_id = v_companyid AND coa.fiscalyear_id = v_fiscalyearid
+     AND (o.open_date IS NULL OR o.open_date <= v_dt_to);
 
   IF v_gl = 1 THEN
     INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted, vouchertype_id, m_id, d_id, vno, narration)

@@ -63,6 +63,7 @@ Public Class Masters1Tests
         Assert.Contains("LINE: Pak Rupee 1,200.00 Credit", Output)
         Assert.Equal(1L, CLng(Scalar("select count(*) from coa_d where coa_id=@p0", Bank)))
         Assert.Equal(-1200D, CDec(Scalar("select open_amount from coa_d where coa_id=@p0", Bank)))
+        Assert.Matches("BALANCE: .*1,200\.00", Output)
     End Sub
 
     ' The open dialog of the given class (a modal window the screen showed).
@@ -335,6 +336,9 @@ Public Class Masters1Tests
         For Each R As DataGridViewRow In F.Grd_CoaOpening.Rows
             Console.WriteLine("LINE: " & R.Cells("currency_name").Value & " " & R.Cells("open_amount").Value & " " & R.Cells("drcr").Value)
         Next
+        ' The opening line is the account's balance.
+        Press(F.Cmd_ShowPartyHistory)
+        Console.WriteLine("BALANCE: " & F.Lbl_PartyBalance.Text)
     End Sub
 #End Region
 
