@@ -441,3 +441,13 @@ ALTER TABLE vouchertype_emp
 -- save_saletax inserts qualification rows without an id: the id numbers itself.
 ALTER TABLE employee_qualifications ADD KEY IF NOT EXISTS EmployeeQualification_Id (EmployeeQualification_Id);
 ALTER TABLE employee_qualifications MODIFY COLUMN EmployeeQualification_Id bigint NOT NULL AUTO_INCREMENT;
+
+-- The files attached to an employee (Tb_AddAttachment), one row a file, as vehicle_pic keeps the
+-- vehicle screen's.
+CREATE TABLE IF NOT EXISTS employees_pic (
+  emppic_id bigint NOT NULL,
+  employee_id bigint NOT NULL DEFAULT 0,
+  pic_filename varchar(255) NOT NULL DEFAULT '',
+  original_filename varchar(255) NOT NULL DEFAULT '',
+  PRIMARY KEY (emppic_id)
+) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -170,6 +170,8 @@ Partial Public Class Frm_Employees
         For Each D As DataRow In MyDataSet("select r.*, ifnull(l.customertype_name,'') as reason_name from employee_resignation r left outer join customer_type l on r.ReasonforLeaving_Id=l.customertype_id where r.Employee_Id=" & Id & " order by r.seq_id", "employee_resignation").Tables(0).Rows
             Grd_Resignation.Rows.Add(D("EmployeeResignation_Id"), D("ResignationLetter_Date"), D("Relieving_Date"), D("ReasonforLeaving_Id"), D("reason_name"), D("LeaveEncashed"), D("LeaveEncashment_Date"), D("ExitInterview_Date"), D("NewWorkplace"), D("Feedback"), Detail_EditStatus.Original)
         Next
+        Tb_AddDeleteDownloadAttachment.Visible = True
+        Show_Attachments()
     End Sub
 
     Public Sub Blank_All()
@@ -185,6 +187,7 @@ Partial Public Class Frm_Employees
         Grd_Qualification.Rows.Clear()
         Grd_Experience.Rows.Clear()
         Grd_Resignation.Rows.Clear()
+        Grd_Attachment.RowCount = 0
     End Sub
 
     ''' <summary>
@@ -521,6 +524,82 @@ Partial Public Class Frm_Employees
             Tab_Detail.Size = New Size(Tab_Detail.Width + e.X - beginX, Tab_Detail.Height + e.Y - beginY)
             Me.Refresh()
         End If
+    End Sub
+#End Region
+#Region "Attachments"
+    ' Files of the record on the FTP server of the settings row (ftpServer_address), listed in
+    ' employees_pic; in the pattern of the vehicle screen.
+    Private Sub Show_Attachments()
+        If Grd_Attachment.ColumnCount = 0 Then
+            Grd_Attachment.RowHeadersVisible = False
+            CreateTextBoxCol(Grd_Attachment, "emppic_id", False, 0)
+            CreateTextBoxCol(Grd_Attachment, "pic_filename", False, 0)
+            CreateTextBoxCol(Grd_Attachment, "File Name(s)", True, 0)
+        End If
+        Grd_Attachment.RowCount = 0
+        Dim Cmd As New MySqlCommand("select * from employees_pic where employee_id=@id order by emppic_id", conn)
+        Cmd.Parameters.AddWithValue("@id", Val(Txt_Id.Text))
+        Dim pics As New DataSet
+        Call New MySqlDataAdapter(Cmd).Fill(pics)
+        For Each R As DataRow In pics.Tables(0).Rows
+            Grd_Attachment.Rows.Add(R("emppic_id"), R("pic_filename"), R("original_filename"))
+        Next
+    End Sub
+
+    Private Sub Tb_AddAttachment_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_AddAttachment.Click
+        If Val(Txt_Id.Text) = 0 Then Exit Sub
+        Dim file As New OpenFileDialog
+        file.ShowDialog()
+        If file.FileName = "" Then Exit Sub
+        Dim fInfo As New IO.FileInfo(file.FileName)
+        If fInfo.Length > 1048576 Then
+            MsgBox("Please select a file less than 1 MB", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Dim newFileName As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & fInfo.Extension
+        Dim request As Net.FtpWebRequest = DirectCast(Net.WebRequest.Create(ftpServer_address & newFileName), Net.FtpWebRequest)
+        request.Credentials = New Net.NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        request.Method = Net.WebRequestMethods.Ftp.UploadFile
+        Dim fileContents As Byte() = IO.File.ReadAllBytes(file.FileName)
+        Using requestStream As IO.Stream = request.GetRequestStream
+            requestStream.Write(fileContents, 0, fileContents.Length)
+        End Using
+        request.GetResponse().Close()
+        Dim NewId As Long = NextAvailableID("employees_pic", "emppic_id", "")
+        Dim cmd As New MySqlCommand("insert into employees_pic (emppic_id,employee_id,pic_filename,original_filename) values (@id,@owner,@pic_filename,@original_filename)", conn)
+        cmd.Parameters.AddWithValue("@id", NewId)
+        cmd.Parameters.AddWithValue("@owner", Val(Txt_Id.Text))
+        cmd.Parameters.AddWithValue("@pic_filename", newFileName)
+        cmd.Parameters.AddWithValue("@original_filename", fInfo.Name)
+        cmd.ExecuteNonQuery()
+        Grd_Attachment.Rows.Add(NewId, newFileName, fInfo.Name)
+        MsgBox("Attached Successfully", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Tb_DeleteAttachment_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_DeleteAttachment.Click
+        If Grd_Attachment.CurrentCellAddress.Y < 0 Then Exit Sub
+        Dim Row As DataGridViewRow = Grd_Attachment.Rows(Grd_Attachment.CurrentCellAddress.Y)
+        Dim reqFTP As Net.FtpWebRequest = DirectCast(Net.WebRequest.Create(ftpServer_address & Row.Cells("pic_filename").Value), Net.FtpWebRequest)
+        reqFTP.Credentials = New Net.NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        reqFTP.Method = Net.WebRequestMethods.Ftp.DeleteFile
+        reqFTP.GetResponse().Close()
+        Dim cmd As New MySqlCommand("delete from employees_pic where emppic_id=@id", conn)
+        cmd.Parameters.AddWithValue("@id", Row.Cells("emppic_id").Value)
+        cmd.ExecuteNonQuery()
+        Grd_Attachment.Rows.Remove(Row)
+        MsgBox("Deleted Successfully", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Tb_DownloadAttachment_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_DownloadAttachment.Click
+        If Grd_Attachment.CurrentCellAddress.Y < 0 Then Exit Sub
+        Dim Row As DataGridViewRow = Grd_Attachment.Rows(Grd_Attachment.CurrentCellAddress.Y)
+        Dim wc As New Net.WebClient()
+        wc.Credentials = New Net.NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        Dim saveit As New SaveFileDialog
+        saveit.FileName = Row.Cells("File Name(s)").Value
+        If saveit.ShowDialog() <> DialogResult.OK Then Exit Sub
+        wc.DownloadFile(ftpServer_address & Row.Cells("pic_filename").Value, saveit.FileName)
+        MsgBox("Downloaded Successfully", MsgBoxStyle.Information)
     End Sub
 #End Region
 End Class

@@ -204,8 +204,12 @@ Public Class Masters1Tests
             Scalar("delete from " & T & " where Employee_Id in (select Employee_id from employees_m where SecondName='E')")
         Next
         Scalar("delete from employees_m where SecondName='E'")
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "cv " & Database & ".txt")
+        IO.File.WriteAllText(File, "cv")
+        Environment.SetEnvironmentVariable("T_FILE", File)
         Dim Output As String = RunAsAdmin("Employees", "Employees")
         Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("ATTACHED: " & IO.Path.GetFileName(File), Output)
         Assert.Contains("FIRST: Kamran q2 x1 r1", Output)
         Assert.Contains("NEXT: Zubair", Output)
         Assert.Contains("AFTER EDIT: School 1 changed,School 3", Output)
@@ -214,6 +218,7 @@ Public Class Masters1Tests
         Assert.Equal(2L, CLng(Scalar("select count(*) from employee_qualifications where Employee_Id=@p0", Id)))
         Assert.Equal("Acme Kamran", Scalar("select CompanyName from employee_experience where Employee_Id=@p0", Id))
         Assert.Equal(1L, CLng(Scalar("select count(*) from employee_resignation where Employee_Id=@p0", Id)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from employees_pic where employee_id=@p0", Id)))
         Assert.Equal(0L, CLng(Scalar("select count(*) from employees_m where FirstName='Zubair' and SecondName='E'")))
     End Sub
 
@@ -545,6 +550,10 @@ Public Class Masters1Tests
         TypeCell(F.Grd_Qualification, 2, "School/University", "School 3")
         Click(F.Tb_Save)
         Console.WriteLine("AFTER EDIT: " & String.Join(",", F.Grd_Qualification.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("School/University").Value)))
+        ' An attachment, uploaded to the FTP server of the settings row.
+        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        Click(F.Tb_AddAttachment)
+        Console.WriteLine("ATTACHED: " & F.Grd_Attachment.Rows(0).Cells(2).Value)
         Click(F.Tb_find)
         F.Txt_NameFind.Text = " E"
         Press(F.Cmd_ShowResults)
