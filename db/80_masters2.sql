@@ -434,6 +434,9 @@ ALTER TABLE vouchertype_transallowance ADD COLUMN IF NOT EXISTS CategoryVoucherT
 -- Where an area file made one of these tables first, the columns these screens read and write
 -- that it lacks.
 ALTER TABLE customers ADD COLUMN IF NOT EXISTS `customer_id` bigint NOT NULL DEFAULT 0;
+-- The harvest typed the id as text: NextAvailableID's MAX(customer_id)+1 then repeats an id from the
+-- tenth customer on ('9' sorts after '10').
+ALTER TABLE customers MODIFY COLUMN `customer_id` bigint NOT NULL DEFAULT 0;
 ALTER TABLE customers ADD COLUMN IF NOT EXISTS `VoucherType_Id` bigint NOT NULL DEFAULT 0;
 ALTER TABLE customers ADD COLUMN IF NOT EXISTS `Display_Id` bigint NOT NULL DEFAULT 0;
 ALTER TABLE customers ADD COLUMN IF NOT EXISTS `customertype_id` bigint NOT NULL DEFAULT 0;

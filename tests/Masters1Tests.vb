@@ -224,11 +224,12 @@ Public Class Masters1Tests
 
     <Fact>
     Public Sub EmployeesSetupGridEditWritesSettingsRow()
+        Dim Kept As Object = Scalar("select ftpServer_address from vouchertype_emp where company_id=1 and fiscalyear_id=1 and vouchertype_id=63")
         Scalar("update vouchertype_emp set ftpServer_address='' where company_id=1 and fiscalyear_id=1")
         Dim Output As String = RunAsAdmin("Employees", "EmployeesSetup")
         Assert.Contains("SETTING: ftpServer_address", Output)
         Assert.Equal("ftp://127.0.0.1/hr/", Scalar("select ftpServer_address from vouchertype_emp where company_id=1 and fiscalyear_id=1 and vouchertype_id=63"))
-        Scalar("update vouchertype_emp set ftpServer_address='' where company_id=1 and fiscalyear_id=1")
+        Scalar("update vouchertype_emp set ftpServer_address=@p0 where company_id=1 and fiscalyear_id=1", Kept)
     End Sub
 
 #Region "Chart of accounts"

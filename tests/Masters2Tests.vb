@@ -289,7 +289,7 @@ Public Class Masters2Tests
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Object = Scalar("select customer_id from customers where customer_name='Far Id'")
         Assert.True(CLng(NewId) < 2147483647)
-        Assert.Equal(NewId, Scalar("select customer_Id from customer_opening where customeropening_Id=9100"))
+        Assert.Equal(CLng(NewId), CLng(Scalar("select customer_Id from customer_opening where customeropening_Id=9100")))
         Assert.Equal(1L, CLng(Scalar("select done from customers_reindex where customer_id_Old=3000000000")))
     End Sub
 
