@@ -146,11 +146,10 @@ Public Class AdminTests
     End Sub
 
 
-    ' Waits (up to 90 s) for mdiMain's backup timer to make the user's backup in its folder.
+    ' Waits (up to 90 s) for mdiMain's backup timer to make and send the user's backup.
     Public Shared Sub WaitForBackup()
         Console.WriteLine("TIMER: " & App.mdiMain.Timer_BackupPing.Enabled)
-        Dim Folder As String = Environment.GetEnvironmentVariable("T_FOLDER")
-        WaitFor(Function() IO.Directory.Exists(Folder) AndAlso IO.Directory.GetFiles(Folder, "*.zip").Length > 0, 90)
+        WaitFor(Function() App.mdiMain.Lst_Alerts.Items.Cast(Of String).Any(Function(L) L.Contains(": Backup ")), 90)
         Pump(1)
         For Each Line As String In App.mdiMain.Lst_Alerts.Items
             Console.WriteLine("ALERT: " & Line)
@@ -186,6 +185,31 @@ Public Class AdminTests
     End Sub
 
 
+    ' Restore: the screen's file dialog (shown as it loads) is answered with the zip T_ZIP; the
+    ' screen extracts it beside the program, then runs its restore.bat (Windows only).
+    Public Shared Sub RestoreZip()
+        AddHandler Application.ThreadException, Sub(S, E) Console.WriteLine("UNHANDLED: " & E.Exception.Message)
+        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_ZIP"))
+        App.mdiMain.Tvw_Menu.SelectedNode = App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).First(Function(N) N.Text = "Restore from Zip")
+        Key(App.mdiMain.Tvw_Menu, Chr(13))
+    End Sub
+
+
+    ' Dashboard: every label its panels show (panel captions, tile values and names).
+    Public Shared Sub DashboardLabels()
+        Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
+        Pump(1)
+        Dim Walk As Action(Of Control) = Nothing
+        Walk = Sub(C As Control)
+                   For Each Child As Control In C.Controls
+                       If TypeOf Child Is Label AndAlso Child.Text <> "" Then Console.WriteLine("LABEL: " & Child.Text.Replace(vbCrLf, " | "))
+                       Walk(Child)
+                   Next
+               End Sub
+        Walk(F.Flp_Main)
+    End Sub
+
+
     ' Configuration: loads the settings tree for admin's company and year, shows the row of the
     ' screen T_VT in the table T_TABLE, edits its field T_FIELD to T_VALUE and copies the row.
     Public Shared Sub ConfigEditCopyDelete()
@@ -212,6 +236,20 @@ Public Class AdminTests
         Console.WriteLine("EDITED: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
         F.Tb_AddLike.PerformClick()
         Pump()
+    End Sub
+
+
+    ' Configuration: deletes the row of the screen T_VT in the table T_TABLE.
+    Public Shared Sub ConfigDelete()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        Dim Table As TreeNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE"))
+        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_VT"))
+        Pump()
+        F.Tb_Delete.PerformClick()
+        Pump()
+        Console.WriteLine("AFTER DELETE: " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Name)))
     End Sub
 
 
@@ -346,6 +384,45 @@ Public Class AdminTests
         End Using
     End Sub
     <Fact>
+    Public Sub ScheduledBackupGoesByMailAndByFtp()
+        Dim Mails As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "mail")
+        Dim Recipient As String = "backup-" & Database & "@example.com"
+        Dim Timing As String = ", BackupEmailSending_Enabled=1, BackupEmailSending_Time=if(second(now()) < 40, now(), now() + interval 30 second), PingTime_Backup=1000"
+        MakeUser("t_bkmail", "pw", Today.AddDays(30), Timing & ", BackupSendingMethod_Id=0, BackupEmailSending_GmailId='office@example.com', BackupEmailSending_SendToEmailAddress='" & Recipient & "', BackupEmailSending_GmailPassword='" & Global.DORNEMEX.AES_Encrypt("mailpw", "YOUR_AES_KEY") & "'")
+        MakeUser("t_bkftp", "pw", Today.AddDays(30), Timing & ", BackupSendingMethod_Id=1, BackupFtp_Path='ftp://127.0.0.1/backup/', BackupFtpUser_Id='backup', BackupFtpPassword='backup'")
+        Dim Output As String = Run("login", "t_bkmail", "pw", "call", "AdminTests.WaitForBackup", "quit")
+        Assert.Contains(": Backup sent: " & Database & "_", Output)
+        Dim Mail As String = IO.Directory.GetFiles(Mails, "*.eml").Select(Function(M) IO.File.ReadAllText(M)).Last(Function(M) M.Contains(Recipient))
+        Assert.Contains("X-Auth-User: office@example.com", Mail)
+        Assert.Contains(Database & "_", Mail)
+        Output = Run("login", "t_bkftp", "pw", "call", "AdminTests.WaitForBackup", "quit")
+        Dim Zip As String = Text.RegularExpressions.Regex.Match(Output, "Backup sent: (\S+\.zip)").Groups(1).Value
+        Assert.NotEqual("", Zip)
+        Dim Bytes As Byte() = New Net.WebClient With {.Credentials = New Net.NetworkCredential("backup", "backup")}.DownloadData("ftp://127.0.0.1/backup/" & Zip)
+        Assert.True(Bytes.Length > 1000)
+    End Sub
+
+    <Fact>
+    Public Sub RestoreExtractsTheChosenZipBesideTheProgram()
+        Scalar("insert ignore into rights (right_id, user_id, module_id, accesstype_id) values (2206, 1, 22, 6)")
+        Dim Zip As String = IO.Path.Combine(IO.Path.GetTempPath(), "restore_" & Database & ".zip")
+        Using Z As New Ionic.Zip.ZipFile()
+            Z.AddEntry("backup.sql", "-- dump " & Database)
+            Z.AddEntry("restore.bat", "mysql < backup.sql")
+            Z.Save(Zip)
+        End Using
+        Dim Extracted As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AdminTests).Assembly.Location), "backup.sql")
+        IO.File.Delete(Extracted)
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_ZIP", Zip}}, "login", "admin", "admin", "call", "AdminTests.RestoreZip", "quit")
+            Assert.Equal("-- dump " & Database, IO.File.ReadAllText(Extracted))
+            Assert.Contains("CALLED: AdminTests.RestoreZip", Output)
+        Finally
+            Scalar("delete from rights where right_id=2206")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub DashboardDrawsTheMenuPanelAndItsTileOpensTheScreen()
         Scalar("delete from dashboard")
         Scalar("insert into dashboard (vouchertype_id, company_id, fiscalyear_id, owner_id, active, Panel_Id, Panel_TypeId, Panel_PeriodId, Tile_Id, Tile_BG_Color, Tile_FG_Color, Tile_Height, Tile_Width, Panel_BG_Color, Panel_FG_Color, Refresh_Time, seq_id) " &
@@ -357,6 +434,26 @@ Public Class AdminTests
         Assert.Contains("NOW OPEN: Frm_ChangePassword", Output)
         Assert.DoesNotContain("ERROR", Output)
     End Sub
+    <Fact>
+    Public Sub DashboardBalancePanelsShowTheAccountsBalances()
+        Scalar("delete from dashboard")
+        Scalar("delete from coa where coa_id=99001")
+        Scalar("insert into coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, open_amount) values (99001, 1, 1, 1, 'Cash Tile', 1, 0, 1500)")
+        For Each Panel As String In {"3201", "3203"}
+            Scalar("insert into dashboard (vouchertype_id, company_id, fiscalyear_id, owner_id, active, Panel_Id, Panel_TypeId, Panel_PeriodId, Tile_Id, Tile_BG_Color, Tile_FG_Color, Tile_Height, Tile_Width, Panel_BG_Color, Panel_FG_Color, Refresh_Time, seq_id) " &
+                   "values (16, 1, 1, 1, 1, 3102, @p0, 3309, '99001', '-16744448', '-1', '60', '140', '-8355712', '-1', 30, @p0)", Panel)
+        Next
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardLabels", "quit")
+            Assert.Matches("LABEL: 1,500\.00\s+LABEL: Cash Tile", Output)
+            Assert.Contains("LABEL: [=] 1,500", Output)
+            Assert.DoesNotContain("MSG:", Output)
+        Finally
+            Scalar("delete from dashboard")
+            Scalar("delete from coa where coa_id=99001")
+        End Try
+    End Sub
+
     ' Configuration, data import and Excel migration read information_schema under the database
     ' name their SQL names ('retailer-basic', the program's database): their tests run against
     ' that database only (the README's test command), and do nothing against another one.
@@ -388,6 +485,10 @@ Public Class AdminTests
             Assert.Contains("EDITED: DeliveryRoute_Caption=Route", Output)
             Assert.Equal("Route", CStr(Scalar("select DeliveryRoute_Caption from vouchertype_users where vouchertype_id=10")))
             Assert.Equal("Frm_UserRights|Route", CStr(Scalar("select concat(BaseObject_Name,'|',DeliveryRoute_Caption) from vouchertype_users where vouchertype_id=12")))
+            ' Then the copy is deleted.
+            Output = RunWith(New Dictionary(Of String, String) From {{"T_VT", "12"}}, "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigDelete", "quit")
+            Assert.Contains("AFTER DELETE: 1,10,11" & vbLf, Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=12")))
         Finally
             Scalar("delete from vouchertype_users where vouchertype_id=12")
             Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")

@@ -40,12 +40,14 @@ Public Class Masters1Tests
         Scalar("delete from coa where coa_name like '% D'")
         Dim Head As Long = NewAccount("Cash Head D", 0, 0)
         NewAccount("Other Head D", 0, 0)
-        NewAccount("Petty Cash D", Head, 1)
+        Scalar("update coa set open_amount=700 where coa_id=@p0", NewAccount("Petty Cash D", Head, 1))
         Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaDragFindPrint")
         Assert.Contains("MOVED UNDER: Other Head D", Output)
         Assert.Contains("FOUND: Petty Cash D / Assets\Other Head D\Petty Cash D", Output)
         Assert.Contains("REPORT: Dsr_Coa {fiscalyear.fiscalyear_id} = 1 and  {companies.companies_id} = 1", Output)
         Assert.Equal(CLng(Scalar("select coa_id from coa where coa_name='Other Head D'")), CLng(Scalar("select head_coaid from coa where coa_name='Petty Cash D'")))
+        Assert.Matches("HISTORY: 1 700\.00 / .*700", Output)
+        Assert.Contains("LEDGER: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
     End Sub
 
     <Fact>
@@ -61,6 +63,7 @@ Public Class Masters1Tests
         Assert.Contains("LINE: Pak Rupee 1,200.00 Credit", Output)
         Assert.Equal(1L, CLng(Scalar("select count(*) from coa_d where coa_id=@p0", Bank)))
         Assert.Equal(-1200D, CDec(Scalar("select open_amount from coa_d where coa_id=@p0", Bank)))
+        Assert.Matches("BALANCE: .*1,200\.00", Output)
     End Sub
 
     ' The open dialog of the given class (a modal window the screen showed).
@@ -201,8 +204,12 @@ Public Class Masters1Tests
             Scalar("delete from " & T & " where Employee_Id in (select Employee_id from employees_m where SecondName='E')")
         Next
         Scalar("delete from employees_m where SecondName='E'")
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "cv " & Database & ".txt")
+        IO.File.WriteAllText(File, "cv")
+        Environment.SetEnvironmentVariable("T_FILE", File)
         Dim Output As String = RunAsAdmin("Employees", "Employees")
         Assert.Contains("MSG: Invalid Data", Output)
+        Assert.Contains("ATTACHED: " & IO.Path.GetFileName(File), Output)
         Assert.Contains("FIRST: Kamran q2 x1 r1", Output)
         Assert.Contains("NEXT: Zubair", Output)
         Assert.Contains("AFTER EDIT: School 1 changed,School 3", Output)
@@ -211,16 +218,18 @@ Public Class Masters1Tests
         Assert.Equal(2L, CLng(Scalar("select count(*) from employee_qualifications where Employee_Id=@p0", Id)))
         Assert.Equal("Acme Kamran", Scalar("select CompanyName from employee_experience where Employee_Id=@p0", Id))
         Assert.Equal(1L, CLng(Scalar("select count(*) from employee_resignation where Employee_Id=@p0", Id)))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from employees_pic where employee_id=@p0", Id)))
         Assert.Equal(0L, CLng(Scalar("select count(*) from employees_m where FirstName='Zubair' and SecondName='E'")))
     End Sub
 
     <Fact>
     Public Sub EmployeesSetupGridEditWritesSettingsRow()
+        Dim Kept As Object = Scalar("select ftpServer_address from vouchertype_emp where company_id=1 and fiscalyear_id=1 and vouchertype_id=63")
         Scalar("update vouchertype_emp set ftpServer_address='' where company_id=1 and fiscalyear_id=1")
         Dim Output As String = RunAsAdmin("Employees", "EmployeesSetup")
         Assert.Contains("SETTING: ftpServer_address", Output)
         Assert.Equal("ftp://127.0.0.1/hr/", Scalar("select ftpServer_address from vouchertype_emp where company_id=1 and fiscalyear_id=1 and vouchertype_id=63"))
-        Scalar("update vouchertype_emp set ftpServer_address='' where company_id=1 and fiscalyear_id=1")
+        Scalar("update vouchertype_emp set ftpServer_address=@p0 where company_id=1 and fiscalyear_id=1", Kept)
     End Sub
 
 #Region "Chart of accounts"
@@ -291,6 +300,12 @@ Public Class Masters1Tests
         ' Print the chart.
         Click(F.Tb_Print)
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        ' The ledger's party history, then its printed ledger.
+        F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Petty Cash D")
+        Press(F.Cmd_ShowPartyHistory)
+        Console.WriteLine("HISTORY: " & F.Grd_PartyHistory.RowCount & " " & F.Grd_PartyHistory.Rows(0).Cells("Amount").Value & " / " & F.Lbl_PartyBalance.Text)
+        Press(F.Cmd_PrintPartyLedger)
+        Console.WriteLine("LEDGER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
     End Sub
 
     Public Shared Sub CoaOpenings()
@@ -327,6 +342,9 @@ Public Class Masters1Tests
         For Each R As DataGridViewRow In F.Grd_CoaOpening.Rows
             Console.WriteLine("LINE: " & R.Cells("currency_name").Value & " " & R.Cells("open_amount").Value & " " & R.Cells("drcr").Value)
         Next
+        ' The opening line is the account's balance.
+        Press(F.Cmd_ShowPartyHistory)
+        Console.WriteLine("BALANCE: " & F.Lbl_PartyBalance.Text)
     End Sub
 #End Region
 
@@ -533,6 +551,10 @@ Public Class Masters1Tests
         TypeCell(F.Grd_Qualification, 2, "School/University", "School 3")
         Click(F.Tb_Save)
         Console.WriteLine("AFTER EDIT: " & String.Join(",", F.Grd_Qualification.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("School/University").Value)))
+        ' An attachment, uploaded to the FTP server of the settings row.
+        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        Click(F.Tb_AddAttachment)
+        Console.WriteLine("ATTACHED: " & F.Grd_Attachment.Rows(0).Cells(2).Value)
         Click(F.Tb_find)
         F.Txt_NameFind.Text = " E"
         Press(F.Cmd_ShowResults)

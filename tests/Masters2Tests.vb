@@ -117,6 +117,28 @@ Public Class Masters2Tests
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
     End Sub
 
+    ' Each print type of the screen's settings (1-7) for a new customer, then (browsed to it) its
+    ' ledger and an attachment.
+    Public Shared Sub PrintsAndLedger()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Eta Foods")
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        For Each Type As Integer In {1, 2, 3, 4, 5, 6, 7}
+            GetType(Frm_Customers3).GetField("PrintType_Id", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(F, Type)
+            F.Tb_Print.PerformClick() : Pump()
+            Console.WriteLine("PRINT " & Type & ": " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        Next
+        Press(F.Cmd_PrintPartyLedger)
+        Console.WriteLine("HISTORY: " & F.Grd_PartyHistory.RowCount & " / " & F.Lbl_PartyBalance.Text)
+        Console.WriteLine("LEDGER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        ' An attachment, uploaded to the FTP server of the settings row.
+        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        GetType(ToolStripItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Tb_PicsAdd, {EventArgs.Empty})
+        Pump()
+        Console.WriteLine("ATTACHED: " & F.Grd_Pics.Rows(F.Grd_Pics.RowCount - 1).Cells(1).Value)
+    End Sub
+
     ' Re-index: the company and year come from the chosen user; Start renumbers the ids out of
     ' int range to the lowest free ids, with the rows that refer to them.
     Public Shared Sub Reindex()
@@ -240,6 +262,26 @@ Public Class Masters2Tests
     End Sub
 
     <Fact>
+    Public Sub EachPrintTypeShowsItsReportAndTheLedgerPrints()
+        Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name='Eta Foods')")
+        Scalar("delete from customers where customer_name='Eta Foods'")
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "licence " & Database & ".txt")
+        IO.File.WriteAllText(File, "licence scan")
+        Environment.SetEnvironmentVariable("T_FILE", File)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PrintsAndLedger", "quit")
+        Assert.Contains("CALLED: Masters2Tests.PrintsAndLedger", Output)
+        Assert.Contains("PRINT 1: Dsr_CustomersWithPriceList_", Output)
+        Assert.Contains("PRINT 2: Dsr_CustomerToken", Output)
+        Assert.Matches("PRINT 5: Dsr_Customer_Single_PriceList \{tmp_pricelist.Party_Id\} = [1-9]", Output)
+        Assert.Contains("PRINT 7: Dsr_Customers_Zone {Customers.VoucherType_Id} = 140", Output)
+        Assert.Matches("HISTORY: [0-9]+ / [0-9.,-]+", Output)
+        Assert.Contains("LEDGER: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
+        Assert.Contains("MSG: Attached Successfully", Output)
+        Dim Stored As String = Text.RegularExpressions.Regex.Match(Output, "ATTACHED: (\S+)").Groups(1).Value
+        Assert.Equal("licence scan", New Net.WebClient With {.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")}.DownloadString("ftp://127.0.0.1/attachments/" & Stored))
+    End Sub
+
+    <Fact>
     Public Sub ReindexMovesCustomerIdsOutOfIntRangeWithTheirReferences()
         Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3000000000, 140, 900, 'Far Id', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
         Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 3, 75)")
@@ -247,7 +289,7 @@ Public Class Masters2Tests
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Object = Scalar("select customer_id from customers where customer_name='Far Id'")
         Assert.True(CLng(NewId) < 2147483647)
-        Assert.Equal(NewId, Scalar("select customer_Id from customer_opening where customeropening_Id=9100"))
+        Assert.Equal(CLng(NewId), CLng(Scalar("select customer_Id from customer_opening where customeropening_Id=9100")))
         Assert.Equal(1L, CLng(Scalar("select done from customers_reindex where customer_id_Old=3000000000")))
     End Sub
 
