@@ -45,8 +45,6 @@ done <<'USERS'
 passwd ftpuser@files.example FTP_PASSWORD_PLACEHOLDER
 passwd ftp_user@files.example FTP_PASSWORD_PLACEHOLDER
 passwd2 ftp_user@files.example FTP_PASSWORD
-passwd <FTP_USER> <FTP_PASSWORD>
-passwd <ftp-user> <ftp-password>
 passwd FTP_USER_PLACEHOLDER FTP_PASSWORD_PLACEHOLDER
 passwd FTP_USER FTP_PASSWORD
 passwd YOUR_FTP_USER YOUR_FTP_PASSWORD

@@ -1,6 +1,5 @@
--- Views the code queries as tables (qry_*). Left for the invoices area: qry_saletax_landedcost
--- (saletaxm_id, LandedCostCarton, LandedCostPack, LandedCostLoose, ValueAddition_Rationalized) and
--- qry_saletaxextraexp_rationalized (saletaxd_id, ExtraExp_Rationalized).
+-- Views the code queries as tables (qry_*). qry_saletax_landedcost and
+-- qry_saletaxextraexp_rationalized are in 97_gaps.sql.
 
 -- Invoice totals per invoice (read as ifnull(saletaxm_total,0) ... where saletaxm_id=).
 CREATE VIEW qry_saletax AS

@@ -1,6 +1,6 @@
 ' Issue 4 (area services): the outside services reached through their stand-ins on this machine
 ' (stubs/local.config points the program's address settings at them; setup.sh and the test
-' command start them): the messaging-account check, the backup by FTP and by e-mail.
+' command start them): the messaging-account check, the backup by FTP and by e-mail, attachments by FTP.
 Public Class ServicesTests
 
     ' ---- Scenarios (run inside the program by the step "call") ----
@@ -18,6 +18,35 @@ Public Class ServicesTests
         For Each Line As String In App.mdiMain.Lst_Alerts.Items
             Console.WriteLine("ALERT: " & Line)
         Next
+    End Sub
+
+    ' A new customer gets a file attached (listed on its tab), downloaded, then is deleted with it.
+    Public Shared Sub CustomerAttachment()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Attach Test"
+        F.Txt_Address.Text = "Attach Road" : F.Txt_Cellno.Text = "03001234599"
+        F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "CNIC-Attach"
+        F.Tb_Save.PerformClick() : Pump()
+        Dim Source As String = IO.Path.Combine(IO.Path.GetTempPath(), "attach-" & Database & ".txt")
+        IO.File.WriteAllText(Source, "scan of the contract")
+        IO.File.Delete(Source & ".copy")
+        ChooseFile(Source) : F.Tb_PicsAdd.PerformClick() : Pump()
+        Console.WriteLine("ATTACHED: " & F.Grd_Pics.RowCount & " " & CStr(F.Grd_Pics.Rows(0).Cells("pic_filename").Value))
+        F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(0).Cells("File Name(s)")
+        ChooseFile(Source & ".copy") : F.Tb_PicsDownload.PerformClick() : Pump()
+        Console.WriteLine("DOWNLOADED: " & IO.File.ReadAllText(Source & ".copy"))
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    ' Answers the next file dialog (Mono's own window: a file-name box and an Open/Save button).
+    Private Shared Sub ChooseFile(ByVal Path As String)
+        Dim Dialog As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(D) D.Visible AndAlso D.Controls.OfType(Of ComboBox).Any(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown))
+        WhenReady(Function() Dialog() IsNot Nothing,
+                  Sub()
+                      Dialog().Controls.OfType(Of ComboBox).First(Function(C) C.DropDownStyle = ComboBoxStyle.DropDown).Text = Path
+                      Dialog().Controls.OfType(Of Button).First(Function(B) {"Open", "Save"}.Contains(B.Text.Replace("&", ""))).PerformClick()
+                  End Sub)
     End Sub
 
     ' ---- Tests ----
@@ -61,5 +90,26 @@ Public Class ServicesTests
         Assert.Contains("X-Envelope-From: backup.sender@example.com", Mails(0))
         Assert.Contains("X-Auth-User: backup.sender@example.com", Mails(0))
         Assert.Contains(Name, Mails(0))
+    End Sub
+
+    <Fact>
+    Public Sub ACustomersAttachmentUploadsListsDownloadsAndGoesWithTheCustomer()
+        Scalar("delete from customers where customer_name='Attach Test'")
+        Scalar("update vouchertype_cust set fileattachment_visible=1 where vouchertype_id=140")
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "ServicesTests.CustomerAttachment", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Matches("ATTACHED: 1 \S+", Output)
+            Dim Name As String = Text.RegularExpressions.Regex.Match(Output, "ATTACHED: 1 (\S+)").Groups(1).Value
+            Assert.Contains("DOWNLOADED: scan of the contract", Output)
+            Assert.Contains("MSG: Deleted successfully", Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from customer_pic where pic_filename=@p0", Name)))
+            Dim List As Net.FtpWebRequest = CType(Net.WebRequest.Create("ftp://127.0.0.1/attachments/"), Net.FtpWebRequest)
+            List.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+            List.Method = Net.WebRequestMethods.Ftp.ListDirectory
+            Assert.DoesNotContain(Name, New IO.StreamReader(List.GetResponse().GetResponseStream()).ReadToEnd())
+        Finally
+            Scalar("update vouchertype_cust set fileattachment_visible=0 where vouchertype_id=140")
+        End Try
     End Sub
 End Class
