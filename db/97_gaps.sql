@@ -96,4 +96,6 @@ ALTER TABLE transallowance MODIFY `Customer_id` bigint NOT NULL DEFAULT 0, MODIF
 ALTER TABLE transallowance_cust MODIFY `customer_id` bigint NOT NULL DEFAULT 0;
 ALTER TABLE transferrice MODIFY `display_id` bigint NOT NULL DEFAULT 0;
 ALTER TABLE veh_calibration_chart MODIFY `Display_Id` bigint NOT NULL DEFAULT 0;
-ALTER TABLE vouchers_m MODIFY `vno_suffix` bigint NOT NULL DEFAULT 0;
+-- Sequences listed in their order (ORDER BY): an item's units by level, the costing steps.
+ALTER TABLE items_unit MODIFY `level` int NOT NULL DEFAULT 0;
+ALTER TABLE updatecosting_seq MODIFY `seq` int NOT NULL DEFAULT 0;
