@@ -139,6 +139,40 @@ Public Class Masters2Tests
         Console.WriteLine("ATTACHED: " & F.Grd_Pics.Rows(F.Grd_Pics.RowCount - 1).Cells(1).Value)
     End Sub
 
+    ' Family member, delivery days (saved with the customer), a job (stored when added) and a
+    ' brand discount (stored when the percent cell's editor is left with Enter), then reopened; a
+    ' customer added next has no delivery days.
+    Public Shared Sub TabLines()
+        Dim F As Frm_Customers3 = Customers()
+        Dim Show As Action(Of Control) = Sub(C)
+                                             While Not TypeOf C Is TabPage : C = C.Parent : End While
+                                             F.Tab_Main.SelectedTab = C : Pump()
+                                         End Sub
+        AddCustomer(F, "Theta Foods")
+        F.Tb_Edit.PerformClick() : Pump()
+        Show(F.Grd_FamilyMembers)
+        Invoice4Tests.AnswerInput("Sara")
+        F.Tb_FamilyMembersAdd.PerformClick() : Pump()
+        Show(F.chk_DDMonday)
+        F.chk_DDMonday.Checked = True : F.chk_DDfri.Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+        Show(F.Tvw_Jobs)
+        F.Tb_JobsAdd.PerformClick() : Pump()
+        Show(F.Grd_Discounts)
+        F.Grd_Discounts.CurrentCell = F.Grd_Discounts.Rows(0).Cells("%") : Pump()
+        Dim Box As TextBox = F.Grd_Discounts.Parent.Controls.Find("Holder_TxtBox", False)(0).Controls.OfType(Of TextBox).First
+        Box.Text = "7.5"
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyEventArgs(Keys.Enter)})
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        For Tries As Integer = 1 To 9
+            If F.Txt_CustomerName.Text = "Theta Foods" Then Exit For
+            F.Move_Previous.PerformClick() : Pump()
+        Next
+        Console.WriteLine("REOPENED: " & F.Txt_CustomerName.Text & " members=" & F.Grd_FamilyMembers.RowCount & " jobs=" & F.Tvw_Jobs.Nodes.Count & " monday=" & F.chk_DDMonday.Checked & " discount=" & F.Grd_Discounts.Rows(0).Cells("%").Value)
+        AddCustomer(F, "Iota Foods")
+    End Sub
+
     ' Re-index: the company and year come from the chosen user; Start renumbers the ids out of
     ' int range to the lowest free ids, with the rows that refer to them.
     Public Shared Sub Reindex()
@@ -251,6 +285,18 @@ Public Class Masters2Tests
         Dim CustId As Object = Scalar("select customer_id from customers where customer_name='Delta Mart'")
         Assert.Equal(12.5D, CDec(Scalar("select trade_price from customer_pricelist where customer_id=@p0 and item_id=9001 and unit_id=9001 and currency_id=3", CustId)))
         Assert.Equal(380D, CDec(Scalar("select sum(open_amount) from customer_opening where customer_id=@p0", CustId)))
+    End Sub
+
+    <Fact>
+    Public Sub FamilyMembersJobsDiscountsAndDeliveryDaysAreStored()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.TabLines", "quit")
+        Assert.Contains("REOPENED: Theta Foods members=1 jobs=1 monday=True discount=7.5", Output)
+        Dim CustId As Object = Scalar("select customer_id from customers where customer_name='Theta Foods'")
+        Assert.Equal("Sara", Scalar("select group_concat(FamilyMember_Name) from customer_familymembers where customer_id=@p0", CustId))
+        Assert.Equal("2,6", Scalar("select group_concat(day_id order by day_id) from customer_deliverydays where customer_id=@p0", CustId))
+        Assert.Equal("JOB-1:2", Scalar("select concat(j.Display_Prefix, j.Display_Id, ':', count(d.CustomerJobD_Id)) from customer_jobs j join customer_jobs_d d on d.Customer_Job_Id=j.CustomerJob_Id where j.Customer_Id=@p0 group by j.CustomerJob_Id", CustId))
+        Assert.Equal(7.5D, CDec(Scalar("select Discount_Percent from customer_discounts where Customer_Id=@p0 and Brand_Id=15401", CustId)))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customer_deliverydays where customer_id=(select customer_id from customers where customer_name='Iota Foods')")))
     End Sub
 
     <Fact>

@@ -1,0 +1,9 @@
+-- The customer screen's family-member, job and job-parameter lines are inserted without an id
+-- (Frm_Customers3.5.vb save_customer, .10.vb Tb_JobsAdd_Click) and then found, edited and
+-- deleted by it: the ids are numbered by the table, as db/80_masters2.sql defines them.
+ALTER TABLE customer_familymembers ADD KEY IF NOT EXISTS (customerFamilyMember_id),
+  MODIFY customerFamilyMember_id int NOT NULL AUTO_INCREMENT;
+ALTER TABLE customer_jobs ADD KEY IF NOT EXISTS (CustomerJob_Id),
+  MODIFY CustomerJob_Id int NOT NULL AUTO_INCREMENT;
+ALTER TABLE customer_jobs_d ADD KEY IF NOT EXISTS (CustomerJobD_Id),
+  MODIFY CustomerJobD_Id int NOT NULL AUTO_INCREMENT;
