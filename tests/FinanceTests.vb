@@ -516,7 +516,11 @@ Public Class FinanceTests
         F.Tb_Add.PerformClick() : Pump()
         Invoice4Tests.PickFrom(F.SlcMultiCombo_Party, "Alpha")
         Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 200)
-        Invoice4Tests.PickFrom(F.SlcMultiCombo_Voucher, "")
+        ' The party may have other invoices: the one made for this test is picked from the list.
+        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Flags).Invoke(F.SlcMultiCombo_Voucher, Nothing) : Pump(0.2)
+        Dim Listed As DataTable = F.SlcMultiCombo_Voucher.Table
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", Flags).Invoke(F.SlcMultiCombo_Voucher, {Listed.Rows.IndexOf(Listed.Select("Id=3997")(0))}) : Pump(0.2)
         OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceipt_AddEdit)(Sub(D)
                                                                                D.Txt_Description.Text = "Advance"
                                                                                D.Txt_Amount.Text = "1500"
