@@ -36,9 +36,14 @@ Friend Module Db
         Dim Info As New ProcessStartInfo("mono", """" & GetType(Db).Assembly.Location & """ " & String.Join(" ", Steps.Select(Function(S) """" & S & """"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using P As Process = Process.Start(Info)
-            Dim Output As String = P.StandardOutput.ReadToEnd()
-            P.WaitForExit(120000)
-            Return Output
+            ' A run that hangs is ended after five minutes (its test then fails on what it printed),
+            ' and its login is released so that the next runs can log in.
+            Dim Output As Threading.Tasks.Task(Of String) = P.StandardOutput.ReadToEndAsync()
+            If Not P.WaitForExit(300000) Then
+                P.Kill()
+                Scalar("update users set Logged_In=0")
+            End If
+            Return Output.Result
         End Using
     End Function
 End Module
