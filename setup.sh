@@ -28,19 +28,21 @@ type="string">$(ls /usr/lib/*/odbc/libmaodbc.so | head -1)</value>
 </values>
 XML
 
-# FTP (Debian's vsftpd, apt vsftpd libpam-pwdfile) on 127.0.0.1:21 for the attachments, the
-# shared invoices and reports and the backup upload: virtual users, the user names and passwords
-# the program's code names (one user is named with two passwords, so two password files), all
-# sharing one tree /srv/dornemex-ftp. The addresses kept in the database (ftpServer_address) point
-# at it through the seed (db/99_services.sql), the others through stubs/local.config.
+# FTP (Debian's proftpd, apt proftpd-core libpam-pwdfile) on 127.0.0.1:21 for the attachments,
+# the shared invoices and reports and the backup upload: virtual users, the user names and
+# passwords the program's code names (one user is named with two passwords, so two password files
+# checked through PAM), all sharing one tree /srv/dornemex-ftp. The addresses kept in the
+# database (ftpServer_address) point at it through the seed (db/99_services.sql), the others
+# through stubs/local.config.
 FTP_ETC=/etc/dornemex-ftp
 FTP_ROOT=/srv/dornemex-ftp
-mkdir -p "$FTP_ETC" /var/run/vsftpd/empty
+mkdir -p "$FTP_ETC"
 mkdir -p "$FTP_ROOT"/{attachments,backup,docs/htdocs/pdf,files,ledger-share}
-chown -R ftp:ftp "$FTP_ROOT"
-: > "$FTP_ETC/passwd"; : > "$FTP_ETC/passwd2"
+chown -R ftp:"$(id -g ftp)" "$FTP_ROOT"
+: > "$FTP_ETC/passwd"; : > "$FTP_ETC/passwd2"; : > "$FTP_ETC/users"; chmod 600 "$FTP_ETC/users"
 while IFS=' ' read -r FILE FTP_USER FTP_PASSWORD; do
   echo "$FTP_USER:$(openssl passwd -1 "$FTP_PASSWORD")" >> "$FTP_ETC/$FILE"
+  echo "$FTP_USER:x:$(id -u ftp):$(id -g ftp)::$FTP_ROOT:/bin/false" >> "$FTP_ETC/users"
 done <<'USERS'
 passwd ftpuser@files.example FTP_PASSWORD_PLACEHOLDER
 passwd ftp_user@files.example FTP_PASSWORD_PLACEHOLDER
@@ -60,31 +62,30 @@ auth sufficient pam_pwdfile.so pwdfile=$FTP_ETC/passwd2
 auth required pam_deny.so
 account required pam_permit.so
 PAM
-cat > "$FTP_ETC/vsftpd.conf" <<CONF
-listen=YES
-listen_address=127.0.0.1
-listen_port=21
-background=YES
-anonymous_enable=NO
-local_enable=YES
-guest_enable=YES
-guest_username=ftp
-virtual_use_local_privs=YES
-write_enable=YES
-local_umask=022
-local_root=$FTP_ROOT
-chroot_local_user=YES
-allow_writeable_chroot=YES
-pam_service_name=dornemex-ftp
-pasv_enable=YES
-pasv_address=127.0.0.1
-pasv_min_port=40000
-pasv_max_port=40100
-secure_chroot_dir=/var/run/vsftpd/empty
-seccomp_sandbox=NO
-xferlog_enable=YES
-vsftpd_log_file=/var/log/dornemex-ftp.log
+cat > "$FTP_ETC/proftpd.conf" <<CONF
+ServerName "dornemex-ftp"
+ServerType standalone
+DefaultAddress 127.0.0.1
+Port 21
+User proftpd
+Group nogroup
+PidFile /run/dornemex-ftp.pid
+ScoreboardFile /run/dornemex-ftp.scoreboard
+DelayTable none
+WtmpLog off
+UseIPv6 off
+RequireValidShell off
+AuthOrder mod_auth_pam.c* mod_auth_file.c
+AuthPAMConfig dornemex-ftp
+AuthUserFile $FTP_ETC/users
+DefaultRoot ~
+Umask 022
+PassivePorts 40000 40100
+SystemLog /var/log/dornemex-ftp.log
+<Directory />
+  AllowOverwrite on
+</Directory>
 CONF
 if ! (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then
-  vsftpd "$FTP_ETC/vsftpd.conf" </dev/null >/dev/null 2>&1
+  proftpd -c "$FTP_ETC/proftpd.conf" </dev/null >/dev/null 2>&1
 fi
