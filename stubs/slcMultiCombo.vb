@@ -62,6 +62,12 @@ Namespace slcMultiCombo
             AddHandler _drop.Closed, AddressOf Drop_Closed
         End Sub
 
+        ' The drop-down is no child control: it goes with the combo, while the display is still open.
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then _drop.Dispose()
+            MyBase.Dispose(disposing)
+        End Sub
+
         ''' <summary>The id of the picked row (its DisplayMember column); "" when none is picked.</summary>
         Public Property MyId As String
             Get
