@@ -35,3 +35,7 @@ ALTER TABLE items ADD COLUMN IF NOT EXISTS retail_price decimal(18,4) NOT NULL D
   ADD COLUMN IF NOT EXISTS Current_CostUnitId int NOT NULL DEFAULT 0, ADD COLUMN IF NOT EXISTS MinSellingPriceUnit_Id int NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS ReOrderQtyC_UnitId int NOT NULL DEFAULT 0;
 ALTER TABLE items_internalmap ADD COLUMN IF NOT EXISTS ProcessType_Id int NOT NULL DEFAULT 0;
+-- The harvest typed the item's display number as text: NextAvailableID's MAX(display_id)+1 then
+-- repeats a number from the tenth item on ('9' sorts after '10'), and the tree shows two items
+-- under one Id.
+ALTER TABLE items MODIFY COLUMN display_id bigint NOT NULL DEFAULT 0;

@@ -70,3 +70,8 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES
  (15602, 156, 2, 'G1P', 'Premium', 0, 1, 1, 1, 1);
+
+-- The item screen's attachments panel (on the FTP server of 99_services.sql), and the item list
+-- (151) its spare parts and the articles a part is applicable in are picked from.
+UPDATE vouchertype_item SET fileattachment_visible = 1, SparePart_VouchertypeId = 151, ApplicableInArticle_VouchertypeId = 151
+WHERE vouchertype_id = 151;

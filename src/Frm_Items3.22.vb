@@ -53,7 +53,7 @@ Partial Public Class Frm_Items3
         FillSetupAccounts(SlcMultiCombo_ContraCapitalAccount)
     End Sub
 
-    Private Sub SlcMultiCombo_ContraCapitalAccount_AfterSelectEvent() Handles SlcMultiCombo_ContraCapitalAccount.AfterSelectEvent
+    Private Sub SlcMultiCombo_ContraCapitalAccount_AfterSelectEvent() Handles SlcMultiCombo_ContraCapitalAccount.AfterSelectEvent, SlcMultiCombo_ContraCapitalAccount.LostFocus
         SaveSetupAccount("ContraCapitalCoa_Id", SlcMultiCombo_ContraCapitalAccount)
     End Sub
 End Class

@@ -498,4 +498,149 @@ Public Class ItemsTests
         Assert.Contains("LEDGER: 2 |", Output)
         Assert.Matches("ROW: .* 151 \d+  5\.0000 0\.0000 125\.0000", Output)
     End Sub
+    ' Answers the next InputBox the screen shows with Text.
+    Private Shared Sub AnswerInput(ByVal Text As String)
+        WhenReady(Function() InputForm() IsNot Nothing, Sub()
+                                                            Dim D As Form = InputForm()
+                                                            Controls(D).OfType(Of TextBox).First.Text = Text
+                                                            D.DialogResult = DialogResult.OK
+                                                        End Sub)
+    End Sub
+
+    Private Shared Function InputForm() As Form
+        Return Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(D) D.Visible AndAlso D.Modal AndAlso D.GetType.Name <> "MessageBoxForm" AndAlso Controls(D).OfType(Of TextBox).Any)
+    End Function
+
+    Private Shared Function Controls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(Controls(C)))
+    End Function
+
+    ' Attachments of an item on the FTP server: a file over 1 MB refused, a picture and a text
+    ' file attached, the picture clicked (shown), the text downloaded, then deleted; the touch
+    ' button's picture file chosen.
+    Public Shared Sub Attachments()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Kettle", "900", True)
+        Pick(F, "Kettle")
+        For Each Name As String In {"big.bin", "kettle.png", "manual.txt"}
+            Hr2Tests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), Name))
+            F.Tb_PicsAdd.PerformClick() : Pump()
+        Next
+        F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(0).Cells(2)
+        GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Pics, {New DataGridViewCellEventArgs(2, 0)})
+        Console.WriteLine("SHOWN: " & F.Pic_Pics.Image.Width)
+        F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(1).Cells(2)
+        Hr2Tests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), "copy.txt"))
+        F.Tb_PicsDownload.PerformClick() : Pump()
+        Console.WriteLine("STORED: " & F.Grd_Pics.CurrentRow.Cells(1).Value)
+        F.Tb_PicsDelete.PerformClick() : Pump()
+        Hr2Tests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), "kettle.png"))
+        Press(F.Cmd_PicFileName) : Pump()
+        Console.WriteLine("TOUCH PICTURE: " & F.Txt_PicFileName.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AttachmentsOnFtp()
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "items9 " & Database)
+        IO.Directory.CreateDirectory(Dir)
+        IO.File.Delete(IO.Path.Combine(Dir, "copy.txt"))
+        IO.File.WriteAllBytes(IO.Path.Combine(Dir, "big.bin"), New Byte(1100000) {})
+        Using B As New Drawing.Bitmap(7, 5) : B.Save(IO.Path.Combine(Dir, "kettle.png"), Drawing.Imaging.ImageFormat.Png) : End Using
+        IO.File.WriteAllText(IO.Path.Combine(Dir, "manual.txt"), "kettle manual")
+        Environment.SetEnvironmentVariable("T_DIR", Dir)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.Attachments", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("MSG: Please select a file less than 1 MB", Output)
+        Assert.Contains("SHOWN: 7", Output)
+        Assert.Contains("MSG: Downloaded Successfully", Output)
+        Assert.Equal("kettle manual", IO.File.ReadAllText(IO.Path.Combine(Dir, "copy.txt")))
+        Assert.Contains("MSG: Deleted Successfully", Output)
+        Dim Stored As String = Text.RegularExpressions.Regex.Match(Output, "STORED: (\S+)").Groups(1).Value
+        Assert.ThrowsAny(Of Net.WebException)(Function() New Net.WebClient With {.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")}.DownloadString("ftp://127.0.0.1/attachments/" & Stored))
+        Assert.Equal("kettle.png", Scalar("select group_concat(p.original_filename) from items_pic p join items i on i.item_id=p.item_id where i.item_name='Kettle'"))
+        Assert.Contains("TOUCH PICTURE: " & IO.Path.Combine(Dir, "kettle.png"), Output)
+    End Sub
+
+    ' Spare parts and articles: on a pump, two spare parts by Id (an unknown Id refused), the
+    ' first changed to another part, the second deleted; the article a part is applicable in; two
+    ' natures of complaint (an empty one not stored), the first renamed, the second deleted.
+    Public Shared Sub PartsAndComplaints()
+        Dim F As Frm_Items3 = Items()
+        For Each Name As String In {"Seal", "Impeller", "Bearing", "Motor", "Pump"}
+            AddItem(F, Name, "100", True)
+        Next
+        Dim Ids As Func(Of String, String) = Function(Name) CStr(Scalar("select display_id from items where item_name=@p0", Name))
+        Pick(F, "Pump")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_SpareParts") : Pump()
+        For Each Id As String In {"999", Ids("Seal"), Ids("Impeller")}
+            AnswerInput(Id)
+            F.Tb_AddSpareParts.PerformClick() : Pump()
+        Next
+        F.Grd_SpareParts.CurrentCell = F.Grd_SpareParts.Rows(0).Cells(1)
+        AnswerInput(Ids("Bearing"))
+        F.Tb_EditSpareParts.PerformClick() : Pump()
+        F.Grd_SpareParts.CurrentCell = F.Grd_SpareParts.Rows(1).Cells(1)
+        F.Tb_DeleteSpareParts.PerformClick() : Pump()
+        Console.WriteLine("PARTS: " & Cells(F.Grd_SpareParts, 1))
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_ApplicableInArticle") : Pump()
+        AnswerInput(Ids("Motor"))
+        F.Tb_AddApplicableInArticle.PerformClick() : Pump()
+        Console.WriteLine("ARTICLES: " & Cells(F.Grd_ApplicableInArticle, 1))
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_NatureOfComplain") : Pump()
+        For Each Name As String In {"", "Leaking", "Noise"}
+            AnswerInput(Name)
+            F.Tb_AddNatureOfComplainD.PerformClick() : Pump()
+        Next
+        F.Grd_NatureOfComplain.CurrentCell = F.Grd_NatureOfComplain.Rows(0).Cells(1)
+        AnswerInput("Leaking seal")
+        F.Tb_EditNatureOfComplainD.PerformClick() : Pump()
+        F.Grd_NatureOfComplain.CurrentCell = F.Grd_NatureOfComplain.Rows(1).Cells(1)
+        F.Tb_DeleteNatureOfComplainD.PerformClick() : Pump()
+        Console.WriteLine("COMPLAINTS: " & Cells(F.Grd_NatureOfComplain, 1))
+        Pick(F, "Bearing")
+        Console.WriteLine("BEARING IN: " & Cells(F.Grd_ApplicableInArticle, 1))
+    End Sub
+
+    <Fact>
+    Public Sub SparePartsArticlesAndComplaints()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PartsAndComplaints", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("MSG: Not found", Output)
+        Assert.Contains("PARTS: Bearing" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("ARTICLES: Motor" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("COMPLAINTS: Leaking seal" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("BEARING IN: Pump" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Equal("Leaking seal", Scalar("select group_concat(c.NatureOfComplain_Name) from items_natureofcomplain c join items i on i.item_id=c.item_id where i.item_name='Pump'"))
+        Assert.Equal(2L, CLng(Scalar("select count(*) from items_spareparts s join items i on i.item_id in (s.item_id, s.sparepart_itemid) where i.item_name='Pump'")))
+    End Sub
+
+    ' The list tab: two items found by name, their list printed (Print Result); a unit line's
+    ' profit, gross weight and name colour as its boxes are filled.
+    Public Shared Sub PrintResultAndUnitLine()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Chair", "1000", True)
+        AddItem(F, "Chaise", "2000", True)
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
+        F.Txt_ItemFind.Text = "Chai"
+        Press(F.Cmd_ShowResults) : Pump()
+        Press(F.Cmd_PrintResult) : Pump()
+        Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " | " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainEntry") : Pump()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_UoM3.Text = "Crate" : F.Txt_UoM3.Text = ""
+        F.Txt_DiscPrice1.Text = "120" : F.Txt_CostPrice1.Text = "90"
+        GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Txt_CostPrice1, {EventArgs.Empty})
+        F.Txt_WeightNet2.Text = "11.5" : F.Txt_WeightTare2.Text = "0.5"
+        Console.WriteLine("LINE: " & F.Txt_Profit1.Text & " " & F.Txt_WeightGross2.Text & " " & F.Txt_UoM3.BackColor.Name)
+    End Sub
+
+    <Fact>
+    Public Sub PrintResultAndUnitLineFigures()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PrintResultAndUnitLine", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Dim Ids As String = Scalar("select group_concat(item_id order by item_id) from items where item_name like 'Chai%'")
+        Assert.Contains("REPORT: Dsr_ItemsList | {items.VoucherType_Id} = 151", Output)
+        Assert.Equal(Ids, Text.RegularExpressions.Regex.Match(Output, "item_id\} in \[([0-9,]+)\]").Groups(1).Value.Split(","c).OrderBy(Function(I) CLng(I)).Aggregate(Function(A, B) A & "," & B))
+        Assert.Contains("LINE: 25.00 12.0000 Pink", Output)
+    End Sub
 End Class
