@@ -175,8 +175,9 @@ Partial Public Class Frm_Items3
 
     ''' <summary>The item list of the print type (as Tb_Print prints it), of the items the list tab shows.</summary>
     Private Sub Cmd_PrintResult_Click(sender As Object, e As EventArgs) Handles Cmd_PrintResult.Click
+        If Grd_Results.RowCount = 0 Then Exit Sub
         Tb_Print_Click(sender, e)
-        If PrintType_Id > 6 Or Grd_Results.RowCount = 0 Then Exit Sub
+        If PrintType_Id > 6 Then Exit Sub
         Frm_PrintPreview.rpt_Viewer.SelectionFormula &= " and {items.item_id} in [" & String.Join(",", Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("item_id").Value)).Distinct) & "]"
     End Sub
 

@@ -287,6 +287,7 @@ Partial Public Class Frm_Items3
             Lbl_ItemNameStatus.Text = Lbl_ItemNameOpeningBalance.Text
             Lbl_ItemNameMaintenanceParameters.Text = Lbl_ItemNameOpeningBalance.Text
             Lbl_ItemNameNatureOfComplain.Text = Lbl_ItemNameOpeningBalance.Text
+            Lbl_ItemNameSpareParts.Text = Lbl_ItemNameOpeningBalance.Text : Lbl_ApplicableInArticle.Text = Lbl_ItemNameOpeningBalance.Text
             Lbl_ItemNameTestParms.Text = Lbl_ItemNameOpeningBalance.Text
 
             dispose_ROPanel()
