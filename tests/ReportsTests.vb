@@ -802,4 +802,24 @@ Public Class ReportsTests
         Assert.Contains("ROW: closing Bolt 1 70", Output)
         Assert.DoesNotContain("ROW: closing Nut", Output)
     End Sub
+
+    Public Shared Sub StockBalanceWA()
+        Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        SendByWhatsApp(F.Cmd_Level1ReportWA)
+        SendByWhatsApp(F.Cmd_Level1Report6ColWA)
+    End Sub
+
+    <Fact>
+    Public Sub StockBalanceSentAsPdfIsUploadedAndStopsAtTheMessagingAccount()
+        EnterStock(414)
+        Dim Output As String = RunWithWhatsApp("open", "Stock Balance", "call", "ReportsTests.StockBalanceWA", "quit")
+        Assert.Contains("PDF: 414-1-1-1.pdf Report: Dsr_TrialStkPortrait2Col_NameQty", Output)
+        Assert.Contains("PDF: 414-1-1-1.pdf Report: Dsr_TrialStkPortrait4Col_WithoutValues", Output)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
+        ' The upload (as the user the screen names) is the 6-column export.
+        Assert.StartsWith("Report: Dsr_TrialStkPortrait4Col_WithoutValues", New Net.WebClient With {.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")}.DownloadString("ftp://127.0.0.1/files/414-1-1-1.pdf"))
+    End Sub
 End Class
