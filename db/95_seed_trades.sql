@@ -57,14 +57,14 @@ INSERT INTO vouchertype_traveltrans (vouchertype_id, FiscalYear_Id, Company_Id, 
 
 INSERT INTO vouchertype_contract (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   fileattachment_visible, FinancialEntries, ftpServer_address, Party_VoucherTypeId) VALUES
- (507, 1, 1, 'Frm_PurchaseContract', '', 0, 0, '', 551);
+ (507, 1, 1, 'Frm_PurchaseContract', '', 1, 0, '', 551);
 
 -- Repair orders (role 1, printed as the repair order) and repair bills (role 2, against an order).
 INSERT INTO vouchertype_repairorder (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   fileattachment_visible, FinancialEntries, ftpServer_address, Location_VoucherTypeId, Party_VoucherTypeId, PrintType_Id,
   QtyPositive, Repairer_Enabled, Repairer_VoucherTypeId, RO_VoucherTypeId, Role_Id) VALUES
- (504, 1, 1, 'Frm_RepairOrder', '', 0, 0, '', 101, 551, 1, 1, 1, 555, 504, 1),
- (505, 1, 1, 'Frm_RepairOrder', '', 0, 0, '', 101, 551, 2, 1, 1, 555, 504, 2);
+ (504, 1, 1, 'Frm_RepairOrder', '', 1, 0, '', 101, 551, 1, 1, 1, 555, 504, 1),
+ (505, 1, 1, 'Frm_RepairOrder', '', 1, 0, '', 101, 551, 2, 1, 1, 555, 504, 2);
 
 INSERT INTO vouchertype_couriershipments (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   CityProvince_VouchertypeId, Country_VouchertypeId, CourierCompany_VoucherTypeId, CurrencyVoucherType_Id,
@@ -83,7 +83,7 @@ INSERT INTO tmp_selected (Selected) SELECT 0 FROM DUAL WHERE NOT EXISTS (SELECT 
 
 INSERT INTO vouchertype_tenders (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   Party_VoucherTypeId, fileattachment_visible, ftpServer_address, currency_vouchertypeid, LedgerAccHead_CoaId, GST_CoaId) VALUES
- (506, 1, 1, 'Frm_Tender', '', 551, 0, '', 554, 0, 0);
+ (506, 1, 1, 'Frm_Tender', '', 551, 1, '', 554, 0, 0);
 
 INSERT INTO vouchertype_vehcalibrationchart (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
   ftpServer_address, vehicle_vouchertypeid) VALUES
@@ -121,7 +121,7 @@ INSERT INTO vouchertype_purchaserice (vouchertype_id, FiscalYear_Id, Company_Id,
   Article_VoucherTypeId, Brand_VoucherTypeId, CommissionAgent_VoucherTypeId, Crop_VoucherTypeId, fileattachment_visible,
   FinancialEntries, ftpServer_address, LabourContractor_VoucherTypeId, Location_VoucherTypeId, OtherServicesCont_VoucherTypeId,
   PackingMaterial_VoucherTypeId, Party_VoucherTypeId, UnloadingContractor_VoucherTypeId, Weighbridge_VoucherTypeId) VALUES
- (521, 1, 1, 'Frm_PurchaseRice', '', 575, 574, '578', 573, 0, 0, '', '579', 577, '579', 576, 551, '579', '579');
+ (521, 1, 1, 'Frm_PurchaseRice', '', 575, 574, '578', 573, 1, 0, '', '579', 577, '579', 576, 551, '579', '579');
 
 -- Lookup rows the screens need to be usable: currencies, hotels, room types.
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,

@@ -124,7 +124,7 @@ Partial Public Class Frm_PurchaseRice
         For Each Box As TextBox In {Txt_BagPacking, Txt_NetWeightKg, Txt_NetWeightMnd, Txt_ArticleAmount, Txt_BagAmount, Txt_NetAmount}
             LockTextbox(Box)
         Next
-        Tb_Pics.Visible = Not Editable And MyConvertToDecimal(Txt_Id.Text) > 0 And fileattachment_visible = 1
+        Panel_Pics.Visible = Not Editable And MyConvertToDecimal(Txt_Id.Text) > 0 And fileattachment_visible = 1
         Tb_Add.Visible = Not Editable : Tb_Delete.Visible = Not Editable : Tb_Edit.Visible = Not Editable : Tb_find.Visible = Not Editable : Tb_Print.Visible = Not Editable
         Tb_Revert.Visible = Editable : Tb_Save.Visible = Editable
         Tb_Navigation.Visible = Not Editable
@@ -231,7 +231,7 @@ Partial Public Class Frm_PurchaseRice
         If Not HasRight("Delete") Then Exit Sub
         If Txt_Id.Text = "" Then Exit Sub
         If MessageBox.Show("Are you Sure ?", "DORNEMEX Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
-        Dim cmd As New MySqlCommand("delete from purchaserice where purchaserice_id=@id", conn)
+        Dim cmd As New MySqlCommand("delete from purchaserice where purchaserice_id=@id; delete from purchaserice_pic where purchaserice_id=@id", conn)
         cmd.Parameters.AddWithValue("@id", MyConvertToDecimal(Txt_Id.Text))
         cmd.ExecuteNonQuery()
         Log(Me.Tag, "DELETE", Txt_DisplayId.Text)
@@ -379,5 +379,59 @@ Partial Public Class Frm_PurchaseRice
     End Sub
     Private Sub SlcMultiCombo_BagType_Dropdown() Handles SlcMultiCombo_BagType.Dropdown
         Fill_ItemPicker(SlcMultiCombo_BagType, PackingMaterial_VoucherTypeId)
+    End Sub
+
+    ' Pictures of the purchase, on the FTP server of the settings row (as the processing screen keeps its own).
+    Private Sub Tb_PicsAdd_Click(sender As Object, e As EventArgs) Handles Tb_PicsAdd.Click
+        Dim ofd As New OpenFileDialog
+        ofd.ShowDialog()
+        If ofd.FileName = "" Then Exit Sub
+        Dim _finfo As New IO.FileInfo(ofd.FileName)
+        If (_finfo.Length > 1048576) Then
+            MsgBox("Please select a file less than 1 MB", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+        Dim newFilename As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & _finfo.Extension
+        Dim _FtpWebRequest As FtpWebRequest = CType(WebRequest.Create(ftpServer_address & newFilename), FtpWebRequest)
+        _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        _FtpWebRequest.Method = WebRequestMethods.Ftp.UploadFile
+        Dim FileContents() As Byte = IO.File.ReadAllBytes(ofd.FileName)
+        Dim _Stream As IO.Stream = _FtpWebRequest.GetRequestStream
+        _Stream.Write(FileContents, 0, FileContents.Length)
+        _Stream.Close()
+        Dim pic_id As Long = NextAvailableID("purchaserice_pic", "purchaserice_pic_id", "")
+        Dim cmd As New MySqlCommand("insert into purchaserice_pic (purchaserice_pic_id,purchaserice_id,pic_filename,original_filename) values (@id,@purchaserice_id,@pic_filename,@original_filename)", conn)
+        cmd.Parameters.AddWithValue("@id", pic_id)
+        cmd.Parameters.AddWithValue("@purchaserice_id", MyConvertToDecimal(Txt_Id.Text))
+        cmd.Parameters.AddWithValue("@pic_filename", newFilename)
+        cmd.Parameters.AddWithValue("@original_filename", _finfo.Name)
+        cmd.ExecuteNonQuery()
+        Grd_Pics.Rows.Add(pic_id, newFilename, _finfo.Name)
+        MsgBox("Attached Successfully", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Tb_PicsDelete_Click(sender As Object, e As EventArgs) Handles Tb_PicsDelete.Click
+        If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
+        Dim _FtpWebRequest As FtpWebRequest = CType(WebRequest.Create(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value), FtpWebRequest)
+        _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        _FtpWebRequest.Method = WebRequestMethods.Ftp.DeleteFile
+        Dim _FtpWebResponse As FtpWebResponse = CType(_FtpWebRequest.GetResponse(), FtpWebResponse)
+        Dim cmd As New MySqlCommand("delete from purchaserice_pic where purchaserice_pic_id=@id", conn)
+        cmd.Parameters.AddWithValue("@id", Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("purchaserice_pic_id").Value)
+        cmd.ExecuteNonQuery()
+        Grd_Pics.Rows.Remove(Grd_Pics.CurrentRow)
+        _FtpWebResponse.Close()
+        MsgBox("Deleted Successfully", MsgBoxStyle.Information)
+    End Sub
+
+    Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs) Handles Tb_PicsDownload.Click
+        If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
+        Dim WebClient As New WebClient
+        WebClient.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        Dim sfd As New SaveFileDialog
+        sfd.FileName = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
+        If sfd.ShowDialog() <> DialogResult.OK Or sfd.FileName = "" Then Exit Sub
+        WebClient.DownloadFile(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value, sfd.FileName)
+        MsgBox("Downloaded Successfully", MsgBoxStyle.Information)
     End Sub
 End Class

@@ -59,6 +59,28 @@ Public Class TradesTests
         Next
     End Sub
 
+    ' Attaches the test's file twice, downloads the first copy (as T_FILE.back), deletes the second.
+    Private Shared Sub Attachments(ByVal Grid As DataGridView, ByVal Add As ToolStripItem, ByVal Download As ToolStripItem, ByVal Delete As ToolStripItem)
+        For N = 1 To 2
+            Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+            Tap(Add)
+        Next
+        Grid.CurrentCell = Grid.Rows(0).Cells(2)
+        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE") & ".back")
+        Tap(Download)
+        Grid.CurrentCell = Grid.Rows(1).Cells(2)
+        Tap(Delete)
+        Console.WriteLine("ATTACHMENTS: " & Grid.Parent.Visible & " " & Grid.RowCount)
+    End Sub
+
+    ' A file to attach; the test reads the copy downloaded beside it and the FTP tree.
+    Private Shared Function AttachmentFile() As String
+        Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "scan " & Database & ".txt")
+        IO.File.WriteAllText(File, "scan") : IO.File.Delete(File & ".back")
+        Environment.SetEnvironmentVariable("T_FILE", File)
+        Return File
+    End Function
+
     ' Leaves the screen up for a while (to look at it).
     Public Shared Sub Look()
         Pump(15)
@@ -214,6 +236,7 @@ Public Class TradesTests
         AnswerInput("2")
         Tap(F.Tb_find)
         Console.WriteLine("FOUND: " & F.SlcMultiCombo_Party.MyText & " " & F.Txt_Rate.Text)
+        Attachments(F.Grd_Pics, F.Tb_PicsAdd, F.Tb_PicsDownload, F.Tb_PicsDelete)
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
         Press(F.Cmd_PrintPartyLedger)
@@ -228,9 +251,10 @@ Public Class TradesTests
 
     <Fact>
     Public Sub PurchaseContractIsAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from contract")
+        Scalar("delete from contract") : Scalar("delete from contract_pic")
         Party(5511, 551, "Party One")
         Party(5512, 551, "Party Two")
+        Dim File As String = AttachmentFile()
         Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Contracts", "call", "TradesTests.PurchaseContracts", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("STILL EDITING: True", Output)
@@ -241,6 +265,11 @@ Public Class TradesTests
         Assert.Contains("RESULTS: 1", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from contract")))
         Assert.Equal(62D, CDec(Scalar("select Contracted_Rate from contract where Party_Id=5512")))
+        ' Two attached, one downloaded, one deleted: the other is left, in the table and on the FTP tree.
+        Assert.Contains("ATTACHMENTS: True 1", Output)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: Attached Successfully").Count)
+        Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
+        Assert.True(IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from contract_pic")))
     End Sub
     ' ---- Repair orders and bills (issue 17 job 5) ----
     Private Shared Sub Source(ByVal F As Frm_RepairOrder, ByVal Repairer As String, ByVal Detail As String, ByVal Cost As String, Optional ByVal FirstWithoutRepairer As Boolean = False)
@@ -287,6 +316,12 @@ Public Class TradesTests
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         Tap(F.Move_First)
+        ' Two files of the first order (its screen has no attachment controls); they go with it.
+        Dim Ftp As New Net.WebClient With {.Credentials = New Net.NetworkCredential("<ftp-user>", "<ftp-password>")}
+        For N = 1 To 2
+            Ftp.UploadString("ftp://127.0.0.1/attachments/ro-" & Database & "-" & N & ".txt", "scan")
+            Scalar("insert into repairorder_pic (repairorderpic_id, repairorder_id, pic_filename) values (@p0, @p1, @p2)", N, F.Txt_Id.Text, "ro-" & Database & "-" & N & ".txt")
+        Next
         Tap(F.Tb_Delete)
     End Sub
 
@@ -303,7 +338,7 @@ Public Class TradesTests
 
     <Fact>
     Public Sub RepairOrderWithSourcingIsSavedFoundPrintedDeletedAndBilled()
-        Scalar("delete from repairorder") : Scalar("delete from repairorder_d")
+        Scalar("delete from repairorder") : Scalar("delete from repairorder_d") : Scalar("delete from repairorder_pic")
         Party(5511, 551, "Party One")
         Party(5512, 551, "Party Two")
         Party(5551, 555, "Repairer One")
@@ -317,6 +352,8 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from repairorder")))
         Assert.Equal(1, CInt(Scalar("select count(*) from repairorder_d")))
         Assert.Equal("no power, fan noise", Scalar("select problem from repairorder"))
+        Assert.Equal(0, CInt(Scalar("select count(*) from repairorder_pic")))
+        Assert.False(IO.File.Exists("/srv/dornemex-ftp/attachments/ro-" & Database & "-1.txt") OrElse IO.File.Exists("/srv/dornemex-ftp/attachments/ro-" & Database & "-2.txt"))
         Output = Run("login", "admin", "admin", "open", "Repair Bills", "call", "TradesTests.RepairBill", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("RO: Laptop B", Output)
@@ -486,6 +523,8 @@ Public Class TradesTests
         AnswerInput("1")
         Tap(F.Tb_find)
         Console.WriteLine("FOUND: " & F.Txt_TenderNo.Text)
+        Attachments(F.Grd_Pics, F.Tb_PicsAdd, F.Tb_PicsDownload, F.Tb_PicsDelete)
+        Console.WriteLine("PICTURE ON FTP: " & IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from tenders_pic")))
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
@@ -496,8 +535,9 @@ Public Class TradesTests
 
     <Fact>
     Public Sub TenderIsEnteredCostedFoundPrintedAndDeleted()
-        Scalar("delete from tenders")
+        Scalar("delete from tenders") : Scalar("delete from tenders_pic")
         Party(5511, 551, "Party One")
+        Dim File As String = AttachmentFile()
         Dim Output As String = Run("login", "admin", "admin", "open", "Tenders", "call", "TradesTests.Tenders", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Enter customer and tender no.", Output)
@@ -509,6 +549,10 @@ Public Class TradesTests
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from tenders")))
         Assert.Equal(728000D, CDec(Scalar("select LandedCost from tenders where tender_no='T-200'")))
+        Assert.Contains("ATTACHMENTS: True 1", Output)
+        Assert.Contains("PICTURE ON FTP: True", Output)
+        Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
+        Assert.Equal(0, CInt(Scalar("select count(*) from tenders_pic")))
     End Sub
     ' ---- Vehicle calibration charts (issue 18 job 5) ----
     Public Shared Sub CalibrationCharts()
@@ -866,6 +910,8 @@ Public Class TradesTests
         AnswerInput("2")
         Tap(F.Tb_find)
         Console.WriteLine("FOUND: " & F.Txt_GpNo.Text & " " & F.Txt_Remarks.Text)
+        Attachments(F.Grd_Pics, F.Tb_PicsAdd, F.Tb_PicsDownload, F.Tb_PicsDelete)
+        Console.WriteLine("PICTURE ON FTP: " & IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from purchaserice_pic")))
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
@@ -876,7 +922,8 @@ Public Class TradesTests
 
     <Fact>
     Public Sub RicePurchaseIsWeighedAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from purchaserice")
+        Scalar("delete from purchaserice") : Scalar("delete from purchaserice_pic")
+        Dim File As String = AttachmentFile()
         Party(5511, 551, "Party One")
         Party(5781, 578, "Agent")
         Scalar("delete from items where item_id in (5751, 5761)")
@@ -891,5 +938,10 @@ Public Class TradesTests
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from purchaserice")))
         Assert.Equal(8000D, CDec(Scalar("select net_weight from purchaserice")))
+        ' The purchase shown (GP-2) is deleted with its picture's row.
+        Assert.Contains("ATTACHMENTS: True 1", Output)
+        Assert.Contains("PICTURE ON FTP: True", Output)
+        Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
+        Assert.Equal(0, CInt(Scalar("select count(*) from purchaserice_pic")))
     End Sub
 End Class
