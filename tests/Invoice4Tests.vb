@@ -282,6 +282,20 @@ Public Class Invoice4Tests
         Console.WriteLine("LEFT: " & F.Grd_Results.Rows.Count & " " & F.Grd_Results.Rows(0).Cells("Ref").Value)
     End Sub
 
+    ' Two invoices listed, ticked and sent by WhatsApp (the list's WA action, layout 206).
+    Public Shared Sub SendTickedByWhatsApp()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        F.Grd_Results.Rows(1).Cells("Selected").Value = True
+        F.Tb_ActionWA.PerformClick() : Pump()
+        Console.WriteLine("STILL TICKED: " & F.Grd_Results.Rows.Cast(Of DataGridViewRow).Count(Function(R) R.Cells("Selected").Value))
+    End Sub
+
     ' An invoice held (its postings taken off) and unheld (posted again).
     Public Shared Sub HoldAndUnhold()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -413,6 +427,28 @@ Public Class Invoice4Tests
         Assert.Contains("LINES: 2", Output)
         Assert.Equal("1", Scalar("select approved from saletax_m where ref_no='SECOND'").ToString)
         Assert.Equal("", Scalar("select approved from saletax_m where ref_no='FIRST'").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub TickedInvoicesAreUploadedAsPdfAndStopAtTheMessagingAccount()
+        MakeData()
+        Scalar("update customers set customer_cellno='3001234567' where customer_id=501")
+        Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
+        Scalar("update companies set WA_api_TypeId=1, WA_api_Param1='WHATSAPP_API_KEY' where companies_id=1")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SendTickedByWhatsApp", "quit")
+        Finally
+            Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
+            Scalar("update vouchertype_trans set PrintType_Id=4 where vouchertype_id=200")
+        End Try
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
+        Assert.Contains("MSG: Finished sending", Output)
+        Assert.Contains("STILL TICKED: 0", Output)
+        ' Each uploaded (as the user the screen names) under its number.
+        Dim Ftp As New Net.WebClient With {.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")}
+        Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrint_FenveRio_Multiple", Ftp.DownloadString("ftp://127.0.0.1/files/200-1-1-2.pdf"))
     End Sub
 
     <Fact>
