@@ -1,5 +1,6 @@
 ' Stands in for the outside label control iGreen.Controls.uControls.uLabelX.uLabelX: a Label
-' that draws a border of its own (colour, width, dash style, and which sides by BorderStyle).
+' that draws a border of its own (colour, width, dash style, and which sides by BorderStyle). With
+' no text and no border it is see-through, as the screens' blank overlays over locked fields expect.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 
@@ -29,6 +30,16 @@ Namespace iGreen.Controls.uControls.uLabelX
 
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw, True)
+            SeeThroughWhenBlank()
+        End Sub
+
+        Private Sub SeeThroughWhenBlank()
+            Region = If(Text = "" AndAlso _borderStyle = Common.BorderStyles.None, New Region(Rectangle.Empty), Nothing)
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            SeeThroughWhenBlank()
         End Sub
 
         <DefaultValue(GetType(Common.BorderStyles), "None")>
@@ -38,6 +49,7 @@ Namespace iGreen.Controls.uControls.uLabelX
             End Get
             Set(value As Common.BorderStyles)
                 _borderStyle = value
+                SeeThroughWhenBlank()
                 Invalidate()
             End Set
         End Property
