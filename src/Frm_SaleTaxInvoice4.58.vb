@@ -990,6 +990,13 @@ Partial Public Class Frm_SaleTaxInvoice4
         Dim Deleted_Ids As New List(Of Long)
         Dim Items_Touched As New List(Of Long)
         cnt = 0
+        ' With sizes and colours shown, Fill_Detail marks every stored line Inserted and the
+        ' size/colour dialog drops an item's rows to add them again: the stored lines are rewritten.
+        If HeaderExists And SaveLines And Size_Visible = 1 And color_visible = 1 Then
+            Dim ClearCmd As New MySqlCommand("delete from saletax_d where saletaxm_id=@m", conn)
+            ClearCmd.Parameters.AddWithValue("@m", saletaxm_id)
+            ClearCmd.ExecuteNonQuery()
+        End If
 
         For r = 0 To Grd_SaleTax.Rows.Count - 1
             If Not SaveLines Then Exit For

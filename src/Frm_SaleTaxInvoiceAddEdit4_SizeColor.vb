@@ -475,8 +475,11 @@ Public Class Frm_SaleTaxInvoiceAddEdit4_SizeColor
             .Rows(.Rows.Count - 1).Cells("Color").Value = Me.Grd_Items_SizeColor.Rows(r).Cells(0).Value
             .Rows(.Rows.Count - 1).Cells("Size_id").Value = Me.Grd_Items_SizeColor.Columns(c).Tag
             .Rows(.Rows.Count - 1).Cells("Size").Value = Me.Grd_Items_SizeColor.Columns(c).HeaderText
-            ' Qty2 is always 1 per line; the grid quantity goes to Qty.
+            ' Qty2, Qty3 and Qty4 (the line's amount, cost and total quantity multiply by them) are
+            ' 1 per line; the grid quantity goes to Qty.
             .Rows(.Rows.Count - 1).Cells(SourceForm.Qty2_Caption).Value = 1
+            .Rows(.Rows.Count - 1).Cells(SourceForm.Qty3_Caption).Value = 1
+            .Rows(.Rows.Count - 1).Cells(SourceForm.Qty4_Caption).Value = 1
             .Rows(.Rows.Count - 1).Cells("Qty").Value = MyConvertToDecimal(Me.Grd_Items_SizeColor.Rows(r).Cells(c).Value)
             .Rows(.Rows.Count - 1).Cells("QtyUnit_id").Value = Ds_unit.Tables(0).Rows(0)("itemunit_id")
             .Rows(.Rows.Count - 1).Cells("Qty Unit").Value = Ds_unit.Tables(0).Rows(0)("uom_name")

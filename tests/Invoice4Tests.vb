@@ -282,6 +282,75 @@ Public Class Invoice4Tests
         Console.WriteLine("LEFT: " & F.Grd_Results.Rows.Count & " " & F.Grd_Results.Rows(0).Cells("Ref").Value)
     End Sub
 
+    ' Two invoices listed and both ticked (the user clicks their check boxes), knocked off against
+    ' the cash book; then the first knocked off again, which the screen refuses.
+    Public Shared Sub KnockOff()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        For Round As Integer = 1 To 2
+            F.Cmd_ShowResults.PerformClick() : Pump()
+            For Each R As DataGridViewRow In F.Grd_Results.Rows.Cast(Of DataGridViewRow).Take(3 - Round)
+                F.Grd_Results.CurrentCell = R.Cells("Selected")
+                R.Cells("Selected").Value = True
+            Next
+            F.Tb_ActionKnockOffSelected.PerformClick() : Pump()
+            PickFrom(F.SlcMultiCombo_KnockOff, "Cash")
+            Shot("knockoff" & Round)
+            Answers.Enqueue(MsgBoxResult.Yes)
+            F.Tb_KnockOffOk.PerformClick() : Pump()
+        Next
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("KNOCKED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Cash Adj.").Value)))
+    End Sub
+
+    ' Types Qty into the size/colour matrix cell (Row, Col) as the user does: the cell is entered,
+    ' the box laid over it takes the text.
+    Public Shared Sub MatrixQty(ByVal D As Frm_SaleTaxInvoiceAddEdit4_SizeColor, ByVal Row As Integer, ByVal Col As Integer, ByVal Qty As String)
+        D.Grd_Items_SizeColor.CurrentCell = D.Grd_Items_SizeColor.Rows(Row).Cells(Col)
+        Pump(0.1)
+        D.Controls.Find("Holder_TxtBox", True).First.Controls.OfType(Of TextBox).First.Text = Qty
+    End Sub
+
+    ' A sale of one item in two colours and two sizes through the matrix (Save once with no item
+    ' picked, which the dialog refuses), saved; then the item's lines edited in the matrix again.
+    Public Shared Sub SizeColorLines()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Txt_Ref.Text = "MATRIX"
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_SizeColor = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).First
+                      D.Cmd_Save.PerformClick()
+                      PickFrom(D.SlcMultiCombo_Item, "Widget")
+                      MatrixQty(D, 0, 1, "2")
+                      MatrixQty(D, 1, 2, "3")
+                      Console.WriteLine("MATRIX: " & D.Grd_Items_SizeColor.ColumnCount & "x" & D.Grd_Items_SizeColor.RowCount & " qty=" & D.Txt_Qty.Text & " amount=" & D.Txt_Amount.Text)
+                      Shot("matrix")
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Tb_AddD_SizeColor.PerformClick() : Pump()
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
+        F.Tb_Edit.PerformClick() : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_SizeColor = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).First
+                      Console.WriteLine("LOADED: qty=" & D.Txt_Qty.Text)
+                      MatrixQty(D, 1, 1, "1")
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_EditD_SizeColor.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EDITED: rows=" & F.Grd_SaleTax.Rows.Count & " total=" & F.Txt_GrandTotal.Text & " mode=" & F.AddorEdit)
+        Shot("sizecolor")
+    End Sub
+
     ' An invoice held (its postings taken off) and unheld (posted again).
     Public Shared Sub HoldAndUnhold()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -477,6 +546,41 @@ Public Class Invoice4Tests
         Assert.Contains("LEFT: 1 FIRST", Output)
         Assert.Equal("FIRST/7/2331/2361", Scalar("select concat(ref_no,'/',display_id,'/',tag_id,'/',rep_id) from saletax_m"))
         Assert.Equal("7", Scalar("select distinct ref from financials where m_id=1").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub SelectedInvoicesAreKnockedOffAgainstTheCashBookOnce()
+        MakeData()
+        Scalar("delete from books where coa_id=9001")
+        Scalar("insert into books (books_name, booktype_id, coa_id, companies_id, fiscalyear_id) values ('Cash Book', 1, 9001, 1, 1)")
+        Scalar("update vouchertype_trans set cashadj_booktype_id='1' where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.KnockOff", "quit")
+        Scalar("update vouchertype_trans set cashadj_booktype_id='0' where vouchertype_id=200")
+        Assert.Contains("Ref : FIRST", Output)
+        Assert.Single(Output.Split({"Already knocked-off"}, StringSplitOptions.None).Skip(1))
+        Assert.Contains("KNOCKED: 120.00,120.00", Output)
+        Assert.Equal("-120.0000/9001,-120.0000/9001", Scalar("select group_concat(concat(cash_adjusted,'/',CashCoa_Id) order by saletaxm_id) from saletax_m"))
+        Assert.Equal("240.0000", Scalar("select sum(Amount) from financials where coa_id=9001").ToString)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from financials where coa_id=9003")))
+    End Sub
+
+    <Fact>
+    Public Sub SizeAndColourMatrixAddsAndRewritesTheItemsLines()
+        MakeData()
+        Scalar("delete from customer_type where customertype_id in (2371, 2372, 2381, 2382); delete from items_sizes where item_id=901; delete from items_colors where item_id=901")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2371, 237, 1, 'S', 1, 1, 1), (2372, 237, 2, 'M', 1, 1, 1), (2381, 238, 1, 'Red', 1, 1, 1), (2382, 238, 2, 'Blue', 1, 1, 1)")
+        Scalar("insert into items_sizes (item_id, size_id, discounted_price) values (901, '2371', 100), (901, '2372', 100); insert into items_colors (item_id, color_id) values (901, '2381'), (901, '2382')")
+        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=220")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SizeColorLines", "quit")
+        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=220")
+        Assert.Contains("MSG: Incomplete Data", Output)
+        Assert.Contains("MATRIX: 3x3 qty=5 amount=500.00", Output)
+        Assert.Contains("ROWS: 2 TOTAL: 500", Output)
+        Assert.Contains("LOADED: qty=5", Output)
+        Assert.Contains("EDITED: rows=3 total=600", Output)
+        Assert.Equal("2371/2381/-2.0000,2371/2382/-1.0000,2372/2382/-3.0000", Scalar("select group_concat(concat(size_id,'/',color_id,'/',qty) order by size_id, color_id) from saletax_d"))
+        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-6.0000", Scalar("select sum(Qty) from stocks").ToString)
     End Sub
 
     <Fact>
