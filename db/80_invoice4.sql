@@ -213,6 +213,12 @@ ALTER TABLE saletax_d
   MODIFY COLUMN attrib5_Print int NOT NULL DEFAULT 0,
   MODIFY COLUMN Trans_Type int NOT NULL DEFAULT 0;
 
+-- A line's job links: the jobs dialog inserts them without an id and edits and deletes them by
+-- saletaxjob_id, so the database numbers them.
+ALTER TABLE saletax_d_jobs
+  ADD UNIQUE KEY IF NOT EXISTS saletaxjob_id (saletaxjob_id),
+  MODIFY COLUMN saletaxjob_id int NOT NULL AUTO_INCREMENT;
+
 -- The open documents a settlement or a line can be set against (proc_saletax_adj_1 fills them per
 -- user; the dialogs list Id, Detail, Amount, Paid and Bal).
 ALTER TABLE tmp_saletax_adj

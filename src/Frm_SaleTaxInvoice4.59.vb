@@ -106,6 +106,8 @@ Partial Public Class Frm_SaleTaxInvoice4
     ''' jobs dialog writes.
     ''' </summary>
     Private Sub fill_Detail_Jobs()
+        ' The current cell is let go first: under Mono, removing the column it sits in throws.
+        Grd_Job.CurrentCell = Nothing
         Grd_Job.ColumnCount = 0
         CreateTextBoxCol(Grd_Job, "saletaxjob_id", False, 0)
         CreateTextBoxCol(Grd_Job, "saletaxd_id", False, 0)
@@ -132,9 +134,13 @@ Partial Public Class Frm_SaleTaxInvoice4
         CreateTextBoxCol(Grd_Job, "TotalQtyUnit_id", False, 0)
         CreateTextBoxCol(Grd_Job, "Edit_Status", False, 0)
 
-        Dim cmd As New MySqlCommand("select j.*, ifnull(vt.vouchertype_name,'') as AgainstVoucher_Name " & _
+        ' The document and job line are named as the dialog's lists name them.
+        Dim cmd As New MySqlCommand("select j.*, ifnull(vt.vouchertype_name,'') as AgainstVoucher_Name, " & _
+                                    " ifnull(Concat('# [',am.Display_Id,'] Dt: [',DATE_FORMAT(am.dated,'%d %b %y'),'] ',ac.customer_name, ' ' , am.ref_no),'') as Voucher_Detail, ifnull(ji.item_name,'') as Item_Detail " & _
                                     " from saletax_d_jobs j inner join saletax_d d on j.saletaxd_id=d.saletaxd_id " & _
                                     " left join vouchertype vt on vt.vouchertype_id=j.Against_VoucherTypeId " & _
+                                    " left join saletax_m am on am.saletaxm_id=j.Against_mId left join customers ac on ac.customer_id=am.customer_id " & _
+                                    " left join saletax_d jd on jd.saletaxd_id=j.Job_SaleTaxdId left join items ji on ji.item_id=jd.item_id " & _
                                     " where d.saletaxm_id=@m order by d.seq_id, j.seq_id", conn)
         cmd.Parameters.AddWithValue("@m", Common.MyConvertToDecimal(Txt_Id.Text))
         Dim ds As New DataSet
@@ -142,7 +148,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         adp.Fill(ds, "saletax_d_jobs")
         For Each dr As DataRow In ds.Tables(0).Rows
             Grd_Job.Rows.Add(dr("saletaxjob_id"), dr("saletaxd_id"), dr("BeamWaft_Id"), IIf(dr("BeamWaft_Id") = 1, "Waft", "Beam"), _
-                             dr("Against_VoucherTypeId"), dr("AgainstVoucher_Name"), dr("Against_mId"), "", dr("Job_SaleTaxdId"), "", _
+                             dr("Against_VoucherTypeId"), dr("AgainstVoucher_Name"), dr("Against_mId"), dr("Voucher_Detail"), dr("Job_SaleTaxdId"), dr("Item_Detail"), _
                              dr("Job_Qty"), dr("Checked_Qty"), dr("Bal_Qty"), dr("AgainstQty"), dr("AgainstQtyUnit_id"), dr("RaiseQty"), dr("RaiseQtyUnit_id"), _
                              dr("RaisePercent"), dr("WastageQty"), dr("WastageQtyUnit_id"), dr("WastagePercent"), dr("TotalQty"), dr("TotalQtyUnit_id"), _
                              Common.Detail_EditStatus.Original)

@@ -351,6 +351,49 @@ Public Class Invoice4Tests
         Shot("sizecolor")
     End Sub
 
+    ' Adds one job link to the current line in the jobs dialog: the job list opened before a
+    ' document is picked (it stays empty), then the delivery note and its line of Item.
+    Public Shared Sub AddJob(ByVal F As Frm_SaleTaxInvoice4, ByVal Item As String)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_Jobs = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).First
+                      PickFrom(D.SlcMultiCombo_Job, "")
+                      Console.WriteLine("NO DOCUMENT: [" & D.SlcMultiCombo_Job.MyId & "]")
+                      PickFrom(D.SlcMultiCombo_AgainstVoucher, "")
+                      PickFrom(D.SlcMultiCombo_Job, Item)
+                      Console.WriteLine("JOB: " & D.cmb_AgainstVoucher.Text & " " & D.SlcMultiCombo_AgainstVoucher.MyText & " / " & D.Txt_JobName.Text & " " & D.Txt_JobQty.Text & " " & D.Txt_JobQtyBal.Text)
+                      Shot("job")
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Tb_JobAdd.PerformClick() : Pump()
+    End Sub
+
+    ' An invoice of two lines, each given the delivery-note line it does as its job; the invoice
+    ' read again; one job edited (the mill's beam now), the other deleted.
+    Public Shared Sub JobLines()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "JOB-1", "Widget:3", "Gadget:4")
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        AddJob(F, "Widget")
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(1).Cells("Item / Product Name")
+        AddJob(F, "Gadget")
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("JOBS: " & String.Join(",", F.Grd_Job.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Item Detail").Value & "/" & R.Cells("Item Bal.").Value)))
+        Shot("jobs")
+        F.Grd_Job.CurrentCell = F.Grd_Job.Rows(0).Cells("Beam/Waft")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_Jobs = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).First
+                      Console.WriteLine("EDITING: " & D.Cmb_BeamWaft.Text & " " & D.SlcMultiCombo_Job.MyText & " " & D.Txt_JobQty.Text)
+                      D.Cmb_BeamWaft.SelectedIndex = 1
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Tb_JobEdit.PerformClick() : Pump()
+        F.Grd_Job.CurrentCell = F.Grd_Job.Rows(1).Cells("Beam/Waft")
+        F.Tb_JobDelete.PerformClick() : Pump()
+        Console.WriteLine("LEFT: " & F.Grd_Job.Rows.Count & " " & F.Grd_Job.Rows(0).Cells("Beam/Waft").Value)
+    End Sub
+
     ' An invoice held (its postings taken off) and unheld (posted again).
     Public Shared Sub HoldAndUnhold()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -581,6 +624,22 @@ Public Class Invoice4Tests
         Assert.Equal("2371/2381/-2.0000,2371/2382/-1.0000,2372/2382/-3.0000", Scalar("select group_concat(concat(size_id,'/',color_id,'/',qty) order by size_id, color_id) from saletax_d"))
         Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
         Assert.Equal("-6.0000", Scalar("select sum(Qty) from stocks").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LinesAreGivenTheirJobsAgainstADeliveryNote()
+        MakeData()
+        Scalar("delete from saletax_d_jobs")
+        Scalar("update vouchertype_trans set JobMultiple_Visible=1, Job_VoucherTypeId='202' where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote", "open", "Sale Invoice", "call", "Invoice4Tests.JobLines", "quit")
+        Scalar("update vouchertype_trans set JobMultiple_Visible=0, Job_VoucherTypeId='0' where vouchertype_id=200")
+        Assert.Contains("NO DOCUMENT: []", Output)
+        Assert.Contains("JOB: Delivery Note # [1]", Output)
+        Assert.Contains("JOBS: Inv4 Widget/3.0000,Inv4 Gadget/4.0000", Output)
+        Assert.Contains("EDITING: Beam Inv4 Widget 3.0000", Output)
+        Assert.Contains("LEFT: 1 Waft", Output)
+        Assert.Equal("1/202/3.0000/901", Scalar("select concat(j.BeamWaft_Id,'/',j.Against_VoucherTypeId,'/',j.Job_Qty,'/',n.item_id) from saletax_d_jobs j join saletax_d d on d.saletaxd_id=j.saletaxd_id join saletax_d n on n.saletaxd_id=j.Job_SaleTaxdId where d.saletaxm_id=2"))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_d_jobs")))
     End Sub
 
     <Fact>
