@@ -219,6 +219,16 @@ ALTER TABLE saletax_d_jobs
   ADD UNIQUE KEY IF NOT EXISTS saletaxjob_id (saletaxjob_id),
   MODIFY COLUMN saletaxjob_id int NOT NULL AUTO_INCREMENT;
 
+-- The courier's settlement workbook (Tb_ImportTransportChqAdjfromExcel): each column holds the
+-- position of its heading in the sheet, 999 when the sheet has no such heading.
+ALTER TABLE settlement_manifestcolumns
+  MODIFY COLUMN Order_ID int NOT NULL DEFAULT 999,
+  MODIFY COLUMN Retained_Amount int NOT NULL DEFAULT 999,
+  MODIFY COLUMN Disbursement_Amount int NOT NULL DEFAULT 999,
+  MODIFY COLUMN Settled_Date int NOT NULL DEFAULT 999,
+  MODIFY COLUMN Settlement_Ref int NOT NULL DEFAULT 999,
+  MODIFY COLUMN Settled_Bank int NOT NULL DEFAULT 999;
+
 -- The open documents a settlement or a line can be set against (proc_saletax_adj_1 fills them per
 -- user; the dialogs list Id, Detail, Amount, Paid and Bal).
 ALTER TABLE tmp_saletax_adj

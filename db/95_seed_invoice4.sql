@@ -84,3 +84,8 @@ INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObj
 VALUES (220, 1, 1, '', '', 0, 0);
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address, Job_Visible)
 VALUES (210, 1, 1, '', '', '0', 0), (211, 1, 1, '', '', '0', 0);
+
+-- Where the courier's settlement workbook has its columns, per voucher type (the import writes the
+-- sheet's headings' positions here and reads them back; 999 = not in the sheet).
+INSERT INTO settlement_manifestcolumns (VoucherType_Id, fiscalyear_id, companies_id)
+VALUES (200, 1, 1), (201, 1, 1), (202, 1, 1);

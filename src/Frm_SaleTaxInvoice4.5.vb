@@ -200,6 +200,8 @@ Partial Public Class Frm_SaleTaxInvoice4
                     Tb_ImportFromExcel.Visible = False
                 End If
             Next
+            ' The courier's cheque/charges import reads a workbook too: shown by the same right.
+            Tb_ImportTransportChqAdjfromExcel.Visible = Tb_ImportFromExcel.Visible
         End If
     End Sub
 End Class

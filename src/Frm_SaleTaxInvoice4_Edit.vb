@@ -19,7 +19,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 & " FROM (saletax_m INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id))  WHERE saletax_m.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue _
                 & " AND saletax_m.companies_id=" & Cmb_Company.SelectedValue & IIf(AgainstCoaLink = 0, "", " and saletax_m.customer_id=" & Common.MyConvertToDecimal(CStr(SlcMultiCombo_Customer.MyId))) _
                 & " and saletax_m.VoucherType_Id = " & cmb_AgainstVoucher.SelectedValue _
-                & " and (ref_no like @SearchText or customers.customer_name like @SearchText or saletax_m.Display_Id like @SearchText )"
+                & " and (saletax_m.ref_no like @SearchText or customers.customer_name like @SearchText or saletax_m.Display_Id like @SearchText )"
 
             sqlcmd = New MySqlCommand(sqlstr, conn)
             ' The typed text is wrapped in % so it matches anywhere in ref_no, customer name or

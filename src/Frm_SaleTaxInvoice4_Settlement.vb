@@ -174,7 +174,7 @@ Public Class Frm_SaleTaxInvoice4_Settlement
             Str = "SELECT saletax_m.saletaxm_Id as 'Id',   Concat('# [',saletax_m.Display_Id,'] Dt: [',DATE_FORMAT(saletax_m.dated,'%d %b %y'),'] ',customers.customer_name, ' ' , saletax_m.ref_no) as 'Detail', abs(saletaxm_total)+abs(saletaxm_TaxTotal) as Amount" & _
                 " FROM (saletax_m INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id))  " & _
                 " WHERE saletax_m.fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & _
-                " AND saletax_m.companies_id=" & SourceForm.Cmb_Company.SelectedValue & IIf(SourceForm.AgainstCoaLink = 0, "", " and saletax_m.customer_id=" & MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId)) & " and saletax_m.VoucherType_Id = " & cmb_AgainstVoucher.SelectedValue & " and (ref_no like @search or customers.customer_name like @search or saletax_m.Display_Id like @search )"
+                " AND saletax_m.companies_id=" & SourceForm.Cmb_Company.SelectedValue & IIf(SourceForm.AgainstCoaLink = 0, "", " and saletax_m.customer_id=" & MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId)) & " and saletax_m.VoucherType_Id = " & cmb_AgainstVoucher.SelectedValue & " and (saletax_m.ref_no like @search or customers.customer_name like @search or saletax_m.Display_Id like @search )"
 
             Dim cmd As MySqlCommand = New MySqlCommand(Str, conn)
             cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_AgainstVoucher.MyText & "%")

@@ -35,7 +35,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                    IIf(SourceForm.JobTransLink_Strict = 0 Or SlcMultiCombo_AgainstVoucher.MyId = "", "", " and saletax_m.saletaxm_id=@AgainstId") & ") table_1 where `" & SourceForm.Qty_Caption & "`-checked>0" & ") and saletax_m.fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & _
                    " AND saletax_m.companies_id=" & SourceForm.Cmb_Company.SelectedValue & IIf(SourceForm.AgainstCoaLink = 0, "", " and saletax_m.customer_id=" & MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId)) & _
                    " and saletax_m.VoucherType_Id = " & cmb_AgainstVoucher.SelectedValue & _
-                   IIf(IsNumeric(SlcMultiCombo_AgainstVoucher.MyId), " and saletax_m.saletaxm_id=" & SlcMultiCombo_AgainstVoucher.MyId, " and (ref_no like @SearchText or customers.customer_name like @SearchText or saletax_m.Display_Id like @SearchText )")
+                   IIf(IsNumeric(SlcMultiCombo_AgainstVoucher.MyId), " and saletax_m.saletaxm_id=" & SlcMultiCombo_AgainstVoucher.MyId, " and (saletax_m.ref_no like @SearchText or customers.customer_name like @SearchText or saletax_m.Display_Id like @SearchText )")
 
             Dim Mycmd As New MySqlCommand(StrSql, conn)
             ' Zero removes the command time limit, since the balance subquery runs once per detail
@@ -110,7 +110,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                    IIf(SourceForm.Job2TransLink_Strict = 0 Or SlcMultiCombo_Against2Voucher.MyId = "", "", " and saletax_m.saletaxm_id=@AgainstId") & ") table_1 where `" & SourceForm.Qty_Caption & "`-checked>0" & ") and saletax_m.fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & _
                    " AND saletax_m.companies_id=" & SourceForm.Cmb_Company.SelectedValue & IIf(SourceForm.Against2CoaLink = 0, "", " and saletax_m.customer_id=" & MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId)) & _
                    " and saletax_m.VoucherType_Id = " & cmb_Against2Voucher.SelectedValue & _
-                   IIf(IsNumeric(SlcMultiCombo_Against2Voucher.MyId), " and saletax_m.saletaxm_id=" & SlcMultiCombo_Against2Voucher.MyId, " and (ref_no like @SearchText or customers.customer_name like @SearchText or saletax_m.Display_Id like @SearchText )")
+                   IIf(IsNumeric(SlcMultiCombo_Against2Voucher.MyId), " and saletax_m.saletaxm_id=" & SlcMultiCombo_Against2Voucher.MyId, " and (saletax_m.ref_no like @SearchText or customers.customer_name like @SearchText or saletax_m.Display_Id like @SearchText )")
 
             Dim Mycmd As New MySqlCommand(StrSql, conn)
             Mycmd.CommandTimeout = 0

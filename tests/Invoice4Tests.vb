@@ -394,6 +394,28 @@ Public Class Invoice4Tests
         Console.WriteLine("LEFT: " & F.Grd_Job.Rows.Count & " " & F.Grd_Job.Rows(0).Cells("Beam/Waft").Value)
     End Sub
 
+    ' The courier's settlement import: the workbook dialog cancelled, then a workbook chosen.
+    Public Shared Sub ImportTransportCheques()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        Console.WriteLine("BUTTON: " & F.Tb_ImportTransportChqAdjfromExcel.Visible)
+        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "inv4_courier.xls"), "Order_ID" & vbTab & "Retained_Amount")
+        For Each Chosen As String In {"", IO.Path.Combine(IO.Path.GetTempPath(), "inv4_courier.xls")}
+            WhenReady(Function() Application.OpenForms.Cast(Of Form).Any(Function(D) D.Visible AndAlso D.Modal),
+                      Sub()
+                          Dim D As Form = Application.OpenForms.Cast(Of Form).First(Function(X) X.Visible AndAlso X.Modal)
+                          If Chosen = "" Then D.Controls.OfType(Of Button).First(Function(B) B.Text = "Cancel").PerformClick() : Exit Sub
+                          D.Controls.OfType(Of ComboBox).First(Function(C) C.GetType Is GetType(ComboBox) AndAlso C.Text = "").Text = Chosen
+                          D.Controls.OfType(Of Button).First(Function(B) B.Text = "Open").PerformClick()
+                      End Sub)
+            Try
+                F.Tb_ImportTransportChqAdjfromExcel.PerformClick() : Pump()
+                Console.WriteLine("DONE IMPORT")
+            Catch ex As Exception
+                Console.WriteLine("STOPPED: " & ex.GetType.Name & " " & ex.Message)
+            End Try
+        Next
+    End Sub
+
     ' An invoice held (its postings taken off) and unheld (posted again).
     Public Shared Sub HoldAndUnhold()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -640,6 +662,14 @@ Public Class Invoice4Tests
         Assert.Contains("LEFT: 1 Waft", Output)
         Assert.Equal("1/202/3.0000/901", Scalar("select concat(j.BeamWaft_Id,'/',j.Against_VoucherTypeId,'/',j.Job_Qty,'/',n.item_id) from saletax_d_jobs j join saletax_d d on d.saletaxd_id=j.saletaxd_id join saletax_d n on n.saletaxd_id=j.Job_SaleTaxdId where d.saletaxm_id=2"))
         Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_d_jobs")))
+    End Sub
+
+    <Fact>
+    Public Sub CourierSettlementImportIsShownByTheImportRightAndStopsAtTheWorkbookProvider()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ImportTransportCheques", "quit")
+        Assert.Contains("BUTTON: True" & vbLf & "DONE IMPORT" & vbLf & "STOPPED: NotImplementedException OleDb is not implemented.", Output)
+        Assert.Equal("999/999", Scalar("select concat(Order_ID,'/',Retained_Amount) from settlement_manifestcolumns where VoucherType_Id=200"))
     End Sub
 
     <Fact>
