@@ -296,6 +296,140 @@ Public Class Invoice4Tests
         Console.WriteLine("STILL TICKED: " & F.Grd_Results.Rows.Cast(Of DataGridViewRow).Count(Function(R) R.Cells("Selected").Value))
     End Sub
 
+    ' Two invoices listed and both ticked (the user clicks their check boxes), knocked off against
+    ' the cash book; then the first knocked off again, which the screen refuses.
+    Public Shared Sub KnockOff()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
+        MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        For Round As Integer = 1 To 2
+            F.Cmd_ShowResults.PerformClick() : Pump()
+            For Each R As DataGridViewRow In F.Grd_Results.Rows.Cast(Of DataGridViewRow).Take(3 - Round)
+                F.Grd_Results.CurrentCell = R.Cells("Selected")
+                R.Cells("Selected").Value = True
+            Next
+            F.Tb_ActionKnockOffSelected.PerformClick() : Pump()
+            PickFrom(F.SlcMultiCombo_KnockOff, "Cash")
+            Shot("knockoff" & Round)
+            Answers.Enqueue(MsgBoxResult.Yes)
+            F.Tb_KnockOffOk.PerformClick() : Pump()
+        Next
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("KNOCKED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Cash Adj.").Value)))
+    End Sub
+
+    ' Types Qty into the size/colour matrix cell (Row, Col) as the user does: the cell is entered,
+    ' the box laid over it takes the text.
+    Public Shared Sub MatrixQty(ByVal D As Frm_SaleTaxInvoiceAddEdit4_SizeColor, ByVal Row As Integer, ByVal Col As Integer, ByVal Qty As String)
+        D.Grd_Items_SizeColor.CurrentCell = D.Grd_Items_SizeColor.Rows(Row).Cells(Col)
+        Pump(0.1)
+        D.Controls.Find("Holder_TxtBox", True).First.Controls.OfType(Of TextBox).First.Text = Qty
+    End Sub
+
+    ' A sale of one item in two colours and two sizes through the matrix (Save once with no item
+    ' picked, which the dialog refuses), saved; then the item's lines edited in the matrix again.
+    Public Shared Sub SizeColorLines()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Txt_Ref.Text = "MATRIX"
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_SizeColor = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).First
+                      D.Cmd_Save.PerformClick()
+                      PickFrom(D.SlcMultiCombo_Item, "Widget")
+                      MatrixQty(D, 0, 1, "2")
+                      MatrixQty(D, 1, 2, "3")
+                      Console.WriteLine("MATRIX: " & D.Grd_Items_SizeColor.ColumnCount & "x" & D.Grd_Items_SizeColor.RowCount & " qty=" & D.Txt_Qty.Text & " amount=" & D.Txt_Amount.Text)
+                      Shot("matrix")
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Tb_AddD_SizeColor.PerformClick() : Pump()
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
+        F.Tb_Edit.PerformClick() : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_SizeColor = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).First
+                      Console.WriteLine("LOADED: qty=" & D.Txt_Qty.Text)
+                      MatrixQty(D, 1, 1, "1")
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_EditD_SizeColor.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EDITED: rows=" & F.Grd_SaleTax.Rows.Count & " total=" & F.Txt_GrandTotal.Text & " mode=" & F.AddorEdit)
+        Shot("sizecolor")
+    End Sub
+
+    ' Adds one job link to the current line in the jobs dialog: the job list opened before a
+    ' document is picked (it stays empty), then the delivery note and its line of Item.
+    Public Shared Sub AddJob(ByVal F As Frm_SaleTaxInvoice4, ByVal Item As String)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_Jobs = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).First
+                      PickFrom(D.SlcMultiCombo_Job, "")
+                      Console.WriteLine("NO DOCUMENT: [" & D.SlcMultiCombo_Job.MyId & "]")
+                      PickFrom(D.SlcMultiCombo_AgainstVoucher, "")
+                      PickFrom(D.SlcMultiCombo_Job, Item)
+                      Console.WriteLine("JOB: " & D.cmb_AgainstVoucher.Text & " " & D.SlcMultiCombo_AgainstVoucher.MyText & " / " & D.Txt_JobName.Text & " " & D.Txt_JobQty.Text & " " & D.Txt_JobQtyBal.Text)
+                      Shot("job")
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Tb_JobAdd.PerformClick() : Pump()
+    End Sub
+
+    ' An invoice of two lines, each given the delivery-note line it does as its job; the invoice
+    ' read again; one job edited (the mill's beam now), the other deleted.
+    Public Shared Sub JobLines()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "JOB-1", "Widget:3", "Gadget:4")
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        AddJob(F, "Widget")
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(1).Cells("Item / Product Name")
+        AddJob(F, "Gadget")
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("JOBS: " & String.Join(",", F.Grd_Job.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Item Detail").Value & "/" & R.Cells("Item Bal.").Value)))
+        Shot("jobs")
+        F.Grd_Job.CurrentCell = F.Grd_Job.Rows(0).Cells("Beam/Waft")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_Jobs = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).First
+                      Console.WriteLine("EDITING: " & D.Cmb_BeamWaft.Text & " " & D.SlcMultiCombo_Job.MyText & " " & D.Txt_JobQty.Text)
+                      D.Cmb_BeamWaft.SelectedIndex = 1
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Tb_JobEdit.PerformClick() : Pump()
+        F.Grd_Job.CurrentCell = F.Grd_Job.Rows(1).Cells("Beam/Waft")
+        F.Tb_JobDelete.PerformClick() : Pump()
+        Console.WriteLine("LEFT: " & F.Grd_Job.Rows.Count & " " & F.Grd_Job.Rows(0).Cells("Beam/Waft").Value)
+    End Sub
+
+    ' The courier's settlement import: the workbook dialog cancelled, then a workbook chosen.
+    Public Shared Sub ImportTransportCheques()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        Console.WriteLine("BUTTON: " & F.Tb_ImportTransportChqAdjfromExcel.Visible)
+        IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "inv4_courier.xls"), "Order_ID" & vbTab & "Retained_Amount")
+        For Each Chosen As String In {"", IO.Path.Combine(IO.Path.GetTempPath(), "inv4_courier.xls")}
+            WhenReady(Function() Application.OpenForms.Cast(Of Form).Any(Function(D) D.Visible AndAlso D.Modal),
+                      Sub()
+                          Dim D As Form = Application.OpenForms.Cast(Of Form).First(Function(X) X.Visible AndAlso X.Modal)
+                          If Chosen = "" Then D.Controls.OfType(Of Button).First(Function(B) B.Text = "Cancel").PerformClick() : Exit Sub
+                          D.Controls.OfType(Of ComboBox).First(Function(C) C.GetType Is GetType(ComboBox) AndAlso C.Text = "").Text = Chosen
+                          D.Controls.OfType(Of Button).First(Function(B) B.Text = "Open").PerformClick()
+                      End Sub)
+            Try
+                F.Tb_ImportTransportChqAdjfromExcel.PerformClick() : Pump()
+                Console.WriteLine("DONE IMPORT")
+            Catch ex As Exception
+                Console.WriteLine("STOPPED: " & ex.GetType.Name & " " & ex.Message)
+            End Try
+        Next
+    End Sub
+
     ' An invoice held (its postings taken off) and unheld (posted again).
     Public Shared Sub HoldAndUnhold()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -513,6 +647,65 @@ Public Class Invoice4Tests
         Assert.Contains("LEFT: 1 FIRST", Output)
         Assert.Equal("FIRST/7/2331/2361", Scalar("select concat(ref_no,'/',display_id,'/',tag_id,'/',rep_id) from saletax_m"))
         Assert.Equal("7", Scalar("select distinct ref from financials where m_id=1").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub SelectedInvoicesAreKnockedOffAgainstTheCashBookOnce()
+        MakeData()
+        Scalar("delete from books where coa_id=9001")
+        Scalar("insert into books (books_name, booktype_id, coa_id, companies_id, fiscalyear_id) values ('Cash Book', 1, 9001, 1, 1)")
+        Scalar("update vouchertype_trans set cashadj_booktype_id='1' where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.KnockOff", "quit")
+        Scalar("update vouchertype_trans set cashadj_booktype_id='0' where vouchertype_id=200")
+        Assert.Contains("Ref : FIRST", Output)
+        Assert.Single(Output.Split({"Already knocked-off"}, StringSplitOptions.None).Skip(1))
+        Assert.Contains("KNOCKED: 120.00,120.00", Output)
+        Assert.Equal("-120.0000/9001,-120.0000/9001", Scalar("select group_concat(concat(cash_adjusted,'/',CashCoa_Id) order by saletaxm_id) from saletax_m"))
+        Assert.Equal("240.0000", Scalar("select sum(Amount) from financials where coa_id=9001").ToString)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from financials where coa_id=9003")))
+    End Sub
+
+    <Fact>
+    Public Sub SizeAndColourMatrixAddsAndRewritesTheItemsLines()
+        MakeData()
+        Scalar("delete from customer_type where customertype_id in (2371, 2372, 2381, 2382); delete from items_sizes where item_id=901; delete from items_colors where item_id=901")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2371, 237, 1, 'S', 1, 1, 1), (2372, 237, 2, 'M', 1, 1, 1), (2381, 238, 1, 'Red', 1, 1, 1), (2382, 238, 2, 'Blue', 1, 1, 1)")
+        Scalar("insert into items_sizes (item_id, size_id, discounted_price) values (901, '2371', 100), (901, '2372', 100); insert into items_colors (item_id, color_id) values (901, '2381'), (901, '2382')")
+        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=220")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SizeColorLines", "quit")
+        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=220")
+        Assert.Contains("MSG: Incomplete Data", Output)
+        Assert.Contains("MATRIX: 3x3 qty=5 amount=500.00", Output)
+        Assert.Contains("ROWS: 2 TOTAL: 500", Output)
+        Assert.Contains("LOADED: qty=5", Output)
+        Assert.Contains("EDITED: rows=3 total=600", Output)
+        Assert.Equal("2371/2381/-2.0000,2371/2382/-1.0000,2372/2382/-3.0000", Scalar("select group_concat(concat(size_id,'/',color_id,'/',qty) order by size_id, color_id) from saletax_d"))
+        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-6.0000", Scalar("select sum(Qty) from stocks").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub LinesAreGivenTheirJobsAgainstADeliveryNote()
+        MakeData()
+        Scalar("delete from saletax_d_jobs")
+        Scalar("update vouchertype_trans set JobMultiple_Visible=1, Job_VoucherTypeId='202' where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote", "open", "Sale Invoice", "call", "Invoice4Tests.JobLines", "quit")
+        Scalar("update vouchertype_trans set JobMultiple_Visible=0, Job_VoucherTypeId='0' where vouchertype_id=200")
+        Assert.Contains("NO DOCUMENT: []", Output)
+        Assert.Contains("JOB: Delivery Note # [1]", Output)
+        Assert.Contains("JOBS: Inv4 Widget/3.0000,Inv4 Gadget/4.0000", Output)
+        Assert.Contains("EDITING: Beam Inv4 Widget 3.0000", Output)
+        Assert.Contains("LEFT: 1 Waft", Output)
+        Assert.Equal("1/202/3.0000/901", Scalar("select concat(j.BeamWaft_Id,'/',j.Against_VoucherTypeId,'/',j.Job_Qty,'/',n.item_id) from saletax_d_jobs j join saletax_d d on d.saletaxd_id=j.saletaxd_id join saletax_d n on n.saletaxd_id=j.Job_SaleTaxdId where d.saletaxm_id=2"))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_d_jobs")))
+    End Sub
+
+    <Fact>
+    Public Sub CourierSettlementImportIsShownByTheImportRightAndStopsAtTheWorkbookProvider()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ImportTransportCheques", "quit")
+        Assert.Contains("BUTTON: True" & vbLf & "DONE IMPORT" & vbLf & "STOPPED: NotImplementedException OleDb is not implemented.", Output)
+        Assert.Equal("999/999", Scalar("select concat(Order_ID,'/',Retained_Amount) from settlement_manifestcolumns where VoucherType_Id=200"))
     End Sub
 
     <Fact>
