@@ -7,3 +7,8 @@ ALTER TABLE customer_jobs ADD KEY IF NOT EXISTS (CustomerJob_Id),
   MODIFY CustomerJob_Id int NOT NULL AUTO_INCREMENT;
 ALTER TABLE customer_jobs_d ADD KEY IF NOT EXISTS (CustomerJobD_Id),
   MODIFY CustomerJobD_Id int NOT NULL AUTO_INCREMENT;
+
+-- Trade schemes are numbered by NextAvailableID's MAX(display_id)+1, listed and browsed in
+-- display id order: the harvest typed the id as text, so from the tenth scheme on the next id
+-- repeated one ('9' sorts after '10').
+ALTER TABLE transallowance MODIFY COLUMN display_id bigint NOT NULL DEFAULT 0;

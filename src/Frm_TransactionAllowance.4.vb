@@ -227,6 +227,8 @@ Partial Public Class Frm_TransactionAllowance
         AddorEdit = ""
         Tb_Refresh_Click(Me, New EventArgs)
         Fill_All(MyConvertToDecimal(Txt_TransAllowanceId.Text), 0, 0, 0)
+        ' The whole list back in view for the navigation, as the customer list's double click leaves it.
+        ds_TransAllowance.Tables(0).DefaultView.RowFilter = ""
         SetRecordStatus("lock")
     End Sub
 
@@ -408,6 +410,7 @@ Partial Public Class Frm_TransactionAllowance
         If Grd_Results.CurrentRow Is Nothing Then Exit Sub
         Tab_Main.SelectedTab = Tab_mainEntry
         Fill_All(Grd_Results.CurrentRow.Cells("transallowance_id").Value, 0, 0, 0)
+        ds_TransAllowance.Tables(0).DefaultView.RowFilter = ""
     End Sub
 
     Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Close.Click

@@ -68,7 +68,7 @@ Partial Public Class Frm_TransactionAllowance
          & " left outer JOIN customers ON transallowance.Customer_id = customers.customer_id " _
          & " left outer JOIN items ON transallowance.Item_Id = items.item_id " _
          & " left outer join customer_type on transallowance.TransAllowanceType_Id=customer_type.customertype_id" _
-         & " left outer JOIN items FreeItem ON transallowance.Free_ItemUnitId = FreeItem.item_id " _
+         & " left outer JOIN items FreeItem ON transallowance.Free_ItemId = FreeItem.item_id " _
          & " WHERE transallowance.transallowance_id =" & IIf(transallowanceM_Clipboard = 0, ds_TransAllowance.Tables(0).DefaultView(RowPosition)("TransAllowance_Id"), transallowanceM_Clipboard), conn)
 
         da.SelectCommand = Sql_Command
@@ -191,6 +191,7 @@ Partial Public Class Frm_TransactionAllowance
                 ' Without a free item unit, the unit list is emptied instead of keeping a
                 ' stale selection.
                 If tempDs.Tables(0).DefaultView(0)("Free_ItemUnitId") > 0 Then
+                    SlcMultiCombo_ItemFree_AfterSelectEvent()
                     ShowComboText(Cmb_UnitFree, tempDs.Tables(0).DefaultView(0)("Free_ItemUnitId"))
                 Else
                     Cmb_UnitFree.Items.Clear()
@@ -268,21 +269,14 @@ Partial Public Class Frm_TransactionAllowance
 
     End Sub
     ''' <summary>
-    ''' Lock lays a blank label over FlowLayoutPanel1, matching its size and position, so the
-    ''' fields cannot be reached. Unlock removes it through dispose_ROPanel. Any other Status
-    ''' string does nothing.
+    ''' Lock disables FlowLayoutPanel1, so the fields can be read but not reached (a blank label
+    ''' laid over it hid the record). Unlock enables it again. Any other Status string does nothing.
     ''' </summary>
     Private Sub SetRecordStatus(ByVal Status As String)
 
         Select Case Status
             Case "lock"
-                Dim sPanel As New iGreen.Controls.uControls.uLabelX.uLabelX
-                sPanel.Size = FlowLayoutPanel1.Size
-                sPanel.Location = FlowLayoutPanel1.Location
-                sPanel.Parent = FlowLayoutPanel1.Parent
-                sPanel.Text = ""
-                sPanel.Name = "ROPanel"
-                sPanel.BringToFront()
+                FlowLayoutPanel1.Enabled = False
 
                 ' The id boxes are locked in both states, so the ids are never typed by the
                 ' user.
@@ -301,6 +295,7 @@ Partial Public Class Frm_TransactionAllowance
                 Tb_Navigation.Visible = True
             Case "unlock"
                 dispose_ROPanel()
+                FlowLayoutPanel1.Enabled = True
                 LockTextbox(Txt_TransAllowanceId)
                 LockTextbox(Txt_DisplayId)
                 Tb_Add.Visible = False
