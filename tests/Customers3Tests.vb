@@ -1,0 +1,212 @@
+Imports System.Reflection
+Imports Xunit
+
+' Issue "Customers and trade schemes", continued: trade schemes of the types the first test left
+' (tiers of less amount and fixed rate, buy X get Y free, distributor and sole discount), schemes
+' applied on a sale invoice's line, and a customer's attachments on the FTP server.
+Public Class Customers3Tests
+    Private Shared Sub AskCustomer(ByVal F As Frm_TransactionAllowance, ByVal Typed As String)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_TransactionAllowance_AskCustomer).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_TransactionAllowance_AskCustomer = Application.OpenForms.OfType(Of Frm_TransactionAllowance_AskCustomer).First
+                      Invoice4Tests.PickFrom(D.SlcMultiCombo_Cust, Typed)
+                      D.OK_Button.PerformClick()
+                  End Sub)
+        F.Cmd_AddCustSelected.PerformClick() : Pump()
+    End Sub
+
+    Private Shared Sub NewScheme(ByVal F As Frm_TransactionAllowance, ByVal Name As String, ByVal TypeId As Integer)
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_TransName.Text = Name
+        F.Cmb_TransType.SelectedValue = TypeId : Pump()
+    End Sub
+
+    Private Shared Sub AddItem(ByVal F As Frm_TransactionAllowance, ByVal Typed As String)
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemSingle, Typed)
+        F.Cmd_AddItemSelected.PerformClick() : Pump()
+    End Sub
+
+    ' Five schemes, one a type; a single item left unpicked once (refused). Then one found by its
+    ' id and edited, the list searched by customer and by type, and the sole discount deleted.
+    Public Shared Sub SchemeTypes()
+        Dim F As Frm_TransactionAllowance = Screen(Of Frm_TransactionAllowance)()
+        NewScheme(F, "Gel Tiers", 14601)
+        F.Txt_Tier1MinQtyLessAmount.Text = "10" : F.Txt_Tier1LessAmount.Text = "1"
+        F.Txt_Tier2MinQtyLessAmount.Text = "20" : F.Txt_Tier2LessAmount.Text = "3"
+        AskCustomer(F, "Lambda") : AskCustomer(F, "Kappa")
+        F.Rb_ItemSingle.Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemSingle, "Soap Gel")
+        F.Tb_Save.PerformClick() : Pump()
+        NewScheme(F, "Rate Tiers", 14603)
+        F.Txt_Tier1MinQtyFixedRate.Text = "5" : F.Txt_Tier1FixedRate.Text = "90"
+        F.Txt_Tier3MinQtyFixedRate.Text = "50" : F.Txt_Tier3FixedRate.Text = "80"
+        F.Rb_CustomerSingle.Checked = True
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_CustomerSingle, "Kappa")
+        AddItem(F, "Soap Bar") : AddItem(F, "Soap Gel")
+        F.Tb_Save.PerformClick() : Pump()
+        NewScheme(F, "Buy Ten", 14604)
+        F.Txt_TransQty.Text = "10" : F.Txt_QtyFree.Text = "1"
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemFree, "Soap Gel")
+        F.Cmb_UnitFree.SelectedIndex = 1
+        F.Rb_CustomersAll.Checked = True
+        AddItem(F, "Soap Bar") : AddItem(F, "Soap Gel")
+        F.Tb_Save.PerformClick() : Pump()
+        Dim BuyTen As String = F.Txt_DisplayId.Text
+        NewScheme(F, "Dist Disc", 14606)
+        F.Txt_DistDiscPercent.Text = "4"
+        AskCustomer(F, "Lambda") : AskCustomer(F, "Kappa")
+        F.Rb_ItemsAll.Checked = True
+        F.Tb_Save.PerformClick() : Pump()
+        NewScheme(F, "Sole Disc", 14607)
+        F.Txt_SoleDiscPercent.Text = "2"
+        F.Rb_CustomerSingle.Checked = True
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_CustomerSingle, "Lambda")
+        F.Rb_ItemSingle.Checked = True
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemSingle, "Soap Bar")
+        F.Tb_Save.PerformClick() : Pump()
+
+        Invoice4Tests.AnswerInput(BuyTen)
+        F.Tb_find.PerformClick() : Pump()
+        Console.WriteLine("FOUND: " & F.Txt_TransName.Text & " " & F.Txt_TransQty.Text & "+" & F.Txt_QtyFree.Text & " " & F.SlcMultiCombo_ItemFree.MyText & " " & F.Cmb_UnitFree.Text & " items=" & F.Grd_ItemSelected.RowCount &
+                          " shown=" & F.Tlp_BuyXgetYfree.Visible & " readonly=" & (Not F.FlowLayoutPanel1.Enabled) & " covers=" & F.FlowLayoutPanel1.Parent.Controls.Find("ROPanel", False).Length)
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_QtyFree.Text = "2"
+        F.Tb_Save.PerformClick() : Pump()
+
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_CustFind, "Kappa")
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("KAPPA: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value))))
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_TransTypeFind, {EventArgs.Empty})
+        F.Cmb_TransTypeFind.SelectedValue = 14606
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("TYPE 6: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("Name").Value))))
+        F.Tab_Main.SelectedTab = F.Tab_mainEntry : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("LAST: " & F.Txt_TransName.Text)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    ' A sale invoice for the party the schemes name, with two lines.
+    Public Shared Sub SchemeInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        Invoice4Tests.MakeInvoice(F, "Alpha", "SCHEMES", "Widget:10", "Gadget:2")
+    End Sub
+
+    ' A customer with two attachments: one downloaded, one deleted; the customer is found by its
+    ' id, then deleted with the attachment it keeps.
+    Public Shared Sub Attachments()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Attach Co" : F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "LIC-ATTACH-7"
+        F.Tb_Save.PerformClick() : Pump()
+        Dim DisplayId As String = F.Txt_DisplayId.Text
+        Dim Dir As String = Environment.GetEnvironmentVariable("T_DIR")
+        For Each N As String In {"scan1.txt", "scan2.txt"}
+            Hr2Tests.AnswerFileDialog(IO.Path.Combine(Dir, N))
+            F.Tb_PicsAdd.PerformClick() : Pump()
+        Next
+        For Each R As DataGridViewRow In F.Grd_Pics.Rows
+            Console.WriteLine("STORED: " & CStr(R.Cells(1).Value))
+        Next
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_First.PerformClick() : Pump()
+        Invoice4Tests.AnswerInput(DisplayId)
+        F.Tb_find.PerformClick() : Pump()
+        Console.WriteLine("FOUND: " & F.Txt_CustomerName.Text & " files=" & F.Grd_Pics.RowCount & " shown=" & F.Panel_Pics.Visible)
+        F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(0).Cells(2)
+        Hr2Tests.AnswerFileDialog(IO.Path.Combine(Dir, "back.txt"))
+        F.Tb_PicsDownload.PerformClick() : Pump()
+        F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(1).Cells(2)
+        F.Tb_PicsDelete.PerformClick() : Pump()
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub SchemesOfTheOtherTypesAreEnteredFoundEditedListedAndDeleted()
+        Scalar("delete from customers where customer_id in (9210, 9211)")
+        For Each C As Object() In {New Object() {9210, 930, "Lambda Foods"}, New Object() {9211, 931, "Kappa Foods"}}
+            Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header, active) values (@p0, 140, @p1, @p2, 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1, 1)", C)
+        Next
+        Scalar("delete from items where item_id in (9001, 9002); delete from items_unit where itemunit_id in (9001, 9101, 9102)")
+        Scalar("insert into items (item_id, item_name, ispostable) values (9001, 'Soap Bar', 1), (9002, 'Soap Gel', 1)")
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (9001, 9001, 'Pcs'), (9101, 9002, 'Tube'), (9102, 9002, 'Carton')")
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Customers3Tests.SchemeTypes", "quit")
+            Assert.Contains("CALLED: Customers3Tests.SchemeTypes", Output)
+            Assert.Contains("MSG: Please select the item", Output)
+            Assert.Contains("FOUND: Buy Ten 10.0000+1.0000 Soap Gel Carton items=2 shown=True readonly=True covers=0", Output)
+            Assert.Matches("KAPPA: .*Gel Tiers,Rate Tiers,Buy Ten,Dist Disc", Output)
+            Assert.Contains("TYPE 6: Dist Disc" & vbLf, Output)
+            Assert.Contains("LAST: Sole Disc", Output)
+            Assert.Equal("10.0000:1.0000,20.0000:3.0000/9002/9210,9211", Scalar("select concat(Tier1_MinQty,':',Tier1_LessAmount,',',Tier2_MinQty,':',Tier2_LessAmount,'/',Item_Id,'/',(select group_concat(customer_id order by customer_id) from transallowance_cust c where c.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Gel Tiers'"))
+            Assert.Equal("9211/80.0000/9001,9002", Scalar("select concat(Customer_id,'/',Tier3_FixedAmount,'/',(select group_concat(item_id order by item_id) from transallowance_item i where i.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Rate Tiers'"))
+            Assert.Equal("1/9002/9102/2.0000", Scalar("select concat(Customer_All,'/',Free_ItemId,'/',Free_ItemUnitId,'/',Free_Qty) from transallowance where Name='Buy Ten'"))
+            Assert.Equal("1/4.0000/2", Scalar("select concat(Item_All,'/',DistDisc_Percent,'/',(select count(*) from transallowance_cust c where c.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Dist Disc'"))
+            Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance where Name='Sole Disc'")))
+        Finally
+            ' The schemes are taken out again: the first scheme test numbers and counts its own.
+            Scalar("delete d from transallowance_cust d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Gel Tiers', 'Rate Tiers', 'Buy Ten', 'Dist Disc', 'Sole Disc'); " &
+                   "delete d from transallowance_item d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Gel Tiers', 'Rate Tiers', 'Buy Ten', 'Dist Disc', 'Sole Disc'); " &
+                   "delete from transallowance where Name in ('Gel Tiers', 'Rate Tiers', 'Buy Ten', 'Dist Disc', 'Sole Disc')")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TradeOfferDistributorAndSoleDiscountSchemesAreTakenOffTheInvoiceLine()
+        Invoice4Tests.MakeData()
+        ' Only these schemes of the three types the invoice reads (it takes the first that matches).
+        Scalar("delete d from transallowance_cust d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.TransAllowanceType_Id in (14605, 14606, 14607); " &
+               "delete d from transallowance_item d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.TransAllowanceType_Id in (14605, 14606, 14607); " &
+               "delete from transallowance where TransAllowanceType_Id in (14605, 14606, 14607)")
+        ' Trade offer 5% for every customer and item; distributor discount 4% for the party (one of
+        ' several customers) on the widget; sole discount 2% for the party on the widget (one of
+        ' several items); one scheme past its date window.
+        Scalar("insert into transallowance (TransAllowance_Id, display_id, VoucherType_Id, fiscalyear_id, company_id, Name, From_Dated, To_Dated, TransAllowanceType_Id, Customer_id, Customer_All, Customer_Multiple, Item_Id, Item_All, Item_Multiple, TradeOffer_Percent, DistDisc_Percent, SoleDisc_Percent) values " &
+               "(9301, 9301, 148, 1, 1, 'All TO', @p0, @p1, 14605, 0, 1, 0, 0, 1, 0, 5, 0, 0), (9302, 9302, 148, 1, 1, 'Party DD', @p0, @p1, 14606, 0, 0, 1, 901, 0, 0, 0, 4, 0), " &
+               "(9303, 9303, 148, 1, 1, 'Party SD', @p0, @p1, 14607, 501, 0, 0, 0, 0, 1, 0, 0, 2), (9304, 9304, 148, 1, 1, 'Old TO', '2020-01-01', '2020-12-31', 14605, 0, 1, 0, 0, 1, 0, 50, 0, 0)",
+               Today.AddDays(-1), Today.AddDays(1))
+        Scalar("insert into transallowance_cust (TransAllowance_Id, customer_id) values (9302, 9200), (9302, 501)")
+        Scalar("insert into transallowance_item (TransAllowance_Id, item_id) values (9303, 9001), (9303, 901)")
+        Scalar("update vouchertype_trans set TO_Active=1, distdisc_Active=1, soledisc_Active=1 where vouchertype_id=200")
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Customers3Tests.SchemeInvoice", "quit")
+            Assert.Contains("SAVED: id=1", Output)
+        Finally
+            Scalar("update vouchertype_trans set TO_Active=0, distdisc_Active=0, soledisc_Active=0 where vouchertype_id=200")
+            Scalar("delete from transallowance_cust where TransAllowance_Id between 9301 and 9304; delete from transallowance_item where TransAllowance_Id between 9301 and 9304; delete from transallowance where TransAllowance_Id between 9301 and 9304")
+        End Try
+        ' Widget 10 x 120 = 1200: 5% = 60, 4% of 1140 = 46 (no decimals), 2% of 1094 = 22; gadget
+        ' 2 x 60 = 120: 5% = 6 only.
+        Assert.Equal("-60.0000/-46.0000/-22.0000/-1072.0000,-6.0000/0.0000/0.0000/-114.0000", Scalar("select group_concat(concat(tradeoffer,'/',DistDiscount,'/',SoleDiscount,'/',amount) order by seq_id) from saletax_d"))
+    End Sub
+
+    <Fact>
+    Public Sub AttachmentsAreUploadedDownloadedAndDeletedWithTheirCustomer()
+        Scalar("delete from customers where customer_name='Attach Co'")
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "attach " & Database)
+        IO.Directory.CreateDirectory(Dir)
+        IO.File.WriteAllText(IO.Path.Combine(Dir, "scan1.txt"), "first scan")
+        IO.File.WriteAllText(IO.Path.Combine(Dir, "scan2.txt"), "second scan")
+        IO.File.Delete(IO.Path.Combine(Dir, "back.txt"))
+        Environment.SetEnvironmentVariable("T_DIR", Dir)
+        Dim Before As Object = Scalar("select ifnull(max(custpic_id),0) from customer_pic")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers3Tests.Attachments", "quit")
+        Assert.Contains("FOUND: Attach Co files=2 shown=True", Output)
+        Assert.Contains("MSG: Downloaded Successfully", Output)
+        Assert.Contains("MSG: Deleted Successfully", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal("first scan", IO.File.ReadAllText(IO.Path.Combine(Dir, "back.txt")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customer_pic where custpic_id>@p0", Before)))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name='Attach Co'")))
+        ' Both files are gone from the server: the one deleted from the list and the one deleted
+        ' with the customer.
+        Dim Client As New Net.WebClient With {.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")}
+        Dim Stored As Text.RegularExpressions.MatchCollection = Text.RegularExpressions.Regex.Matches(Output, "STORED: (\S+)")
+        Assert.Equal(2, Stored.Count)
+        For Each File As Text.RegularExpressions.Match In Stored
+            Assert.Throws(Of Net.WebException)(Function() Client.DownloadString("ftp://127.0.0.1/attachments/" & File.Groups(1).Value))
+        Next
+    End Sub
+End Class
