@@ -85,7 +85,7 @@ Partial Public Class Frm_Customers
                 Next
 
                 AddorEdit = ""
-                If AutoRefreshAfterDataManipulation = 1 Then Tb_Refresh_Click(Me, Nothing) : Fill_All(MyConvertToDecimal(Txt_CustomerId.Text))
+                If AutoRefreshAfterDataManipulation = 1 Then Tb_Refresh_Click(Me, Nothing) : Fill_All(MyConvertToDecimal(Txt_CustomerId.Text), 0, 0, 0)
             Case "Edit"
                 If AutoCreateCoa_Enabled = 1 And LedgerAccHead_CoaId <> 0 Then
                     Dim CmdHeadCoa As Object = New MySqlCommand("update coa set coa_name='" & Replace(Txt_CustomerName.Text, "'", "`") & "-" & Txt_DisplayId.Text & "' where coa_id=" & SlcMultiCombo_Coa.MyId, conn)
@@ -204,7 +204,7 @@ Partial Public Class Frm_Customers
                     End Select
                 Next
                 AddorEdit = ""
-                If AutoRefreshAfterDataManipulation = 1 Then Tb_Refresh_Click(Me, Nothing) : Fill_All(MyConvertToDecimal(Txt_CustomerId.Text))
+                If AutoRefreshAfterDataManipulation = 1 Then Tb_Refresh_Click(Me, Nothing) : Fill_All(MyConvertToDecimal(Txt_CustomerId.Text), 0, 0, 0)
         End Select
         SetRecordStatus("lock")
     End Sub

@@ -140,9 +140,9 @@ Partial Public Class Frm_Customers
                 Case 1
                     myReport = New Dsr_CustomersWithPriceList_
 
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
-                    mdiMain.Frm_PrintPreview.MdiParent = mdiMain
-                    mdiMain.Frm_PrintPreview.Show()
+                    Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
+                    Frm_PrintPreview.MdiParent = mdiMain
+                    Frm_PrintPreview.Show()
 
                 Case 2
                     ' A zero or blank customer id leaves without printing, but the PRINT log entry
@@ -158,21 +158,21 @@ Partial Public Class Frm_Customers
                     _ParameterField.CurrentValues.Add(_ParameterDiscreteValue)
 
                     paramFields.Add(_ParameterField)
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo = paramFields
+                    Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo = paramFields
 
                     myReport = New Dsr_CustomerToken
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
-                    mdiMain.Frm_PrintPreview.MdiParent = mdiMain
+                    Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
+                    Frm_PrintPreview.MdiParent = mdiMain
                     ' Sends the token straight to the printer without showing the preview form.
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.PrintReport()
+                    Frm_PrintPreview.rpt_Viewer.PrintReport()
 
                 Case 3
                     myReport = New Dsr_Customers
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
+                    Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
 
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{Customers.VoucherType_Id} = " & vouchertype_id & " and {Customers.fiscalyear_Id} =" & Tb_CmbFiscalYear.SelectedValue & " and {Customers.companies_id} =" & Tb_CmbCompany.SelectedValue
-                    mdiMain.Frm_PrintPreview.MdiParent = mdiMain
-                    mdiMain.Frm_PrintPreview.Show()
+                    Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{Customers.VoucherType_Id} = " & vouchertype_id & " and {Customers.fiscalyear_Id} =" & Tb_CmbFiscalYear.SelectedValue & " and {Customers.companies_id} =" & Tb_CmbCompany.SelectedValue
+                    Frm_PrintPreview.MdiParent = mdiMain
+                    Frm_PrintPreview.Show()
                 Case 4
                     Dim Z As String = ""
                     ' Collects the customer_id of every ticked row into a comma list. For example,
@@ -184,13 +184,13 @@ Partial Public Class Frm_Customers
 
                     Next
                     myReport = New Dsr_Customers_Multidimensional
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
+                    Frm_PrintPreview.rpt_Viewer.ReportSource = myReport
 
                     ' With no ticked rows the customer_id filter is dropped. The report then
                     ' covers every customer of this voucher type, fiscal year and company.
-                    mdiMain.Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{Customers.VoucherType_Id} = " & vouchertype_id & " and {Customers.fiscalyear_Id} =" & Tb_CmbFiscalYear.SelectedValue & " and {Customers.companies_id} =" & Tb_CmbCompany.SelectedValue & IIf(Z.Length = 0, "", " and {Customers.customer_id} in [" & Z & "]")
-                    mdiMain.Frm_PrintPreview.MdiParent = mdiMain
-                    mdiMain.Frm_PrintPreview.Show()
+                    Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{Customers.VoucherType_Id} = " & vouchertype_id & " and {Customers.fiscalyear_Id} =" & Tb_CmbFiscalYear.SelectedValue & " and {Customers.companies_id} =" & Tb_CmbCompany.SelectedValue & IIf(Z.Length = 0, "", " and {Customers.customer_id} in [" & Z & "]")
+                    Frm_PrintPreview.MdiParent = mdiMain
+                    Frm_PrintPreview.Show()
 
             End Select
 
