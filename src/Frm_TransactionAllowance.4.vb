@@ -416,4 +416,40 @@ Partial Public Class Frm_TransactionAllowance
     Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Close.Click
         Me.Close()
     End Sub
+
+    ''' <summary>Shows or hides the main window's menu panel, as the other screens' menu button does (ported from Frm_Customers3).</summary>
+    Private Sub Cmd_ShowMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click
+        Dim P As New Padding
+        If mdiMain.TableLayoutPanel1.Visible = False Then
+            P.Left = 230
+            mdiMain.Padding = P
+            ChangeTextofControlOnAllOpenForms("Cmd_ShowMenu", "Hide &Menu")
+            mdiMain.Panel1.Visible = True
+        Else
+            P.Left = 0
+            mdiMain.Padding = P
+            ChangeTextofControlOnAllOpenForms("Cmd_ShowMenu", "Show &Menu")
+            mdiMain.Panel1.Visible = False
+        End If
+    End Sub
+
+    Private Sub ChangeTextofControlOnAllOpenForms(ByVal ControlName As String, ByVal NewText As String)
+        For Each CForm As Form In My.Application.OpenForms
+            If UCase(CForm.Name) = "MDIMAIN" Then Continue For
+            For Each ctl As Control In CForm.Controls
+                If ctl.Name = ControlName Then
+                    ctl.Text = NewText
+                    If AutoCascadeWindow = 1 Then
+                        mdiMain.LayoutMdi(MdiLayout.Cascade)
+                    Else
+                        CForm.Left = 0
+                        CForm.Top = 0
+                        CForm.Width = mdiMain.DisplayRectangle.Width - 7
+                        CForm.Height = mdiMain.DisplayRectangle.Height - 7
+                    End If
+                    Exit For
+                End If
+            Next ctl
+        Next CForm
+    End Sub
 End Class

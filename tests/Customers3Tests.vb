@@ -26,10 +26,13 @@ Public Class Customers3Tests
         F.Cmd_AddItemSelected.PerformClick() : Pump()
     End Sub
 
-    ' Five schemes, one a type; a single item left unpicked once (refused). Then one found by its
+    ' The menu hidden and shown again; five schemes, one a type; a single item left unpicked once (refused). Then one found by its
     ' id and edited, the list searched by customer and by type, and the sole discount deleted.
     Public Shared Sub SchemeTypes()
         Dim F As Frm_TransactionAllowance = Screen(Of Frm_TransactionAllowance)()
+        Press(F.Cmd_ShowMenu)
+        Console.WriteLine("MENU: " & F.Cmd_ShowMenu.Text & " " & App.mdiMain.Panel1.Visible)
+        Press(F.Cmd_ShowMenu)
         NewScheme(F, "Gel Tiers", 14601)
         F.Txt_Tier1MinQtyLessAmount.Text = "10" : F.Txt_Tier1LessAmount.Text = "1"
         F.Txt_Tier2MinQtyLessAmount.Text = "20" : F.Txt_Tier2LessAmount.Text = "3"
@@ -136,6 +139,7 @@ Public Class Customers3Tests
             Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Customers3Tests.SchemeTypes", "quit")
             Assert.Contains("CALLED: Customers3Tests.SchemeTypes", Output)
             Assert.Contains("MSG: Please select the item", Output)
+            Assert.Contains("MENU: Show &Menu False", Output)
             Assert.Contains("FOUND: Buy Ten 10.0000+1.0000 Soap Gel Carton items=2 shown=True readonly=True covers=0", Output)
             Assert.Matches("KAPPA: .*Gel Tiers,Rate Tiers,Buy Ten,Dist Disc", Output)
             Assert.Contains("TYPE 6: Dist Disc" & vbLf, Output)
