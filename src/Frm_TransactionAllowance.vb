@@ -269,14 +269,21 @@ Partial Public Class Frm_TransactionAllowance
 
     End Sub
     ''' <summary>
-    ''' Lock disables FlowLayoutPanel1, so the fields can be read but not reached (a blank label
-    ''' laid over it hid the record). Unlock enables it again. Any other Status string does nothing.
+    ''' Lock lays a blank label over FlowLayoutPanel1, matching its size and position, so the
+    ''' fields cannot be reached. Unlock removes it through dispose_ROPanel. Any other Status
+    ''' string does nothing.
     ''' </summary>
     Private Sub SetRecordStatus(ByVal Status As String)
 
         Select Case Status
             Case "lock"
-                FlowLayoutPanel1.Enabled = False
+                Dim sPanel As New iGreen.Controls.uControls.uLabelX.uLabelX
+                sPanel.Size = FlowLayoutPanel1.Size
+                sPanel.Location = FlowLayoutPanel1.Location
+                sPanel.Parent = FlowLayoutPanel1.Parent
+                sPanel.Text = ""
+                sPanel.Name = "ROPanel"
+                sPanel.BringToFront()
 
                 ' The id boxes are locked in both states, so the ids are never typed by the
                 ' user.
@@ -295,7 +302,6 @@ Partial Public Class Frm_TransactionAllowance
                 Tb_Navigation.Visible = True
             Case "unlock"
                 dispose_ROPanel()
-                FlowLayoutPanel1.Enabled = True
                 LockTextbox(Txt_TransAllowanceId)
                 LockTextbox(Txt_DisplayId)
                 Tb_Add.Visible = False
