@@ -221,3 +221,23 @@ ALTER TABLE tmp_saletax_adj
   ADD COLUMN IF NOT EXISTS Amount decimal(18,4) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS Paid decimal(18,4) NOT NULL DEFAULT 0,
   ADD COLUMN IF NOT EXISTS Bal decimal(18,4) NOT NULL DEFAULT 0;
+
+-- The party aging panel (Update_Aging) copies this user's ledger rows (tmp_accledger, filled by
+-- proc_accLedger_Multicurrency_SingleAcc_v4) into tmp_accledger_aging with these columns, then
+-- settles the open debits by id. No due days are kept anywhere (paymentterms holds names only),
+-- so an entry falls due on its own date.
+ALTER TABLE tmp_accledger
+  ADD COLUMN IF NOT EXISTS seq_id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Detail varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS chq_Detail varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS seq int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Contra_CoaId int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Rep_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS chq_dated datetime NULL,
+  ADD COLUMN IF NOT EXISTS DepositSlip_Detail varchar(500) NOT NULL DEFAULT '',
+  ADD COLUMN IF NOT EXISTS Tag_Id int NOT NULL DEFAULT 0,
+  ADD COLUMN IF NOT EXISTS Due_Date datetime AS (Dated) VIRTUAL,
+  ADD COLUMN IF NOT EXISTS Settled_Amount decimal(18,4) NOT NULL DEFAULT 0;
+ALTER TABLE tmp_accledger_aging
+  MODIFY COLUMN id int NOT NULL AUTO_INCREMENT PRIMARY KEY,
+  MODIFY COLUMN Narration varchar(500) NOT NULL DEFAULT '';

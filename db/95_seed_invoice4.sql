@@ -4,7 +4,8 @@
 --   200 Sale Invoice      (Sales)      stock out, ledger, customers
 --   201 Purchase Invoice  (Purchases)  stock in, ledger, suppliers
 --   202 Delivery Note     (Sales)      stock out only, customers
--- Layouts (PrintType_Id): 4 the multi-product invoice, 6 the outward delivery note.
+-- Layouts (PrintType_Id): 60 the invoice (one invoice, and the ticked rows of the list: the
+-- print of ticked rows knows only its own layout pairs), 6 the outward delivery note.
 -- Lists (rows of customers / items carry these as vouchertype_id): 210 Customers, 211 Suppliers,
 -- 220 Items; 230 and 231 the cash-and-carry discount choices the screen selects the first of when
 -- it blanks (each needs at least one row, 'None'); 232 the currencies (the local one; a line's
@@ -36,8 +37,8 @@ INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
     fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible, Aging_Visible, Rep_Visible, UnitLevel_Default, DetailColumn_Sorting, CurrencyVoucherType_Id, PrintType_Id,
     ToLocationD_Visible, AgainstVoucherType_Visible)
 VALUES
- (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4, 0, 0),
- (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 4, 0, 0),
+ (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 60, 0, 0),
+ (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 60, 0, 0),
  (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6, 0, 0);
 
 -- Aging, and the documents a settlement is set against, count from this date (the lists filter

@@ -805,12 +805,11 @@ Partial Public Class Frm_SaleTaxInvoice4
             Panel_ItemComparison.Height = 350
         End If
 
-        ' The linked-transaction and aging panels always start hidden at fixed heights, whatever
-        ' their flags say.
+        ' The linked-transaction panel starts hidden; the aging panel shows when Aging_Visible is 1.
         Panel_LinkedTrans.Visible = False
         Panel_LinkedTrans.Height = 350
 
-        Panel_PartyAging.Visible = False
+        Panel_PartyAging.Visible = (Aging_Visible = 1)
         Panel_PartyAging.Height = 263
 
 

@@ -338,6 +338,44 @@ Public Class Invoice4Tests
         Console.WriteLine("PRINTED: " & F.Txt_CellNumber.Text)
     End Sub
 
+    ' The party's ledger asked for with no party picked (empty), then two invoices of a party; a
+    ' third started for it shows its previous balance and aging; then its ledger and balance.
+    Public Shared Sub PartyLedgerAndAging()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tab_Main.SelectedTab = F.Tab_Status : Pump()
+        F.Cmd_ShowPartyLedger.PerformClick() : Pump()
+        Console.WriteLine("NO PARTY: " & F.Grd_PartyLedger.Rows.Count)
+        F.Tab_Main.SelectedTab = F.Tab_Entry : Pump()
+        MakeInvoice(F, "Alpha", "L-1", "Widget:2")
+        MakeInvoice(F, "Alpha", "L-2", "Gadget:3")
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        Dim Aging As DataGridViewRow = F.Grd_PartyAgingSummary.Rows(0)
+        Console.WriteLine("PREVIOUS: " & F.Txt_PreviousBal.Text & " AGING: " & Aging.Cells("Total Balance").Value & "/" & Aging.Cells("1~30 Days").Value & " DETAIL: " & F.Grd_PartyAgingDetail.Rows.Count & " SHOWN: " & F.Panel_PartyAging.Visible)
+        Shot("aging")
+        F.Tab_Main.SelectedTab = F.Tab_Status : Pump()
+        F.Cmd_ShowPartyLedger.PerformClick() : Pump()
+        Console.WriteLine("LEDGER: " & String.Join(",", F.Grd_PartyLedger.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("V.No.").Value & "=" & R.Cells("Amount").Value)) & " BALANCE: " & F.Lbl_PartyBalance.Text)
+        Shot("ledger")
+    End Sub
+
+    ' Two invoices listed, both ticked and printed together in the voucher type's layout.
+    Public Shared Sub PrintTicked()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "T-1", "Widget:1")
+        MakeInvoice(F, "Alpha", "T-2", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        For Each R As DataGridViewRow In F.Grd_Results.Rows
+            R.Cells("Selected").Value = True
+        Next
+        F.Tb_ActionPrint.PerformClick() : Pump()
+        Dim Viewer = Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer
+        Console.WriteLine("PRINTED: " & Viewer.ReportSource.GetType.Name & " " & Viewer.SelectionFormula)
+        Shot("ticked")
+    End Sub
+
     <Fact>
     Public Sub ScreenOpensWithTheSettingsOfItsVoucherType()
         MakeData()
@@ -384,7 +422,7 @@ Public Class Invoice4Tests
     Public Sub InvoiceIsPrintedInTheLayoutItsPrintTypePicks()
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintInvoice", "quit")
-        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintMultiProducts | Parameters: |   id = 1", Output)
+        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintLorveza | Parameters: |   id = 1", Output)
     End Sub
 
     <Fact>
@@ -499,7 +537,7 @@ Public Class Invoice4Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.TouchSale", "quit")
         Scalar("update vouchertype_trans set TouchScreen_Visible=0, EntryTab_Visible=1, ItemReScan_Action=0, AskOnQtyIncrement=0, SaveDirect_Enabled=0, Middleman_VoucherTypeId=0 where vouchertype_id=200")
         Assert.Contains("TOUCH: 2 200 Inv4 Alpha Stores", Output)
-        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintMultiProducts", Output)
+        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintLorveza |", Output)
         Assert.Equal("-1.0000,-2.0000", Scalar("select group_concat(qty order by item_id) from saletax_d"))
         Assert.Equal("200.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
         Assert.Equal("-3.0000", Scalar("select sum(Qty) from stocks").ToString)
@@ -525,5 +563,26 @@ Public Class Invoice4Tests
         Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
         Assert.Contains("PRINTED: 03001234567", Output)
         Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240 is ready"))
+    End Sub
+
+    <Fact>
+    Public Sub PartyLedgerBalanceAndAgingAreShown()
+        MakeData()
+        Scalar("update vouchertype_trans set Aging_Visible=1, PartyHistory_Visible=1 where vouchertype_id=200")
+        Scalar("update customers set PrevBalanceInTrans_Visible=1 where customer_id='501'")
+        Scalar("delete from vouchers_d where voucher_id=7001; delete from vouchers_m where voucher_id=7001")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PartyLedgerAndAging", "quit")
+        Scalar("update vouchertype_trans set Aging_Visible=0, PartyHistory_Visible=0 where vouchertype_id=200")
+        Assert.Contains("NO PARTY: 0", Output)
+        Assert.Contains("PREVIOUS: 420 AGING: 420/420 DETAIL: 2 SHOWN: True", Output)
+        Assert.Contains("LEDGER: 1=240.00,2=180.00 BALANCE: 420.00", Output)
+    End Sub
+
+    <Fact>
+    Public Sub TickedInvoicesArePrintedTogether()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintTicked", "quit")
+        Assert.Contains("PRINTED: Dsr_SaleTaxInvoicePrintLorveza_Multiple {saletax_m.saletaxm_id} in [1,2]", Output)
+        Assert.Equal("1,1", Scalar("select group_concat(printed order by saletaxm_id) from saletax_m"))
     End Sub
 End Class
