@@ -325,7 +325,7 @@ Public Class Invoice4Tests
     End Sub
 
     ' An invoice with the customer's cell number, printed where the voucher type sends its SMS at
-    ' print through the HTTP gateway.
+    ' print through the HTTP gateway and queues it for the GSM modem.
     Public Shared Sub PrintWithSms()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -333,6 +333,7 @@ Public Class Invoice4Tests
         F.Txt_CellNumber.Text = "03001234567"
         AddLine(F, "Widget", "2")
         F.Tb_Save.PerformClick() : Pump()
+        Answers.Enqueue(MsgBoxResult.Yes)
         F.Tb_Print.PerformClick() : Pump()
         WaitFor(Function() Not F.Bw_SmsHttp.IsBusy, 15)
         Console.WriteLine("PRINTED: " & F.Txt_CellNumber.Text)
@@ -374,6 +375,29 @@ Public Class Invoice4Tests
         Dim Viewer = Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer
         Console.WriteLine("PRINTED: " & Viewer.ReportSource.GetType.Name & " " & Viewer.SelectionFormula)
         Shot("ticked")
+    End Sub
+
+    ' WhatsApp: an invoice without a WhatsApp number and one with it (ten digits, no leading 0);
+    ' the second's text sent, then both ticked in the list and sent as PDF (the first is skipped).
+    Public Shared Sub WhatsAppInvoice()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "W-1", "Widget:1")
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Txt_CellNumber.Text = "3001234567"
+        AddLine(F, "Gadget", "2")
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("TEXT:")
+        F.Tb_WhatsappText.PerformClick() : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Chk_CompactSearch.Checked = True
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        For Each R As DataGridViewRow In F.Grd_Results.Rows
+            R.Cells("Selected").Value = True
+        Next
+        Console.WriteLine("PDF:")
+        F.Tb_ActionWA.PerformClick() : Pump()
+        Console.WriteLine("TICKED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Selected").Value)))
     End Sub
 
     <Fact>
@@ -554,14 +578,15 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub PrintingSendsTheInvoiceSmsThroughTheGateway()
         MakeData()
-        Scalar("delete from sms_strings where smsString_id=2080")
-        Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (2080, 'Invoice @@2 of Rs @@3 is ready')")
-        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsToSend_Id=2080, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
+        Scalar("delete from sms_strings where smsString_id=4; delete from sms")
+        Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (4, 'Invoice @@2 of Rs @@3 is ready')")
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsViaGSM_Enabled=1, SmsToSend_Id=4, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
         Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
         Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintWithSms", "quit")
-        Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
+        Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsViaGSM_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
         Assert.Contains("PRINTED: 03001234567", Output)
+        Assert.Equal("03001234567 Invoice 1 of Rs 240 is ready", Scalar("select distinct concat(number,' ',message) from sms"))
         Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240 is ready"))
     End Sub
 
@@ -584,5 +609,20 @@ Public Class Invoice4Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintTicked", "quit")
         Assert.Contains("PRINTED: Dsr_SaleTaxInvoicePrintLorveza_Multiple {saletax_m.saletaxm_id} in [1,2]", Output)
         Assert.Equal("1,1", Scalar("select group_concat(printed order by saletaxm_id) from saletax_m"))
+    End Sub
+
+    <Fact>
+    Public Sub WhatsAppOfAnInvoiceStopsAtTheExpiredAccount()
+        MakeData()
+        Scalar("update companies set WA_api_TypeId=1, WA_api_Param1='WHATSAPP_API_KEY' where companies_id=1")
+        Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
+        Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "200-1-1-2.pdf")
+        IO.File.Delete(Pdf)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.WhatsAppInvoice", "quit")
+        Scalar("update vouchertype_trans set PrintType_Id=60 where vouchertype_id=200")
+        Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
+        Assert.Contains("TEXT:" & vbLf & "MSG: WA-Account Expired" & vbLf & "PDF:" & vbLf & "MSG: WA-Account Expired" & vbLf & "MSG: Finished sending", Output)
+        Assert.Contains("TICKED: True,False", Output)
+        Assert.True(IO.File.Exists(Pdf))
     End Sub
 End Class
