@@ -195,4 +195,30 @@ Partial Public Class Frm_SaleTaxInvoice4
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' "WhatsApp as PDF": the current invoice, sent as Tb_ActionWA_Click sends each ticked row
+    ''' (layout 206 only: exported beside the program, uploaded, sent to the invoice's number or
+    ''' else the party's).
+    ''' </summary>
+    Private Sub Tb_Whatsapp_Click(sender As Object, e As EventArgs) Handles Tb_Whatsapp.Click
+        If MyConvertToDecimal(Txt_Id.Text) = 0 Or PrintType_Id <> 206 Then Exit Sub
+        Dim ds As DataSet = MyDataSet("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name='" & MySqlHelper.EscapeString(Connect_to_Application.Txt_Id.Text) & "') ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Print'))", "rights")
+        If ds.Tables(0).Rows.Count = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
+        Dim strNum As String = IIf(check4validnumber(Txt_CellNumber.Text), Txt_CellNumber.Text, Txt_CustomerCellNo.Text)
+        If Not check4validnumber(strNum) Then Exit Sub
+        Dim rpt As New Dsr_SaleTaxInvoicePrint_FenveRio_Multiple
+        rpt.SetParameterValue("Id", Txt_Id.Text)
+        rpt.SetParameterValue("PreviousBal", 0)
+        Dim newFileName As String = Me.Tag & "-" & Company_Id & "-" & FiscalYear_id & "-" & Txt_DisplayId.Text & ".pdf"
+        rpt.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, Application.StartupPath & "\" & newFileName)
+        Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(My.Settings.FilesFtp_Url & newFileName)
+        request.Credentials = New System.Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
+        request.Method = System.Net.WebRequestMethods.Ftp.UploadFile
+        Dim b() As Byte = IO.File.ReadAllBytes(Application.StartupPath & "\" & newFileName)
+        Using s As IO.Stream = request.GetRequestStream()
+            s.Write(b, 0, b.Length)
+        End Using
+        If WA_api_TypeId = 1 Then Whatsapp_Doc2(My.Settings.FilesLink_Url & "uploads/" & newFileName, strNum, WA_api_Param1, "Belralix")
+    End Sub
+
 End Class

@@ -378,7 +378,7 @@ Public Class Invoice4Tests
     End Sub
 
     ' WhatsApp: an invoice without a WhatsApp number and one with it (ten digits, no leading 0);
-    ' the second's text sent, then both ticked in the list and sent as PDF (the first is skipped).
+    ' the second's text and PDF sent, then both ticked in the list and sent (the first is skipped).
     Public Shared Sub WhatsAppInvoice()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "W-1", "Widget:1")
@@ -389,6 +389,8 @@ Public Class Invoice4Tests
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("TEXT:")
         F.Tb_WhatsappText.PerformClick() : Pump()
+        Console.WriteLine("AS PDF:")
+        F.Tb_Whatsapp.PerformClick() : Pump()
         F.Tab_Main.SelectedTab = F.Tab_List : Pump()
         F.Chk_CompactSearch.Checked = True
         F.Cmd_ShowResults.PerformClick() : Pump()
@@ -621,7 +623,7 @@ Public Class Invoice4Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.WhatsAppInvoice", "quit")
         Scalar("update vouchertype_trans set PrintType_Id=60 where vouchertype_id=200")
         Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
-        Assert.Contains("TEXT:" & vbLf & "MSG: WA-Account Expired" & vbLf & "PDF:" & vbLf & "MSG: WA-Account Expired" & vbLf & "MSG: Finished sending", Output)
+        Assert.Contains("TEXT:" & vbLf & "MSG: WA-Account Expired" & vbLf & "AS PDF:" & vbLf & "MSG: WA-Account Expired" & vbLf & "PDF:" & vbLf & "MSG: WA-Account Expired" & vbLf & "MSG: Finished sending", Output)
         Assert.Contains("TICKED: True,False", Output)
         Assert.True(IO.File.Exists(Pdf))
     End Sub
