@@ -340,7 +340,7 @@ Public Class Invoice4Tests
     End Sub
 
     ' The party's ledger asked for with no party picked (empty), then two invoices of a party; a
-    ' third started for it shows its previous balance and aging; then its ledger and balance.
+    ' third started for it shows its previous balance and aging; then its ledger and balance, printed.
     Public Shared Sub PartyLedgerAndAging()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tab_Main.SelectedTab = F.Tab_Status : Pump()
@@ -358,6 +358,9 @@ Public Class Invoice4Tests
         F.Cmd_ShowPartyLedger.PerformClick() : Pump()
         Console.WriteLine("LEDGER: " & String.Join(",", F.Grd_PartyLedger.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("V.No.").Value & "=" & R.Cells("Amount").Value)) & " BALANCE: " & F.Lbl_PartyBalance.Text)
         Shot("ledger")
+        F.Cmd_PrintPartyLedger.PerformClick() : Pump()
+        Dim Viewer = Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer
+        Console.WriteLine("LEDGER PRINT: " & Viewer.ReportSource.GetType.Name & " " & Viewer.SelectionFormula)
     End Sub
 
     ' Two invoices listed, both ticked and printed together in the voucher type's layout.
@@ -603,6 +606,7 @@ Public Class Invoice4Tests
         Assert.Contains("NO PARTY: 0", Output)
         Assert.Contains("PREVIOUS: 420 AGING: 420/420 DETAIL: 2 SHOWN: True", Output)
         Assert.Contains("LEDGER: 1=240.00,2=180.00 BALANCE: 420.00", Output)
+        Assert.Contains("LEDGER PRINT: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
     End Sub
 
     <Fact>
