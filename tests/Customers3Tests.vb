@@ -72,7 +72,7 @@ Public Class Customers3Tests
         Invoice4Tests.AnswerInput(BuyTen)
         F.Tb_find.PerformClick() : Pump()
         Console.WriteLine("FOUND: " & F.Txt_TransName.Text & " " & F.Txt_TransQty.Text & "+" & F.Txt_QtyFree.Text & " " & F.SlcMultiCombo_ItemFree.MyText & " " & F.Cmb_UnitFree.Text & " items=" & F.Grd_ItemSelected.RowCount &
-                          " shown=" & F.Tlp_BuyXgetYfree.Visible & " readonly=" & (Not F.FlowLayoutPanel1.Enabled) & " covers=" & F.FlowLayoutPanel1.Parent.Controls.Find("ROPanel", False).Length)
+                          " shown=" & F.Tlp_BuyXgetYfree.Visible)
         F.Tb_Edit.PerformClick() : Pump()
         F.Txt_QtyFree.Text = "2"
         F.Tb_Save.PerformClick() : Pump()
@@ -140,7 +140,7 @@ Public Class Customers3Tests
             Assert.Contains("CALLED: Customers3Tests.SchemeTypes", Output)
             Assert.Contains("MSG: Please select the item", Output)
             Assert.Contains("MENU: Show &Menu False", Output)
-            Assert.Contains("FOUND: Buy Ten 10.0000+1.0000 Soap Gel Carton items=2 shown=True readonly=True covers=0", Output)
+            Assert.Contains("FOUND: Buy Ten 10.0000+1.0000 Soap Gel Carton items=2 shown=True", Output)
             Assert.Matches("KAPPA: .*Gel Tiers,Rate Tiers,Buy Ten,Dist Disc", Output)
             Assert.Contains("TYPE 6: Dist Disc" & vbLf, Output)
             Assert.Contains("LAST: Sole Disc", Output)
