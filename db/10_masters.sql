@@ -85,29 +85,29 @@ CREATE TABLE `cust_manifestcolumns` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_deliverydays` (
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `day_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_discounts` (
   `Brand_Id` int NOT NULL DEFAULT 0,
-  `Customer_Id` varchar(100) NOT NULL DEFAULT '',
+  `Customer_Id` bigint NOT NULL DEFAULT 0,
   `CustomerDiscounts_Id` int NOT NULL DEFAULT 0,
   `Discount_Percent` decimal(18,4) NOT NULL DEFAULT 0,
   KEY (`CustomerDiscounts_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_familymembers` (
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `customerFamilyMember_id` int NOT NULL DEFAULT 0,
   `FamilyMember_Name` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_jobs` (
   `company_id` int NOT NULL DEFAULT 0,
-  `Customer_Id` varchar(100) NOT NULL DEFAULT '',
+  `Customer_Id` bigint NOT NULL DEFAULT 0,
   `CustomerJob_Id` int NOT NULL DEFAULT 0,
-  `Display_Id` varchar(100) NOT NULL DEFAULT '',
+  `Display_Id` bigint NOT NULL DEFAULT 0,
   `Display_Prefix` varchar(255) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0
@@ -122,15 +122,15 @@ CREATE TABLE `customer_jobs_d` (
 
 CREATE TABLE `customer_opening` (
   `currency_id` int NOT NULL DEFAULT 0,
-  `customer_Id` varchar(100) NOT NULL DEFAULT '',
+  `customer_Id` bigint NOT NULL DEFAULT 0,
   `customeropening_Id` int NOT NULL DEFAULT 0,
   `rep_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`customeropening_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_pic` (
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `custpic_id` int NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT ''
@@ -148,7 +148,7 @@ CREATE TABLE `customer_pricelist` (
   `Attrib5` varchar(255) NOT NULL DEFAULT '',
   `Attrib5_applicable` int NOT NULL DEFAULT 0,
   `Currency_id` int NOT NULL DEFAULT 0,
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `customerpricelist_id` int NOT NULL DEFAULT 0,
   `disc2_percent` decimal(18,4) NOT NULL DEFAULT 0,
   `disc_percent` decimal(18,4) NOT NULL DEFAULT 0,
@@ -168,7 +168,7 @@ CREATE TABLE `customer_pricelist` (
   `Qty2` decimal(18,4) NOT NULL DEFAULT 0,
   `rate` decimal(18,4) NOT NULL DEFAULT 0,
   `rate_unitequalto` decimal(18,4) NOT NULL DEFAULT 0,
-  `rate_unitid` varchar(100) NOT NULL DEFAULT '',
+  `rate_unitid` bigint NOT NULL DEFAULT 0,
   `Serial` varchar(255) NOT NULL DEFAULT '',
   `Serial_applicable` int NOT NULL DEFAULT 0,
   `tax2_percent` decimal(18,4) NOT NULL DEFAULT 0,
@@ -180,7 +180,7 @@ CREATE TABLE `customer_pricelist` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_shipmentcharges` (
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `DeliveryChg` varchar(255) NOT NULL DEFAULT '',
   `FuelSurcharge` decimal(18,4) NOT NULL DEFAULT 0,
   `GeoDist_CustTypeId` int NOT NULL DEFAULT 0,
@@ -212,7 +212,7 @@ CREATE TABLE `customers` (
   `customer_email` text NOT NULL DEFAULT '',
   `customer_fax` text NOT NULL DEFAULT '',
   `Customer_Folio` text NOT NULL DEFAULT '',
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `customer_name` text NOT NULL DEFAULT '',
   `customer_phone` text NOT NULL DEFAULT '',
   `customer_sname` text NOT NULL DEFAULT '',
@@ -220,7 +220,7 @@ CREATE TABLE `customers` (
   `defa` int NOT NULL DEFAULT 0,
   `DeliveryRoute_Id` int NOT NULL DEFAULT 0,
   `DiscPerPc` decimal(18,4) NOT NULL DEFAULT 0,
-  `Display_id` varchar(100) NOT NULL DEFAULT '',
+  `Display_id` bigint NOT NULL DEFAULT 0,
   `dob` datetime NULL,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `FreightTerm_Id` int NOT NULL DEFAULT 0,
@@ -315,7 +315,7 @@ CREATE TABLE `employee_experience` (
   `EmployeeExperience_Id` int NOT NULL AUTO_INCREMENT,
   `ExperienceInYears` varchar(255) NOT NULL DEFAULT '',
   `Salary` decimal(18,4) NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`EmployeeExperience_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -327,7 +327,7 @@ CREATE TABLE `employee_qualifications` (
   `Qualification` varchar(255) NOT NULL DEFAULT '',
   `QualificationLevel_Id` int NOT NULL DEFAULT 0,
   `SchoolUniversity` varchar(255) NOT NULL DEFAULT '',
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `SubjectsMajorOptional` varchar(255) NOT NULL DEFAULT '',
   `YearOfPassing` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -343,7 +343,7 @@ CREATE TABLE `employee_resignation` (
   `ReasonforLeaving_Id` int NOT NULL DEFAULT 0,
   `Relieving_Date` datetime NULL,
   `ResignationLetter_Date` datetime NULL,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`EmployeeResignation_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -353,7 +353,7 @@ CREATE TABLE `employees_m` (
   `Company_Id` int NOT NULL DEFAULT 0,
   `CurrentAddress` text NOT NULL DEFAULT '',
   `CurrentAddress_Type` text NOT NULL DEFAULT '',
-  `Display_Id` varchar(100) NOT NULL DEFAULT '',
+  `Display_Id` bigint NOT NULL DEFAULT 0,
   `DOB` datetime NULL,
   `EmergencyContact` varchar(255) NOT NULL DEFAULT '',
   `EmergencyContactRelation` varchar(255) NOT NULL DEFAULT '',
@@ -413,7 +413,7 @@ CREATE TABLE `items` (
   `Current_CostCurrency_Id` int NOT NULL DEFAULT 0,
   `discountedPriceCurrency_Id` int NOT NULL DEFAULT 0,
   `DiscPerentOnDiscountedPrice` decimal(18,4) NOT NULL DEFAULT 0,
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `equalunit_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `Group1_Id` int NOT NULL DEFAULT 0,
@@ -441,11 +441,11 @@ CREATE TABLE `items` (
   `remarks2` text NOT NULL DEFAULT '',
   `retailPriceCurrency_Id` int NOT NULL DEFAULT 0,
   `Size_DisplayId` int NOT NULL DEFAULT 0,
-  `Size_Id` varchar(100) NOT NULL DEFAULT '',
+  `Size_Id` bigint NOT NULL DEFAULT 0,
   `size_name` varchar(255) NOT NULL DEFAULT '',
   `Tax2_Multiplier` decimal(18,4) NOT NULL DEFAULT 0,
   `Tax_Multiplier` decimal(18,4) NOT NULL DEFAULT 0,
-  `TaxMethod_Id` varchar(100) NOT NULL DEFAULT '',
+  `TaxMethod_Id` bigint NOT NULL DEFAULT 0,
   `touch` varchar(255) NOT NULL DEFAULT '',
   `unit_id` int NOT NULL DEFAULT 0,
   `ValuationMethod_Id` int NOT NULL DEFAULT 0,
@@ -456,7 +456,7 @@ CREATE TABLE `items` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_colors` (
-  `color_id` varchar(100) NOT NULL DEFAULT '',
+  `color_id` bigint NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `customertype_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
@@ -493,7 +493,7 @@ CREATE TABLE `items_internalmap` (
 
 CREATE TABLE `items_maintenanceparam` (
   `item_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT ''
+  `seq_id` bigint NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_manifestcolumns` (
@@ -560,7 +560,7 @@ CREATE TABLE `items_manifestcolumns` (
 
 CREATE TABLE `items_natureofcomplain` (
   `item_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT ''
+  `seq_id` bigint NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_opening` (
@@ -580,9 +580,9 @@ CREATE TABLE `items_opening` (
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
   `rate` decimal(18,4) NOT NULL DEFAULT 0,
   `rate_Unitequalto` decimal(18,4) NOT NULL DEFAULT 0,
-  `rate_UnitId` varchar(100) NOT NULL DEFAULT '',
-  `RateCurrency_Id` varchar(100) NOT NULL DEFAULT '',
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `rate_UnitId` bigint NOT NULL DEFAULT 0,
+  `RateCurrency_Id` bigint NOT NULL DEFAULT 0,
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `Serial` varchar(255) NOT NULL DEFAULT '',
   `Tag_Id` int NOT NULL DEFAULT 0,
   `unit_equalto` decimal(18,4) NOT NULL DEFAULT 0,
@@ -624,7 +624,7 @@ CREATE TABLE `items_receipe_d` (
   `items_receipem_id` int NOT NULL DEFAULT 0,
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
   `qty_unitid` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT ''
+  `seq_id` bigint NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_receipe_m` (
@@ -636,7 +636,7 @@ CREATE TABLE `items_receipe_m` (
   `m_qty` decimal(18,4) NOT NULL DEFAULT 0,
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
   `qty_unitid` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `valid_from` varchar(255) NOT NULL DEFAULT '',
   `valid_to` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -658,7 +658,7 @@ CREATE TABLE `items_sizes` (
   `itemsize_id` int NOT NULL DEFAULT 0,
   `min_price` decimal(18,4) NOT NULL DEFAULT 0,
   `retail_price` decimal(18,4) NOT NULL DEFAULT 0,
-  `size_id` varchar(100) NOT NULL DEFAULT '',
+  `size_id` bigint NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -682,7 +682,7 @@ CREATE TABLE `items_unit` (
   `itemsopening_id` int NOT NULL DEFAULT 0,
   `itemunit_id` int NOT NULL DEFAULT 0,
   `kg_ratio` decimal(18,4) NOT NULL DEFAULT 0,
-  `level` varchar(255) NOT NULL DEFAULT '',
+  `level` int NOT NULL DEFAULT 0,
   `location_id` int NOT NULL DEFAULT 0,
   `Location_name` varchar(255) NOT NULL DEFAULT '',
   `max_price` decimal(18,4) NOT NULL DEFAULT 0,
@@ -691,15 +691,15 @@ CREATE TABLE `items_unit` (
   `packing` varchar(255) NOT NULL DEFAULT '',
   `QtyUnitEqualTo` decimal(18,4) NOT NULL DEFAULT 0,
   `rate` decimal(18,4) NOT NULL DEFAULT 0,
-  `rate_UnitId` varchar(100) NOT NULL DEFAULT '',
-  `RateCurrency_Id` varchar(100) NOT NULL DEFAULT '',
+  `rate_UnitId` bigint NOT NULL DEFAULT 0,
+  `RateCurrency_Id` bigint NOT NULL DEFAULT 0,
   `RateCurrency_Name` varchar(255) NOT NULL DEFAULT '',
   `RateUnitEqualTo` decimal(18,4) NOT NULL DEFAULT 0,
   `RateUom_name` varchar(255) NOT NULL DEFAULT '',
   `ReOrder_Qty` decimal(18,4) NOT NULL DEFAULT 0,
   `retail_price` decimal(18,4) NOT NULL DEFAULT 0,
   `scancode` varchar(255) NOT NULL DEFAULT '',
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `Serial` varchar(255) NOT NULL DEFAULT '',
   `unit_id` int NOT NULL DEFAULT 0,
   `uom_name` varchar(255) NOT NULL DEFAULT '',
@@ -751,7 +751,7 @@ CREATE TABLE `oep_candidates` (
   `CNIC` varchar(255) NOT NULL DEFAULT '',
   `company_id` int NOT NULL DEFAULT 0,
   `DirectPassengerOrAgent_Id` int NOT NULL DEFAULT 0,
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `Embassy_Id` int NOT NULL DEFAULT 0,
   `EntryDate` datetime NULL,
   `EVisaNo` varchar(255) NOT NULL DEFAULT '',
@@ -861,9 +861,9 @@ CREATE TABLE `subscribables` (
 
 CREATE TABLE `transallowance` (
   `Customer_All` varchar(255) NOT NULL DEFAULT '',
-  `Customer_id` varchar(100) NOT NULL DEFAULT '',
+  `Customer_id` bigint NOT NULL DEFAULT 0,
   `Customer_Multiple` varchar(255) NOT NULL DEFAULT '',
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `DistDisc_Percent` decimal(18,4) NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `Free_ItemId` int NOT NULL DEFAULT 0,
@@ -902,7 +902,7 @@ CREATE TABLE `transallowance` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `transallowance_cust` (
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `TransAllowance_Id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -931,7 +931,7 @@ CREATE TABLE `veh_calibration_chart` (
   `Company_Id` int NOT NULL DEFAULT 0,
   `Control_No` varchar(255) NOT NULL DEFAULT '',
   `diameter_of_tank` varchar(255) NOT NULL DEFAULT '',
-  `Display_Id` varchar(100) NOT NULL DEFAULT '',
+  `Display_Id` bigint NOT NULL DEFAULT 0,
   `FiscalYear_Id` int NOT NULL DEFAULT 0,
   `GOVT_CERT_DATE` datetime NULL,
   `GOVT_CERT_NO` varchar(255) NOT NULL DEFAULT '',

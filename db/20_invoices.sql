@@ -16,7 +16,7 @@ CREATE TABLE `complain_maintenanceparam` (
   `Complain_Id` int NOT NULL DEFAULT 0,
   `Detail` text NOT NULL DEFAULT '',
   `Parameter` varchar(255) NOT NULL DEFAULT '',
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `Unit` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -47,7 +47,7 @@ CREATE TABLE `courier_manifestcolumns` (
   `CourierTracking_Id` int NOT NULL DEFAULT 0,
   `dated` datetime NULL,
   `DeliveryStatus_Id` int NOT NULL DEFAULT 0,
-  `id` varchar(100) NOT NULL DEFAULT '',
+  `id` bigint NOT NULL DEFAULT 0,
   `Packing_Charges` decimal(18,4) NOT NULL DEFAULT 0,
   `PerPickup_Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Pickup_Amount` decimal(18,4) NOT NULL DEFAULT 0,
@@ -90,7 +90,7 @@ CREATE TABLE `couriershipments` (
   `Delivered` varchar(255) NOT NULL DEFAULT '',
   `DeliveryCharges` decimal(18,4) NOT NULL DEFAULT 0,
   `DeliveryStatus_Id` int NOT NULL DEFAULT 0,
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `fiscalYear_id` int NOT NULL DEFAULT 0,
   `fuel_surcharge_amount` decimal(18,4) NOT NULL DEFAULT 0,
   `fuel_surcharge_percentage` decimal(18,4) NOT NULL DEFAULT 0,
@@ -143,7 +143,7 @@ CREATE TABLE `hotelroom_trans` (
   `Dated` datetime NULL,
   `Destination` varchar(255) NOT NULL DEFAULT '',
   `Detail` text NOT NULL DEFAULT '',
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `Driver_Name` varchar(255) NOT NULL DEFAULT '',
   `Driver_Number` varchar(255) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,
@@ -176,11 +176,11 @@ CREATE TABLE `repairorder` (
   `company_id` int NOT NULL DEFAULT 0,
   `cust_name` varchar(255) NOT NULL DEFAULT '',
   `customer_cell` varchar(255) NOT NULL DEFAULT '',
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `customer_name` varchar(255) NOT NULL DEFAULT '',
   `damage` varchar(255) NOT NULL DEFAULT '',
   `dated` datetime NULL,
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `dvd` varchar(255) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `hdd` varchar(255) NOT NULL DEFAULT '',
@@ -211,7 +211,7 @@ CREATE TABLE `repairorder_d` (
   `repairer_id` int NOT NULL DEFAULT 0,
   `repairorderD_id` int NOT NULL DEFAULT 0,
   `repairorderM_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`repairorderD_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -371,7 +371,7 @@ CREATE TABLE `saletax_d` (
   `tax_percent` decimal(18,4) NOT NULL DEFAULT 0,
   `tax_value` decimal(18,4) NOT NULL DEFAULT 0,
   `tax_weight` decimal(18,4) NOT NULL DEFAULT 0,
-  `TaxMethod_Id` varchar(100) NOT NULL DEFAULT '',
+  `TaxMethod_Id` bigint NOT NULL DEFAULT 0,
   `taxtype_id` int NOT NULL DEFAULT 0,
   `TempSaletaxD_Id` varchar(100) NOT NULL DEFAULT '',
   `TotalAfter_Commission` decimal(18,4) NOT NULL DEFAULT 0,
@@ -412,9 +412,9 @@ CREATE TABLE `saletax_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_d_assettag` (
-  `saletaxd_id` varchar(100) NOT NULL DEFAULT '',
+  `saletaxd_id` bigint NOT NULL DEFAULT 0,
   `saletaxDassetTag_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `serial` varchar(255) NOT NULL DEFAULT '',
   KEY (`saletaxDassetTag_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -430,13 +430,13 @@ CREATE TABLE `saletax_d_jobs` (
   `Checked` varchar(255) NOT NULL DEFAULT '',
   `Checked_Qty` decimal(18,4) NOT NULL DEFAULT 0,
   `Job_Qty` decimal(18,4) NOT NULL DEFAULT 0,
-  `Job_SaleTaxdId` varchar(100) NOT NULL DEFAULT '',
+  `Job_SaleTaxdId` bigint NOT NULL DEFAULT 0,
   `RaisePercent` decimal(18,4) NOT NULL DEFAULT 0,
   `RaiseQty` decimal(18,4) NOT NULL DEFAULT 0,
   `RaiseQtyUnit_id` int NOT NULL DEFAULT 0,
-  `saletaxd_id` varchar(100) NOT NULL DEFAULT '',
+  `saletaxd_id` bigint NOT NULL DEFAULT 0,
   `saletaxjob_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `TotalQty` decimal(18,4) NOT NULL DEFAULT 0,
   `TotalQtyUnit_id` int NOT NULL DEFAULT 0,
   `WastagePercent` decimal(18,4) NOT NULL DEFAULT 0,
@@ -445,7 +445,7 @@ CREATE TABLE `saletax_d_jobs` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_dpic` (
-  `saletaxd_id` varchar(100) NOT NULL DEFAULT ''
+  `saletaxd_id` bigint NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_m` (
@@ -503,7 +503,7 @@ CREATE TABLE `saletax_m` (
   `FreightRebate` decimal(18,4) NOT NULL DEFAULT 0,
   `Grandtotal` decimal(18,4) NOT NULL DEFAULT 0,
   `hold_id` int NOT NULL DEFAULT 0,
-  `Inv_Folio` varchar(255) NOT NULL DEFAULT '',
+  `Inv_Folio` bigint NOT NULL DEFAULT 0,
   `letterhead_id` int NOT NULL DEFAULT 0,
   `location_id` int NOT NULL DEFAULT 0,
   `m_rate` decimal(18,4) NOT NULL DEFAULT 0,
@@ -593,20 +593,20 @@ CREATE TABLE `saletax_m_settlement` (
   `Against_VoucherTypeId` int NOT NULL DEFAULT 0,
   `amount` decimal(18,4) NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
-  `saletaxm_id` varchar(100) NOT NULL DEFAULT '',
+  `saletaxm_id` bigint NOT NULL DEFAULT 0,
   `SaleTaxMsettlement_id` int NOT NULL AUTO_INCREMENT,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`SaleTaxMsettlement_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_mpic` (
-  `saletaxm_id` varchar(100) NOT NULL DEFAULT ''
+  `saletaxm_id` bigint NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletaxm_pic` (
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
-  `saletaxm_id` varchar(100) NOT NULL DEFAULT '',
+  `saletaxm_id` bigint NOT NULL DEFAULT 0,
   `saletaxmpic_id` int NOT NULL DEFAULT 0,
   KEY (`saletaxmpic_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -679,7 +679,7 @@ CREATE TABLE `subscription_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `subscription_duedates` (
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `subscriptiond_id` int NOT NULL DEFAULT 0,
   `subscriptionduedates_id` int NOT NULL DEFAULT 0,
   KEY (`subscriptionduedates_id`)

@@ -65,7 +65,7 @@ CREATE TABLE `coa` (
   `open_date` datetime NULL,
   `Owner_Id` int NOT NULL DEFAULT 0,
   `ref` varchar(255) NOT NULL DEFAULT '',
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0,
   KEY (`coa_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -75,7 +75,7 @@ CREATE TABLE `coa_d` (
   `coaD_id` int NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
   `rep_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `tag_id` int NOT NULL DEFAULT 0,
   KEY (`coaD_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -128,7 +128,7 @@ CREATE TABLE `tmp_accledger_aging` (
   `Open_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `Rep_Id` int NOT NULL DEFAULT 0,
   `seq` varchar(255) NOT NULL DEFAULT '',
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `Settled_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `Tag_Id` int NOT NULL DEFAULT 0,
   `user_id` int NOT NULL DEFAULT 0,
@@ -177,7 +177,7 @@ CREATE TABLE `tmp_pendingtrans` (
   `delivered_qty` decimal(18,4) NOT NULL DEFAULT 0,
   `item_id` int NOT NULL DEFAULT 0,
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
-  `saletaxd_id` varchar(100) NOT NULL DEFAULT '',
+  `saletaxd_id` bigint NOT NULL DEFAULT 0,
   `user_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -185,7 +185,7 @@ CREATE TABLE `tmp_pendingtrans_d` (
   `item_id` int NOT NULL DEFAULT 0,
   `m_saletaxd_id` int NOT NULL DEFAULT 0,
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
-  `saletaxd_id` varchar(100) NOT NULL DEFAULT ''
+  `saletaxd_id` bigint NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `tmp_vouchers_d` (

@@ -77,7 +77,7 @@ CREATE TABLE `tmp_saleretailprint` (
   `Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `SaleRetailD_Id` int NOT NULL DEFAULT 0,
   `SaleRetailM_Id` int NOT NULL DEFAULT 0,
-  `Seq_id` varchar(100) NOT NULL DEFAULT '',
+  `Seq_id` bigint NOT NULL DEFAULT 0,
   `user_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -101,8 +101,8 @@ CREATE TABLE `tmp_saletaxd_grouptag` (
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
   `Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `rate_unitequalto` decimal(18,4) NOT NULL DEFAULT 0,
-  `SaletaxM_Id` varchar(100) NOT NULL DEFAULT '',
-  `seq_Id` varchar(100) NOT NULL DEFAULT '',
+  `SaletaxM_Id` bigint NOT NULL DEFAULT 0,
+  `seq_Id` bigint NOT NULL DEFAULT 0,
   `Serial` varchar(255) NOT NULL DEFAULT '',
   `tax_percent` decimal(18,4) NOT NULL DEFAULT 0,
   `tax_value` decimal(18,4) NOT NULL DEFAULT 0,
@@ -118,17 +118,17 @@ CREATE TABLE `tmp_stkledgerfifo` (
   `Attrib5` varchar(255) NOT NULL DEFAULT '',
   `Cost` decimal(18,4) NOT NULL DEFAULT 0,
   `Currency_Id` int NOT NULL DEFAULT 0,
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `customer_name` varchar(255) NOT NULL DEFAULT '',
   `Dated` datetime NULL,
-  `Display_id` varchar(100) NOT NULL DEFAULT '',
+  `Display_id` bigint NOT NULL DEFAULT 0,
   `Item_id` int NOT NULL DEFAULT 0,
-  `locationD_id` varchar(100) NOT NULL DEFAULT '',
+  `locationD_id` bigint NOT NULL DEFAULT 0,
   `Primary_Id` int NOT NULL DEFAULT 0,
   `Qty_Issued` decimal(18,4) NOT NULL DEFAULT 0,
   `Qty_Received` decimal(18,4) NOT NULL DEFAULT 0,
-  `saletaxd_id` varchar(100) NOT NULL DEFAULT '',
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `saletaxd_id` bigint NOT NULL DEFAULT 0,
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `Serial` varchar(255) NOT NULL DEFAULT '',
   `user_id` int NOT NULL DEFAULT 0,
   `Vouchertype_Id` int NOT NULL DEFAULT 0
@@ -141,9 +141,9 @@ CREATE TABLE `tmp_stkledgerserial` (
   `dated` datetime NULL,
   `id` varchar(100) NOT NULL DEFAULT '',
   `item_id` int NOT NULL DEFAULT 0,
-  `locationd_id` varchar(100) NOT NULL DEFAULT '',
+  `locationd_id` bigint NOT NULL DEFAULT 0,
   `QtyC` decimal(18,4) NOT NULL DEFAULT 0,
-  `saletaxM_id` varchar(100) NOT NULL DEFAULT '',
+  `saletaxM_id` bigint NOT NULL DEFAULT 0,
   `user_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -181,7 +181,7 @@ CREATE TABLE `tmp_stktrialclosingonly` (
   `item_name` varchar(255) NOT NULL DEFAULT '',
   `ItemsCategory_id` int NOT NULL DEFAULT 0,
   `Location_Name` varchar(255) NOT NULL DEFAULT '',
-  `locationD_id` varchar(100) NOT NULL DEFAULT '',
+  `locationD_id` bigint NOT NULL DEFAULT 0,
   `QtyC` decimal(18,4) NOT NULL DEFAULT 0,
   `serial` varchar(255) NOT NULL DEFAULT '',
   `unit_id` int NOT NULL DEFAULT 0,

@@ -4,11 +4,11 @@
 
 CREATE TABLE `contract` (
   `company_id` int NOT NULL DEFAULT 0,
-  `contract_id` varchar(100) NOT NULL DEFAULT '',
+  `contract_id` bigint NOT NULL DEFAULT 0,
   `Contracted_Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Contracted_Weight` decimal(18,4) NOT NULL DEFAULT 0,
   `Dated` datetime NULL,
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `Owner_Id` int NOT NULL DEFAULT 0,
   `party_id` int NOT NULL DEFAULT 0,
@@ -18,7 +18,7 @@ CREATE TABLE `contract` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `contract_pic` (
-  `contract_id` varchar(100) NOT NULL DEFAULT '',
+  `contract_id` bigint NOT NULL DEFAULT 0,
   `contractpic_id` int NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
@@ -26,7 +26,7 @@ CREATE TABLE `contract_pic` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice` (
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `dated` datetime NULL,
   `process_jobtype_id` int NOT NULL DEFAULT 0,
   `processcontractor_name` varchar(255) NOT NULL DEFAULT '',
@@ -53,7 +53,7 @@ CREATE TABLE `processrice_input` (
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `processrice_id` int NOT NULL DEFAULT 0,
   `processriceinput_id` int NOT NULL AUTO_INCREMENT,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `weight` decimal(18,4) NOT NULL DEFAULT 0,
   KEY (`processriceinput_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -75,7 +75,7 @@ CREATE TABLE `processrice_loading` (
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `processrice_id` int NOT NULL DEFAULT 0,
   `processriceloading_id` int NOT NULL AUTO_INCREMENT,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `vehicle` varchar(255) NOT NULL DEFAULT '',
   KEY (`processriceloading_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -94,7 +94,7 @@ CREATE TABLE `processrice_output_by` (
   `processriceoutputby_id` int NOT NULL DEFAULT 0,
   `Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Rate_Amount` decimal(18,4) NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`processriceoutputby_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -113,7 +113,7 @@ CREATE TABLE `processrice_output_core` (
   `locationto_id` int NOT NULL DEFAULT 0,
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `processriceoutputcore_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`processriceoutputcore_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -124,14 +124,14 @@ CREATE TABLE `processrice_output_dustpowder` (
   `processriceoutputdustpowder_id` int NOT NULL DEFAULT 0,
   `Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Rate_Amount` decimal(18,4) NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`processriceoutputdustpowder_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_output_service` (
   `processrice_id` int NOT NULL DEFAULT 0,
   `processriceoutputservice_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `service_name` varchar(255) NOT NULL DEFAULT '',
   KEY (`processriceoutputservice_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -191,7 +191,7 @@ CREATE TABLE `salerice_articles_d` (
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `salerice_articles_id` int NOT NULL DEFAULT 0,
   `salerice_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `vehicle` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -200,7 +200,7 @@ CREATE TABLE `salerice_m` (
   `bardana_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `brokery` varchar(255) NOT NULL DEFAULT '',
   `company_id` int NOT NULL DEFAULT 0,
-  `customer_id` varchar(100) NOT NULL DEFAULT '',
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `dated` datetime NULL,
   `Display_Id` varchar(100) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,
@@ -226,7 +226,7 @@ CREATE TABLE `salerice_services_d` (
   `net_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `salerice_id` int NOT NULL DEFAULT 0,
   `salerice_services_id` int NOT NULL DEFAULT 0,
-  `seq_id` varchar(100) NOT NULL DEFAULT '',
+  `seq_id` bigint NOT NULL DEFAULT 0,
   `service_detail` text NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -242,7 +242,7 @@ CREATE TABLE `transferrice` (
   `bags_qty` decimal(18,4) NOT NULL DEFAULT 0,
   `brand_id` int NOT NULL DEFAULT 0,
   `crop_id` int NOT NULL DEFAULT 0,
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `emptybag_articleid` int NOT NULL DEFAULT 0,
   `emptybag_wt` varchar(255) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,

@@ -47,7 +47,7 @@ CREATE TABLE `log_updatecosting` (
   `cost` decimal(18,4) NOT NULL DEFAULT 0,
   `d_id` int NOT NULL DEFAULT 0,
   `dated` datetime NULL,
-  `display_id` varchar(100) NOT NULL DEFAULT '',
+  `display_id` bigint NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `item_id` int NOT NULL DEFAULT 0,
   `m_id` int NOT NULL DEFAULT 0,
@@ -82,7 +82,7 @@ CREATE TABLE `updatecosting_seq` (
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `item_prod` varchar(255) NOT NULL DEFAULT '',
   `item_prod_vouchertypeid` int NOT NULL DEFAULT 0,
-  `seq` varchar(255) NOT NULL DEFAULT '',
+  `seq` int NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
