@@ -822,4 +822,82 @@ Public Class ReportsTests
         ' The upload (as the user the screen names) is the 6-column export.
         Assert.StartsWith("Report: Dsr_TrialStkPortrait4Col_WithoutValues", New Net.WebClient With {.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")}.DownloadString("ftp://127.0.0.1/files/414-1-1-1.pdf"))
     End Sub
+    ' Stock entered through the invoice screen (Invoice4Tests' parties and items, today): 10 Widgets
+    ' and 4 Gadgets bought, 3 Widgets sold; the item's balance as the delivery note's line editor
+    ' shows it when that screen posts no stock table (StockEntries 0).
+    Private Shared Function InvoiceScreen(ByVal VoucherTypeId As Integer) As Frm_SaleTaxInvoice4
+        WaitFor(Function() App.mdiMain.MdiChildren.OfType(Of Frm_SaleTaxInvoice4).Any(Function(F) CInt(F.Tag) = VoucherTypeId), 10)
+        Return App.mdiMain.MdiChildren.OfType(Of Frm_SaleTaxInvoice4).First(Function(F) CInt(F.Tag) = VoucherTypeId)
+    End Function
+    Public Shared Sub BuyStock()
+        Invoice4Tests.MakeInvoice(InvoiceScreen(201), "Beta", "B-1", "Widget:10", "Gadget:4")
+    End Sub
+    Public Shared Sub SellStock()
+        Invoice4Tests.MakeInvoice(InvoiceScreen(200), "Alpha", "S-1", "Widget:3")
+    End Sub
+    Public Shared Sub BalanceInLineEditor()
+        Dim F As Frm_SaleTaxInvoice4 = InvoiceScreen(202)
+        F.Tb_Add.PerformClick() : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Last
+                      Invoice4Tests.PickFrom(D.SlcMultiCombo_Item, "Widget")
+                      Console.WriteLine("BALANCE: " & D.Txt_BalQtyC.Text)
+                      D.Close()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+    End Sub
+
+    ' The stock ledger of both items today in the layouts the setting picks (PrintType1_Id).
+    Public Shared Sub StockLedgerLayouts()
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        F.Dt_From.Value = Today
+        F.Dt_To.Value = Today.AddDays(1).AddSeconds(-1)
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C901", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C902", True)(0).Checked = True
+        For Each Layout As Integer In {15, 16, 17, 13, 4, 6, 8, 7, 10, 5}
+            Scalar("update vouchertype_reports set PrintType1_Id=@p0 where vouchertype_id=407", Layout)
+            GetType(rpt_LedgerStock3).GetMethod("Setup_VoucherType", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
+            Press(F.Cmd_ShowResults)
+            PrintViewer()
+        Next
+        PrintRows("select concat('ledger ', item_id), qty_in, qty_out, balance, rate, value_in, value_out from tmp_stkledgerserial where user_id=1 order by item_id, dated, id")
+        PrintRows("select concat('tax ', item_name), qty_in, qty_out, balance, tax_percent, tax_value, customer_name from tmp_stkledgertax where user_id=1 order by item_id, dated")
+        PrintRows("select concat('fifo ', Item_id), Qty_Received, Qty_Issued, customer_name from tmp_stkledgerfifo where user_id=1 order by Item_id, Dated")
+        PrintRows("select concat('rice ', location_id), bags_qty, net_wt, bal_bags, bal_net_wt from tmp_stkriceledger where user_id=1 order by location_id, dated, bags_qty")
+    End Sub
+
+    <Fact>
+    Public Sub StockLedgerLayoutsOfBoughtAndSoldItems()
+        Invoice4Tests.MakeData()
+        Scalar("update items set itemscategory_id=241 where item_id in (901, 902)")
+        Scalar("update vouchertype_reports set Item_VoucherTypeId=220, ItemType_VoucherTypeId=240 where vouchertype_id=407")
+        Scalar("update vouchertype_trans set StockEntries=0, ItemBalance_Visible=1 where vouchertype_id=202")
+        ' Rice (layout 13): 100 bags bought at godown 11, 40 of them moved to godown 12.
+        Scalar("delete from purchaserice; delete from transferrice")
+        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, bags, gross_weight, bag_weight, net_weight) values (1, 500, 1, 1, 1, now(), 11, 901, 7, 100, 5000, 0.5, 4950)")
+        Scalar("insert into transferrice (transferrice_Id, VoucherType_Id, display_id, fiscalyear_id, company_id, dated, locationfrom_id, locationto_id, article_id, crop_id, bags_qty, gross_wt, emptybag_wt, net_wt) values (1, 501, 1, 1, 1, now(), 11, 12, 901, 7, 40, 2000, 20, 1980)")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("open", "Purchase Invoice", "call", "ReportsTests.BuyStock", "open", "Sale Invoice", "call", "ReportsTests.SellStock",
+                                "open", "Delivery Note", "call", "ReportsTests.BalanceInLineEditor", "open", "Stock Ledger", "call", "ReportsTests.StockLedgerLayouts", "quit")
+        Finally
+            Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
+            Scalar("update vouchertype_trans set StockEntries=1 where vouchertype_id=202")
+        End Try
+        ' Widget: 10 in, 3 out at 120, 7 left (first in, first out: 3 of the 10 issued); Gadget: 4 in.
+        Assert.Contains("BALANCE: 7", Output)
+        For Each View As String In {"Dsr_LedgerStkMultiPortraitWithoutSerial | {tmp_stkledgerserial", "Dsr_LedgerStkRalneRex_Landscape | {tmp_stkledgerserial",
+                                    "Dsr_LedgerStkMulti_Tax_StoreMaterial | {tmp_stkledgertax", "Dsr_LedgerStkMultiPortrait_v31 | {tmp_stkledgerserial",
+                                    "Dsr_BalanceStk_Lot_FIFO_Value | {@Qty_Bal} <> 0.00 and {tmp_stkledgerfifo", "Dsr_LedgerStk_Rice | {tmp_stkriceledger"}
+            Assert.Contains("VIEW: " & View & ".user_Id}=1", Output)
+        Next
+        Assert.Contains("ROW: tax Inv4 Widget 0 3 7 0 0 Inv4 Alpha Stores", Output)
+        Assert.Contains("ROW: ledger 901 0 3 7 120 0 360", Output)
+        Assert.Contains("ROW: ledger 902 4 0 4 60 240 0", Output)
+        Assert.Contains("ROW: fifo 901 10 3 Inv4 Beta Mills", Output)
+        Assert.Contains("ROW: rice 11 -40 -1980 60 2970", Output)
+        Assert.DoesNotContain("ERROR", Output)
+    End Sub
 End Class
