@@ -875,9 +875,9 @@ Public Class ReportsTests
         Scalar("update vouchertype_reports set Item_VoucherTypeId=220, ItemType_VoucherTypeId=240 where vouchertype_id=407")
         Scalar("update vouchertype_trans set StockEntries=0, ItemBalance_Visible=1 where vouchertype_id=202")
         ' Rice (layout 13): 100 bags bought at godown 11, 40 of them moved to godown 12.
-        Scalar("delete from purchaserice; delete from transferrice")
-        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, bags, gross_weight, bag_weight, net_weight) values (1, 500, 1, 1, 1, now(), 11, 901, 7, 100, 5000, 0.5, 4950)")
-        Scalar("insert into transferrice (transferrice_Id, VoucherType_Id, display_id, fiscalyear_id, company_id, dated, locationfrom_id, locationto_id, article_id, crop_id, bags_qty, gross_wt, emptybag_wt, net_wt) values (1, 501, 1, 1, 1, now(), 11, 12, 901, 7, 40, 2000, 20, 1980)")
+        Scalar("delete from purchaserice where purchaserice_id=4001; delete from transferrice where transferrice_Id=4001")
+        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, bags, gross_weight, bag_weight, net_weight) values (4001, 500, 1, 1, 1, now(), 11, 901, 7, 100, 5000, 0.5, 4950)")
+        Scalar("insert into transferrice (transferrice_Id, VoucherType_Id, display_id, fiscalyear_id, company_id, dated, locationfrom_id, locationto_id, article_id, crop_id, bags_qty, gross_wt, emptybag_wt, net_wt) values (4001, 501, 1, 1, 1, now(), 11, 12, 901, 7, 40, 2000, 20, 1980)")
         Dim Output As String
         Try
             Output = RunAsAdmin("open", "Purchase Invoice", "call", "ReportsTests.BuyStock", "open", "Sale Invoice", "call", "ReportsTests.SellStock",
@@ -885,6 +885,7 @@ Public Class ReportsTests
         Finally
             Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
             Scalar("update vouchertype_trans set StockEntries=1 where vouchertype_id=202")
+            Scalar("delete from purchaserice where purchaserice_id=4001; delete from transferrice where transferrice_Id=4001")
         End Try
         ' Widget: 10 in, 3 out at 120, 7 left (first in, first out: 3 of the 10 issued); Gadget: 4 in.
         Assert.Contains("BALANCE: 7", Output)
