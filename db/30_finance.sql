@@ -272,7 +272,7 @@ CREATE TABLE `vouchers_m` (
   `Owner_Id` int NOT NULL DEFAULT 0,
   `posted` varchar(255) NOT NULL DEFAULT '',
   `vno_prefix` varchar(255) NOT NULL DEFAULT '',
-  `vno_suffix` varchar(255) NOT NULL DEFAULT '',
+  `vno_suffix` bigint NOT NULL DEFAULT 0,
   `voucher_id` int NOT NULL DEFAULT 0,
   `voucherd_id` int NOT NULL DEFAULT 0,
   `vouchersettlement_id` int NOT NULL DEFAULT 0,

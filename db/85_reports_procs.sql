@@ -53,7 +53,7 @@ BEGIN
   IF v_gl = 1 THEN
     INSERT INTO tt_accentries (coa_id, currency_id, tag_id, dated, amount, posted, vouchertype_id, m_id, d_id, vno, narration)
     SELECT d.coa_id, d.currency_id, d.tag_id, m.dated, d.amount, m.posted, m.vouchertype_id, m.voucher_id,
-           d.voucher_id2, CONCAT(m.vno_prefix, m.display_id, m.vno_suffix), d.narration
+           d.voucher_id2, CONCAT(m.vno_prefix, m.display_id, IF(m.vno_suffix = 0, '', m.vno_suffix)), d.narration
       FROM vouchers_d d
       INNER JOIN vouchers_m m ON m.voucher_id = d.voucher_id
       INNER JOIN coa ON coa.coa_id = d.coa_id
