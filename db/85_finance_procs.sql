@@ -205,5 +205,108 @@ BEGIN
 END $$
 
 
+-- The party ledger of the subscription screen (Frm_Subscription.Show_PartyLedger): the ledger of
+-- the account(s) in v_coa_id from v_dt_from to v_dt_to handed back as a result set (its opening
+-- line OB = 'OB', then the entries; Dated, OB, vno, open_amount are read). It takes no user id,
+-- so the rows are built under this connection's own key and removed again.
+DROP PROCEDURE IF EXISTS proc_accledger $$
+CREATE PROCEDURE proc_accledger(IN v_coa_id TEXT, IN v_dt_from DATETIME, IN v_dt_to DATETIME, IN v_Detailed INT)
+BEGIN
+  DECLARE v_key BIGINT DEFAULT -CONNECTION_ID();
+  CALL proc_accLedger_Multicurrency(v_coa_id, v_dt_from, v_dt_to, v_Detailed, 0, v_key);
+  DELETE FROM tmp_accledger WHERE user_id = v_key;
+END $$
+
+-- The ledger of the account(s) listed in v_coa_id (comma separated) from their company's own
+-- settings -> tmp_accledger for v_UserId; the cheque and complaint screens' party ledger reads
+-- the result set (v_InsertIntoTempTable = 0).
+DROP PROCEDURE IF EXISTS proc_accLedger_Multicurrency $$
+CREATE PROCEDURE proc_accLedger_Multicurrency(IN v_coa_id TEXT, IN v_dt_from DATETIME, IN v_dt_to DATETIME,
+    IN v_Detailed INT, IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT)
+BEGIN
+  DECLARE v_company, v_fiscalyear BIGINT DEFAULT 0;
+  DECLARE v_gl, v_inventory SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT coa.companies_id, coa.fiscalyear_id, c.GL_Included, c.Inventory_Included, c.FinancialsTable_Name
+    INTO v_company, v_fiscalyear, v_gl, v_inventory, v_table
+    FROM coa INNER JOIN companies c ON c.companies_id = coa.companies_id
+   WHERE FIND_IN_SET(coa.coa_id, REPLACE(v_coa_id, ' ', '')) > 0 LIMIT 1;
+  CALL proc_accLedger_Fill(v_coa_id, v_company, v_fiscalyear, v_dt_from, v_dt_to, v_InsertIntoTempTable, v_UserId,
+    v_gl, v_inventory, v_table, 0);
+END $$
+
+-- Common.Show_PartyLedger, version 2: the same into tmp_accledger for v_UserId. v_SMA 'A' takes
+-- every account of the company and year, any other value ('S') the account(s) in v_coa_id.
+DROP PROCEDURE IF EXISTS proc_accLedger_Multicurrency_v2 $$
+CREATE PROCEDURE proc_accLedger_Multicurrency_v2(IN v_coa_id TEXT, IN v_dt_from DATETIME, IN v_dt_to DATETIME,
+    IN v_Detailed INT, IN v_SMA VARCHAR(5), IN v_UserId BIGINT)
+BEGIN
+  DECLARE v_company, v_fiscalyear BIGINT DEFAULT 0;
+  DECLARE v_gl, v_inventory SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT coa.companies_id, coa.fiscalyear_id, c.GL_Included, c.Inventory_Included, c.FinancialsTable_Name
+    INTO v_company, v_fiscalyear, v_gl, v_inventory, v_table
+    FROM coa INNER JOIN companies c ON c.companies_id = coa.companies_id
+   WHERE FIND_IN_SET(coa.coa_id, REPLACE(v_coa_id, ' ', '')) > 0 LIMIT 1;
+  CALL proc_accLedger_Fill(IF(v_SMA = 'A', '', v_coa_id), v_company, v_fiscalyear, v_dt_from, v_dt_to, 1, v_UserId,
+    v_gl, v_inventory, v_table, 0);
+END $$
+
+-- The closing balance of the account(s) in v_coa_id at v_dt_to, handed back as a result set
+-- (coa_id, currency_id, balance) whatever v_InsertIntoTempTable says: it takes no user id to keep
+-- rows under, and each caller (the subscription screen's party balance) reads the rows.
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly(IN v_coa_id TEXT, IN v_dt_to DATETIME, IN v_InsertIntoTempTable SMALLINT)
+BEGIN
+  DECLARE v_key BIGINT DEFAULT -CONNECTION_ID();
+  CALL proc_acctrialClosingBalOnly_MultiCurrency(v_coa_id, v_dt_to, 0, v_key);
+  DELETE FROM tmp_acctrialclosingbalonly WHERE User_Id = v_key;
+END $$
+
+-- rpt_TrialAcc (4/6 columns of the ticked accounts): opening, debits and credits of the accounts
+-- in v_coa_id from v_dt_from to v_dt_to -> tmp_acctrial4col (and their entries -> tmp_acctrans)
+-- for v_UserId.
+DROP PROCEDURE IF EXISTS proc_acctrial4col_MultiCurrency $$
+CREATE PROCEDURE proc_acctrial4col_MultiCurrency(IN v_coa_id TEXT, IN v_dt_to DATETIME,
+    IN v_InsertIntoTempTable BIGINT, IN v_UserId BIGINT, IN v_dt_from DATETIME)
+BEGIN
+  DECLARE v_company, v_fiscalyear BIGINT DEFAULT 0;
+  DECLARE v_gl, v_inventory SMALLINT DEFAULT 1;
+  DECLARE v_table VARCHAR(64) DEFAULT '';
+  SELECT coa.companies_id, coa.fiscalyear_id, c.GL_Included, c.Inventory_Included, c.FinancialsTable_Name
+    INTO v_company, v_fiscalyear, v_gl, v_inventory, v_table
+    FROM coa INNER JOIN companies c ON c.companies_id = coa.companies_id
+   WHERE FIND_IN_SET(coa.coa_id, REPLACE(v_coa_id, ' ', '')) > 0 LIMIT 1;
+  CALL proc_accTrial4Col_Fill(v_company, v_fiscalyear, v_dt_from, v_dt_to, 1, v_UserId, v_gl, v_inventory, v_table, 0);
+  DELETE FROM tmp_acctrial4col WHERE User_Id = v_UserId AND FIND_IN_SET(coa_id, REPLACE(v_coa_id, ' ', '')) = 0;
+  DELETE FROM tmp_acctrans WHERE user_id = v_UserId AND FIND_IN_SET(coa_id, REPLACE(v_coa_id, ' ', '')) = 0;
+  IF v_InsertIntoTempTable = 0 THEN
+    SELECT coa_id, currency_id, tag_id, Opening, Debit, Credit FROM tmp_acctrial4col WHERE User_Id = v_UserId;
+  END IF;
+END $$
+
+-- rpt_TrialAcc, closing balances with heads: after proc_acctrialClosingBalOnly_MultiCurrency_all,
+-- each head account (coa.head_coaid) of the company and year gets in tmp_acctrialclosingbalonly
+-- the sum of the balances of all the accounts under it, per currency and user; rows of the heads
+-- made before are replaced.
+DROP PROCEDURE IF EXISTS proc_acctrialClosingBalOnly_MultiCurrency_All_Coaheadbal_Update $$
+CREATE PROCEDURE proc_acctrialClosingBalOnly_MultiCurrency_All_Coaheadbal_Update(IN v_companyid TEXT, IN v_fiscalyearid TEXT)
+BEGIN
+  DELETE t FROM tmp_acctrialclosingbalonly t
+   WHERE t.coa_id IN (SELECT head_coaid FROM coa WHERE companies_id = v_companyid AND fiscalyear_id = v_fiscalyearid);
+  INSERT INTO tmp_acctrialclosingbalonly (coa_id, currency_id, tag_id, Balance, User_Id)
+  WITH RECURSIVE up (coa_id, head_id) AS (
+    SELECT coa_id, head_coaid FROM coa
+     WHERE companies_id = v_companyid AND fiscalyear_id = v_fiscalyearid AND head_coaid <> 0
+    UNION ALL
+    SELECT up.coa_id, h.head_coaid FROM up
+     INNER JOIN coa h ON h.coa_id = up.head_id AND h.companies_id = v_companyid AND h.fiscalyear_id = v_fiscalyearid
+     WHERE h.head_coaid <> 0 AND h.head_coaid <> h.coa_id)
+  SELECT up.head_id, t.currency_id, 0, SUM(t.Balance), t.User_Id
+    FROM tmp_acctrialclosingbalonly t INNER JOIN up ON up.coa_id = t.coa_id
+   GROUP BY up.head_id, t.currency_id, t.User_Id;
+END $$
+
+
 DELIMITER ;
 

@@ -531,4 +531,30 @@ Public Class AdminTests
             RootSql("drop database if exists dornemex_import_src;")
         End Try
     End Sub
+
+    ' Deletes the user T_USERID on Frm_UserRights (answering Yes).
+    Public Shared Sub DeleteUser()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Find("U" & Environment.GetEnvironmentVariable("T_USERID"), True)(0)
+        Pump()
+        F.Tb_Delete.PerformClick()
+        Pump()
+    End Sub
+
+    <Fact>
+    Public Sub DeletingTheLastUserOfAProfileDeletesThatProfilesData()
+        MakeUser("t_lone", "pw", New Date(2027, 1, 1), ", Company_Id=9, FiscalYear_Id=9, Owner_Id=1")
+        Scalar("delete from vouchers_d where voucher_id in (3991, 3992); delete from vouchers_m where voucher_id in (3991, 3992); delete from coa where coa_id=3991")
+        Scalar("insert into coa (coa_id, coa_name, fiscalyear_id, companies_id) values (3991, 'Profile 9 cash', 9, 9)")
+        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalyear_id, companies_id, vouchertype_id) values (3991, 1, '2026-08-01', 9, 9, 302), (3992, 2, '2026-08-01', 1, 1, 302)")
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount) values (3991, 39911, 3991, 10), (3992, 39921, 3901, 10)")
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_USERID", CStr(Scalar("select user_id from users where user_name='t_lone'"))}},
+                                       "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.DeleteUser", "quit")
+        Assert.Contains("MSG: This was the last user existed for this company/fiscal-year profile.", Output)
+        Assert.Contains("MSG: User data deleted", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from users where user_name='t_lone'")))
+        Assert.Equal(0L, CLng(Scalar("select (select count(*) from coa where coa_id=3991) + (select count(*) from vouchers_m where voucher_id=3991) + (select count(*) from vouchers_d where voucher_id=3991)")))
+        ' The other profile keeps its data.
+        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=3992")))
+    End Sub
 End Class

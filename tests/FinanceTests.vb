@@ -946,4 +946,40 @@ Public Class FinanceTests
         Assert.Equal(6L, CLng(Scalar("select BillingMethod_Id from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
         Assert.Contains("PRINTED: Dsr_ItemsList", Output)
     End Sub
+
+    ' --- The party ledger and balance of the cheque, complaint and subscription screens (issues 13,
+    ' 14): Gamma's opening 5000 (2026-07-01), a receipt of 1200 and a debit note of 300. ---
+    Public Shared Sub PartyLedgerScenario()
+        Dim F As Form = App.mdiMain.MdiChildren.Last(Function(C) C.Visible)
+        Dim Find = Function(Name As String) F.Controls.Find(Name, True)(0)
+        Dim Customer As Object = Find("SlcMultiCombo_Customer")
+        Customer.MyId = "3913"
+        Customer.MyText = "Customer Gamma"
+        Press(Find("Cmd_ShowPartyLedger"))
+        Dim Grid As DataGridView = Find("Grd_PartyLedger")
+        ' Brings the ledger's tab to the front for a look by hand.
+        For Each Page As TabPage In {Grid.Parent, Grid.Parent.Parent}.OfType(Of TabPage)
+            CType(Page.Parent, TabControl).SelectedTab = Page
+        Next
+        Hold()
+        Console.WriteLine("LEDGER " & F.GetType.Name & ": " & String.Join(" | ", Grid.Rows.Cast(Of DataGridViewRow).Select(Function(R) Trim(R.Cells(2).Value & " " & R.Cells(3).Value))) & " BALANCE: " & Find("Lbl_PartyBalance").Text)
+    End Sub
+
+    <Fact>
+    Public Sub PartyLedgerOfChequeComplaintAndSubscriptionScreens()
+        MakeParties()
+        Scalar("insert into coa (coa_id, coa_name, head_coaid, ispostable, active, fiscalyear_id, companies_id, currency_id, open_amount, open_date) values (3913, 'Customer Gamma', 3900, 1, 1, 1, 1, 390, 5000, '2026-07-01')")
+        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, letterhead_id, active, fiscalyear_id, companies_id) values (3913, 3, 394, 396, 'Customer Gamma', 3913, 1, 1, 1, 1)")
+        Scalar("delete from vouchers_d where voucher_id in (3981, 3982) or coa_id=3913; delete from vouchers_m where voucher_id in (3981, 3982)")
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix, posted) values " &
+               "(3981, 81, 'Gamma pays', '2026-08-01', 1, 1, 302, 'RV', '', 1), (3982, 82, 'Gamma charged', '2026-09-01', 1, 1, 301, 'JV', '', 1)")
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, currency_id, amount, narration) values (3981, 39811, 3901, 390, 1200, ''), " &
+               "(3981, 39812, 3913, 390, -1200, ''), (3982, 39821, 3913, 390, 300, ''), (3982, 39822, 3902, 390, -300, '')")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Cheque Receipts", "call", "FinanceTests.PartyLedgerScenario",
+                                   "open", "Complaints", "call", "FinanceTests.PartyLedgerScenario", "open", "Subscriptions", "call", "FinanceTests.PartyLedgerScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        For Each Screen As String In {"Frm_ChequeReceiptIssue", "Frm_Complain", "Frm_Subscription"}
+            Assert.Contains("LEDGER " & Screen & ": 5,000.00 | RV81 -1,200.00 | JV82 300.00 BALANCE: 4,100.00", Output)
+        Next
+    End Sub
 End Class
