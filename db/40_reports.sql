@@ -136,15 +136,16 @@ CREATE TABLE `tmp_stkledgerfifo` (
 
 CREATE TABLE `tmp_stkledgerserial` (
   `attrib2` varchar(255) NOT NULL DEFAULT '',
-  `BalQty_CPL` decimal(18,4) NOT NULL DEFAULT 0,
+  `BalQty_CPL` varchar(255) NOT NULL DEFAULT '',
   `BalQtyC` decimal(18,4) NOT NULL DEFAULT 0,
   `dated` datetime NULL,
-  `id` varchar(100) NOT NULL DEFAULT '',
+  `id` bigint NOT NULL AUTO_INCREMENT,
   `item_id` int NOT NULL DEFAULT 0,
   `locationd_id` bigint NOT NULL DEFAULT 0,
   `QtyC` decimal(18,4) NOT NULL DEFAULT 0,
   `saletaxM_id` bigint NOT NULL DEFAULT 0,
-  `user_id` int NOT NULL DEFAULT 0
+  `user_id` int NOT NULL DEFAULT 0,
+  PRIMARY KEY (`id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `tmp_stkricebalance` (

@@ -375,8 +375,8 @@ BEGIN
   DEALLOCATE PREPARE stk_stmt;
 
   DELETE FROM tmp_stkledgerserial WHERE user_id = v_UserId;
-  INSERT INTO tmp_stkledgerserial (user_id, item_id, locationd_id, saletaxM_id, vouchertype_id, dated, OB, serial, qty_in, qty_out, balance, rate, value_in, value_out)
-  SELECT v_UserId, item_id, locationd_id, m_id, vouchertype_id, dated, OB, serial, IF(qty > 0, qty, 0), IF(qty < 0, -qty, 0),
+  INSERT INTO tmp_stkledgerserial (user_id, item_id, locationd_id, saletaxM_id, vouchertype_id, dated, OB, serial, QtyC, qty_in, qty_out, balance, rate, value_in, value_out)
+  SELECT v_UserId, item_id, locationd_id, m_id, vouchertype_id, dated, OB, serial, qty, IF(qty > 0, qty, 0), IF(qty < 0, -qty, 0),
          SUM(qty) OVER (PARTITION BY item_id, locationd_id ORDER BY OB DESC, dated, m_id, d_id ROWS UNBOUNDED PRECEDING),
          IF(v_ShowValue = 1, rate, 0), IF(v_ShowValue = 1 AND value > 0, value, 0), IF(v_ShowValue = 1 AND value < 0, -value, 0)
     FROM (SELECT item_id, locationd_id, 0 AS m_id, 0 AS d_id, 0 AS vouchertype_id, v_dt_from AS dated, 'OB' AS OB, '' AS serial,

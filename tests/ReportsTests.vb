@@ -856,11 +856,12 @@ Public Class ReportsTests
         Press(F.Cmd_Refresh)
         F.Tvw_COA.Nodes.Find("C901", True)(0).Checked = True
         F.Tvw_COA.Nodes.Find("C902", True)(0).Checked = True
-        For Each Layout As Integer In {15, 16, 17, 13, 4, 6, 8, 7, 10, 5}
+        For Each Layout As Integer In {15, 16, 17, 13, 11, 4, 6, 8, 7, 10, 5}
             Scalar("update vouchertype_reports set PrintType1_Id=@p0 where vouchertype_id=407", Layout)
             GetType(rpt_LedgerStock3).GetMethod("Setup_VoucherType", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
             Press(F.Cmd_ShowResults)
             PrintViewer()
+            If Layout = 11 Then PrintRows("select concat('running ', item_id), QtyC, BalQtyC from tmp_stkledgerserial where user_id=1 order by item_id, dated, QtyC desc")
         Next
         PrintRows("select concat('ledger ', item_id), qty_in, qty_out, balance, rate, value_in, value_out from tmp_stkledgerserial where user_id=1 order by item_id, dated, id")
         PrintRows("select concat('tax ', item_name), qty_in, qty_out, balance, tax_percent, tax_value, customer_name from tmp_stkledgertax where user_id=1 order by item_id, dated")
@@ -896,6 +897,8 @@ Public Class ReportsTests
         Next
         Assert.Contains("ROW: tax Inv4 Widget 0 3 7 0 0 Inv4 Alpha Stores", Output)
         Assert.Contains("ROW: ledger 901 0 3 7 120 0 360", Output)
+        ' Layout 11's running balance, worked out in the screen's code row by row.
+        Assert.Contains("ROW: running 901 -3 7", Output)
         Assert.Contains("ROW: ledger 902 4 0 4 60 240 0", Output)
         Assert.Contains("ROW: fifo 901 10 3 Inv4 Beta Mills", Output)
         Assert.Contains("ROW: rice 11 -40 -1980 60 2970", Output)
