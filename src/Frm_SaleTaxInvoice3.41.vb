@@ -1076,6 +1076,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         subscription.Value = Subscription_Included
         Dim FinancialsTable_Param As MySqlParameter = cmd.Parameters.Add("v_FinancialsTable_Name", MySqlDbType.String)
         FinancialsTable_Param.Value = FinancialsTable_Name
+        cmd.Parameters.Add("v_ZeroTransInclude", MySqlDbType.Int16).Value = 0
         ' 0 lets the procedure run with no time limit.
         cmd.CommandTimeout = 0
         cmd.ExecuteNonQuery()
