@@ -257,6 +257,7 @@ Partial Public Class Frm_Customers3
         Grd_FamilyMembers.RowCount = 0
         Grd_CoaOpening.RowCount = 0
         Grd_Subscription.RowCount = 0
+        Grd_Pics.RowCount = 0
         For Each DayBox As CheckBox In {chk_DDsunday, chk_DDMonday, chk_DDTuesday, chk_DDwednesday, chk_DDthursday, chk_DDfri, chk_DDsat}
             DayBox.CheckState = CheckState.Unchecked
         Next
