@@ -55,7 +55,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
                     MycmdD.Parameters.AddWithValue("@Dated", MySqlDateTime(Grd_Schedule.Rows(i).Cells("Dated").Value))
                     ' Single quotes in the description are stored as backticks, in every insert
                     ' and update path alike.
-                    MycmdD.Parameters.AddWithValue("@Description", Replace(Grd_Schedule.Rows(i).Cells("Description").Value, "'", "`"))
+                    MycmdD.Parameters.AddWithValue("@Description", Replace(Grd_Schedule.Rows(i).Cells("Description").Value, "'", "`") & "")
                     MycmdD.Parameters.AddWithValue("@Currency_Id", Grd_Schedule.Rows(i).Cells("Curr_Id").Value)
                     MycmdD.Parameters.AddWithValue("@Amount", Net_Amount)
                     MycmdD.ExecuteNonQuery()
@@ -102,7 +102,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
                             MycmdD.Parameters.AddWithValue("@SchTransD_Id", Grd_Schedule.Rows(i).Cells("SchTransD_Id").Value)
                             MycmdD.Parameters.AddWithValue("@SchTransM_Id", Val(Txt_VoucherId.Text))
                             MycmdD.Parameters.AddWithValue("@Dated", MySqlDateTime(Grd_Schedule.Rows(i).Cells("Dated").Value))
-                            MycmdD.Parameters.AddWithValue("@Description", Replace(Grd_Schedule.Rows(i).Cells("Description").Value, "'", "`"))
+                            MycmdD.Parameters.AddWithValue("@Description", Replace(Grd_Schedule.Rows(i).Cells("Description").Value, "'", "`") & "")
                             MycmdD.Parameters.AddWithValue("@Currency_Id", Grd_Schedule.Rows(i).Cells("Curr_Id").Value)
                             MycmdD.Parameters.AddWithValue("@Amount", Net_Amount)
                             MycmdD.ExecuteNonQuery()
@@ -110,7 +110,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
                             Dim Net_Amount As Decimal = MyConvertToDecimal(Grd_Schedule.Rows(i).Cells("Debit").Value) - MyConvertToDecimal(Grd_Schedule.Rows(i).Cells("Credit").Value)
                             Dim MycmdD As New MySqlCommand("update scheduled_trans_d set  Dated=@Dated,Description=@Description,currency_id=@Currency_Id,amount=@Amount where SchTransD_Id=@SchTransD_Id", conn)
                             MycmdD.Parameters.AddWithValue("@Dated", MySqlDateTime(Grd_Schedule.Rows(i).Cells("Dated").Value))
-                            MycmdD.Parameters.AddWithValue("@Description", Replace(Grd_Schedule.Rows(i).Cells("Description").Value, "'", "`"))
+                            MycmdD.Parameters.AddWithValue("@Description", Replace(Grd_Schedule.Rows(i).Cells("Description").Value, "'", "`") & "")
                             MycmdD.Parameters.AddWithValue("@Currency_Id", Grd_Schedule.Rows(i).Cells("Curr_Id").Value)
                             MycmdD.Parameters.AddWithValue("@Amount", Net_Amount)
                             MycmdD.Parameters.AddWithValue("@SchTransD_Id", Grd_Schedule.Rows(i).Cells("SchTransD_Id").Value)

@@ -521,8 +521,9 @@ Public Class FinanceTests
         GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Flags).Invoke(F.SlcMultiCombo_Voucher, Nothing) : Pump(0.2)
         Dim Listed As DataTable = F.SlcMultiCombo_Voucher.Table
         GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", Flags).Invoke(F.SlcMultiCombo_Voucher, {Listed.Rows.IndexOf(Listed.Select("Id=3997")(0))}) : Pump(0.2)
+        ' The first instalment is left without a description.
         OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceipt_AddEdit)(Sub(D)
-                                                                               D.Txt_Description.Text = "Advance"
+                                                                               D.Txt_Description.Text = ""
                                                                                D.Txt_Amount.Text = "1500"
                                                                                Press(D.Cmd_Save)
                                                                            End Sub)
