@@ -18,7 +18,7 @@ Public Class Rice3Tests
         Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) values (5791, 'Mill Contractor', 1, 3, 0, -7500, '2026-01-01', 579, 1, 1, 1, 5791)")
         Scalar("delete from items where item_id in (5751, 5753, 5754)")
         Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5753, 'Rice Bran', 1, 1, 575, 1, 1), (5754, 'Paddy', 1, 1, 575, 1, 1)")
-        For Each T In {"processrice", "processrice_input", "processrice_output_core", "processrice_output_by", "processrice_loading", "processrice_output_dustpowder", "processrice_output_service", "purchaserice", "salerice_m", "salerice_articles_d"}
+        For Each T In {"processrice", "processrice_input", "processrice_output_core", "processrice_output_by", "processrice_loading", "processrice_output_dustpowder", "processrice_output_service", "purchaserice", "transferrice", "salerice_m", "salerice_articles_d"}
             Scalar("delete from " & T)
         Next
         Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, brand_id, bags, bag_packing, gross_weight, bag_weight, net_weight) values (1, 521, 1, 1, 1, now(), 5161, 5754, 5141, 5151, 100, 49.5, 5000, 0.5, 4950), (2, 521, 2, 1, 1, now(), 5162, 5754, 5141, 5151, 40, 49.5, 2000, 0.5, 1980)")
