@@ -86,6 +86,10 @@ SystemLog /var/log/dornemex-ftp.log
   AllowOverwrite on
 </Directory>
 CONF
-if ! (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null; then
+# Ours runs with its own pid file; a proftpd that the package started with its default
+# configuration holds port 21 with the system's users, so it is stopped first.
+if ! { [ -f /run/dornemex-ftp.pid ] && kill -0 "$(cat /run/dornemex-ftp.pid)" 2>/dev/null; }; then
+  service proftpd stop >/dev/null 2>&1 || pkill -x proftpd || true
+  for i in $(seq 10); do (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null || break; sleep 1; done
   proftpd -c "$FTP_ETC/proftpd.conf" </dev/null >/dev/null 2>&1
 fi
