@@ -38,10 +38,17 @@ Friend Module Db
         Using P As Process = Process.Start(Info)
             ' A run that hangs is ended after five minutes (its test then fails on what it printed),
             ' and its login is released so that the next runs can log in.
+            ' Both pipes are read (a full one would block the child); a run that hangs, ends
+            ' abnormally or reports an error is printed whole to the runner's output.
             Dim Output As Threading.Tasks.Task(Of String) = P.StandardOutput.ReadToEndAsync()
-            If Not P.WaitForExit(300000) Then
+            Dim Errors As Threading.Tasks.Task(Of String) = P.StandardError.ReadToEndAsync()
+            Dim Ended As Boolean = P.WaitForExit(300000)
+            If Not Ended Then
                 P.Kill()
                 Scalar("update users set Logged_In=0")
+            End If
+            If Not Ended OrElse P.ExitCode <> 0 OrElse Output.Result.Contains("ERROR:") Then
+                Console.WriteLine("RUN " & String.Join(" ", Steps) & If(Ended, " (exit " & P.ExitCode & ")", " (killed)") & ":" & vbLf & Output.Result & Errors.Result)
             End If
             Return Output.Result
         End Using
