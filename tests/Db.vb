@@ -47,7 +47,7 @@ Friend Module Db
                 P.Kill()
                 Scalar("update users set Logged_In=0")
             End If
-            If Not Ended OrElse P.ExitCode <> 0 OrElse Output.Result.Contains("ERROR:") Then
+            If Not Ended OrElse P.ExitCode <> 0 OrElse Output.Result.Contains("ERROR:") OrElse Output.Result.Contains("UNHANDLED:") Then
                 Console.WriteLine("RUN " & String.Join(" ", Steps) & If(Ended, " (exit " & P.ExitCode & ")", " (killed)") & ":" & vbLf & Output.Result & Errors.Result)
             End If
             Return Output.Result

@@ -5,6 +5,9 @@ Imports MySql.Data.MySqlClient
 ' of steps, and reads what it prints.
 Public Module Program
     Public Function Main(ByVal Args As String()) As Integer
+        ' An exception that escapes an event handler ends Mono's message loop when no handler is
+        ' set (Windows offers Continue); the run goes on and prints it, with its stack.
+        AddHandler Application.ThreadException, Sub(S, E) Console.WriteLine("UNHANDLED: " & E.Exception.ToString)
         Dim I As Integer = 0
         While I < Args.Length
             Select Case Args(I)
