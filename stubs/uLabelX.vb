@@ -1,6 +1,7 @@
 ' Stands in for the outside label control iGreen.Controls.uControls.uLabelX.uLabelX: a Label
 ' that draws a border of its own (colour, width, dash style, and which sides by BorderStyle). With
-' no text and no border it is see-through, as the screens' blank overlays over locked fields expect.
+' no text it is out of sight, border and all, as the screens' blank overlays over a saved record's
+' fields expect: the fields stay in sight (it does not keep clicks from them).
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 
@@ -28,18 +29,23 @@ Namespace iGreen.Controls.uControls.uLabelX
         Private _borderWidth As Single = 1.0!
         Private _borderDashStyle As DashStyle = DashStyle.Solid
 
+        Private _shown As Boolean = True
+
         Public Sub New()
             SetStyle(ControlStyles.ResizeRedraw, True)
-            SeeThroughWhenBlank()
+            MyBase.SetVisibleCore(False)
         End Sub
 
-        Private Sub SeeThroughWhenBlank()
-            Region = If(Text = "" AndAlso _borderStyle = Common.BorderStyles.None, New Region(Rectangle.Empty), Nothing)
+        ' Blank, it stays out of sight whatever Visible the screen sets (a window of its own covers
+        ' the controls under it on Mono, whatever its region).
+        Protected Overrides Sub SetVisibleCore(value As Boolean)
+            _shown = value
+            MyBase.SetVisibleCore(value AndAlso Text <> "")
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             MyBase.OnTextChanged(e)
-            SeeThroughWhenBlank()
+            MyBase.SetVisibleCore(_shown AndAlso Text <> "")
         End Sub
 
         <DefaultValue(GetType(Common.BorderStyles), "None")>
@@ -49,7 +55,6 @@ Namespace iGreen.Controls.uControls.uLabelX
             End Get
             Set(value As Common.BorderStyles)
                 _borderStyle = value
-                SeeThroughWhenBlank()
                 Invalidate()
             End Set
         End Property
