@@ -52,14 +52,17 @@ INSERT INTO freightpaidby (freightpaidby_Id, freightpaidby_Name)
 SELECT 2, 'Paid by Party' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM freightpaidby WHERE freightpaidby_Id = 2);
 
 -- admin's layout of the entry tab (Locate_Objects reads each panel's bounds here; without a row
--- every panel starts as a 200 x 200 box): 1 header (below the toolbar), 2 lines, 4 settlement,
--- 5 totals.
+-- every panel starts as a 200 x 200 box at 20, 20): 1 header (below the toolbar), 2 lines,
+-- 4 settlement, 5 totals, 7 attachments and 8 asset tags (both shown as the screen opens: below the
+-- lines, not over the toolbar).
 INSERT INTO vouchertype_sizelocation (User_Id, Vouchertype_Id, Object_Id, `left`, Top, Width, Height)
 SELECT 1, 250, o.Object_Id, o.l, o.t, o.w, o.h
   FROM (SELECT 1 AS Object_Id, '20' AS l, '45' AS t, '1000' AS w, '170' AS h
         UNION ALL SELECT 2, '20', '225', '760', '330'
         UNION ALL SELECT 4, '790', '225', '230', '150'
-        UNION ALL SELECT 5, '790', '385', '230', '300') o;
+        UNION ALL SELECT 5, '790', '385', '230', '300'
+        UNION ALL SELECT 7, '330', '560', '302', '158'
+        UNION ALL SELECT 8, '20', '560', '302', '329') o;
 
 -- admin's rights: right_id = vouchertype_id*100 + accesstype_id, for the access types the
 -- screens check (Add, Edit, Delete, Print, Search, Open, Setup, Add/Edit/Del Item, Add Linked
