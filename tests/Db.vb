@@ -31,8 +31,17 @@ Friend Module Db
                Id, Name, Global.DORNEMEX.AES_Encrypt(Password, "YOUR_AES_KEY"), Global.DORNEMEX.AES_Encrypt(Global.DORNEMEX.MySqlDateTime(ValidUpto), Name))
     End Sub
 
-    ' Runs the program from its start in a child process with the given steps (see Program).
+    ' Runs the program from its start in a child process with the given steps (see Program); a run
+    ' that libgdiplus stopped (exit code 3, see Program) is repeated once.
     Public Function Run(ParamArray Steps As String()) As String
+        Dim ExitCode As Integer
+        Dim Output As String = RunOnce(Steps, ExitCode)
+        If ExitCode <> 3 Then Return Output
+        Scalar("update users set Logged_In=0")
+        Return RunOnce(Steps, ExitCode)
+    End Function
+
+    Private Function RunOnce(ByVal Steps As String(), ByRef ExitCode As Integer) As String
         Dim Info As New ProcessStartInfo("mono", """" & GetType(Db).Assembly.Location & """ " & String.Join(" ", Steps.Select(Function(S) """" & S & """"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using P As Process = Process.Start(Info)
@@ -50,6 +59,7 @@ Friend Module Db
             If Not Ended OrElse P.ExitCode <> 0 OrElse Output.Result.Contains("ERROR:") OrElse Output.Result.Contains("UNHANDLED:") Then
                 Console.WriteLine("RUN " & String.Join(" ", Steps) & If(Ended, " (exit " & P.ExitCode & ")", " (killed)") & ":" & vbLf & Output.Result & Errors.Result)
             End If
+            ExitCode = If(Ended, P.ExitCode, -1)
             Return Output.Result
         End Using
     End Function

@@ -4,10 +4,38 @@ Imports MySql.Data.MySqlClient
 ' login ends the process on some refusals, Quit ends it) runs it in a child process with a list
 ' of steps, and reads what it prints.
 Public Module Program
+    ' A GDI+ error of libgdiplus (seen at random under Xvfb, late in a full run) comes back on
+    ' every repaint of the control it hit, so the run could not go on: it prints the controls that
+    ' can no longer be drawn and ends with code 3, which Db.Run repeats once.
+    Private Sub Unhandled(ByVal Sender As Object, ByVal E As Threading.ThreadExceptionEventArgs)
+        Console.WriteLine("UNHANDLED: " & E.Exception.ToString)
+        If E.Exception.Message.Contains("GDI+") Then
+            For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+                PrintUndrawable(F)
+            Next
+            Console.Out.Flush()
+            Environment.Exit(3)
+        End If
+    End Sub
+
+    Private Sub PrintUndrawable(ByVal C As Control)
+        If Not C.Visible Then Return
+        Try
+            Using G As System.Drawing.Graphics = C.CreateGraphics()
+                G.FillRectangle(System.Drawing.Brushes.White, 0, 0, 1, 1)
+            End Using
+        Catch X As Exception
+            Console.WriteLine("UNDRAWABLE: " & C.Name & " (" & C.GetType.Name & ") " & C.Bounds.ToString & " in " & If(C.Parent Is Nothing, "-", C.Parent.Name) & ": " & X.Message)
+        End Try
+        For Each Child As Control In C.Controls
+            PrintUndrawable(Child)
+        Next
+    End Sub
+
     Public Function Main(ByVal Args As String()) As Integer
         ' An exception that escapes an event handler ends Mono's message loop when no handler is
         ' set (Windows offers Continue); the run goes on and prints it, with its stack.
-        AddHandler Application.ThreadException, Sub(S, E) Console.WriteLine("UNHANDLED: " & E.Exception.ToString)
+        AddHandler Application.ThreadException, AddressOf Unhandled
         Dim I As Integer = 0
         While I < Args.Length
             Select Case Args(I)
