@@ -56,6 +56,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                 FlowLayoutPanel1.Left = 0
                 FlowLayoutPanel1.Height = 5000
                 FlowLayoutPanel1.Width = 525
+                ' Anchored to the right and bottom, an auto-sized panel is widened by the anchor
+                ' distance on every layout pass under Mono, until it can no longer be drawn.
+                FlowLayoutPanel1.Anchor = AnchorStyles.Top Or AnchorStyles.Left
 
                 FlowLayoutPanel1.AutoSize = True
                 ' The 100 and 20 pixels leave room for the form's title bar and borders around the
