@@ -26,6 +26,12 @@ INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
   DetailColumn_Sorting, Aging_Visible, DetailLinked_crosscheck_vouchertypeid, Job_Visible, Order_Visible,
   Contract_Visible)
 VALUES (250, 1, 1, 'Frm_SaleTaxInvoice3', 253, 254, 255, 101, 1, 1, 2, 0, 1, 4, 256, 257, 1, 'IQRA', 0, '0', 0, 0, 0);
+-- The header shows number, date, reference, letterhead and the party first (folio, reference
+-- date, PO, delivery date, zone and party code are off): under Mono only its first column is in
+-- sight. A line's item is picked in the line editor (with Serial2 on, it comes from a scanned
+-- second serial and the item picker is locked).
+UPDATE vouchertype_trans SET PO_NoDate_Visible = 0, DeliveryDateValidity_Visible = 0, zone_visible = 0,
+    PartyId_Visible = 0, Folio_Visible = 0, RefDate_Visible = 0, Serial2_Visible = 0 WHERE vouchertype_id = 250;
 
 -- The printing screen prints the invoices of voucher type 250 in layout 4; a sale's lines have
 -- no destination location and they are against no other voucher, so those columns are off.

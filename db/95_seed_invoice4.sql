@@ -44,6 +44,13 @@ VALUES
 -- Aging, and the documents a settlement is set against, count from this date (the lists filter
 -- dated >= AgingStarting_Date). These trade documents carry no value addition (landed cost).
 UPDATE vouchertype_trans SET AgingStarting_Date = '2000-01-01', ValueAddition_Visible = 0 WHERE vouchertype_id IN (200, 201, 202);
+-- The header shows head, number, date, reference, cell-number search and the party first (PO,
+-- delivery date, zone, party code, folio and reference date are off): under Mono only its first
+-- column is in sight. A line's item is picked in the line editor (with Serial2 on, it comes from a
+-- scanned second serial and the item picker is locked).
+UPDATE vouchertype_trans SET PO_NoDate_Visible = 0, DeliveryDateValidity_Visible = 0, zone_visible = 0,
+    PartyId_Visible = 0, Folio_Visible = 0, RefDate_Visible = 0, Serial2_Visible = 0
+ WHERE vouchertype_id IN (200, 201, 202);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.
@@ -72,12 +79,12 @@ SELECT 2, 'Paid by Party' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM freightpaidb
 INSERT INTO vouchertype_sizelocation (User_Id, Vouchertype_Id, Object_Id, `left`, Top, Width, Height, `right`, bottom)
 SELECT 1, v.vouchertype_id, o.Object_Id, o.l, o.t, o.w, o.h, '', ''
   FROM vouchertype v
-  CROSS JOIN (SELECT 1 AS Object_Id, '20' AS l, '45' AS t, '1000' AS w, '170' AS h
-              UNION ALL SELECT 2, '20', '225', '760', '330'
-              UNION ALL SELECT 4, '790', '225', '230', '150'
-              UNION ALL SELECT 5, '790', '385', '230', '300'
-              UNION ALL SELECT 7, '330', '560', '302', '158'
-              UNION ALL SELECT 8, '20', '560', '302', '329') o
+  CROSS JOIN (SELECT 1 AS Object_Id, '20' AS l, '45' AS t, '1000' AS w, '230' AS h
+              UNION ALL SELECT 2, '20', '285', '760', '330'
+              UNION ALL SELECT 4, '790', '285', '230', '150'
+              UNION ALL SELECT 5, '790', '445', '230', '300'
+              UNION ALL SELECT 7, '330', '620', '302', '158'
+              UNION ALL SELECT 8, '20', '620', '302', '329') o
  WHERE v.vouchertype_id IN (200, 201, 202);
 
 -- The invoice screen reads the captions and switches of its item list (Item_VoucherTypeId) from

@@ -1,7 +1,7 @@
 ' Stands in for the outside multi-column combo control slcMultiCombo (namespace slcMultiCombo).
 ' A text box with a drop-down list: typing (or Down/F4 or the arrow button) raises Dropdown, in
-' which the program fills Table from what was typed (MyText); the rows of Table are listed with
-' the columns in ColumnsToDisplay, and picking one by mouse or keys (Up/Down, PageUp/PageDown,
+' which the program fills Table from what was typed (MyText); the rows of Table are listed, in a
+' grid laid over the form below the box, with the columns in ColumnsToDisplay, and picking one by mouse or keys (Up/Down, PageUp/PageDown,
 ' Enter; Escape closes) sets SelectedRow, MyId (the DisplayMember column) and MyText, and raises
 ' AfterSelectEvent. Typing again clears MyId and SelectedRow.
 Imports System.ComponentModel
@@ -19,8 +19,7 @@ Namespace slcMultiCombo
 
         Private ReadOnly _text As New TextBox
         Private ReadOnly _button As New Button
-        Private ReadOnly _grid As New DataGridView
-        Private ReadOnly _drop As New ToolStripDropDown
+        Private ReadOnly _grid As New DataGridView With {.Visible = False, .BorderStyle = BorderStyle.FixedSingle}
         Private _table As DataTable
         Private _columns As String()
         Private _selectedRow As DataRow
@@ -47,10 +46,6 @@ Namespace slcMultiCombo
             _grid.SelectionMode = DataGridViewSelectionMode.FullRowSelect
             _grid.BackgroundColor = SystemColors.Window
             _grid.BindingContext = New BindingContext
-            Dim host As New ToolStripControlHost(_grid) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
-            _drop.Padding = Padding.Empty
-            _drop.AutoSize = False
-            _drop.Items.Add(host)
 
             AddHandler _text.TextChanged, AddressOf Text_TextChanged
             AddHandler _text.KeyDown, AddressOf Text_KeyDown
@@ -59,12 +54,12 @@ Namespace slcMultiCombo
             AddHandler _button.Paint, AddressOf Button_Paint
             AddHandler _grid.CellClick, AddressOf Grid_CellClick
             AddHandler _grid.KeyDown, AddressOf Grid_KeyDown
-            AddHandler _drop.Closed, AddressOf Drop_Closed
+            AddHandler _grid.LostFocus, AddressOf Grid_LostFocus
         End Sub
 
-        ' The drop-down is no child control: it goes with the combo, while the display is still open.
+        ' The list is a child of the form, not of the combo: it goes with the combo.
         Protected Overrides Sub Dispose(disposing As Boolean)
-            If disposing Then _drop.Dispose()
+            If disposing Then _grid.Dispose()
             MyBase.Dispose(disposing)
         End Sub
 
@@ -100,7 +95,7 @@ Namespace slcMultiCombo
             End Get
             Set(value As DataTable)
                 _table = value
-                If _drop.Visible Then BindList()
+                If _grid.Visible Then BindList()
             End Set
         End Property
 
@@ -115,7 +110,7 @@ Namespace slcMultiCombo
             End Get
             Set(value As String())
                 _columns = value
-                If _drop.Visible Then BindList()
+                If _grid.Visible Then BindList()
             End Set
         End Property
 
@@ -131,15 +126,30 @@ Namespace slcMultiCombo
             _text.Focus()
         End Sub
 
+        ' A drop-down window of its own (ToolStripDropDown) took the keys typed into the box and
+        ' showed its grid out of sight under Mono: the list is laid over the form instead.
         Private Sub OpenList()
             RaiseEvent Dropdown()
+            Dim host As Form = FindForm()
+            If host Is Nothing Then Return
+            If _grid.Parent IsNot host Then host.Controls.Add(_grid)
+            ' Shown before it is filled: a hidden grid measures its cells too narrow.
+            _grid.Location = host.PointToClient(PointToScreen(New Point(0, Height)))
+            _grid.BringToFront()
+            _grid.Visible = True
             BindList()
-            If _grid.Rows.Count = 0 Then
-                _drop.Close()
-                Return
-            End If
-            If Not _drop.Visible Then _drop.Show(Me, New Point(0, Height))
+            If _grid.Rows.Count = 0 Then CloseList()
             _text.Focus()
+        End Sub
+
+        Private Sub CloseList()
+            If Not _grid.Visible Then Return
+            _grid.Visible = False
+            ' Focus went from the list to elsewhere: the box has been left.
+            If _lostFocusPending AndAlso Not _text.Focused Then
+                _lostFocusPending = False
+                OnLostFocus(EventArgs.Empty)
+            End If
         End Sub
 
         Private Sub BindList()
@@ -163,7 +173,12 @@ Namespace slcMultiCombo
             Dim width = 2
             For Each col As DataGridViewColumn In _grid.Columns
                 If Not col.Visible Then Continue For
-                col.Width = Math.Min(300, col.GetPreferredWidth(DataGridViewAutoSizeColumnMode.AllCells, True))
+                ' Mono's GetPreferredWidth gives a few pixels: the header and cell texts are measured.
+                Dim textWidth = TextRenderer.MeasureText(col.HeaderText, _grid.Font).Width
+                For Each gridRow As DataGridViewRow In _grid.Rows
+                    textWidth = Math.Max(textWidth, TextRenderer.MeasureText(Convert.ToString(gridRow.Cells(col.Index).FormattedValue), _grid.Font).Width)
+                Next
+                col.Width = Math.Min(300, textWidth + 10)
                 width += col.Width
             Next
             If _grid.Rows.Count > MaxVisibleRows Then width += SystemInformation.VerticalScrollBarWidth
@@ -171,8 +186,6 @@ Namespace slcMultiCombo
             Dim height = _grid.ColumnHeadersHeight + rowHeight * Math.Max(1, Math.Min(_grid.Rows.Count, MaxVisibleRows)) + 3
             Dim size As New Size(Math.Max(Me.Width, Math.Min(width, 900)), height)
             _grid.Size = size
-            _drop.Items(0).Size = size
-            _drop.Size = size
             If _grid.Rows.Count > 0 Then MoveTo(0)
         End Sub
 
@@ -192,7 +205,7 @@ Namespace slcMultiCombo
             Dim row = view.Row
             _lostFocusPending = False
             _text.Focus()
-            _drop.Close()
+            CloseList()
             _selectedRow = row
             Dim idColumn = If(row.Table.Columns.Contains(DisplayMember), DisplayMember, row.Table.Columns(0).ColumnName)
             MyId = Convert.ToString(row(idColumn))
@@ -222,24 +235,24 @@ Namespace slcMultiCombo
             Dim current = If(_grid.CurrentCell Is Nothing, -1, _grid.CurrentCell.RowIndex)
             Select Case e.KeyCode
                 Case Keys.F4
-                    If _drop.Visible Then _drop.Close() Else OpenList()
+                    If _grid.Visible Then CloseList() Else OpenList()
                 Case Keys.Down
-                    If Not _drop.Visible Then OpenList() Else MoveTo(current + 1)
+                    If Not _grid.Visible Then OpenList() Else MoveTo(current + 1)
                 Case Keys.Up
-                    If Not _drop.Visible Then Return
+                    If Not _grid.Visible Then Return
                     MoveTo(current - 1)
                 Case Keys.PageDown
-                    If Not _drop.Visible Then Return
+                    If Not _grid.Visible Then Return
                     MoveTo(current + MaxVisibleRows)
                 Case Keys.PageUp
-                    If Not _drop.Visible Then Return
+                    If Not _grid.Visible Then Return
                     MoveTo(current - MaxVisibleRows)
                 Case Keys.Enter
-                    If Not _drop.Visible OrElse current < 0 Then Return
+                    If Not _grid.Visible OrElse current < 0 Then Return
                     Pick(current)
                 Case Keys.Escape
-                    If Not _drop.Visible Then Return
-                    _drop.Close()
+                    If Not _grid.Visible Then Return
+                    CloseList()
                 Case Else
                     Return
             End Select
@@ -254,25 +267,25 @@ Namespace slcMultiCombo
 
         Private Sub AfterTextLostFocus()
             If _text.Focused Then Return
-            If _drop.Visible AndAlso _drop.ContainsFocus Then
+            If _grid.Visible AndAlso _grid.ContainsFocus Then
                 _lostFocusPending = True
                 Return
             End If
-            If _drop.Visible Then _drop.Close()
+            If _grid.Visible Then _grid.Visible = False
             OnLostFocus(EventArgs.Empty)
         End Sub
 
-        Private Sub Drop_Closed(sender As Object, e As ToolStripDropDownClosedEventArgs)
-            ' Focus went from the list to elsewhere: the box has been left.
-            If _lostFocusPending AndAlso Not _text.Focused Then
-                _lostFocusPending = False
-                OnLostFocus(EventArgs.Empty)
-            End If
+        Private Sub Grid_LostFocus(sender As Object, e As EventArgs)
+            If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf AfterGridLostFocus))
+        End Sub
+
+        Private Sub AfterGridLostFocus()
+            If Not _text.Focused AndAlso Not _grid.ContainsFocus Then CloseList()
         End Sub
 
         Private Sub Button_Click(sender As Object, e As EventArgs)
             _text.Focus()
-            If _drop.Visible Then _drop.Close() Else OpenList()
+            If _grid.Visible Then CloseList() Else OpenList()
         End Sub
 
         Private Sub Button_Paint(sender As Object, e As PaintEventArgs)
@@ -295,7 +308,7 @@ Namespace slcMultiCombo
                 Pick(_grid.CurrentCell.RowIndex)
             ElseIf e.KeyCode = Keys.Escape Then
                 e.Handled = True
-                _drop.Close()
+                CloseList()
                 _text.Focus()
             End If
         End Sub
