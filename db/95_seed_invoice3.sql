@@ -63,7 +63,7 @@ SELECT 2, 'Paid by Party' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM freightpaidb
 -- lines, not over the toolbar).
 INSERT INTO vouchertype_sizelocation (User_Id, Vouchertype_Id, Object_Id, `left`, Top, Width, Height)
 SELECT 1, 250, o.Object_Id, o.l, o.t, o.w, o.h
-  FROM (SELECT 1 AS Object_Id, '20' AS l, '45' AS t, '1000' AS w, '170' AS h
+  FROM (SELECT 1 AS Object_Id, '20' AS l, '55' AS t, '1000' AS w, '165' AS h
         UNION ALL SELECT 2, '20', '225', '760', '330'
         UNION ALL SELECT 4, '790', '225', '230', '150'
         UNION ALL SELECT 5, '790', '385', '230', '300'
