@@ -7,11 +7,12 @@ Partial Public Class Frm_SaleTaxInvoice3
     Inherits System.Windows.Forms.Form
 
     Private Sub Frm_HandleCreated(sender As Object, e As EventArgs) Handles Me.HandleCreated
-        Tab_Main.Visible = False
         Me.Left = 0
         Me.Top = 0
         Me.Width = mdiMain.DisplayRectangle.Width - 7
         Me.Height = mdiMain.DisplayRectangle.Height - 7
+        ' Hidden after the sizing: Mono does not lay out a hidden anchored control.
+        Tab_Main.Visible = False
 
     End Sub
 

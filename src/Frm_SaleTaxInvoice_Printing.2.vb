@@ -11,13 +11,14 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
 #Region "Form Behavior"
 
     Private Sub Frm_HandleCreated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.HandleCreated
-        ' Tab_Main stays hidden until Shown has filled every control. If the rights check fails,
-        ' it is never shown.
-        Tab_Main.Visible = False
         Me.Left = 0
         Me.Top = 0
         Me.Width = (mdiMain.DisplayRectangle.Width - 7)
         Me.Height = (mdiMain.DisplayRectangle.Height - 7)
+        ' Tab_Main stays hidden until Shown has filled every control. If the rights check fails,
+        ' it is never shown. Hidden after the sizing: Mono does not lay out a hidden anchored
+        ' control.
+        Tab_Main.Visible = False
     End Sub
 
     Private Sub Frm_SaleTaxInvoice_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress

@@ -411,7 +411,7 @@ Public Class Invoice4Tests
     ' The courier's settlement import: the workbook dialog cancelled, then a workbook chosen.
     Public Shared Sub ImportTransportCheques()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
-        Console.WriteLine("BUTTON: " & F.Tb_ImportTransportChqAdjfromExcel.Visible)
+        Console.WriteLine("BUTTON: " & F.Tb_ImportTransportChqAdjfromExcel.Available)
         IO.File.WriteAllText(IO.Path.Combine(IO.Path.GetTempPath(), "inv4_courier.xls"), "Order_ID" & vbTab & "Retained_Amount")
         For Each Chosen As String In {"", IO.Path.Combine(IO.Path.GetTempPath(), "inv4_courier.xls")}
             WhenReady(Function() Application.OpenForms.Cast(Of Form).Any(Function(D) D.Visible AndAlso D.Modal),
