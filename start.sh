@@ -4,6 +4,9 @@
 set -euo pipefail
 cd "$(dirname "${BASH_SOURCE[0]}")"
 bash setup.sh
+# A build of the tests leaves the program's .config without these settings, and the build skips a
+# config older than its output: the touch has it written again from stubs/local.config.
+touch stubs/local.config
 dotnet build src/DORNEMEX.vbproj -c Release -nologo -v q -p:AppConfig="$PWD/stubs/local.config"
 (setsid mono stubs/bin/Release/net48/Stubs.exe serve </dev/null >/dev/null 2>&1 &)
 export MONO_IOMAP=all

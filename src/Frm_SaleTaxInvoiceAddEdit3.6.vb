@@ -396,7 +396,11 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
     Private Sub Setup_Screen()
         Select Case SourceForm.DetailScreenAppearance
             Case 1 'Matrix
-                'Nothing to do
+                ' Embedded in the invoice, the panel anchored to all sides was laid out 0 high
+                ' when the Load sizes it, and Mono left its window unmapped (drawn blank). Sized to
+                ' its parts, the editor (AutoScroll) scrolls to them.
+                FlowLayoutPanel1.Anchor = AnchorStyles.Top Or AnchorStyles.Left
+                FlowLayoutPanel1.AutoSize = True
             Case 2  'Compact
                 FlowLayoutPanel1.Top = 0
                 FlowLayoutPanel1.Left = 0

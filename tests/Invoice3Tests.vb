@@ -48,6 +48,8 @@ Public Class Invoice3Tests
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit3).Count > Before AndAlso Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit3).Last.Visible,
                   Sub()
                       Dim E As Frm_SaleTaxInvoiceAddEdit3 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit3).Last
+                      ' The editor scrolls to its Save only when its fields' panel holds it.
+                      Console.WriteLine("EDITOR HOLDS SAVE: " & E.FlowLayoutPanel1.ClientRectangle.Contains(E.Panel_SaveCancel.Bounds))
                       Pick(E.SlcMultiCombo_Item, Item)
                       E.Txt_Qty.Text = Qty
                       Leave(E.Txt_Qty)
@@ -79,6 +81,8 @@ Public Class Invoice3Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddInvoice", "quit")
         Assert.Contains("OPEN: Frm_SaleTaxInvoice3" & vbLf, Output)
         Assert.Contains("MSG: Please select the proper", Output)
+        Assert.Contains("EDITOR HOLDS SAVE: True", Output)
+        Assert.DoesNotContain("EDITOR HOLDS SAVE: False", Output)
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
         Assert.Equal(2501L, CLng(Scalar("select Customer_id from saletax_m where vouchertype_id=250")))
