@@ -83,11 +83,13 @@ Partial Public Class Frm_SalePurchaseSinglePage
     Private Sub SetRecordStatus(ByVal Status As String)
         Dim Open As Boolean = (Status = "unlock")
         Tlp_1.Enabled = Open
-        Tb_Add.Enabled = Not Open
-        Tb_Edit.Enabled = Not Open
-        Tb_Delete.Enabled = Not Open
-        Tb_Save.Enabled = Open
-        Tb_Revert.Enabled = Open
+        ' As the invoice screen does: Save and Revert (hidden in the designer) stand in place of
+        ' Add, Edit and Delete while a record is open.
+        Tb_Add.Visible = Not Open
+        Tb_Edit.Visible = Not Open
+        Tb_Delete.Visible = Not Open
+        Tb_Save.Visible = Open
+        Tb_Revert.Visible = Open
         Tb_Navigation.Enabled = Not Open
     End Sub
 

@@ -141,6 +141,28 @@ Partial Public Class Frm_SaleTaxInvoice3
         AddM("BoM_SaleTaxM_Id", BoM_SaleTaxM_Id)
         AddM("BoM2_SaleTaxM_Id", BoM2_SaleTaxM_Id)
         AddM("saletaxm_total", -Sign * Math.Abs(MyConvertToDecimal(Txt_TotalAfterSpecialDiscount.Text)))
+        ' The totals as gen 4 stores them (the printing screen's list and the print layouts read
+        ' them); with the rate column hidden the second group is 0.
+        AddM("TotalWeight", MyConvertToDecimal(Txt_TotalWeight.Text))
+        AddM("saletaxm_TaxTotal", -Sign * (MyConvertToDecimal(Txt_TotalTax.Text) + MyConvertToDecimal(Txt_TotalTax2.Text) + MyConvertToDecimal(Txt_TotalWht.Text)))
+        AddM("TotalAsPerMin", MyConvertToDecimal(Txt_TotalAsPerMin.Text))
+        AddM("TotalAsPerMRP", MyConvertToDecimal(Txt_TotalAsPerMRP.Text))
+        AddM("Saving", IIf(SavingColumn_Visible = 0, 0, MyConvertToDecimal(Txt_Saving.Text)))
+        AddM("SubTotalBeforeDisc", MyConvertToDecimal(Txt_SubTotalBeforeDisc.Text))
+        Dim Totals As New Dictionary(Of String, Decimal) From {
+            {"TotalTradeOffer", MyConvertToDecimal(Txt_TotalTradeOffer.Text)}, {"TotalDistDisc", MyConvertToDecimal(Txt_TotalDistDisc.Text)},
+            {"TotalSoleDisc", MyConvertToDecimal(Txt_TotalSoleDisc.Text)}, {"TotalDisc", MyConvertToDecimal(Txt_TotalDisc.Text)},
+            {"TotalDisc2", MyConvertToDecimal(Txt_TotalDisc2.Text)}, {"SubTotalBeforeTax", MyConvertToDecimal(Txt_SubTotalBeforeTax.Text)},
+            {"TotalTax", MyConvertToDecimal(Txt_TotalTax.Text)}, {"TotalTax2", MyConvertToDecimal(Txt_TotalTax2.Text)},
+            {"TotalWht1", MyConvertToDecimal(Txt_TotalWht.Text)}, {"GrandTotal", MyConvertToDecimal(Txt_GrandTotal.Text)},
+            {"TotalAfterFreight", MyConvertToDecimal(Txt_TotalAfterFreight.Text)}, {"ValueAddition", MyConvertToDecimal(Txt_ValueAddition.Text)},
+            {"AmountAfterValueAddion", MyConvertToDecimal(Txt_AmountAfterValueAddion.Text)}, {"TotalAfterSpecialDiscount", MyConvertToDecimal(Txt_TotalAfterSpecialDiscount.Text)},
+            {"TotalAfterPreviousBal", IIf(PreviousBalance_Visible = 0, 0, MyConvertToDecimal(Txt_TotalAfterPreviousBal.Text))},
+            {"ChangeReturn", IIf(CashTender_Visible = 0, 0, MyConvertToDecimal(Txt_ChangeReturn.Text))},
+            {"TotalAfterPaid", IIf(CashAdj_Visible = 0 And ChqAdj_Visible = 0 And CreditCardAdj_Visible = 0, 0, MyConvertToDecimal(Txt_TotalAfterPaid.Text))}}
+        For Each T In Totals
+            AddM(T.Key, IIf(RateColumnVisible = 1, T.Value, 0))
+        Next
         AddM("QtyPositve", QtyPositve)
         AddM("StkLedgerEffect", StkLedgerEffect)
         AddM("companies_id", Cmb_Company.SelectedValue)

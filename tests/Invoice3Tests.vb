@@ -86,6 +86,7 @@ Public Class Invoice3Tests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
         Assert.Equal(2501L, CLng(Scalar("select Customer_id from saletax_m where vouchertype_id=250")))
+        Assert.Equal(840D, CDec(Scalar("select GrandTotal from saletax_m where vouchertype_id=250")))
         Assert.Equal(2L, CLng(Scalar("select count(*) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
         Assert.Equal(-5D, CDec(Scalar("select sum(qty) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
     End Sub
@@ -253,6 +254,7 @@ Public Class Invoice3Tests
     Public Shared Sub EnterSalesAndPurchases()
         Dim F As Frm_SalePurchaseSinglePage = Screen(Of Frm_SalePurchaseSinglePage)()
         EnterSinglePage(F, 1, "Test", "Green", "10", "100")
+        Console.WriteLine("SAVE SHOWN: " & F.Tb_Save.Visible & " ADD SHOWN: " & F.Tb_Add.Visible)
         Click(F.Tb_Save)
         EnterSinglePage(F, 1, "Test", "Green", "5", "130")
         Click(F.Tb_Save)
@@ -277,6 +279,7 @@ Public Class Invoice3Tests
         Scalar("delete from saletax_m where vouchertype_id=252")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale/Purchase Single Page", "call", "Invoice3Tests.EnterSalesAndPurchases", "quit")
         Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SAVE SHOWN: True ADD SHOWN: False", Output)
         Assert.Contains("MSG: Please enter the Qty.", Output)
         Assert.Contains("SALE: avg=110.00 bal=15.00 amount=600.00 gain=160.00", Output)
         Assert.Contains("RESULTS: sale=1 purchase=2", Output)
