@@ -70,6 +70,9 @@ Public Class Frm_Connect
                 End
             End If
             Connect_to_Application.ShowDialog()
+            ' After a login (the screen stays hidden) it is closed: only the main window and the
+            ' screens it opens then count among the open forms, as the screens' Close expects.
+            If Not Visible Then Close()
 
         Else
             MsgBox("Already connected")

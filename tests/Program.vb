@@ -7,7 +7,7 @@ Public Module Program
     ' A GDI+ error of libgdiplus (seen at random under Xvfb, late in a full run) comes back on
     ' every repaint of the control it hit, so the run could not go on: it prints the controls that
     ' can no longer be drawn and ends with code 3, which Db.Run repeats once.
-    Private Sub Unhandled(ByVal Sender As Object, ByVal E As Threading.ThreadExceptionEventArgs)
+    Friend Sub Unhandled(ByVal Sender As Object, ByVal E As Threading.ThreadExceptionEventArgs)
         Console.WriteLine("UNHANDLED: " & E.Exception.ToString)
         If E.Exception.Message.Contains("GDI+") Then
             For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
@@ -36,6 +36,8 @@ Public Module Program
         ' An exception that escapes an event handler ends Mono's message loop when no handler is
         ' set (Windows offers Continue); the run goes on and prints it, with its stack.
         AddHandler Application.ThreadException, AddressOf Unhandled
+        ' The program's start makes its application object first, which joins its events.
+        Dim Framework As Object = Global.DORNEMEX.My.MyProject.Application
         Dim I As Integer = 0
         While I < Args.Length
             Select Case Args(I)

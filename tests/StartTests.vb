@@ -63,4 +63,38 @@ Public Class StartTests
         Assert.Matches("MAIN: menu [1-9]", Run("login", "t_change", "new"))
         Assert.Contains("MSG: Invalid Application Access Credentials", Run("login", "t_change", "old"))
     End Sub
+
+    ' Issue 26: Hide Menu, then Close of the only open screen, shows the side menu again: after the
+    ' login only the main window and its screens count among the open forms.
+    Public Shared Sub HideMenuThenClose()
+        Dim F As Frm_COA = Screen(Of Frm_COA)()
+        Press(F.Cmd_ShowMenu)
+        Console.WriteLine("MENU: " & App.mdiMain.Panel1.Visible)
+        F.tb_Close.PerformClick() : Pump()
+        Console.WriteLine("MENU: " & App.mdiMain.Panel1.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub HideMenuThenCloseBringsTheMenuBack()
+        Assert.Contains("MENU: False" & vbLf & "MENU: True" & vbLf, Run("login", "admin", "admin", "open", "Chart of Accounts", "call", "StartTests.HideMenuThenClose", "quit"))
+    End Sub
+
+    ' Issue 26: an exception that escapes a screen's event handler (here the invoice's print preview,
+    ' which Mono cannot hand to a viewer) shows the exception dialog, and the program goes on when
+    ' the user picks Ignore.
+    Public Shared Sub PrintPreviewFailsWithAMessage()
+        RemoveHandler Application.ThreadException, AddressOf Program.Unhandled
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        Invoice4Tests.MakeInvoice(F, "Alpha", "PO-26", "Widget:1")
+        Click(F.Tb_Print)
+        Pump(3)
+        Console.WriteLine("GOES ON: " & F.Visible & " " & App.mdiMain.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AnErrorInAScreenShowsItsMessageAndTheProgramGoesOn()
+        Invoice4Tests.MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "StartTests.PrintPreviewFailsWithAMessage", "quit")
+        Assert.Matches("MSG: (Access denied|Cannot find the specified file)" & vbLf & "GOES ON: True True", Output)
+    End Sub
 End Class

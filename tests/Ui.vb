@@ -61,8 +61,14 @@ Friend Module Ui
 
     Private Sub AnswerMessageBoxes(ByVal sender As Object, ByVal e As EventArgs)
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F.GetType.Name <> "MessageBoxForm" OrElse Not F.Visible Then Continue For
             Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+            ' The exception dialog (see the program's ApplicationEvents): its message, then Ignore.
+            If TypeOf F Is ThreadExceptionDialog AndAlso F.Visible Then
+                Messages.Add(CType(F.GetType.GetField("e", Flags).GetValue(F), Exception).Message)
+                Console.WriteLine("MSG: " & Messages.Last)
+                F.DialogResult = DialogResult.Ignore
+            End If
+            If F.GetType.Name <> "MessageBoxForm" OrElse Not F.Visible Then Continue For
             Messages.Add(CStr(F.GetType.GetField("msgbox_text", Flags).GetValue(F)))
             Console.WriteLine("MSG: " & Messages.Last)
             Dim Buttons As MessageBoxButtons = F.GetType.GetField("msgbox_buttons", Flags).GetValue(F)
@@ -82,6 +88,18 @@ Friend Module Ui
     Public Sub Press(ByVal Target As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {EventArgs.Empty})
         Pump(0.1)
+    End Sub
+
+    ' Clicks a tool-strip button with the mouse: the move, press and release are posted to the strip's
+    ' window and dispatched by the message loop, as X's are.
+    Public Sub Click(ByVal Target As ToolStripItem)
+        Dim XplatUI As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Msg As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim Post As MethodInfo = XplatUI.GetMethod("PostMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        Dim At As New IntPtr((Target.Bounds.Top + Target.Height \ 2) << 16 Or (Target.Bounds.Left + Target.Width \ 2))
+        Post.Invoke(Nothing, {Target.Owner.Handle, [Enum].ToObject(Msg, &H200), IntPtr.Zero, At})
+        Post.Invoke(Nothing, {Target.Owner.Handle, [Enum].ToObject(Msg, &H201), New IntPtr(1), At})
+        Post.Invoke(Nothing, {Target.Owner.Handle, [Enum].ToObject(Msg, &H202), IntPtr.Zero, At})
     End Sub
 
     ' Types one key into a control.
