@@ -986,3 +986,13 @@ CREATE TABLE IF NOT EXISTS purchaserice_pic (
 -- Shipments: our invoice numbers are counted on (NextAvailableID) and an unbilled shipment
 -- holds 0 (Frm_ShipmentCollection.10.vb).
 ALTER TABLE couriershipments MODIFY COLUMN Invoice_No int NOT NULL DEFAULT 0;
+
+-- Columns of the harvested tables that clash with what the trade screens write and read: the
+-- hotel/transport screens and repair orders read the party's name under the aliases `Party` and
+-- `cust_name` next to `table.*`, where a column of that name hid it; the shipment's Packet Id is
+-- the text a user types ("ORD-9002"); the parties' settings row is read as an Integer
+-- (Multidimensional_Address: '' stopped the complaint screen at its opening).
+ALTER TABLE hotelroom_trans DROP COLUMN IF EXISTS Party;
+ALTER TABLE repairorder DROP COLUMN IF EXISTS cust_name;
+ALTER TABLE couriershipments MODIFY COLUMN CollectPacket_Id varchar(100) NOT NULL DEFAULT '';
+ALTER TABLE vouchertype_cust MODIFY COLUMN Multidimensional_Address int NOT NULL DEFAULT 0;

@@ -671,6 +671,7 @@ Partial Class Frm_Complain
         Me.FlowLayoutPanel1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.FlowLayoutPanel1.AutoScroll = True
         Me.FlowLayoutPanel1.Controls.Add(Me.Flp_1)
         Me.FlowLayoutPanel1.Controls.Add(Me.Flp_2)
         Me.FlowLayoutPanel1.Controls.Add(Me.Flp_3)

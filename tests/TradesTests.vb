@@ -81,6 +81,15 @@ Public Class TradesTests
         Return File
     End Function
 
+    ' Scrolls the screen's panel to the control, as the user moves its scroll bars; whether the
+    ' control is then wholly in sight.
+    Private Shared Function InSight(ByVal Panel As ScrollableControl, ByVal C As Control) As Boolean
+        Dim At As Drawing.Rectangle = Panel.RectangleToClient(C.RectangleToScreen(C.ClientRectangle))
+        Panel.AutoScrollPosition = New Drawing.Point(At.X - Panel.AutoScrollPosition.X, At.Y - Panel.AutoScrollPosition.Y)
+        Pump(0.1)
+        Return Panel.ClientRectangle.Contains(Panel.RectangleToClient(C.RectangleToScreen(C.ClientRectangle)))
+    End Function
+
     ' Leaves the screen up for a while (to look at it).
     Public Shared Sub Look()
         Pump(15)
@@ -122,7 +131,7 @@ Public Class TradesTests
         Console.WriteLine("LAST: " & F.Txt_GuestName.Text)
         AnswerInput("1")
         Tap(F.Tb_find)
-        Console.WriteLine("FOUND: " & F.Txt_GuestName.Text)
+        Console.WriteLine("FOUND: " & F.Txt_GuestName.Text & " " & F.SlcMultiCombo_Party.MyText)
         ' Search all.
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
         F.Dt_CheckinFrom.Checked = False : F.Dt_CheckinTo.Checked = False
@@ -152,7 +161,7 @@ Public Class TradesTests
         Assert.Contains("AMOUNT: 750.00", Output)
         Assert.Contains("FIRST: Mr. A", Output)
         Assert.Contains("LAST: Ms. B", Output)
-        Assert.Contains("FOUND: Mr. A", Output)
+        Assert.Contains("FOUND: Mr. A Party One", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("REPORT: Dsr_HotelService_Sale_Guest_Colored | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans")))
@@ -309,7 +318,7 @@ Public Class TradesTests
         Console.WriteLine("FIRST: " & F.Txt_ProductName.Text & " " & F.Txt_Balance.Text)
         AnswerInput("2")
         Tap(F.Tb_find)
-        Console.WriteLine("FOUND: " & F.Txt_ProductName.Text & " " & F.Txt_RepairSourcingTotal.Text)
+        Console.WriteLine("FOUND: " & F.Txt_ProductName.Text & " " & F.Txt_RepairSourcingTotal.Text & " " & F.SlcMultiCombo_SelectCustomer.MyText)
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
@@ -346,7 +355,7 @@ Public Class TradesTests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("SOURCED: 2,000.00", Output)
-        Assert.Contains("FOUND: Laptop B 1,200.00", Output)
+        Assert.Contains("FOUND: Laptop B 1,200.00 Party Two", Output)
         Assert.Contains("REPORT: Dsr_SaleTaxInvoicePrint_CW_RO", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from repairorder")))
@@ -362,8 +371,8 @@ Public Class TradesTests
     ' ---- Shipments (issue 17 job 3) ----
     Public Shared Sub Shipments()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
-        For Each P In {New With {.Packet = "1001", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
-                       New With {.Packet = "1002", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
+        For Each P In {New With {.Packet = "ORD-9001", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
+                       New With {.Packet = "ORD-9002", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
             Tap(F.Tb_Add)
             F.SlcMultiCombo_Shipper.MyId = "5621" : F.SlcMultiCombo_Shipper.MyText = "Shop One"
             F.Txt_ShipperName.Text = "Shop One" : F.Txt_ShipperPhone.Text = "03001234567"
@@ -385,6 +394,10 @@ Public Class TradesTests
         Tap(F.tb_Upload)
         Tap(F.Tb_UpdateDeliveryStatus)
         Console.WriteLine("BOOKED: " & F.Txt_CourierTrackingId.Text.StartsWith("LE") & " " & F.Txt_DeliveryStatus.Text)
+        ' The courier delivers it; its status is synced again.
+        Call New Net.WebClient().DownloadString(Global.DORNEMEX.My.Settings.CourierService_Url.Replace("webservice/", "deliver/") & F.Txt_CourierTrackingId.Text)
+        Tap(F.Tb_UpdateDeliveryStatus)
+        Console.WriteLine("SYNCED: " & F.Txt_DeliveryStatus.Text)
         Tap(F.Move_First)
         Console.WriteLine("FIRST: " & F.Txt_PacketId.Text & " " & F.SlcMultiCombo_ConsigneeCity.MyText)
         AnswerInput("2")
@@ -396,6 +409,9 @@ Public Class TradesTests
         ' Invoice the ticked shipments.
         Tap(F.Tb_ActionSelectAll)
         Tap(F.Tb_ActionMakeInvoiceSelected)
+        ' The courier's payment and charges of the ticked (delivered) shipments.
+        Tap(F.Tb_ActionSelectAll)
+        Tap(F.Tb_SelectedUpdateCourierChq)
         Tap(F.Move_First)
         Tap(F.Tb_Delete)
         Console.WriteLine("AFTER DELETE: " & F.Txt_PacketId.Text)
@@ -412,12 +428,14 @@ Public Class TradesTests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Uploaded successfully", Output)
         Assert.Contains("BOOKED: True Consignment Booked", Output)
+        Assert.Contains("SYNCED: Delivered", Output)
+        Assert.Equal("Paid", Scalar("select receipt_status from couriershipments"))
         Assert.Equal(1, CInt(Scalar("select Invoice_No from couriershipments")))
-        Assert.Contains("FIRST: 1001 Lahore", Output)
+        Assert.Contains("FIRST: ORD-9001 Lahore", Output)
         Assert.Contains("FOUND: Sara fragile", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments")))
-        Assert.Equal(1002, CInt(Scalar("select CollectPacket_Id from couriershipments")))
+        Assert.Equal("ORD-9002", Scalar("select CollectPacket_Id from couriershipments"))
         Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
     End Sub
     ' ---- Complaints (issue 17 job 4) ----
@@ -425,6 +443,7 @@ Public Class TradesTests
         Dim F As Frm_Complain = Screen(Of Frm_Complain)()
         ' Saving without a customer is refused.
         Tap(F.Tb_Add)
+        Console.WriteLine("IN SIGHT: " & InSight(F.FlowLayoutPanel1, F.Cmb_Technician1) & " " & InSight(F.FlowLayoutPanel1, F.Cmb_HowComplainSolved))
         Tap(F.Tb_Save)
         For Each C In {New With {.Cust = "5513", .Nature = 5071, .Detail = "AC not starting"},
                        New With {.Cust = "5514", .Nature = 5072, .Detail = "Fan noise"}}
@@ -484,6 +503,7 @@ Public Class TradesTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Complaints", "call", "TradesTests.Complaints", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select a customer", Output)
+        Assert.Contains("IN SIGHT: True True", Output)
         Assert.Contains("REVERTED: []", Output)
         Assert.Contains("FIRST: AC not starting", Output)
         Assert.Contains("REPORT: Dsr_ComplainTokenGARRETO", Output)
@@ -496,6 +516,32 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select Visited from complain_m where customer_id=5513")))
         Assert.Equal(1, CInt(Scalar("select Solved from complain_m where customer_id=5514")))
         Assert.Equal(2, CInt(Scalar("select count(*) from sms")))
+    End Sub
+    ' ---- A courier's API account on the customer screen (issue 28) ----
+    Public Shared Sub ShowApiPanel()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.Tab_Main.SelectedTab = F.Tab_Setup
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "API_Visible").Cells(1)
+        AnswerInput("1")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+        Pump(0.5)
+        F.Close()
+    End Sub
+
+    Public Shared Sub ApiPanel()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        Console.WriteLine("API IN SIGHT: " & F.Tlp_API.Visible & " " & InSight(F.FlowLayoutPanel1, F.Tlp_API))
+    End Sub
+
+    <Fact>
+    Public Sub CourierApiPanelComesIntoSight()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "TradesTests.ShowApiPanel", "open", "Customers", "call", "TradesTests.ApiPanel", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("API IN SIGHT: True True", Output)
+        Finally
+            Scalar("update vouchertype_cust set API_Visible=0 where vouchertype_id=140")
+        End Try
     End Sub
     ' ---- Tenders (issue 17 job 6) ----
     Public Shared Sub Tenders()
@@ -523,6 +569,7 @@ Public Class TradesTests
         AnswerInput("1")
         Tap(F.Tb_find)
         Console.WriteLine("FOUND: " & F.Txt_TenderNo.Text)
+        Console.WriteLine("PICS IN SIGHT: " & InSight(F.FlowLayoutPanel1, F.Panel_Pics))
         Attachments(F.Grd_Pics, F.Tb_PicsAdd, F.Tb_PicsDownload, F.Tb_PicsDelete)
         Console.WriteLine("PICTURE ON FTP: " & IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from tenders_pic")))
         Tap(F.Tb_Print)
@@ -545,6 +592,7 @@ Public Class TradesTests
         Assert.Contains("FIRST: T-100", Output)
         Assert.Contains("NEXT: T-200 revised", Output)
         Assert.Contains("FOUND: T-100", Output)
+        Assert.Contains("PICS IN SIGHT: True", Output)
         Assert.Contains("REPORT: Dsr_Tender | {tenders.tender_id} = 1", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from tenders")))

@@ -1,10 +1,12 @@
 ' Stands in for the courier's web service that Frm_ShipmentCollection calls (settings
 ' CourierService_Url, CourierServiceHttp_Url, CourierMerchantApi_Url, served under /courier/):
 ' bookPacket stores a packet and returns its tracking number and slip link; trackBookedPacket
-' returns the stored status, weight and tracking detail of booked packets; getPaymentDetails and
-' getShippingCharges compute the courier's payment and charges of stored packets; getAllCities
-' lists the cities it serves. Packets are kept in packets.json in its folder; each request needs
-' an API key and password, and a packet is seen only with the key that booked it.
+' returns the stored status, weight and tracking detail of booked packets; deliver/<track number>
+' (the courier's own report that a packet reached its consignee) makes a packet "Delivered", the
+' last line of its tracking detail; getPaymentDetails and getShippingCharges compute the courier's
+' payment and charges of stored packets; getAllCities lists the cities it serves. Packets are kept
+' in packets.json in its folder; each request needs an API key and password, and a packet is seen
+' only with the key that booked it.
 Imports System.IO
 Imports System.Web.Script.Serialization
 
@@ -45,6 +47,7 @@ Namespace StandIns
                         Return AllCities(Body)
                 End Select
                 If Route.StartsWith("slip/") Then Return Slip(Route.Substring("slip/".Length))
+                If Route.StartsWith("deliver/") Then Return Deliver(Route.Substring("deliver/".Length))
                 Return New Answer(404, "text/plain", "Not found: " & Route)
             End SyncLock
         End Function
@@ -89,7 +92,7 @@ Namespace StandIns
                     {"arival_dispatch_weight", ToDecimal(CStr(Packet("booked_packet_weight")))},
                     {"origin_city", Packet("origin_city")}, {"destination_city", Packet("destination_city")},
                     {"consignment_name_eng", Packet("consignment_name_eng")},
-                    {"Tracking Detail", New Object() {New Dictionary(Of String, Object) From {{"Status", Packet("status")}, {"Activity_datetime", Packet("booking_date")}}}}})
+                    {"Tracking Detail", Activities(Packet)}})
             Next
             If List.Count = 0 Then Return Reply(New Dictionary(Of String, Object) From {{"status", 0}, {"error", "No packet found"}, {"packet_list", New Object() {}}})
             Return Reply(New Dictionary(Of String, Object) From {{"status", 1}, {"error", 0}, {"packet_list", List}})
@@ -164,6 +167,27 @@ Namespace StandIns
                 List.Add(New Dictionary(Of String, Object) From {{"id", I + 1}, {"name", Cities(I)}, {"shipment_type", ShipmentTypes}})
             Next
             Return Reply(New Dictionary(Of String, Object) From {{"status", 1}, {"error", 0}, {"city_list", List}})
+        End Function
+
+        ' What befell a packet, oldest first: its booking, then its delivery.
+        Private Shared Function Activities(ByVal Packet As Dictionary(Of String, Object)) As Object()
+            Dim List As New List(Of Object) From {New Dictionary(Of String, Object) From {{"Status", "Consignment Booked"}, {"Activity_datetime", Packet("booking_date")}}}
+            If Packet.ContainsKey("delivery_date") Then List.Add(New Dictionary(Of String, Object) From {{"Status", "Delivered"}, {"Activity_datetime", Packet("delivery_date")}})
+            Return List.ToArray()
+        End Function
+
+        ' The courier's report that a packet reached its consignee.
+        Private Function Deliver(ByVal TrackNumber As String) As Answer
+            Dim Packets As List(Of Dictionary(Of String, Object)) = Load()
+            For Each Packet In Packets
+                If CStr(Packet("track_number")) = TrackNumber Then
+                    Packet("status") = "Delivered"
+                    Packet("delivery_date") = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
+                    Save(Packets)
+                    Return New Answer(200, "text/plain", "Delivered " & TrackNumber)
+                End If
+            Next
+            Return New Answer(404, "text/plain", "No packet " & TrackNumber)
         End Function
 
         ' The booking slip of a packet, as the program opens its slip link.
