@@ -101,3 +101,8 @@ VALUES (210, 1, 1, '', '', '0', 0), (211, 1, 1, '', '', '0', 0);
 -- sheet's headings' positions here and reads them back; 999 = not in the sheet).
 INSERT INTO settlement_manifestcolumns (VoucherType_Id, fiscalyear_id, companies_id)
 VALUES (200, 1, 1), (201, 1, 1), (202, 1, 1);
+
+-- The SMS text the invoice queues at print (SmsToSend_Id 4; the screen fills @@1 letterhead,
+-- @@2 invoice number, @@3 amount, @@4 date). No screen of the program keeps SMS texts.
+INSERT IGNORE INTO sms_strings (SmsString_id, SmsString_Text)
+VALUES (4, '@@1: your invoice @@2 of Rs @@3 dated @@4.');

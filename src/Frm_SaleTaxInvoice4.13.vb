@@ -123,8 +123,9 @@ Partial Public Class Frm_SaleTaxInvoice4
             Dim ie As New System.EventArgs
             Tb_Refresh_Click(Me, ie)
         End If
+        Dim Edited_Id As Integer = IIf(AddorEdit = "Edit", MyConvertToDecimal(Txt_Id.Text), 0)
         AddorEdit = ""
-        Fill_All(0, CInt(RowPosition), 0, 0, "")
+        Fill_All(Edited_Id, IIf(Edited_Id = 0, CInt(RowPosition), 0), 0, 0, "")
         SetRecordStatus("lock")
         Dispose_Holder(Panel1)
         dispose_ChildForm()

@@ -235,7 +235,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Case .Columns("Selected").Index
                     ' The checkbox is toggled by hand here, and the totals below depend on its new
                     ' value.
-                    .Rows(.CurrentCellAddress.Y).Cells("Selected").Value = Not .Rows(.CurrentCellAddress.Y).Cells("Selected").Value
+                    .Rows(.CurrentCellAddress.Y).Cells("Selected").Value = Not CBool(.Rows(.CurrentCellAddress.Y).Cells("Selected").Value)
                     If .Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value Then
                         ' The totals are kept incrementally rather than re-summed. For example,
                         ' with selected 100, unselected 400 and a bill of 50, checking the row

@@ -101,8 +101,8 @@ Partial Public Class Frm_SaleTaxInvoice4
                     & IIf(color_visible = 0, "", ",saletax_d.color_id, colors.customertype_name as color_name    ") _
                     & "FROM " & "saletax_d " _
                     & "INNER Join saletax_m ON (saletax_d.saletaxm_id = saletax_m.saletaxm_id) " _
-                    & IIf(Size_Visible = 0, "", "INNER Join customer_type sizes  ON (saletax_d.size_id = sizes.customertype_id) ") _
-                    & IIf(color_visible = 0, "", "INNER Join customer_type colors  ON (saletax_d.color_id = colors.customertype_id) ") _
+                    & IIf(Size_Visible = 0, "", "LEFT OUTER Join customer_type sizes  ON (saletax_d.size_id = sizes.customertype_id) ") _
+                    & IIf(color_visible = 0, "", "LEFT OUTER Join customer_type colors  ON (saletax_d.color_id = colors.customertype_id) ") _
                     & "INNER Join vouchertype ON (saletax_m.VoucherType_Id = vouchertype.vouchertype_id) " _
                     & "INNER Join items ON (saletax_d.item_id = items.item_id) " _
                     & "INNER Join customer_type LocationFrom ON (saletax_d.Locationd_id = LocationFrom.customertype_id) " _

@@ -110,6 +110,24 @@ Public Class Invoice4Tests
         Console.WriteLine("DELETED: id=" & F.Txt_Id.Text)
     End Sub
 
+    ' Two invoices; the second (on screen after its save) edited, then reverted.
+    Public Shared Sub RevertSecond()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "ONE", "Widget:1")
+        MakeInvoice(F, "Alpha", "TWO", "Gadget:2")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Ref.Text = "WRONG"
+        F.Tb_Revert.PerformClick() : Pump()
+        Console.WriteLine("REVERTED: " & F.Txt_DisplayId.Text & " " & F.Txt_Ref.Text & " rows=" & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
+    ' An invoice whose line comes from the line editor (no size or colour), saved.
+    Public Shared Sub EditorLineWithSizesOn()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PLAIN", "Widget:3")
+        Console.WriteLine("AFTER SAVE: " & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
     Public Shared Sub PrintInvoice()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "PO-90", "Widget:2")
@@ -157,7 +175,10 @@ Public Class Invoice4Tests
         F.Cmd_ShowResults.PerformClick() : Pump()
         Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count & " ref=" & F.Grd_Results.Rows(0).Cells("Ref").Value & " total=" & F.Grd_Results.Rows(0).Cells("Total Bill").Value)
         Shot("list")
-        F.Grd_Results.Rows(0).Cells("Selected").Value = True
+        ' The row is ticked by a click on its box (the grid is read-only: its click handler ticks).
+        F.Grd_Results.CurrentCell = F.Grd_Results.Rows(0).Cells("Selected")
+        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Results, {New DataGridViewCellMouseEventArgs(0, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+        Console.WriteLine("TICKED: " & F.Grd_Results.Rows(0).Cells("Selected").FormattedValue.ToString & " " & F.Grd_Results.Rows(0).Cells("Selected").Value.GetType.Name & " " & F.Tb_StatusSelectedCount.Text)
         Answers.Enqueue(MsgBoxResult.Yes)
         F.Tb_ActionApproveSelected.PerformClick() : Pump()
         F.Chk_CompactSearch.Checked = False
@@ -596,6 +617,23 @@ Public Class Invoice4Tests
     End Sub
 
     <Fact>
+    Public Sub RevertShowsTheInvoiceBeingEdited()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.RevertSecond", "quit")
+        Assert.Contains("REVERTED: 2 TWO rows=1", Output)
+    End Sub
+
+    <Fact>
+    Public Sub EditorLinesStayAfterSaveWithSizesAndColoursOn()
+        MakeData()
+        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=220")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditorLineWithSizesOn", "quit")
+        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=220")
+        Assert.Contains("ROWS: 1 TOTAL: 360", Output)
+        Assert.Contains("AFTER SAVE: 1", Output)
+    End Sub
+
+    <Fact>
     Public Sub InvoiceIsPrintedInTheLayoutItsPrintTypePicks()
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintInvoice", "quit")
@@ -625,6 +663,7 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("FOUND: 2 Selected,saletaxm_id,saletaxd_id", Output)
         Assert.Contains("FOUND: 1 ref=SECOND", Output)
+        Assert.Contains("TICKED: True Boolean 1", Output)
         Assert.Contains("LINES: 2", Output)
         Assert.Equal("1", Scalar("select approved from saletax_m where ref_no='SECOND'").ToString)
         Assert.Equal("", Scalar("select approved from saletax_m where ref_no='FIRST'").ToString)
@@ -812,16 +851,16 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub PrintingSendsTheInvoiceSmsThroughTheGateway()
         MakeData()
-        Scalar("delete from sms_strings where smsString_id=4; delete from sms")
-        Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (4, 'Invoice @@2 of Rs @@3 is ready')")
+        Scalar("delete from sms")
         Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsViaGSM_Enabled=1, SmsToSend_Id=4, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
         Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
         Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintWithSms", "quit")
         Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsViaGSM_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
         Assert.Contains("PRINTED: 03001234567", Output)
-        Assert.Equal("03001234567 Invoice 1 of Rs 240 is ready", Scalar("select distinct concat(number,' ',message) from sms"))
-        Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240 is ready"))
+        ' The seeded text of SmsToSend_Id 4, filled in.
+        Assert.Matches("^03001234567 .*: your invoice 1 of Rs 240 dated .+\.$", Scalar("select distinct concat(number,' ',message) from sms").ToString)
+        Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab) AndAlso L.Contains(": your invoice 1 of Rs 240 dated "))
     End Sub
 
     <Fact>
