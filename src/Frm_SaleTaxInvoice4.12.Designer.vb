@@ -533,9 +533,7 @@ Partial Class Frm_SaleTaxInvoice4
         '
         'SplitContainer_Ledger
         '
-        Me.SplitContainer_Ledger.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or System.Windows.Forms.AnchorStyles.Left) _
-            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SplitContainer_Ledger.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainer_Ledger.Location = New System.Drawing.Point(3, 4)
         Me.SplitContainer_Ledger.Name = "SplitContainer_Ledger"
         '
