@@ -52,6 +52,10 @@ UPDATE vouchertype_trans SET PO_NoDate_Visible = 0, DeliveryDateValidity_Visible
     PartyId_Visible = 0, Folio_Visible = 0, RefDate_Visible = 0, Serial2_Visible = 0
  WHERE vouchertype_id IN (200, 201, 202);
 
+-- The list shows one row per invoice (compact search): its rows are ticked by a click there only,
+-- and the actions on ticked rows (approve, renumber, tag, delete, print, knock-off) work on them.
+UPDATE vouchertype_trans SET ShowResult_Compact = 1 WHERE vouchertype_id IN (200, 201, 202);
+
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)

@@ -161,14 +161,13 @@ Public Class Invoice4Tests
         Shot("saved")
     End Sub
 
-    ' Two invoices, then the list tab: a compact search of today's invoices, one narrowed by
+    ' Two invoices, then the list tab: a (seeded) compact search of today's invoices, one narrowed by
     ' reference, and the found invoice approved through the action on selected rows.
     Public Shared Sub SearchAndApprove()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
         MakeInvoice(F, "Alpha", "SECOND", "Gadget:2")
         F.Tab_Main.SelectedTab = F.Tab_List : Pump()
-        F.Chk_CompactSearch.Checked = True
         F.Cmd_ShowResults.PerformClick() : Pump()
         Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count & " " & F.Grd_Results.Columns(0).Name & "," & F.Grd_Results.Columns(2).Name & "," & F.Grd_Results.Columns(3).Name)
         F.Txt_RefFind.Text = "sec"
