@@ -200,7 +200,7 @@ CREATE TABLE customer_type (
   customertype_code varchar(50) NOT NULL DEFAULT '',
   customertype_name varchar(150) NOT NULL DEFAULT '',
   customertype_nameUrdu varchar(150) NOT NULL DEFAULT '',
-  defa int NOT NULL DEFAULT 0,
+  defa tinyint(1) NOT NULL DEFAULT 0,
   fiscalyear_id int NOT NULL DEFAULT 0,
   company_id int NOT NULL DEFAULT 0,
   owner_Id int NOT NULL DEFAULT 0,

@@ -217,7 +217,7 @@ CREATE TABLE `customers` (
   `customer_phone` text NOT NULL DEFAULT '',
   `customer_sname` text NOT NULL DEFAULT '',
   `customertype_id` int NOT NULL DEFAULT 0,
-  `defa` int NOT NULL DEFAULT 0,
+  `defa` tinyint(1) NOT NULL DEFAULT 0,
   `DeliveryRoute_Id` int NOT NULL DEFAULT 0,
   `DiscPerPc` decimal(18,4) NOT NULL DEFAULT 0,
   `Display_id` bigint NOT NULL DEFAULT 0,
@@ -844,7 +844,7 @@ CREATE TABLE `salezones` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `subscribables` (
-  `active` int NOT NULL DEFAULT 0,
+  `active` tinyint(1) NOT NULL DEFAULT 0,
   `barcode` varchar(255) NOT NULL DEFAULT '',
   `BillingMethod_Id` int NOT NULL DEFAULT 0,
   `companies_id` int NOT NULL DEFAULT 0,

@@ -46,7 +46,7 @@ CREATE TABLE `chequereceiveissue_m` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `coa` (
-  `active` int NOT NULL DEFAULT 0,
+  `active` int NOT NULL DEFAULT 1,
   `Category` varchar(255) NOT NULL DEFAULT '',
   `coa_id` int NOT NULL DEFAULT 0,
   `coa_name` varchar(255) NOT NULL DEFAULT '',

@@ -43,6 +43,20 @@ Public Class AdminTests
         Pump()
     End Sub
 
+    ' Shows the seeded user clerk (its rights rows printed), grants it Open on Users and Rights and
+    ' saves.
+    Public Shared Sub GrantSeededUser()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Find("U2", True)(0)
+        Pump()
+        Console.WriteLine("RIGHTS ROWS: " & F.Grd_Rights.Rows.Count)
+        F.Tb_Edit.PerformClick()
+        Pump()
+        GrantOpen(F, "10")
+        F.Tb_Save.PerformClick()
+        Pump()
+    End Sub
+
     ' Tries to save a new user without a name (the screen refuses it).
     Public Shared Sub AddUserWithoutName()
         Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
@@ -309,6 +323,20 @@ Public Class AdminTests
         Assert.Contains("CALLED: AdminTests.RevokeFirstRight", Revoke)
         Assert.Equal(1L, CLng(Scalar("select count(*) from rights where user_id=(select user_id from users where user_name='t_made')")))
         Assert.Contains("MAIN: menu 1", Run("login", "t_made", "made1", "quit"))
+    End Sub
+
+    <Fact>
+    Public Sub ASeededUsersRightsAreShownAndSaved()
+        Scalar("delete from rights where user_id=2 and module_id=10")
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.GrantSeededUser", "quit")
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Contains("RIGHTS ROWS: 1", Output)
+            Assert.Equal(2L, CLng(Scalar("select count(*) from rights where user_id=2 and accesstype_id=6 and module_id in (1,10)")))
+            Assert.Contains("MAIN: menu 2", Run("login", "clerk", "clerk", "quit"))
+        Finally
+            Scalar("delete from rights where user_id=2 and module_id=10")
+        End Try
     End Sub
 
     <Fact>

@@ -945,6 +945,8 @@ Public Class FinanceTests
         Assert.Equal(9000D, CDec(Scalar("select subscription from subscribables where subscribable_name='Web hosting' order by subscribable_id desc limit 1")))
         Assert.Equal(2600D, CDec(Scalar("select subscription from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
         Assert.Equal(6L, CLng(Scalar("select BillingMethod_Id from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
+        ' Saved active (the screen's default) and shown active again: the edit saved what it showed.
+        Assert.True(CBool(Scalar("select active from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
         Assert.Contains("PRINTED: Dsr_ItemsList", Output)
     End Sub
 

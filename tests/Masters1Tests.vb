@@ -131,6 +131,7 @@ Public Class Masters1Tests
         Scalar("delete from customer_type where customertype_name like '% L'")
         Dim Output As String = RunAsAdmin("Customer Types", "LookupLists")
         Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
+        Assert.Contains("EDIT DEFAULT: Yes", Output)
         Assert.Contains("MOVED UNDER: Wholesale L", Output)
         Assert.Contains("FOUND: Retail L", Output)
         Assert.Contains("REPORT: Dsr_CustomerType {customer_type.fiscalyear_id} = 1 and  {customer_type.Company_Id} = 1 and  {customer_type.VoucherType_Id} = 112", Output)
@@ -400,6 +401,7 @@ Public Class Masters1Tests
             F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Retail L")
             OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
                                                       D.Txt_Name.Text = Name
+                                                      If Name = "Regular L" Then D.Cmb_Default.Text = "Yes"
                                                       Press(D.Cmd_Ok)
                                                   End Sub)
             Click(F.Tb_AddChild)
@@ -408,6 +410,9 @@ Public Class Masters1Tests
         App.mdiMain.Activate() : F.Activate() : Pump() : F.Tvw_COA.Select() : Pump()
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Regular L")
         OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
+                                                  ' Shown as saved; set back to No (Retail stays the list's default).
+                                                  Console.WriteLine("EDIT DEFAULT: " & D.Cmb_Default.Text)
+                                                  D.Cmb_Default.Text = "No"
                                                   D.Txt_Name.Text = "Regular Buyers L"
                                                   Press(D.Cmd_Ok)
                                               End Sub)

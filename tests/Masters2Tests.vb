@@ -44,6 +44,28 @@ Public Class Masters2Tests
         AddCustomer(F, "Beta Stores")
     End Sub
 
+    ' The trial balance's account tree and the receipt voucher line's account picker: is the
+    ' ledger account of the customer Alpha Traders listed?
+    Public Shared Sub AlphaInTrialBalance()
+        Dim F As rpt_TrialAcc = Screen(Of rpt_TrialAcc)()
+        Press(F.Cmd_Refresh)
+        Console.WriteLine("TREE: " & F.Tvw_COA.Nodes.Find("C" & Scalar("select customer_coaid from customers where customer_name='Alpha Traders'").ToString, True).Length)
+    End Sub
+
+    Public Shared Sub AlphaInReceiptVoucher()
+        Dim F As Frm_PaymentReceiptVoucher3 = Screen(Of Frm_PaymentReceiptVoucher3)()
+        F.Tb_Add.PerformClick() : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_PaymentReceiptVoucherAddEdit3).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_PaymentReceiptVoucherAddEdit3 = Application.OpenForms.OfType(Of Frm_PaymentReceiptVoucherAddEdit3).First
+                      D.SlcMultiCombo_Coa.MyText = "Alpha Traders"
+                      GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D.SlcMultiCombo_Coa, Nothing)
+                      Console.WriteLine("OFFERED: " & String.Join(",", D.SlcMultiCombo_Coa.Table.Rows.Cast(Of DataRow).Select(Function(R) R("Name"))))
+                      Press(D.Cmd_Cancel)
+                  End Sub)
+        F.Tb_AddJVd.PerformClick() : Pump()
+    End Sub
+
     ' A customer is added, its address edited, the records browsed (after Refresh, which loads the
     ' list the navigation moves in), then it is deleted.
     Public Shared Sub EditBrowseDelete()
@@ -51,13 +73,14 @@ Public Class Masters2Tests
         AddCustomer(F, "Gamma Co")
         F.Tb_Edit.PerformClick() : Pump()
         F.Txt_Address.Text = "New Market Road"
+        F.Cmb_Default.Text = "Yes"
         F.Tb_Save.PerformClick() : Pump()
         F.Tb_Refresh.PerformClick() : Pump()
         F.Move_First.PerformClick() : Pump()
         Console.WriteLine("FIRST: " & F.Txt_CustomerName.Text)
         F.Move_Last.PerformClick() : Pump()
         Console.WriteLine("LAST: " & F.Txt_CustomerName.Text)
-        Console.WriteLine("EDITED: " & F.Txt_Address.Text)
+        Console.WriteLine("EDITED: " & F.Txt_Address.Text & " default=" & F.Cmb_Default.Text)
         F.Move_Previous.PerformClick() : Pump()
         Console.WriteLine("PREVIOUS: " & F.Txt_CustomerName.Text)
         F.Move_Last.PerformClick() : Pump()
@@ -246,8 +269,12 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub CustomersAreAddedWithTheirLedgerAccountsAndAnEmptyNameIsNotSaved()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.AddCustomers", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.AddCustomers", "open", "Trial Balance", "call", "Masters2Tests.AlphaInTrialBalance",
+                                   "open", "Receipt Voucher", "call", "Masters2Tests.AlphaInReceiptVoucher", "quit")
         Assert.Contains("CALLED: Masters2Tests.AddCustomers", Output)
+        ' Its ledger account is active: the trial balance lists it and the voucher offers it.
+        Assert.Contains("TREE: 1", Output)
+        Assert.Contains("OFFERED: Alpha Traders (", Output)
         Assert.Contains("EMPTY NAME: mode=Add", Output)
         Assert.Contains("MSG: Licience No is mandatory", Output)
         Assert.Contains("NO LICENCE: mode=Add", Output)
@@ -268,7 +295,7 @@ Public Class Masters2Tests
         Assert.Contains("MSG: Deleted successfully", Output)
         Assert.Contains("LAST: Gamma Co", Output)
         Assert.DoesNotContain("PREVIOUS: Gamma Co", Output)
-        Assert.Contains("EDITED: New Market Road", Output)
+        Assert.Contains("EDITED: New Market Road default=Yes", Output)
         Assert.Equal(0L, CLng(Scalar("select count(*) from customers where customer_name='Gamma Co'")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from coa where coa_name like 'Gamma Co (%'")))
     End Sub
