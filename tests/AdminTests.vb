@@ -335,7 +335,9 @@ Public Class AdminTests
             Assert.Equal(2L, CLng(Scalar("select count(*) from rights where user_id=2 and accesstype_id=6 and module_id in (1,10)")))
             Assert.Contains("MAIN: menu 2", Run("login", "clerk", "clerk", "quit"))
         Finally
+            ' The save also stored clerk's unbound letterhead and location as 0, and its password_w.
             Scalar("delete from rights where user_id=2 and module_id=10")
+            Scalar("update users set LetterHead_Id=1, Location_Id=1, password_w='' where user_id=2")
         End Try
     End Sub
 
