@@ -199,7 +199,7 @@ Partial Public Class Frm_Subscribables
                 AddCommand.Parameters.AddWithValue("@display_id", MyConvertToDecimal(Txt_DisplayId.Text))
                 ' Single quotes are stored as backticks, so the saved name can differ from what
                 ' was typed.
-                AddCommand.Parameters.AddWithValue("@subscribable_name", Replace(Txt_Name.Text, "'", "`"))
+                AddCommand.Parameters.AddWithValue("@subscribable_name", Replace(Txt_Name.Text, "'", "`") & "")
                 AddCommand.Parameters.AddWithValue("@itemscategory_id", Cmb_ItemsCategory.SelectedValue)
                 AddCommand.Parameters.AddWithValue("@billingmethod_id", Cmb_BillingMethod.SelectedValue)
                 AddCommand.Parameters.AddWithValue("@subscription", Txt_Subscription.Text)
@@ -217,7 +217,7 @@ Partial Public Class Frm_Subscribables
             Case "Edit"
                 Dim EditCommand As New MySqlCommand("update subscribables set vouchertype_id=(" & Me.Tag & "), display_id=@display_id,subscribable_name=@subscribable_name,itemscategory_id=@itemscategory_id,BillingMethod_Id=@billingmethod_id, subscription=@subscription,active=@active,companies_id=@companies_id,fiscalyear_id=@fiscalyear_id,subscribable_coaid=@subscribable_coaid where subscribable_id=@subscribable_id", conn)
                 EditCommand.Parameters.AddWithValue("@display_id", MyConvertToDecimal(Txt_DisplayId.Text))
-                EditCommand.Parameters.AddWithValue("@subscribable_name", Replace(Txt_Name.Text, "'", "`"))
+                EditCommand.Parameters.AddWithValue("@subscribable_name", Replace(Txt_Name.Text, "'", "`") & "")
                 EditCommand.Parameters.AddWithValue("@itemscategory_id", Cmb_ItemsCategory.SelectedValue)
                 EditCommand.Parameters.AddWithValue("@billingmethod_id", Cmb_BillingMethod.SelectedValue)
                 EditCommand.Parameters.AddWithValue("@subscription", Txt_Subscription.Text)

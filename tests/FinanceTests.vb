@@ -919,7 +919,8 @@ Public Class FinanceTests
     ' --- Frm_Subscribables (issue 14, job 3) ---
     Public Shared Sub SubscribablesScenario()
         Dim F As Global.DORNEMEX.Frm_Subscribables = Screen(Of Global.DORNEMEX.Frm_Subscribables)()
-        For Each Service As String() In {New String() {"Web hosting", "3", "9000"}, New String() {"Backup service", "6", "2400"}}
+        ' The first has no name.
+        For Each Service As String() In {New String() {"", "3", "4321"}, New String() {"Web hosting", "3", "9000"}, New String() {"Backup service", "6", "2400"}}
             F.Tb_Add.PerformClick() : Pump()
             F.Txt_Name.Text = Service(0)
             GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_BillingMethod, {EventArgs.Empty})
@@ -946,6 +947,8 @@ Public Class FinanceTests
         Assert.Equal(2600D, CDec(Scalar("select subscription from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
         Assert.Equal(6L, CLng(Scalar("select BillingMethod_Id from subscribables where subscribable_name='Backup service' order by subscribable_id desc limit 1")))
         Assert.Contains("PRINTED: Dsr_ItemsList", Output)
+        Assert.Equal(1L, CLng(Scalar("select count(*) from subscribables where ifnull(subscribable_name,'')='' and subscription='4321'")))
+        Scalar("delete from subscribables where ifnull(subscribable_name,'')='' and subscription='4321'")
     End Sub
 
     ' --- The party ledger and balance of the cheque, complaint and subscription screens (issues 13,
