@@ -2167,7 +2167,6 @@ Partial Class Frm_TransactionAllowance
         'SlcMultiCombo_ItemFree
         '
         Me.SlcMultiCombo_ItemFree.BackColor = System.Drawing.Color.Transparent
-        Me.SlcMultiCombo_ItemFree.Enabled = False
         Me.SlcMultiCombo_ItemFree.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SlcMultiCombo_ItemFree.Location = New System.Drawing.Point(91, 36)
         Me.SlcMultiCombo_ItemFree.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)

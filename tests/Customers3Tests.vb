@@ -50,6 +50,7 @@ Public Class Customers3Tests
         F.Tb_Save.PerformClick() : Pump()
         NewScheme(F, "Buy Ten", 14604)
         F.Txt_TransQty.Text = "10" : F.Txt_QtyFree.Text = "1"
+        Console.WriteLine("FREE ITEM PICKER: " & F.SlcMultiCombo_ItemFree.Enabled)
         Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemFree, "Soap Gel")
         F.Cmb_UnitFree.SelectedIndex = 1
         F.Rb_CustomersAll.Checked = True
@@ -140,6 +141,7 @@ Public Class Customers3Tests
             Assert.Contains("CALLED: Customers3Tests.SchemeTypes", Output)
             Assert.Contains("MSG: Please select the item", Output)
             Assert.Contains("MENU: Show &Menu False", Output)
+            Assert.Contains("FREE ITEM PICKER: True", Output)
             Assert.Contains("FOUND: Buy Ten 10.0000+1.0000 Soap Gel Carton items=2 shown=True", Output)
             Assert.Matches("KAPPA: .*Gel Tiers,Rate Tiers,Buy Ten,Dist Disc", Output)
             Assert.Contains("TYPE 6: Dist Disc" & vbLf, Output)
