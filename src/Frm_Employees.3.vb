@@ -223,8 +223,8 @@ Partial Public Class Frm_Employees
                     '#END-INSERT
 
                     AddorEdit = ""
-                    Tb_Refresh_Click(Me, e)
                     SetRecordStatus("lock")
+                    Tb_Refresh_Click(Me, e)
                     Tb_AddDeleteDownloadAttachment.Visible = True
                     dispose_ChildForm()
 
@@ -584,9 +584,9 @@ Partial Public Class Frm_Employees
                     '#END-GENERATE-UPDATE-COMMAND
 
                     AddorEdit = ""
+                    SetRecordStatus("lock")
                     Tb_Refresh_Click(Me, e)
                     Fill_All(Txt_Id.Text, 0, 0)
-                    SetRecordStatus("lock")
                     Tb_AddDeleteDownloadAttachment.Visible = True
                     dispose_ChildForm()
             End Select

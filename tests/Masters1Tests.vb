@@ -210,6 +210,7 @@ Public Class Masters1Tests
         Dim Output As String = RunAsAdmin("Employees", "Employees")
         Assert.Contains("MSG: Invalid Data", Output)
         Assert.Contains("ATTACHED: " & IO.Path.GetFileName(File), Output)
+        Assert.Contains("SAVED: School 1 / Acme Kamran", Output)
         Assert.Contains("FIRST: Kamran q2 x1 r1", Output)
         Assert.Contains("NEXT: Zubair", Output)
         Assert.Contains("AFTER EDIT: School 1 changed,School 3", Output)
@@ -530,7 +531,12 @@ Public Class Masters1Tests
             TypeCell(F.Grd_Experience, 0, "Company Name", "Acme " & Emp(0))
             Click(F.Tb_AddResignation)
             TypeCell(F.Grd_Resignation, 0, "New Workplace", "Elsewhere")
+            ' Saved from the qualification grid, then edited and saved again.
+            F.Activate() : F.Grd_Qualification.Select() : Pump()
             Click(F.Tb_Save)
+            Click(F.Tb_Edit)
+            Click(F.Tb_Save)
+            Console.WriteLine("SAVED: " & F.Grd_Qualification.Rows(0).Cells("School/University").Value & " / " & F.Grd_Experience.Rows(0).Cells("Company Name").Value)
         Next
         ' Open the first employee from the list, then browse on to the next.
         Click(F.Tb_find)
