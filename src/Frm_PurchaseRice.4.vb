@@ -231,6 +231,12 @@ Partial Public Class Frm_PurchaseRice
         If Not HasRight("Delete") Then Exit Sub
         If Txt_Id.Text = "" Then Exit Sub
         If MessageBox.Show("Are you Sure ?", "DORNEMEX Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
+        For Each Pic As DataGridViewRow In Grd_Pics.Rows
+            Dim _FtpWebRequest As FtpWebRequest = CType(WebRequest.Create(ftpServer_address & Pic.Cells("pic_filename").Value), FtpWebRequest)
+            _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+            _FtpWebRequest.Method = WebRequestMethods.Ftp.DeleteFile
+            CType(_FtpWebRequest.GetResponse(), FtpWebResponse).Close()
+        Next
         Dim cmd As New MySqlCommand("delete from purchaserice where purchaserice_id=@id; delete from purchaserice_pic where purchaserice_id=@id", conn)
         cmd.Parameters.AddWithValue("@id", MyConvertToDecimal(Txt_Id.Text))
         cmd.ExecuteNonQuery()

@@ -911,13 +911,15 @@ Public Class TradesTests
         Tap(F.Tb_find)
         Console.WriteLine("FOUND: " & F.Txt_GpNo.Text & " " & F.Txt_Remarks.Text)
         Attachments(F.Grd_Pics, F.Tb_PicsAdd, F.Tb_PicsDownload, F.Tb_PicsDelete)
-        Console.WriteLine("PICTURE ON FTP: " & IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from purchaserice_pic")))
+        Dim Picture As String = "/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from purchaserice_pic")
+        Console.WriteLine("PICTURE ON FTP: " & IO.File.Exists(Picture))
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         Tap(F.Tb_Delete)
+        Console.WriteLine("PICTURE AFTER DELETE: " & IO.File.Exists(Picture))
     End Sub
 
     <Fact>
@@ -938,9 +940,10 @@ Public Class TradesTests
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from purchaserice")))
         Assert.Equal(8000D, CDec(Scalar("select net_weight from purchaserice")))
-        ' The purchase shown (GP-2) is deleted with its picture's row.
+        ' The purchase shown (GP-2) is deleted with its picture (row and file).
         Assert.Contains("ATTACHMENTS: True 1", Output)
         Assert.Contains("PICTURE ON FTP: True", Output)
+        Assert.Contains("PICTURE AFTER DELETE: False", Output)
         Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
         Assert.Equal(0, CInt(Scalar("select count(*) from purchaserice_pic")))
     End Sub
