@@ -329,7 +329,6 @@ Partial Class Frm_CoaAddEdit
         '
         'Tlp_IsPostable
         '
-        Me.Tlp_IsPostable.AutoSize = True
         Me.Tlp_IsPostable.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Tlp_IsPostable.ColumnCount = 2
         Me.Tlp_IsPostable.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
@@ -346,7 +345,6 @@ Partial Class Frm_CoaAddEdit
         '
         'Tlp_Active
         '
-        Me.Tlp_Active.AutoSize = True
         Me.Tlp_Active.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Tlp_Active.ColumnCount = 2
         Me.Tlp_Active.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
@@ -387,7 +385,6 @@ Partial Class Frm_CoaAddEdit
         '
         'Tlp_LinkedAccount
         '
-        Me.Tlp_LinkedAccount.AutoSize = True
         Me.Tlp_LinkedAccount.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Tlp_LinkedAccount.ColumnCount = 2
         Me.Tlp_LinkedAccount.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
@@ -441,7 +438,6 @@ Partial Class Frm_CoaAddEdit
         '
         'Tlp_HeadOfAccount
         '
-        Me.Tlp_HeadOfAccount.AutoSize = True
         Me.Tlp_HeadOfAccount.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Tlp_HeadOfAccount.ColumnCount = 2
         Me.Tlp_HeadOfAccount.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
@@ -474,7 +470,6 @@ Partial Class Frm_CoaAddEdit
         '
         'Tlp_CompareWithAccount
         '
-        Me.Tlp_CompareWithAccount.AutoSize = True
         Me.Tlp_CompareWithAccount.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Tlp_CompareWithAccount.ColumnCount = 2
         Me.Tlp_CompareWithAccount.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 140.0!))
@@ -514,7 +509,6 @@ Partial Class Frm_CoaAddEdit
         '
         'Tlp_OkCancel
         '
-        Me.Tlp_OkCancel.AutoSize = True
         Me.Tlp_OkCancel.AutoSizeMode = System.Windows.Forms.AutoSizeMode.GrowAndShrink
         Me.Tlp_OkCancel.ColumnCount = 3
         Me.Tlp_OkCancel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 229.0!))

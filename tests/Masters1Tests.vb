@@ -25,6 +25,7 @@ Public Class Masters1Tests
         Dim Groups As Long = Scalar("select count(*) from coa_type")
         Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaAccounts")
         Assert.Contains("GROUPS: " & Groups, Output)
+        Assert.Contains("IN SIGHT: True True", Output)
         Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
         Assert.Contains("EDIT LINKED: Current Assets T", Output)
         Assert.Contains("TREE: Current Assets T,Cash in Hand T" & vbLf, Output)
@@ -257,6 +258,7 @@ Public Class Masters1Tests
             F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Current Assets T")
             Dim Linked As Boolean = (Name = "Cash T")
             OnDialog(Of Frm_CoaAddEdit)(Sub(D)
+                                            Console.WriteLine("IN SIGHT: " & (D.Tlp_IsPostable.Visible AndAlso D.Tlp_IsPostable.Bottom <= D.Flp_AddEdit.Height) & " " & (D.Tlp_OkCancel.Bottom <= D.Flp_AddEdit.Height))
                                             D.Txt_CoaName.Text = Name
                                             If Linked Then
                                                 D.Cmb_IsPostable.SelectedIndex = 2
