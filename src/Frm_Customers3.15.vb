@@ -36,6 +36,8 @@ Partial Public Class Frm_Customers3
         If Company_Bounded = 1 Then ShowComboText(Tb_CmbCompany, Company_Id) : Tb_CmbCompany.Enabled = False
 
         CreateCheckBoxCol(Grd_Results, "Selected", True)
+        Cmb_LetterHeadFind_DropDown(Me, e)
+        If Cmb_LetterHeadFind.Items.Count > 0 Then Cmb_LetterHeadFind.SelectedIndex = 0
         Tb_Refresh_Click(Me, e)
         RowPosition = ds_customer.Tables(0).DefaultView.Count - 1
         If DefaultTransactionToOpen_Id > 0 Then
@@ -213,6 +215,7 @@ Partial Public Class Frm_Customers3
         Txt_NTN.Text = ""
         Txt_STN.Text = ""
         Txt_ReSaleNumber.Text = ""
+        Cmb_BusinessCategory.SelectedIndex = -1
         SlcMultiCombo_Coa.MyId = ""
         SlcMultiCombo_Coa.MyText = ""
 

@@ -294,7 +294,7 @@ Partial Public Class Frm_Customers3
                 upIns(0, 77) = "PartyUnloadingAllowance"
                 upIns(1, 77) = IIf(Cmb_UnloadingAllowance.Text = "", 0, Cmb_UnloadingAllowance.SelectedIndex)
                 upIns(0, 78) = "PartyBusinessCategory_Id"
-                upIns(1, 78) = IIf(Cmb_BusinessCategory.Text = "", 0, Cmb_BusinessCategory.SelectedIndex)
+                upIns(1, 78) = IIf(Cmb_BusinessCategory.Text = "", -1, Cmb_BusinessCategory.SelectedIndex)
                 upIns(0, 79) = "API_ManualConnected"
                 upIns(1, 79) = ApiManual_Connected
                 upIns(0, 80) = "API_Key"
@@ -535,7 +535,7 @@ Partial Public Class Frm_Customers3
                 upIns(0, 77) = "PartyUnloadingAllowance"
                 upIns(1, 77) = IIf(Cmb_UnloadingAllowance.Text = "", 0, Cmb_UnloadingAllowance.SelectedIndex)
                 upIns(0, 78) = "PartyBusinessCategory_Id"
-                upIns(1, 78) = IIf(Cmb_BusinessCategory.Text = "", 0, Cmb_BusinessCategory.SelectedIndex)
+                upIns(1, 78) = IIf(Cmb_BusinessCategory.Text = "", -1, Cmb_BusinessCategory.SelectedIndex)
 
 
                 upIns(0, 79) = "API_ManualConnected"

@@ -109,12 +109,27 @@ Public Class Masters2Tests
         Dim F As Frm_Customers3 = Customers()
         AddCustomer(F, "Epsilon Ltd")
         F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
-        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_LetterHeadFind, {EventArgs.Empty})
-        F.Cmb_LetterHeadFind.SelectedIndex = 0
         F.Cmd_ShowResults.PerformClick() : Pump()
         Console.WriteLine("LISTED ROWS: " & F.Grd_Results.RowCount)
         F.Tb_Print.PerformClick() : Pump()
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
+    ' After a customer of a category, Add starts with none; a customer saved without one shows none
+    ' and is edited and saved again.
+    Public Shared Sub NoCategory()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Kappa NoCat")
+        F.Tb_Add.PerformClick() : Pump()
+        Console.WriteLine("ADD CATEGORY: [" & F.Cmb_BusinessCategory.Text & "]")
+        F.Txt_CustomerName.Text = "Lambda NoCat"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("SAVED CATEGORY: " & F.Txt_CustomerName.Text & " [" & F.Cmb_BusinessCategory.Text & "]")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("EDIT SAVED: mode=[" & F.AddorEdit & "]")
     End Sub
 
     ' Each print type of the screen's settings (1-7) for a new customer, then (browsed to it) its
@@ -297,6 +312,20 @@ Public Class Masters2Tests
         Assert.Equal("JOB-1:2", Scalar("select concat(j.Display_Prefix, j.Display_Id, ':', count(d.CustomerJobD_Id)) from customer_jobs j join customer_jobs_d d on d.Customer_Job_Id=j.CustomerJob_Id where j.Customer_Id=@p0 group by j.CustomerJob_Id", CustId))
         Assert.Equal(7.5D, CDec(Scalar("select Discount_Percent from customer_discounts where Customer_Id=@p0 and Brand_Id=15401", CustId)))
         Assert.Equal(0L, CLng(Scalar("select count(*) from customer_deliverydays where customer_id=(select customer_id from customers where customer_name='Iota Foods')")))
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerWithoutCategoryIsShownAndEditedWithoutOne()
+        Scalar("delete from customers where customer_name like '% NoCat'")
+        Scalar("update users set Logged_In=0 where user_name='admin'")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.NoCategory", "quit")
+        Assert.Contains("CALLED: Masters2Tests.NoCategory", Output)
+        Assert.Contains("ADD CATEGORY: []", Output)
+        Assert.Contains("SAVED CATEGORY: Lambda NoCat []", Output)
+        Assert.Contains("EDIT SAVED: mode=[]", Output)
+        Assert.DoesNotContain("mandatory", Output)
+        Scalar("delete from coa where coa_name like '% NoCat (%'")
+        Scalar("delete from customers where customer_name like '% NoCat'")
     End Sub
 
     <Fact>
