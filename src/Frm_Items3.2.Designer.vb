@@ -170,6 +170,7 @@ Partial Class Frm_Items3
         Me.Tab_mainEntry.Controls.Add(Me.Tlp2)
         Me.Tab_mainEntry.Controls.Add(Me.Tlp1)
         Me.Tab_mainEntry.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Tab_mainEntry.AutoScroll = True
         Me.Tab_mainEntry.Location = New System.Drawing.Point(4, 34)
         Me.Tab_mainEntry.Name = "Tab_mainEntry"
         Me.Tab_mainEntry.Padding = New System.Windows.Forms.Padding(3)

@@ -558,59 +558,16 @@ Partial Public Class Frm_Items3
         Lbl_Unit4.Text = 0
 
 
-        ' The columns for units 2 to 4 start hidden on every call, whatever the previous item
-        ' showed.
-        Txt_Curr2.Visible = False
+        ' Only the first unit has a kg ratio box.
         Txt_KgRatio2.Visible = False
-        Txt_Multiplier2.Visible = False
-        Txt_RetailPrice2.Visible = False
-        Txt_DiscPrice2.Visible = False
-        Txt_MaxPrice2.Visible = False
-
-        Txt_MinPrice2.Visible = False
-        Txt_CostPrice2.Visible = False
-        Txt_Profit2.Visible = False
-        Txt_WeightGross2.Visible = False
-        Txt_WeightNet2.Visible = False
-        Txt_WeightTare2.Visible = False
-        Txt_Packing2.Visible = False
-        Txt_ReOrderQty2.Visible = False
-        Cmd_ScanCodesUnit2.Visible = False
 
 
-        Txt_Curr3.Visible = False
-        Txt_Multiplier3.Visible = False
+
         Txt_KgRatio3.Visible = False
-        Txt_RetailPrice3.Visible = False
-        Txt_DiscPrice3.Visible = False
-        Txt_MinPrice3.Visible = False
-        Txt_MaxPrice3.Visible = False
-        Txt_CostPrice3.Visible = False
-        Txt_Profit3.Visible = False
-        Txt_WeightGross3.Visible = False
-        Txt_WeightNet3.Visible = False
-        Txt_WeightTare3.Visible = False
-        Txt_Packing3.Visible = False
-        Txt_ReOrderQty3.Visible = False
-        Cmd_ScanCodesUnit3.Visible = False
 
 
-        Txt_Curr4.Visible = False
         Txt_KgRatio4.Visible = False
-        Txt_Multiplier4.Visible = False
-        Txt_RetailPrice4.Visible = False
-        Txt_DiscPrice4.Visible = False
 
-        Txt_MinPrice4.Visible = False
-        Txt_MaxPrice4.Visible = False
-        Txt_CostPrice4.Visible = False
-        Txt_Profit4.Visible = False
-        Txt_WeightGross4.Visible = False
-        Txt_WeightNet4.Visible = False
-        Txt_WeightTare4.Visible = False
-        Txt_Packing4.Visible = False
-        Txt_ReOrderQty4.Visible = False
-        Cmd_ScanCodesUnit4.Visible = False
 
         ' Units form a chain of up to four levels. Level 1 has head_itemunitid = 0, and each next
         ' level is the unit whose head is the previous level's itemunit_id. Only the first

@@ -401,44 +401,15 @@ Partial Public Class Frm_Items3
             If MaintenanceParameters_Visible = 1 Then Grd_MaintenanceParameters.RowCount = 0
 
 
-            ' Unit 2 to 4 inputs are hidden, leaving only unit 1, which was just reset to "Each"
-            ' with a multiplier of 1. The values above are still reset, so hidden fields hold 0 or
-            ' 1, not the last item's numbers.
-            Txt_Curr2.Visible = False
+            ' Only the first unit has a kg ratio box.
             Txt_KgRatio2.Visible = False
-            Txt_Multiplier2.Visible = False
-            Txt_RetailPrice2.Visible = False
-            Txt_DiscPrice2.Visible = False
-            Txt_MaxPrice2.Visible = False
-            Txt_MinPrice2.Visible = False
-            Txt_CostPrice2.Visible = False
-            Txt_ReOrderQty2.Visible = False
-
-            Cmd_ScanCodesUnit2.Visible = False
 
 
-            Txt_Curr3.Visible = False
-            Txt_Multiplier3.Visible = False
+
             Txt_KgRatio3.Visible = False
-            Txt_RetailPrice3.Visible = False
-            Txt_DiscPrice3.Visible = False
-            Txt_MaxPrice3.Visible = False
-            Txt_MinPrice3.Visible = False
-            Txt_CostPrice3.Visible = False
-            Txt_ReOrderQty3.Visible = False
 
-            Cmd_ScanCodesUnit3.Visible = False
 
-            Txt_Curr4.Visible = False
             Txt_KgRatio4.Visible = False
-            Txt_Multiplier4.Visible = False
-            Txt_RetailPrice4.Visible = False
-            Txt_DiscPrice4.Visible = False
-            Txt_MaxPrice4.Visible = False
-            Txt_MinPrice4.Visible = False
-            Txt_CostPrice4.Visible = False
-            Txt_ReOrderQty4.Visible = False
-            Cmd_ScanCodesUnit4.Visible = False
             ' The scan code grid is rebuilt from nothing. Rows are dropped, then all columns, then
             ' these four are re-added. Their order here fixes their column indexes 0 to 3.
             Grd_ItemScanCodes.RowCount = 0

@@ -36,7 +36,7 @@ Partial Public Class Frm_Items3
 
         Select Case AddorEdit
             Case "Add"
-                Dim DtSet As DataSet = MyDataSet("select item_id from items where item_name='" & MySqlHelper.EscapeString(Replace(Txt_Name.Text, "'", "`")) & "' and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Companies.SelectedValue & " and vouchertype_id=" & Vouchertype_id, "items")
+                Dim DtSet As DataSet = MyDataSet("select item_id from items where item_name='" & MySqlHelper.EscapeString(Replace(Txt_Name.Text, "'", "`") & "") & "' and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Companies.SelectedValue & " and vouchertype_id=" & Vouchertype_id, "items")
                 If DtSet.Tables(0).Rows.Count > 0 Then
                     MsgBox("Already found with same name", MsgBoxStyle.Critical)
                     Return
@@ -65,7 +65,7 @@ Partial Public Class Frm_Items3
                 ReDim Preserve _Str(1, _ColCounter)
                 _Str(0, _ColCounter) = "companies_id" : _Str(1, _ColCounter) = Cmb_Companies.SelectedValue : _ColCounter += 1
                 ReDim Preserve _Str(1, _ColCounter)
-                _Str(0, _ColCounter) = "item_name" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name.Text, "'", "`")) & "'" : _ColCounter += 1
+                _Str(0, _ColCounter) = "item_name" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name.Text, "'", "`") & "") & "'" : _ColCounter += 1
                 ReDim Preserve _Str(1, _ColCounter)
                 _Str(0, _ColCounter) = "active" : _Str(1, _ColCounter) = IIf(Cmb_Active.Text = "Yes", 1, 0) : _ColCounter += 1
                 ReDim Preserve _Str(1, _ColCounter)
@@ -178,7 +178,7 @@ Partial Public Class Frm_Items3
                 ReDim Preserve _Str(2, _ColCounter)
                 _Str(0, _ColCounter) = "companies_id" : _Str(1, 4) = Cmb_Companies.SelectedValue : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
-                _Str(0, _ColCounter) = "item_name" : _Str(1, 5) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name.Text, "'", "`")) & "'" : _ColCounter += 1
+                _Str(0, _ColCounter) = "item_name" : _Str(1, 5) = "'" & MySqlHelper.EscapeString(Replace(Txt_Name.Text, "'", "`") & "") & "'" : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
                 _Str(0, _ColCounter) = "active" : _Str(1, 6) = IIf(Cmb_Active.Text = "Yes", 1, 0) : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)

@@ -119,6 +119,29 @@ Public Class ItemsTests
         End Using
     End Sub
 
+    ' An item without a name, its second unit entered in the boxes shown on Add, then shown again.
+    Public Shared Sub NoNameSecondUnit()
+        Dim F As Frm_Items3 = Items()
+        F.Tvw_COA.SelectedNode = Nothing : F.Tb_Add.PerformClick() : Pump()
+        Console.WriteLine("ON ADD: " & F.Txt_Multiplier2.Visible & " " & F.Txt_RetailPrice2.Visible & " reachable=" & (F.Tab_mainEntry.DisplayRectangle.Height >= F.Tlp_Units.Bottom))
+        F.Txt_UoM1.Text = "Pc" : F.Txt_RetailPrice1.Text = "40"
+        F.Txt_UoM2.Text = "Six" : F.Txt_Multiplier2.Text = "6" : F.Txt_RetailPrice2.Text = "240"
+        F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Txt_Multiplier2.Visible & " " & F.Txt_RetailPrice2.Visible & " " & F.Txt_RetailPrice2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnItemWithoutNameAndItsSecondUnitAreSaved()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.NoNameSecondUnit", "quit")
+        Assert.Contains("CALLED: ItemsTests.NoNameSecondUnit", Output)
+        Assert.Contains("ON ADD: True True reachable=True", Output)
+        Assert.Contains("SHOWN: True True 240" & vbLf, Output)
+        Assert.Equal("6 240 40", Scalar("select concat(round(u.multiplier),' ',round(u.retail_price),' ',round(p.retail_price)) from items_unit u join items i on i.item_id=u.item_id join items_unit p on p.itemunit_id=u.head_itemunitid where i.item_name='' and u.uom_name='Six'"))
+        Scalar("delete from items_unit where item_id in (select item_id from items where item_name='')")
+        Scalar("delete from items where item_name=''")
+    End Sub
+
     <Fact>
     Public Sub AddItemsWithUnits()
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.AddItems", "quit")
