@@ -25,6 +25,7 @@ Public Class Masters1Tests
         Dim Groups As Long = Scalar("select count(*) from coa_type")
         Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaAccounts")
         Assert.Contains("GROUPS: " & Groups, Output)
+        Assert.Contains("IN SIGHT: True True", Output)
         Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
         Assert.Contains("EDIT LINKED: Current Assets T", Output)
         Assert.Contains("TREE: Current Assets T,Cash in Hand T" & vbLf, Output)
@@ -211,6 +212,7 @@ Public Class Masters1Tests
         Dim Output As String = RunAsAdmin("Employees", "Employees")
         Assert.Contains("MSG: Invalid Data", Output)
         Assert.Contains("ATTACHED: " & IO.Path.GetFileName(File), Output)
+        Assert.Contains("SAVED: School 1 / Acme Kamran", Output)
         Assert.Contains("FIRST: Kamran q2 x1 r1", Output)
         Assert.Contains("NEXT: Zubair", Output)
         Assert.Contains("AFTER EDIT: School 1 changed,School 3", Output)
@@ -257,6 +259,7 @@ Public Class Masters1Tests
             F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Current Assets T")
             Dim Linked As Boolean = (Name = "Cash T")
             OnDialog(Of Frm_CoaAddEdit)(Sub(D)
+                                            Console.WriteLine("IN SIGHT: " & (D.Tlp_IsPostable.Visible AndAlso D.Tlp_IsPostable.Bottom <= D.Flp_AddEdit.Height) & " " & (D.Tlp_OkCancel.Bottom <= D.Flp_AddEdit.Height))
                                             D.Txt_CoaName.Text = Name
                                             If Linked Then
                                                 D.Cmb_IsPostable.SelectedIndex = 2
@@ -535,7 +538,12 @@ Public Class Masters1Tests
             TypeCell(F.Grd_Experience, 0, "Company Name", "Acme " & Emp(0))
             Click(F.Tb_AddResignation)
             TypeCell(F.Grd_Resignation, 0, "New Workplace", "Elsewhere")
+            ' Saved from the qualification grid, then edited and saved again.
+            F.Activate() : F.Grd_Qualification.Select() : Pump()
             Click(F.Tb_Save)
+            Click(F.Tb_Edit)
+            Click(F.Tb_Save)
+            Console.WriteLine("SAVED: " & F.Grd_Qualification.Rows(0).Cells("School/University").Value & " / " & F.Grd_Experience.Rows(0).Cells("Company Name").Value)
         Next
         ' Open the first employee from the list, then browse on to the next.
         Click(F.Tb_find)
