@@ -137,9 +137,9 @@ Partial Public Class Frm_SaleTaxInvoice3
                     End Select
                     My_Child.BackColor = Me.Panel1.BackColor
                     My_Child.BringToFront()
-                    ' ShowDialog waits for the child to close, so Update_net below sees the edited
-                    ' line.
-                    MY_Child.ShowDialog()
+                    ' Embedded (1) the editor is shown as Add shows it; as a dialog, ShowDialog waits
+                    ' for the child to close, so Update_net below sees the edited line.
+                    If DetailScreenAppearance = 1 Then MY_Child.Show() Else MY_Child.ShowDialog()
                 End With
                 Update_net()
 

@@ -114,6 +114,38 @@ Public Class Invoice3Tests
         Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_d where saletaxm_id not in (select saletaxm_id from saletax_m)")))
     End Sub
+    ' Scenario: open the saved invoice for edit, change the second line's quantity in the line
+    ' editor (embedded, as seeded) and save.
+    Public Shared Sub EditLineAndSave()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Move_First)
+        Click(F.Tb_Edit)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(1).Cells("Item / Product Name")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit3).Any(Function(E) E.Visible),
+                  Sub()
+                      Dim E As Frm_SaleTaxInvoiceAddEdit3 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit3).First
+                      E.Txt_Qty.Text = "4"
+                      Leave(E.Txt_Qty)
+                      Press(E.Cmd_Save)
+                  End Sub)
+        Click(F.Tb_EditD)
+        Pump(1)
+        Click(F.Tb_Save)
+        Console.WriteLine("SAVED: " & F.Txt_GrandTotal.Text & " LINES: " & F.Grd_SaleTax.Rows.Count & " ADD SHOWN: " & F.Tb_Add.Visible)
+        Answers.Enqueue(MsgBoxResult.Yes)
+        Click(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub ALineIsEditedInTheEmbeddedEditorAndTheInvoiceSaved()
+        MakeData()
+        Assert.Contains("SAVED: 1", Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddInvoice", "quit"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.EditLineAndSave", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("SAVED: 1,040.00 LINES: 2 ADD SHOWN: True", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
+    End Sub
     ' Scenario: search the invoices of the day, first for a number that does not exist, then all;
     ' print the found one by double-clicking it.
     Public Shared Sub PrintInvoice()
