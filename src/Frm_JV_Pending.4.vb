@@ -24,14 +24,16 @@ Partial Public Class Frm_JV_Pending
                     If SaveDirect_Enabled = 1 Then
                         Grd_JV.Rows(checkrow).Cells("Edit_Status").Value = Detail_EditStatus.Original
                     End If
-                    ExecuteQuery("insert into vouchers_d_pending (voucher_id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From) " &
+                    chqdated = If(IsDate(Grd_JV.Rows(checkrow).Cells("Chq. Dated").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Chq. Dated").Value)), MySqlDateTime(Today))
+                    clear_date = If(IsDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value)), "1901-01-01")
+                    ExecuteQuery("insert into vouchers_d_pending (voucher_id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From,chq_dated,Clear_Date) " &
                         "values (" & Txt_VoucherId.Text & ",'" &
                                     Grd_JV.Rows(checkrow).Cells("Account Name").Value & "','" &
                                     Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "'," &
                                     Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Net & "," & nextId2 & "," & (checkrow + 1) & ",'" &
                                      Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "','" &
                                      Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "','" &
-                                     Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "'" &
+                                     Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "','" & chqdated & "','" & clear_date & "'" &
                                     ")")
 
                 Next
@@ -73,13 +75,15 @@ Partial Public Class Frm_JV_Pending
                             If SaveDirect_Enabled = 1 Then
                                 Grd_JV.Rows(checkrow).Cells("Edit_Status").Value = Detail_EditStatus.Original
                             End If
-                            ExecuteQuery("insert into vouchers_d_pending (voucher_Id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From) " &
+                            chqdated = If(IsDate(Grd_JV.Rows(checkrow).Cells("Chq. Dated").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Chq. Dated").Value)), MySqlDateTime(Today))
+                            clear_date = If(IsDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value)), "1901-01-01")
+                            ExecuteQuery("insert into vouchers_d_pending (voucher_Id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From,chq_dated,Clear_Date) " &
                                   "values (" & CInt(Txt_VoucherId.Text) & ",'" & Grd_JV.Rows(checkrow).Cells("Account Name").Value & "','" &
                                   Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "'," &
                                   Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Amount & "," & nextId2 & "," & (checkrow + 1) & ",'" &
                                     Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "','" &
                                     Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "','" &
-                                    Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "'" &
+                                    Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "','" & chqdated & "','" & clear_date & "'" &
                                     ")")
 
                         Case Detail_EditStatus.Edited

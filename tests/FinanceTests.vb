@@ -71,6 +71,27 @@ Public Class FinanceTests
         Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_m_pending where description='Wrong register'")))
         Assert.Equal("City Bank", CStr(Scalar("select Bank_Name from vouchers_d_pending where voucher_id=@p0 and chq_detail='100202'", Id)))
     End Sub
+    ' A register of two lines, only the second's account typed; shown again (Move Last), then
+    ' deleted.
+    Public Shared Sub PendingChequeLinesScenario()
+        Dim F As Global.DORNEMEX.Frm_JV_Pending = Screen(Of Global.DORNEMEX.Frm_JV_Pending)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Cheques of week 2"
+        F.Tb_AddJVd.PerformClick() : Pump()
+        F.Tb_AddJVd.PerformClick() : Pump()
+        TypeInCell(F.Grd_JV, 1, "Account Name", "Chand Bros", Keys.Enter)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & String.Join(",", F.Grd_JV.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Account Name").Value & " " & CDate(R.Cells("Chq. Dated").Value).ToString("yyyy-MM-dd"))))
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub PendingChequeLinesAreStoredWithTheirDates()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Post-dated Cheques", "call", "FinanceTests.PendingChequeLinesScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SHOWN:  " & Today.ToString("yyyy-MM-dd") & ",Chand Bros " & Today.ToString("yyyy-MM-dd"), Output)
+        Assert.Contains("MSG: Voucher deleted successfully", Output)
+    End Sub
     ' The open dialog of the given class, once it shows.
     Private Shared Function Dialog(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible)
