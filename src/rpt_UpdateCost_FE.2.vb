@@ -11,7 +11,7 @@ Partial Public Class rpt_UpdateCost_FE
         ' the monthly inserts start from an empty set.
         ExecuteQuery("delete from tmp_ProcessBalances where tmp_ProcessBalances.processtype_id=1 and tmp_ProcessBalances.v_companyid=" & CLng(Cmb_Companies.SelectedValue) & " and tmp_ProcessBalances.v_fiscalyearid=" & CLng(Cmb_FiscalYear.SelectedValue))
 
-        Dim TRDataSet = MyDataSet("SELECT min(saletax_m.dated) as MinDate, max(saletax_m.dated) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
+        Dim TRDataSet = MyDataSet("SELECT ifnull(min(saletax_m.dated),date('1901-01-01')) as MinDate, ifnull(max(saletax_m.dated),date('1901-01-01')) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
                    "WHERE(vouchertype_reversestock.Company_Id = " & CLng(Cmb_Companies.SelectedValue) & ") " & _
                    " and  vouchertype_reversestock.FiscalYear_Id=" & CLng(Cmb_FiscalYear.SelectedValue) & "  " & _
                    " AND  (vouchertype_reversestock.vouchertype_id = " & CLng(Me.Tag) & ")  " & _
@@ -79,7 +79,7 @@ STARTOVER:
         For I = 0 To ItemDataSet.Tables(0).Rows.Count - 1
             ' This date range does not depend on the item, so every iteration gets the same
             ' MinDate and MaxDate.
-            Dim TRDataSet = MyDataSet("SELECT min(saletax_m.dated) as MinDate, max(saletax_m.dated) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
+            Dim TRDataSet = MyDataSet("SELECT ifnull(min(saletax_m.dated),date('1901-01-01')) as MinDate, ifnull(max(saletax_m.dated),date('1901-01-01')) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
                    "WHERE(vouchertype_reversestock.Company_Id = " & CLng(Cmb_Companies.SelectedValue) & ") " & _
                    " and  vouchertype_reversestock.FiscalYear_Id=" & CLng(Cmb_FiscalYear.SelectedValue) & "  " & _
                    " AND  (vouchertype_reversestock.vouchertype_id = " & CLng(Me.Tag) & ")  " & _
@@ -143,7 +143,7 @@ STARTOVER:
         ' are left in place.
         ExecuteQuery("delete from tmp_ProcessBalances where tmp_ProcessBalances.processtype_id=" & process_type & " and tmp_ProcessBalances.v_companyid=" & CLng(Cmb_Companies.SelectedValue) & " and tmp_ProcessBalances.v_fiscalyearid=" & CLng(Cmb_FiscalYear.SelectedValue))
 
-        Dim TRDataSet = MyDataSet("SELECT min(saletax_m.dated) as MinDate, max(saletax_m.dated) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
+        Dim TRDataSet = MyDataSet("SELECT ifnull(min(saletax_m.dated),date('1901-01-01')) as MinDate, ifnull(max(saletax_m.dated),date('1901-01-01')) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
                    "WHERE(vouchertype_reversestock.Company_Id = " & CLng(Cmb_Companies.SelectedValue) & ") " & _
                    " and  vouchertype_reversestock.FiscalYear_Id=" & CLng(Cmb_FiscalYear.SelectedValue) & "  " & _
                    " AND  (vouchertype_reversestock.vouchertype_id = " & CLng(Me.Tag) & ")  " & _

@@ -605,6 +605,24 @@ Public Class ReportsTests
         Assert.Contains("GRID: Cmd_FinishedStockReport Oil 20 480", Output)
     End Sub
 
+    Public Shared Sub ProcessCostingWithoutInvoices()
+        Dim F As rpt_UpdateCost_FE = Screen(Of rpt_UpdateCost_FE)()
+        For Each Button As Button In {F.Cmd_UpdateOilProcessCost, F.Cmd_UpdateTinProcessCost, F.Cmd_UpdatePlasticProcessCost}
+            Costing(Button)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ProcessCostsAreUpdatedWhereNoClosingBalancesAreEntered()
+        ' As seeded: no closing-balance voucher type, so the costing finds no invoices to date it.
+        Scalar("update vouchertype_reversestock set ClosingBalType_VoucherTypeId=0 where vouchertype_id=415")
+        Dim Output As String = RunAsAdmin("open", "Process Costing", "call", "ReportsTests.ProcessCostingWithoutInvoices", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Update Oil Process Cost - Finished", Output)
+        Assert.Contains("MSG: Update Tin Process Cost - Finished", Output)
+        Assert.Contains("MSG: Update Plastic Process Cost - Finished", Output)
+    End Sub
+
     Public Shared Sub SequenceCosting()
         Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
         Costing(F.Cmd_UpdateAverageCosting)
