@@ -161,7 +161,7 @@ Partial Class Frm_LogUpdateCosting
         Me.Cmd_ShowResult.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Cmd_ShowResult.Font = New System.Drawing.Font("Segoe UI", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Cmd_ShowResult.ForeColor = System.Drawing.Color.White
-        Me.Cmd_ShowResult.Location = New System.Drawing.Point(1049, 46)
+        Me.Cmd_ShowResult.Location = New System.Drawing.Point(79, 115)
         Me.Cmd_ShowResult.Name = "Cmd_ShowResult"
         Me.Cmd_ShowResult.Size = New System.Drawing.Size(97, 30)
         Me.Cmd_ShowResult.TabIndex = 5

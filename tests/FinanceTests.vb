@@ -911,6 +911,7 @@ Public Class FinanceTests
     ' --- Frm_LogUpdateCosting (issue 14, job 4) ---
     Public Shared Sub CostingLogScenario()
         Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
+        Console.WriteLine("SHOW RESULT IN SIGHT: " & F.ClientRectangle.Contains(F.Cmd_ShowResult.Bounds))
         Press(F.Cmd_ShowResult)
         Console.WriteLine("LOG ROWS: " & F.Grd_Log.Rows.Count)
         ' Open the logged voucher from its "Doc #" cell.
@@ -933,6 +934,7 @@ Public Class FinanceTests
         Scalar("insert into log_updatecosting (dated, m_id, d_id, vouchertype_id, display_id, qty, rate, cost, bal, case_id, company_id, fiscalyear_id) values (now(), 397, 0, 302, '97', 5, 150, 110, 15, 1, 1, 1)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Costing Log", "call", "FinanceTests.CostingLogScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SHOW RESULT IN SIGHT: True", Output)
         Assert.Matches("LOG ROWS: [1-9]", Output)
         Assert.Contains("OPENED: Logged receipt", Output)
         Assert.Contains("CASE 2 ROWS: 0", Output)
