@@ -25,6 +25,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         Dim da4 As New MySqlDataAdapter 'declaration of data adapter
 
         ' Clearing first keeps a repeat call from adding to the previous load.
+        Grd.CurrentCell = Nothing
         Grd.RowCount = 0
 
         Dim D As Integer = 0

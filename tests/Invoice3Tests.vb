@@ -136,6 +136,31 @@ Public Class Invoice3Tests
         Click(F.Tb_Delete)
     End Sub
 
+    ' Scenario: open the saved invoice for edit, delete its first line, move to the last line and
+    ' save.
+    Public Shared Sub DeleteLineAndSave()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Move_First)
+        Click(F.Tb_Edit)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        Click(F.Tb_DeleteD)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(1).Cells("Item / Product Name")
+        Click(F.Tb_Save)
+        Console.WriteLine("SAVED: " & F.Txt_GrandTotal.Text & " LINES: " & F.Grd_SaleTax.Rows.Count & " ADD SHOWN: " & F.Tb_Add.Visible)
+        Answers.Enqueue(MsgBoxResult.Yes)
+        Click(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub ALineIsDeletedAndTheInvoiceSaved()
+        MakeData()
+        Assert.Contains("SAVED: 1", Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddInvoice", "quit"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.DeleteLineAndSave", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SAVED: 600.00 LINES: 1 ADD SHOWN: True", Output)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
+    End Sub
+
     <Fact>
     Public Sub ALineIsEditedInTheEmbeddedEditorAndTheInvoiceSaved()
         MakeData()
