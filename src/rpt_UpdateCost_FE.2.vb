@@ -11,11 +11,13 @@ Partial Public Class rpt_UpdateCost_FE
         ' the monthly inserts start from an empty set.
         ExecuteQuery("delete from tmp_ProcessBalances where tmp_ProcessBalances.processtype_id=1 and tmp_ProcessBalances.v_companyid=" & CLng(Cmb_Companies.SelectedValue) & " and tmp_ProcessBalances.v_fiscalyearid=" & CLng(Cmb_FiscalYear.SelectedValue))
 
-        Dim TRDataSet = MyDataSet("SELECT ifnull(min(saletax_m.dated),date('1901-01-01')) as MinDate, ifnull(max(saletax_m.dated),date('1901-01-01')) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
+        Dim TRDataSet = MyDataSet("SELECT min(saletax_m.dated) as MinDate, max(saletax_m.dated) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
                    "WHERE(vouchertype_reversestock.Company_Id = " & CLng(Cmb_Companies.SelectedValue) & ") " & _
                    " and  vouchertype_reversestock.FiscalYear_Id=" & CLng(Cmb_FiscalYear.SelectedValue) & "  " & _
                    " AND  (vouchertype_reversestock.vouchertype_id = " & CLng(Me.Tag) & ")  " & _
                    " ORDER BY saletax_m.dated", "saletax_m")
+        ' A company without invoices has no dates: its pass starts and ends at 1901-01-01.
+        If IsDBNull(TRDataSet.Tables(0).Rows(0)("MinDate")) Then TRDataSet.Tables(0).Rows(0)("MinDate") = #1/1/1901# : TRDataSet.Tables(0).Rows(0)("MaxDate") = #1/1/1901#
 
         Dim firsttime As Boolean = True
         Dim FromDate As Date = Format(GetFirstDayOfMonth(TRDataSet.Tables(0).Rows(0)("MinDate")), "MM/dd/yyyy")
@@ -79,11 +81,13 @@ STARTOVER:
         For I = 0 To ItemDataSet.Tables(0).Rows.Count - 1
             ' This date range does not depend on the item, so every iteration gets the same
             ' MinDate and MaxDate.
-            Dim TRDataSet = MyDataSet("SELECT ifnull(min(saletax_m.dated),date('1901-01-01')) as MinDate, ifnull(max(saletax_m.dated),date('1901-01-01')) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
+            Dim TRDataSet = MyDataSet("SELECT min(saletax_m.dated) as MinDate, max(saletax_m.dated) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
                    "WHERE(vouchertype_reversestock.Company_Id = " & CLng(Cmb_Companies.SelectedValue) & ") " & _
                    " and  vouchertype_reversestock.FiscalYear_Id=" & CLng(Cmb_FiscalYear.SelectedValue) & "  " & _
                    " AND  (vouchertype_reversestock.vouchertype_id = " & CLng(Me.Tag) & ")  " & _
                    " ORDER BY saletax_m.dated", "saletax_m")
+            ' A company without invoices has no dates: its pass starts and ends at 1901-01-01.
+            If IsDBNull(TRDataSet.Tables(0).Rows(0)("MinDate")) Then TRDataSet.Tables(0).Rows(0)("MinDate") = #1/1/1901# : TRDataSet.Tables(0).Rows(0)("MaxDate") = #1/1/1901#
 
             Dim firsttime As Boolean = True
             ' The day is added before taking the month start, so a MinDate on the last day of a
@@ -143,11 +147,13 @@ STARTOVER:
         ' are left in place.
         ExecuteQuery("delete from tmp_ProcessBalances where tmp_ProcessBalances.processtype_id=" & process_type & " and tmp_ProcessBalances.v_companyid=" & CLng(Cmb_Companies.SelectedValue) & " and tmp_ProcessBalances.v_fiscalyearid=" & CLng(Cmb_FiscalYear.SelectedValue))
 
-        Dim TRDataSet = MyDataSet("SELECT ifnull(min(saletax_m.dated),date('1901-01-01')) as MinDate, ifnull(max(saletax_m.dated),date('1901-01-01')) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
+        Dim TRDataSet = MyDataSet("SELECT min(saletax_m.dated) as MinDate, max(saletax_m.dated) as MaxDate  FROM (vouchertype_reversestock   INNER JOIN saletax_m ON (vouchertype_reversestock.ClosingBalType_VoucherTypeId = saletax_m.VoucherType_Id and vouchertype_reversestock.FiscalYear_Id=saletax_m.fiscalyear_id and vouchertype_reversestock.Company_Id=saletax_m.Companies_Id))   " & _
                    "WHERE(vouchertype_reversestock.Company_Id = " & CLng(Cmb_Companies.SelectedValue) & ") " & _
                    " and  vouchertype_reversestock.FiscalYear_Id=" & CLng(Cmb_FiscalYear.SelectedValue) & "  " & _
                    " AND  (vouchertype_reversestock.vouchertype_id = " & CLng(Me.Tag) & ")  " & _
                    " ORDER BY saletax_m.dated", "saletax_m")
+        ' A company without invoices has no dates: its pass starts and ends at 1901-01-01.
+        If IsDBNull(TRDataSet.Tables(0).Rows(0)("MinDate")) Then TRDataSet.Tables(0).Rows(0)("MinDate") = #1/1/1901# : TRDataSet.Tables(0).Rows(0)("MaxDate") = #1/1/1901#
 
         Dim FromDate As Date = Format(GetFirstDayOfMonth(TRDataSet.Tables(0).Rows(0)("MinDate")), "MM/dd/yyyy")
         Dim ToDate As Date
