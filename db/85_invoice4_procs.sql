@@ -2,7 +2,8 @@
 -- (func_itemMultiplier, which the screen uses throughout, is the items area's: 85_items_procs.sql.)
 -- proc_FinancialEntry / proc_StockEntry are the posting routines Common.update_financials and
 -- Common.update_StockEntries call; this file writes entry type 4 (ledger of a saletax_m voucher)
--- and 2 (stock of a saletax_m voucher). Other entry types belong to the screens that post them,
+-- and 2 (stock of a saletax_m voucher), and stock entry type 1 (an item's opening line, which the
+-- item screen posts when its list's StockEntries is on). Other entry types belong to the screens that post them,
 -- so these two are created only where no fuller copy exists yet.
 
 DELIMITER $$
@@ -67,6 +68,16 @@ BEGIN
       'FROM saletax_d d JOIN saletax_m m ON m.saletaxm_id = d.saletaxm_id ',
       'WHERE m.saletaxm_id = ? AND m.StkLedgerEffect = 1 AND d.qty <> 0 AND d.locationDTo_id <> 0 AND d.locationDTo_id <> d.locationD_id');
     PREPARE st FROM @sql; EXECUTE st USING @e, @m, @e, @m; DEALLOCATE PREPARE st;
+  ELSEIF v_EntryType_Id = 1 THEN
+    -- An item's opening line (items_opening, m_id its itemsopening_id), as the item screen's
+    -- entries show it (proc_stkItem_Collect): at the start of the item's fiscal year, under the
+    -- item's list, in the smallest unit.
+    SET @sql = CONCAT('INSERT INTO `', REPLACE(@t, '`', ''), '` (m_id, d_id, EntryType_Id, VoucherType_Id, Dated, item_id, locationd_id, Serial, Qty, Rate, Amount, companies_id, fiscalyear_id) ',
+      'SELECT o.itemsopening_id, o.itemsopening_id, ?, i.VoucherType_Id, IFNULL(f.dt_from, ''1900-01-01''), o.item_id, o.Location_Id, o.Serial, ',
+      '  o.qty * IF(o.unit_equalto = 0, 1, o.unit_equalto), o.rate / IF(o.unit_equalto = 0, 1, o.unit_equalto), o.Amount, i.companies_id, i.fiscalyear_id ',
+      'FROM items_opening o JOIN items i ON i.item_id = o.item_id LEFT JOIN fiscalyear f ON f.fiscalyear_id = i.fiscalyear_id ',
+      'WHERE o.itemsopening_id = ? AND o.qty <> 0');
+    PREPARE st FROM @sql; EXECUTE st USING @e, @m; DEALLOCATE PREPARE st;
   END IF;
 END$$
 DELIMITER ;

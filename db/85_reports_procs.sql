@@ -545,7 +545,8 @@ END $$
 
 -- Closing stock at v_dt_to per item and location: balance (BalQtyC), quantity received (QtyC),
 -- average rate of what was received (AvgRateC) and, with v_ShowValue = 1, the value of the
--- balance at that rate (CostC). Zero balances are left out unless v_ShowZeroBalance = 1.
+-- balance at that rate (CostC); the location's name and the date (attrib1) that the item
+-- balance grid (Common.show_ItemBalance) shows. Zero balances are left out unless v_ShowZeroBalance = 1.
 DROP PROCEDURE IF EXISTS proc_stkTrialClosingOnly_v3 $$
 CREATE PROCEDURE proc_stkTrialClosingOnly_v3(IN v_companyid INT, IN v_fiscalyearid INT, IN v_LocationId BIGINT, IN v_itemid TEXT,
     IN v_serial VARCHAR(100), IN v_ShowZeroBalance INT, IN v_dt_to DATETIME, IN v_InsertIntoTempTable INT, IN v_UserId INT,
@@ -553,13 +554,13 @@ CREATE PROCEDURE proc_stkTrialClosingOnly_v3(IN v_companyid INT, IN v_fiscalyear
 BEGIN
   CALL proc_stkTrial_Collect(v_companyid, v_fiscalyearid, v_LocationId, v_itemid, v_serial, v_dt_to, v_StocksTable_Name);
   DELETE FROM tmp_stktrialclosingonly WHERE User_Id = v_UserId;
-  INSERT INTO tmp_stktrialclosingonly (Item_id, item_name, ItemsCategory_id, locationd_id, BalQtyC, QtyC, AvgRateC, CostC, User_Id)
+  INSERT INTO tmp_stktrialclosingonly (Item_id, item_name, ItemsCategory_id, locationd_id, BalQtyC, QtyC, AvgRateC, CostC, User_Id, Location_Name, attrib1)
   SELECT t.item_id, IFNULL(i.item_name, ''), IFNULL(i.itemscategory_id, 0), t.locationd_id, SUM(t.qty),
          SUM(IF(t.qty > 0, t.qty, 0)),
          IFNULL(SUM(IF(t.qty > 0, t.qty * t.rate, 0)) / NULLIF(SUM(IF(t.qty > 0, t.qty, 0)), 0), 0),
          IF(v_ShowValue = 1, SUM(t.qty) * IFNULL(SUM(IF(t.qty > 0, t.qty * t.rate, 0)) / NULLIF(SUM(IF(t.qty > 0, t.qty, 0)), 0), 0), 0),
-         v_UserId
-    FROM tt_stktrial t LEFT JOIN items i ON i.item_id = t.item_id
+         v_UserId, IFNULL(MAX(l.customertype_name), ''), DATE_FORMAT(v_dt_to, '%Y-%m-%d')
+    FROM tt_stktrial t LEFT JOIN items i ON i.item_id = t.item_id LEFT JOIN customer_type l ON l.customertype_id = t.locationd_id
    GROUP BY t.item_id, t.locationd_id
   HAVING v_ShowZeroBalance = 1 OR SUM(t.qty) <> 0;
   IF v_InsertIntoTempTable = 0 THEN

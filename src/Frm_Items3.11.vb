@@ -116,6 +116,7 @@ Partial Public Class Frm_Items3
         ' A null event argument is passed, so this handler must not read e.
         Tvw_COA_AfterSelect(Frm_Child, e)
         If FinancialEntries = 1 Then update_financials(2, Frm_Child.ItemsOpening_Id)
+        If StockEntries = 1 Then update_StockEntries(1, Frm_Child.ItemsOpening_Id)
 
     End Sub
 
@@ -157,6 +158,7 @@ Partial Public Class Frm_Items3
         Dim e As Windows.Forms.TreeViewEventArgs = Nothing
         Tvw_COA_AfterSelect(Frm_Child, e)
         If FinancialEntries = 1 Then update_financials(2, Frm_Child.ItemsOpening_Id)
+        If StockEntries = 1 Then update_StockEntries(1, Frm_Child.ItemsOpening_Id)
 
     End Sub
 

@@ -2,6 +2,20 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_Items3
     Inherits System.Windows.Forms.Form
 
+    ' The Setup tab edits the screen's settings row (vouchertype_item), as Frm_Customers3's edits its own.
+    Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Setup.DoubleClick
+        Dim myvalue As String = InputBox(CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value), "Edit Setup", CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value))
+        If myvalue <> Nothing Then
+            Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = myvalue
+            Dim cmd As New MySqlCommand("update vouchertype_item set `" & CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value).Replace("`", "``") & "`=@value where company_id=@company_id and fiscalyear_id=@fiscalyear_id and vouchertype_id=@vouchertype_id", conn)
+            cmd.Parameters.AddWithValue("@value", myvalue)
+            cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
+            cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
+            cmd.Parameters.AddWithValue("@vouchertype_id", CStr(Me.Tag))
+            cmd.ExecuteNonQuery()
+        End If
+    End Sub
+
     ' The item's attachments on the FTP server of the settings row (items_pic), as Frm_Customers3
     ' keeps a customer's; a clicked one is shown as Frm_SaleTaxInvoiceAddEdit4 shows its pictures.
 

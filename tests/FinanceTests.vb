@@ -137,10 +137,11 @@ Public Class FinanceTests
         F.Tb_EditJvd.PerformClick() : Pump()
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("EDITED TOTAL: " & F.Txt_AmountTotal.Text)
-        ' Settle Alpha's line against Alpha's sale invoice 95.
+        ' Settle Alpha's line against Alpha's sale invoice 95 (the invoices of both screens offered).
         F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
         OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3Settlement)(
             Sub(D)
+                Console.WriteLine("AGAINST TYPES: " & String.Join(",", D.cmb_AgainstVoucher.Items.Cast(Of Object).Select(Function(I) D.cmb_AgainstVoucher.GetItemText(I))))
                 D.SlcMultiCombo_AgainstVoucher.MyId = "3995"
                 D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: 95"
                 D.Txt_Amount.Text = "1200"
@@ -172,6 +173,7 @@ Public Class FinanceTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.ReceiptVoucherScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select Account", Output)
+        Assert.Contains("AGAINST TYPES: Sale Invoice,Sale Invoice (gen 3)", Output)
         Assert.Contains("LINES: 2 TOTAL: 2,000.00", Output)
         Assert.Contains("EDITED TOTAL: 2,050.00", Output)
         Assert.Contains("RESULTS: 2", Output)

@@ -4,7 +4,8 @@ Imports System.Reflection
 ' types (Sale Invoice 200, Purchase Invoice 201, Delivery Note 202), run as a user would, on a
 ' customer, a supplier and two items made here.
 Public Class Invoice4Tests
-    ' A customer, a supplier, two items (Pcs, and Box of 12) and the ledger accounts the postings use.
+    ' A customer, a supplier, two items (Pcs, and Box of 12) and their ledger accounts (the sales side
+    ' goes to the seed's Sales account, 9602).
     Public Shared Sub MakeData()
         Scalar("update users set Logged_In=0 where user_name='admin'")
         Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks; " &
@@ -12,13 +13,12 @@ Public Class Invoice4Tests
                "delete from items_unit where item_id in (901,902); delete from coa where coa_id between 9001 and 9010; " &
                "delete from customer_type where customertype_id=241")
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (241, 240, 1, 'Retail', 1, 1, 1)")
-        Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (9001,'Cash',1,1),(9002,'Sales',1,1),(9003,'Inv4 Alpha Stores',1,1),(9004,'Inv4 Beta Mills',1,1),(9005,'Sales Tax',1,1)")
+        Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (9001,'Cash',1,1),(9003,'Inv4 Alpha Stores',1,1),(9004,'Inv4 Beta Mills',1,1)")
         Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id) values " &
                "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',241,210,1,1,1,9003,1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',241,211,1,1,1,9004,1)")
         Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',220,1,1,1,1,'0'),(902,'2','Inv4 Gadget',220,1,1,1,1,'0')")
         Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price, packing) values " &
                "(9011,901,'1','Pcs',1,'1',0,100,120,70,'1'),(9012,901,'2','Box',1,'12',9011,1200,1440,840,'12'),(9021,902,'1','Pcs',1,'1',0,50,60,30,'1')")
-        Scalar("update vouchertype_trans set ContraGainCoa_Id=9002, ContraGst1Coa_Id=9005 where vouchertype_id in (200,201,202)")
     End Sub
 
     ' Types Text into a multi-column combo and picks the first row listed, as a user does.
@@ -469,7 +469,7 @@ Public Class Invoice4Tests
                       D.Close()
                   End Sub)
         F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
-        F.Tb_ItemHistory1.PerformClick() : Pump()
+        If F.Tb_ItemHistory1.Available Then F.Tb_ItemHistory1.PerformClick() : Pump()
     End Sub
 
     ' An invoice with the customer's cell number, printed where the voucher type sends its SMS at
@@ -560,6 +560,15 @@ Public Class Invoice4Tests
         Assert.Contains("SCREEN: Sale Invoice party=Customer tabs=True", Sale)
         Assert.DoesNotContain("MSG:", Sale)
         Assert.Contains("SCREEN: Purchase Invoice party=Supplier tabs=True", Run("login", "admin", "admin", "open", "Purchase Invoice", "call", "Invoice4Tests.OpenScreen", "quit"))
+        ' Its parties taken from the customers list (140, Masters > Customers), set in its Setup tab.
+        Scalar("update vouchertype_trans set Party_VoucherTypeId=140 where vouchertype_id=200")
+        Try
+            Sale = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.OpenScreen", "quit")
+        Finally
+            Scalar("update vouchertype_trans set Party_VoucherTypeId=210 where vouchertype_id=200")
+        End Try
+        Assert.Contains("SCREEN: Sale Invoice party=Customer tabs=True", Sale)
+        Assert.DoesNotContain("ERROR", Sale)
     End Sub
 
     <Fact>
@@ -571,7 +580,7 @@ Public Class Invoice4Tests
         Assert.Equal("200/501/PO-77/600.0000", Scalar("select concat(vouchertype_id,'/',Customer_id,'/',ref_no,'/',GrandTotal) from saletax_m"))
         Assert.Equal("-3.0000,-4.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
         Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
-        Assert.Equal("-600.0000", Scalar("select Amount from financials where coa_id=9002").ToString)
+        Assert.Equal("-600.0000", Scalar("select Amount from financials where coa_id=9602").ToString)
         Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks where m_id=1").ToString)
     End Sub
 
@@ -635,12 +644,10 @@ Public Class Invoice4Tests
         MakeData()
         Scalar("update customers set customer_cellno='3001234567' where customer_id=501")
         Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
-        Scalar("update companies set WA_api_TypeId=1, WA_api_Param1='WHATSAPP_API_KEY' where companies_id=1")
         Dim Output As String
         Try
             Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SendTickedByWhatsApp", "quit")
         Finally
-            Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
             Scalar("update vouchertype_trans set PrintType_Id=4 where vouchertype_id=200")
         End Try
         Assert.DoesNotContain("ERROR", Output)
@@ -689,9 +696,7 @@ Public Class Invoice4Tests
         Scalar("delete from saletax_m_settlement; delete from vouchers_d where voucher_id=7001; delete from vouchers_m where voucher_id=7001")
         Scalar("insert into vouchers_m (voucher_id, vouchertype_id, display_id, dated, companies_id, fiscalyear_id) values (7001, 302, 1, now(), 1, 1)")
         Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount, seq_id) values (7001, 70011, 9003, -500, 1), (7001, 70012, 9001, 500, 2)")
-        Scalar("update vouchertype_trans set Against_VoucherTypeId=302, Against_DropdownDetailTypeId=1, AgainstCoaLink=1 where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SettleAgainstReceipt", "quit")
-        Scalar("update vouchertype_trans set Against_VoucherTypeId=0, Against_DropdownDetailTypeId=0, AgainstCoaLink=0 where vouchertype_id=200")
         Assert.Contains("AGAINST: Receipt Voucher # [1]", Output)
         Assert.Contains("= 500.00", Output)
         Assert.Contains("RELOADED: 1 500", Output)
@@ -702,12 +707,10 @@ Public Class Invoice4Tests
     Public Sub SelectedInvoicesAreRenumberedTaggedGivenARepAndDeleted()
         MakeData()
         Scalar("delete from customer_type where customertype_id=2331")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2331, 233, 1, 'Urgent', 1, 1, 1)")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2331, 392, 1, 'Urgent', 1, 1, 1)")
         Scalar("delete from customer_type where customertype_id=2361")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2361, 236, 1, 'Rep Ali', 1, 1, 1)")
-        Scalar("update vouchertype_trans set Tag_VouchertypeId=233, Rep_VoucherTypeId=236 where vouchertype_id=200")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2361, 391, 2, 'Rep Ali', 1, 1, 1)")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ListActions", "quit")
-        Scalar("update vouchertype_trans set Tag_VouchertypeId=0, Rep_VoucherTypeId=0 where vouchertype_id=200")
         Assert.Contains("MSG: Done", Output)
         Assert.Contains("MSG: Changed successfully", Output)
         Assert.Contains("MSG: Deleted successfully", Output)
@@ -849,13 +852,11 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub WhatsAppOfAnInvoiceStopsAtTheExpiredAccount()
         MakeData()
-        Scalar("update companies set WA_api_TypeId=1, WA_api_Param1='WHATSAPP_API_KEY' where companies_id=1")
         Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
         Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "200-1-1-2.pdf")
         IO.File.Delete(Pdf)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.WhatsAppInvoice", "quit")
         Scalar("update vouchertype_trans set PrintType_Id=60 where vouchertype_id=200")
-        Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
         Assert.Contains("TEXT:" & vbLf & "MSG: WA-Account Expired" & vbLf & "AS PDF:" & vbLf & "MSG: WA-Account Expired" & vbLf & "PDF:" & vbLf & "MSG: WA-Account Expired" & vbLf & "MSG: Finished sending", Output)
         Assert.Contains("TICKED: True,False", Output)
         Assert.True(IO.File.Exists(Pdf))

@@ -92,22 +92,41 @@ Public Class ItemsTests
         Assert.Equal(0L, CLng(Scalar("select count(*) from items_unit u left join items i on i.item_id=u.item_id where i.item_id is null")))
     End Sub
 
-    ' The item list printed (the print type of the settings), then the sticker rows of one item
-    ' (as the sticker prints write them, with the Code 128 picture of its code).
-    Public Shared Sub PrintListAndSticker()
+    ' The item list printed (the print type of the settings); then the print type set to the
+    ' barcode sticker (7) in the Setup tab, and the screen closed.
+    Public Shared Sub PrintListAndSetSticker()
         Dim F As Frm_Items3 = Items()
-        AddItem(F, "Sugar", "120", True)
+        AddItem(F, "Sugar", "115", True)
         F.Tb_Print.PerformClick() : Pump()
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " | " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
-        GetType(Frm_Items3).GetMethod("PrintBarcode", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, New Object() {3, 115D, ""})
-        Console.WriteLine("STICKER: " & F.Txt_DisplayId.Text)
+        F.Tab_Main.SelectedTab = F.Tab_Setup : Pump(0.2)
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "PrintType_Id").Cells(1)
+        AnswerInput("7")
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+        Pump()
+        F.Close() : Pump()
+    End Sub
+
+    ' Reopened: the item printed as 3 stickers (rows with the Code 128 picture of its code).
+    Public Shared Sub PrintSticker()
+        Dim F As Frm_Items3 = Items()
+        Pick(F, "Sugar")
+        AnswerInput("3")
+        F.Tb_Print.PerformClick() : Pump()
+        Console.WriteLine("STICKER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
     End Sub
 
     <Fact>
     Public Sub PrintItemListAndBarcodeSticker()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PrintListAndSticker", "quit")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PrintListAndSetSticker", "open", "Items", "call", "ItemsTests.PrintSticker", "quit")
+        Finally
+            Scalar("update vouchertype_item set PrintType_Id=1 where vouchertype_id=151")
+        End Try
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("REPORT: Dsr_ItemsList | {items.VoucherType_Id} = 151", Output)
+        Assert.Contains("STICKER: Dsr_ItemPriceTag_3up_Code128_Without_MRP", Output)
         Dim DisplayId As Long = CLng(Scalar("select display_id from items where item_name='Sugar'"))
         Dim Code As String = DisplayId.ToString("00000")
         Assert.Equal(3L, CLng(Scalar("select count(*) from temp_items where ID=@p0 and disc_rate=115", Code)))
@@ -490,13 +509,29 @@ Public Class ItemsTests
             Console.WriteLine("ROW: " & String.Join(" ", R.Cells.Cast(Of DataGridViewCell).Select(Function(C) Convert.ToString(C.Value))))
         Next
     End Sub
+    ' The item in the stock ledger's tree, and its opening in the stock balance (the stock table).
+    Public Shared Sub StockReportsOfSalt()
+        Dim Item As String = "C" & CStr(Scalar("select item_id from items where item_name='Salt'"))
+        Dim L As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        Press(L.Cmd_Refresh)
+        Console.WriteLine("LEDGER TREE: " & L.Tvw_COA.Nodes.Find(Item, True).Length)
+        Dim B As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        Press(B.Cmd_Refresh)
+        B.Tvw_COA.Nodes.Find(Item, True)(0).Checked = True
+        Press(B.Cmd_Level0Report)
+        Console.WriteLine("CLOSING: " & CDec(Scalar("select sum(BalQtyC) from tmp_stktrialclosingonly where user_id=1 and item_name='Salt'")).ToString("0"))
+    End Sub
+
     <Fact>
     Public Sub StockBalanceAndLedgerOfAnItem()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.StockBalanceAndLedger", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.StockBalanceAndLedger",
+                                   "open", "Stock Ledger", "open", "Stock Balance", "call", "ItemsTests.StockReportsOfSalt", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("BALANCE: Main Store 125.0000 total 125", Output)
         Assert.Contains("LEDGER: 2 |", Output)
         Assert.Matches("ROW: .* 151 \d+  5\.0000 0\.0000 125\.0000", Output)
+        Assert.Contains("LEDGER TREE: 1", Output)
+        Assert.Contains("CLOSING: 125", Output)
     End Sub
     ' Answers the next InputBox the screen shows with Text.
     Private Shared Sub AnswerInput(ByVal Text As String)

@@ -167,7 +167,7 @@ Public Class ReportsTests
         Scalar("delete from saletax_d where saletaxd_id between 4000 and 4999 or saletaxm_id between 4000 and 4999")
         Scalar("delete from saletax_m where saletaxm_id between 4000 and 4999")
         For Each H As Object() In Headers
-            ' The pending lists join vouchertype: the test's stand-in vouchertypes (481, 482) get a row.
+            ' The pending lists join vouchertype: the test's stand-in vouchertypes (483, 484, ...) get a row.
             If H(2) >= 400 AndAlso H(2) <= 499 Then Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (@p0, concat('Invoices ', @p0))", H(2))
             Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id) values (@p0, @p1, @p2, @p3, 1, 1, 4011)", H)
         Next
@@ -188,15 +188,14 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub PendingTransactionsShowWhatIsNotYetDelivered()
-        ' An order (vouchertype 481) of two lines; a delivery (482) of 4 of the first line.
-        EnterInvoices({New Object() {4001, 1, 481, "2026-04-02", 0}, New Object() {4002, 1, 482, "2026-04-03", 0}},
+        ' A delivery note (202) of two lines; a sale invoice (200) of 4 of the first line.
+        EnterInvoices({New Object() {4001, 1, 202, "2026-04-02", 0}, New Object() {4002, 1, 200, "2026-04-03", 0}},
                       {New Object() {4001, 4001, 4001, 10, 0, 0, 0}, New Object() {4002, 4001, 4002, 5, 0, 0, 0}, New Object() {4003, 4002, 4001, 4, 0, 0, 4001}})
         Scalar("delete from items where item_id between 4000 and 4099")
         Scalar("insert into items (item_id, item_name) values (4001, 'Bolt'), (4002, 'Nut')")
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=481, DetailLinked_VoucherTypeId='481', DetailLinked_crosscheck_vouchertypeid='482' where vouchertype_id=402")
         Dim Output As String = RunAsAdmin("open", "Pending Transactions", "call", "ReportsTests.PendingTransactions", "quit")
         Assert.Contains("VIEW: Dsr_PendingTransReportGeneral_NORTEVO | ", Output)
-        Assert.Contains("{saletax_m.vouchertype_id} in [481] and  True and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
+        Assert.Contains("{saletax_m.vouchertype_id} in [202] and  True and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
         Assert.Contains("ROW: pending 4001 10 -4 6", Output)
         Assert.Contains("ROW: pending 4002 5 0 5", Output)
         Assert.Contains("ROW: delivery 4001 4003 4", Output)
@@ -309,22 +308,20 @@ Public Class ReportsTests
 
     ' Items and their stock postings as the item and invoice screens store them: Bolt bought 100
     ' on 1 March, sold 30 and 20 in April; Nut bought 50 in April.
-    Private Shared Sub EnterStock(ByVal VoucherTypeId As Integer)
-        Scalar("delete from items where item_id between 4000 and 4099") : Scalar("delete from stocks where item_id between 4000 and 4099") : Scalar("delete from customer_type where customertype_id=4050")
-        ' An item category (a row of the test's item-category list 9151) and two items (list 9150).
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id, ispostable) values (4050, 9151, 'Hardware', 1, 1, 1)")
-        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 4050, 9150, 1, 1), (4002, 2, 'Nut', 4050, 9150, 1, 1)")
+    Private Shared Sub EnterStock()
+        Scalar("delete from items where item_id between 4000 and 4099") : Scalar("delete from stocks where item_id between 4000 and 4099")
+        ' Two items of the invoices' item list (220), in the seed's category 'General'.
+        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 15201, 220, 1, 1), (4002, 2, 'Nut', 15201, 220, 1, 1)")
         EnterInvoices({New Object() {4011, 3, 484, "2026-04-05", 0}}, {})
         Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=4011")
         ' Stock postings as the invoice screens make them: Bolt bought 100, sold 30 and 20; Nut bought 50.
         Scalar("insert into stocks (m_id, EntryType_Id, vouchertype_id, item_id, dated, qty, rate, companies_id, fiscalyear_id) values " &
                "(4010, 2, 483, 4001, '2026-03-01', 100, 5, 1, 1), (4011, 2, 484, 4001, '2026-04-05', -30, 5, 1, 1), (4012, 2, 484, 4001, '2026-04-20', -20, 5, 1, 1), (4010, 2, 483, 4002, '2026-04-02', 50, 2, 1, 1)")
-        Scalar("update vouchertype_reports set Item_VoucherTypeId=9150, ItemType_VoucherTypeId=9151 where vouchertype_id=@p0", VoucherTypeId)
     End Sub
 
     <Fact>
     Public Sub StockLedgerOfTheTickedItem()
-        EnterStock(407)
+        EnterStock()
         Dim Output As String = RunAsAdmin("open", "Stock Ledger", "call", "ReportsTests.StockLedger", "quit")
         Assert.Contains("MSG: Please select atleast one article", Output)
         Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerial_Landscape | {tmp_stkledgerserial.user_Id}=1 | v_dtfrom=2026-4-1 0:0:0,v_dtto=2026-4-30 23:59:59", Output)
@@ -352,16 +349,16 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub ContractProductionBalancesAndLedgerPerDepartment()
-        ' Two processing departments (parties of list 9160); cotton and polyester sent,
+        ' Two processing departments (parties of the customers list 210); cotton and polyester sent,
         ' yarn and waste received back. A third party of another list is not counted.
         Scalar("delete from customers where customer_id between 4000 and 4099")
-        Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id) values (4011, 'Spinning A', 9160, 1, 1), (4012, 'Spinning B', 9160, 1, 1), (4013, 'Buyer', 9161, 1, 1)")
+        Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id) values (4011, 'Spinning A', 210, 1, 1), (4012, 'Spinning B', 210, 1, 1), (4013, 'Buyer', 211, 1, 1)")
         EnterInvoices({New Object() {4001, 1, 494, "2026-04-02", 0}, New Object() {4002, 2, 495, "2026-04-09", 0}, New Object() {4003, 3, 494, "2026-04-03", 0}, New Object() {4004, 4, 494, "2026-04-04", 0}},
                       {New Object() {4001, 4001, 4001, 500, 0, 0, 0}, New Object() {4002, 4001, 4002, 100, 0, 0, 0}, New Object() {4003, 4002, 4003, 450, 0, 0, 0},
                        New Object() {4004, 4002, 4004, 40, 0, 0, 0}, New Object() {4005, 4003, 4001, 200, 0, 0, 0}, New Object() {4006, 4004, 4001, 999, 0, 0, 0}})
         Scalar("update saletax_m set customer_id=4012 where saletaxm_id=4003")
         Scalar("update saletax_m set customer_id=4013 where saletaxm_id=4004")
-        Scalar("update vouchertype_contprod set party_VouchertypeId=9160, RawMaterial01_ItemId=4001, RawMaterial02_ItemId=4002, FinishedMaterial01_ItemId=4003, FinishedMaterial02_ItemId=4004 where vouchertype_id=408")
+        Scalar("update vouchertype_contprod set RawMaterial01_ItemId=4001, RawMaterial02_ItemId=4002, FinishedMaterial01_ItemId=4003, FinishedMaterial02_ItemId=4004 where vouchertype_id=408")
         Dim Output As String = RunAsAdmin("open", "Contract Production", "call", "ReportsTests.ContractProduction", "quit")
         Assert.Contains("VIEW: Dsr_ContractProduction | {tmp_proddeptbalance.User_Id} = 1 | CriteriaText=Date: ", Output)
         Assert.Contains("ROW: dept Spinning A 500 100 450 40", Output)
@@ -389,17 +386,15 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub PurchaseContractReportsInThreeLayouts()
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=496 where vouchertype_id=409")
         Dim Output As String = RunAsAdmin("open", "Purchase Contracts Report", "call", "ReportsTests.RegisterButtons", "quit")
         For Each Layout As String In {"Dsr_PurchaseContract_BalanceSummary", "Dsr_PurchaseContract_BalanceDetail_Invoice", "Dsr_PurchaseContract_BalanceDetail_Item"}
-            Assert.Contains("VIEW: " & Layout & " | {qry_contract_bal.fiscalyear_id} = 1 and  {qry_contract_bal.company_id} = 1 and  {qry_contract_bal.vouchertype_id} in [496] and  ", Output)
+            Assert.Contains("VIEW: " & Layout & " | {qry_contract_bal.fiscalyear_id} = 1 and  {qry_contract_bal.company_id} = 1 and  {qry_contract_bal.vouchertype_id} in [507] and  ", Output)
         Next
         Assert.Contains("TEXT: Txt_Heading1=Purchase Contracts Report", Output)
     End Sub
 
     <Fact>
     Public Sub RepairOrderReportGeneralAndPartyWise()
-        Scalar("update vouchertype_reportrepairorder set baseTrans_VoucherType_Id=497 where vouchertype_id=410")
         Dim Output As String = RunAsAdmin("open", "Repair Orders Report", "call", "ReportsTests.RegisterButtons", "quit")
         Assert.Equal(2, Output.Split({"VIEW: Dsr_RepairOrderReportGeneral | "}, StringSplitOptions.None).Length - 1)
         Assert.Matches("VIEW: Dsr_RepairOrderReportGeneral \| [^|]*\{repairorder\.", Output)
@@ -407,24 +402,22 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub SaleReceiptsReportGeneralAndByParty()
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=498 where vouchertype_id=411")
         Dim Output As String = RunAsAdmin("open", "Sale Receipts Report", "call", "ReportsTests.RegisterButtons", "quit")
         For Each Layout As String In {"Dsr_SaleReceiptReportGeneral", "Dsr_SaleReceiptReportParty_OneTen", "Dsr_SaleReceiptReportJob_OneTen", "Dsr_SaleReceiptReportSubJob_OneTen"}
             Assert.Contains("VIEW: " & Layout & " | ", Output)
         Next
-        Assert.Contains("{salereceipt_m.fiscalyear_id} = 1 and  {salereceipt_m.companies_id} = 1 and  {salereceipt_m.letterhead_id} = 1 and  {salereceipt_m.vouchertype_id} in [498] and  True", Output)
+        Assert.Contains("{salereceipt_m.fiscalyear_id} = 1 and  {salereceipt_m.companies_id} = 1 and  {salereceipt_m.letterhead_id} = 1 and  {salereceipt_m.vouchertype_id} in [307] and  True", Output)
         Assert.Contains("TEXT: Txt_Heading1=Sale Receipts Report - ", Output)
         Assert.Contains("TEXT: Txt_filter=Fiscal Year: 2026-2027|Company Name: DORNEMEX|Head: DORNEMEX", Output)
     End Sub
     <Fact>
     Public Sub SalesRegisterInEachFamily()
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=484 where vouchertype_id=412")
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.RegisterButtons", "quit")
         For Each Layout As String In {"GarderioGeneral", "GarderioBrief", "GarderioDayWise", "GarderioItemGeneral", "GarderioPartyGeneral", "GarderioItemSummary",
                                       "GarderioItemClassSummary", "GarderioDayItem", "GarderioPartySummary", "GarderioRepMonthlyCrossTab", "GarderioAgainstVoucherDetailed"}
             Assert.Contains("VIEW: Dsr_SaleTaxInvoiceReport" & Layout & " | ", Output)
         Next
-        Assert.Contains("{saletax_m.vouchertype_id} in [484]", Output)
+        Assert.Contains("{saletax_m.vouchertype_id} in [200]", Output)
         Assert.Contains("TEXT: Txt_Heading1=Sales Register", Output)
     End Sub
 
@@ -437,9 +430,9 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub SalesRegisterPendingLayoutStagesTheOrders()
-        EnterInvoices({New Object() {4001, 1, 481, "2026-04-02", 0}, New Object() {4002, 1, 482, "2026-04-03", 0}},
+        EnterInvoices({New Object() {4001, 1, 200, "2026-04-02", 0}, New Object() {4002, 1, 202, "2026-04-03", 0}},
                       {New Object() {4001, 4001, 4001, 10, 0, 0, 0}, New Object() {4002, 4001, 4002, 5, 0, 0, 0}, New Object() {4003, 4002, 4001, 4, 0, 0, 4001}})
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=481, PrintType1_Id=24 where vouchertype_id=412")
+        Scalar("update vouchertype_reports set PrintType1_Id=24 where vouchertype_id=412")
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.PendingOrdersInTheRegister", "quit")
         Scalar("update vouchertype_reports set PrintType1_Id=1 where vouchertype_id=412")
         Assert.Contains("VIEW: Dsr_PendingTransReportGeneral | ", Output)
@@ -495,7 +488,7 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub StockBalanceInTwoAndSixColumns()
-        EnterStock(414)
+        EnterStock()
         Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalance", "quit")
         Assert.Contains("MSG: Please select atleast one article", Output)
         Assert.Contains("VIEW: Dsr_TrialStkPortrait2Col_NameQty | {tmp_stktrialclosingonly.user_Id}=1 | v_dtto=2026-4-30 23:59:59", Output)
@@ -708,27 +701,17 @@ Public Class ReportsTests
         SendByWhatsApp(F.Cmd_PartyWiseBriefWA)
     End Sub
 
-    ' Sends as the company's messaging account (WA_api_TypeId 1) and puts the company back.
-    Private Shared Function RunWithWhatsApp(ParamArray Steps As String()) As String
-        Scalar("update companies set WA_api_TypeId=1, WA_api_Param1='WHATSAPP_API_KEY' where companies_id=1")
-        Try
-            Return RunAsAdmin(Steps)
-        Finally
-            Scalar("update companies set WA_api_TypeId=0, WA_api_Param1='' where companies_id=1")
-        End Try
-    End Function
-
     <Fact>
     Public Sub AccountAndStockReportsSentAsPdfStopAtTheMessagingAccount()
         ' The party's number as the senders take it (ten digits); the stock ledger's WA layout (20).
         EnterAccounts()
-        EnterStock(407)
+        EnterStock()
         Scalar("delete from customers where customer_id between 4000 and 4099")
         Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 5, 'Ali Traders', '3001234567', 4013, 1, 1)")
         Scalar("update vouchertype_reports set PrintType1_Id=20 where vouchertype_id=407")
         Dim Output As String
         Try
-            Output = RunWithWhatsApp("open", "Trial Balance", "call", "ReportsTests.TrialBalanceWA", "open", "Party Ledger", "call", "ReportsTests.PartyLedgerWA",
+            Output = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalanceWA", "open", "Party Ledger", "call", "ReportsTests.PartyLedgerWA",
                                      "open", "Stock Ledger", "call", "ReportsTests.StockLedgerWA", "quit")
         Finally
             Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
@@ -743,8 +726,7 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub SalesRegisterSentAsPdfStopsAtTheMessagingAccount()
-        Scalar("update vouchertype_reports set baseTrans_VoucherType_Id=484 where vouchertype_id=412")
-        Dim Output As String = RunWithWhatsApp("open", "Sales Register", "call", "ReportsTests.SalesRegisterWA", "quit")
+        Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.SalesRegisterWA", "quit")
         ' The invoice and date range chosen (a To number that is no number is left out).
         Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioGeneral | Record selection formula: {saletax_m.display_id} >= 2 and {saletax_m.dated} >= Datetime (2026,4,1,0,0,0) and {saletax_m.dated} <= Datetime (2026,4,30,23,59,59) and {saletax_m.fiscalyear_id} = 1 and ", Output)
         Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioPartySummary", Output)
@@ -772,7 +754,7 @@ Public Class ReportsTests
         Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
         Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
         Scalar("update vouchertype_reversestock set Income1_CoaTypeId=4, Expence_CoaTypeId=5, RawMaterialVoucherType_Id=9180 where vouchertype_id=417")
-        Dim Output As String = RunWithWhatsApp("open", "Reverse Stock Balance", "call", "ReportsTests.ReverseStock", "quit")
+        Dim Output As String = RunAsAdmin("open", "Reverse Stock Balance", "call", "ReportsTests.ReverseStock", "quit")
         Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
         Assert.Contains("ROW: account Sales 500", Output)
         Assert.Contains("ROW: account Feed expense -570", Output)
@@ -796,7 +778,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub StockBalanceOfOneLocation()
         ' Bolt bought and first sold at the Main Store (location 1); the rest has no location.
-        EnterStock(414)
+        EnterStock()
         Scalar("update stocks set locationd_id=1 where item_id=4001 and dated<'2026-04-10'")
         Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalanceAtLocation", "quit")
         Assert.Contains("ROW: closing Bolt 1 70", Output)
@@ -814,8 +796,8 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub StockBalanceSentAsPdfIsUploadedAndStopsAtTheMessagingAccount()
-        EnterStock(414)
-        Dim Output As String = RunWithWhatsApp("open", "Stock Balance", "call", "ReportsTests.StockBalanceWA", "quit")
+        EnterStock()
+        Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalanceWA", "quit")
         Assert.Contains("PDF: 414-1-1-1.pdf Report: Dsr_TrialStkPortrait2Col_NameQty", Output)
         Assert.Contains("PDF: 414-1-1-1.pdf Report: Dsr_TrialStkPortrait4Col_WithoutValues", Output)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
@@ -872,8 +854,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub StockLedgerLayoutsOfBoughtAndSoldItems()
         Invoice4Tests.MakeData()
-        Scalar("update items set itemscategory_id=241 where item_id in (901, 902)")
-        Scalar("update vouchertype_reports set Item_VoucherTypeId=220, ItemType_VoucherTypeId=240 where vouchertype_id=407")
+        Scalar("update items set itemscategory_id=15201 where item_id in (901, 902)")
         Scalar("update vouchertype_trans set StockEntries=0, ItemBalance_Visible=1 where vouchertype_id=202")
         ' Rice (layout 13): 100 bags bought at godown 11, 40 of them moved to godown 12.
         Scalar("delete from purchaserice where purchaserice_id=4001; delete from transferrice where transferrice_Id=4001")
