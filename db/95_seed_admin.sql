@@ -100,6 +100,4 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (1206, 1, 12, 6), (1201, 1, 12, 1), (1202, 1, 12, 2), (1203, 1, 12, 3), (1205, 1, 12, 5),
  (2006, 1, 20, 6),
  (2106, 1, 21, 6);
--- Restore from Zip (22) is registered, but no seed user holds its Open right: its Load waits on
--- a file dialog, and the menu test opens every screen admin may open. Grant it in Users and
--- Rights to use it.
+-- Restore from Zip (22): admin's Open right is in 96_seed_lists.sql.

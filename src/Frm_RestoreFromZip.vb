@@ -15,6 +15,8 @@ Public Class Frm_RestoreFromZip
         Cursor.Current = Cursors.Arrow
     End Sub
     Private Sub Frm_UpdateCostofSales_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        Me.Dispose()
+        ' Mono raises Shown inside Show, before Open_Voucher has listed the window: it is disposed
+        ' once that is done.
+        Me.BeginInvoke(New MethodInvoker(AddressOf Me.Dispose))
     End Sub
 End Class

@@ -403,7 +403,6 @@ Public Class AdminTests
 
     <Fact>
     Public Sub RestoreExtractsTheChosenZipBesideTheProgram()
-        Scalar("insert ignore into rights (right_id, user_id, module_id, accesstype_id) values (2206, 1, 22, 6)")
         Dim Zip As String = IO.Path.Combine(IO.Path.GetTempPath(), "restore_" & Database & ".zip")
         Using Z As New Ionic.Zip.ZipFile()
             Z.AddEntry("backup.sql", "-- dump " & Database)
@@ -412,13 +411,9 @@ Public Class AdminTests
         End Using
         Dim Extracted As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(AdminTests).Assembly.Location), "backup.sql")
         IO.File.Delete(Extracted)
-        Try
-            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_ZIP", Zip}}, "login", "admin", "admin", "call", "AdminTests.RestoreZip", "quit")
-            Assert.Equal("-- dump " & Database, IO.File.ReadAllText(Extracted))
-            Assert.Contains("CALLED: AdminTests.RestoreZip", Output)
-        Finally
-            Scalar("delete from rights where right_id=2206")
-        End Try
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_ZIP", Zip}}, "login", "admin", "admin", "call", "AdminTests.RestoreZip", "quit")
+        Assert.Equal("-- dump " & Database, IO.File.ReadAllText(Extracted))
+        Assert.Contains("CALLED: AdminTests.RestoreZip", Output)
     End Sub
 
     <Fact>

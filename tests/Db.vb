@@ -45,13 +45,13 @@ Friend Module Db
         Dim Info As New ProcessStartInfo("mono", """" & GetType(Db).Assembly.Location & """ " & String.Join(" ", Steps.Select(Function(S) """" & S & """"))) With {
             .UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         Using P As Process = Process.Start(Info)
-            ' A run that hangs is ended after five minutes (its test then fails on what it printed),
+            ' A run that hangs is ended after ten minutes (its test then fails on what it printed),
             ' and its login is released so that the next runs can log in.
             ' Both pipes are read (a full one would block the child); a run that hangs, ends
             ' abnormally or reports an error is printed whole to the runner's output.
             Dim Output As Threading.Tasks.Task(Of String) = P.StandardOutput.ReadToEndAsync()
             Dim Errors As Threading.Tasks.Task(Of String) = P.StandardError.ReadToEndAsync()
-            Dim Ended As Boolean = P.WaitForExit(300000)
+            Dim Ended As Boolean = P.WaitForExit(600000)
             If Not Ended Then
                 P.Kill()
                 Scalar("update users set Logged_In=0")

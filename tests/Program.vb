@@ -32,6 +32,17 @@ Public Module Program
         Next
     End Sub
 
+    Private Sub CancelFileDialogs()
+        Dim Flags As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim T As New Timer With {.Interval = 100}
+        AddHandler T.Tick, Sub()
+                               For Each D As Form In Application.OpenForms.Cast(Of Form).Where(Function(F) F.Visible AndAlso F.GetType.Name = "DialogForm").ToList
+                                   CType(GetType(FileDialog).GetField("cancelButton", Flags).GetValue(D.GetType.GetField("owner", Flags).GetValue(D)), Button).PerformClick()
+                               Next
+                           End Sub
+        T.Start()
+    End Sub
+
     Public Function Main(ByVal Args As String()) As Integer
         ' An exception that escapes an event handler ends Mono's message loop when no handler is
         ' set (Windows offers Continue); the run goes on and prints it, with its stack.
@@ -55,14 +66,20 @@ Public Module Program
                     Next
                     I += 2
                 Case "openall"
-                    ' Every screen of the menu in turn: what opened, and any message it showed.
+                    ' Every screen of the menu in turn: what opened, and any message it showed. A
+                    ' file dialog a screen shows as it loads (Restore from Zip) is cancelled, as a
+                    ' user closes it; a screen that then closes itself is named by its window.
+                    Dim Activated As New List(Of String)
+                    AddHandler App.mdiMain.MdiChildActivate, Sub() If App.mdiMain.ActiveMdiChild IsNot Nothing Then Activated.Add(App.mdiMain.ActiveMdiChild.GetType.Name)
+                    CancelFileDialogs()
                     For Each Item As TreeNode In App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).ToList
-                        Messages.Clear()
+                        Messages.Clear() : Activated.Clear()
                         App.mdiMain.Tvw_Menu.SelectedNode = Item
                         Key(App.mdiMain.Tvw_Menu, Chr(13))
                         Pump(1)
                         Dim Opened As Form() = App.mdiMain.MdiChildren.Where(Function(F) F.Visible).ToArray
-                        Console.WriteLine("SCREEN: " & Item.Text & " -> " & String.Join(",", Opened.Select(Function(F) F.GetType.Name)) & If(Messages.Count > 0, " | " & String.Join(" / ", Messages), ""))
+                        Dim Names As IEnumerable(Of String) = If(Opened.Length > 0, Opened.Select(Function(F) F.GetType.Name), Activated.Distinct)
+                        Console.WriteLine("SCREEN: " & Item.Text & " -> " & String.Join(",", Names) & If(Messages.Count > 0, " | " & String.Join(" / ", Messages), ""))
                         For Each F As Form In Opened
                             F.Dispose()
                         Next
