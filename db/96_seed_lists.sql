@@ -41,8 +41,11 @@ UPDATE vouchertype_cust l JOIN vouchertype_cust s
        l.Job_Prefix = s.Job_Prefix, l.JobParameters_VoucherTypeId = s.JobParameters_VoucherTypeId,
        l.Brand_VoucherTypeId = s.Brand_VoucherTypeId, l.sellingallowance_VouchertypeId = s.sellingallowance_VouchertypeId
  WHERE l.vouchertype_id IN (210, 211, 253, 394, 550, 551, 555, 557, 562, 564, 578, 579);
--- The finance parties' types are the list 'Party Types'.
+-- The finance parties' types are the list 'Party Types'. Subscriptions (308) are taken by the
+-- finance parties only: the invoices' parties show no subscription tab (without a subscription
+-- voucher type its grid has no columns, and showing a party stopped at "Index was out of range").
 UPDATE vouchertype_cust SET CustTypeVouchertype_Id = 396 WHERE vouchertype_id = 394;
+UPDATE vouchertype_cust SET Subscription_visible = 0 WHERE vouchertype_id IN (210, 211, 253);
 
 -- Items. The trade and rice item lists get a settings row like the invoices' item list (no sizes
 -- or colours); then the item screen's own settings, as for Items, but spare parts and the articles

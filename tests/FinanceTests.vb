@@ -372,8 +372,8 @@ Public Class FinanceTests
     Private Shared Sub MakeParties()
         MakeAccounts()
         Scalar("delete from customers where customer_id between 3900 and 3999")
-        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, customer_cellno, letterhead_id, active, fiscalyear_id, companies_id) values " &
-               "(3911, 1, 394, 396, 'Customer Alpha', 3911, '03001234567', 1, 1, 1, 1), (3912, 2, 394, 396, 'Customer Beta', 3912, '03007654321', 1, 1, 1, 1)")
+        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, customer_cellno, letterhead_id, active, fiscalyear_id, companies_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values " &
+               "(3911, 1, 394, 396, 'Customer Alpha', 3911, '03001234567', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (3912, 2, 394, 396, 'Customer Beta', 3912, '03007654321', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
     End Sub
 
     ' Enters one cheque through the cheque dialog.
@@ -970,7 +970,7 @@ Public Class FinanceTests
     Public Sub PartyLedgerOfChequeComplaintAndSubscriptionScreens()
         MakeParties()
         Scalar("insert into coa (coa_id, coa_name, head_coaid, ispostable, active, fiscalyear_id, companies_id, currency_id, open_amount, open_date) values (3913, 'Customer Gamma', 3900, 1, 1, 1, 1, 390, 5000, '2026-07-01')")
-        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, letterhead_id, active, fiscalyear_id, companies_id) values (3913, 3, 394, 396, 'Customer Gamma', 3913, 1, 1, 1, 1)")
+        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, letterhead_id, active, fiscalyear_id, companies_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3913, 3, 394, 396, 'Customer Gamma', 3913, 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
         Scalar("delete from vouchers_d where voucher_id in (3981, 3982) or coa_id=3913; delete from vouchers_m where voucher_id in (3981, 3982)")
         Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix, posted) values " &
                "(3981, 81, 'Gamma pays', '2026-08-01', 1, 1, 302, 'RV', '', 1), (3982, 82, 'Gamma charged', '2026-09-01', 1, 1, 301, 'JV', '', 1)")

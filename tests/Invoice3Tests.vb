@@ -12,9 +12,7 @@ Public Class Invoice3Tests
         Scalar("delete from customers where vouchertype_id=253")
         Scalar("delete from items_unit where item_id in (select item_id from items where vouchertype_id=254)")
         Scalar("delete from items where vouchertype_id=254")
-        Scalar("delete from customer_type where customertype_id=2510")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2510, 253, 1, 'Retail', 1, 1, 1)")
-        Scalar("insert into customers (customer_id, vouchertype_id, Display_id, customer_name, customer_cellno, customertype_id, fiscalyear_id, companies_id, active) values (2501, 253, 1, 'Test Customer', '03001234567', 2510, 1, 1, 1)")
+        Scalar("insert into customers (customer_id, vouchertype_id, Display_id, customer_name, customer_cellno, customertype_id, fiscalyear_id, companies_id, active, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (2501, 253, 1, 'Test Customer', '03001234567', 14002, 1, 1, 1, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
         For Each It In {New Object() {2541, "Green Tea", 120D, 17D}, New Object() {2542, "Sugar 1kg", 200D, 0D}}
             Scalar("insert into items (item_id, vouchertype_id, Display_id, item_name, ref, fiscalyear_id, companies_id, active, ispostable, TaxMethod_Id, Tax_Multiplier, Weight) values (@p0, 254, @p0 - 2540, @p1, '', 1, 1, 1, 1, 0, @p3, 0)", It(0), It(1), It(2), It(3))
             Scalar("insert into items_unit (itemunit_id, item_id, uom_name, level, multiplier, packing, weight, discounted_price, retail_price, min_price, cost_price) values (@p0, @p0, 'Pcs', 1, 1, 1, 0, @p1, @p1, @p1, @p1)", It(0), It(2))

@@ -9,12 +9,10 @@ Public Class Invoice4Tests
         Scalar("update users set Logged_In=0 where user_name='admin'")
         Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks; " &
                "delete from customers where vouchertype_id in (210,211); delete from items where VoucherType_Id=220; " &
-               "delete from items_unit where item_id in (901,902); delete from coa where coa_id between 9001 and 9010; " &
-               "delete from customer_type where customertype_id=241")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (241, 240, 1, 'Retail', 1, 1, 1)")
+               "delete from items_unit where item_id in (901,902); delete from coa where coa_id between 9001 and 9010")
         Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (9001,'Cash',1,1),(9002,'Sales',1,1),(9003,'Inv4 Alpha Stores',1,1),(9004,'Inv4 Beta Mills',1,1),(9005,'Sales Tax',1,1)")
-        Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id) values " &
-               "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',241,210,1,1,1,9003,1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',241,211,1,1,1,9004,1)")
+        Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values " &
+               "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',14002,210,1,1,1,9003,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',14002,211,1,1,1,9004,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
         Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',220,1,1,1,1,'0'),(902,'2','Inv4 Gadget',220,1,1,1,1,'0')")
         Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price, packing) values " &
                "(9011,901,'1','Pcs',1,'1',0,100,120,70,'1'),(9012,901,'2','Box',1,'12',9011,1200,1440,840,'12'),(9021,902,'1','Pcs',1,'1',0,50,60,30,'1')")

@@ -13,7 +13,7 @@ Public Class Rice3Tests
     ' One for 100 bags of Super Basmati that the milled rice is loaded against.
     Public Shared Sub Lookups()
         Scalar("delete from customers where customer_id in (5511, 5791)")
-        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customer_coaid) values (5511, 551, 1, 1, 'Party One', '0300', 1, 0), (5791, 579, 1, 1, 'Mill Contractor', '0301', 1, 5791)")
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customer_coaid, customertype_id, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (5511, 551, 1, 1, 'Party One', '0300', 1, 1, 14002, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (5791, 579, 1, 1, 'Mill Contractor', '0301', 1, 5791, 14002, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
         Scalar("delete from coa where coa_id=5791")
         Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) values (5791, 'Mill Contractor', 1, 3, 0, -7500, '2026-01-01', 579, 1, 1, 1, 5791)")
         Scalar("delete from items where item_id in (5751, 5753, 5754)")

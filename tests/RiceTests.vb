@@ -55,7 +55,7 @@ Public Class RiceTests
 
     Private Shared Sub Lookups()
         Scalar("delete from customers where customer_id in (5511, 5512)")
-        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active) values (5511, 551, 1, 1, 'Party One', '0300', 1), (5512, 551, 1, 1, 'Party Two', '0301', 1)")
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customertype_id, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (5511, 551, 1, 1, 'Party One', '0300', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (5512, 551, 1, 1, 'Party Two', '0301', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
         Scalar("delete from items where item_id in (5751, 5752)")
         Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5752, 'Sella', 1, 1, 575, 1, 1)")
         Scalar("delete from salerice_m") : Scalar("delete from salerice_articles_d") : Scalar("delete from salerice_services_d")
