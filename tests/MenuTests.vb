@@ -70,7 +70,7 @@ Public Class MenuTests
         Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
         F.Tb_Add.PerformClick() : Pump()
         F.Txt_CustomerName.Text = "Omega Listed"
-        F.Txt_Cellno.Text = "0300-7654321"
+        F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "CNIC-Omega"
         F.Tb_Save.PerformClick() : Pump()
         F.Dispose()
     End Sub
