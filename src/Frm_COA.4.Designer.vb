@@ -295,6 +295,8 @@ Partial Class Frm_COA
         Me.tb_FilterTxt.Font = New System.Drawing.Font("Segoe UI", 10.0!)
         Me.tb_FilterTxt.Name = "tb_FilterTxt"
         Me.tb_FilterTxt.Size = New System.Drawing.Size(230, 27)
+        ' Mono lays the box out as wide as its text (0 px while empty); Windows keeps the width above.
+        Me.tb_FilterTxt.TextBox.MinimumSize = New System.Drawing.Size(230, 0)
         Me.tb_FilterTxt.Visible = False
         '
         'Tvw_COA

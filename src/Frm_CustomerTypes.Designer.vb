@@ -96,6 +96,8 @@ Partial Class Frm_CustomerTypes
         Me.tb_FilterTxt.Font = New System.Drawing.Font("Segoe UI", 11.25!)
         Me.tb_FilterTxt.Name = "tb_FilterTxt"
         Me.tb_FilterTxt.Size = New System.Drawing.Size(230, 27)
+        ' Mono lays the box out as wide as its text (0 px while empty); Windows keeps the width above.
+        Me.tb_FilterTxt.TextBox.MinimumSize = New System.Drawing.Size(230, 0)
         Me.tb_FilterTxt.Visible = False
         '
         'ToolStrip1

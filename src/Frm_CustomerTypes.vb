@@ -18,6 +18,7 @@ Public Class Frm_CustomerTypes
     Dim sql_Coa As MySqlCommand
     Dim Ds_Coa As DataSet
     Dim Da_Coa As MySqlDataAdapter
+    Dim LastUsed As Control
 
     Private Sub Setup_VoucherType()
         ' An early exit here leaves AllowDrop as the Shown handler set it, True.
@@ -273,6 +274,14 @@ Public Class Frm_CustomerTypes
             Case Keys.F2
                 EditRecord()
         End Select
+    End Sub
+    Private Sub Tvw_COA_Enter(sender As Object, e As EventArgs) Handles Tvw_COA.Enter, DataGridView1.Enter
+        LastUsed = sender
+    End Sub
+    Private Sub SplitContainer1_GotFocus(sender As Object, e As EventArgs) Handles SplitContainer1.GotFocus
+        ' When a dialog or message closes, Mono gives the focus to the split container itself, not
+        ' (as Windows does) to the tree or grid last used, which Edit and Delete go by.
+        If LastUsed IsNot Nothing Then LastUsed.Focus()
     End Sub
 
     Sub Frm_CustomerTypes_Shown(sender As Object, e As EventArgs) Handles Me.Shown

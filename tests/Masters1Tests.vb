@@ -44,6 +44,7 @@ Public Class Masters1Tests
         Scalar("update coa set open_amount=700 where coa_id=@p0", NewAccount("Petty Cash D", Head, 1))
         Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaDragFindPrint")
         Assert.Contains("MOVED UNDER: Other Head D", Output)
+        Assert.Contains("FILTER BOX: 230", Output)
         Assert.Contains("FOUND: Petty Cash D / Assets\Other Head D\Petty Cash D", Output)
         Assert.Contains("REPORT: Dsr_Coa {fiscalyear.fiscalyear_id} = 1 and  {companies.companies_id} = 1", Output)
         Assert.Equal(CLng(Scalar("select coa_id from coa where coa_name='Other Head D'")), CLng(Scalar("select head_coaid from coa where coa_name='Petty Cash D'")))
@@ -134,6 +135,7 @@ Public Class Masters1Tests
         Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
         Assert.Contains("EDIT DEFAULT: Yes", Output)
         Assert.Contains("MOVED UNDER: Wholesale L", Output)
+        Assert.Contains("FILTER BOX: 230", Output)
         Assert.Contains("FOUND: Retail L", Output)
         Assert.Contains("REPORT: Dsr_CustomerType {customer_type.fiscalyear_id} = 1 and  {customer_type.Company_Id} = 1 and  {customer_type.VoucherType_Id} = 112", Output)
         Dim Wholesale As Long = Scalar("select customertype_id from customer_type where customertype_name='Wholesale L' and ispostable=0 and VoucherType_Id=112")
@@ -298,6 +300,7 @@ Public Class Masters1Tests
         Console.WriteLine("MOVED UNDER: " & Node(F.Tvw_COA, "Petty Cash D").Parent.Text)
         ' Find: the filter box opens and Enter selects the matching account.
         Click(F.Tb_find)
+        Console.WriteLine("FILTER BOX: " & F.tb_FilterTxt.Width)
         F.tb_FilterTxt.Text = "petty"
         Raise(F.tb_FilterTxt, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Console.WriteLine("FOUND: " & F.Tvw_COA.SelectedNode.Text & " / " & F.Txt_AccountPath.Text)
@@ -420,8 +423,10 @@ Public Class Masters1Tests
                                                   Press(D.Cmd_Ok)
                                               End Sub)
         Click(F.Tb_Edit)
+        ' As the dialog closes the window manager activates the main window again; Delete goes by
+        ' the tree, the control still in use.
+        App.mdiMain.Activate() : Pump()
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Walk-in L")
-        F.Activate() : F.Tvw_COA.Select() : Pump()
         Click(F.Tb_Delete)
         ' Drag the child to the other parent.
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Wholesale L")
@@ -432,6 +437,7 @@ Public Class Masters1Tests
         Dim Key As String = Node(F.Tvw_COA, "Retail L").Name
         F.Tvw_COA.SelectedNode = Nothing
         Click(F.Tb_filter)
+        Console.WriteLine("FILTER BOX: " & F.tb_FilterTxt.Width)
         F.tb_FilterTxt.Text = Key
         Raise(F.tb_FilterTxt, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         Console.WriteLine("FOUND: " & F.Tvw_COA.SelectedNode.Text)
