@@ -141,6 +141,8 @@ Public Class Frm_CustomerTypes
 
         '************************
         Dim result As Integer = MessageBox.Show("Are you Sure ?", "Belralix Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+        ' Under Mono the message returns before the focus is back (see SplitContainer1_GotFocus).
+        If LastUsed IsNot Nothing Then LastUsed.Focus()
         If result = DialogResult.Yes Then
             ExecuteQuery("delete from customer_type where customertype_id=" & IdToDelete)
             Log(Me.Tag, "DELETE", Tvw_COA.SelectedNode.Text)

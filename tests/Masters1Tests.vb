@@ -134,6 +134,7 @@ Public Class Masters1Tests
         Dim Output As String = RunAsAdmin("Customer Types", "LookupLists")
         Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
         Assert.Contains("EDIT DEFAULT: Yes", Output)
+        Assert.Contains("LEFT UNDER RETAIL: 1", Output)
         Assert.Contains("MOVED UNDER: Wholesale L", Output)
         Assert.Contains("FILTER BOX: 230", Output)
         Assert.Contains("FOUND: Retail L", Output)
@@ -428,6 +429,7 @@ Public Class Masters1Tests
         App.mdiMain.Activate() : Pump()
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Walk-in L")
         Click(F.Tb_Delete)
+        Console.WriteLine("LEFT UNDER RETAIL: " & Node(F.Tvw_COA, "Retail L").Nodes.Count)
         ' Drag the child to the other parent.
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Wholesale L")
         Raise(F.Tvw_COA, "OnDragDrop", New DragEventArgs(New DataObject(Node(F.Tvw_COA, "Regular Buyers L")), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
