@@ -1,18 +1,22 @@
 -- Settings tables of the screens (one row per voucher type, fiscal year and company).
 -- Common.Open_Voucher (src/Common.5.vb) searches the first 61 in its order; the columns after the
--- key are those the screens' Setup_VoucherType (and siblings) read from their row.
+-- key are those the screens' Setup_VoucherType (and siblings) read from their row. The first
+-- column is the row's own id (Setting_Id): Configuration (Frm_ConfigData) keys, adds, copies and
+-- deletes a row by the column at position 1, and adds it with its company, year and voucher type.
 -- Harvested from src/ by script; defaults: features off, fields shown, captions = plain labels.
 
 CREATE TABLE vouchertype_books (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_coa (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -22,10 +26,11 @@ CREATE TABLE vouchertype_coa (
   `Compare_Visible` int NOT NULL DEFAULT 0,
   `FiscalYearCompare_Id` int NOT NULL DEFAULT 0,
   `vouchertypeCompare_id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_complain (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -103,10 +108,11 @@ CREATE TABLE vouchertype_complain (
   `TechnicianVoucherType_Id` int NOT NULL DEFAULT 0,
   `VisitDateTime_Caption` varchar(100) NOT NULL DEFAULT 'Visit Date Time',
   `VisitDateTime_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_cust (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -247,55 +253,61 @@ CREATE TABLE vouchertype_cust (
   `Zone_Caption` varchar(100) NOT NULL DEFAULT 'Zone',
   `Zone_Visible` int NOT NULL DEFAULT 1,
   `ZoneVoucherType_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_daybook (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_dept (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_emp (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_employeeprofile (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_extraexp (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_item (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -449,28 +461,31 @@ CREATE TABLE vouchertype_item (
   `WeightPerPack_Caption` varchar(100) NOT NULL DEFAULT 'Weight Per Pack',
   `WeightPerPiece_Caption` varchar(100) NOT NULL DEFAULT 'Weight Per Piece',
   `WeightTareNet_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_itemcommission (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_rates (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_receipt (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -549,10 +564,11 @@ CREATE TABLE vouchertype_receipt (
   `TaxColumnVisible` int NOT NULL DEFAULT 1,
   `TaxDed_Caption` varchar(100) NOT NULL DEFAULT 'Tax Ded',
   `TaxDed_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reports (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -577,10 +593,11 @@ CREATE TABLE vouchertype_reports (
   `tag_defaultId` int NOT NULL DEFAULT 0,
   `tag_visible` int NOT NULL DEFAULT 1,
   `Tag_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reversestock (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -611,38 +628,42 @@ CREATE TABLE vouchertype_reversestock (
   `SaleReturnVoucherType_Id` int NOT NULL DEFAULT 0,
   `SaleVoucherType_Id` int NOT NULL DEFAULT 0,
   `UpdateMethod_id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_setup (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
   `DragDrop_Allow` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_sizingworkorder (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_sms (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_trans (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1073,10 +1094,11 @@ CREATE TABLE vouchertype_trans (
   `ZeroValueInvoiceCannotSave_Enabled` int NOT NULL DEFAULT 0,
   `zone_defaultId` int NOT NULL DEFAULT 0,
   `zone_visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transacc (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1118,28 +1140,31 @@ CREATE TABLE vouchertype_transacc (
   `Tender_VoucherTypeId` int NOT NULL DEFAULT 0,
   `Voucher_Prefix` varchar(255) NOT NULL DEFAULT '',
   `ZeroValueCannotSave_Enabled` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transfer (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_users (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_cheque (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1201,82 +1226,91 @@ CREATE TABLE vouchertype_cheque (
   `TaxColumnVisible` int NOT NULL DEFAULT 1,
   `TaxDed_Caption` varchar(100) NOT NULL DEFAULT 'Tax Ded',
   `TaxDed_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transallowance (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_veh (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehinsurance (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehfitness (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehlicensetotransport (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehcalibrationchart (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehexportinvoice (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehtransportpermit (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_contprod (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1290,46 +1324,51 @@ CREATE TABLE vouchertype_contprod (
   `PrintType1_Id` int NOT NULL DEFAULT 0,
   `RawMaterial01_ItemId` int NOT NULL DEFAULT 0,
   `RawMaterial02_ItemId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_posshifts (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_trans_singlepage (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_yarninward (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_beaminward (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_schtrans (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1346,28 +1385,31 @@ CREATE TABLE vouchertype_schtrans (
   `TransActualAmount_Visible` int NOT NULL DEFAULT 1,
   `TransActualDate_Caption` varchar(100) NOT NULL DEFAULT 'Trans Actual Date',
   `TransActualDate_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_dashboard (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_oep (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_contract (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1377,28 +1419,31 @@ CREATE TABLE vouchertype_contract (
   `FinancialEntries` int NOT NULL DEFAULT 0,
   `ftpServer_address` varchar(255) NOT NULL DEFAULT '',
   `Party_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_tenders (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_tenderquotation (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_purchaserice (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1418,28 +1463,31 @@ CREATE TABLE vouchertype_purchaserice (
   `Party_VoucherTypeId` int NOT NULL DEFAULT 0,
   `UnloadingContractor_VoucherTypeId` int NOT NULL DEFAULT 0,
   `Weighbridge_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_processrice (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transferrice (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_salerice (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1457,10 +1505,11 @@ CREATE TABLE vouchertype_salerice (
   `Location_VoucherTypeId` int NOT NULL DEFAULT 0,
   `PrintType_Id` int NOT NULL DEFAULT 0,
   `Role_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_repairorder (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1477,10 +1526,11 @@ CREATE TABLE vouchertype_repairorder (
   `Repairer_VoucherTypeId` int NOT NULL DEFAULT 0,
   `RO_VoucherTypeId` int NOT NULL DEFAULT 0,
   `Role_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reportpurchaserice (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1516,10 +1566,11 @@ CREATE TABLE vouchertype_reportpurchaserice (
   `UnloadingContractor_Visible` int NOT NULL DEFAULT 1,
   `UnloadingContractor_VoucherTypeId` int NOT NULL DEFAULT 0,
   `vehicle_visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reportrepairorder (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1528,46 +1579,51 @@ CREATE TABLE vouchertype_reportrepairorder (
   `baseTrans_VoucherType_Id` int NOT NULL DEFAULT 0,
   `PrintType1_Id` int NOT NULL DEFAULT 0,
   `PrintType2_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_balancesheet (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_opdfeed (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_patientadmission (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_comparison (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_traveltrans (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1581,19 +1637,21 @@ CREATE TABLE vouchertype_traveltrans (
   `TransPositive` int NOT NULL DEFAULT 0,
   `TravelAgent_visible` int NOT NULL DEFAULT 1,
   `TravelAgent_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_lab (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_couriershipments (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1610,47 +1668,52 @@ CREATE TABLE vouchertype_couriershipments (
   `Shipmenttype_VouchertypeId` int NOT NULL DEFAULT 0,
   `Shipper_VouchertypeId` int NOT NULL DEFAULT 0,
   `TransPositive` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_samplecollection (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_masterdata (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_belts (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_currencyrate (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
   `Currency_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_report_battclaim_gainloss (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1667,10 +1730,11 @@ CREATE TABLE vouchertype_report_battclaim_gainloss (
   `ReceiptOfClaimBattFromVendor_VoucherTypeId` int NOT NULL DEFAULT 0,
   `RejectCust_VoucherTypeId` int NOT NULL DEFAULT 0,
   `RejectVendor_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_fileserver (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
@@ -1678,14 +1742,15 @@ CREATE TABLE vouchertype_fileserver (
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
   `Port` int NOT NULL DEFAULT 0,
   `SaveInFolder` varchar(255) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_sizingorder (
+  Setting_Id int NOT NULL AUTO_INCREMENT,
   vouchertype_id int NOT NULL,
   FiscalYear_Id int NOT NULL DEFAULT 0,
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

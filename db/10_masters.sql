@@ -12,6 +12,7 @@ CREATE TABLE `currency_rate` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `cust_manifestcolumns` (
+  `Map_Id` int NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `API_Key` varchar(255) NOT NULL DEFAULT '',
   `API_ManualConnected` varchar(255) NOT NULL DEFAULT '',
   `API_Password` varchar(255) NOT NULL DEFAULT '',
@@ -398,6 +399,7 @@ CREATE TABLE `item_params` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items` (
+  `item_id` int NOT NULL DEFAULT 0,
   `active` int NOT NULL DEFAULT 0,
   `barcode` varchar(255) NOT NULL DEFAULT '',
   `BeamUsage_Pound` varchar(255) NOT NULL DEFAULT '',
@@ -422,7 +424,6 @@ CREATE TABLE `items` (
   `head_name` varchar(255) NOT NULL DEFAULT '',
   `ispostable` int NOT NULL DEFAULT 0,
   `item_coaid` int NOT NULL DEFAULT 0,
-  `item_id` int NOT NULL DEFAULT 0,
   `item_name` varchar(255) NOT NULL DEFAULT '',
   `item_name2` varchar(255) NOT NULL DEFAULT '',
   `item_name3` varchar(255) NOT NULL DEFAULT '',
@@ -497,6 +498,7 @@ CREATE TABLE `items_maintenanceparam` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_manifestcolumns` (
+  `Map_Id` int NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Attrib1` varchar(255) NOT NULL DEFAULT '',
   `Attrib2` varchar(255) NOT NULL DEFAULT '',
   `Attrib3` varchar(255) NOT NULL DEFAULT '',
@@ -779,8 +781,8 @@ CREATE TABLE `oep_candidates` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `paymentterms` (
-  `defa` int NOT NULL DEFAULT 0,
   `PaymentTerm_Id` int NOT NULL DEFAULT 0,
+  `defa` int NOT NULL DEFAULT 0,
   `PaymentTerm_Name` varchar(255) NOT NULL DEFAULT '',
   KEY (`PaymentTerm_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -645,6 +645,7 @@ CREATE TABLE `scheduled_trans_m` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `settlement_manifestcolumns` (
+  `Map_Id` int NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `companies_id` int NOT NULL DEFAULT 0,
   `Disbursement_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
@@ -705,6 +706,7 @@ CREATE TABLE `subscription_m` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `trans_manifestcolumns` (
+  `Map_Id` int NOT NULL AUTO_INCREMENT PRIMARY KEY,
   `Against_mId` int NOT NULL DEFAULT 0,
   `Against_VoucherTypeId` int NOT NULL DEFAULT 0,
   `AgainstQty` decimal(18,4) NOT NULL DEFAULT 0,

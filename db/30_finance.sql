@@ -46,9 +46,9 @@ CREATE TABLE `chequereceiveissue_m` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `coa` (
+  `coa_id` int NOT NULL DEFAULT 0,
   `active` int NOT NULL DEFAULT 0,
   `Category` varchar(255) NOT NULL DEFAULT '',
-  `coa_id` int NOT NULL DEFAULT 0,
   `coa_name` varchar(255) NOT NULL DEFAULT '',
   `coa_Name_audit` varchar(255) NOT NULL DEFAULT '',
   `coa_Name_urdu` varchar(255) NOT NULL DEFAULT '',

@@ -22,12 +22,13 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (32, 'Dashboard Panel Types', 2, 0, 1, 32),
  (33, 'Dashboard Periods', 2, 0, 1, 33);
 
--- The dashboard: its panels, panel types and periods are the rows of the lists 31-33; headers
+-- The dashboard: its panels, panel types and periods are the rows of the lists 31-33, the accounts
+-- of its balance panels those of the chart of accounts (110); headers
 -- dark grey on white.
 INSERT INTO vouchertype_dashboard (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name,
                                    PanelVoucherType_Id, PanelTypeVoucherType_Id, PeriodVoucherType_Id, LocationVoucherType_Id,
                                    CoaVoucherType_Id, ItemVoucherType_Id, PartyVouchertype_Id)
-VALUES (16, 1, 1, 'Frm_DashBoard', '', 31, 32, 33, 101, 0, '0', '0');
+VALUES (16, 1, 1, 'Frm_DashBoard', '', 31, 32, 33, 101, 110, '0', '0');
 
 INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
                            defa, fiscalyear_id, company_id, owner_Id, ispostable) VALUES

@@ -26,7 +26,9 @@ Partial Public Class Frm_DashBoard
                     .RowHeadersVisible = False
                     ' Columns are rebuilt on every open, so they are cleared first. Their order
                     ' must match the value array in fill_Grid_PanelDetail, and the hidden id
-                    ' columns are read by position.
+                    ' columns are read by position. The rows go first (Mono moves the current
+                    ' cell of a row whose columns are being removed, and throws).
+                    .RowCount = 0
                     .ColumnCount = 0
                     Common.CreateTextBoxCol(Grd_Details, "DashBoard_Id", False, 0)
                     Common.CreateTextBoxCol(Grd_Details, "Panel_PeriodId", False, 0)
@@ -47,7 +49,6 @@ Partial Public Class Frm_DashBoard
                     Common.CreateTextBoxCol(Grd_Details, "Panel FG Color", True, 0)
                     Common.CreateTextBoxCol(Grd_Details, "Active", True, 0)
                     Common.CreateTextBoxCol(Grd_Details, "seq_id", False, 0)
-                    .RowCount = 0
                     .AlternatingRowsDefaultCellStyle.BackColor = Color.Bisque
                 End With
                 fill_Grid_PanelDetail()

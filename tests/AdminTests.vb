@@ -209,28 +209,57 @@ Public Class AdminTests
     End Sub
 
 
-    ' Configuration: loads the settings tree for admin's company and year, shows the row of the
-    ' screen T_VT in the table T_TABLE, edits its field T_FIELD to T_VALUE and copies the row.
+    ' Dashboard settings: adds a balance panel of the account picked from its list, closes the
+    ' settings (the dashboard draws it) and opens them again.
+    Public Shared Sub DashboardAddPanelAndReopenSettings()
+        Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
+        F.Tb_Settings.PerformClick() : Pump()
+        F.Tb_AddPanel.PerformClick() : Pump()
+        F.Txt_TileHeight.Text = "60" : F.Txt_TileWidth.Text = "140" : F.Cmb_Active.Text = "Yes"
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Item, "Direct")
+        Press(F.Cmd_AddItemSelected)
+        Press(F.Cmd_SavePanel)
+        Press(F.Cmd_CloseSettings)
+        F.Tb_Settings.PerformClick() : Pump()
+        For Each R As DataGridViewRow In F.Grd_Details.Rows
+            Console.WriteLine("PANEL ROW: " & R.Cells(4).Value & " | " & R.Cells(6).Value & " | " & R.Cells(7).Value)
+        Next
+    End Sub
+
+
+    ' Configuration: loads the settings tree for admin's company and year, adds a blank row of the
+    ' screen T_NEWVT to the table T_TABLE (Add Blank), shows the row T_ROW of that table, edits its
+    ' field T_FIELD to T_VALUE (double-click on the field) and copies the row (Add Like).
     Public Shared Sub ConfigEditCopyDelete()
         Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
         ShowComboText(F.Cmb_User, 1)
         Press(F.Cmd_Refresh)
         Pump(1)
         Dim Table As TreeNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE"))
-        Console.WriteLine("TABLE: " & Table.Text & " " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Name & "=" & N.Text)))
-        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_VT"))
+        Console.WriteLine("TABLE: " & Table.Text & " " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
+        F.Tvw_COA.SelectedNode = Table
+        Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ConfigDataAddEdit = Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).First
+                      D.Tvw_VT.SelectedNode = D.Tvw_VT.Nodes.Find("T" & Environment.GetEnvironmentVariable("T_NEWVT"), True)(0)
+                      Press(D.Cmd_Ok)
+                  End Sub)
+        F.Tb_AddNewBlank.PerformClick()
+        Pump()
+        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_ROW"))
         Pump()
         Dim Row As DataGridViewRow = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_FIELD"))
         Console.WriteLine("FIELD: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
-        F.DataGridView1.CurrentCell = Row.Cells(1)
         F.DataGridView1.Focus()
+        F.DataGridView1.CurrentCell = Row.Cells(1)
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).Any(Function(D) D.Visible),
                   Sub()
                       Dim D As Frm_ConfigDataAddEdit = Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).First
                       D.Txt_Text.Text = Environment.GetEnvironmentVariable("T_VALUE")
                       Press(D.Cmd_Ok)
                   End Sub)
-        F.Tb_Edit.PerformClick()
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DataGridView1, {New DataGridViewCellEventArgs(1, Row.Index)})
         Pump()
         Console.WriteLine("EDITED: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
         F.Tb_AddLike.PerformClick()
@@ -238,22 +267,22 @@ Public Class AdminTests
     End Sub
 
 
-    ' Configuration: deletes the row of the screen T_VT in the table T_TABLE.
+    ' Configuration: deletes the row T_ROW of the table T_TABLE.
     Public Shared Sub ConfigDelete()
         Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
         ShowComboText(F.Cmb_User, 1)
         Press(F.Cmd_Refresh)
         Dim Table As TreeNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE"))
-        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_VT"))
+        F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_ROW"))
         Pump()
         F.Tb_Delete.PerformClick()
         Pump()
-        Console.WriteLine("AFTER DELETE: " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Name)))
+        Console.WriteLine("AFTER DELETE: " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
     End Sub
 
 
     ' Excel migration: shows the column map of the items module T_VT; the first double-click
-    ' makes the module's map row.
+    ' makes the module's map row, the second edits the Excel column of item_name (answered 3).
     Public Shared Sub MigrationColumnMap()
         Dim F As frm_DataMigrationCore3 = Screen(Of frm_DataMigrationCore3)()
         Pump()
@@ -261,9 +290,12 @@ Public Class AdminTests
         Console.WriteLine("MODULE: " & Row.Cells(0).Value & " " & Row.Cells(1).Value)
         F.Grd_VType_Items.CurrentCell = Row.Cells(1)
         Pump()
-        F.Grd_ItemsManifestColumns.CurrentCell = F.Grd_ItemsManifestColumns.Rows(0).Cells(1)
-        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_ItemsManifestColumns, {EventArgs.Empty})
-        Pump()
+        For Each Answer As String In {"", "3"}
+            F.Grd_ItemsManifestColumns.CurrentCell = F.Grd_ItemsManifestColumns.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "item_name").Cells(1)
+            If Answer <> "" Then Invoice4Tests.AnswerInput(Answer)
+            GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_ItemsManifestColumns, {EventArgs.Empty})
+            Pump()
+        Next
         Console.WriteLine("MAP: " & String.Join(",", F.Grd_ItemsManifestColumns.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(0).Value & "=" & R.Cells(1).Value)))
     End Sub
 
@@ -453,6 +485,19 @@ Public Class AdminTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub DashboardSettingsAddABalancePanelAndOpenAgain()
+        Scalar("delete from dashboard")
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardAddPanelAndReopenSettings", "quit")
+            Assert.Contains("PANEL ROW: Balances | Account Balance | 6701" & vbLf, Output)
+            Assert.DoesNotContain("UNHANDLED", Output)
+            Assert.Equal("6701", CStr(Scalar("select Tile_Id from dashboard where Panel_TypeId=3201")))
+        Finally
+            Scalar("delete from dashboard")
+        End Try
+    End Sub
+
     ' Configuration, data import and Excel migration read information_schema under the database
     ' name their SQL names ('retailer-basic', the program's database): their tests run against
     ' that database only (the README's test command), and do nothing against another one.
@@ -474,28 +519,31 @@ Public Class AdminTests
     End Sub
 
     <Fact>
-    Public Sub ConfigurationEditsAFieldAndCopiesARow()
+    Public Sub ConfigurationAddsABlankRowEditsAFieldCopiesAndDeletesARow()
         If Not NamedDatabase Then Return
-        Scalar("delete from vouchertype_users where vouchertype_id=12")
-        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TABLE", "vouchertype_users"}, {"T_VT", "10"}, {"T_FIELD", "DeliveryRoute_Caption"}, {"T_VALUE", "Route"}},
+        Dim Row As String = CStr(Scalar("select min(Setting_Id) from vouchertype_users where vouchertype_id=10"))
+        Scalar("delete from vouchertype_users where vouchertype_id=12 or (vouchertype_id=10 and Setting_Id<>@p0)", Row)
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TABLE", "vouchertype_users"}, {"T_NEWVT", "12"}, {"T_ROW", Row}, {"T_FIELD", "DeliveryRoute_Caption"}, {"T_VALUE", "Route"}},
                                        "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigEditCopyDelete", "quit")
         Try
-            Assert.Contains("TABLE: vouchertype_users 1=Change Password,10=Users and Rights,11=User Validities", Output)
+            Assert.Contains("TABLE: vouchertype_users Change Password,Users and Rights,User Validities", Output)
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Equal(1L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=12 and Company_Id=1 and FiscalYear_Id=1")))
             Assert.Contains("EDITED: DeliveryRoute_Caption=Route", Output)
-            Assert.Equal("Route", CStr(Scalar("select DeliveryRoute_Caption from vouchertype_users where vouchertype_id=10")))
-            Assert.Equal("Frm_UserRights|Route", CStr(Scalar("select concat(BaseObject_Name,'|',DeliveryRoute_Caption) from vouchertype_users where vouchertype_id=12")))
-            ' Then the copy is deleted.
-            Output = RunWith(New Dictionary(Of String, String) From {{"T_VT", "12"}}, "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigDelete", "quit")
-            Assert.Contains("AFTER DELETE: 1,10,11" & vbLf, Output)
-            Assert.Equal(0L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=12")))
+            Assert.Equal("Route|Route", CStr(Scalar("select group_concat(DeliveryRoute_Caption separator '|') from vouchertype_users where vouchertype_id=10 and BaseObject_Name='Frm_UserRights'")))
+            ' Then the copy is deleted, and only the copy.
+            Dim Copy As String = CStr(Scalar("select max(Setting_Id) from vouchertype_users where vouchertype_id=10"))
+            Output = RunWith(New Dictionary(Of String, String) From {{"T_ROW", Copy}}, "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigDelete", "quit")
+            Assert.Contains("AFTER DELETE: Change Password,Users and Rights,User Validities,Configuration" & vbLf, Output)
+            Assert.Equal(1L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=10")))
         Finally
-            Scalar("delete from vouchertype_users where vouchertype_id=12")
+            Scalar("delete from vouchertype_users where vouchertype_id=12 or (vouchertype_id=10 and Setting_Id<>@p0)", Row)
             Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")
         End Try
     End Sub
 
     <Fact>
-    Public Sub MigrationShowsTheColumnMapOfAModuleAndMakesItsRow()
+    Public Sub MigrationColumnMapRowIsMadeOnceThenEdited()
         If Not NamedDatabase Then Return
         Scalar("delete from items_manifestcolumns where VoucherType_Id=101")
         Scalar("delete from vouchertype_item where vouchertype_id=101")
@@ -503,9 +551,9 @@ Public Class AdminTests
         Try
             Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_VT", "101"}}, "login", "admin", "admin", "open", "Data Migration from Excel", "call", "AdminTests.MigrationColumnMap", "quit")
             Assert.Contains("MODULE: 101 Locations", Output)
-            Assert.Matches("MAP: .*item_name=0", Output)
+            Assert.Matches("MAP: .*item_name=3", Output)
             Assert.DoesNotContain("MSG:", Output)
-            Assert.Equal(1L, CLng(Scalar("select count(*) from items_manifestcolumns where VoucherType_Id=101 and companies_id=1 and fiscalyear_id=1")))
+            Assert.Equal("3", CStr(Scalar("select group_concat(item_name) from items_manifestcolumns where VoucherType_Id=101 and companies_id=1 and fiscalyear_id=1")))
         Finally
             Scalar("delete from items_manifestcolumns where VoucherType_Id=101")
             Scalar("delete from vouchertype_item where vouchertype_id=101")
@@ -527,6 +575,30 @@ Public Class AdminTests
             Assert.Equal("Imported A,Imported B", CStr(Scalar("select group_concat(letterhead_name order by letterhead_id) from letterheads where letterhead_id in (2,3)")))
         Finally
             Scalar("delete from letterheads where letterhead_id>1")
+            RootSql("drop database if exists dornemex_import_src;")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportGivesEachTableRowANewIdAndKeepsItsOtherColumns()
+        If Not NamedDatabase Then Return
+        Dim Src As String = "dornemex_import_src."
+        RootSql("drop database if exists dornemex_import_src; create database dornemex_import_src; " &
+                String.Join(" ", {"coa", "items", "paymentterms", "settlement_manifestcolumns"}.Select(Function(T) "create table " & Src & T & " like `" & Database & "`." & T & ";")) &
+                "insert into " & Src & "coa (coa_id, coa_name, active, companies_id, fiscalyear_id) values (6701, 'Imported cash', 0, 1, 1); " &
+                "insert into " & Src & "items (item_id, item_name, active, companies_id, fiscalyear_id) values (5801, 'Imported item', 1, 1, 1); " &
+                "insert into " & Src & "paymentterms (PaymentTerm_Id, PaymentTerm_Name, defa) values (1, 'Imported 30 days', 0); " &
+                "insert into " & Src & "settlement_manifestcolumns (VoucherType_Id, fiscalyear_id, companies_id) values (777, 1, 1); " &
+                "grant all privileges on dornemex_import_src.* to 'dornemex'@'localhost'; grant all privileges on dornemex_import_src.* to 'dornemex'@'127.0.0.1';")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_SCHEMA", "dornemex_import_src"}}, "login", "admin", "admin", "open", "Data Import", "call", "AdminTests.ImportSchema", "quit")
+            Assert.Contains("MSG: Import finished: 4 rows", Output)
+            Assert.Equal("0|1", CStr(Scalar("select concat(active, '|', count(*)) from coa where coa_id=(select coa_id from coa where coa_name='Imported cash')")))
+            Assert.Equal("1|1", CStr(Scalar("select concat(companies_id, '|', count(*)) from items where item_id=(select item_id from items where item_name='Imported item')")))
+            Assert.Equal(1L, CLng(Scalar("select count(*) from paymentterms where PaymentTerm_Id=(select PaymentTerm_Id from paymentterms where PaymentTerm_Name='Imported 30 days')")))
+            Assert.Equal(1L, CLng(Scalar("select companies_id from settlement_manifestcolumns where VoucherType_Id=777")))
+        Finally
+            Scalar("delete from coa where coa_name='Imported cash'; delete from items where item_name='Imported item'; delete from paymentterms where PaymentTerm_Name='Imported 30 days'; delete from settlement_manifestcolumns where VoucherType_Id=777")
             RootSql("drop database if exists dornemex_import_src;")
         End Try
     End Sub
