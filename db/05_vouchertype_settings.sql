@@ -2,7 +2,8 @@
 -- Common.Open_Voucher (src/Common.5.vb) searches the first 61 in its order; the columns after the
 -- key are those the screens' Setup_VoucherType (and siblings) read from their row. The first
 -- column is the row's own id (Setting_Id): Configuration (Frm_ConfigData) keys, adds, copies and
--- deletes a row by the column at position 1, and adds it with its company, year and voucher type.
+-- deletes a row by the column at position 1, and adds it with its company, year and voucher type
+-- (a copied row keeps them: the rows stay in voucher-type order, no longer one per key).
 -- Harvested from src/ by script; defaults: features off, fields shown, captions = plain labels.
 
 CREATE TABLE vouchertype_books (
@@ -12,7 +13,7 @@ CREATE TABLE vouchertype_books (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_coa (
@@ -26,7 +27,7 @@ CREATE TABLE vouchertype_coa (
   `Compare_Visible` int NOT NULL DEFAULT 0,
   `FiscalYearCompare_Id` int NOT NULL DEFAULT 0,
   `vouchertypeCompare_id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_complain (
@@ -108,7 +109,7 @@ CREATE TABLE vouchertype_complain (
   `TechnicianVoucherType_Id` int NOT NULL DEFAULT 0,
   `VisitDateTime_Caption` varchar(100) NOT NULL DEFAULT 'Visit Date Time',
   `VisitDateTime_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_cust (
@@ -253,7 +254,7 @@ CREATE TABLE vouchertype_cust (
   `Zone_Caption` varchar(100) NOT NULL DEFAULT 'Zone',
   `Zone_Visible` int NOT NULL DEFAULT 1,
   `ZoneVoucherType_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_daybook (
@@ -263,7 +264,7 @@ CREATE TABLE vouchertype_daybook (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_dept (
@@ -273,7 +274,7 @@ CREATE TABLE vouchertype_dept (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_emp (
@@ -283,7 +284,7 @@ CREATE TABLE vouchertype_emp (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_employeeprofile (
@@ -293,7 +294,7 @@ CREATE TABLE vouchertype_employeeprofile (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_extraexp (
@@ -303,7 +304,7 @@ CREATE TABLE vouchertype_extraexp (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_item (
@@ -461,7 +462,7 @@ CREATE TABLE vouchertype_item (
   `WeightPerPack_Caption` varchar(100) NOT NULL DEFAULT 'Weight Per Pack',
   `WeightPerPiece_Caption` varchar(100) NOT NULL DEFAULT 'Weight Per Piece',
   `WeightTareNet_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_itemcommission (
@@ -471,7 +472,7 @@ CREATE TABLE vouchertype_itemcommission (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_rates (
@@ -481,7 +482,7 @@ CREATE TABLE vouchertype_rates (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_receipt (
@@ -564,7 +565,7 @@ CREATE TABLE vouchertype_receipt (
   `TaxColumnVisible` int NOT NULL DEFAULT 1,
   `TaxDed_Caption` varchar(100) NOT NULL DEFAULT 'Tax Ded',
   `TaxDed_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reports (
@@ -593,7 +594,7 @@ CREATE TABLE vouchertype_reports (
   `tag_defaultId` int NOT NULL DEFAULT 0,
   `tag_visible` int NOT NULL DEFAULT 1,
   `Tag_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reversestock (
@@ -628,7 +629,7 @@ CREATE TABLE vouchertype_reversestock (
   `SaleReturnVoucherType_Id` int NOT NULL DEFAULT 0,
   `SaleVoucherType_Id` int NOT NULL DEFAULT 0,
   `UpdateMethod_id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_setup (
@@ -639,7 +640,7 @@ CREATE TABLE vouchertype_setup (
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
   `DragDrop_Allow` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_sizingworkorder (
@@ -649,7 +650,7 @@ CREATE TABLE vouchertype_sizingworkorder (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_sms (
@@ -659,7 +660,7 @@ CREATE TABLE vouchertype_sms (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_trans (
@@ -1094,7 +1095,7 @@ CREATE TABLE vouchertype_trans (
   `ZeroValueInvoiceCannotSave_Enabled` int NOT NULL DEFAULT 0,
   `zone_defaultId` int NOT NULL DEFAULT 0,
   `zone_visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transacc (
@@ -1140,7 +1141,7 @@ CREATE TABLE vouchertype_transacc (
   `Tender_VoucherTypeId` int NOT NULL DEFAULT 0,
   `Voucher_Prefix` varchar(255) NOT NULL DEFAULT '',
   `ZeroValueCannotSave_Enabled` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transfer (
@@ -1150,7 +1151,7 @@ CREATE TABLE vouchertype_transfer (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_users (
@@ -1160,7 +1161,7 @@ CREATE TABLE vouchertype_users (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_cheque (
@@ -1226,7 +1227,7 @@ CREATE TABLE vouchertype_cheque (
   `TaxColumnVisible` int NOT NULL DEFAULT 1,
   `TaxDed_Caption` varchar(100) NOT NULL DEFAULT 'Tax Ded',
   `TaxDed_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transallowance (
@@ -1236,7 +1237,7 @@ CREATE TABLE vouchertype_transallowance (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_veh (
@@ -1246,7 +1247,7 @@ CREATE TABLE vouchertype_veh (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehinsurance (
@@ -1256,7 +1257,7 @@ CREATE TABLE vouchertype_vehinsurance (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehfitness (
@@ -1266,7 +1267,7 @@ CREATE TABLE vouchertype_vehfitness (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehlicensetotransport (
@@ -1276,7 +1277,7 @@ CREATE TABLE vouchertype_vehlicensetotransport (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehcalibrationchart (
@@ -1286,7 +1287,7 @@ CREATE TABLE vouchertype_vehcalibrationchart (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehexportinvoice (
@@ -1296,7 +1297,7 @@ CREATE TABLE vouchertype_vehexportinvoice (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_vehtransportpermit (
@@ -1306,7 +1307,7 @@ CREATE TABLE vouchertype_vehtransportpermit (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_contprod (
@@ -1324,7 +1325,7 @@ CREATE TABLE vouchertype_contprod (
   `PrintType1_Id` int NOT NULL DEFAULT 0,
   `RawMaterial01_ItemId` int NOT NULL DEFAULT 0,
   `RawMaterial02_ItemId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_posshifts (
@@ -1334,7 +1335,7 @@ CREATE TABLE vouchertype_posshifts (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_trans_singlepage (
@@ -1344,7 +1345,7 @@ CREATE TABLE vouchertype_trans_singlepage (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_yarninward (
@@ -1354,7 +1355,7 @@ CREATE TABLE vouchertype_yarninward (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_beaminward (
@@ -1364,7 +1365,7 @@ CREATE TABLE vouchertype_beaminward (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_schtrans (
@@ -1385,7 +1386,7 @@ CREATE TABLE vouchertype_schtrans (
   `TransActualAmount_Visible` int NOT NULL DEFAULT 1,
   `TransActualDate_Caption` varchar(100) NOT NULL DEFAULT 'Trans Actual Date',
   `TransActualDate_Visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_dashboard (
@@ -1395,7 +1396,7 @@ CREATE TABLE vouchertype_dashboard (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_oep (
@@ -1405,7 +1406,7 @@ CREATE TABLE vouchertype_oep (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_contract (
@@ -1419,7 +1420,7 @@ CREATE TABLE vouchertype_contract (
   `FinancialEntries` int NOT NULL DEFAULT 0,
   `ftpServer_address` varchar(255) NOT NULL DEFAULT '',
   `Party_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_tenders (
@@ -1429,7 +1430,7 @@ CREATE TABLE vouchertype_tenders (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_tenderquotation (
@@ -1439,7 +1440,7 @@ CREATE TABLE vouchertype_tenderquotation (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_purchaserice (
@@ -1463,7 +1464,7 @@ CREATE TABLE vouchertype_purchaserice (
   `Party_VoucherTypeId` int NOT NULL DEFAULT 0,
   `UnloadingContractor_VoucherTypeId` int NOT NULL DEFAULT 0,
   `Weighbridge_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_processrice (
@@ -1473,7 +1474,7 @@ CREATE TABLE vouchertype_processrice (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_transferrice (
@@ -1483,7 +1484,7 @@ CREATE TABLE vouchertype_transferrice (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_salerice (
@@ -1505,7 +1506,7 @@ CREATE TABLE vouchertype_salerice (
   `Location_VoucherTypeId` int NOT NULL DEFAULT 0,
   `PrintType_Id` int NOT NULL DEFAULT 0,
   `Role_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_repairorder (
@@ -1526,7 +1527,7 @@ CREATE TABLE vouchertype_repairorder (
   `Repairer_VoucherTypeId` int NOT NULL DEFAULT 0,
   `RO_VoucherTypeId` int NOT NULL DEFAULT 0,
   `Role_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reportpurchaserice (
@@ -1566,7 +1567,7 @@ CREATE TABLE vouchertype_reportpurchaserice (
   `UnloadingContractor_Visible` int NOT NULL DEFAULT 1,
   `UnloadingContractor_VoucherTypeId` int NOT NULL DEFAULT 0,
   `vehicle_visible` int NOT NULL DEFAULT 1,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_reportrepairorder (
@@ -1579,7 +1580,7 @@ CREATE TABLE vouchertype_reportrepairorder (
   `baseTrans_VoucherType_Id` int NOT NULL DEFAULT 0,
   `PrintType1_Id` int NOT NULL DEFAULT 0,
   `PrintType2_Id` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_balancesheet (
@@ -1589,7 +1590,7 @@ CREATE TABLE vouchertype_balancesheet (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_opdfeed (
@@ -1599,7 +1600,7 @@ CREATE TABLE vouchertype_opdfeed (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_patientadmission (
@@ -1609,7 +1610,7 @@ CREATE TABLE vouchertype_patientadmission (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_comparison (
@@ -1619,7 +1620,7 @@ CREATE TABLE vouchertype_comparison (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_traveltrans (
@@ -1637,7 +1638,7 @@ CREATE TABLE vouchertype_traveltrans (
   `TransPositive` int NOT NULL DEFAULT 0,
   `TravelAgent_visible` int NOT NULL DEFAULT 1,
   `TravelAgent_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_lab (
@@ -1647,7 +1648,7 @@ CREATE TABLE vouchertype_lab (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_couriershipments (
@@ -1668,7 +1669,7 @@ CREATE TABLE vouchertype_couriershipments (
   `Shipmenttype_VouchertypeId` int NOT NULL DEFAULT 0,
   `Shipper_VouchertypeId` int NOT NULL DEFAULT 0,
   `TransPositive` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_samplecollection (
@@ -1678,7 +1679,7 @@ CREATE TABLE vouchertype_samplecollection (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_masterdata (
@@ -1688,7 +1689,7 @@ CREATE TABLE vouchertype_masterdata (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_belts (
@@ -1698,7 +1699,7 @@ CREATE TABLE vouchertype_belts (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_currencyrate (
@@ -1709,7 +1710,7 @@ CREATE TABLE vouchertype_currencyrate (
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
   `Currency_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_report_battclaim_gainloss (
@@ -1730,7 +1731,7 @@ CREATE TABLE vouchertype_report_battclaim_gainloss (
   `ReceiptOfClaimBattFromVendor_VoucherTypeId` int NOT NULL DEFAULT 0,
   `RejectCust_VoucherTypeId` int NOT NULL DEFAULT 0,
   `RejectVendor_VoucherTypeId` int NOT NULL DEFAULT 0,
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_fileserver (
@@ -1742,7 +1743,7 @@ CREATE TABLE vouchertype_fileserver (
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
   `Port` int NOT NULL DEFAULT 0,
   `SaveInFolder` varchar(255) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE vouchertype_sizingorder (
@@ -1752,5 +1753,5 @@ CREATE TABLE vouchertype_sizingorder (
   Company_Id int NOT NULL DEFAULT 0,
   BaseObject_Name varchar(100) NOT NULL DEFAULT '',
   WebObject_Name varchar(100) NOT NULL DEFAULT '',
-  PRIMARY KEY (Setting_Id), KEY (vouchertype_id, FiscalYear_Id, Company_Id)
+  PRIMARY KEY (vouchertype_id, FiscalYear_Id, Company_Id, Setting_Id), UNIQUE KEY (Setting_Id)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
