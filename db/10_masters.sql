@@ -3,10 +3,10 @@
 -- the area go at the end of this file (written by the area issues).
 
 CREATE TABLE `currency_rate` (
+  `currencyrate_id` int NOT NULL DEFAULT 0,
   `Company_Id` int NOT NULL DEFAULT 0,
   `currency_custtypeid` int NOT NULL DEFAULT 0,
   `currency_rate` decimal(18,4) NOT NULL DEFAULT 0,
-  `currencyrate_id` int NOT NULL DEFAULT 0,
   `FiscalYear_Id` int NOT NULL DEFAULT 0,
   KEY (`currencyrate_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -91,23 +91,23 @@ CREATE TABLE `customer_deliverydays` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_discounts` (
+  `CustomerDiscounts_Id` int NOT NULL DEFAULT 0,
   `Brand_Id` int NOT NULL DEFAULT 0,
   `Customer_Id` bigint NOT NULL DEFAULT 0,
-  `CustomerDiscounts_Id` int NOT NULL DEFAULT 0,
   `Discount_Percent` decimal(18,4) NOT NULL DEFAULT 0,
   KEY (`CustomerDiscounts_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_familymembers` (
-  `customer_id` bigint NOT NULL DEFAULT 0,
   `customerFamilyMember_id` int NOT NULL DEFAULT 0,
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `FamilyMember_Name` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_jobs` (
+  `CustomerJob_Id` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `Customer_Id` bigint NOT NULL DEFAULT 0,
-  `CustomerJob_Id` int NOT NULL DEFAULT 0,
   `Display_Id` bigint NOT NULL DEFAULT 0,
   `Display_Prefix` varchar(255) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,
@@ -115,29 +115,30 @@ CREATE TABLE `customer_jobs` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_jobs_d` (
-  `Customer_Job_Id` int NOT NULL DEFAULT 0,
   `CustomerJobD_Id` int NOT NULL DEFAULT 0,
+  `Customer_Job_Id` int NOT NULL DEFAULT 0,
   `detail` text NOT NULL DEFAULT '',
   `JobType_Id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_opening` (
+  `customeropening_Id` int NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
   `customer_Id` bigint NOT NULL DEFAULT 0,
-  `customeropening_Id` int NOT NULL DEFAULT 0,
   `rep_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`customeropening_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_pic` (
-  `customer_id` bigint NOT NULL DEFAULT 0,
   `custpic_id` int NOT NULL DEFAULT 0,
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_pricelist` (
+  `customerpricelist_id` int NOT NULL DEFAULT 0,
   `Attrib1` varchar(255) NOT NULL DEFAULT '',
   `Attrib1_applicable` int NOT NULL DEFAULT 0,
   `Attrib2` varchar(255) NOT NULL DEFAULT '',
@@ -150,7 +151,6 @@ CREATE TABLE `customer_pricelist` (
   `Attrib5_applicable` int NOT NULL DEFAULT 0,
   `Currency_id` int NOT NULL DEFAULT 0,
   `customer_id` bigint NOT NULL DEFAULT 0,
-  `customerpricelist_id` int NOT NULL DEFAULT 0,
   `disc2_percent` decimal(18,4) NOT NULL DEFAULT 0,
   `disc_percent` decimal(18,4) NOT NULL DEFAULT 0,
   `discount2_percent` decimal(18,4) NOT NULL DEFAULT 0,
@@ -181,6 +181,7 @@ CREATE TABLE `customer_pricelist` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customer_shipmentcharges` (
+  `customershipmentcharges_id` bigint NOT NULL DEFAULT 0,
   `customer_id` bigint NOT NULL DEFAULT 0,
   `DeliveryChg` varchar(255) NOT NULL DEFAULT '',
   `FuelSurcharge` decimal(18,4) NOT NULL DEFAULT 0,
@@ -194,6 +195,7 @@ CREATE TABLE `customer_shipmentcharges` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `customers` (
+  `customer_id` bigint NOT NULL DEFAULT 0,
   `active` int NOT NULL DEFAULT 0,
   `API_Key` text NOT NULL DEFAULT '',
   `API_ManualConnected` text NOT NULL DEFAULT '',
@@ -213,7 +215,6 @@ CREATE TABLE `customers` (
   `customer_email` text NOT NULL DEFAULT '',
   `customer_fax` text NOT NULL DEFAULT '',
   `Customer_Folio` text NOT NULL DEFAULT '',
-  `customer_id` bigint NOT NULL DEFAULT 0,
   `customer_name` text NOT NULL DEFAULT '',
   `customer_phone` text NOT NULL DEFAULT '',
   `customer_sname` text NOT NULL DEFAULT '',
@@ -308,12 +309,12 @@ CREATE TABLE `customertype_reindex` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `employee_experience` (
+  `EmployeeExperience_Id` int NOT NULL AUTO_INCREMENT,
   `Address` text NOT NULL DEFAULT '',
   `CompanyName` varchar(255) NOT NULL DEFAULT '',
   `Contact` varchar(255) NOT NULL DEFAULT '',
   `Designation` varchar(255) NOT NULL DEFAULT '',
   `Employee_Id` int NOT NULL DEFAULT 0,
-  `EmployeeExperience_Id` int NOT NULL AUTO_INCREMENT,
   `ExperienceInYears` varchar(255) NOT NULL DEFAULT '',
   `Salary` decimal(18,4) NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
@@ -321,9 +322,9 @@ CREATE TABLE `employee_experience` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `employee_qualifications` (
+  `EmployeeQualification_Id` int NOT NULL DEFAULT 0,
   `Class` varchar(255) NOT NULL DEFAULT '',
   `Employee_Id` int NOT NULL DEFAULT 0,
-  `EmployeeQualification_Id` int NOT NULL DEFAULT 0,
   `Percentage` decimal(18,4) NOT NULL DEFAULT 0,
   `Qualification` varchar(255) NOT NULL DEFAULT '',
   `QualificationLevel_Id` int NOT NULL DEFAULT 0,
@@ -334,8 +335,8 @@ CREATE TABLE `employee_qualifications` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `employee_resignation` (
-  `Employee_Id` int NOT NULL DEFAULT 0,
   `EmployeeResignation_Id` int NOT NULL AUTO_INCREMENT,
+  `Employee_Id` int NOT NULL DEFAULT 0,
   `ExitInterview_Date` datetime NULL,
   `Feedback` varchar(255) NOT NULL DEFAULT '',
   `LeaveEncashed` varchar(255) NOT NULL DEFAULT '',
@@ -349,6 +350,7 @@ CREATE TABLE `employee_resignation` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `employees_m` (
+  `Employee_id` int NOT NULL DEFAULT 0,
   `BloodGroup` varchar(255) NOT NULL DEFAULT '',
   `CNIC_No` varchar(255) NOT NULL DEFAULT '',
   `Company_Id` int NOT NULL DEFAULT 0,
@@ -358,7 +360,6 @@ CREATE TABLE `employees_m` (
   `DOB` datetime NULL,
   `EmergencyContact` varchar(255) NOT NULL DEFAULT '',
   `EmergencyContactRelation` varchar(255) NOT NULL DEFAULT '',
-  `Employee_id` int NOT NULL DEFAULT 0,
   `FirstName` varchar(255) NOT NULL DEFAULT '',
   `FiscalYear_Id` int NOT NULL DEFAULT 0,
   `Gender` varchar(255) NOT NULL DEFAULT '',
@@ -375,18 +376,18 @@ CREATE TABLE `employees_m` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `freightpaidby` (
-  `defa` int NOT NULL DEFAULT 0,
   `freightpaidby_Id` int NOT NULL DEFAULT 0,
+  `defa` int NOT NULL DEFAULT 0,
   `freightpaidby_Name` varchar(255) NOT NULL DEFAULT '',
   KEY (`freightpaidby_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `item_params` (
+  `itemparam_id` int NOT NULL DEFAULT 0,
   `Age_UnitId` int NOT NULL DEFAULT 0,
   `AgeFrom` varchar(255) NOT NULL DEFAULT '',
   `AgeTo` varchar(255) NOT NULL DEFAULT '',
   `item_id` int NOT NULL DEFAULT 0,
-  `itemparam_id` int NOT NULL DEFAULT 0,
   `Normal_Range` varchar(255) NOT NULL DEFAULT '',
   `Normal_Range_Female_From` varchar(255) NOT NULL DEFAULT '',
   `Normal_Range_Female_To` varchar(255) NOT NULL DEFAULT '',
@@ -566,6 +567,7 @@ CREATE TABLE `items_natureofcomplain` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_opening` (
+  `itemsopening_id` int NOT NULL DEFAULT 0,
   `Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `Attrib1` varchar(255) NOT NULL DEFAULT '',
   `Attrib2` varchar(255) NOT NULL DEFAULT '',
@@ -576,7 +578,6 @@ CREATE TABLE `items_opening` (
   `cost` decimal(18,4) NOT NULL DEFAULT 0,
   `detail` text NOT NULL DEFAULT '',
   `item_id` int NOT NULL DEFAULT 0,
-  `itemsopening_id` int NOT NULL DEFAULT 0,
   `Location_Id` int NOT NULL DEFAULT 0,
   `OutQty` decimal(18,4) NOT NULL DEFAULT 0,
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
@@ -593,8 +594,8 @@ CREATE TABLE `items_opening` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_pic` (
-  `item_id` int NOT NULL DEFAULT 0,
   `itempic_id` int NOT NULL DEFAULT 0,
+  `item_id` int NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -650,6 +651,7 @@ CREATE TABLE `items_reindex` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_sizes` (
+  `itemsize_id` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `cost_price` decimal(18,4) NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
@@ -657,7 +659,6 @@ CREATE TABLE `items_sizes` (
   `discounted_price` decimal(18,4) NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `item_id` int NOT NULL DEFAULT 0,
-  `itemsize_id` int NOT NULL DEFAULT 0,
   `min_price` decimal(18,4) NOT NULL DEFAULT 0,
   `retail_price` decimal(18,4) NOT NULL DEFAULT 0,
   `size_id` bigint NOT NULL DEFAULT 0,
@@ -671,6 +672,7 @@ CREATE TABLE `items_spareparts` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `items_unit` (
+  `itemunit_id` int NOT NULL DEFAULT 0,
   `Attrib1` varchar(255) NOT NULL DEFAULT '',
   `Attrib2` varchar(255) NOT NULL DEFAULT '',
   `Attrib3` varchar(255) NOT NULL DEFAULT '',
@@ -682,7 +684,6 @@ CREATE TABLE `items_unit` (
   `head_itemunitid` int NOT NULL DEFAULT 0,
   `item_id` int NOT NULL DEFAULT 0,
   `itemsopening_id` int NOT NULL DEFAULT 0,
-  `itemunit_id` int NOT NULL DEFAULT 0,
   `kg_ratio` decimal(18,4) NOT NULL DEFAULT 0,
   `level` int NOT NULL DEFAULT 0,
   `location_id` int NOT NULL DEFAULT 0,
@@ -722,21 +723,21 @@ CREATE TABLE `itemspackage_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `itemspackage_m` (
+  `itemsPackageM_Id` int NOT NULL DEFAULT 0,
   `item_name` varchar(255) NOT NULL DEFAULT '',
   `itemsPackage_CustomerTypeId` int NOT NULL DEFAULT 0,
   `itemsPackage_Name` varchar(255) NOT NULL DEFAULT '',
-  `itemsPackageM_Id` int NOT NULL DEFAULT 0,
   KEY (`itemsPackageM_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `oep_candidates` (
+  `candidate_Id` int NOT NULL DEFAULT 0,
   `Agent` varchar(255) NOT NULL DEFAULT '',
   `agent_id` int NOT NULL DEFAULT 0,
   `BankAccountNumber` varchar(255) NOT NULL DEFAULT '',
   `BankAccountTitle` varchar(255) NOT NULL DEFAULT '',
   `BankName` varchar(255) NOT NULL DEFAULT '',
   `Candidate_CoaId` datetime NULL,
-  `candidate_Id` int NOT NULL DEFAULT 0,
   `candidate_trade_category` datetime NULL,
   `CandidateAddress` text NOT NULL DEFAULT '',
   `CandidateCNIC` varchar(255) NOT NULL DEFAULT '',
@@ -788,16 +789,16 @@ CREATE TABLE `paymentterms` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saleareas` (
+  `SaleArea_ID` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `SaleArea_Detail` text NOT NULL DEFAULT '',
-  `SaleArea_ID` int NOT NULL DEFAULT 0,
   KEY (`SaleArea_ID`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salebelts_main` (
-  `BeltDesc` varchar(255) NOT NULL DEFAULT '',
   `BeltId` int NOT NULL DEFAULT 0,
+  `BeltDesc` varchar(255) NOT NULL DEFAULT '',
   `company_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -817,35 +818,36 @@ CREATE TABLE `salepartytype` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saleroute` (
+  `Route_ID` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
-  `Route_Detail` text NOT NULL DEFAULT '',
-  `Route_ID` int NOT NULL DEFAULT 0
+  `Route_Detail` text NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salesubterritories` (
+  `SaleSubTerritory_Id` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
-  `SaleSubTerritory_Description` text NOT NULL DEFAULT '',
-  `SaleSubTerritory_Id` int NOT NULL DEFAULT 0
+  `SaleSubTerritory_Description` text NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saleterritories` (
+  `SaleTerritory_ID` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
-  `SaleTerritory_Detail` text NOT NULL DEFAULT '',
-  `SaleTerritory_ID` int NOT NULL DEFAULT 0
+  `SaleTerritory_Detail` text NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salezones` (
+  `SaleZone_ID` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `SaleZone_Detail` text NOT NULL DEFAULT '',
-  `SaleZone_ID` int NOT NULL DEFAULT 0,
   KEY (`SaleZone_ID`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `subscribables` (
+  `subscribable_id` int NOT NULL DEFAULT 0,
   `active` int NOT NULL DEFAULT 0,
   `barcode` varchar(255) NOT NULL DEFAULT '',
   `BillingMethod_Id` int NOT NULL DEFAULT 0,
@@ -854,7 +856,6 @@ CREATE TABLE `subscribables` (
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `itemscategory_id` int NOT NULL DEFAULT 0,
   `subscribable_coaid` int NOT NULL DEFAULT 0,
-  `subscribable_id` int NOT NULL DEFAULT 0,
   `subscribable_name` varchar(255) NOT NULL DEFAULT '',
   `subscription` varchar(255) NOT NULL DEFAULT '',
   `vouchertype_id` int NOT NULL DEFAULT 0,
@@ -862,6 +863,7 @@ CREATE TABLE `subscribables` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `transallowance` (
+  `TransAllowance_Id` int NOT NULL DEFAULT 0,
   `Customer_All` varchar(255) NOT NULL DEFAULT '',
   `Customer_id` bigint NOT NULL DEFAULT 0,
   `Customer_Multiple` varchar(255) NOT NULL DEFAULT '',
@@ -896,7 +898,6 @@ CREATE TABLE `transallowance` (
   `To_Dated` datetime NULL,
   `TradeOffer_Percent` decimal(18,4) NOT NULL DEFAULT 0,
   `Trans_Qty` decimal(18,4) NOT NULL DEFAULT 0,
-  `TransAllowance_Id` int NOT NULL DEFAULT 0,
   `TransAllowanceType_DisplayId` int NOT NULL DEFAULT 0,
   `TransAllowanceType_Id` int NOT NULL DEFAULT 0,
   `VoucherType_Id` int NOT NULL DEFAULT 0,
@@ -924,10 +925,10 @@ CREATE TABLE `transallowance_itemhead` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `veh_calibration_chart` (
+  `calibration_Id` int NOT NULL DEFAULT 0,
   `calibrated_capacity` decimal(18,4) NOT NULL DEFAULT 0,
   `Calibration_At` datetime NULL,
   `Calibration_DateTime` datetime NULL,
-  `calibration_Id` int NOT NULL DEFAULT 0,
   `Calibration_Ref` decimal(18,4) NOT NULL DEFAULT 0,
   `Calibration_ValidUpto` datetime NULL,
   `Company_Id` int NOT NULL DEFAULT 0,

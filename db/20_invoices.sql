@@ -31,6 +31,7 @@ CREATE TABLE `complain_technicians` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `courier_manifestcolumns` (
+  `id` bigint NOT NULL DEFAULT 0,
   `CollectedAmount` decimal(18,4) NOT NULL DEFAULT 0,
   `CollectPacket_Id` int NOT NULL DEFAULT 0,
   `CollectPacket_Wt` varchar(255) NOT NULL DEFAULT '',
@@ -47,7 +48,6 @@ CREATE TABLE `courier_manifestcolumns` (
   `CourierTracking_Id` int NOT NULL DEFAULT 0,
   `dated` datetime NULL,
   `DeliveryStatus_Id` int NOT NULL DEFAULT 0,
-  `id` bigint NOT NULL DEFAULT 0,
   `Packing_Charges` decimal(18,4) NOT NULL DEFAULT 0,
   `PerPickup_Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Pickup_Amount` decimal(18,4) NOT NULL DEFAULT 0,
@@ -65,6 +65,7 @@ CREATE TABLE `courier_manifestcolumns` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `couriershipments` (
+  `courierShipment_id` int NOT NULL DEFAULT 0,
   `billing_method` varchar(255) NOT NULL DEFAULT '',
   `cash_handling_charges` decimal(18,4) NOT NULL DEFAULT 0,
   `CollectedAmount` decimal(18,4) NOT NULL DEFAULT 0,
@@ -84,7 +85,6 @@ CREATE TABLE `couriershipments` (
   `CourierCharges_04` decimal(18,4) NOT NULL DEFAULT 0,
   `CourierCompany_Id` int NOT NULL DEFAULT 0,
   `CourierCompany_Wt` varchar(255) NOT NULL DEFAULT '',
-  `courierShipment_id` int NOT NULL DEFAULT 0,
   `CourierTracking_Id` int NOT NULL DEFAULT 0,
   `Dated` datetime NULL,
   `Delivered` varchar(255) NOT NULL DEFAULT '',
@@ -137,6 +137,7 @@ CREATE TABLE `couriershipments` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `hotelroom_trans` (
+  `hotelRoomTrans_id` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
   `ConfirmationCode` varchar(255) NOT NULL DEFAULT '',
   `currency_id` int NOT NULL DEFAULT 0,
@@ -150,7 +151,6 @@ CREATE TABLE `hotelroom_trans` (
   `Guest_Name` varchar(255) NOT NULL DEFAULT '',
   `Guest_Number` varchar(255) NOT NULL DEFAULT '',
   `Hotel_Id` int NOT NULL DEFAULT 0,
-  `hotelRoomTrans_id` int NOT NULL DEFAULT 0,
   `Owner_Id` int NOT NULL DEFAULT 0,
   `Party` varchar(255) NOT NULL DEFAULT '',
   `Party_Id` int NOT NULL DEFAULT 0,
@@ -169,6 +169,7 @@ CREATE TABLE `hotelroom_trans` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `repairorder` (
+  `repairorder_Id` int NOT NULL DEFAULT 0,
   `battery` varchar(255) NOT NULL DEFAULT '',
   `camera` varchar(255) NOT NULL DEFAULT '',
   `casing` varchar(255) NOT NULL DEFAULT '',
@@ -195,7 +196,6 @@ CREATE TABLE `repairorder` (
   `repair_advancepaid` int NOT NULL DEFAULT 0,
   `repair_estimate` varchar(255) NOT NULL DEFAULT '',
   `repair_finalpaid` int NOT NULL DEFAULT 0,
-  `repairorder_Id` int NOT NULL DEFAULT 0,
   `ro_Dated` datetime NULL,
   `RO_No` varchar(255) NOT NULL DEFAULT '',
   `RO_VoucherTypeId` int NOT NULL DEFAULT 0,
@@ -206,19 +206,19 @@ CREATE TABLE `repairorder` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `repairorder_d` (
+  `repairorderD_id` int NOT NULL DEFAULT 0,
   `repair_cost` decimal(18,4) NOT NULL DEFAULT 0,
   `repair_detail` text NOT NULL DEFAULT '',
   `repairer_id` int NOT NULL DEFAULT 0,
-  `repairorderD_id` int NOT NULL DEFAULT 0,
   `repairorderM_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`repairorderD_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `repairorder_pic` (
+  `repairorderpic_id` int NOT NULL DEFAULT 0,
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
   `repairorder_id` int NOT NULL DEFAULT 0,
-  `repairorderpic_id` int NOT NULL DEFAULT 0,
   KEY (`repairorderpic_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -229,6 +229,7 @@ CREATE TABLE `salereceipt_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salereceipt_m` (
+  `saleReceiptM_id` int NOT NULL DEFAULT 0,
   `candidate_Id` int NOT NULL DEFAULT 0,
   `chq_amount` decimal(18,4) NOT NULL DEFAULT 0,
   `Clearing_CoaId` int NOT NULL DEFAULT 0,
@@ -239,7 +240,6 @@ CREATE TABLE `salereceipt_m` (
   `Display_id` varchar(100) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `Job_Id` int NOT NULL DEFAULT 0,
-  `saleReceiptM_id` int NOT NULL DEFAULT 0,
   `SchTransM_Id` int NOT NULL DEFAULT 0,
   `SubJob_Id` int NOT NULL DEFAULT 0,
   `tag_id` int NOT NULL DEFAULT 0,
@@ -248,6 +248,7 @@ CREATE TABLE `salereceipt_m` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_d` (
+  `saletaxd_id` int NOT NULL AUTO_INCREMENT,
   `Against2_mId` int NOT NULL DEFAULT 0,
   `Against2_VoucherTypeId` int NOT NULL DEFAULT 0,
   `Against_mId` int NOT NULL DEFAULT 0,
@@ -351,7 +352,6 @@ CREATE TABLE `saletax_d` (
   `RateAfterSellingExpAddition` decimal(18,4) NOT NULL DEFAULT 0,
   `RateAfterValueAddition` decimal(18,4) NOT NULL DEFAULT 0,
   `RateCurrency_Id` varchar(100) NOT NULL DEFAULT '',
-  `saletaxd_id` int NOT NULL AUTO_INCREMENT,
   `saletaxm_id` varchar(100) NOT NULL DEFAULT '',
   `scancode` varchar(255) NOT NULL DEFAULT '',
   `seal` varchar(255) NOT NULL DEFAULT '',
@@ -412,14 +412,15 @@ CREATE TABLE `saletax_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_d_assettag` (
-  `saletaxd_id` bigint NOT NULL DEFAULT 0,
   `saletaxDassetTag_id` int NOT NULL DEFAULT 0,
+  `saletaxd_id` bigint NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   `serial` varchar(255) NOT NULL DEFAULT '',
   KEY (`saletaxDassetTag_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_d_jobs` (
+  `saletaxjob_id` int NOT NULL DEFAULT 0,
   `Against_mId` int NOT NULL DEFAULT 0,
   `Against_VoucherTypeId` int NOT NULL DEFAULT 0,
   `AgainstQty` decimal(18,4) NOT NULL DEFAULT 0,
@@ -435,7 +436,6 @@ CREATE TABLE `saletax_d_jobs` (
   `RaiseQty` decimal(18,4) NOT NULL DEFAULT 0,
   `RaiseQtyUnit_id` int NOT NULL DEFAULT 0,
   `saletaxd_id` bigint NOT NULL DEFAULT 0,
-  `saletaxjob_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   `TotalQty` decimal(18,4) NOT NULL DEFAULT 0,
   `TotalQtyUnit_id` int NOT NULL DEFAULT 0,
@@ -449,6 +449,7 @@ CREATE TABLE `saletax_dpic` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_m` (
+  `saletaxm_id` varchar(100) NOT NULL DEFAULT '',
   `Against_mId` int NOT NULL DEFAULT 0,
   `Against_VoucherTypeId` int NOT NULL DEFAULT 0,
   `AgainstSellingExp_mId` int NOT NULL DEFAULT 0,
@@ -536,7 +537,6 @@ CREATE TABLE `saletax_m` (
   `rep_id` int NOT NULL DEFAULT 0,
   `rtf1` varchar(255) NOT NULL DEFAULT '',
   `rtf2` varchar(255) NOT NULL DEFAULT '',
-  `saletaxm_id` varchar(100) NOT NULL DEFAULT '',
   `saletaxm_TaxTotal` decimal(18,4) NOT NULL DEFAULT 0,
   `saletaxm_total` decimal(18,4) NOT NULL DEFAULT 0,
   `Saving` varchar(255) NOT NULL DEFAULT '',
@@ -589,12 +589,12 @@ CREATE TABLE `saletax_m` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletax_m_settlement` (
+  `SaleTaxMsettlement_id` int NOT NULL AUTO_INCREMENT,
   `Against_mId` int NOT NULL DEFAULT 0,
   `Against_VoucherTypeId` int NOT NULL DEFAULT 0,
   `amount` decimal(18,4) NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
   `saletaxm_id` bigint NOT NULL DEFAULT 0,
-  `SaleTaxMsettlement_id` int NOT NULL AUTO_INCREMENT,
   `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`SaleTaxMsettlement_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
@@ -604,20 +604,20 @@ CREATE TABLE `saletax_mpic` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `saletaxm_pic` (
+  `saletaxmpic_id` int NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
   `saletaxm_id` bigint NOT NULL DEFAULT 0,
-  `saletaxmpic_id` int NOT NULL DEFAULT 0,
   KEY (`saletaxmpic_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `scheduled_trans_d` (
+  `SchTransD_Id` int NOT NULL DEFAULT 0,
   `Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
   `currency_name` varchar(255) NOT NULL DEFAULT '',
   `Dated` datetime NULL,
   `Description` text NOT NULL DEFAULT '',
-  `SchTransD_Id` int NOT NULL DEFAULT 0,
   `SchTransM_Id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -629,6 +629,7 @@ CREATE TABLE `scheduled_trans_d_adj` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `scheduled_trans_m` (
+  `SchTransM_Id` int NOT NULL DEFAULT 0,
   `ActualTrans_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `ActualTrans_Date` datetime NULL,
   `Company_Id` int NOT NULL DEFAULT 0,
@@ -640,7 +641,6 @@ CREATE TABLE `scheduled_trans_m` (
   `Fiscalyear_Id` int NOT NULL DEFAULT 0,
   `Owner_Id` int NOT NULL DEFAULT 0,
   `Party_Id` int NOT NULL DEFAULT 0,
-  `SchTransM_Id` int NOT NULL DEFAULT 0,
   `Vouchertype_Id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -663,6 +663,7 @@ CREATE TABLE `subscription_billingmethods` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `subscription_d` (
+  `subscriptiond_id` int NOT NULL DEFAULT 0,
   `disc_percent` decimal(18,4) NOT NULL DEFAULT 0,
   `disc_value` decimal(18,4) NOT NULL DEFAULT 0,
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
@@ -672,7 +673,6 @@ CREATE TABLE `subscription_d` (
   `Subscription_EndingDate` datetime NULL,
   `Subscription_StartingDate` datetime NULL,
   `SubscriptionBillingMethod_Detail` text NOT NULL DEFAULT '',
-  `subscriptiond_id` int NOT NULL DEFAULT 0,
   `subscriptionm_id` int NOT NULL DEFAULT 0,
   `tax_percent` decimal(18,4) NOT NULL DEFAULT 0,
   `tax_value` decimal(18,4) NOT NULL DEFAULT 0,
@@ -680,13 +680,14 @@ CREATE TABLE `subscription_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `subscription_duedates` (
+  `subscriptionduedates_id` int NOT NULL DEFAULT 0,
   `customer_id` bigint NOT NULL DEFAULT 0,
   `subscriptiond_id` int NOT NULL DEFAULT 0,
-  `subscriptionduedates_id` int NOT NULL DEFAULT 0,
   KEY (`subscriptionduedates_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `subscription_m` (
+  `subscriptionm_id` int NOT NULL DEFAULT 0,
   `companies_id` int NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
   `customer_id` varchar(100) NOT NULL DEFAULT '',
@@ -700,7 +701,6 @@ CREATE TABLE `subscription_m` (
   `ref_no` varchar(255) NOT NULL DEFAULT '',
   `remarks` text NOT NULL DEFAULT '',
   `rep_id` int NOT NULL DEFAULT 0,
-  `subscriptionm_id` int NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0,
   KEY (`subscriptionm_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

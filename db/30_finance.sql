@@ -71,8 +71,8 @@ CREATE TABLE `coa` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `coa_d` (
-  `coa_id` int NOT NULL DEFAULT 0,
   `coaD_id` int NOT NULL DEFAULT 0,
+  `coa_id` int NOT NULL DEFAULT 0,
   `currency_id` int NOT NULL DEFAULT 0,
   `rep_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
@@ -196,6 +196,7 @@ CREATE TABLE `tmp_vouchers_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `vouchers_d` (
+  `voucher_id2` varchar(255) NOT NULL DEFAULT '',
   `Against_mId` int NOT NULL DEFAULT 0,
   `Against_VoucherTypeId` int NOT NULL DEFAULT 0,
   `AgainstTransAcc_VoucherId2` varchar(255) NOT NULL DEFAULT '',
@@ -223,11 +224,11 @@ CREATE TABLE `vouchers_d` (
   `tax_addition` decimal(18,4) NOT NULL DEFAULT 0,
   `tax_deduction` decimal(18,4) NOT NULL DEFAULT 0,
   `tender_id` int NOT NULL DEFAULT 0,
-  `voucher_id` int NOT NULL DEFAULT 0,
-  `voucher_id2` varchar(255) NOT NULL DEFAULT ''
+  `voucher_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `vouchers_d_pending` (
+  `voucher_id2` varchar(255) NOT NULL DEFAULT '',
   `amount` decimal(18,4) NOT NULL DEFAULT 0,
   `Bank_Name` varchar(255) NOT NULL DEFAULT '',
   `Branch_Name` varchar(255) NOT NULL DEFAULT '',
@@ -243,11 +244,11 @@ CREATE TABLE `vouchers_d_pending` (
   `rep_id` int NOT NULL DEFAULT 0,
   `seq_id` varchar(100) NOT NULL DEFAULT '',
   `tag_id` int NOT NULL DEFAULT 0,
-  `voucher_id` int NOT NULL DEFAULT 0,
-  `voucher_id2` varchar(255) NOT NULL DEFAULT ''
+  `voucher_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `vouchers_d_settlement` (
+  `vouchersettlement_id` int NOT NULL DEFAULT 0,
   `Against_Detail` text NOT NULL DEFAULT '',
   `Against_mId` int NOT NULL DEFAULT 0,
   `Against_VoucherTypeId` int NOT NULL DEFAULT 0,
@@ -256,11 +257,11 @@ CREATE TABLE `vouchers_d_settlement` (
   `currency_id` int NOT NULL DEFAULT 0,
   `currency_name` varchar(255) NOT NULL DEFAULT '',
   `seq_id` varchar(100) NOT NULL DEFAULT '',
-  `voucherd_id` int NOT NULL DEFAULT 0,
-  `vouchersettlement_id` int NOT NULL DEFAULT 0
+  `voucherd_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `vouchers_m` (
+  `voucher_id` int NOT NULL DEFAULT 0,
   `Against_Detail` text NOT NULL DEFAULT '',
   `Against_VoucherTypeName` varchar(255) NOT NULL DEFAULT '',
   `companies_id` int NOT NULL DEFAULT 0,
@@ -273,19 +274,18 @@ CREATE TABLE `vouchers_m` (
   `posted` varchar(255) NOT NULL DEFAULT '',
   `vno_prefix` varchar(255) NOT NULL DEFAULT '',
   `vno_suffix` bigint NOT NULL DEFAULT 0,
-  `voucher_id` int NOT NULL DEFAULT 0,
   `voucherd_id` int NOT NULL DEFAULT 0,
   `vouchersettlement_id` int NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `vouchers_m_pending` (
+  `voucher_id` int NOT NULL DEFAULT 0,
   `companies_id` int NOT NULL DEFAULT 0,
   `description` text NOT NULL DEFAULT '',
   `display_id` varchar(100) NOT NULL DEFAULT '',
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `Owner_Id` int NOT NULL DEFAULT 0,
   `posted` varchar(255) NOT NULL DEFAULT '',
-  `voucher_id` int NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

@@ -3,8 +3,8 @@
 -- the area go at the end of this file (written by the area issues).
 
 CREATE TABLE `contract` (
-  `company_id` int NOT NULL DEFAULT 0,
   `contract_id` bigint NOT NULL DEFAULT 0,
+  `company_id` int NOT NULL DEFAULT 0,
   `Contracted_Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Contracted_Weight` decimal(18,4) NOT NULL DEFAULT 0,
   `Dated` datetime NULL,
@@ -18,24 +18,25 @@ CREATE TABLE `contract` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `contract_pic` (
-  `contract_id` bigint NOT NULL DEFAULT 0,
   `contractpic_id` int NOT NULL DEFAULT 0,
+  `contract_id` bigint NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
   KEY (`contractpic_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice` (
+  `processrice_Id` int NOT NULL DEFAULT 0,
   `customer_id` bigint NOT NULL DEFAULT 0,
   `dated` datetime NULL,
   `process_jobtype_id` int NOT NULL DEFAULT 0,
   `processcontractor_name` varchar(255) NOT NULL DEFAULT '',
   `processingcont_id` int NOT NULL DEFAULT 0,
-  `processrice_Id` int NOT NULL DEFAULT 0,
   KEY (`processrice_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_input` (
+  `processriceinput_id` int NOT NULL AUTO_INCREMENT,
   `bags` decimal(18,4) NOT NULL DEFAULT 0,
   `bagweight` decimal(18,4) NOT NULL DEFAULT 0,
   `brand_id` int NOT NULL DEFAULT 0,
@@ -52,13 +53,13 @@ CREATE TABLE `processrice_input` (
   `Milling_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `processrice_id` int NOT NULL DEFAULT 0,
-  `processriceinput_id` int NOT NULL AUTO_INCREMENT,
   `seq_id` bigint NOT NULL DEFAULT 0,
   `weight` decimal(18,4) NOT NULL DEFAULT 0,
   KEY (`processriceinput_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_loading` (
+  `processriceloading_id` int NOT NULL AUTO_INCREMENT,
   `bags` decimal(18,4) NOT NULL DEFAULT 0,
   `bagweight` decimal(18,4) NOT NULL DEFAULT 0,
   `brand_id` int NOT NULL DEFAULT 0,
@@ -74,13 +75,13 @@ CREATE TABLE `processrice_loading` (
   `locationto_id` int NOT NULL DEFAULT 0,
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `processrice_id` int NOT NULL DEFAULT 0,
-  `processriceloading_id` int NOT NULL AUTO_INCREMENT,
   `seq_id` bigint NOT NULL DEFAULT 0,
   `vehicle` varchar(255) NOT NULL DEFAULT '',
   KEY (`processriceloading_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_output_by` (
+  `processriceoutputby_id` int NOT NULL DEFAULT 0,
   `bags` decimal(18,4) NOT NULL DEFAULT 0,
   `bagweight` decimal(18,4) NOT NULL DEFAULT 0,
   `Cost` decimal(18,4) NOT NULL DEFAULT 0,
@@ -91,7 +92,6 @@ CREATE TABLE `processrice_output_by` (
   `item_id` int NOT NULL DEFAULT 0,
   `locationto_id` int NOT NULL DEFAULT 0,
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
-  `processriceoutputby_id` int NOT NULL DEFAULT 0,
   `Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Rate_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
@@ -99,6 +99,7 @@ CREATE TABLE `processrice_output_by` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_output_core` (
+  `processriceoutputcore_id` int NOT NULL DEFAULT 0,
   `bags` decimal(18,4) NOT NULL DEFAULT 0,
   `bagweight` decimal(18,4) NOT NULL DEFAULT 0,
   `brand_id` int NOT NULL DEFAULT 0,
@@ -112,16 +113,15 @@ CREATE TABLE `processrice_output_core` (
   `location_name` varchar(255) NOT NULL DEFAULT '',
   `locationto_id` int NOT NULL DEFAULT 0,
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
-  `processriceoutputcore_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   KEY (`processriceoutputcore_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_output_dustpowder` (
+  `processriceoutputdustpowder_id` int NOT NULL DEFAULT 0,
   `Cost` decimal(18,4) NOT NULL DEFAULT 0,
   `Cost_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `item_id` int NOT NULL DEFAULT 0,
-  `processriceoutputdustpowder_id` int NOT NULL DEFAULT 0,
   `Rate` decimal(18,4) NOT NULL DEFAULT 0,
   `Rate_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
@@ -129,18 +129,18 @@ CREATE TABLE `processrice_output_dustpowder` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_output_service` (
-  `processrice_id` int NOT NULL DEFAULT 0,
   `processriceoutputservice_id` int NOT NULL DEFAULT 0,
+  `processrice_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   `service_name` varchar(255) NOT NULL DEFAULT '',
   KEY (`processriceoutputservice_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `processrice_pic` (
+  `processricepic_id` int NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
   `processrice_id` int NOT NULL DEFAULT 0,
-  `processricepic_id` int NOT NULL DEFAULT 0,
   KEY (`processricepic_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
@@ -151,12 +151,12 @@ CREATE TABLE `projects` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `purchase_d` (
+  `purchased_id` int NOT NULL DEFAULT 0,
   `balqty` decimal(18,4) NOT NULL DEFAULT 0,
   `cost` decimal(18,4) NOT NULL DEFAULT 0,
   `disc_value` decimal(18,4) NOT NULL DEFAULT 0,
   `disctype_id` int NOT NULL DEFAULT 0,
   `item_id` int NOT NULL DEFAULT 0,
-  `purchased_id` int NOT NULL DEFAULT 0,
   `purchasem_id` int NOT NULL DEFAULT 0,
   `qty` decimal(18,4) NOT NULL DEFAULT 0,
   `rate` decimal(18,4) NOT NULL DEFAULT 0,
@@ -166,12 +166,13 @@ CREATE TABLE `purchase_d` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `purchase_m` (
-  `dated` datetime NULL,
   `purchasem_id` int NOT NULL DEFAULT 0,
+  `dated` datetime NULL,
   KEY (`purchasem_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salerice_articles_d` (
+  `salerice_articles_id` int NOT NULL DEFAULT 0,
   `article_rate` decimal(18,4) NOT NULL DEFAULT 0,
   `bags` decimal(18,4) NOT NULL DEFAULT 0,
   `bagweight` decimal(18,4) NOT NULL DEFAULT 0,
@@ -189,13 +190,13 @@ CREATE TABLE `salerice_articles_d` (
   `locationfrom_id` int NOT NULL DEFAULT 0,
   `net_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
-  `salerice_articles_id` int NOT NULL DEFAULT 0,
   `salerice_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   `vehicle` varchar(255) NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salerice_m` (
+  `salerice_id` int NOT NULL DEFAULT 0,
   `bags` decimal(18,4) NOT NULL DEFAULT 0,
   `bardana_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `brokery` varchar(255) NOT NULL DEFAULT '',
@@ -209,34 +210,34 @@ CREATE TABLE `salerice_m` (
   `gross_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `net_weight` decimal(18,4) NOT NULL DEFAULT 0,
   `sale_value` decimal(18,4) NOT NULL DEFAULT 0,
-  `salerice_id` int NOT NULL DEFAULT 0,
   `services_value` decimal(18,4) NOT NULL DEFAULT 0,
   `vouchertype_id` int NOT NULL DEFAULT 0
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salerice_pic` (
+  `salericepic_id` int NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
   `salerice_id` int NOT NULL DEFAULT 0,
-  `salericepic_id` int NOT NULL DEFAULT 0,
   KEY (`salericepic_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `salerice_services_d` (
+  `salerice_services_id` int NOT NULL DEFAULT 0,
   `net_Amount` decimal(18,4) NOT NULL DEFAULT 0,
   `salerice_id` int NOT NULL DEFAULT 0,
-  `salerice_services_id` int NOT NULL DEFAULT 0,
   `seq_id` bigint NOT NULL DEFAULT 0,
   `service_detail` text NOT NULL DEFAULT ''
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `tenders` (
-  `ref` varchar(255) NOT NULL DEFAULT '',
   `tender_id` int NOT NULL DEFAULT 0,
+  `ref` varchar(255) NOT NULL DEFAULT '',
   KEY (`tender_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `transferrice` (
+  `transferrice_Id` int NOT NULL DEFAULT 0,
   `article_id` int NOT NULL DEFAULT 0,
   `Bag_Packing` varchar(255) NOT NULL DEFAULT '',
   `bags_qty` decimal(18,4) NOT NULL DEFAULT 0,
@@ -250,14 +251,13 @@ CREATE TABLE `transferrice` (
   `locationfrom_id` int NOT NULL DEFAULT 0,
   `locationto_id` int NOT NULL DEFAULT 0,
   `net_wt` decimal(18,4) NOT NULL DEFAULT 0,
-  `transferrice_Id` int NOT NULL DEFAULT 0,
   KEY (`transferrice_Id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `transferrice_pic` (
+  `transferricepic_id` int NOT NULL DEFAULT 0,
   `original_filename` varchar(255) NOT NULL DEFAULT '',
   `pic_filename` varchar(255) NOT NULL DEFAULT '',
   `transferrice_id` int NOT NULL DEFAULT 0,
-  `transferricepic_id` int NOT NULL DEFAULT 0,
   KEY (`transferricepic_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;

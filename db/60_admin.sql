@@ -3,9 +3,9 @@
 -- the area go at the end of this file (written by the area issues).
 
 CREATE TABLE `dashboard` (
+  `dashboard_id` int NOT NULL AUTO_INCREMENT,
   `active` int NOT NULL DEFAULT 0,
   `company_id` int NOT NULL DEFAULT 0,
-  `dashboard_id` int NOT NULL AUTO_INCREMENT,
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `Location` varchar(255) NOT NULL DEFAULT '',
   `Location_Id` int NOT NULL DEFAULT 0,
@@ -64,11 +64,11 @@ CREATE TABLE `object_params` (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 CREATE TABLE `sms` (
+  `sms_id` int NOT NULL DEFAULT 0,
   `Create_DateTime` datetime NULL,
   `message` text NOT NULL DEFAULT '',
   `number` varchar(255) NOT NULL DEFAULT '',
   `owner_id` int NOT NULL DEFAULT 0,
-  `sms_id` int NOT NULL DEFAULT 0,
   KEY (`sms_id`)
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
