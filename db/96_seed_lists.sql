@@ -75,7 +75,7 @@ UPDATE vouchertype_item l JOIN vouchertype_item s
 
 -- Accounts: the items' stock accounts (159), a chart of its own.
 CREATE TEMPORARY TABLE tmp_lists SELECT * FROM vouchertype_coa WHERE vouchertype_id = 110;
-UPDATE tmp_lists SET vouchertype_id = 159;
+UPDATE tmp_lists SET vouchertype_id = 159, Setting_Id = 0;
 INSERT INTO vouchertype_coa SELECT * FROM tmp_lists;
 DROP TEMPORARY TABLE tmp_lists;
 
@@ -85,7 +85,7 @@ CREATE TEMPORARY TABLE tmp_lists SELECT v.vouchertype_id AS list_id, s.*
  WHERE v.vouchertype_id IN (30, 31, 32, 33, 141, 146, 152, 153, 154, 155, 156, 157, 158, 160, 161, 162, 170,
                             230, 231, 232, 255, 256, 257, 390, 391, 392, 393, 395, 396, 397,
                             552, 553, 554, 556, 558, 559, 560, 561, 563, 565, 566, 569, 570, 571, 572, 573, 574, 577);
-UPDATE tmp_lists SET vouchertype_id = list_id;
+UPDATE tmp_lists SET vouchertype_id = list_id, Setting_Id = 0;
 ALTER TABLE tmp_lists DROP COLUMN list_id;
 INSERT INTO vouchertype_setup SELECT * FROM tmp_lists;
 DROP TEMPORARY TABLE tmp_lists;
