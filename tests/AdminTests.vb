@@ -239,7 +239,8 @@ Public Class AdminTests
         Console.WriteLine("TABLE: " & Table.Text & " " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
         F.Tvw_COA.SelectedNode = Table
         Pump()
-        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).Any(Function(D) D.Visible),
+        ' (once its Load has filled the list of screens: the cursor is back to the arrow)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).Any(Function(D) D.Visible AndAlso D.Tvw_VT.Nodes.Count > 0 AndAlso D.Cursor Is Cursors.Arrow),
                   Sub()
                       Dim D As Frm_ConfigDataAddEdit = Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).First
                       D.Tvw_VT.SelectedNode = D.Tvw_VT.Nodes.Find("T" & Environment.GetEnvironmentVariable("T_NEWVT"), True)(0)
