@@ -34,13 +34,9 @@ Public Class Rice2Tests
         Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customertype_id, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, @p1, 1, 1, @p2, '0300', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", Id, VoucherType, Name)
     End Sub
 
-    ' The courier stand-in keeps its packets in this file (stubs/Services/Serve.vb).
-    Private Shared ReadOnly CourierPackets As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "courier", "packets.json")
-
-    ' The courier delivers a packet: its status at the courier becomes "Delivered".
+    ' The courier delivers a packet (its report to the stand-in): its status becomes "Delivered".
     Private Shared Sub CourierDelivers(ByVal TrackNumber As String)
-        Dim Pattern As String = "(""track_number"":""" & TrackNumber & """[^}]*""status"":)""[^""]*"""
-        IO.File.WriteAllText(CourierPackets, Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(CourierPackets), Pattern, "$1""Delivered"""))
+        Call New Net.WebClient().DownloadString(Global.DORNEMEX.My.Settings.CourierService_Url.Replace("webservice/", "deliver/") & TrackNumber)
     End Sub
 
     ' ---- Shipments: book with the courier, track, payments and charges (issue 17 job 3) ----
