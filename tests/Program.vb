@@ -110,6 +110,9 @@ Public Module Program
                     I += 2
                 Case "ping"
                     App.mdiMain.Timer_UserPing_Tick(Nothing, EventArgs.Empty) : I += 1
+                Case "stay"
+                    ' Hands the screen to a person (a walk by hand on the DORNEMEX_DB database).
+                    Application.Run(App.mdiMain) : I += 1
                 Case "quit"
                     Press(App.mdiMain.Cmd_Quit) : I += 1
                 Case Else
