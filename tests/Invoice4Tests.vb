@@ -900,4 +900,66 @@ Public Class Invoice4Tests
         Assert.Contains("TICKED: True,False", Output)
         Assert.True(IO.File.Exists(Pdf))
     End Sub
+
+    ' Issue 25 end to end, on the lists as shipped: a party saved in "Customers (invoices)", two
+    ' items with an opening stock in "Items (invoices)", a sale of them; then the stock ledger,
+    ' the stock balance and the party's ledger, each from its menu item.
+    Public Shared Sub PartyItemsSaleAndReports()
+        Dim C As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        C.Tb_Add.PerformClick() : Pump()
+        C.Txt_CustomerName.Text = "Walk Party"
+        C.Tb_Save.PerformClick() : Pump()
+        Dim I As Frm_Items3 = Screen(Of Frm_Items3)()
+        For Each It As String() In {New String() {"Walk Item A", "100", "10"}, New String() {"Walk Item B", "200", "5"}}
+            I.Tvw_COA.SelectedNode = Nothing : I.Tb_Add.PerformClick() : Pump()
+            I.Txt_Name.Text = It(0) : I.Txt_UoM1.Text = "Each" : I.Txt_RetailPrice1.Text = It(1) : I.Txt_DiscPrice1.Text = It(1)
+            I.SlcMultiCombo_Coa.MyId = "15901" : I.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+            I.Tb_Save.PerformClick() : Pump()
+            Press(I.Cmd_Refresh) : Pump()
+            I.Tvw_COA.SelectedNode = I.Tvw_COA.Nodes.Cast(Of TreeNode).First(Function(N) N.Text.StartsWith(It(0) & " (")) : Pump()
+            I.Tab_Main.SelectedTab = I.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+            Dim Qty As String = It(2)
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_ItemsAddEdit3).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_ItemsAddEdit3 = Application.OpenForms.OfType(Of Frm_ItemsAddEdit3).First(Function(X) X.Visible)
+                          D.Txt_Qty.Text = Qty : D.Cmb_Unit.SelectedIndex = 0 : D.Txt_Rate.Text = "50" : D.Cmb_RateUnit.SelectedIndex = 0
+                          D.Cmd_Ok.PerformClick()
+                      End Sub)
+            I.Tb_AddItemsOpeningD.PerformClick() : Pump()
+        Next
+        MakeInvoice(Screen(Of Frm_SaleTaxInvoice4)(), "Walk", "WALK-1", "Walk Item A:3", "Walk Item B:2")
+        Dim Items As String() = {"C" & Scalar("select item_id from items where item_name='Walk Item A'"), "C" & Scalar("select item_id from items where item_name='Walk Item B'")}
+        Dim L As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        Press(L.Cmd_Refresh)
+        For Each Id As String In Items : L.Tvw_COA.Nodes.Find(Id, True)(0).Checked = True : Next
+        Press(L.Cmd_ShowResults)
+        Dim B As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        Press(B.Cmd_Refresh)
+        For Each Id As String In Items : B.Tvw_COA.Nodes.Find(Id, True)(0).Checked = True : Next
+        Press(B.Cmd_Level0Report)
+        Dim P As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
+        Press(P.Cmd_Refresh)
+        P.Tvw_COA.Nodes.Find("C" & Scalar("select customer_coaid from customers where customer_name='Walk Party'"), True)(0).Checked = True
+        Press(P.Cmd_ShowLedger)
+        Console.WriteLine("STOCK LEDGER: " & Scalar("select group_concat(concat(i.item_name,' ',round(qty_in),'/',round(qty_out),'=',round(balance)) order by i.item_name, dated) from tmp_stkledgerserial t join items i on i.item_id=t.item_id where t.user_id=1"))
+        Console.WriteLine("STOCK BALANCE: " & Scalar("select group_concat(concat(item_name,' ',round(BalQtyC)) order by item_name) from tmp_stktrialclosingonly where user_id=1"))
+        Console.WriteLine("PARTY LEDGER: " & Scalar("select group_concat(concat(vno,' ',round(debit),'/',round(credit),'=',round(balance))) from tmp_accledger where user_id=1"))
+    End Sub
+
+    <Fact>
+    Public Sub PartyAndItemsMadeInTheirScreensAreSoldAndReported()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers (invoices)", "open", "Items (invoices)", "open", "Sale Invoice",
+                                       "open", "Stock Ledger", "open", "Stock Balance", "open", "Party Ledger", "call", "Invoice4Tests.PartyItemsSaleAndReports", "quit")
+            Assert.Contains("ROWS: 2 TOTAL: 700", Output)
+            Assert.Contains("STOCK LEDGER: Walk Item A 10/0=10,Walk Item A 0/3=7,Walk Item B 5/0=5,Walk Item B 0/2=3" & vbLf, Output)
+            Assert.Contains("STOCK BALANCE: Walk Item A 7,Walk Item B 3" & vbLf, Output)
+            Assert.Contains("PARTY LEDGER: 1 700/0=700" & vbLf, Output)
+        Finally
+            Scalar("delete from stocks where item_id in (select item_id from items where item_name like 'Walk Item %'); delete from financials where vouchertype_id=200 and m_id in (select saletaxm_id from saletax_m where ref_no='WALK-1'); " &
+                   "delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='WALK-1'); delete from saletax_m where ref_no='WALK-1'; delete from items_opening where item_id in (select item_id from items where item_name like 'Walk Item %'); " &
+                   "delete from items_unit where item_id in (select item_id from items where item_name like 'Walk Item %'); delete from items where item_name like 'Walk Item %'; " &
+                   "delete from coa where coa_id in (select customer_coaid from customers where customer_name='Walk Party'); delete from customers where customer_name='Walk Party'")
+        End Try
+    End Sub
 End Class
