@@ -25,11 +25,12 @@ INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, 
 -- The invoice screen (gen 4): its contra accounts (also set by its own pickers), the tags (392)
 -- and representatives (391) its list's Change Tag / Change Rep offer, the vouchers an invoice is
 -- settled against (receipts for a sale, payments for a purchase, the party's own: dropdown type 1
--- lists the open vouchers of the party's account), and the line's item history button.
+-- lists the open vouchers of the party's account), the line's item history button, and the
+-- currencies (390) the vouchers post in, so a party's invoices and receipts net in its ledger.
 UPDATE vouchertype_trans SET ContraGainCoa_Id = 9602, ContraGst1Coa_Id = 9606, Against_VoucherTypeId = 302 WHERE vouchertype_id = 200;
 UPDATE vouchertype_trans SET ContraGainCoa_Id = 9604, ContraGst1Coa_Id = 9606, Against_VoucherTypeId = 301 WHERE vouchertype_id = 201;
 UPDATE vouchertype_trans SET Against_DropdownDetailTypeId = 1, AgainstCoaLink = 1 WHERE vouchertype_id IN (200, 201);
-UPDATE vouchertype_trans SET Tag_VouchertypeId = 392, Rep_VoucherTypeId = 391 WHERE vouchertype_id IN (200, 201, 202);
+UPDATE vouchertype_trans SET Tag_VouchertypeId = 392, Rep_VoucherTypeId = 391, CurrencyVoucherType_Id = 390 WHERE vouchertype_id IN (200, 201, 202);
 UPDATE vouchertype_trans SET ItemHistory_Visible = 1 WHERE vouchertype_id IN (200, 201, 202, 250);
 
 -- The company's messaging account (API type 1, the only one the senders know): each WhatsApp

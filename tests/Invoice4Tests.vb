@@ -601,6 +601,8 @@ Public Class Invoice4Tests
         Assert.Equal("-3.0000,-4.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
         Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
         Assert.Equal("-600.0000", Scalar("select Amount from financials where coa_id=9602").ToString)
+        ' Posted in the currency the receipt vouchers post in, so the party's ledger nets them.
+        Assert.Equal(Scalar("select CurrencyDefault_Id from vouchertype_transacc where vouchertype_id=302").ToString, Scalar("select group_concat(distinct currency_id) from financials").ToString)
         Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks where m_id=1").ToString)
     End Sub
 
