@@ -534,6 +534,7 @@ Partial Class Frm_SaleTaxInvoice4
         'SplitContainer_Ledger
         '
         Me.SplitContainer_Ledger.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.SplitContainer_Ledger.FixedPanel = System.Windows.Forms.FixedPanel.Panel1
         Me.SplitContainer_Ledger.Location = New System.Drawing.Point(3, 4)
         Me.SplitContainer_Ledger.Name = "SplitContainer_Ledger"
         '

@@ -524,8 +524,9 @@ Public Class Invoice4Tests
         F.Cmd_ShowPartyLedger.PerformClick() : Pump()
         Console.WriteLine("LEDGER: " & String.Join(",", F.Grd_PartyLedger.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("V.No.").Value & "=" & R.Cells("Amount").Value)) & " BALANCE: " & F.Lbl_PartyBalance.Text)
         Shot("ledger")
-        ' The ledger's share of the tab's width, as laid out in the designer (538 of 1826).
-        Console.WriteLine("LEDGER SHARE: " & Math.Round(100 * F.Grd_PartyLedger.Width / F.Tab_Status.Width))
+        ' The balance figure is shown whole, in its label and right of the caption.
+        Dim B As Label = F.Lbl_PartyBalance, W As Integer = TextRenderer.MeasureText(B.Text, B.Font).Width
+        Console.WriteLine("BALANCE READABLE: " & (W <= B.Width AndAlso B.Left + (B.Width - W) \ 2 >= F.Lbl_PartyLedger.Right))
         F.Cmd_PrintPartyLedger.PerformClick() : Pump()
         Dim Viewer = Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer
         Console.WriteLine("LEDGER PRINT: " & Viewer.ReportSource.GetType.Name & " " & Viewer.SelectionFormula)
@@ -876,7 +877,7 @@ Public Class Invoice4Tests
         Assert.Contains("NO PARTY: 0", Output)
         Assert.Contains("PREVIOUS: 420 AGING: 420/420 DETAIL: 2 SHOWN: True", Output)
         Assert.Contains("LEDGER: 1=240.00,2=180.00 BALANCE: 420.00", Output)
-        Assert.Contains("LEDGER SHARE: 29", Output)
+        Assert.Contains("BALANCE READABLE: True", Output)
         Assert.Contains("LEDGER PRINT: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
     End Sub
 
