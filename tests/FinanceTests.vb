@@ -186,6 +186,29 @@ Public Class FinanceTests
         Console.WriteLine("LEDGER PRINT: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
     End Sub
 
+    ' A receipt without a description, saved and saved again after Edit.
+    Public Shared Sub ReceiptWithoutDescription()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        F.Tb_Add.PerformClick() : Pump()
+        VoucherLine(F, "3901", "3911", "300", "", "")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & F.Tb_Add.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub ReceiptVoucherIsSavedWithoutADescription()
+        MakeAccounts()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.ReceiptWithoutDescription", "quit")
+        Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=302")
+        Dim Lines As Long = CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id))
+        Scalar("delete from vouchers_d where voucher_id=@p0", Id) : Scalar("delete from vouchers_m where voucher_id=@p0", Id)
+        Assert.DoesNotContain("UNHANDLED", Output)
+        Assert.Contains("SAVED: True", Output)
+        Assert.Equal(2L, Lines)
+    End Sub
+
     <Fact>
     Public Sub ReceiptVoucherWithTwoLinesSavesEditsFindsApprovesAndPrints()
         MakeAccounts()
