@@ -21,6 +21,8 @@ INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, 
  (9601, 110, 1, 1, 'Income', 0, 0, 4, 1, 1), (9602, 110, 1, 1, 'Sales', 1, 9601, 4, 1, 1),
  (9603, 110, 1, 1, 'Cost of Sales', 0, 0, 5, 1, 1), (9604, 110, 1, 1, 'Purchases', 1, 9603, 5, 1, 1),
  (9605, 110, 1, 1, 'Duties and Taxes', 0, 0, 2, 1, 1), (9606, 110, 1, 1, 'Sales Tax', 1, 9605, 2, 1, 1);
+-- A new subscribable's revenue account (its screen's Add starts with it; its Setup changes it).
+UPDATE vouchertype_item SET LedgerAcc_CoaId = 9602 WHERE vouchertype_id = 309;
 
 -- The invoice screen (gen 4): its contra accounts (also set by its own pickers), the tags (392)
 -- and representatives (391) its list's Change Tag / Change Rep offer, the vouchers an invoice is

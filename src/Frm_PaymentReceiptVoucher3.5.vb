@@ -47,7 +47,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
 
                 Dim sqlCmd1 As New MySqlCommand("insert into vouchers_m (voucher_id,display_id,description,dated,fiscalYear_id,companies_id,vouchertype_id,vno_prefix,vno_suffix,posted,Owner_Id) values (" _
                                      & CInt(Txt_VoucherId.Text) & "," & MyConvertToDecimal(Lbl_DisplayId.Text) & ",'" _
-                                     & MySqlHelper.EscapeString(Replace(Txt_Description.Text, "'", "`")) & "','" _
+                                     & MySqlHelper.EscapeString(Replace(Txt_Description.Text, "'", "`") & "") & "','" _
                                      & MySqlDateTime(Dt_Voucher.Value) & "'," & Cmb_FiscalYear.SelectedValue & "," & Cmb_Company.SelectedValue & ",(" & Me.Tag & "),'" & MySqlHelper.EscapeString(Txt_VoucherPrefix.Text) & "'," & MyConvertToDecimal(Txt_VoucherSuffix.Text) & ",0," & CurrentUser_Id & ")", conn)
                 sqlCmd1.ExecuteNonQuery()
 
@@ -494,7 +494,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
             Case "Edit"
                 Dim strCmd As String() = _
                     {"update vouchers_m set display_id=", MyConvertToDecimal(Lbl_DisplayId.Text), ", description = '", _
-                    MySqlHelper.EscapeString(Replace(Txt_Description.Text, "'", "`")), "',dated='", MySqlDateTime(Dt_Voucher.Value), _
+                    MySqlHelper.EscapeString(Replace(Txt_Description.Text, "'", "`") & ""), "',dated='", MySqlDateTime(Dt_Voucher.Value), _
                     "',vno_prefix='", MySqlHelper.EscapeString(Txt_VoucherPrefix.Text), "',vno_suffix=", MyConvertToDecimal(Txt_VoucherSuffix.Text), " where voucher_id = ", CInt(Txt_VoucherId.Text)}
                 ExecuteQuery(String.Concat(strCmd))
 

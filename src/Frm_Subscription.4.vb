@@ -32,7 +32,7 @@ Partial Public Class Frm_Subscription
                           Cmb_Company.SelectedValue & "," & Cmb_FiscalYear.SelectedValue & "," & Cmb_Middleman.SelectedValue & "," & Cmb_Representative.SelectedValue & "," & CurrentUser_Id & "," & Cmb_Currency.SelectedValue & _
                           ")", conn)
                 sqlCmd.Parameters.AddWithValue("@ref_no", Replace(Txt_Ref.Text, "'", "`"))
-                sqlCmd.Parameters.AddWithValue("@remarks", Replace(Txt_Remarks.Text, "'", "`"))
+                sqlCmd.Parameters.AddWithValue("@remarks", Replace(Txt_Remarks.Text, "'", "`") & "")
                 sqlCmd.ExecuteNonQuery()
                 For ctr As Integer = 0 To Grd_Subscription.Rows.Count - 1
                     Dim subscriptiond_id As Integer = NextAvailableID("subscription_d", "subscriptiond_id", "")
@@ -81,7 +81,7 @@ Partial Public Class Frm_Subscription
                     ",companies_id=" & Cmb_Company.SelectedValue & ",fiscalyear_id=" & _
                     Cmb_FiscalYear.SelectedValue & ",middleman_id=" & Cmb_Middleman.SelectedValue & ",rep_id=" & Cmb_Representative.SelectedValue & " where subscriptionm_id = " & Txt_Id.Text, conn)
                 sqlCmd.Parameters.AddWithValue("@ref_no", Replace(Txt_Ref.Text, "'", "`"))
-                sqlCmd.Parameters.AddWithValue("@remarks", Replace(Txt_Remarks.Text, "'", "`"))
+                sqlCmd.Parameters.AddWithValue("@remarks", Replace(Txt_Remarks.Text, "'", "`") & "")
                 sqlCmd.ExecuteNonQuery()
                 For ctr As Integer = 0 To Grd_Subscription.Rows.Count - 1
                     If Grd_Subscription.Rows(ctr).Cells(Grd_Subscription.ColumnCount - 1).Value = Detail_EditStatus.Edited And MyConvertToDecimal(Grd_Subscription.Rows(ctr).Cells(0).Value) < 1 Then Grd_Subscription.Rows(ctr).Cells(Grd_Subscription.ColumnCount - 1).Value = Detail_EditStatus.Inserted

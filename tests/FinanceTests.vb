@@ -1013,4 +1013,104 @@ Public Class FinanceTests
             Assert.Contains("LEDGER " & Screen & ": 5,000.00 | RV81 -1,200.00 | JV82 300.00 BALANCE: 4,100.00", Output)
         Next
     End Sub
+    ' --- Issue 25: a party entered in Finance Parties (list 394) and a subscribable entered in its
+    ' screen take a receipt, a cheque, a schedule and a subscription, each made in its screen. ---
+    Public Shared Sub NewPartyScenario()
+        Dim F As Global.DORNEMEX.Frm_Customers3 = Screen(Of Global.DORNEMEX.Frm_Customers3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Screen Party"
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' Saved with the revenue account its Add starts with (the seed's LedgerAcc_CoaId).
+    Public Shared Sub NewSubscribableScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscribables = Screen(Of Global.DORNEMEX.Frm_Subscribables)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Name.Text = "Screen Service"
+        F.Txt_Subscription.Text = "500"
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub NewPartyReceiptScenario()
+        Dim V As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        V.Tb_Add.PerformClick() : Pump()
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
+            Sub(D)
+                Invoice4Tests.PickFrom(D.SlcMultiCombo_Books, "Cash in Hand")
+                Invoice4Tests.PickFrom(D.SlcMultiCombo_Coa, "Screen Party")
+                D.Txt_Amount.Text = "1000"
+                D.Txt_Narration.Text = "Screen pays"
+                Press(D.Cmd_Save)
+            End Sub)
+        V.Tb_AddJVd.PerformClick() : Pump()
+        V.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub NewPartyChequeScenario()
+        Dim C As Global.DORNEMEX.Frm_ChequeReceiptIssue = Screen(Of Global.DORNEMEX.Frm_ChequeReceiptIssue)()
+        C.Tb_Add.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(C.SlcMultiCombo_Customer, "Screen Party")
+        ChequeLine(C, "2500", "CHQ-S1")
+        C.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub NewPartyScheduleScenario()
+        Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
+        F.Tb_Add.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Party, "Screen Party")
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 302)
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Voucher, "")
+        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceiptMultiple_AddEdit)(
+            Sub(D)
+                D.Cmb_AmountType.Text = "Credit"
+                D.Txt_Amount.Text = "1000"
+                D.Txt_Instalments.Text = "2"
+                Press(D.Cmd_Save)
+            End Sub)
+        F.Tb_AddJvMultipleD.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' Saved without remarks; then the party's ledger of the subscription screen.
+    Public Shared Sub NewPartySubscriptionScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
+        F.Tb_Add.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Customer, "Screen Party")
+        SubscriptionLine(F, CStr(Scalar("select max(subscribable_id) from subscribables where subscribable_name='Screen Service'")), "Screen Service", "500", "1")
+        F.Tb_Save.PerformClick() : Pump()
+        Press(F.Cmd_ShowPartyLedger)
+        Console.WriteLine("LEDGER: " & String.Join(" | ", F.Grd_PartyLedger.Rows.Cast(Of DataGridViewRow).Select(Function(R) Trim(R.Cells(2).Value & " " & R.Cells(3).Value))) & " BALANCE: " & F.Lbl_PartyBalance.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PartyEnteredInItsScreenTakesAReceiptAChequeAScheduleAndASubscription()
+        MakeAccounts()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Finance Parties", "call", "FinanceTests.NewPartyScenario",
+                                   "open", "Subscribables", "call", "FinanceTests.NewSubscribableScenario",
+                                   "open", "Receipt Voucher", "call", "FinanceTests.NewPartyReceiptScenario", "open", "Cheque Receipts", "call", "FinanceTests.NewPartyChequeScenario",
+                                   "open", "Payment Schedules", "call", "FinanceTests.NewPartyScheduleScenario",
+                                   "open", "Subscriptions", "call", "FinanceTests.NewPartySubscriptionScenario", "quit")
+        Dim Party As Object = Scalar("select max(customer_id) from customers where customer_name='Screen Party' and vouchertype_id=394")
+        Dim Coa As Object = Scalar("select customer_coaid from customers where customer_id=@p0", Party)
+        Dim Service As Object = Scalar("select max(subscribable_id) from subscribables where subscribable_name='Screen Service'")
+        Dim Voucher As Object = Scalar("select max(voucher_id) from vouchers_d where coa_id=@p0", Coa)
+        Dim Cheque As Object = Scalar("select max(ChequeReceiveIssueM_id) from chequereceiveissue_m where customer_id=@p0", Party)
+        Dim Schedule As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m where Party_Id=@p0", Party)
+        Dim Subscription As Object = Scalar("select max(subscriptionm_id) from subscription_m where customer_id=@p0", Party)
+        Try
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Equal(9602L, CLng(Scalar("select subscribable_coaid from subscribables where subscribable_id=@p0", Service)))
+            Assert.Equal(-1000D, CDec(Scalar("select sum(amount) from vouchers_d where coa_id=@p0", Coa)))
+            Assert.Equal(2500D, Math.Abs(CDec(Scalar("select sum(Chq_Amount) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Cheque))))
+            Assert.Equal("-500.0000,-500.0000", CStr(Scalar("select group_concat(Amount order by Dated) from scheduled_trans_d where SchTransM_Id=@p0", Schedule)))
+            Assert.Equal(6000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=@p0", Party)))
+            Assert.Matches("LEDGER: .*-1,000\.00 BALANCE: -1,000\.00", Output)
+        Finally
+            Scalar("delete from subscription_duedates where customer_id=@p0; delete from subscription_d where subscriptionm_id=@p1; delete from subscription_m where subscriptionm_id=@p1", Party, Subscription)
+            Scalar("delete from scheduled_trans_d where SchTransM_Id=@p0; delete from scheduled_trans_m where SchTransM_Id=@p0", Schedule)
+            Scalar("delete from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0; delete from chequereceiveissue_m where ChequeReceiveIssueM_id=@p0", Cheque)
+            Scalar("delete from vouchers_d where voucher_id=@p0; delete from vouchers_m where voucher_id=@p0", Voucher)
+            Scalar("delete from subscribables where subscribable_id=@p0; delete from customers where customer_id=@p1; delete from coa where coa_id=@p2", Service, Party, Coa)
+        End Try
+    End Sub
 End Class
