@@ -31,6 +31,8 @@ UPDATE vouchertype_trans SET ContraGainCoa_Id = 9604, ContraGst1Coa_Id = 9606, A
 UPDATE vouchertype_trans SET Against_DropdownDetailTypeId = 1, AgainstCoaLink = 1 WHERE vouchertype_id IN (200, 201);
 UPDATE vouchertype_trans SET Tag_VouchertypeId = 392, Rep_VoucherTypeId = 391 WHERE vouchertype_id IN (200, 201, 202);
 UPDATE vouchertype_trans SET ItemHistory_Visible = 1 WHERE vouchertype_id IN (200, 201, 202, 250);
+-- The SMS text the sale invoices send when SMS at print is turned on: the seeded text 4.
+UPDATE vouchertype_trans SET SmsToSend_Id = 4 WHERE vouchertype_id IN (200, 250);
 
 -- The company's messaging account (API type 1, the only one the senders know): each WhatsApp
 -- button sends through it and stops at its check ("WA-Account Expired").
@@ -55,3 +57,7 @@ UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 507 WHERE vouchertype_
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 307 WHERE vouchertype_id = 411;
 UPDATE vouchertype_reportrepairorder SET baseTrans_VoucherType_Id = 504 WHERE vouchertype_id = 410;
 UPDATE vouchertype_contprod SET party_VouchertypeId = 210 WHERE vouchertype_id = 408;
+-- The income statement and the reverse stock balance count the accounts of the chart's Revenue (4)
+-- and Expenses (5) types; the poultry gross profit its Expenses.
+UPDATE vouchertype_reversestock SET Income1_CoaTypeId = 4, Expence_CoaTypeId = 5 WHERE vouchertype_id IN (413, 417);
+UPDATE vouchertype_reversestock SET Expence_CoaTypeId = 5 WHERE vouchertype_id = 404;

@@ -573,6 +573,7 @@ Public Class AdminTests
         If Not NamedDatabase Then Return
         Scalar("delete from items_manifestcolumns where VoucherType_Id=101")
         Scalar("delete from vouchertype_item where vouchertype_id=101")
+        ' A settings row of module 101, as Configuration's Add Blank makes one.
         Scalar("insert into vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name) values (101, 1, 1, '')")
         Try
             Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_VT", "101"}}, "login", "admin", "admin", "open", "Data Migration from Excel", "call", "AdminTests.MigrationColumnMap", "quit")

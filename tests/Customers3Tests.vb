@@ -175,6 +175,7 @@ Public Class Customers3Tests
                Today.AddDays(-1), Today.AddDays(1))
         Scalar("insert into transallowance_cust (TransAllowance_Id, customer_id) values (9302, 9200), (9302, 501)")
         Scalar("insert into transallowance_item (TransAllowance_Id, item_id) values (9303, 9001), (9303, 901)")
+        ' The schemes turned on: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set TO_Active=1, distdisc_Active=1, soledisc_Active=1 where vouchertype_id=200")
         Try
             Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Customers3Tests.SchemeInvoice", "quit")

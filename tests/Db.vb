@@ -18,7 +18,9 @@ Friend Module Db
     End Function
 
     ' A new application user made like the seeded admin (same bounds and rights), with its own
-    ' name, password and validity, stored as the program stores them.
+    ' name, password and validity, stored as the program stores them. SetColumns are the user's
+    ' settings of Users and Rights (working hours, backup e-mail, point of sale); the backup's
+    ' method, FTP, folder and ping time no screen sets.
     Public Sub MakeUser(ByVal Name As String, ByVal Password As String, ByVal ValidUpto As Date, Optional ByVal SetColumns As String = "")
         Scalar("delete from rights where user_id in (select user_id from users where user_name=@p0)", Name)
         Scalar("delete from users where user_name=@p0", Name)

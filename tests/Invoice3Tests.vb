@@ -205,6 +205,7 @@ Public Class Invoice3Tests
     <Fact>
     Public Sub AFiscalVoucherTypePostsTheSavedInvoiceAndKeepsTheFiscalNumber()
         MakeData()
+        ' A user's choices: fiscal posting (the invoice's Setup tab), the user's point of sale (Users and Rights).
         Scalar("update vouchertype_trans set FBR_Integrated=1 where vouchertype_id=250")
         Scalar("update users set FBR_POS_ID=77, FBR_POS_Code='POS-A' where user_name='admin'")
         Try
@@ -217,6 +218,7 @@ Public Class Invoice3Tests
             Assert.Contains("""InvoiceNumber"":""" & Fiscal & """", CStr(Scalar("select remarks from saletax_m where vouchertype_id=250")))
         Finally
             Scalar("update vouchertype_trans set FBR_Integrated=0 where vouchertype_id=250")
+            Scalar("update users set FBR_POS_ID='', FBR_POS_Code='' where user_name='admin'")
         End Try
     End Sub
 
@@ -277,9 +279,9 @@ Public Class Invoice3Tests
     <Fact>
     Public Sub PrintingAnInvoiceSendsItsSmsThroughTheGateway()
         MakeData()
-        Scalar("delete from sms_strings where smsString_id=2580")
-        Scalar("insert into sms_strings (smsString_id, SmsString_Text) values (2580, 'Invoice @@2 of Rs @@3 is ready')")
-        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsToSend_Id=2580, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=250")
+        ' SMS at print through the user's gateway: a user's choice in the invoice's Setup tab (off as
+        ' seeded); the text is the seed's (SmsToSend_Id 4).
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=250")
         Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
         Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
         Try
@@ -287,9 +289,9 @@ Public Class Invoice3Tests
             Assert.DoesNotContain("ERROR:", Output)
             Assert.Contains("PRINTED: 1", Output)
             Dim Sent As String() = IO.File.ReadAllLines(LogFile).Skip(Before).ToArray()
-            Assert.Contains(Sent, Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Invoice 1 of Rs 240.00 is ready"))
+            Assert.Contains(Sent, Function(L) L.Contains(vbTab & "03001234567" & vbTab & ": your invoice 1 of Rs 240.00 dated "))
         Finally
-            Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=250")
+            Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=250")
         End Try
     End Sub
 

@@ -634,6 +634,7 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub EditorLinesStayAfterSaveWithSizesAndColoursOn()
         MakeData()
+        ' Sizes and colours on: a user's choice in the item screen's Setup tab (list 220; off as seeded).
         Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=220")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditorLineWithSizesOn", "quit")
         Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=220")
@@ -681,12 +682,13 @@ Public Class Invoice4Tests
     Public Sub TickedInvoicesAreUploadedAsPdfAndStopAtTheMessagingAccount()
         MakeData()
         Scalar("update customers set customer_cellno='3001234567' where customer_id=501")
+        ' The WhatsApp layout (206): a user's choice in the invoice's Setup tab.
         Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
         Dim Output As String
         Try
             Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SendTickedByWhatsApp", "quit")
         Finally
-            Scalar("update vouchertype_trans set PrintType_Id=4 where vouchertype_id=200")
+            Scalar("update vouchertype_trans set PrintType_Id=60 where vouchertype_id=200")
         End Try
         Assert.DoesNotContain("ERROR", Output)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
@@ -703,6 +705,7 @@ Public Class Invoice4Tests
         Scalar("update items_unit set packing='1' where item_id in (901,902)")
         Scalar("delete from items_unit_scancodes where itemunit_id=9011")
         Scalar("insert into items_unit_scancodes (itemunitscancode_id, itemunit_id, scancode) values (9011, 9011, '8964000000011')")
+        ' Scanning on: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set BarcodeActive=1, ItemReScan_Action=1, AskOnQtyIncrement=1 where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ScanAndAddMultiple", "quit")
         Scalar("update vouchertype_trans set BarcodeActive=0, ItemReScan_Action=0, AskOnQtyIncrement=0 where vouchertype_id=200")
@@ -718,6 +721,7 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub LinesAreTakenFromADeliveryNote()
         MakeData()
+        ' Lines from delivery notes: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set DetailLinked=1, DetailLinked_VoucherTypeId=202, StockEntries=0 where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote", "open", "Sale Invoice", "call", "Invoice4Tests.LinesFromDeliveryNote", "quit")
         Scalar("update vouchertype_trans set DetailLinked=0, DetailLinked_VoucherTypeId=0, StockEntries=1 where vouchertype_id=200")
@@ -762,6 +766,7 @@ Public Class Invoice4Tests
         MakeData()
         Scalar("delete from books where coa_id=9001")
         Scalar("insert into books (books_name, booktype_id, coa_id, companies_id, fiscalyear_id) values ('Cash Book', 1, 9001, 1, 1)")
+        ' Knock-off against cash books: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set cashadj_booktype_id='1' where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.KnockOff", "quit")
         Scalar("update vouchertype_trans set cashadj_booktype_id='0' where vouchertype_id=200")
@@ -779,6 +784,7 @@ Public Class Invoice4Tests
         Scalar("delete from customer_type where customertype_id in (2371, 2372, 2381, 2382); delete from items_sizes where item_id=901; delete from items_colors where item_id=901")
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2371, 237, 1, 'S', 1, 1, 1), (2372, 237, 2, 'M', 1, 1, 1), (2381, 238, 1, 'Red', 1, 1, 1), (2382, 238, 2, 'Blue', 1, 1, 1)")
         Scalar("insert into items_sizes (item_id, size_id, discounted_price) values (901, '2371', 100), (901, '2372', 100); insert into items_colors (item_id, color_id) values (901, '2381'), (901, '2382')")
+        ' Sizes and colours on: a user's choice in the item screen's Setup tab (list 220; off as seeded).
         Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=220")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SizeColorLines", "quit")
         Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=220")
@@ -796,6 +802,7 @@ Public Class Invoice4Tests
     Public Sub LinesAreGivenTheirJobsAgainstADeliveryNote()
         MakeData()
         Scalar("delete from saletax_d_jobs")
+        ' Jobs against delivery notes: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set JobMultiple_Visible=1, Job_VoucherTypeId='202' where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote", "open", "Sale Invoice", "call", "Invoice4Tests.JobLines", "quit")
         Scalar("update vouchertype_trans set JobMultiple_Visible=0, Job_VoucherTypeId='0' where vouchertype_id=200")
@@ -832,6 +839,7 @@ Public Class Invoice4Tests
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2341, 234, 1, 'Counter', 1, 1, 1), (2351, 235, 1, 'Table 1', 1, 1, 1)")
         Scalar("update items set touch=1, itemscategory_id=2341 where item_id in (901,902)")
         Const Touch As String = "TouchScreen_Visible=1, EntryTab_Visible=0, Touch_FontName='Segoe UI', Touch_FontSize=10, Touch_ButtonWidth=120, Touch_ButtonHeight=50, ItemReScan_Action=1, AskOnQtyIncrement=1, SaveDirect_Enabled=1, Middleman_VoucherTypeId=235"
+        ' Touch entry: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set " & Touch & " where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.TouchSale", "quit")
         Scalar("update vouchertype_trans set TouchScreen_Visible=0, EntryTab_Visible=1, ItemReScan_Action=0, AskOnQtyIncrement=0, SaveDirect_Enabled=0, Middleman_VoucherTypeId=0 where vouchertype_id=200")
@@ -854,11 +862,12 @@ Public Class Invoice4Tests
     Public Sub PrintingSendsTheInvoiceSmsThroughTheGateway()
         MakeData()
         Scalar("delete from sms")
-        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsViaGSM_Enabled=1, SmsToSend_Id=4, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
+        ' SMS at print through the user's gateway: a user's choice in the invoice's Setup tab (off as seeded).
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsViaGSM_Enabled=1, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
         Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
         Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintWithSms", "quit")
-        Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsViaGSM_Enabled=0, SmsToSend_Id=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
+        Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsViaGSM_Enabled=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
         Assert.Contains("PRINTED: 03001234567", Output)
         ' The seeded text of SmsToSend_Id 4, filled in.
         Assert.Matches("^03001234567 .*: your invoice 1 of Rs 240 dated .+\.$", Scalar("select distinct concat(number,' ',message) from sms").ToString)
@@ -868,6 +877,8 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub PartyLedgerBalanceAndAgingAreShown()
         MakeData()
+        ' Aging and party history shown (the invoice's Setup tab; off as seeded) and the party's previous
+        ' balance (the customer screen's "Prev.Bal in Trans."): a user's choices.
         Scalar("update vouchertype_trans set Aging_Visible=1, PartyHistory_Visible=1 where vouchertype_id=200")
         Scalar("update customers set PrevBalanceInTrans_Visible=1 where customer_id='501'")
         Scalar("delete from vouchers_d where voucher_id=7001; delete from vouchers_m where voucher_id=7001")
@@ -891,6 +902,7 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub WhatsAppOfAnInvoiceStopsAtTheExpiredAccount()
         MakeData()
+        ' The WhatsApp layout (206): a user's choice in the invoice's Setup tab.
         Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
         Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "200-1-1-2.pdf")
         IO.File.Delete(Pdf)

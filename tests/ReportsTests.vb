@@ -217,12 +217,13 @@ Public Class ReportsTests
         Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
         Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
         Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
-        ' Purchase 483, sale 484, sale return 485; one sale on the next day is not counted.
+        ' Purchase 483, sale 484, sale return 485 (the user's choice in the report's Setup tab); one
+        ' sale on the next day is not counted.
         EnterInvoices({New Object() {4001, 1, 483, "2026-04-10 08:00", 0}, New Object() {4002, 1, 484, "2026-04-10 12:00", 0},
                        New Object() {4003, 1, 485, "2026-04-10 16:00", 0}, New Object() {4004, 2, 484, "2026-04-11 10:00", 0}},
                       {New Object() {4001, 4001, 4001, 100, 20000, 0, 0}, New Object() {4002, 4002, 4001, 90, 22500, 0, 0},
                        New Object() {4003, 4003, 4001, 5, 1250, 0, 0}, New Object() {4004, 4004, 4001, 10, 2500, 0, 0}})
-        Scalar("update vouchertype_reversestock set PurchaseVouchertype_id=483, SaleVoucherType_Id=484, SaleReturnVoucherType_Id=485, Expence_CoaTypeId=5 where vouchertype_id=404")
+        Scalar("update vouchertype_reversestock set PurchaseVouchertype_id=483, SaleVoucherType_Id=484, SaleReturnVoucherType_Id=485 where vouchertype_id=404")
         Dim Output As String = RunAsAdmin("open", "Poultry Gross Profit", "call", "ReportsTests.PoultryGrossProfit", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Poultry | {tmp_poultrypnlm.User_Id} = 1 | CriteriaText=Date: April 10, 2026,User_Id=1", Output)
         Assert.Contains("ROW: poultry 100 20000 90 22500 5 1250 500 750", Output)
@@ -243,6 +244,7 @@ Public Class ReportsTests
                        New Object() {4003, 8, 489, "2026-04-04", 0}, New Object() {4004, 9, 490, "2026-04-20", 0}},
                       {New Object() {4001, 4001, 4005, 1, 0, 0, 0}, New Object() {4002, 4001, 4005, 1, 0, 0, 0}, New Object() {4003, 4002, 4005, 1, 0, 3000, 4001},
                        New Object() {4004, 4003, 4005, 1, 0, 0, 4001}, New Object() {4005, 4004, 4005, 1, 2500, 0, 4004}})
+        ' The claim's voucher types: a user's choice in Configuration (the report's row).
         Scalar("update vouchertype_report_battclaim_gainloss set baseTrans_VoucherType_Id=486, PaymentOfClaimToCust_VoucherTypeId=487, IssueOfClaimBattToCust_VoucherTypeId=488, IssueOfClaimBattToVendor_VoucherTypeId=489, ApprovalOfClaimFromVendor_VoucherTypeId=490, ReceiptOfClaimBattFromVendor_VoucherTypeId=491, RejectCust_VoucherTypeId=492, RejectVendor_VoucherTypeId=493 where vouchertype_id=403")
         Dim Output As String = RunAsAdmin("open", "Battery Claims Gain/Loss", "call", "ReportsTests.BatteryClaims", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Battery_General | {tmp_claim_gainloss.user_id}=1 | CriteriaText=", Output)
@@ -358,6 +360,7 @@ Public Class ReportsTests
                        New Object() {4004, 4002, 4004, 40, 0, 0, 0}, New Object() {4005, 4003, 4001, 200, 0, 0, 0}, New Object() {4006, 4004, 4001, 999, 0, 0, 0}})
         Scalar("update saletax_m set customer_id=4012 where saletaxm_id=4003")
         Scalar("update saletax_m set customer_id=4013 where saletaxm_id=4004")
+        ' The materials and products: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_contprod set RawMaterial01_ItemId=4001, RawMaterial02_ItemId=4002, FinishedMaterial01_ItemId=4003, FinishedMaterial02_ItemId=4004 where vouchertype_id=408")
         Dim Output As String = RunAsAdmin("open", "Contract Production", "call", "ReportsTests.ContractProduction", "quit")
         Assert.Contains("VIEW: Dsr_ContractProduction | {tmp_proddeptbalance.User_Id} = 1 | CriteriaText=Date: ", Output)
@@ -432,6 +435,7 @@ Public Class ReportsTests
     Public Sub SalesRegisterPendingLayoutStagesTheOrders()
         EnterInvoices({New Object() {4001, 1, 200, "2026-04-02", 0}, New Object() {4002, 1, 202, "2026-04-03", 0}},
                       {New Object() {4001, 4001, 4001, 10, 0, 0, 0}, New Object() {4002, 4001, 4002, 5, 0, 0, 0}, New Object() {4003, 4002, 4001, 4, 0, 0, 4001}})
+        ' The pending layout (24): a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reports set PrintType1_Id=24 where vouchertype_id=412")
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.PendingOrdersInTheRegister", "quit")
         Scalar("update vouchertype_reports set PrintType1_Id=1 where vouchertype_id=412")
@@ -459,7 +463,6 @@ Public Class ReportsTests
         Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
         Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
         Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
-        Scalar("update vouchertype_reversestock set Income1_CoaTypeId=4, Expence_CoaTypeId=5 where vouchertype_id=413")
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.IncomeStatement", "quit")
         Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
         Assert.Contains("| user_Id=1", Output)
@@ -525,6 +528,7 @@ Public Class ReportsTests
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (4070, 9170, 'Shop A', 1, 1), (4071, 9170, 'Shop B', 1, 1), (4072, 9170, 'Warehouse', 1, 1)")
         Scalar("update vouchers_d set tag_id=4071 where voucher_id=4002 and coa_id=4012")
         Scalar("update vouchers_d set tag_id=4070 where voucher_id=4002 and coa_id=4011")
+        ' The tag layout and list: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reports set PrintType1_Id=7, PrintType3_Id=4, tag_visible=1, Tag_VoucherTypeId=9170 where vouchertype_id=400")
         Dim Output As String
         Try
@@ -580,6 +584,7 @@ Public Class ReportsTests
                        New Object() {4104, 4104, 4101, 30, 0, 0, 0}, New Object() {4105, 4105, 4102, 60, 0, 0, 0}, New Object() {4106, 4106, 4102, -40, 2000, 0, 0}})
         Scalar("update saletax_d set rate=abs(amount/qty) where saletaxd_id between 4101 and 4106")
         Scalar("update saletax_m set StkLedgerEffect=(vouchertype_id<>473) where saletaxm_id between 4101 and 4106")
+        ' The process's lists and voucher types: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, DebitType_VoucherTypeId=472, ClosingBalType_VoucherTypeId=473, ProductionType_VoucherTypeId=474, SaleVoucherType_Id=475 where vouchertype_id=415")
     End Sub
 
@@ -630,6 +635,7 @@ Public Class ReportsTests
         Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (9180, 'Raw materials'), (9181, 'Oils')")
         Scalar("delete from updatecosting_seq where vouchertype_id=413")
         Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 1, 1, 9180), (413, 1, 1, 2, 2, 474), (413, 1, 1, 3, 1, 9181)")
+        ' Costing by sequence (method 10): a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reversestock set PrintType4_Id=1, UpdateMethod_id=10 where vouchertype_id=413")
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.SequenceCosting", "quit")
         Scalar("update vouchertype_reversestock set PrintType4_Id=0, UpdateMethod_id=0 where vouchertype_id=413")
@@ -656,6 +662,7 @@ Public Class ReportsTests
         ' The Seed debited (voucher 4103) is issued against the oil production voucher 4105.
         EnterOilProcess()
         Scalar("update saletax_m set Against_mId=4105 where saletaxm_id=4103")
+        ' The lists and production type: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, ProductionType_VoucherTypeId=474 where vouchertype_id=416")
         Dim Output As String = RunAsAdmin("open", "BOM Costing", "call", "ReportsTests.BomCosting", "quit")
         Assert.Contains("MSG: Update Average Cost of Sales - Finished: 0 items", Output)
@@ -721,7 +728,8 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub AccountAndStockReportsSentAsPdfStopAtTheMessagingAccount()
-        ' The party's number as the senders take it (ten digits); the stock ledger's WA layout (20).
+        ' The party's number as the senders take it (ten digits); the stock ledger's WA layout (20, a
+        ' user's choice in its Setup tab).
         EnterAccounts()
         EnterStock()
         Scalar("delete from customers where customer_id between 4000 and 4099")
@@ -771,7 +779,8 @@ Public Class ReportsTests
         Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
         Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
         Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
-        Scalar("update vouchertype_reversestock set Income1_CoaTypeId=4, Expence_CoaTypeId=5, RawMaterialVoucherType_Id=9180 where vouchertype_id=417")
+        ' The raw materials' list: a user's choice in the report's Setup tab.
+        Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180 where vouchertype_id=417")
         Dim Output As String = RunAsAdmin("open", "Reverse Stock Balance", "call", "ReportsTests.ReverseStock", "quit")
         Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
         Assert.Contains("ROW: account Sales 500", Output)
@@ -857,6 +866,7 @@ Public Class ReportsTests
         F.Tvw_COA.Nodes.Find("C901", True)(0).Checked = True
         F.Tvw_COA.Nodes.Find("C902", True)(0).Checked = True
         For Each Layout As Integer In {15, 16, 17, 13, 11, 4, 6, 8, 7, 10, 5}
+            ' Each layout, as the user picks it in the Setup tab.
             Scalar("update vouchertype_reports set PrintType1_Id=@p0 where vouchertype_id=407", Layout)
             GetType(rpt_LedgerStock3).GetMethod("Setup_VoucherType", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, Nothing)
             Press(F.Cmd_ShowResults)
@@ -873,6 +883,7 @@ Public Class ReportsTests
     Public Sub StockLedgerLayoutsOfBoughtAndSoldItems()
         Invoice4Tests.MakeData()
         Scalar("update items set itemscategory_id=15201 where item_id in (901, 902)")
+        ' Delivery notes without stock entries, showing the balance: a user's choice in their Setup tab.
         Scalar("update vouchertype_trans set StockEntries=0, ItemBalance_Visible=1 where vouchertype_id=202")
         ' Rice (layout 13): 100 bags bought at godown 11, 40 of them moved to godown 12.
         Scalar("delete from purchaserice where purchaserice_id=4001; delete from transferrice where transferrice_Id=4001")
