@@ -53,6 +53,8 @@ UPDATE vouchertype_item SET CategoryVoucherType_Id = 152 WHERE vouchertype_id IN
 UPDATE vouchertype_reports SET Item_VoucherTypeId = '151,220,254', ItemType_VoucherTypeId = 152 WHERE vouchertype_id IN (407, 414);
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 202, DetailLinked_VoucherTypeId = '202', DetailLinked_crosscheck_vouchertypeid = '200' WHERE vouchertype_id = 402;
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 200 WHERE vouchertype_id = 412;
+-- The trial balance's tags (shown as the user turns them on) are the vouchers' tag list (392).
+UPDATE vouchertype_reports SET Tag_VoucherTypeId = 392 WHERE vouchertype_id = 400;
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 507 WHERE vouchertype_id = 409;
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 307 WHERE vouchertype_id = 411;
 UPDATE vouchertype_reportrepairorder SET baseTrans_VoucherType_Id = 504 WHERE vouchertype_id = 410;

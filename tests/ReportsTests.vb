@@ -521,20 +521,21 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub TrialBalanceByTagWithTagSelection()
-        ' Two shop tags (rows of the test's tag list 9170) and an unrelated one; the April voucher's bank
+        ' Two shop tags (rows of the vouchers' tag list 392) and an unrelated one; the April voucher's bank
         ' line is tagged Shop B, its cash line Shop A.
         EnterAccounts()
         Scalar("delete from customer_type where customertype_id between 4070 and 4079")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (4070, 9170, 'Shop A', 1, 1), (4071, 9170, 'Shop B', 1, 1), (4072, 9170, 'Warehouse', 1, 1)")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (4070, 392, 'Shop A', 1, 1), (4071, 392, 'Shop B', 1, 1), (4072, 392, 'Warehouse', 1, 1)")
         Scalar("update vouchers_d set tag_id=4071 where voucher_id=4002 and coa_id=4012")
         Scalar("update vouchers_d set tag_id=4070 where voucher_id=4002 and coa_id=4011")
-        ' The tag layout and list: a user's choice in the report's Setup tab.
-        Scalar("update vouchertype_reports set PrintType1_Id=7, PrintType3_Id=4, tag_visible=1, Tag_VoucherTypeId=9170 where vouchertype_id=400")
+        ' The tag layout shown: a user's choice in the report's Setup tab.
+        Scalar("update vouchertype_reports set PrintType1_Id=7, PrintType3_Id=4, tag_visible=1 where vouchertype_id=400")
         Dim Output As String
         Try
             Output = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalanceByTag", "quit")
         Finally
-            Scalar("update vouchertype_reports set PrintType1_Id=5, PrintType3_Id=3, tag_visible=0, Tag_VoucherTypeId=0 where vouchertype_id=400")
+            Scalar("update vouchertype_reports set PrintType1_Id=5, PrintType3_Id=3, tag_visible=0 where vouchertype_id=400")
+            Scalar("delete from customer_type where customertype_id between 4070 and 4079")
         End Try
         Assert.Contains("TAGS: Shop A,Shop B", Output)
         Assert.Contains("VIEW: Dsr_TrialTagPortraitCBonly_Tag | ", Output)
