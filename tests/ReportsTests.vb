@@ -217,8 +217,8 @@ Public Class ReportsTests
         Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
         Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
         Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
-        ' Purchase 483, sale 484, sale return 485 (the user's choice in the report's Setup tab); one
-        ' sale on the next day is not counted.
+        ' Purchase 483, sale 484, sale return 485 (the user's choice in Configuration: the report's Setup
+        ' tab edits vouchertype_reports); one sale on the next day is not counted.
         EnterInvoices({New Object() {4001, 1, 483, "2026-04-10 08:00", 0}, New Object() {4002, 1, 484, "2026-04-10 12:00", 0},
                        New Object() {4003, 1, 485, "2026-04-10 16:00", 0}, New Object() {4004, 2, 484, "2026-04-11 10:00", 0}},
                       {New Object() {4001, 4001, 4001, 100, 20000, 0, 0}, New Object() {4002, 4002, 4001, 90, 22500, 0, 0},
@@ -636,7 +636,8 @@ Public Class ReportsTests
         Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (9180, 'Raw materials'), (9181, 'Oils')")
         Scalar("delete from updatecosting_seq where vouchertype_id=413")
         Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 1, 1, 9180), (413, 1, 1, 2, 2, 474), (413, 1, 1, 3, 1, 9181)")
-        ' Costing by sequence (method 10): a user's choice in the report's Setup tab.
+        ' Costing by sequence (method 10): a user's choice in Configuration (the report's Setup tab edits
+        ' vouchertype_reports).
         Scalar("update vouchertype_reversestock set PrintType4_Id=1, UpdateMethod_id=10 where vouchertype_id=413")
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.SequenceCosting", "quit")
         Scalar("update vouchertype_reversestock set PrintType4_Id=0, UpdateMethod_id=0 where vouchertype_id=413")
