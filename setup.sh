@@ -93,3 +93,7 @@ if ! { [ -f /run/dornemex-ftp.pid ] && kill -0 "$(cat /run/dornemex-ftp.pid)" 2>
   for i in $(seq 10); do (exec 3<>/dev/tcp/127.0.0.1/21) 2>/dev/null || break; sleep 1; done
   proftpd -c "$FTP_ETC/proftpd.conf" </dev/null >/dev/null 2>&1
 fi
+
+# Mono's file dialog opens on the user's Desktop folder and stops at '"<home>/Desktop" does not
+# exist' where the folder is missing (a fresh machine's root has none).
+mkdir -p "$HOME/Desktop"

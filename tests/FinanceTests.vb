@@ -332,6 +332,7 @@ Public Class FinanceTests
         Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=394")))
         Assert.Equal(2L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=393 and approved=0 and rep_id=3991 and tag_id=3992")))
         Assert.Equal(3912L, CLng(Scalar("select coa_id from vouchers_d where voucher_id2=39302")))
+        Scalar("delete from customer_type where customertype_id in (3991, 3992)")
     End Sub
     ' Types a value into a cell of the journal grid, as a user does.
     Private Shared Sub Cell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String)

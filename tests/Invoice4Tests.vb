@@ -762,6 +762,7 @@ Public Class Invoice4Tests
         Assert.Contains("LEFT: 1 FIRST", Output)
         Assert.Equal("FIRST/7/2331/2361", Scalar("select concat(ref_no,'/',display_id,'/',tag_id,'/',rep_id) from saletax_m"))
         Assert.Equal("7", Scalar("select distinct ref from financials where m_id=1").ToString)
+        Scalar("delete from customer_type where customertype_id in (2331, 2361)")
     End Sub
 
     <Fact>

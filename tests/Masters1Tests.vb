@@ -201,6 +201,7 @@ Public Class Masters1Tests
         Assert.Contains("OPENED: Asad P", Output)
         Assert.Equal(3500D, CDec(Scalar("select amount from employee_profiles p join employees_m e on p.employee_id=e.Employee_id where e.FirstName='Bilal' and e.SecondName='P'")))
         Assert.Equal(0L, CLng(Scalar("select count(*) from employee_profiles p join employees_m e on p.employee_id=e.Employee_id where e.FirstName='Asad' and e.SecondName='P'")))
+        Scalar("delete from customer_type where customertype_name in ('Staff P','Sundays P')")
     End Sub
 
     <Fact>
