@@ -106,15 +106,3 @@ SELECT v.vouchertype_id * 100 + r.accesstype_id, 1, v.vouchertype_id, r.accessty
    AND NOT EXISTS (SELECT 1 FROM rights h WHERE h.user_id = 1 AND h.module_id = v.vouchertype_id);
 
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES (2206, 1, 22, 6);
-
--- The lookup screen's tree holds a list's groups (ispostable=0) and the rows under them (head_coaid),
--- as the screen makes them: the rows seeded without a group get one group named as their list.
-INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
-                           fiscalyear_id, company_id, owner_Id, ispostable, head_coaid)
-SELECT 9000000 + v.vouchertype_id, v.vouchertype_id, 0, '', v.vouchertype_name, 1, 1, 1, 0, 0
-  FROM vouchertype v
- WHERE EXISTS (SELECT 1 FROM vouchertype_setup s WHERE s.vouchertype_id = v.vouchertype_id AND s.BaseObject_Name = 'Frm_CustomerTypes')
-   AND EXISTS (SELECT 1 FROM customer_type t WHERE t.vouchertype_id = v.vouchertype_id AND t.ispostable = 1 AND t.head_coaid = 0);
-UPDATE customer_type t JOIN customer_type g ON g.customertype_id = 9000000 + t.VoucherType_Id
-   SET t.head_coaid = g.customertype_id
- WHERE t.ispostable = 1 AND t.head_coaid = 0;
