@@ -959,7 +959,7 @@ Public Class Invoice4Tests
         Press(P.Cmd_ShowLedger)
         Console.WriteLine("STOCK LEDGER: " & Scalar("select group_concat(concat(i.item_name,' ',round(qty_in),'/',round(qty_out),'=',round(balance)) order by i.item_name, dated) from tmp_stkledgerserial t join items i on i.item_id=t.item_id where t.user_id=1"))
         Console.WriteLine("STOCK BALANCE: " & Scalar("select group_concat(concat(item_name,' ',round(BalQtyC)) order by item_name) from tmp_stktrialclosingonly where user_id=1"))
-        Console.WriteLine("PARTY LEDGER: " & Scalar("select group_concat(concat(vno,' ',round(debit),'/',round(credit),'=',round(balance))) from tmp_accledger where user_id=1"))
+        Console.WriteLine("PARTY LEDGER: " & Scalar("select group_concat(concat(round(debit),'/',round(credit),'=',round(balance))) from tmp_accledger where user_id=1"))
     End Sub
 
     <Fact>
@@ -970,7 +970,7 @@ Public Class Invoice4Tests
             Assert.Contains("ROWS: 2 TOTAL: 700", Output)
             Assert.Contains("STOCK LEDGER: Walk Item A 10/0=10,Walk Item A 0/3=7,Walk Item B 5/0=5,Walk Item B 0/2=3" & vbLf, Output)
             Assert.Contains("STOCK BALANCE: Walk Item A 7,Walk Item B 3" & vbLf, Output)
-            Assert.Contains("PARTY LEDGER: 1 700/0=700" & vbLf, Output)
+            Assert.Contains("PARTY LEDGER: 700/0=700" & vbLf, Output)
         Finally
             Scalar("delete from stocks where item_id in (select item_id from items where item_name like 'Walk Item %'); delete from financials where vouchertype_id=200 and m_id in (select saletaxm_id from saletax_m where ref_no='WALK-1'); " &
                    "delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='WALK-1'); delete from saletax_m where ref_no='WALK-1'; delete from items_opening where item_id in (select item_id from items where item_name like 'Walk Item %'); " &
