@@ -89,6 +89,14 @@ INSERT INTO datatypes_vouchertypes (table_name, field_name, DataType, ForeignTab
  ('vouchertype_users', 'DeliveryRoute_Caption', 'TEXT', '', '', '', NULL),
  ('vouchertype_currencyrate', 'BaseObject_Name', 'WINFORM_NAME', '', '', '', NULL),
  ('vouchertype_dashboard', 'BaseObject_Name', 'WINFORM_NAME', '', '', '', NULL);
+-- Every other column of the settings tables Configuration lists: form names as above, dates in the
+-- date picker, the rest typed as text.
+INSERT INTO datatypes_vouchertypes (table_name, field_name, DataType, ForeignTable, ForeignField_Id, ForeignField_Name, ForeignTable_Criteria)
+SELECT c.table_name, c.column_name, CASE WHEN c.column_name = 'BaseObject_Name' THEN 'WINFORM_NAME' WHEN c.column_name = 'WebObject_Name' THEN 'WEBFORM_NAME'
+       WHEN c.data_type IN ('date', 'datetime') THEN 'DATETIME' ELSE 'TEXT' END, '', '', '', NULL
+FROM information_schema.columns c
+WHERE c.table_schema = DATABASE() AND c.table_name LIKE 'vouchertype\_%'
+  AND NOT EXISTS (SELECT 1 FROM datatypes_vouchertypes d WHERE d.table_name = c.table_name AND d.field_name = c.column_name);
 
 -- admin: Open on every screen of the area; Add, Edit, Delete and Search where the screen checks them.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES

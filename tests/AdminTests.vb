@@ -262,6 +262,21 @@ Public Class AdminTests
                   End Sub)
         F.Tb_AddNewBlank.PerformClick()
         Pump()
+        ConfigEditField(F, Table)
+        F.Tb_AddLike.PerformClick()
+        Pump()
+    End Sub
+
+    ' Configuration: shows the row T_ROW of the table T_TABLE and edits its field T_FIELD to T_VALUE
+    ' (double-click on the field, the value typed).
+    Public Shared Sub ConfigEdit()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        ConfigEditField(F, F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE")))
+    End Sub
+
+    Private Shared Sub ConfigEditField(ByVal F As Frm_ConfigData, ByVal Table As TreeNode)
         F.Tvw_COA.SelectedNode = Table.Nodes(Environment.GetEnvironmentVariable("T_ROW"))
         Pump()
         Dim Row As DataGridViewRow = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_FIELD"))
@@ -277,8 +292,6 @@ Public Class AdminTests
         GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DataGridView1, {New DataGridViewCellEventArgs(1, Row.Index)})
         Pump()
         Console.WriteLine("EDITED: " & Row.Cells(0).Value & "=" & Row.Cells(1).Value)
-        F.Tb_AddLike.PerformClick()
-        Pump()
     End Sub
 
 
@@ -565,6 +578,21 @@ Public Class AdminTests
         Finally
             Scalar("delete from vouchertype_users where vouchertype_id=12 or (vouchertype_id=10 and Setting_Id<>@p0)", Row)
             Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationEditsASettingTheInvoicesSetupTabDoesNotOffer()
+        If Not NamedDatabase Then Return
+        Dim Row As String = CStr(Scalar("select Setting_Id from vouchertype_trans where vouchertype_id=200 and FiscalYear_Id=1 and Company_Id=1"))
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TABLE", "vouchertype_trans"}, {"T_ROW", Row}, {"T_FIELD", "FBR_Integrated"}, {"T_VALUE", "1"}},
+                                           "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigEdit", "quit")
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Equal(1L, CLng(Scalar("select FBR_Integrated from vouchertype_trans where Setting_Id=@p0", Row)))
+        Finally
+            ' (as shipped: fiscal posting off)
+            Scalar("update vouchertype_trans set FBR_Integrated=0 where Setting_Id=@p0", Row)
         End Try
     End Sub
 
