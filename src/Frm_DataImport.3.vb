@@ -4,17 +4,31 @@ Partial Public Class Frm_DataImport
 
     ''' <summary>
     ''' Tables that configure the program rather than hold its data (screens, users and rights,
-    ''' companies, fiscal years, options): they are not imported, and ids that point at them are
-    ''' kept as they are.
+    ''' companies, fiscal years, options), and the work tables screens and reports refill (tmp_*,
+    ''' temp_*): they are not imported, and ids that point at them are kept as they are.
     ''' </summary>
     Private Function IsConfigTable(ByVal Table_Name As String) As Boolean
         Dim Name As String = LCase(Table_Name)
-        Return Name.StartsWith("vouchertype") Or Array.IndexOf(New String() {"options", "users", "rights", "rights_detail", "access_types", "menu_type", "companies", "fiscalyear", "datatypes_vouchertypes"}, Name) >= 0
+        Return Name.StartsWith("vouchertype") Or Name.StartsWith("tmp_") Or Name.StartsWith("temp_") Or Array.IndexOf(New String() {"options", "users", "rights", "rights_detail", "access_types", "menu_type", "companies", "fiscalyear", "datatypes_vouchertypes"}, Name) >= 0
     End Function
 
     ''' <summary>
+    ''' The id of the tables whose first column is not their own id: the column the program numbers
+    ''' their rows by, or "" where the rows have none (links, ledgers, per-company lists), whose first
+    ''' column is then moved like their other columns.
+    ''' </summary>
+    Private ReadOnly Id_Columns As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+        {"items_maintenanceparam", "items_MaintenanceParam_id"}, {"items_natureofcomplain", "items_natureOfComplain_id"}, {"items_receipe_d", "items_receiped_id"},
+        {"items_receipe_m", "items_receipem_id"}, {"items_receipe2_d", "items_receiped_id"}, {"items_receipe2_m", "items_receipem_id"}, {"items_spareparts", "itemspareparts_id"},
+        {"items_unit_scancodes", "itemunitscancode_id"}, {"log_updatecosting", "Id"}, {"salereceipt_d", "SaleReceiptd_id"}, {"vehicle", "Vehicle_Id"},
+        {"veh_calibration_chart_pic", "veh_calibration_chart_pic_id"}, {"complain_maintenanceparam", ""}, {"complain_natureofcomplains", ""}, {"complain_technicians", ""},
+        {"customer_deliverydays", ""}, {"financials", ""}, {"stocks", ""}, {"items_commission_cust", ""}, {"items_commission_item", ""}, {"items_commission_rep", ""},
+        {"salepartytype", ""}, {"updatecosting_seq", ""}, {"saletax_dpic", ""}, {"saletax_mpic", ""}, {"scheduled_trans_d_adj", ""}, {"transallowance_cust", ""},
+        {"transallowance_item", ""}, {"transallowance_itemcategory", ""}, {"transallowance_itemhead", ""}}
+
+    ''' <summary>
     ''' Imports every data table of the chosen schema that this database also has: each row gets
-    ''' its id (the table's first column) moved past the ids already here by the table's offset
+    ''' its id (the table's first column, or the one Id_Columns names) moved past the ids already here by the table's offset
     ''' (Const_id), and every column named after another imported table's id (or holding a
     ''' comma-separated list of such ids) is moved by that table's offset, so the rows keep pointing
     ''' at each other.
@@ -48,9 +62,10 @@ Partial Public Class Frm_DataImport
         For Each T As DataRow In Tables.Rows
             If IsConfigTable(T("TABLE_NAME")) Then Continue For
             If Array.IndexOf(New String() {"int", "bigint", "smallint", "mediumint", "tinyint", "decimal"}, LCase(T("DATA_TYPE"))) < 0 Then Continue For
-            Offsets(T("TABLE_NAME")) = Const_id(T("TABLE_NAME"), T("COLUMN_NAME"))
+            Dim Id_Field As String = If(Id_Columns.ContainsKey(T("TABLE_NAME")), Id_Columns(T("TABLE_NAME")), T("COLUMN_NAME"))
+            Offsets(T("TABLE_NAME")) = If(Id_Field = "", 0, Const_id(T("TABLE_NAME"), Id_Field))
             ' A key column names the table it identifies, for the columns that point at it.
-            If Not Keys.ContainsKey(T("COLUMN_NAME")) Then Keys(T("COLUMN_NAME")) = T("TABLE_NAME")
+            If Id_Field <> "" AndAlso Not Keys.ContainsKey(Id_Field) Then Keys(Id_Field) = T("TABLE_NAME")
         Next
 
         Dim Total As Long = 0
@@ -58,6 +73,7 @@ Partial Public Class Frm_DataImport
             Dim Rows As DataSet = MyDataSetWithConn("select * from `" & Table_Name.Replace("`", "``") & "`", Table_Name, conn_external)
             If Rows.Tables(0).Rows.Count = 0 Then Continue For
             Dim Cols As DataColumnCollection = Rows.Tables(0).Columns
+            Dim Id_Field As String = If(Id_Columns.ContainsKey(Table_Name), Id_Columns(Table_Name), Cols(0).ColumnName)
             Dim Names As New List(Of String)
             Dim Params As New List(Of String)
             For c As Integer = 0 To Cols.Count - 1
@@ -70,7 +86,8 @@ Partial Public Class Frm_DataImport
                 For c As Integer = 0 To Cols.Count - 1
                     Dim Value As Object = Row(c)
                     Dim Offset As Long = 0
-                    If c = 0 Then
+                    Dim Own As Boolean = String.Equals(Cols(c).ColumnName, Id_Field, StringComparison.OrdinalIgnoreCase)
+                    If Own Then
                         Offset = Offsets(Table_Name)
                     ElseIf Keys.ContainsKey(Cols(c).ColumnName) Then
                         Offset = Offsets(Keys(Cols(c).ColumnName))
@@ -79,7 +96,7 @@ Partial Public Class Frm_DataImport
                         If TypeOf Value Is String Then
                             ' A list of ids kept as text, e.g. "3,7".
                             If Value <> "" Then Value = Array2CSV(CSV2Array(Value), Offset)
-                        ElseIf IsNumeric(Value) AndAlso (c = 0 Or Value <> 0) Then
+                        ElseIf IsNumeric(Value) AndAlso (Own Or Value <> 0) Then
                             Value = Value + Offset
                         End If
                     End If

@@ -658,6 +658,29 @@ Public Class AdminTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub ImportKeepsTheCompanyOfATableWhoseFirstColumnIsNotItsId()
+        If Not NamedDatabase Then Return
+        ' A vehicle of this database, entered in Vehicles (its first column is company_id, its id Vehicle_Id).
+        Scalar("delete from vehicle")
+        Run("login", "admin", "admin", "open", "Vehicles", "call", "TradesTests.Vehicles", "quit")
+        Dim Src As String = "dornemex_import_src."
+        RootSql("drop database if exists dornemex_import_src; create database dornemex_import_src; " &
+                "create table " & Src & "vehicle like `" & Database & "`.vehicle; create table " & Src & "tmp_selected like `" & Database & "`.tmp_selected; " &
+                "insert into " & Src & "vehicle (Vehicle_Id, Display_Id, Reg, Make, company_id, fiscalyear_id, vouchertype_id) values (1, 1, 'IMP-1', 'Hino', 1, 1, 510); " &
+                "insert into " & Src & "tmp_selected (Selected) values (0); " &
+                "grant all privileges on dornemex_import_src.* to 'dornemex'@'localhost'; grant all privileges on dornemex_import_src.* to 'dornemex'@'127.0.0.1';")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_SCHEMA", "dornemex_import_src"}}, "login", "admin", "admin", "open", "Data Import", "call", "AdminTests.ImportSchema", "quit")
+            Assert.Contains("MSG: Import finished: 1 rows", Output)
+            Assert.Equal("1|1|" & (CLng(Scalar("select max(Vehicle_Id) from vehicle where Reg<>'IMP-1'")) + 1), CStr(Scalar("select concat(company_id, '|', fiscalyear_id, '|', Vehicle_Id) from vehicle where Reg='IMP-1'")))
+            Assert.Equal(1L, CLng(Scalar("select count(*) from tmp_selected")))
+        Finally
+            Scalar("delete from vehicle")
+            RootSql("drop database if exists dornemex_import_src;")
+        End Try
+    End Sub
+
     ' Deletes the user T_USERID on Frm_UserRights (answering Yes).
     Public Shared Sub DeleteUser()
         Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
