@@ -253,6 +253,7 @@ err:
         ' Read the content.
         Dim responseFromServer As String = reader.ReadToEnd()
         Book_Packet = responseFromServer
+        res.Close()
 
         Exit Function
 

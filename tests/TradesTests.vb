@@ -369,8 +369,8 @@ Public Class TradesTests
         Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505")))
     End Sub
     ' ---- Shipments (issue 17 job 3) ----
-    Public Shared Sub Shipments()
-        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+    ' Two shipments entered and saved, as a user does.
+    Private Shared Sub EnterShipments(ByVal F As Frm_ShipmentCollection)
         For Each P In {New With {.Packet = "ORD-9001", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
                        New With {.Packet = "ORD-9002", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
             Tap(F.Tb_Add)
@@ -387,6 +387,11 @@ Public Class TradesTests
             Pick(F.Cmb_CourierCompanySentVia, "Courier One")
             Tap(F.Tb_Save)
         Next
+    End Sub
+
+    Public Shared Sub Shipments()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        EnterShipments(F)
         Tap(F.Tb_Edit)
         F.Txt_Remarks.Text = "fragile"
         Tap(F.Tb_Save)
@@ -437,6 +442,31 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments")))
         Assert.Equal("ORD-9002", Scalar("select CollectPacket_Id from couriershipments"))
         Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
+    End Sub
+    ' Both shipments booked with the courier in one run, then the last one's status synced (issue 35: 3).
+    Public Shared Sub TwoBookingsThenSync()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        EnterShipments(F)
+        For Each No In {"1", "2"}
+            AnswerInput(No)
+            Tap(F.Tb_find)
+            Tap(F.tb_Upload)
+        Next
+        Tap(F.Tb_UpdateDeliveryStatus)
+        Console.WriteLine("SYNCED: " & F.Txt_DeliveryStatus.Text)
+    End Sub
+
+    <Fact>
+    Public Sub StatusIsSyncedAfterTwoBookingsInOneRun()
+        Scalar("delete from couriershipments")
+        Party(5621, 562, "Shop One")
+        Party(5571, 557, "Courier One")
+        Scalar("update customers set ref='7' where customer_id=5621")
+        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=5571")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.TwoBookingsThenSync", "quit")
+        Assert.DoesNotContain("Wt/Status Sync Error", Output)
+        Assert.Contains("MSG: Status sync successfully", Output)
+        Assert.Contains("SYNCED: Consignment Booked", Output)
     End Sub
     ' ---- Complaints (issue 17 job 4) ----
     Public Shared Sub Complaints()
@@ -650,6 +680,34 @@ Public Class TradesTests
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from veh_calibration_chart")))
         Assert.Equal("C-2", Scalar("select Calibration_Ref from veh_calibration_chart"))
+    End Sub
+    ' Two charts; the first edited and saved, then Move Last and Delete: the last chart goes (issue 35: 5).
+    Public Shared Sub EditThenDeleteLast()
+        Dim F As Frm_Veh_CalibrationChart = Screen(Of Frm_Veh_CalibrationChart)()
+        For Each C In {New With {.Vehicle = "5101", .Ref = "C-1"}, New With {.Vehicle = "5102", .Ref = "C-2"}}
+            Tap(F.Tb_Add)
+            F.SlcMultiCombo_Vehicle.MyId = C.Vehicle : F.SlcMultiCombo_Vehicle.MyText = "Vehicle " & C.Vehicle
+            Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
+            F.Txt_Calibration_Ref.Text = C.Ref
+            Tap(F.Tb_Save)
+        Next
+        Tap(F.Move_First)
+        Tap(F.Tb_Edit)
+        F.Txt_Vendor_Code.Text = "V-9"
+        Tap(F.Tb_Save)
+        Tap(F.Move_Last)
+        Console.WriteLine("LAST: " & F.Txt_Calibration_Ref.Text)
+        Tap(F.Tb_Delete)
+    End Sub
+
+    <Fact>
+    Public Sub MoveLastAfterSavingAnEditShowsTheLastChart()
+        Scalar("delete from veh_calibration_chart")
+        Scalar("delete from vehicle where Vehicle_Id in (5101, 5102)")
+        Scalar("insert into vehicle (Vehicle_Id, Reg, Make, Model, company_id, fiscalyear_id) values (5101, 'TLA-101', 'Hino', '2020', 1, 1), (5102, 'TLB-202', 'Isuzu', '2021', 1, 1)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Vehicle Calibration Charts", "call", "TradesTests.EditThenDeleteLast", "quit")
+        Assert.Contains("LAST: C-2", Output)
+        Assert.Equal("C-1", Scalar("select Calibration_Ref from veh_calibration_chart"))
     End Sub
     ' ---- Vehicles (issue 18 job 4) ----
     Public Shared Sub Vehicles()
