@@ -313,6 +313,7 @@ Partial Public Class Frm_Veh_CalibrationChart
 
                 Tb_Refresh_Click(Me, e)
                 Fill_All(Txt_Id.Text, 0, 0)
+                ds_saletax.Tables(0).DefaultView.RowFilter = ""
                 SetRecordStatus("lock")
 
 
