@@ -429,6 +429,30 @@ Public Class ItemsTests
         Console.WriteLine("SHOWN: " & F.Txt_DisplayId.Text)
     End Sub
 
+    ' The open screen's Hide Menu, then its Close: the main window's side menu and its Quit (issue 35: 6).
+    Private Shared Sub HideMenuAndClose(ByVal F As Form, ByVal ShowMenu As Button, ByVal Close As ToolStripItem)
+        Press(ShowMenu)
+        Close.PerformClick() : Pump()
+        Console.WriteLine("MENU: " & F.GetType.Name & " " & App.mdiMain.Cmd_Quit.Visible)
+    End Sub
+
+    Public Shared Sub CommissionMenuAndClose()
+        Dim F As frm_ItemsCommission = Screen(Of frm_ItemsCommission)()
+        HideMenuAndClose(F, F.Cmd_ShowMenu, F.tb_Close)
+    End Sub
+
+    Public Shared Sub SinglePageMenuAndClose()
+        Dim F As Frm_SalePurchaseSinglePage = Screen(Of Frm_SalePurchaseSinglePage)()
+        HideMenuAndClose(F, F.Cmd_ShowMenu, F.tb_Close)
+    End Sub
+
+    <Fact>
+    Public Sub CommissionAndSinglePageGiveTheMenuBackOnClose()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Item Commission", "call", "ItemsTests.CommissionMenuAndClose", "open", "Sale/Purchase Single Page", "call", "ItemsTests.SinglePageMenuAndClose", "quit")
+        Assert.Contains("MENU: frm_ItemsCommission True", Output)
+        Assert.Contains("MENU: Frm_SalePurchaseSinglePage True", Output)
+    End Sub
+
     <Fact>
     Public Sub CommissionRulesAddEditDeleteList()
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.CommissionItems", "open", "Item Commission", "call", "ItemsTests.Commissions", "quit")
