@@ -138,6 +138,12 @@ Public Class Invoice4Tests
         Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
     End Sub
 
+    Public Shared Sub PrintWithoutPreview()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-91", "Widget:2")
+        F.Tb_Print.PerformClick() : Pump()
+    End Sub
+
     Public Shared Sub Browse()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "FIRST", "Widget:1")
@@ -650,6 +656,20 @@ Public Class Invoice4Tests
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintInvoice", "quit")
         Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintLorveza | Parameters: |   id = 1", Output)
+    End Sub
+
+    <Fact>
+    Public Sub InvoicePrintedWithoutPreviewIsPutOutByThePrinter()
+        MakeData()
+        ' Print without preview: a user's choice in Configuration (the invoice's settings row; off as seeded).
+        Scalar("update vouchertype_trans set PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "printed")
+        Dim Before As String() = If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder), {})
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintWithoutPreview", "quit")
+        Scalar("update vouchertype_trans set PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
+        Dim Printed As String() = If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder).Except(Before).ToArray, {})
+        Assert.Single(Printed)
+        Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrintLorveza" & vbLf & "Parameters:" & vbLf & "  id = 1", IO.File.ReadAllText(Printed(0)))
     End Sub
 
     <Fact>

@@ -84,8 +84,9 @@ Namespace CrystalDecisions.Windows.Forms
         Public Sub Zoom(zoomLevel As Integer)
         End Sub
 
-        ''' <summary>There is no printer here; nothing is printed.</summary>
+        ''' <summary>Prints what the viewer shows, with the rows, as a file of the folder of ReportText.Print.</summary>
         Public Sub PrintReport()
+            ReportText.Print(_reportSource, _selectionFormula, _parameterFieldInfo)
         End Sub
 
     End Class

@@ -1,7 +1,8 @@
 ' Stands in for the Crystal Reports runtime assembly CrystalDecisions.CrystalReports.Engine.
 ' There is no report renderer here: a document keeps what the program hands it (data source,
 ' selection formula, parameter values, texts, suppressed sections), the viewer shows that, and
-' an export writes it as a plain text file. Only the members the program calls are here.
+' an export writes it as a plain text file (a print too, see ReportText.Print). Only the members
+' the program calls are here.
 Imports System.ComponentModel
 Imports System.IO
 Imports CrystalDecisions.Shared
@@ -81,8 +82,9 @@ Namespace CrystalDecisions.CrystalReports.Engine
             _LogonServer = server
         End Sub
 
-        ''' <summary>There is no printer here; nothing is printed.</summary>
+        ''' <summary>Prints what the export writes, as a file of the folder of ReportText.Print.</summary>
         Public Sub PrintToPrinter(nCopies As Integer, collated As Boolean, startPageN As Integer, endPageN As Integer)
+            ReportText.Print(Me, Nothing, Nothing)
         End Sub
 
         Public Sub Close()

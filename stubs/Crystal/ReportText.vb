@@ -1,6 +1,7 @@
 ' Part of the Crystal Reports stand-in: writes out what the program handed a report (class,
 ' selection formula, parameters, texts, suppressed sections, data source rows). The viewer shows
-' this text; an export writes it to the file the program names.
+' this text; an export writes it to the file the program names, a print to a file of
+' <temp>/dornemex-stand-ins/printed.
 Imports System.Text
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.ReportSource
@@ -85,6 +86,18 @@ Namespace CrystalDecisions.CrystalReports.Engine
             End If
             Return sb.ToString()
         End Function
+
+        ''' <summary>
+        ''' The printer: writes the text an export writes to a new file of the folder "printed" of
+        ''' the stand-ins' kept data (&lt;temp&gt;/dornemex-stand-ins/printed), named by the report.
+        ''' </summary>
+        Friend Sub Print(source As Object, viewerFormula As String, viewerParameters As ParameterFields)
+            Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "printed")
+            IO.Directory.CreateDirectory(folder)
+            Dim doc = DocumentOf(source)
+            Dim name = If(doc Is Nothing, "report", IO.Path.GetFileNameWithoutExtension(doc.DisplayName.Replace("\"c, "/"c)))
+            IO.File.WriteAllText(IO.Path.Combine(folder, name & " " & Now.ToString("yyyyMMdd-HHmmss-fff") & ".txt"), Describe(source, viewerFormula, viewerParameters, True))
+        End Sub
 
         Private Function ValuesText(values As ParameterValues) As String
             Dim parts As New List(Of String)
