@@ -355,8 +355,8 @@ END $$
 
 -- rpt_LedgerStock3: the stock ledger of the items listed in v_itemid (comma separated) from the
 -- company's stock table: per item (and location) an opening line with the quantity before
--- v_dt_from, then each movement up to v_dt_to with the running quantity; with v_ShowValue = 1
--- the values (qty x rate) too. v_LocationId 0 and v_serial '' take all.
+-- v_dt_from, then each movement up to v_dt_to with the running quantity and its invoice's party;
+-- with v_ShowValue = 1 the values (qty x rate) too. v_LocationId 0 and v_serial '' take all.
 DROP PROCEDURE IF EXISTS proc_stkLedgerSerial_v3 $$
 CREATE PROCEDURE proc_stkLedgerSerial_v3(IN v_companyid INT, IN v_fiscalyearid INT, IN v_LocationId BIGINT,
     IN v_itemid TEXT, IN v_serial VARCHAR(100), IN v_dt_from DATETIME, IN v_dt_to DATETIME,
@@ -385,6 +385,9 @@ BEGIN
           UNION ALL
           SELECT item_id, locationd_id, m_id, d_id, vouchertype_id, dated, '', serial, qty, rate, qty * rate
             FROM tt_stkentries WHERE dated >= v_dt_from) x;
+  UPDATE tmp_stkledgerserial t INNER JOIN saletax_m m ON m.saletaxm_id = t.saletaxM_id AND m.vouchertype_id = t.vouchertype_id
+    LEFT JOIN customers c ON c.customer_id = m.customer_id
+     SET t.customer_id = m.customer_id, t.customer_name = IFNULL(c.customer_name, '') WHERE t.user_id = v_UserId AND t.OB = '';
   IF v_InsertIntoTempTable = 0 THEN
     SELECT * FROM tmp_stkledgerserial WHERE user_id = v_UserId ORDER BY item_id, locationd_id, OB DESC, dated;
   END IF;

@@ -430,7 +430,10 @@ Public Class rpt_Worksheet
 
         ' Type nodes have no parent; their accounts come from Fill_Node_Level_1.
         If Tvw_COA.SelectedNode.Parent Is Nothing Then Exit Sub
+        ' A fill runs while the button reads "Stop" (as Cmd_Refresh_Click runs it).
+        Cmd_Refresh.Text = "Stop"
         Call Fill_Node_Level_n(Tvw_COA.SelectedNode)
+        Cmd_Refresh.Text = "Refresh"
     End Sub
 
     Private Sub Cmd_ShowMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click

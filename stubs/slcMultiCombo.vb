@@ -138,6 +138,8 @@ Namespace slcMultiCombo
             _grid.BringToFront()
             _grid.Visible = True
             BindList()
+            ' No room below the box in the form: the list opens above it, as a drop-down does.
+            If _grid.Bottom > host.ClientSize.Height Then _grid.Top -= Height + _grid.Height
             If _grid.Rows.Count = 0 Then CloseList()
             _text.Focus()
         End Sub

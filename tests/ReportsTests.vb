@@ -916,4 +916,98 @@ Public Class ReportsTests
         Assert.Contains("ROW: rice 11 -40 -1980 60 2970", Output)
         Assert.DoesNotContain("ERROR", Output)
     End Sub
+    ' Issue 36: a party in each party list the menu opened (Customers (invoices), Suppliers) and an
+    ' item in Items (invoices), entered in their screens; all named "Rpt36 ...".
+    Public Shared Sub EnterPartiesAndItem()
+        For Each C As Frm_Customers3 In App.mdiMain.MdiChildren.OfType(Of Frm_Customers3).ToList
+            C.Tb_Add.PerformClick() : Pump()
+            C.Txt_CustomerName.Text = "Rpt36 " & C.Text
+            C.Tb_Save.PerformClick() : Pump()
+        Next
+        For Each I As Frm_Items3 In App.mdiMain.MdiChildren.OfType(Of Frm_Items3).ToList
+            I.Tvw_COA.SelectedNode = Nothing : I.Tb_Add.PerformClick() : Pump()
+            I.Txt_Name.Text = "Rpt36 Item" : I.Txt_UoM1.Text = "Each" : I.Txt_RetailPrice1.Text = "10" : I.Txt_DiscPrice1.Text = "10"
+            I.SlcMultiCombo_Coa.MyId = "15901" : I.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+            I.Tb_Save.PerformClick() : Pump()
+        Next
+    End Sub
+
+    Private Shared Function RunWithPartiesAndItem(ParamArray Steps As String()) As String
+        Try
+            Return RunAsAdmin(Steps)
+        Finally
+            Scalar("delete from stocks where item_id in (select item_id from items where item_name='Rpt36 Item'); delete from financials where vouchertype_id=200 and m_id in (select saletaxm_id from saletax_m where ref_no='RPT36'); " &
+                   "delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='RPT36'); delete from saletax_m where ref_no='RPT36'; " &
+                   "delete from items_unit where item_id in (select item_id from items where item_name='Rpt36 Item'); delete from items where item_name='Rpt36 Item'; " &
+                   "delete from coa where coa_id in (select customer_coaid from customers where customer_name like 'Rpt36 %'); delete from customers where customer_name like 'Rpt36 %'")
+        End Try
+    End Function
+
+    ' The worksheet as seeded (options.Refresh_Action 0) loads a head's accounts on a double-click.
+    Public Shared Sub WorksheetHeadDoubleClicked()
+        Dim F As rpt_Worksheet = Screen(Of rpt_Worksheet)()
+        Press(F.Cmd_Refresh)
+        Dim Head As TreeNode = F.Tvw_COA.Nodes.Find("C" & Scalar("select head_coaid from coa where coa_name like 'Rpt36 Suppliers%'"), True)(0)
+        F.Tvw_COA.SelectedNode = Head
+        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Tvw_COA, {New TreeNodeMouseClickEventArgs(Head, MouseButtons.Left, 2, 0, 0)})
+        Console.WriteLine("ACCOUNTS: " & String.Join(",", Head.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
+    End Sub
+
+    <Fact>
+    Public Sub WorksheetHeadDoubleClickedLoadsEveryAccount()
+        Dim Output As String = RunWithPartiesAndItem("open", "Customers (invoices)", "open", "Suppliers", "call", "ReportsTests.EnterPartiesAndItem",
+                                                     "open", "Worksheet", "call", "ReportsTests.WorksheetHeadDoubleClicked", "quit")
+        Assert.Contains("Rpt36 Customers (invoices)", Output.Substring(Output.IndexOf("ACCOUNTS: ")))
+        Assert.Contains("Rpt36 Suppliers", Output.Substring(Output.IndexOf("ACCOUNTS: ")))
+    End Sub
+
+    ' The main window over the whole screen, as a window manager shows it maximized (the tests run under none).
+    Public Shared Sub MainWindowOnWholeScreen()
+        App.mdiMain.Bounds = System.Windows.Forms.Screen.PrimaryScreen.Bounds
+        Pump()
+    End Sub
+
+    ' The sales register's party and item pickers as shipped: what each lists for the text typed,
+    ' whether the list is inside the screen, and what is picked from it.
+    Public Shared Sub SalesRegisterPickers()
+        Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
+        For Each Combo As slcMultiCombo.slcMultiCombo In {F.SlcMultiCombo_Customer, F.SlcMultiCombo_Item}
+            Combo.MyText = "Rpt36"
+            GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Combo, Nothing)
+            Pump(0.2)
+            Dim List As DataGridView = F.Controls.OfType(Of DataGridView).FirstOrDefault(Function(G) G.Visible)
+            If List IsNot Nothing Then Console.WriteLine("LIST: " & String.Join(",", List.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Name").Value)) & If(List.Bottom <= F.ClientSize.Height, " (inside)", " (below the screen)"))
+            GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Combo, {0})
+            Console.WriteLine("PICKED: " & Combo.MyText)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SalesRegisterPickersListTheInvoicesPartiesAndItems()
+        Dim Output As String = RunWithPartiesAndItem("open", "Customers (invoices)", "open", "Items (invoices)", "call", "ReportsTests.EnterPartiesAndItem",
+                                                     "call", "ReportsTests.MainWindowOnWholeScreen", "open", "Sales Register", "call", "ReportsTests.SalesRegisterPickers", "quit")
+        Assert.Contains("LIST: Rpt36 Customers (invoices) (inside)", Output)
+        Assert.Contains("PICKED: Rpt36 Customers (invoices)", Output)
+        Assert.Contains("LIST: Rpt36 Item (inside)", Output)
+        Assert.Contains("PICKED: Rpt36 Item", Output)
+    End Sub
+
+    ' A sale of the item to the party, then its stock ledger in the seeded layout (3).
+    Public Shared Sub StockLedgerOfASale()
+        Invoice4Tests.MakeInvoice(Screen(Of Frm_SaleTaxInvoice4)(), "Rpt36", "RPT36", "Rpt36 Item:2")
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C" & Scalar("select item_id from items where item_name='Rpt36 Item'"), True)(0).Checked = True
+        Press(F.Cmd_ShowResults)
+        PrintViewer()
+        PrintRows("select concat('party ', vouchertype_id), qty_out, customer_name from tmp_stkledgerserial where user_id=1 and OB=''")
+    End Sub
+
+    <Fact>
+    Public Sub StockLedgerNamesTheInvoicesParty()
+        Dim Output As String = RunWithPartiesAndItem("open", "Customers (invoices)", "open", "Items (invoices)", "call", "ReportsTests.EnterPartiesAndItem",
+                                                     "open", "Sale Invoice", "open", "Stock Ledger", "call", "ReportsTests.StockLedgerOfASale", "quit")
+        Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerialAndValue_Potrait_WithRemarks | ", Output)
+        Assert.Contains("ROW: party 200 2 Rpt36 Customers (invoices)", Output)
+    End Sub
 End Class
