@@ -72,14 +72,14 @@ SELECT 1, 250, o.Object_Id, o.l, o.t, o.w, o.h
 
 -- admin's rights: right_id = vouchertype_id*100 + accesstype_id, for the access types the
 -- screens check (Add, Edit, Delete, Print, Search, Open, Setup, Add/Edit/Del Item, Add Linked
--- Item, No.of edits allowed, No.of prints allowed).
+-- Item); No.of edits allowed and No.of prints allowed are limits, kept in rights_detail.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.id * 100 + a.accesstype_id, 1, v.id, a.accesstype_id
 FROM (SELECT 250 AS id UNION SELECT 251 UNION SELECT 252) v
-JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 12, 13, 14, 15, 20, 21);
+JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 12, 13, 14, 15);
 -- Limits: 0 = no limit on edits and prints.
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value)
-VALUES (250, 1, 20, 0), (250, 1, 21, 0), (251, 1, 21, 0);
+VALUES (250, 1, 20, 0), (250, 1, 21, 0), (251, 1, 20, 0), (251, 1, 21, 0), (252, 1, 20, 0), (252, 1, 21, 0);
 
 -- The invoice screen reads the captions and switches of its item list (Item_VoucherTypeId) from
 -- vouchertype_item and of its party list (Party_VoucherTypeId) from vouchertype_cust, and sets up

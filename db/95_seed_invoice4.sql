@@ -57,11 +57,12 @@ UPDATE vouchertype_trans SET PO_NoDate_Visible = 0, DeliveryDateValidity_Visible
 UPDATE vouchertype_trans SET ShowResult_Compact = 1 WHERE vouchertype_id IN (200, 201, 202);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
--- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted.
+-- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted; the limits
+-- (20, 21) are kept in rights_detail below, as Users and Rights keeps them.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
   FROM vouchertype v CROSS JOIN access_types a
- WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id NOT IN (18, 19);
+ WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id NOT IN (18, 19, 20, 21);
 
 -- Limits: 0 = no limit on edits and prints; approval and Excel import allowed (1).
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value)
