@@ -47,14 +47,15 @@ VALUES (1, 101, 1, 'MAIN', 'Main Store', 1, 1, 1, 1, 1);
 -- Application users. password = AES_Encrypt(password, "YOUR_AES_KEY");
 -- Valid_Upto = AES_Encrypt("2027-12-15 0:0:0", user_name);
 -- BackupEmailSending_GmailPassword = AES_Encrypt("", "YOUR_AES_KEY") (no mail password, as Users and Rights saves it).
+-- admin owns itself (the root of Users and Rights' tree, whose ownership check it then passes).
 INSERT INTO users (user_id, user_name, password, password_w, user_type, Owner_Id, Valid_Upto, MultiLogin,
                    FiscalYear_id, FiscalYear_Bounded, Company_Id, Company_Bounded, LetterHead_Id, LetterHead_Bounded,
                    Location_Id, Location_Bounded, WorkingHours_Enabled, PingTime_User, PingTime_Backup, BackupEmailSending_GmailPassword)
 VALUES
- (1, 'admin', 'Gk1AKVnQWllp0EYNu76tPQ==', '', 1, 0, 'ea7kBdeqZ/yT4yhUH7jYVfTlmlBN7GgPAOPYofap45c=', 0,
-  1, 1, 1, 1, 1, 0, 1, 0, 0, 10000, 0, 'Ny+/JlVF97nvVCez8uYBqg=='),
+ (1, 'admin', 'Gk1AKVnQWllp0EYNu76tPQ==', '', 1, 1, 'ea7kBdeqZ/yT4yhUH7jYVfTlmlBN7GgPAOPYofap45c=', 0,
+  1, 1, 1, 1, 1, 0, 1, 0, 0, 10000, 60000, 'Ny+/JlVF97nvVCez8uYBqg=='),
  (2, 'clerk', 'O/PGq1df/FUkCZez0yr/Nw==', '', 1, 1, 'hqKe4x6i4Bqs85ue6Yew3wdol7tjANFeqF0powlNqqA=', 0,
-  1, 1, 1, 1, 1, 0, 1, 0, 0, 10000, 0, 'Ny+/JlVF97nvVCez8uYBqg==');
+  1, 1, 1, 1, 1, 0, 1, 0, 0, 10000, 60000, 'Ny+/JlVF97nvVCez8uYBqg==');
 
 -- Rights: both users may open Change Password.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES

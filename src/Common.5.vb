@@ -160,7 +160,8 @@ Err_Handler:
     ''' <summary>
     ''' This walks up the Owner_id chain one user at a time. It returns True if the given user
     ''' appears anywhere above the record owner. The parameter hides the module-level
-    ''' CurrentUser_Id, so only the passed value is compared.
+    ''' CurrentUser_Id, so only the passed value is compared. The walk ends at a user who owns
+    ''' itself (the root of Users and Rights' tree, such as admin).
     ''' </summary>
     Public Function IsParentOfUser(ByVal RecordOwner_UserId As Integer, ByVal CurrentUser_Id As Integer) As Boolean
         Dim dt_check As DataSet = MyDataSet("select * from users where user_id=" & RecordOwner_UserId, "users")
@@ -168,7 +169,7 @@ Err_Handler:
             If dt_check.Tables(0).Rows(0)("Owner_id") = CurrentUser_Id Then
                 Return True
             Else
-                If IsParentOfUser(dt_check.Tables(0).Rows(0)("Owner_id"), CurrentUser_Id) Then
+                If dt_check.Tables(0).Rows(0)("Owner_id") <> RecordOwner_UserId AndAlso IsParentOfUser(dt_check.Tables(0).Rows(0)("Owner_id"), CurrentUser_Id) Then
                     Return True
                 Else
                 End If
