@@ -111,7 +111,8 @@ CREATE TABLE rights_detail (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 -- Application users. password = AES_Encrypt(text, key) (Base64); Valid_Upto =
--- AES_Encrypt(MySqlDateTime(date), user_name).
+-- AES_Encrypt(MySqlDateTime(date), user_name). PingTime_User/_Backup: the intervals (ms) of
+-- mdiMain's heartbeat and backup timers (10 s and a minute, as designed); no screen sets them.
 CREATE TABLE users (
   user_id int NOT NULL,
   user_name varchar(50) NOT NULL DEFAULT '',
@@ -123,8 +124,8 @@ CREATE TABLE users (
   MultiLogin int NOT NULL DEFAULT 0,
   Logged_In int NOT NULL DEFAULT 0,
   LastPingged_At datetime NULL,
-  PingTime_User int NOT NULL DEFAULT 0,
-  PingTime_Backup int NOT NULL DEFAULT 0,
+  PingTime_User int NOT NULL DEFAULT 10000,
+  PingTime_Backup int NOT NULL DEFAULT 60000,
   message varchar(500) NOT NULL DEFAULT '',
   startupVouchertype_id int NOT NULL DEFAULT 0,
   NeedUpdate_Stock int NOT NULL DEFAULT 0,
