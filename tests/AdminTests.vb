@@ -26,8 +26,39 @@ Public Class AdminTests
         For Each Module_Id As String In Environment.GetEnvironmentVariable("T_MODULES").Split(","c)
             GrantOpen(F, Module_Id)
         Next
+        ' T_BACKUP (time|sender|password|recipient): the Backup tab turned on.
+        If Environment.GetEnvironmentVariable("T_BACKUP") <> "" Then
+            Dim B As String() = Environment.GetEnvironmentVariable("T_BACKUP").Split("|"c)
+            F.Chk_SendBackupEmail.Checked = True
+            F.Dt_EmailSendingTime.Value = Today.Add(TimeSpan.Parse(B(0)))
+            F.Txt_GmailId.Text = B(1) : F.Txt_GmailPassword.Text = B(2) : F.Txt_SendtoEmailAddress.Text = B(3)
+        End If
         F.Tb_Save.PerformClick()
         Pump()
+    End Sub
+
+    ' Shows admin and prints its rights rows.
+    Public Shared Sub ShowAdmin()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Find("U1", True)(0)
+        Pump()
+        Console.WriteLine("RIGHTS ROWS: " & F.Grd_Rights.Rows.Count)
+    End Sub
+
+    ' Copies admin with Add Like as T_USER, then presses Edit on admin and on the copy (printing
+    ' whether each opened for editing).
+    Public Shared Sub EditAdminAndItsCopy()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        ShowAdmin()
+        Invoice4Tests.AnswerInput(Environment.GetEnvironmentVariable("T_USER"))
+        F.Tb_AddLike.PerformClick()
+        Pump()
+        For Each Id As String In {"1", CStr(Scalar("select user_id from users where user_name=@p0", Environment.GetEnvironmentVariable("T_USER")))}
+            F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Find("U" & Id, True)(0)
+            Pump()
+            F.Tb_Edit.PerformClick()
+            Console.WriteLine("EDITING: " & F.Txt_UserName.Text & " " & F.Tb_Save.Visible)
+        Next
     End Sub
 
     ' Opens the user on Frm_UserRights, takes away its first rights row and saves.
@@ -160,10 +191,10 @@ Public Class AdminTests
     End Sub
 
 
-    ' Waits (up to 90 s) for mdiMain's backup timer to make and send the user's backup.
+    ' Waits (up to 190 s) for mdiMain's backup timer to make and send the user's backup.
     Public Shared Sub WaitForBackup()
         Console.WriteLine("TIMER: " & App.mdiMain.Timer_BackupPing.Enabled)
-        WaitFor(Function() App.mdiMain.Lst_Alerts.Items.Cast(Of String).Any(Function(L) L.Contains(": Backup ")), 90)
+        WaitFor(Function() App.mdiMain.Lst_Alerts.Items.Cast(Of String).Any(Function(L) L.Contains(": Backup ")), 190)
         Pump(1)
         For Each Line As String In App.mdiMain.Lst_Alerts.Items
             Console.WriteLine("ALERT: " & Line)
@@ -372,6 +403,46 @@ Public Class AdminTests
             Scalar("delete from rights where user_id=2 and module_id=10")
             Scalar("update users set LetterHead_Id=1, Location_Id=1, password_w='' where user_id=2")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub AdminsRightsAreShownWholeWithoutError()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.ShowAdmin", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("RIGHTS ROWS: " & CLng(Scalar("select count(distinct module_id) from rights where user_id=1")) & vbLf, Output)
+    End Sub
+
+    <Fact>
+    Public Sub AdminEditsItselfAndTheUserItCopied()
+        DropUser("t_copy")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_copy"}},
+                                           "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.EditAdminAndItsCopy", "quit")
+            Assert.DoesNotContain("MSG: Record ownership conflict", Output)
+            Assert.Contains("EDITING: admin True", Output)
+            Assert.Contains("EDITING: t_copy True", Output)
+        Finally
+            DropUser("t_copy")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UserWhoTurnsTheBackupOnInUsersAndRightsGetsItByMailAtItsTime()
+        DropUser("t_bkuser")
+        Dim Recipient As String = "bkuser-" & Database & "@example.com"
+        If Now.Second > 40 Then Threading.Thread.Sleep((61 - Now.Second) * 1000)
+        Try
+            RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_bkuser"}, {"T_PASSWORD", "pw"}, {"T_DAYS", "10"}, {"T_MODULES", "1"},
+                                                            {"T_BACKUP", Now.AddMinutes(2).ToString("HH:mm") & "|office@example.com|mailpw|" & Recipient}},
+                    "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUser", "quit")
+        Finally
+            Environment.SetEnvironmentVariable("T_BACKUP", Nothing)
+        End Try
+        Assert.Equal(10000L, CLng(Scalar("select PingTime_User from users where user_name='t_bkuser'")))
+        Dim Output As String = Run("login", "t_bkuser", "pw", "call", "AdminTests.WaitForBackup", "quit")
+        Assert.Contains(": Backup sent: " & Database & "_", Output)
+        Dim Mails As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "mail")
+        Assert.Contains(IO.Directory.GetFiles(Mails, "*.eml").Select(Function(M) IO.File.ReadAllText(M)), Function(M) M.Contains(Recipient) AndAlso M.Contains("X-Auth-User: office@example.com"))
     End Sub
 
     <Fact>
