@@ -117,6 +117,7 @@ Partial Module Common
 
 
                     frm = Activator.CreateInstance(member)
+                    FitFlowPanels(frm)
                     frm.MdiParent = mdiMain
                     frm.Text = dT_VoucherType.Tables(0).Rows(x).Item("vouchertype_Name")
                     frm.Tag = dT_VoucherType.Tables(0).Rows(x).Item("vouchertype_id")
@@ -156,6 +157,21 @@ Err_Handler:
 
         End Select
     End Function
+
+    ' Under Mono a TableLayoutPanel asks for all the width a flow panel offers it, so a TopDown
+    ' flow panel stretched each auto-sized row over its whole width and put its next column
+    ' beyond it; each such row, also one added later, is held to its own width.
+    Private Sub FitFlowPanels(ByVal Parent As System.Windows.Forms.Control)
+        For Each C As System.Windows.Forms.Control In Parent.Controls
+            FitFlowPanels(C)
+            FitFlowRow(Parent, New ControlEventArgs(C))
+        Next
+        If TypeOf Parent Is FlowLayoutPanel Then AddHandler Parent.ControlAdded, AddressOf FitFlowRow
+    End Sub
+
+    Private Sub FitFlowRow(ByVal sender As Object, ByVal e As ControlEventArgs)
+        If TypeOf sender Is FlowLayoutPanel AndAlso TypeOf e.Control Is TableLayoutPanel AndAlso e.Control.AutoSize Then e.Control.MaximumSize = New Size(e.Control.GetPreferredSize(Size.Empty).Width, 0)
+    End Sub
 
     ''' <summary>
     ''' This walks up the Owner_id chain one user at a time. It returns True if the given user

@@ -54,6 +54,7 @@ Partial Public Class Frm_Customers3
         'ENABLES / DISABES THE FIELDS ACCORDING TO STATUS
         Select Case Status
             Case "lock"
+                dispose_ROPanel()
                 makeTableLayoutPanelReadOnly(Tlp_1)
                 makeTableLayoutPanelReadOnly(Tlp_2)
                 If Nominee_Visible = 1 Then

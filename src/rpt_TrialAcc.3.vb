@@ -179,6 +179,8 @@ Partial Public Class rpt_TrialAcc
         Cmd_Show6Col.Text = PrintType3_caption
         Cmd_2ColComparitive.Text = PrintType5_caption
         Cmd_Show6Col_Monthly.Text = PrintType6_caption
+        ' The buttons wrap past the panel's height (under Mono they are wider too): it scrolls to them.
+        FlowLayoutPanel1.AutoScroll = True
 
         ' For these trial types the start date is locked.
         If AccTrial_Id = 3 Or AccTrial_Id = 4 Then

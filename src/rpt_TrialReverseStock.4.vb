@@ -12,6 +12,14 @@ Partial Public Class rpt_TrialReverseStock
         If CInt(cmd.ExecuteScalar) = 0 Then
             MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
             Me.Dispose()
+            Exit Sub
+        End If
+        If AutoCascadeWindow = 1 Then
+            mdiMain.LayoutMdi(MdiLayout.Cascade)
+        Else
+            Me.Left = 0 : Me.Top = 0
+            Me.Width = mdiMain.DisplayRectangle.Width - 7
+            Me.Height = mdiMain.DisplayRectangle.Height - 7
         End If
     End Sub
 

@@ -88,6 +88,16 @@ Namespace slcMultiCombo
             End Set
         End Property
 
+        ''' <summary>The text in the box, as MyText (the program reads it as Text too).</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyText
+            End Get
+            Set(value As String)
+                MyText = value
+            End Set
+        End Property
+
         <Browsable(False), DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)>
         Public Property Table As DataTable
             Get

@@ -127,6 +127,41 @@ Public Class Customers3Tests
         F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
+    ' The read-only copy of the shown customer: the value beside a caption, and whether it is in sight.
+    Private Shared Function Shown(ByVal F As Frm_Customers3, ByVal Caption As String) As String
+        For Each P As TableLayoutPanel In F.FlowLayoutPanel1.Controls.OfType(Of TableLayoutPanel).Where(Function(C) C.Name = "ROPanel")
+            For Each L As Control In P.Controls
+                If L.Text = Caption Then
+                    Dim V As Control = P.GetControlFromPosition(1, P.GetRow(L))
+                    Return V.Text & " " & TradesTests.InSight(V)
+                End If
+            Next
+        Next
+        Return "(none)"
+    End Function
+
+    ' Issue 35 (4): a customer added and saved: its name, cell, zone and ledger
+    ' account in the read-only copy, each in sight, after the save and when shown again.
+    Public Shared Sub ReadOnlyCopy()
+        Dim F As Frm_Customers3 = TradesTests.OpenOnFullScreen(Of Frm_Customers3)("Customers")
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Shown Co" : F.Txt_CellNo.Text = "03005550101" : F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "LIC-SHOWN-1"
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: " & Shown(F, "Name") & " | " & Shown(F, "Cell No.") & " | " & Shown(F, "Zone"))
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("BROWSED: " & Shown(F, "Name") & " | " & Shown(F, "Zone") & " | " & Shown(F, "Party Ledger A/c."))
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub ShownCustomerIsReadableInItsReadOnlyCopy()
+        Scalar("delete from customers where customer_name='Shown Co'")
+        Dim Output As String = Run("login", "admin", "admin", "call", "Customers3Tests.ReadOnlyCopy", "quit")
+        Assert.Contains("SAVED: Shown Co True | 03005550101 True | City True", Output)
+        Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True", Output)
+    End Sub
+
     <Fact>
     Public Sub SchemesOfTheOtherTypesAreEnteredFoundEditedListedAndDeleted()
         Scalar("delete from customers where customer_id in (9210, 9211)")

@@ -93,6 +93,25 @@ Public Class ReportsTests
         PrintRows("select concat('compare ', coa_id), Balance, Balance_2 from tmp_acctrialclosingbalonly_comparitive where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
     End Sub
 
+    ' Issue 36 (4): the trial balance's Monthly and Comparative buttons can be brought into sight
+    ' (their panel scrolls to them), then Reverse Stock Balance opens within the main window.
+    Public Shared Sub ReportButtonsInSight()
+        Dim F As rpt_TrialAcc = TradesTests.OpenOnFullScreen(Of rpt_TrialAcc)("Trial Balance")
+        F.FlowLayoutPanel1.ScrollControlIntoView(F.Cmd_2ColComparitive) : Pump()
+        Dim Comparative As Boolean = TradesTests.InSight(F.Cmd_2ColComparitive)
+        F.FlowLayoutPanel1.ScrollControlIntoView(F.Cmd_Show6Col_Monthly) : Pump()
+        Console.WriteLine("TRIAL: " & Comparative & " " & TradesTests.InSight(F.Cmd_Show6Col_Monthly))
+        Dim R As rpt_TrialReverseStock = TradesTests.OpenOnFullScreen(Of rpt_TrialReverseStock)("Reverse Stock Balance")
+        Console.WriteLine("REVERSE: " & TradesTests.InSight(R) & " " & (R.Tb_Main.Right <= R.ClientSize.Width))
+    End Sub
+
+    <Fact>
+    Public Sub TrialBalanceButtonsAndReverseStockBalanceAreInSight()
+        Dim Output As String = RunAsAdmin("call", "ReportsTests.ReportButtonsInSight", "quit")
+        Assert.Contains("TRIAL: True True", Output)
+        Assert.Contains("REVERSE: True True", Output)
+    End Sub
+
     <Fact>
     Public Sub TrialBalanceInEachLayoutFromVouchersAndPostings()
         EnterAccounts()

@@ -22,6 +22,26 @@ Public Class TradesTests
         Pump(0.1)
     End Sub
 
+    ' Whether a control lies wholly inside each of its containers, i.e. a user can see it.
+    Friend Shared Function InSight(ByVal C As Control) As Boolean
+        Dim R As Drawing.Rectangle = C.RectangleToScreen(C.ClientRectangle)
+        Dim P As Control = C.Parent
+        While P IsNot Nothing
+            If Not P.RectangleToScreen(P.ClientRectangle).Contains(R) Then Return False
+            P = P.Parent
+        End While
+        Return True
+    End Function
+
+    ' Opens a screen from the menu with the main window over the whole screen, as a window manager
+    ' shows it (the tests' display has none, so the window keeps its designed size).
+    Friend Shared Function OpenOnFullScreen(Of T As Form)(ByVal MenuText As String) As T
+        App.mdiMain.Bounds = System.Windows.Forms.Screen.PrimaryScreen.Bounds : Pump()
+        App.mdiMain.Tvw_Menu.SelectedNode = App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).First(Function(N) N.Text = MenuText)
+        Key(App.mdiMain.Tvw_Menu, Chr(13)) : Pump(1)
+        Return Screen(Of T)()
+    End Function
+
     ' Answers the next InputBox the program shows with the given text.
     Private Shared Sub AnswerInput(ByVal Text As String)
         WhenReady(Function() InputForm() IsNot Nothing,
@@ -884,6 +904,35 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from sizingorder")))
         Assert.Equal("Poplin", Scalar("select RequiredQuality from sizingorder"))
     End Sub
+    ' Issue 35 (1): the entry's second column and the list's Show Results are in sight.
+    Public Shared Sub SizingOrderColumns()
+        Dim F As Frm_SizingOrder = OpenOnFullScreen(Of Frm_SizingOrder)("Sizing Orders")
+        Console.WriteLine("ENTRY: " & InSight(F.Txt_WarpingBeam) & " " & InSight(F.Txt_Remarks))
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        Console.WriteLine("LIST: " & InSight(F.Cmd_ShowResults))
+    End Sub
+
+    <Fact>
+    Public Sub SizingOrderShowsEachColumnOfItsFlowPanels()
+        Dim Output As String = Run("login", "admin", "admin", "call", "TradesTests.SizingOrderColumns", "quit")
+        Assert.Contains("ENTRY: True True", Output)
+        Assert.Contains("LIST: True", Output)
+    End Sub
+
+    ' Issue 35 (2): after Add the entry's second column (COD, weight) is in sight.
+    Public Shared Sub ShipmentColumns()
+        Dim F As Frm_ShipmentCollection = OpenOnFullScreen(Of Frm_ShipmentCollection)("Shipments")
+        Tap(F.Tb_Add)
+        Console.WriteLine("SECOND: " & InSight(F.Txt_PacketId) & " " & InSight(F.Txt_BookedPacketCollectAmount) & " " & InSight(F.Txt_BookedPacketWeight))
+        Tap(F.Tb_Revert)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentEntryShowsItsSecondColumn()
+        Dim Output As String = Run("login", "admin", "admin", "call", "TradesTests.ShipmentColumns", "quit")
+        Assert.Contains("SECOND: True True True", Output)
+    End Sub
+
     ' ---- Rice stock transfer (issue 19 job 3) ----
     Public Shared Sub RiceStockTransfer()
         Dim F As Frm_StockTransferRice = Screen(Of Frm_StockTransferRice)()
