@@ -150,7 +150,7 @@ Public Class Customers3Tests
         Console.WriteLine("SAVED: " & Shown(F, "Name") & " | " & Shown(F, "Cell No.") & " | " & Shown(F, "Zone"))
         F.Tb_Refresh.PerformClick() : Pump()
         F.Move_Last.PerformClick() : Pump()
-        Console.WriteLine("BROWSED: " & Shown(F, "Name") & " | " & Shown(F, "Zone") & " | " & Shown(F, "Party Ledger A/c."))
+        Console.WriteLine("BROWSED: " & Shown(F, "Name") & " | " & Shown(F, "Zone") & " | " & Shown(F, "Party Ledger A/c.") & " | copies " & F.FlowLayoutPanel1.Controls.Cast(Of Control).Count(Function(C) C.Name = "ROPanel"))
         F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
@@ -159,7 +159,8 @@ Public Class Customers3Tests
         Scalar("delete from customers where customer_name='Shown Co'")
         Dim Output As String = Run("login", "admin", "admin", "call", "Customers3Tests.ReadOnlyCopy", "quit")
         Assert.Contains("SAVED: Shown Co True | 03005550101 True | City True", Output)
-        Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True", Output)
+        ' One copy of each of the two panels, not one more at each record shown.
+        Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True \| copies 2", Output)
     End Sub
 
     <Fact>
