@@ -73,10 +73,11 @@ INSERT INTO vouchertype_cheque (vouchertype_id, FiscalYear_Id, Company_Id, BaseO
                                 middleman_VoucherTypeId, PaidFromBank_Visible, AmountPositve, LetterHeadEnabled, LetterHead_Id) VALUES
  (305, 1, 1, 'Frm_ChequeReceiptIssue', 394, 1, 393, 3931, 390, 391, 395, 0, 1, 1, 1);
 
--- Instalment schedules of the parties' receipt vouchers (302) and sale invoices (200).
+-- Instalment schedules of the customers' (the invoices' list 210) receipt vouchers (302) and sale
+-- invoices (200).
 INSERT INTO vouchertype_schtrans (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PartyVoucherType_Id,
                                   Against_VoucherTypeId, CurrencyVoucherType_Id, CurrencyDefault_Id, PrintType_Id) VALUES
- (306, 1, 1, 'Frm_Schedule_PaymentReceipt', 394, '302,200', 390, 390, 1);
+ (306, 1, 1, 'Frm_Schedule_PaymentReceipt', 210, '302,200', 390, 390, 1);
 
 -- Receipts from customers (cheque or cash) with their clearing status, adjusted against sale invoices.
 INSERT INTO vouchertype_receipt (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, Party_VoucherTypeId, PrintType_Id,

@@ -7,7 +7,8 @@
 -- Layouts (PrintType_Id): 60 the invoice (one invoice, and the ticked rows of the list: the
 -- print of ticked rows knows only its own layout pairs), 6 the outward delivery note.
 -- Lists (rows of customers / items carry these as vouchertype_id): 210 Customers, 211 Suppliers,
--- 220 Items; 230 and 231 the cash-and-carry discount choices the screen selects the first of when
+-- 19 Items (the list Frm_UpdateCostofSales costs); 230 and 231 the cash-and-carry discount
+-- choices the screen selects the first of when
 -- it blanks (each needs at least one row, 'None'); 232 the currencies (the local one; a line's
 -- amount is its value times the exchange rate of the chosen currency, 1 without a rate row).
 
@@ -17,7 +18,7 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (202, 'Delivery Note', 4, 0, 1, 2),
  (210, 'Customers', 3, 0, 1, 10),
  (211, 'Suppliers', 3, 0, 1, 11),
- (220, 'Items', 3, 0, 1, 20),
+ (19, 'Items', 3, 0, 1, 20),
  (230, 'Cash and Carry Discounts', 2, 0, 1, 30),
  (231, 'Cash and Carry Discounts 2', 2, 0, 1, 31),
  (232, 'Currencies', 2, 0, 1, 32);
@@ -37,9 +38,9 @@ INSERT INTO vouchertype_trans (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
     fileattachment_visible, AssetTag_Visible, ItemBalance_Visible, ItemBalanceCPL_Visible, Aging_Visible, Rep_Visible, UnitLevel_Default, DetailColumn_Sorting, CurrencyVoucherType_Id, PrintType_Id,
     ToLocationD_Visible, AgainstVoucherType_Visible)
 VALUES
- (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 60, 0, 0),
- (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 220, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 60, 0, 0),
- (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 220, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6, 0, 0);
+ (200, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 19, 0, 1, 1, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 60, 0, 0),
+ (201, 1, 1, 'Frm_SaleTaxInvoice4', '', 211, 19, 1, 1, 1, 1, 1, 2, 'Supplier', 'Bill No.', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 60, 0, 0),
+ (202, 1, 1, 'Frm_SaleTaxInvoice4', '', 210, 19, 0, 1, 0, 1, 1, 2, 'Customer', 'Ref', 230, 231, 0, 0, 0, 0, 0, 0, 1, 'IQRA', 232, 6, 0, 0);
 
 -- Aging, and the documents a settlement is set against, count from this date (the lists filter
 -- dated >= AgingStarting_Date). These trade documents carry no value addition (landed cost).
@@ -97,7 +98,7 @@ SELECT 1, v.vouchertype_id, o.Object_Id, o.l, o.t, o.w, o.h, '', ''
 -- Parties are not kept by job (Job_Visible 0), so lines need no job picked first. Items have no
 -- sizes or colours (Size_Visible/color_visible 0): lines are read back without joining them.
 INSERT INTO vouchertype_item (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Size_Visible, color_visible)
-VALUES (220, 1, 1, '', '', 0, 0);
+VALUES (19, 1, 1, '', '', 0, 0);
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name, Multidimensional_Address, Job_Visible)
 VALUES (210, 1, 1, '', '', '0', 0), (211, 1, 1, '', '', '0', 0);
 

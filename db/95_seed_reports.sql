@@ -105,13 +105,18 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41206, 1, 412, 6), (41204, 1, 412, 4), (41207, 1, 412, 7);
 
 -- rpt_UpdateCost_Seq: income statement (layout 3); its income and expense account types and the
--- costing method are set in its vouchertype_reversestock row (costing off: PrintType4_Id 0).
+-- costing method are set in its vouchertype_reversestock row (costing by sequence, method 10).
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (413, 'Income Statement', 8, 0, 1, 413);
-INSERT INTO vouchertype_reversestock (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType3_Id, PrintType4_Id)
-VALUES (413, 1, 1, 'rpt_UpdateCost_Seq', 3, 0);
+INSERT INTO vouchertype_reversestock (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType3_Id, PrintType4_Id, UpdateMethod_id)
+VALUES (413, 1, 1, 'rpt_UpdateCost_Seq', 3, 1, 10);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41306, 1, 413, 6), (41305, 1, 413, 5), (41307, 1, 413, 7);
+-- Its costing sequence (no screen writes it): 1 the perpetual average of the invoices' items (list
+-- 19), then 4 walks the purchase and sale invoices' lines (201, 200) party by party, which changes no
+-- cost (no consumption type: the list 19 is none) and logs each line when Do Logging is ticked.
+INSERT INTO updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid, issue_vouchertypeid)
+VALUES (413, 1, 1, 1, '1', 19, ''), (413, 1, 1, 2, '4', 19, '201,200');
 
 -- rpt_TrialStock3: stock balance (2 and 6 columns); its item lists are set in its row.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES

@@ -11,7 +11,7 @@
 
 -- Menu items are told apart by name (the menu lists them under their heading by name only).
 UPDATE vouchertype SET vouchertype_name = 'Customers (invoices)' WHERE vouchertype_id = 210;
-UPDATE vouchertype SET vouchertype_name = 'Items (invoices)' WHERE vouchertype_id = 220;
+UPDATE vouchertype SET vouchertype_name = 'Items (invoices)' WHERE vouchertype_id = 19;
 UPDATE vouchertype SET vouchertype_name = 'Customers (gen 3)' WHERE vouchertype_id = 253;
 UPDATE vouchertype SET vouchertype_name = 'Items (gen 3)' WHERE vouchertype_id = 254;
 UPDATE vouchertype SET vouchertype_name = 'Currencies (rates)' WHERE vouchertype_id = 30;
@@ -71,7 +71,7 @@ UPDATE vouchertype_item l JOIN vouchertype_item s
        l.Group2_Visible = s.Group2_Visible, l.Currency_Visible = s.Currency_Visible, l.Retail_visible = s.Retail_visible,
        l.fileattachment_visible = s.fileattachment_visible,
        l.SparePart_VouchertypeId = l.vouchertype_id, l.ApplicableInArticle_VouchertypeId = l.vouchertype_id
- WHERE l.vouchertype_id IN (220, 254, 567, 568, 575, 576, 580);
+ WHERE l.vouchertype_id IN (19, 254, 567, 568, 575, 576, 580);
 
 -- Accounts: the items' stock accounts (159), a chart of its own.
 CREATE TEMPORARY TABLE tmp_lists SELECT * FROM vouchertype_coa WHERE vouchertype_id = 110;

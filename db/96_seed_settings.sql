@@ -43,17 +43,17 @@ UPDATE companies SET WA_api_TypeId = 1, WA_api_Param1 = 'WHATSAPP_API_KEY' WHERE
 
 -- Item openings are posted to the stock table (entry type 1), as the invoices post their lines, so
 -- the stock balance (read from that table) and the entry-based stock ledger agree. The invoices'
--- item lists (220, gen 3: 254) keep their items under the item categories (152), as the item
+-- item lists (19, gen 3: 254) keep their items under the item categories (152), as the item
 -- screen's list (151) does.
-UPDATE vouchertype_item SET StockEntries = 1 WHERE vouchertype_id IN (151, 220, 254);
-UPDATE vouchertype_item SET CategoryVoucherType_Id = 152 WHERE vouchertype_id IN (220, 254) AND CategoryVoucherType_Id = 0;
+UPDATE vouchertype_item SET StockEntries = 1 WHERE vouchertype_id IN (151, 19, 254);
+UPDATE vouchertype_item SET CategoryVoucherType_Id = 152 WHERE vouchertype_id IN (19, 254) AND CategoryVoucherType_Id = 0;
 
 -- Reports: the stock ledger's and stock balance's items (the item lists of the item screen and of
 -- the invoices) under their categories; pending transactions: delivery-note lines (202) not yet
 -- taken onto a sale invoice (200); the registers list the vouchers of their screens (sale invoices
 -- 200, purchase contracts 507, repair orders 504, sale receipts 307); contract production's
 -- departments are parties of the customers list (210).
-UPDATE vouchertype_reports SET Item_VoucherTypeId = '151,220,254', ItemType_VoucherTypeId = 152 WHERE vouchertype_id IN (407, 414);
+UPDATE vouchertype_reports SET Item_VoucherTypeId = '151,19,254', ItemType_VoucherTypeId = 152 WHERE vouchertype_id IN (407, 414);
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 202, DetailLinked_VoucherTypeId = '202', DetailLinked_crosscheck_vouchertypeid = '200' WHERE vouchertype_id = 402;
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 200 WHERE vouchertype_id = 412;
 -- The trial balance's tags (shown as the user turns them on) are the vouchers' tag list (392).

@@ -820,8 +820,7 @@ Partial Class Frm_SaleReceipt
         'Panel_Detail
         '
         Me.Panel_Detail.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-                    Or System.Windows.Forms.AnchorStyles.Left) _
-                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+                    Or System.Windows.Forms.AnchorStyles.Left)), System.Windows.Forms.AnchorStyles)
         Me.Panel_Detail.Controls.Add(Me.Tb_AddDeleteEditD)
         Me.Panel_Detail.Controls.Add(Me.Grd_SaleReceipt)
         Me.Panel_Detail.Controls.Add(Me.Lbl_TOTAL)
@@ -977,9 +976,9 @@ Partial Class Frm_SaleReceipt
         '
         Me.TabMain_Entry.BackColor = System.Drawing.Color.White
         Me.TabMain_Entry.Controls.Add(Me.ULabelX1)
+        Me.TabMain_Entry.Controls.Add(Me.Panel_Detail)
         Me.TabMain_Entry.Controls.Add(Me.FlowLayoutPanel1)
         Me.TabMain_Entry.Controls.Add(Me.Panel_Schedule)
-        Me.TabMain_Entry.Controls.Add(Me.Panel_Detail)
         Me.TabMain_Entry.Location = New System.Drawing.Point(4, 34)
         Me.TabMain_Entry.Name = "TabMain_Entry"
         Me.TabMain_Entry.Padding = New System.Windows.Forms.Padding(3)

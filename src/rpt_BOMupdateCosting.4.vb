@@ -149,7 +149,7 @@ Partial Public Class rpt_BOMupdateCosting
         Dim da As New MySqlDataAdapter(cmd)
         da.Fill(dt)
         SlcMultiCombo_SaleVoucherType.Table = dt
-        SlcMultiCombo_SaleVoucherType.DisplayMember = "Name"
+        SlcMultiCombo_SaleVoucherType.DisplayMember = "Id"
         SlcMultiCombo_SaleVoucherType.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 

@@ -253,7 +253,7 @@ tryagain:
         Dim da As New MySqlDataAdapter(cmd)
         da.Fill(dt)
         SlcMultiCombo_SaleVoucherType.Table = dt
-        SlcMultiCombo_SaleVoucherType.DisplayMember = "Name"
+        SlcMultiCombo_SaleVoucherType.DisplayMember = "Id"
         SlcMultiCombo_SaleVoucherType.ColumnsToDisplay = {"Id", "Name"}
     End Sub
 

@@ -556,28 +556,81 @@ Public Class FinanceTests
         Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
     End Sub
 
-    ' A sale invoice of the party (type 200, listed from saletax_m) split into one instalment
-    ' and two more.
+    ' --- Issue 37 (points 9, 10): a customer ("Customers (invoices)"), a supplier ("Suppliers") and an
+    ' item ("Items (invoices)") made in their screens, bought and sold through the invoices. ---
+    Private Shared Sub NewParty(ByVal Name As String)
+        Screen(Of Global.DORNEMEX.Frm_Customers3)()
+        Dim C As Global.DORNEMEX.Frm_Customers3 = App.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_Customers3).Last(Function(F) F.Visible)
+        C.Tb_Add.PerformClick() : Pump()
+        C.Txt_CustomerName.Text = Name
+        C.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub NewCustomer()
+        NewParty("Ledger Customer")
+    End Sub
+
+    Public Shared Sub NewSupplier()
+        NewParty("Ledger Supplier")
+    End Sub
+
+    Public Shared Sub NewItem()
+        Dim I As Global.DORNEMEX.Frm_Items3 = Screen(Of Global.DORNEMEX.Frm_Items3)()
+        I.Tvw_COA.SelectedNode = Nothing : I.Tb_Add.PerformClick() : Pump()
+        I.Txt_Name.Text = "Ledger Item" : I.Txt_UoM1.Text = "Each" : I.Txt_RetailPrice1.Text = "100" : I.Txt_DiscPrice1.Text = "100"
+        Invoice4Tests.PickFrom(I.SlcMultiCombo_Coa, "Stock in Trade")
+        I.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' One invoice of the open invoice screen: Qty of the item at Rate, for Party.
+    Private Shared Sub NewInvoice(ByVal Party As String, ByVal Qty As String, ByVal Rate As String)
+        Dim F As Global.DORNEMEX.Frm_SaleTaxInvoice4 = Screen(Of Global.DORNEMEX.Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Customer, Party)
+        WhenReady(Function() Application.OpenForms.OfType(Of Global.DORNEMEX.Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Global.DORNEMEX.Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Global.DORNEMEX.Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                      Invoice4Tests.PickFrom(D.SlcMultiCombo_Item, "Ledger Item")
+                      D.Txt_Qty.Text = Qty : Invoice4Tests.Leave(D.Txt_Qty)
+                      D.Txt_Rate.Text = Rate : Invoice4Tests.Leave(D.Txt_Rate)
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump(0.3)
+        F.Tb_Save.PerformClick() : Pump()
+        F.Dispose()
+    End Sub
+
+    Public Shared Sub NewPurchase()
+        NewInvoice("Ledger Supplier", "10", "60")
+    End Sub
+
+    Public Shared Sub NewSale()
+        NewInvoice("Ledger Customer", "4", "100")
+    End Sub
+
+    ' Removes what the invoices' tests above made.
+    Friend Shared Sub RemoveLedgerData()
+        Scalar("delete from log_updatecosting where item_id in (select item_id from items where item_name='Ledger Item'); delete from stocks where item_id in (select item_id from items where item_name='Ledger Item'); " &
+               "delete from scheduled_trans_d where SchTransM_Id in (select SchTransM_Id from scheduled_trans_m where Party_Id in (select customer_id from customers where customer_name='Ledger Customer')); " &
+               "delete from scheduled_trans_m where Party_Id in (select customer_id from customers where customer_name='Ledger Customer'); " &
+               "delete from financials where m_id in (select saletaxm_id from saletax_d where item_id in (select item_id from items where item_name='Ledger Item')); " &
+               "delete from saletax_m where saletaxm_id in (select saletaxm_id from saletax_d where item_id in (select item_id from items where item_name='Ledger Item')); " &
+               "delete from saletax_d where item_id in (select item_id from items where item_name='Ledger Item'); delete from items_unit where item_id in (select item_id from items where item_name='Ledger Item'); " &
+               "delete from items where item_name='Ledger Item'; delete from coa where coa_id in (select customer_coaid from customers where customer_name like 'Ledger %'); delete from customers where customer_name like 'Ledger %'")
+    End Sub
+
+    ' The customer's sale invoice, offered by the schedule for the customer, split in three.
     Public Shared Sub ScheduleInvoiceScenario()
         Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
         F.Tb_Add.PerformClick() : Pump()
-        Invoice4Tests.PickFrom(F.SlcMultiCombo_Party, "Alpha")
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Party, "Ledger Customer")
         Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 200)
-        ' The party may have other invoices: the one made for this test is picked from the list.
-        Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Flags).Invoke(F.SlcMultiCombo_Voucher, Nothing) : Pump(0.2)
-        Dim Listed As DataTable = F.SlcMultiCombo_Voucher.Table
-        GetType(slcMultiCombo.slcMultiCombo).GetMethod("Pick", Flags).Invoke(F.SlcMultiCombo_Voucher, {Listed.Rows.IndexOf(Listed.Select("Id=3997")(0))}) : Pump(0.2)
-        ' The first instalment is left without a description.
-        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceipt_AddEdit)(Sub(D)
-                                                                               D.Txt_Description.Text = ""
-                                                                               D.Txt_Amount.Text = "1500"
-                                                                               Press(D.Cmd_Save)
-                                                                           End Sub)
-        F.Tb_AddJVd.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Voucher, "")
         OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceiptMultiple_AddEdit)(Sub(D)
-                                                                                       D.Txt_Instalments.Text = "2"
+                                                                                       D.Txt_Amount.Text = F.Txt_EntryAmountTotal.Text
+                                                                                       D.Txt_Instalments.Text = "3"
                                                                                        Press(D.Cmd_Save)
+                                                                                       If D.Visible Then Press(D.Cmd_Cancel)
                                                                                    End Sub)
         F.Tb_AddJvMultipleD.PerformClick() : Pump()
         Console.WriteLine("ENTRY: " & F.Cmb_VoucherType.Text & " " & F.SlcMultiCombo_Voucher.MyId & " " & F.Txt_EntryAmountTotal.Text)
@@ -586,15 +639,18 @@ Public Class FinanceTests
     End Sub
 
     <Fact>
-    Public Sub ScheduleSplitsASaleInvoice()
-        MakeParties()
-        Scalar("delete from saletax_m where saletaxm_id='3997'")
-        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, ref, TotalAfterSpecialDiscount, dated, fiscalyear_id, companies_id) values ('3997', 200, 97, 3911, 'INV-97', 4500, now(), 1, 1)")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Payment Schedules", "call", "FinanceTests.ScheduleInvoiceScenario", "quit")
-        Assert.DoesNotContain("ERROR:", Output)
-        Assert.Contains("ENTRY: Sale Invoice 3997 4,500.00", Output)
-        Dim Id As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m where Entry_VoucherTypeId=200 and Entry_Id=3997")
-        Assert.Equal("1500.0000,1500.0000,1500.0000", CStr(Scalar("select group_concat(Amount order by SchTransD_Id) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
+    Public Sub ScheduleSplitsTheSaleInvoiceOfACustomerMadeInItsScreen()
+        RemoveLedgerData()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Items (invoices)", "call", "FinanceTests.NewItem",
+                                       "open", "Sale Invoice", "call", "FinanceTests.NewSale", "open", "Payment Schedules", "call", "FinanceTests.ScheduleInvoiceScenario", "quit")
+            Dim Sale As Object = Scalar("select max(saletaxm_id) from saletax_d where item_id=(select item_id from items where item_name='Ledger Item')")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("ENTRY: Sale Invoice " & Sale & " 400.00", Output)
+            Assert.Equal("133.3300,133.3300,133.3400", CStr(Scalar("select group_concat(Amount order by SchTransD_Id) from scheduled_trans_d where SchTransM_Id=(select max(SchTransM_Id) from scheduled_trans_m where Entry_VoucherTypeId=200 and Entry_Id=@p0)", Sale)))
+        Finally
+            RemoveLedgerData()
+        End Try
     End Sub
     ' --- Frm_SaleReceipt (issue 13, jobs 1-2) ---
     Public Shared Sub SaleReceiptScenario()
@@ -705,6 +761,35 @@ Public Class FinanceTests
         Assert.Contains("OPENED: First receipt", Output)
         Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
         Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
+    End Sub
+    ' Issue 34 point 5: the bill-adjustment panel is the topmost control at its Add button, in Add
+    ' with the side menu shown and hidden, and in Edit of a receipt saved for a party.
+    Public Shared Sub SaleReceiptPanelScenario()
+        Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
+        Dim OnTop = Function() F.TabMain_Entry.GetChildAtPoint(F.Panel_Detail.Location + F.Tb_AddDeleteEditD.Location + New Drawing.Size(5, 5)) Is F.Panel_Detail
+        F.Tb_Add.PerformClick() : Pump()
+        Dim Seen As String = "ADD: " & OnTop()
+        Press(F.Cmd_ShowMenu) : Pump()
+        Seen &= " MENU HIDDEN: " & OnTop()
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Customer, "Screen Party")
+        F.Txt_ChqAmount.Text = "700"
+        F.Tb_Save.PerformClick() : Pump()
+        Press(F.Cmd_ShowMenu) : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        Console.WriteLine(Seen & " EDIT: " & OnTop())
+        F.Tb_Revert.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub SaleReceiptShowsItsBillAdjustmentPanel()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Finance Parties", "call", "FinanceTests.NewPartyScenario", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptPanelScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("ADD: True MENU HIDDEN: True EDIT: True", Output)
+        Finally
+            Scalar("delete from salereceipt_m where customer_id in (select customer_id from customers where customer_name='Screen Party'); " &
+                   "delete from coa where coa_id in (select customer_coaid from customers where customer_name='Screen Party'); delete from customers where customer_name='Screen Party'")
+        End Try
     End Sub
     Private Shared Sub MakeSubscribables()
         MakeParties()
@@ -934,6 +1019,40 @@ Public Class FinanceTests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Equal(110D, CDec(Scalar("select cost from saletax_d where saletaxd_id=39903")))
     End Sub
+    ' Issue 37 point 10: the invoices' item costed by Update Cost of Sales (list 19), then by the
+    ' income statement's costing sequence with Do Logging ticked; the Costing Log lists its lines.
+    Public Shared Sub InvoicesCostScenario()
+        Dim Item As Object = Scalar("select item_id from items where item_name='Ledger Item'")
+        Screen(Of Global.DORNEMEX.Frm_UpdateCostofSales)()
+        WaitFor(Function() CInt(Scalar("select count(*) from saletax_d where item_id=@p0 and AvgCosting_Done=1", Item)) = 2, 20)
+        Console.WriteLine("COSTED: " & Scalar("select cost from saletax_d where item_id=@p0 and qty<0", Item))
+    End Sub
+
+    Public Shared Sub InvoicesLogScenario()
+        Dim F As Global.DORNEMEX.rpt_UpdateCost_Seq = Screen(Of Global.DORNEMEX.rpt_UpdateCost_Seq)()
+        F.Chk_LogUpdate.Checked = True
+        Press(F.Cmd_UpdateAverageCosting)
+        WaitFor(Function() Messages.Any(Function(M) M.StartsWith("Started at")), 30)
+        F.Dispose()
+        Dim L As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
+        Press(L.Cmd_ShowResult)
+        Console.WriteLine("LOGGED: " & String.Join(" | ", L.Grd_Log.Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Cells("Article").Value = "Ledger Item").Select(Function(R) R.Cells("Module").Value & " " & CDec(R.Cells("Qty").Value).ToString("0") & " " & CDec(R.Cells("Cost").Value).ToString("0")).OrderBy(Function(T) T)))
+    End Sub
+
+    <Fact>
+    Public Sub InvoicesItemsAreCostedAndLogged()
+        RemoveLedgerData()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Suppliers", "call", "FinanceTests.NewSupplier",
+                                       "open", "Items (invoices)", "call", "FinanceTests.NewItem", "open", "Purchase Invoice", "call", "FinanceTests.NewPurchase", "open", "Sale Invoice", "call", "FinanceTests.NewSale",
+                                       "open", "Update Cost of Sales", "call", "FinanceTests.InvoicesCostScenario", "open", "Income Statement", "open", "Costing Log", "call", "FinanceTests.InvoicesLogScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("COSTED: 60.0000", Output)
+            Assert.Contains("LOGGED: Purchase Invoice 10 0 | Sale Invoice 4 60", Output)
+        Finally
+            RemoveLedgerData()
+        End Try
+    End Sub
     ' --- Frm_LogUpdateCosting (issue 14, job 4) ---
     Public Shared Sub CostingLogScenario()
         Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
@@ -1038,7 +1157,8 @@ Public Class FinanceTests
         Next
     End Sub
     ' --- Issue 25: a party entered in Finance Parties (list 394) and a subscribable entered in its
-    ' screen take a receipt, a cheque, a schedule and a subscription, each made in its screen. ---
+    ' screen take a receipt, a cheque and a subscription, each made in its screen (the schedules are
+    ' the invoices' customers', issue 37). ---
     Public Shared Sub NewPartyScenario()
         Dim F As Global.DORNEMEX.Frm_Customers3 = Screen(Of Global.DORNEMEX.Frm_Customers3)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1078,23 +1198,6 @@ Public Class FinanceTests
         C.Tb_Save.PerformClick() : Pump()
     End Sub
 
-    Public Shared Sub NewPartyScheduleScenario()
-        Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
-        F.Tb_Add.PerformClick() : Pump()
-        Invoice4Tests.PickFrom(F.SlcMultiCombo_Party, "Screen Party")
-        Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 302)
-        Invoice4Tests.PickFrom(F.SlcMultiCombo_Voucher, "")
-        OnDialog(Of Global.DORNEMEX.Frm_Schedule_PaymentRecceiptMultiple_AddEdit)(
-            Sub(D)
-                D.Cmb_AmountType.Text = "Credit"
-                D.Txt_Amount.Text = "1000"
-                D.Txt_Instalments.Text = "2"
-                Press(D.Cmd_Save)
-            End Sub)
-        F.Tb_AddJvMultipleD.PerformClick() : Pump()
-        F.Tb_Save.PerformClick() : Pump()
-    End Sub
-
     ' Saved without remarks; then the party's ledger of the subscription screen.
     Public Shared Sub NewPartySubscriptionScenario()
         Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
@@ -1107,31 +1210,27 @@ Public Class FinanceTests
     End Sub
 
     <Fact>
-    Public Sub PartyEnteredInItsScreenTakesAReceiptAChequeAScheduleAndASubscription()
+    Public Sub PartyEnteredInItsScreenTakesAReceiptAChequeAndASubscription()
         MakeAccounts()
         Dim Output As String = Run("login", "admin", "admin", "open", "Finance Parties", "call", "FinanceTests.NewPartyScenario",
                                    "open", "Subscribables", "call", "FinanceTests.NewSubscribableScenario",
                                    "open", "Receipt Voucher", "call", "FinanceTests.NewPartyReceiptScenario", "open", "Cheque Receipts", "call", "FinanceTests.NewPartyChequeScenario",
-                                   "open", "Payment Schedules", "call", "FinanceTests.NewPartyScheduleScenario",
                                    "open", "Subscriptions", "call", "FinanceTests.NewPartySubscriptionScenario", "quit")
         Dim Party As Object = Scalar("select max(customer_id) from customers where customer_name='Screen Party' and vouchertype_id=394")
         Dim Coa As Object = Scalar("select customer_coaid from customers where customer_id=@p0", Party)
         Dim Service As Object = Scalar("select max(subscribable_id) from subscribables where subscribable_name='Screen Service'")
         Dim Voucher As Object = Scalar("select max(voucher_id) from vouchers_d where coa_id=@p0", Coa)
         Dim Cheque As Object = Scalar("select max(ChequeReceiveIssueM_id) from chequereceiveissue_m where customer_id=@p0", Party)
-        Dim Schedule As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m where Party_Id=@p0", Party)
         Dim Subscription As Object = Scalar("select max(subscriptionm_id) from subscription_m where customer_id=@p0", Party)
         Try
             Assert.DoesNotContain("ERROR:", Output)
             Assert.Equal(9602L, CLng(Scalar("select subscribable_coaid from subscribables where subscribable_id=@p0", Service)))
             Assert.Equal(-1000D, CDec(Scalar("select sum(amount) from vouchers_d where coa_id=@p0", Coa)))
             Assert.Equal(2500D, Math.Abs(CDec(Scalar("select sum(Chq_Amount) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", Cheque))))
-            Assert.Equal("-500.0000,-500.0000", CStr(Scalar("select group_concat(Amount order by Dated) from scheduled_trans_d where SchTransM_Id=@p0", Schedule)))
             Assert.Equal(6000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=@p0", Party)))
             Assert.Matches("LEDGER: .*-1,000\.00 BALANCE: -1,000\.00", Output)
         Finally
             Scalar("delete from subscription_duedates where customer_id=@p0; delete from subscription_d where subscriptionm_id=@p1; delete from subscription_m where subscriptionm_id=@p1", Party, Subscription)
-            Scalar("delete from scheduled_trans_d where SchTransM_Id=@p0; delete from scheduled_trans_m where SchTransM_Id=@p0", Schedule)
             Scalar("delete from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0; delete from chequereceiveissue_m where ChequeReceiveIssueM_id=@p0", Cheque)
             Scalar("delete from vouchers_d where voucher_id=@p0; delete from vouchers_m where voucher_id=@p0", Voucher)
             Scalar("delete from subscribables where subscribable_id=@p0; delete from customers where customer_id=@p1; delete from coa where coa_id=@p2", Service, Party, Coa)

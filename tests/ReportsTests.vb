@@ -675,6 +675,35 @@ Public Class ReportsTests
         Assert.Contains("ROW: line 4106 30 50 20", Output)
     End Sub
 
+    ' Issue 36 point 1: "Sale Invoice" picked in the options of Reverse Stock Balance and of BOM
+    ' Costing; each costs the items of its invoices.
+    Public Shared Sub SaleTypeCosting()
+        Dim R As rpt_TrialReverseStock = Screen(Of rpt_TrialReverseStock)()
+        R.Tb_Options.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(R.SlcMultiCombo_SaleVoucherType, "Sale Invoice")
+        Costing(R.Cmd_UpdateAverageCosting)
+        Dim B As rpt_BOMupdateCosting = Screen(Of rpt_BOMupdateCosting)()
+        B.Tb_Options.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(B.SlcMultiCombo_SaleVoucherType, "Sale Invoice")
+        Console.WriteLine("COST OF SALES ENABLED: " & B.Cmd_UpdateAverageCostofSales.Enabled)
+        Costing(B.Cmd_UpdateAverageCostofSales)
+    End Sub
+
+    <Fact>
+    Public Sub SaleTypePickedInTheOptionsCostsItsInvoicesItems()
+        FinanceTests.RemoveLedgerData()
+        Try
+            Dim Output As String = RunAsAdmin("open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Items (invoices)", "call", "FinanceTests.NewItem",
+                                              "open", "Sale Invoice", "call", "FinanceTests.NewSale", "open", "Reverse Stock Balance", "open", "BOM Costing", "call", "ReportsTests.SaleTypeCosting", "quit")
+            Dim Sold As Object = Scalar("select count(distinct d.item_id) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=200 and m.companies_id=1 and m.fiscalyear_id=1")
+            Assert.Contains("MSG: Update Average Costing - Finished: " & Sold & " items", Output)
+            Assert.Contains("COST OF SALES ENABLED: True", Output)
+            Assert.Contains("MSG: Update Average Cost of Sales - Finished: " & Sold & " items", Output)
+        Finally
+            FinanceTests.RemoveLedgerData()
+        End Try
+    End Sub
+
     ' WhatsApp-PDF variants: answers the number the screen asks for (InputBox), presses the button,
     ' prints the PDF names exported beside the program.
     Private Shared Sub SendByWhatsApp(ByVal Button As Control)
