@@ -9,12 +9,12 @@ Public Class Invoice4Tests
     Public Shared Sub MakeData()
         Scalar("update users set Logged_In=0 where user_name='admin'")
         Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks; " &
-               "delete from customers where vouchertype_id in (210,211); delete from items where VoucherType_Id=220; " &
+               "delete from customers where vouchertype_id in (210,211); delete from items where VoucherType_Id=19; " &
                "delete from items_unit where item_id in (901,902); delete from coa where coa_id between 9001 and 9010")
         Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (9001,'Cash',1,1),(9003,'Inv4 Alpha Stores',1,1),(9004,'Inv4 Beta Mills',1,1)")
         Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values " &
                "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',14002,210,1,1,1,9003,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',14002,211,1,1,1,9004,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',220,1,1,1,1,'0'),(902,'2','Inv4 Gadget',220,1,1,1,1,'0')")
+        Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',19,1,1,1,1,'0'),(902,'2','Inv4 Gadget',19,1,1,1,1,'0')")
         Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price, packing) values " &
                "(9011,901,'1','Pcs',1,'1',0,100,120,70,'1'),(9012,901,'2','Box',1,'12',9011,1200,1440,840,'12'),(9021,902,'1','Pcs',1,'1',0,50,60,30,'1')")
     End Sub
@@ -637,10 +637,10 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub EditorLinesStayAfterSaveWithSizesAndColoursOn()
         MakeData()
-        ' Sizes and colours on: a user's choice in the item screen's Setup tab (list 220; off as seeded).
-        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=220")
+        ' Sizes and colours on: a user's choice in the item screen's Setup tab (list 19; off as seeded).
+        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=19")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditorLineWithSizesOn", "quit")
-        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=220")
+        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=19")
         Assert.Contains("ROWS: 1 TOTAL: 360", Output)
         Assert.Contains("AFTER SAVE: 1", Output)
     End Sub
@@ -788,10 +788,10 @@ Public Class Invoice4Tests
         Scalar("delete from customer_type where customertype_id in (2371, 2372, 2381, 2382); delete from items_sizes where item_id=901; delete from items_colors where item_id=901")
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2371, 237, 1, 'S', 1, 1, 1), (2372, 237, 2, 'M', 1, 1, 1), (2381, 238, 1, 'Red', 1, 1, 1), (2382, 238, 2, 'Blue', 1, 1, 1)")
         Scalar("insert into items_sizes (item_id, size_id, discounted_price) values (901, '2371', 100), (901, '2372', 100); insert into items_colors (item_id, color_id) values (901, '2381'), (901, '2382')")
-        ' Sizes and colours on: a user's choice in the item screen's Setup tab (list 220; off as seeded).
-        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=220")
+        ' Sizes and colours on: a user's choice in the item screen's Setup tab (list 19; off as seeded).
+        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=19")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SizeColorLines", "quit")
-        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=220")
+        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=19")
         Assert.Contains("MSG: Incomplete Data", Output)
         Assert.Contains("MATRIX: 3x3 qty=5 amount=500.00", Output)
         Assert.Contains("ROWS: 2 TOTAL: 500", Output)

@@ -59,7 +59,7 @@ Public Class MenuTests
         Assert.DoesNotContain("MSG:", Output)
         Assert.Equal(Expected, Output.Split(vbLf).Where(Function(L) L.StartsWith("LIST: ")).Select(Function(L) L.Substring(6)).ToList)
         ' Among them the lists the invoices', finance and trade screens' pickers read.
-        For Each L As String In {"141 Frm_CustomerTypes", "159 Frm_COA", "210 Frm_Customers3", "211 Frm_Customers3", "220 Frm_Items3", "253 Frm_Customers3", "254 Frm_Items3", "394 Frm_Customers3", "551 Frm_Customers3", "575 Frm_Items3"}
+        For Each L As String In {"141 Frm_CustomerTypes", "159 Frm_COA", "210 Frm_Customers3", "211 Frm_Customers3", "19 Frm_Items3", "253 Frm_Customers3", "254 Frm_Items3", "394 Frm_Customers3", "551 Frm_Customers3", "575 Frm_Items3"}
             Assert.Contains(Expected, Function(E) E.StartsWith(L & " "))
         Next
     End Sub

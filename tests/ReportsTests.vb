@@ -312,8 +312,8 @@ Public Class ReportsTests
     ' on 1 March, sold 30 and 20 in April; Nut bought 50 in April.
     Private Shared Sub EnterStock()
         Scalar("delete from items where item_id between 4000 and 4099") : Scalar("delete from stocks where item_id between 4000 and 4099")
-        ' Two items of the invoices' item list (220), in the seed's category 'General'.
-        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 15201, 220, 1, 1), (4002, 2, 'Nut', 15201, 220, 1, 1)")
+        ' Two items of the invoices' item list (19), in the seed's category 'General'.
+        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 15201, 19, 1, 1), (4002, 2, 'Nut', 15201, 19, 1, 1)")
         EnterInvoices({New Object() {4011, 3, 484, "2026-04-05", 0}}, {})
         Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=4011")
         ' Stock postings as the invoice screens make them: Bolt bought 100, sold 30 and 20; Nut bought 50.
