@@ -634,13 +634,10 @@ Public Class ReportsTests
         ' Seed at its average, the oil produced at the Seed it consumed, then the oil at its average.
         EnterOilProcess()
         Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (9180, 'Raw materials'), (9181, 'Oils')")
-        Scalar("delete from updatecosting_seq where vouchertype_id=413")
-        Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 1, 1, 9180), (413, 1, 1, 2, 2, 474), (413, 1, 1, 3, 1, 9181)")
-        ' Costing by sequence (method 10): a user's choice in Configuration (the report's Setup tab edits
-        ' vouchertype_reports).
-        Scalar("update vouchertype_reversestock set PrintType4_Id=1, UpdateMethod_id=10 where vouchertype_id=413")
+        ' Its steps after the seed's (costing by sequence, method 10, is on as seeded).
+        Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 3, 1, 9180), (413, 1, 1, 4, 2, 474), (413, 1, 1, 5, 1, 9181)")
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.SequenceCosting", "quit")
-        Scalar("update vouchertype_reversestock set PrintType4_Id=0, UpdateMethod_id=0 where vouchertype_id=413")
+        Scalar("delete from updatecosting_seq where vouchertype_id=413 and seq>2")
         Assert.Contains("MSG: Started at: ", Output)
         Assert.Contains("ROW: line 4103 12 0 50", Output)
         Assert.Contains("ROW: line 4105 0 30 60", Output)
