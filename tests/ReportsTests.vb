@@ -331,8 +331,8 @@ Public Class ReportsTests
     ' on 1 March, sold 30 and 20 in April; Nut bought 50 in April.
     Private Shared Sub EnterStock()
         Scalar("delete from items where item_id between 4000 and 4099") : Scalar("delete from stocks where item_id between 4000 and 4099")
-        ' Two items of the invoices' item list (220), in the seed's category 'General'.
-        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 15201, 220, 1, 1), (4002, 2, 'Nut', 15201, 220, 1, 1)")
+        ' Two items of the invoices' item list (19), in the seed's category 'General'.
+        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 15201, 19, 1, 1), (4002, 2, 'Nut', 15201, 19, 1, 1)")
         EnterInvoices({New Object() {4011, 3, 484, "2026-04-05", 0}}, {})
         Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=4011")
         ' Stock postings as the invoice screens make them: Bolt bought 100, sold 30 and 20; Nut bought 50.
@@ -653,13 +653,10 @@ Public Class ReportsTests
         ' Seed at its average, the oil produced at the Seed it consumed, then the oil at its average.
         EnterOilProcess()
         Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (9180, 'Raw materials'), (9181, 'Oils')")
-        Scalar("delete from updatecosting_seq where vouchertype_id=413")
-        Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 1, 1, 9180), (413, 1, 1, 2, 2, 474), (413, 1, 1, 3, 1, 9181)")
-        ' Costing by sequence (method 10): a user's choice in Configuration (the report's Setup tab edits
-        ' vouchertype_reports).
-        Scalar("update vouchertype_reversestock set PrintType4_Id=1, UpdateMethod_id=10 where vouchertype_id=413")
+        ' Its steps after the seed's (costing by sequence, method 10, is on as seeded).
+        Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 3, 1, 9180), (413, 1, 1, 4, 2, 474), (413, 1, 1, 5, 1, 9181)")
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.SequenceCosting", "quit")
-        Scalar("update vouchertype_reversestock set PrintType4_Id=0, UpdateMethod_id=0 where vouchertype_id=413")
+        Scalar("delete from updatecosting_seq where vouchertype_id=413 and seq>2")
         Assert.Contains("MSG: Started at: ", Output)
         Assert.Contains("ROW: line 4103 12 0 50", Output)
         Assert.Contains("ROW: line 4105 0 30 60", Output)
@@ -692,6 +689,35 @@ Public Class ReportsTests
         Assert.Contains("ROW: line 4103 12 0 50", Output)
         Assert.Contains("ROW: line 4105 0 30 60", Output)
         Assert.Contains("ROW: line 4106 30 50 20", Output)
+    End Sub
+
+    ' Issue 36 point 1: "Sale Invoice" picked in the options of Reverse Stock Balance and of BOM
+    ' Costing; each costs the items of its invoices.
+    Public Shared Sub SaleTypeCosting()
+        Dim R As rpt_TrialReverseStock = Screen(Of rpt_TrialReverseStock)()
+        R.Tb_Options.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(R.SlcMultiCombo_SaleVoucherType, "Sale Invoice")
+        Costing(R.Cmd_UpdateAverageCosting)
+        Dim B As rpt_BOMupdateCosting = Screen(Of rpt_BOMupdateCosting)()
+        B.Tb_Options.PerformClick() : Pump()
+        Invoice4Tests.PickFrom(B.SlcMultiCombo_SaleVoucherType, "Sale Invoice")
+        Console.WriteLine("COST OF SALES ENABLED: " & B.Cmd_UpdateAverageCostofSales.Enabled)
+        Costing(B.Cmd_UpdateAverageCostofSales)
+    End Sub
+
+    <Fact>
+    Public Sub SaleTypePickedInTheOptionsCostsItsInvoicesItems()
+        FinanceTests.RemoveLedgerData()
+        Try
+            Dim Output As String = RunAsAdmin("open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Items (invoices)", "call", "FinanceTests.NewItem",
+                                              "open", "Sale Invoice", "call", "FinanceTests.NewSale", "open", "Reverse Stock Balance", "open", "BOM Costing", "call", "ReportsTests.SaleTypeCosting", "quit")
+            Dim Sold As Object = Scalar("select count(distinct d.item_id) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=200 and m.companies_id=1 and m.fiscalyear_id=1")
+            Assert.Contains("MSG: Update Average Costing - Finished: " & Sold & " items", Output)
+            Assert.Contains("COST OF SALES ENABLED: True", Output)
+            Assert.Contains("MSG: Update Average Cost of Sales - Finished: " & Sold & " items", Output)
+        Finally
+            FinanceTests.RemoveLedgerData()
+        End Try
     End Sub
 
     ' WhatsApp-PDF variants: answers the number the screen asks for (InputBox), presses the button,
