@@ -52,11 +52,11 @@ UPDATE vouchertype_item SET CategoryVoucherType_Id = 152 WHERE vouchertype_id IN
 -- the invoices) under their categories; pending transactions: delivery-note lines (202) not yet
 -- taken onto a sale invoice (200); the registers list the vouchers of their screens (sale invoices
 -- 200, purchase contracts 507, repair orders 504, sale receipts 307), the sales register's pickers
--- the sale invoices' customers (210) and items (220); contract production's
+-- the sale invoices' customers (210) and items (19); contract production's
 -- departments are parties of the customers list (210).
 UPDATE vouchertype_reports SET Item_VoucherTypeId = '151,19,254', ItemType_VoucherTypeId = 152 WHERE vouchertype_id IN (407, 414);
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 202, DetailLinked_VoucherTypeId = '202', DetailLinked_crosscheck_vouchertypeid = '200' WHERE vouchertype_id = 402;
-UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 200, Party_VoucherTypeId = 210, Item_VoucherTypeId = '220' WHERE vouchertype_id = 412;
+UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 200, Party_VoucherTypeId = 210, Item_VoucherTypeId = '19' WHERE vouchertype_id = 412;
 -- The trial balance's tags (shown as the user turns them on) are the vouchers' tag list (392).
 UPDATE vouchertype_reports SET Tag_VoucherTypeId = 392 WHERE vouchertype_id = 400;
 UPDATE vouchertype_reports SET baseTrans_VoucherType_Id = 507 WHERE vouchertype_id = 409;
