@@ -257,3 +257,7 @@ ALTER TABLE tmp_accledger
 ALTER TABLE tmp_accledger_aging
   MODIFY COLUMN id int NOT NULL AUTO_INCREMENT PRIMARY KEY,
   MODIFY COLUMN Narration varchar(500) NOT NULL DEFAULT '';
+
+-- The item history (Frm_ShowItemDetails4) reads the party's name as the alias `cust_name` next to
+-- "saletax_d.*"; a column of that name in saletax_d (which no code writes) hid it with ''.
+ALTER TABLE saletax_d DROP COLUMN IF EXISTS cust_name;

@@ -162,7 +162,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 LineAddedorEdited = 2
             Else
                 ' On a scan or a pick, action 1 merges into an existing line for the same item and
-                ' unit, and action 2 always adds a new line.
+                ' unit, and actions 0 and 2 always add a new line.
                 Select Case ItemReScan_Action
                     Case 1  'Append Existing Qty
                         order_row_index = -1
@@ -236,7 +236,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                             Case 0 'Do Nothing
                         End Select
 
-                    Case 2  'New Line
+                    Case 0, 2  'New Line (0, the setting's default, adds one too)
                         x.Rows.Add()
                         row_index = x.Rows.Count - 1
                         Qty = 1

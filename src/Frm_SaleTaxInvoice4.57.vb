@@ -668,13 +668,20 @@ Partial Public Class Frm_SaleTaxInvoice4
                     ' Equals against True treats a checkbox cell that was never set (Nothing) as
                     ' unselected.
                     If Equals(Grd_Results.Rows(x).Cells("Selected").Value, True) Then
-                        ' The master row is deleted first, then its detail lines, both keyed by
-                        ' the same saletaxm_id.
+                        ' The master row is deleted first, then its detail lines and postings, all
+                        ' keyed by the same saletaxm_id.
                         Dim CmdDeleteSendSms As New MySqlCommand("delete from saletax_m where saletaxm_id=" & Grd_Results.Rows(x).Cells("saletaxm_id").Value, conn)
                         CmdDeleteSendSms.ExecuteNonQuery()
 
                         CmdDeleteSendSms = New MySqlCommand("delete from saletax_d where saletaxm_id=" & Grd_Results.Rows(x).Cells("saletaxm_id").Value, conn)
                         CmdDeleteSendSms.ExecuteNonQuery()
+                        ' Its postings go as the entry tab's Delete (Delete_saletax) removes them.
+                        CmdDeleteSendSms = New MySqlCommand("DELETE FROM " & FinancialsTable_Name & " WHERE m_id=@id AND floor(EntryType_id)=4", conn)
+                        CmdDeleteSendSms.Parameters.AddWithValue("@id", Grd_Results.Rows(x).Cells("saletaxm_id").Value)
+                        If FinancialEntries = 1 Then CmdDeleteSendSms.ExecuteNonQuery()
+                        CmdDeleteSendSms = New MySqlCommand("DELETE FROM " & StocksTable_Name & " WHERE m_id=@id AND EntryType_id=2", conn)
+                        CmdDeleteSendSms.Parameters.AddWithValue("@id", Grd_Results.Rows(x).Cells("saletaxm_id").Value)
+                        If StockEntries = 1 Then CmdDeleteSendSms.ExecuteNonQuery()
                     End If
                     ' This lets the progress bar repaint during a long loop.
                     Application.DoEvents()

@@ -739,7 +739,9 @@ Partial Public Class Frm_SaleTaxInvoice4
             eg.Cells(Grd.Columns("QtyUnit_id").Index).Value = ds_QL.Tables(0).Rows(I)("unit_id")
             eg.Cells(Grd.Columns(Qty_Caption & " Unit").Index).Value = ds_QL.Tables(0).Rows(I)("uom_name")
             eg.Cells(Grd.Columns("Last Rate").Index).Value = ds_QL.Tables(0).Rows(I)("Last_Rate")
-            eg.Cells(Grd.Columns("Last Date").Index).Value = ds_QL.Tables(0).Rows(I)("Last_Date")
+            ' Kept as text, as the line editor puts it here and reads it back (a line saved without
+            ' a last date has none: NULL becomes "").
+            eg.Cells(Grd.Columns("Last Date").Index).Value = Convert.ToString(ds_QL.Tables(0).Rows(I)("Last_Date"))
             eg.Cells(Grd.Columns("Total Pcs").Index).Value = MyConvertToCurrency_X(Abs(ds_QL.Tables(0).Rows(I)("qty")) * ds_QL.Tables(0).Rows(I)("multiplier"), Decimals)
             eg.Cells(Grd.Columns("Stick Count").Index).Value = MyConvertToCurrency_X(Abs(ds_QL.Tables(0).Rows(I)("qty")) * ds_QL.Tables(0).Rows(I)("packing"), Decimals)
 

@@ -200,10 +200,11 @@ Public Class Frm_ShowItemDetails4
     ''' </summary>
     Dim Attrib5_Caption
     ''' <summary>
-    ''' Disposing the form closes it. The Escape key in the KeyPress handler comes here as well.
+    ''' Closes the dialog (its ShowDialog returns to the invoice). The Escape key in the KeyPress
+    ''' handler comes here as well.
     ''' </summary>
     Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Close.Click
-        Me.Dispose()
+        Me.Close()
     End Sub
     ''' <summary>
     ''' KeyPreview is True in the designer, so Escape reaches the form even when a grid has focus.

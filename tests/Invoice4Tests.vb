@@ -978,4 +978,118 @@ Public Class Invoice4Tests
                    "delete from coa where coa_id in (select customer_coaid from customers where customer_name='Walk Party'); delete from customers where customer_name='Walk Party'")
         End Try
     End Sub
+    ' Issue 34.1: two invoices listed, the second ticked and deleted there.
+    Public Shared Sub DeleteTickedWithPostings()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "KEEP", "Widget:1")
+        MakeInvoice(F, "Alpha", "GONE", "Gadget:2")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        F.Grd_Results.Rows(1).Cells("Selected").Value = True
+        F.Tb_ActionDeleteSelected.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub TickedInvoiceIsDeletedWithItsPostings()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.DeleteTickedWithPostings", "quit")
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal("KEEP", Scalar("select group_concat(ref_no) from saletax_m").ToString)
+        Assert.Equal("1", Scalar("select group_concat(distinct m_id) from financials").ToString)
+        Assert.Equal("1", Scalar("select group_concat(distinct m_id) from stocks").ToString)
+    End Sub
+
+    ' Issue 34.2: a scan code typed in the barcode box and Enter, as the seed's re-scan action has it.
+    Public Shared Sub ScanWithSeededAction()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Tb_TxtItemsBarcode.Text = "8964000000011"
+        Key(F.Tb_TxtItemsBarcode, ChrW(13))
+        Console.WriteLine("SCANNED: " & F.Grd_SaleTax.Rows.Count & " " & F.Grd_SaleTax.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Item / Product Name").Value & "=" & R.Cells(F.Qty_Caption).Value).FirstOrDefault)
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub ScanCodeAddsALineWithTheSeededReScanAction()
+        MakeData()
+        Scalar("delete from items_unit_scancodes where itemunit_id=9011")
+        Scalar("insert into items_unit_scancodes (itemunitscancode_id, itemunit_id, scancode) values (9011, 9011, '8964000000011')")
+        ' Scanning on: a user's choice in the invoice's Setup tab (BarcodeActive; ItemReScan_Action as seeded).
+        Scalar("update vouchertype_trans set BarcodeActive=1 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ScanWithSeededAction", "quit")
+        Scalar("update vouchertype_trans set BarcodeActive=0 where vouchertype_id=200")
+        Assert.DoesNotContain("MSG: Index was out of range", Output)
+        Assert.Contains("SCANNED: 1 Inv4 Widget=1", Output)
+        Assert.Equal("-1.0000", Scalar("select group_concat(qty) from saletax_d where item_id=901").ToString)
+    End Sub
+
+    ' Issue 34.3: the entry tab's Insert From, as seeded (no voucher type to insert from).
+    Public Shared Sub InsertFrom()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        Console.WriteLine("INSERT FROM: " & F.Tb_InsertFrom.Available)
+        If F.Tb_InsertFrom.Available Then F.Tb_InsertFrom.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub InsertFromIsOfferedOnlyWithItsVoucherType()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.InsertFrom", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("INSERT FROM: False", Output)
+    End Sub
+
+    ' Issue 34.4: a line's item history, closed by its Close button; then the invoice takes a click.
+    Public Shared Sub HistoryClosed()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "H-1", "Widget:2")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ShowItemDetails4 = Application.OpenForms.OfType(Of Frm_ShowItemDetails4).First
+                      Dim G As DataGridView = D.Tab_History.TabPages("200").Controls.OfType(Of DataGridView).First
+                      Console.WriteLine("CUSTOMER: " & String.Join(",", G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("Customer").Value)) & " shown=" & G.Columns("Customer").Visible)
+                      D.tb_Close.PerformClick()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_ItemHistory1.PerformClick() : Pump()
+        Console.WriteLine("AFTER: " & F.Enabled & " " & App.mdiMain.Enabled & " " & Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Count)
+        F.Tb_Add.PerformClick() : Pump()
+        Console.WriteLine("ADDING: " & F.AddorEdit)
+    End Sub
+
+    <Fact>
+    Public Sub ItemHistoryClosesBackToTheInvoiceAndShowsTheCustomer()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.HistoryClosed", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("CUSTOMER: Inv4 Alpha Stores shown=True", Output)
+        Assert.Contains("AFTER: True True 0" & vbLf & "ADDING: Add", Output)
+    End Sub
+
+    ' Issue 37.6: a saved invoice's line opened in the line editor (Edit, then the line's Edit).
+    Public Shared Sub EditSavedLine()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "E-1", "Widget:2")
+        F.Tb_Edit.PerformClick() : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                      Console.WriteLine("EDITING: " & D.SlcMultiCombo_Item.MyText & " " & D.Txt_Qty.Text)
+                      D.Txt_Qty.Text = "3"
+                      Leave(D.Txt_Qty)
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_EditD.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub LineOfASavedInvoiceIsEdited()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditSavedLine", "quit")
+        Assert.DoesNotContain("MSG: Conversion from type 'DBNull'", Output)
+        Assert.Contains("EDITING: Inv4 Widget 2", Output)
+        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+    End Sub
 End Class
