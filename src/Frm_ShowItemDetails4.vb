@@ -217,8 +217,7 @@ Public Class Frm_ShowItemDetails4
         End Select
     End Sub
     ''' <summary>
-    ''' Builds one tab and grid per voucher type. The designer's placeholder tab is removed only
-    ''' after all tabs exist.
+    ''' Builds one tab and grid per voucher type, in place of the designer's placeholder tab.
     ''' </summary>
     Public Sub Frm_ShowItemDetails_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Dim MasterDataS As DataSet
@@ -236,6 +235,10 @@ Public Class Frm_ShowItemDetails4
         ' The item id comes from the "Item #" cell of SourceForm's current grid row. Ordering by
         ' vouchertype.seq_id sets the tab order.
         MasterDataS = Common.MyDataSet("select distinct saletax_m.vouchertype_id as v_id, vouchertype.vouchertype_name from saletax_m inner join saletax_d on saletax_m.saletaxm_id=saletax_d.saletaxm_id inner join vouchertype on saletax_m.vouchertype_id=vouchertype.vouchertype_id where true " & Str & " and saletax_d.item_id=" & SourceForm.Grd_SaleTax.Rows(SourceForm.Grd_SaleTax.CurrentCellAddress.Y).Cells("Item #").Value & " order by vouchertype.seq_id", "saletax_m")
+        ' The placeholder tab is index 0 because the designer added it first; it goes before the
+        ' tabs are added (Mono's tab control leaves the page shown after a removed selected page
+        ' out of sight). Grd_Results on it is only used as a font source.
+        Me.Tab_History.TabPages.RemoveAt(0)
         For I As Integer = 0 To MasterDataS.Tables(0).Rows.Count - 1
             ' The first argument is the tab key, which becomes its Name. The next line finds the
             ' tab by that key, and the toolbar handlers read it back with CLng as the voucher type
@@ -414,8 +417,7 @@ Public Class Frm_ShowItemDetails4
                     Weight_Caption = .Item("Weight_Caption")
                 End With
             Next
-            ' Exit Sub stops the whole Load. The remaining voucher types get no tab, and the
-            ' placeholder tab stays.
+            ' Exit Sub stops the whole Load. The remaining voucher types get no tab.
             If DtsItemParameters.Tables(0).Rows.Count = 0 Then
                 MsgBox("Item parameters not properly setup.", MsgBoxStyle.Critical)
                 Exit Sub
@@ -425,9 +427,6 @@ Public Class Frm_ShowItemDetails4
             SetupDetailGrid(DGV, False)
             Fill_Detail(DGV, CInt(MasterDataS.Tables(0).Rows(I).Item("v_id")), SourceForm.Grd_SaleTax.Rows(SourceForm.Grd_SaleTax.CurrentCellAddress.Y).Cells("Item #").Value, Convert.ToInt64(Common.MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId)))
         Next
-        ' The placeholder tab is index 0 because the designer added it first. Grd_Results on it
-        ' was only used as a font source.
-        Me.Tab_History.TabPages.RemoveAt(0)
     End Sub
     ''' <summary>
     ''' Columns are built from the current voucher-type settings. Linked_Grid adds the two link

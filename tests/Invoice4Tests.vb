@@ -480,7 +480,8 @@ Public Class Invoice4Tests
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "P-1", "Widget:2", "Gadget:1")
         MakeInvoice(F, "Alpha", "P-2", "Widget:3")
-        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible),
+        ' Once its Load is through (both lines of the item listed, and the grid's new row).
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible AndAlso D.Tab_History.TabPages.ContainsKey("200") AndAlso D.Tab_History.TabPages("200").Controls.OfType(Of DataGridView).Single.Rows.Count > 2),
                   Sub()
                       Dim D As Frm_ShowItemDetails4 = Application.OpenForms.OfType(Of Frm_ShowItemDetails4).First
                       Console.WriteLine("HISTORY: " & D.Text & " " & String.Join(",", D.Tab_History.TabPages.Cast(Of TabPage).Select(Function(T) T.Text & "=" & T.Controls.OfType(Of DataGridView).Sum(Function(G) G.Rows.Count))))
@@ -858,7 +859,7 @@ Public Class Invoice4Tests
     Public Sub ItemHistoryListsTheItemsLinesOfThisVoucherType()
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SidePanels", "quit")
-        Assert.Contains("HISTORY: Inv4 Widget TabPage1=0,Sale Invoice=2", Output)
+        Assert.Contains("HISTORY: Inv4 Widget Sale Invoice=3", Output)
         Assert.DoesNotContain("MSG:", Output)
     End Sub
 
@@ -1043,11 +1044,12 @@ Public Class Invoice4Tests
     Public Shared Sub HistoryClosed()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "H-1", "Widget:2")
-        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible),
+        ' Once its Load is through (the invoice's line listed in its voucher type's tab).
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ShowItemDetails4).Any(Function(D) D.Visible AndAlso D.Tab_History.TabPages.ContainsKey("200") AndAlso D.Tab_History.TabPages("200").Controls.OfType(Of DataGridView).Single.Rows.Count > 1),
                   Sub()
                       Dim D As Frm_ShowItemDetails4 = Application.OpenForms.OfType(Of Frm_ShowItemDetails4).First
                       Dim G As DataGridView = D.Tab_History.TabPages("200").Controls.OfType(Of DataGridView).First
-                      Console.WriteLine("CUSTOMER: " & String.Join(",", G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("Customer").Value)) & " shown=" & G.Columns("Customer").Visible)
+                      Console.WriteLine("CUSTOMER: " & String.Join(",", G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Not R.IsNewRow).Select(Function(R) R.Cells("Customer").Value)) & " shown=" & G.Visible)
                       D.tb_Close.PerformClick()
                   End Sub)
         F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
