@@ -58,7 +58,6 @@ CREATE TABLE `coa` (
   `fiscalyear_id` int NOT NULL DEFAULT 0,
   `head_coaid` int NOT NULL DEFAULT 0,
   `head_coaid_audit` varchar(255) NOT NULL DEFAULT '',
-  `headofaccount` varchar(255) NOT NULL DEFAULT '',
   `ispostable` int NOT NULL DEFAULT 0,
   `level_id` int NOT NULL DEFAULT 0,
   `open_amount` decimal(18,4) NOT NULL DEFAULT 0,

@@ -223,7 +223,7 @@ Partial Public Class Frm_COA
             If Tvw_COA.SelectedNode.Nodes.Count > 0 Then
                 .Tlp_IsPostable.Visible = False
             End If
-            .SlcMultiCombo_HeadOfAccount.MyText = Ds_CoaRecord.Tables(0).Rows(0).Item("headofaccount")
+            .SlcMultiCombo_HeadOfAccount.MyText = IIf(TypeOf (Ds_CoaRecord.Tables(0).Rows(0).Item("headofaccount")) Is DBNull, "", Ds_CoaRecord.Tables(0).Rows(0).Item("headofaccount"))
             .SlcMultiCombo_HeadOfAccount.MyId = IIf(audituser_enabled = 0, Ds_CoaRecord.Tables(0).Rows(0).Item("head_coaid"), Ds_CoaRecord.Tables(0).Rows(0).Item("head_coaid_audit"))
             .fill_Group()
             .Cmb_Type.Text = Ds_CoaRecord.Tables(0).Rows(0).Item("coatype_name")

@@ -28,6 +28,9 @@ Public Class Masters1Tests
         Assert.Contains("IN SIGHT: True True", Output)
         Assert.Contains("EMPTY NAME KEPT OPEN: True", Output)
         Assert.Contains("EDIT LINKED: Current Assets T", Output)
+        ' The head of account is shown in the detail panel and in the Edit dialog.
+        Assert.Contains("HEAD SHOWN: Current Assets T" & vbLf, Output)
+        Assert.Contains("EDIT HEAD: Current Assets T" & vbLf, Output)
         Assert.Contains("TREE: Current Assets T,Cash in Hand T" & vbLf, Output)
         Dim Head As Long = Scalar("select coa_id from coa where coa_name='Current Assets T'")
         Assert.Equal(0L, CLng(Scalar("select ispostable from coa where coa_id=@p0", Head)))
@@ -279,9 +282,11 @@ Public Class Masters1Tests
         ' Edit the linked account's name; its link stays.
         F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Cash T")
         Console.WriteLine("LINKED SHOWN: " & F.Txt_LinkedCoa.Text)
+        Console.WriteLine("HEAD SHOWN: " & F.Txt_HeadofAccount.Text)
         App.mdiMain.Activate() : F.Activate() : Pump() : F.Tvw_COA.Select() : Pump()
         OnDialog(Of Frm_CoaAddEdit)(Sub(D)
                                         Console.WriteLine("EDIT LINKED: " & D.SlcMultiCombo_LlinkedAccount.MyText)
+                                        Console.WriteLine("EDIT HEAD: " & D.SlcMultiCombo_HeadOfAccount.MyText)
                                         D.Txt_CoaName.Text = "Cash in Hand T"
                                         Press(D.Cmd_Ok)
                                     End Sub)
