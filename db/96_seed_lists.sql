@@ -106,3 +106,24 @@ SELECT v.vouchertype_id * 100 + r.accesstype_id, 1, v.vouchertype_id, r.accessty
    AND NOT EXISTS (SELECT 1 FROM rights h WHERE h.user_id = 1 AND h.module_id = v.vouchertype_id);
 
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES (2206, 1, 22, 6);
+
+-- The lookup screen (Frm_CustomerTypes) lists a list's parents (ispostable=0, head_coaid 0) and
+-- the entries under them (ispostable=1, head_coaid the parent), as its Add Parent and Add Child
+-- file them. The lists whose pickers read all their rows (dashboard panels, panel types and
+-- periods, genders, embassies, case statuses, valuation methods) keep their seeded rows as
+-- parents; the other lists' pickers offer entries only (ispostable=1): their rows go under a
+-- parent named as the list, added after them (the rows dragged onto it), so that a picker that
+-- reads a whole list by number or in its order of entry still offers the seeded rows first.
+UPDATE customer_type SET ispostable = 0
+ WHERE ispostable = 1 AND head_coaid = 0 AND VoucherType_Id IN (31, 32, 33, 64, 69, 70, 153);
+INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name,
+                           fiscalyear_id, company_id, owner_Id, ispostable, head_coaid)
+SELECT (SELECT MAX(customertype_id) FROM customer_type) + ROW_NUMBER() OVER (ORDER BY v.vouchertype_id),
+       v.vouchertype_id, (SELECT MAX(t.Display_Id) + 1 FROM customer_type t WHERE t.VoucherType_Id = v.vouchertype_id),
+       '', v.vouchertype_name, 1, 1, 1, 0, 0
+  FROM vouchertype v
+ WHERE EXISTS (SELECT 1 FROM vouchertype_setup s WHERE s.vouchertype_id = v.vouchertype_id AND s.BaseObject_Name = 'Frm_CustomerTypes')
+   AND EXISTS (SELECT 1 FROM customer_type t WHERE t.VoucherType_Id = v.vouchertype_id AND t.ispostable = 1 AND t.head_coaid = 0);
+UPDATE customer_type t JOIN customer_type g ON g.VoucherType_Id = t.VoucherType_Id AND g.ispostable = 0 AND g.head_coaid = 0
+   SET t.head_coaid = g.customertype_id
+ WHERE t.ispostable = 1 AND t.head_coaid = 0;

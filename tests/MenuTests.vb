@@ -19,7 +19,7 @@ Public Class MenuTests
         "select vouchertype_id, BaseObject_Name, 'customer_type' from vouchertype_setup where BaseObject_Name='Frm_CustomerTypes') l order by 1"
 
     ' Each list screen opened from its menu item: the screen, its list and how many rows it lists
-    ' (a lookup list shows its groups and the entries under them).
+    ' (a lookup list shows its parents and the entries under them: every row of the list).
     Public Shared Sub OpenLists()
         Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim Lists As New DataTable
@@ -52,7 +52,7 @@ Public Class MenuTests
         Dim Expected As New List(Of String)
         Using C As MySqlConnection = Connection(), Rd As MySqlDataReader = New MySqlCommand(ListScreens, C).ExecuteReader
             While Rd.Read
-                Expected.Add(Rd.GetInt32(0) & " " & Rd.GetString(1) & " " & Scalar("select count(*) from " & Rd.GetString(2) & " where vouchertype_id=@p0 and fiscalyear_id=1 and " & If(Rd.GetString(2) = "customer_type", "company_id=1 and (ispostable=0 or head_coaid<>0)", "companies_id=1"), Rd.GetInt32(0)))
+                Expected.Add(Rd.GetInt32(0) & " " & Rd.GetString(1) & " " & Scalar("select count(*) from " & Rd.GetString(2) & " where vouchertype_id=@p0 and fiscalyear_id=1 and " & If(Rd.GetString(2) = "customer_type", "company_id=1", "companies_id=1"), Rd.GetInt32(0)))
             End While
         End Using
         Dim Output As String = Run("login", "admin", "admin", "call", "MenuTests.OpenLists", "quit")
