@@ -63,6 +63,7 @@ Partial Public Class Frm_Customers3
                 Cmb_Active.Enabled = False
                 Cmb_CustomerType.Enabled = False
                 SlcMultiCombo_Zone.Enabled = False
+                SlcMultiCombo_Building.Enabled = False
                 Cmb_Default.Enabled = False
                 LockTextbox(Txt_CustomerId)
                 LockTextbox(Txt_DisplayId)
@@ -100,6 +101,7 @@ Partial Public Class Frm_Customers3
                 Cmb_Active.Enabled = True
                 Cmb_CustomerType.Enabled = True
                 SlcMultiCombo_Zone.Enabled = True
+                SlcMultiCombo_Building.Enabled = True
                 Cmb_Default.Enabled = True
                 LockTextbox(Txt_CustomerId)
                 LockTextbox(Txt_DisplayId)
@@ -251,6 +253,8 @@ Partial Public Class Frm_Customers3
                 SlcMultiCombo_Zone.MyText = dsZone2.Tables(0).Rows(0)("customertype_name")
             End If
         End If
+        SlcMultiCombo_Building.MyId = ""
+        SlcMultiCombo_Building.MyText = ""
         Lbl_PartyNameAddressSubscription.Text = ""
         Lbl_PartyNameAddressPriceList.Text = ""
         Lbl_PartyNameAddressStatus.Text = ""
@@ -355,4 +359,27 @@ Partial Public Class Frm_Customers3
                 Grd_Discounts.Focus()
         End Select
     End Sub
+
+    ' The buildings of the list's building list (its settings' BuildingVoucherType_Id) whose name
+    ' holds the typed text (ported from Frm_Customers.9.vb).
+    Private Sub SlcMultiCombo_Building_Dropdown() Handles SlcMultiCombo_Building.Dropdown
+        If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
+        Dim cmd As New MySqlCommand("SELECT customer_type.customertype_id as 'Id', customer_type.customertype_name as 'Name' FROM customer_type WHERE ispostable=1 and company_id=@company_id and fiscalyear_id=@fiscalyear_id and vouchertype_id=@vouchertype_id and (customer_type.customertype_name like @name)", conn)
+        cmd.Parameters.AddWithValue("@company_id", Tb_CmbCompany.SelectedValue)
+        cmd.Parameters.AddWithValue("@fiscalyear_id", Tb_CmbFiscalYear.SelectedValue)
+        cmd.Parameters.AddWithValue("@vouchertype_id", BuildingVoucherType_Id)
+        cmd.Parameters.AddWithValue("@name", "%" & Replace(SlcMultiCombo_Building.MyText, "'", "") & "%")
+        Dim dt As New DataTable
+        Call New MySqlDataAdapter(cmd).Fill(dt)
+        SlcMultiCombo_Building.Table = dt
+        SlcMultiCombo_Building.DisplayMember = "Id"
+        SlcMultiCombo_Building.ColumnsToDisplay = New String() {"Id", "Name"}
+    End Sub
+
+    ' The name of a party's building ("" for none).
+    Private Function BuildingName(ByVal Building_Id As Object) As String
+        Dim cmd As New MySqlCommand("SELECT ifnull((SELECT customertype_name FROM customer_type WHERE customertype_id=@id),'')", conn)
+        cmd.Parameters.AddWithValue("@id", Building_Id)
+        Return cmd.ExecuteScalar()
+    End Function
 End Class

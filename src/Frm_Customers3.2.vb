@@ -96,6 +96,8 @@ Partial Public Class Frm_Customers3
             PartyHistory_Visible = row("PartyHistory_Visible")
             PartyBalance_Visible = row("PartyBalance_Visible")
             ZoneVoucherType_Id = row("ZoneVoucherType_Id")
+            BuildingVoucherType_Id = row("BuildingVoucherType_Id")
+            Lbl_Building.Text = row("Building_Caption")
             CustTypeVouchertype_Id = row("CustTypeVouchertype_Id")
             AutoCreateCoa_Enabled = row("AutoCreateCoa_Enabled")
             Coa_VouchertypeId = row("Coa_VouchertypeId")
@@ -918,6 +920,11 @@ Partial Public Class Frm_Customers3
                     Tlp_OtherDetail.RowStyles(Tlp_OtherDetail.GetPositionFromControl(Txt_CreditLimit).Row).Height = 0
                 End If
             End If
+
+            ' A list whose parties have a building (a lookup list, BuildingVoucherType_Id) shows its picker.
+            Lbl_Building.Visible = (BuildingVoucherType_Id <> 0)
+            SlcMultiCombo_Building.Visible = (BuildingVoucherType_Id <> 0)
+            Tlp_1.RowStyles(Tlp_1.GetPositionFromControl(Lbl_Building).Row).Height = IIf(BuildingVoucherType_Id <> 0, 32, 0)
 
             If Zone_Visible = 1 Then
                 Lbl_Zone.Visible = True

@@ -113,6 +113,8 @@ Partial Public Class Frm_Customers3
 
         SlcMultiCombo_Zone.MyId = ds_customer_fill.Tables(0).DefaultView(0).Item("zone_id")
         SlcMultiCombo_Zone.MyText = ds_customer_fill.Tables(0).DefaultView(0).Item("Zone_Name")
+        SlcMultiCombo_Building.MyId = ds_customer_fill.Tables(0).DefaultView(0).Item("Building_Id")
+        SlcMultiCombo_Building.MyText = BuildingName(ds_customer_fill.Tables(0).DefaultView(0).Item("Building_Id"))
 
 
         Cmb_LetterHead_DropDown(Me, Nothing)

@@ -175,7 +175,7 @@ Partial Public Class Frm_Customers3
                 upIns(0, 18) = "customer_address1"
                 upIns(1, 18) = "''"
                 upIns(0, 19) = "Building_Id"
-                upIns(1, 19) = 0
+                upIns(1, 19) = MyConvertToDecimal(SlcMultiCombo_Building.MyId)
                 upIns(0, 20) = "NTN"
                 upIns(1, 20) = "'" & Replace(Txt_NTN.Text, "'", "`") & "'"
                 upIns(0, 21) = "STN"
@@ -414,7 +414,7 @@ Partial Public Class Frm_Customers3
                 upIns(0, 18) = "customer_address1"
                 upIns(1, 18) = "''"
                 upIns(0, 19) = "Building_Id"
-                upIns(1, 19) = 0
+                upIns(1, 19) = MyConvertToDecimal(SlcMultiCombo_Building.MyId)
                 upIns(0, 20) = "NTN"
                 upIns(1, 20) = "'" & Replace(Txt_NTN.Text, "'", "`") & "'"
                 upIns(0, 21) = "STN"

@@ -18,6 +18,7 @@ Partial Class Frm_Customers3
         Me.Lbl_FaxNo = New System.Windows.Forms.Label()
         Me.Lbl_Cellno = New System.Windows.Forms.Label()
         Me.Lbl_Zone = New System.Windows.Forms.Label()
+        Me.Lbl_Building = New System.Windows.Forms.Label()
         Me.Lbl_LetterHead = New System.Windows.Forms.Label()
         Me.Cmb_LetterHead = New System.Windows.Forms.ComboBox()
         Me.Txt_DisplayId = New System.Windows.Forms.TextBox()
@@ -61,6 +62,7 @@ Partial Class Frm_Customers3
         Me.Txt_Folio = New System.Windows.Forms.TextBox()
         Me.Lbl_Folio = New System.Windows.Forms.Label()
         Me.SlcMultiCombo_Zone = New slcMultiCombo.slcMultiCombo()
+        Me.SlcMultiCombo_Building = New slcMultiCombo.slcMultiCombo()
         Me.Lbl_PhoneNo = New System.Windows.Forms.Label()
         Me.Lbl_Email = New System.Windows.Forms.Label()
         Me.Lbl_SecondName = New System.Windows.Forms.Label()
@@ -552,6 +554,30 @@ Partial Class Frm_Customers3
         Me.Lbl_Zone.Text = "Zone"
         Me.Lbl_Zone.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
+        'Lbl_Building
+        '
+        Me.Lbl_Building.AutoSize = True
+        Me.Lbl_Building.Font = New System.Drawing.Font("Segoe UI", 11.0!)
+        Me.Lbl_Building.ForeColor = System.Drawing.Color.DarkSlateGray
+        Me.Lbl_Building.Location = New System.Drawing.Point(3, 604)
+        Me.Lbl_Building.Name = "Lbl_Building"
+        Me.Lbl_Building.Size = New System.Drawing.Size(63, 20)
+        Me.Lbl_Building.TabIndex = 13007
+        Me.Lbl_Building.Text = "Building"
+        Me.Lbl_Building.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'SlcMultiCombo_Building
+        '
+        Me.SlcMultiCombo_Building.BackColor = System.Drawing.Color.Transparent
+        Me.SlcMultiCombo_Building.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SlcMultiCombo_Building.Location = New System.Drawing.Point(162, 608)
+        Me.SlcMultiCombo_Building.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.SlcMultiCombo_Building.MyId = ""
+        Me.SlcMultiCombo_Building.MyText = ""
+        Me.SlcMultiCombo_Building.Name = "SlcMultiCombo_Building"
+        Me.SlcMultiCombo_Building.Size = New System.Drawing.Size(280, 24)
+        Me.SlcMultiCombo_Building.TabIndex = 18
+        '
         'Lbl_LetterHead
         '
         Me.Lbl_LetterHead.Anchor = System.Windows.Forms.AnchorStyles.Left
@@ -881,11 +907,13 @@ Partial Class Frm_Customers3
         Me.Tlp_1.Controls.Add(Me.Lbl_Email, 0, 16)
         Me.Tlp_1.Controls.Add(Me.Txt_Email, 1, 16)
         Me.Tlp_1.Controls.Add(Me.Lbl_Zone, 0, 17)
+        Me.Tlp_1.Controls.Add(Me.Lbl_Building, 0, 18)
+        Me.Tlp_1.Controls.Add(Me.SlcMultiCombo_Building, 1, 18)
         Me.Tlp_1.Controls.Add(Me.Lbl_SecondName, 0, 8)
         Me.Tlp_1.Controls.Add(Me.Panel6, 1, 10)
         Me.Tlp_1.Location = New System.Drawing.Point(3, 3)
         Me.Tlp_1.Name = "Tlp_1"
-        Me.Tlp_1.RowCount = 18
+        Me.Tlp_1.RowCount = 19
         Me.Tlp_1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
         Me.Tlp_1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
         Me.Tlp_1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
@@ -904,7 +932,8 @@ Partial Class Frm_Customers3
         Me.Tlp_1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
         Me.Tlp_1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
         Me.Tlp_1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
-        Me.Tlp_1.Size = New System.Drawing.Size(449, 604)
+        Me.Tlp_1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 32.0!))
+        Me.Tlp_1.Size = New System.Drawing.Size(449, 636)
         Me.Tlp_1.TabIndex = 0
         '
         'Cmb_Gender

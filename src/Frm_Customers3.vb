@@ -103,6 +103,8 @@ Partial Public Class Frm_Customers3
     Friend WithEvents Cmd_ShowResults As System.Windows.Forms.Button
     Friend WithEvents Tlp_2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents SlcMultiCombo_Zone As slcMultiCombo.slcMultiCombo
+    Friend WithEvents Lbl_Building As System.Windows.Forms.Label
+    Friend WithEvents SlcMultiCombo_Building As slcMultiCombo.slcMultiCombo
     Friend WithEvents SlcMultiCombo_ZoneFind As slcMultiCombo.slcMultiCombo
     Friend WithEvents Chk_ZoneFind As System.Windows.Forms.CheckBox
     Friend WithEvents Lbl_ZoneFind As System.Windows.Forms.Label
@@ -410,6 +412,7 @@ Partial Public Class Frm_Customers3
     Dim PartyHistory_Visible As Integer
     Dim PartyBalance_Visible As Integer
     Dim ZoneVoucherType_Id As Integer
+    Dim BuildingVoucherType_Id As Integer
     Dim CustTypeVouchertype_Id As Integer
     ''' <summary>
     ''' With no As clause, this field is typed Object. That compiles only while Option Strict is

@@ -127,6 +127,30 @@ Public Class Customers3Tests
         F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
+    ' A party of the complaints' party list (Trade Parties, whose settings name the buildings list)
+    ' is saved with the building picked, then found again by its number.
+    Public Shared Sub PartyBuilding()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Tower Resident" : F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "LIC-TOWER-1"
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Building, "Tower")
+        F.Tb_Save.PerformClick() : Pump()
+        Dim DisplayId As String = F.Txt_DisplayId.Text
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_First.PerformClick() : Pump()
+        Invoice4Tests.AnswerInput(DisplayId)
+        F.Tb_find.PerformClick() : Pump()
+        Console.WriteLine("FOUND: " & F.Txt_CustomerName.Text & " / " & F.SlcMultiCombo_Building.MyText)
+    End Sub
+
+    <Fact>
+    Public Sub APartyOfTheComplaintsListIsGivenItsBuilding()
+        Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name='Tower Resident'); delete from customers where customer_name='Tower Resident'")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Parties", "call", "Customers3Tests.PartyBuilding", "quit")
+        Assert.Contains("FOUND: Tower Resident / Tower A" & vbLf, Output)
+        Assert.Equal("Tower A", Scalar("select t.customertype_name from customers c join customer_type t on t.customertype_id=c.Building_Id where c.customer_name='Tower Resident' and c.vouchertype_id=551"))
+    End Sub
+
     <Fact>
     Public Sub SchemesOfTheOtherTypesAreEnteredFoundEditedListedAndDeleted()
         Scalar("delete from customers where customer_id in (9210, 9211)")
