@@ -19,7 +19,7 @@ Public Class MenuTests
         "select vouchertype_id, BaseObject_Name, 'customer_type' from vouchertype_setup where BaseObject_Name='Frm_CustomerTypes') l order by 1"
 
     ' Each list screen opened from its menu item: the screen, its list and how many rows it lists
-    ' (a lookup list shows its parents and the entries under them: every row of the list).
+    ' (a lookup list shows its groups and the entries under them).
     Public Shared Sub OpenLists()
         Dim Flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim Lists As New DataTable
@@ -32,7 +32,9 @@ Public Class MenuTests
             For Each F As Form In App.mdiMain.MdiChildren.Where(Function(X) X.Visible).ToList
                 Dim Listed As Integer
                 Select Case F.GetType.Name
-                    Case "Frm_CustomerTypes" : Listed = Nodes(CType(F, Frm_CustomerTypes).Tvw_COA.Nodes).Count
+                    Case "Frm_CustomerTypes"
+                        Listed = Nodes(CType(F, Frm_CustomerTypes).Tvw_COA.Nodes).Count
+                        Console.WriteLine("ROWS: " & F.Tag & " |" & String.Join("|", Nodes(CType(F, Frm_CustomerTypes).Tvw_COA.Nodes).Select(Function(N) N.Text)) & "|")
                     Case "Frm_Customers3" : Listed = CType(F.GetType.GetField("ds_customer", Flags).GetValue(F), DataSet).Tables(0).Rows.Count
                     Case "Frm_Items3" : Listed = Nodes(CType(F, Frm_Items3).Tvw_COA.Nodes).Count
                     Case Else : Listed = Nodes(CType(F, Frm_COA).Tvw_COA.Nodes).Count(Function(N) N.Name.StartsWith("C"))
@@ -52,12 +54,15 @@ Public Class MenuTests
         Dim Expected As New List(Of String)
         Using C As MySqlConnection = Connection(), Rd As MySqlDataReader = New MySqlCommand(ListScreens, C).ExecuteReader
             While Rd.Read
-                Expected.Add(Rd.GetInt32(0) & " " & Rd.GetString(1) & " " & Scalar("select count(*) from " & Rd.GetString(2) & " where vouchertype_id=@p0 and fiscalyear_id=1 and " & If(Rd.GetString(2) = "customer_type", "company_id=1", "companies_id=1"), Rd.GetInt32(0)))
+                Expected.Add(Rd.GetInt32(0) & " " & Rd.GetString(1) & " " & Scalar("select count(*) from " & Rd.GetString(2) & " where vouchertype_id=@p0 and fiscalyear_id=1 and " & If(Rd.GetString(2) = "customer_type", "company_id=1 and (ispostable=0 or head_coaid<>0)", "companies_id=1"), Rd.GetInt32(0)))
             End While
         End Using
         Dim Output As String = Run("login", "admin", "admin", "call", "MenuTests.OpenLists", "quit")
         Assert.DoesNotContain("MSG:", Output)
         Assert.Equal(Expected, Output.Split(vbLf).Where(Function(L) L.StartsWith("LIST: ")).Select(Function(L) L.Substring(6)).ToList)
+        ' The rows the seed gives a list are in its screen's tree (where the user edits and deletes them).
+        Assert.Matches("ROWS: 112 .*\|Retail\|(.*\|)?Wholesale\|", Output)
+        Assert.Matches("ROWS: 141 .*\|City\|", Output)
         ' Among them the lists the invoices', finance and trade screens' pickers read.
         For Each L As String In {"141 Frm_CustomerTypes", "159 Frm_COA", "210 Frm_Customers3", "211 Frm_Customers3", "220 Frm_Items3", "253 Frm_Customers3", "254 Frm_Items3", "394 Frm_Customers3", "551 Frm_Customers3", "575 Frm_Items3"}
             Assert.Contains(Expected, Function(E) E.StartsWith(L & " "))
