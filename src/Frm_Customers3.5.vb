@@ -128,6 +128,7 @@ Partial Public Class Frm_Customers3
                         End If
                     End If
                     SlcMultiCombo_Coa.MyId = nextAvailableCoaId
+                    SlcMultiCombo_Coa.MyText = Me.Txt_CustomerName.Text & " (" & Txt_DisplayId.Text & ")"
                 Else
                     If SlcMultiCombo_Coa.MyId = "" And AutoCreateCoa_Enabled = 0 Then
                         MsgBox("Please select the proper Account Name", MsgBoxStyle.Critical)

@@ -147,7 +147,7 @@ Public Class Customers3Tests
         F.Tb_Add.PerformClick() : Pump()
         F.Txt_CustomerName.Text = "Shown Co" : F.Txt_CellNo.Text = "03005550101" : F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "LIC-SHOWN-1"
         F.Tb_Save.PerformClick() : Pump()
-        Console.WriteLine("SAVED: " & Shown(F, "Name") & " | " & Shown(F, "Cell No.") & " | " & Shown(F, "Zone"))
+        Console.WriteLine("SAVED: " & Shown(F, "Name") & " | " & Shown(F, "Cell No.") & " | " & Shown(F, "Zone") & " | " & Shown(F, "Party Ledger A/c."))
         F.Tb_Refresh.PerformClick() : Pump()
         F.Move_Last.PerformClick() : Pump()
         Console.WriteLine("BROWSED: " & Shown(F, "Name") & " | " & Shown(F, "Zone") & " | " & Shown(F, "Party Ledger A/c.") & " | copies " & F.FlowLayoutPanel1.Controls.Cast(Of Control).Count(Function(C) C.Name = "ROPanel"))
@@ -158,7 +158,7 @@ Public Class Customers3Tests
     Public Sub ShownCustomerIsReadableInItsReadOnlyCopy()
         Scalar("delete from customers where customer_name='Shown Co'")
         Dim Output As String = Run("login", "admin", "admin", "call", "Customers3Tests.ReadOnlyCopy", "quit")
-        Assert.Contains("SAVED: Shown Co True | 03005550101 True | City True", Output)
+        Assert.Matches("SAVED: Shown Co True \| 03005550101 True \| City True \| Shown Co \(\d+\) True", Output)
         ' One copy of each of the two panels, not one more at each record shown.
         Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True \| copies 2", Output)
     End Sub
