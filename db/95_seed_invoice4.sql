@@ -56,6 +56,9 @@ UPDATE vouchertype_trans SET PO_NoDate_Visible = 0, DeliveryDateValidity_Visible
 -- The list shows one row per invoice (compact search): its rows are ticked by a click there only,
 -- and the actions on ticked rows (approve, renumber, tag, delete, print, knock-off) work on them.
 UPDATE vouchertype_trans SET ShowResult_Compact = 1 WHERE vouchertype_id IN (200, 201, 202);
+-- Insert From loads a voucher of the type InsertFrom_VoucherTypeId names; none is named (0), so the
+-- button is off until a user names the type and turns it on in the Setup tab.
+UPDATE vouchertype_trans SET InsertFrom_Visible = 0 WHERE vouchertype_id IN (200, 201, 202);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
 -- 'Disc. Locked' (18) and 'Rate Locked' (19) are restrictions and are not granted; the limits

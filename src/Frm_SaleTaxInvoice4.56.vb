@@ -763,10 +763,10 @@ Partial Public Class Frm_SaleTaxInvoice4
         Lbl_TransportationCharges.Text = Transportation_Caption & " Charged"
 
         If InsertFrom_Visible = 1 Then
-            ' The button's text names the source voucher type. If no type matches, there is
-            ' nothing to insert from and the button stays out of sight.
+            Me.Tb_InsertFrom.Visible = True
+            ' The button's text names the source voucher type. If no type matches, the button
+            ' keeps its existing text.
             Dim Ds_VoucherType As DataSet = MyDataSet("select vouchertype_name from vouchertype where vouchertype_id=" & InsertFrom_VoucherTypeId, "vouchertype")
-            Me.Tb_InsertFrom.Visible = Ds_VoucherType.Tables(0).Rows.Count > 0
             If Ds_VoucherType.Tables(0).Rows.Count > 0 Then
                 Me.Tb_InsertFrom.Text = "Insert from " & Ds_VoucherType.Tables(0).Rows(0).Item(0)
             End If

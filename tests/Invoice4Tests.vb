@@ -1045,19 +1045,39 @@ Public Class Invoice4Tests
         Assert.Equal("-1.0000", Scalar("select group_concat(qty) from saletax_d where item_id=901").ToString)
     End Sub
 
-    ' Issue 34.3: the entry tab's Insert From, as seeded (no voucher type to insert from).
+    ' Issue 34.3: the entry tab's Insert From, as seeded (no voucher type to insert from); then the
+    ' Setup tab names Delivery Note (InsertFrom_VoucherTypeId 202) and turns it on (InsertFrom_Visible 1).
     Public Shared Sub InsertFrom()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         Console.WriteLine("INSERT FROM: " & F.Tb_InsertFrom.Available)
         If F.Tb_InsertFrom.Available Then F.Tb_InsertFrom.PerformClick() : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_Setup : Pump(0.2)
+        For Each Setting As String In {"InsertFrom_VoucherTypeId:202", "InsertFrom_Visible:1"}
+            F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Setting.Split(":"c)(0)).Cells(1)
+            AnswerInput(Setting.Split(":"c)(1))
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+            Pump(0.2)
+        Next
+        F.Close() : Pump()
+    End Sub
+
+    ' Delivery note 1 inserted into the sale invoice screen, opened again with the new setup.
+    Public Shared Sub InsertFromDeliveryNote()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        AnswerInput("1")
+        F.Tb_InsertFrom.PerformClick() : Pump()
+        Console.WriteLine("INSERTED: " & F.Tb_InsertFrom.Text & " " & F.Txt_Ref.Text & " " & F.SlcMultiCombo_Customer.MyText & " " & F.Grd_SaleTax.Rows.Count)
     End Sub
 
     <Fact>
-    Public Sub InsertFromIsOfferedOnlyWithItsVoucherType()
+    Public Sub InsertFromIsOffUntilTheSetupNamesItsVoucherType()
         MakeData()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.InsertFrom", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote",
+                                   "open", "Sale Invoice", "call", "Invoice4Tests.InsertFrom", "open", "Sale Invoice", "call", "Invoice4Tests.InsertFromDeliveryNote", "quit")
+        Scalar("update vouchertype_trans set InsertFrom_Visible=0, InsertFrom_VoucherTypeId=0 where vouchertype_id=200")
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("INSERT FROM: False", Output)
+        Assert.Contains("INSERTED: Insert from Delivery Note DN-1 Inv4 Alpha Stores 2", Output)
     End Sub
 
     ' Issue 34.4: a line's item history, closed by its Close button; then the invoice takes a click.
