@@ -5,11 +5,12 @@ INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_Vou
  (400, 'Trial Balance', 8, 0, 1, 400),
  (401, 'Worksheet', 8, 0, 1, 401);
 
--- rpt_TrialAcc: 2-column (5), 4/6-column (3), comparative (2), monthly (2).
+-- rpt_TrialAcc: 2-column (5), 4/6-column (3), comparative (2), monthly (2). The captions keep the
+-- designer's access key (Alt+6 shows the 6 columns).
 INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name,
     PrintType1_Id, PrintType1_caption, PrintType3_Id, PrintType3_caption,
     PrintType5_Id, PrintType5_caption, PrintType6_Id, PrintType6_caption, tag_visible, Tag_VoucherTypeId)
-VALUES (400, 1, 1, 'rpt_TrialAcc', 5, 'Closing Balances', 3, '6 Columns', 2, 'Comparative', 2, 'Monthly', 0, 0);
+VALUES (400, 1, 1, 'rpt_TrialAcc', 5, 'Closing Balances', 3, '&6 Columns', 2, 'Comparative', 2, 'Monthly', 0, 0);
 
 -- rpt_Worksheet reads no settings row; it is found in vouchertype_reports. Its layout comes
 -- from options.AccWS_Id (1 = Dsr_WorkSheetAcc, the only one).

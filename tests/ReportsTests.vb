@@ -101,6 +101,8 @@ Public Class ReportsTests
         Dim Comparative As Boolean = TradesTests.InSight(F.Cmd_2ColComparitive)
         F.FlowLayoutPanel1.ScrollControlIntoView(F.Cmd_Show6Col_Monthly) : Pump()
         Console.WriteLine("TRIAL: " & Comparative & " " & TradesTests.InSight(F.Cmd_Show6Col_Monthly))
+        ' Issue 36 (4): 6 Columns keeps the designer's access key Alt+6 (SendKeys reaches no window here).
+        Console.WriteLine("ALT6: " & Control.IsMnemonic("6"c, F.Cmd_Show6Col.Text))
         Dim R As rpt_TrialReverseStock = TradesTests.OpenOnFullScreen(Of rpt_TrialReverseStock)("Reverse Stock Balance")
         Console.WriteLine("REVERSE: " & TradesTests.InSight(R) & " " & (R.Tb_Main.Right <= R.ClientSize.Width))
     End Sub
@@ -109,6 +111,7 @@ Public Class ReportsTests
     Public Sub TrialBalanceButtonsAndReverseStockBalanceAreInSight()
         Dim Output As String = RunAsAdmin("call", "ReportsTests.ReportButtonsInSight", "quit")
         Assert.Contains("TRIAL: True True", Output)
+        Assert.Contains("ALT6: True", Output)
         Assert.Contains("REVERSE: True True", Output)
     End Sub
 
