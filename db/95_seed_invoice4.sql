@@ -80,14 +80,15 @@ SELECT 2, 'Paid by Party' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM freightpaidb
 -- admin's layout of the entry tab (the screen keeps each user's panel bounds here; without a row
 -- every panel starts as a 200 x 200 box at 20, 20): 1 header (below the toolbar), 2 lines,
 -- 4 settlement, 5 totals, 7 attachments and 8 asset tags (both shown as the screen opens: below the
--- lines, not over the toolbar).
+-- lines, not over the toolbar). The totals panel wraps its rows (each 360 wide) into columns and does
+-- not scroll: one column of 360, high enough to reach the Grand Total, within a 1280 x 1024 screen.
 INSERT INTO vouchertype_sizelocation (User_Id, Vouchertype_Id, Object_Id, `left`, Top, Width, Height, `right`, bottom)
 SELECT 1, v.vouchertype_id, o.Object_Id, o.l, o.t, o.w, o.h, '', ''
   FROM vouchertype v
   CROSS JOIN (SELECT 1 AS Object_Id, '20' AS l, '45' AS t, '1000' AS w, '230' AS h
-              UNION ALL SELECT 2, '20', '285', '760', '330'
-              UNION ALL SELECT 4, '790', '285', '230', '150'
-              UNION ALL SELECT 5, '790', '445', '230', '300'
+              UNION ALL SELECT 2, '20', '285', '620', '330'
+              UNION ALL SELECT 4, '650', '285', '230', '150'
+              UNION ALL SELECT 5, '650', '445', '360', '420'
               UNION ALL SELECT 7, '330', '620', '302', '158'
               UNION ALL SELECT 8, '20', '620', '302', '329') o
  WHERE v.vouchertype_id IN (200, 201, 202);

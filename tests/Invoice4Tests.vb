@@ -481,6 +481,18 @@ Public Class Invoice4Tests
         Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
     End Sub
 
+    ' Issue 35 (1): the totals and the Grand Total are in sight on a 1280 x 1024 screen.
+    Public Shared Sub TotalsInSight()
+        Dim F As Frm_SaleTaxInvoice4 = TradesTests.OpenOnFullScreen(Of Frm_SaleTaxInvoice4)("Sale Invoice")
+        Console.WriteLine("TOTALS: " & TradesTests.InSight(F.Txt_SubTotalBeforeTax) & " " & TradesTests.InSight(F.Txt_GrandTotal))
+    End Sub
+
+    <Fact>
+    Public Sub TotalsAndGrandTotalAreInSight()
+        MakeData()
+        Assert.Contains("TOTALS: True True", Run("login", "admin", "admin", "call", "Invoice4Tests.TotalsInSight", "quit"))
+    End Sub
+
     ' Two invoices of a party; then the history of a line's item.
     Public Shared Sub SidePanels()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
