@@ -97,3 +97,19 @@ fi
 # Mono's file dialog opens on the user's Desktop folder and stops at '"<home>/Desktop" does not
 # exist' where the folder is missing (a fresh machine's root has none).
 mkdir -p "$HOME/Desktop"
+
+# The screens' font, "Microsoft Sans Serif" 8.25, is not on Linux: fontconfig gave Mono DejaVu Sans,
+# which measures 7 x 14 for the designers' 6 x 13, so Mono scaled every screen by 7/6 and controls
+# placed side by side overlapped (Hotel Services' Show Results lay under its finder table).
+# Liberation Sans (Debian's fonts-liberation, Arial's metrics) measures 6 x 13: the screens keep
+# their designed sizes.
+cat > /etc/fonts/conf.d/60-dornemex-mssansserif.conf <<'XML'
+<?xml version="1.0"?>
+<!DOCTYPE fontconfig SYSTEM "fonts.dtd">
+<fontconfig>
+  <alias binding="same">
+    <family>Microsoft Sans Serif</family>
+    <accept><family>Liberation Sans</family></accept>
+  </alias>
+</fontconfig>
+XML

@@ -977,6 +977,18 @@ Public Class TradesTests
         Assert.Contains("LIST: True", Output)
     End Sub
 
+    ' Issue 35 (1): Hotel Services' Show Results is in sight, not under the finder table beside it.
+    Public Shared Sub HotelListColumns()
+        Dim F As Frm_HotelService_Trans = OpenOnFullScreen(Of Frm_HotelService_Trans)("Hotel Services")
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        Console.WriteLine("SHOW: " & InSight(F.Cmd_ShowResults) & " " & F.TableLayoutPanel1.Bounds.IntersectsWith(F.Cmd_ShowResults.Bounds))
+    End Sub
+
+    <Fact>
+    Public Sub HotelServicesShowResultsIsBesideItsFinder()
+        Assert.Contains("SHOW: True False", Run("login", "admin", "admin", "call", "TradesTests.HotelListColumns", "quit"))
+    End Sub
+
     ' Issue 35 (2): after Add the entry's second column (COD, weight) is in sight.
     Public Shared Sub ShipmentColumns()
         Dim F As Frm_ShipmentCollection = OpenOnFullScreen(Of Frm_ShipmentCollection)("Shipments")
