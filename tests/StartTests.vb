@@ -84,7 +84,9 @@ Public Class StartTests
     ' the user picks Ignore.
     Public Shared Sub PrintPreviewFailsWithAMessage()
         RemoveHandler Application.ThreadException, AddressOf Program.Unhandled
-        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        ' Opened in a main window as wide as the screen, as the window manager shows it (the
+        ' toolbar's Print is otherwise in its overflow, where a click does not reach it).
+        Dim F As Frm_SaleTaxInvoice4 = TradesTests.OpenOnFullScreen(Of Frm_SaleTaxInvoice4)("Sale Invoice")
         Invoice4Tests.MakeInvoice(F, "Alpha", "PO-26", "Widget:1")
         Click(F.Tb_Print)
         Pump(3)
@@ -94,7 +96,7 @@ Public Class StartTests
     <Fact>
     Public Sub AnErrorInAScreenShowsItsMessageAndTheProgramGoesOn()
         Invoice4Tests.MakeData()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "StartTests.PrintPreviewFailsWithAMessage", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "call", "StartTests.PrintPreviewFailsWithAMessage", "quit")
         Assert.Matches("MSG: (Access denied|Cannot find the specified file)" & vbLf & "GOES ON: True True", Output)
     End Sub
 End Class
