@@ -339,7 +339,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
 
         ' A nonzero FiscalYear_id or Company_Id from the session overrides the combo. At 0 the
         ' combo's value is used.
-        sqlCmd_JV = New MySqlCommand("SELECT scheduled_trans_m.* FROM scheduled_trans_m  WHERE  (scheduled_trans_m.vouchertype_id = (" & Me.Tag & ")) " & _
+        sqlCmd_JV = New MySqlCommand("SELECT scheduled_trans_m.*, customers.customer_name as Party_name FROM scheduled_trans_m inner join customers on scheduled_trans_m.party_id=customers.customer_id  WHERE  (scheduled_trans_m.vouchertype_id = (" & Me.Tag & ")) " & _
                                     IIf(FiscalYear_id = 0, " and scheduled_trans_m.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, " and scheduled_trans_m.fiscalyear_id=" & FiscalYear_id) & _
                                    IIf(Company_Id = 0, " and scheduled_trans_m.company_id=" & Cmb_Company.SelectedValue, " and scheduled_trans_m.company_id=" & Company_Id) & " order by Display_Id", conn)
         da_JV.SelectCommand = sqlCmd_JV
