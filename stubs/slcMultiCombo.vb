@@ -272,6 +272,15 @@ Namespace slcMultiCombo
             e.SuppressKeyPress = True
         End Sub
 
+        ' Enter while the list is open picks its row before the form's AcceptButton can take it.
+        Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+            If keyData = Keys.Enter AndAlso _grid.Visible AndAlso _grid.CurrentCell IsNot Nothing Then
+                Pick(_grid.CurrentCell.RowIndex)
+                Return True
+            End If
+            Return MyBase.ProcessCmdKey(msg, keyData)
+        End Function
+
         Private Sub Text_LostFocus(sender As Object, e As EventArgs)
             ' Focus may only be passing to the list; decide once it has settled.
             If IsHandleCreated Then BeginInvoke(New MethodInvoker(AddressOf AfterTextLostFocus)) Else OnLostFocus(EventArgs.Empty)
