@@ -80,6 +80,7 @@ Partial Public Class Frm_COA
             Tb_Delete.Visible = False
             Tb_Edit.Visible = False
             Flp1.Visible = False
+            Txt_Ispostable.Text = ""
             ' A top-level node only allows adding, so the detail panel is hidden and nothing is
             ' loaded.
             Exit Sub
