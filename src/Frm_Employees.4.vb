@@ -69,6 +69,10 @@ Partial Public Class Frm_Employees
         Fill_Setup(ds)
         Tb_Navigation.Visible = IIf(NavigationBar_Visible = 1, True, False)
         FillComboBox(Cmb_Gender, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where VoucherType_Id=" & Gender_VoucherTypeId & " order by customertype_name", "")
+        Dim Levels As New DataTable, LevelCmd As New MySqlCommand("select 0 as customertype_id, '' as customertype_name union select customertype_id, customertype_name from customer_type where VoucherType_Id=@list order by customertype_name", conn)
+        LevelCmd.Parameters.AddWithValue("@list", QualificationLevel_VoucherTypeId)
+        Call New MySqlDataAdapter(LevelCmd).Fill(Levels)
+        CType(Grd_Qualification.Columns("Level"), DataGridViewComboBoxColumn).DataSource = Levels
         If StartupTab_Name <> "" AndAlso Tab_Main.TabPages.ContainsKey(StartupTab_Name) Then Tab_Main.SelectedTab = Tab_Main.TabPages(StartupTab_Name)
         SetRecordStatus("lock")
         Tb_Refresh_Click(Me, Nothing)
@@ -91,7 +95,8 @@ Partial Public Class Frm_Employees
     Private Sub Setup_Grids()
         Grd_Qualification.ColumnCount = 0
         For Each C As String In {"Trans #", "School/University", "Qualification", "QualificationLevel_Id", "Level", "YearOfPassing_Date", "Class", "Percentage", "Subjects Major/Optional", "Edit_Status"}
-            CreateTextBoxCol(Grd_Qualification, C, Not (C = "Trans #" Or C = "QualificationLevel_Id" Or C = "Edit_Status"))
+            ' The level is picked from the list of the settings (QualificationLevel_VoucherTypeId).
+            If C = "Level" Then Grd_Qualification.Columns.Add(New DataGridViewComboBoxColumn With {.Name = C, .ValueMember = "customertype_name", .DisplayMember = "customertype_name"}) Else CreateTextBoxCol(Grd_Qualification, C, Not (C = "Trans #" Or C = "QualificationLevel_Id" Or C = "Edit_Status"))
         Next
         Grd_Qualification.Columns("YearOfPassing_Date").HeaderText = "Year of Passing"
         Grd_Experience.ColumnCount = 0
@@ -301,6 +306,8 @@ Partial Public Class Frm_Employees
         Dim G As DataGridView = sender
         If e.RowIndex < 0 Or AddorEdit = "" Then Exit Sub
         If G.Columns(e.ColumnIndex).Name = "Edit_Status" Then Exit Sub
+        ' A level picked from the list sets the id the save writes.
+        If G.Columns(e.ColumnIndex).Name = "Level" Then G.Rows(e.RowIndex).Cells("QualificationLevel_Id").Value = CType(CType(G.Columns(e.ColumnIndex), DataGridViewComboBoxColumn).DataSource, DataTable).Rows.Cast(Of DataRow).First(Function(L) L("customertype_name").Equals(G.Rows(e.RowIndex).Cells(e.ColumnIndex).Value))("customertype_id")
         If G.Rows(e.RowIndex).Cells("Edit_Status").Value = Detail_EditStatus.Original Then G.Rows(e.RowIndex).Cells("Edit_Status").Value = Detail_EditStatus.Edited
     End Sub
 
