@@ -534,6 +534,9 @@ Public Class FinanceTests
         Console.WriteLine("INSTALMENTS: " & F.Grd_Schedule.Rows.Count & " DIFF: " & F.Txt_Difference.Text)
         F.Tb_Save.PerformClick() : Pump()
         Hold()
+        ' Issue 41 (4): Refresh, then Move Last shows the saved schedule.
+        F.Tb_Refresh.PerformClick() : F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("LAST: " & F.SlcMultiCombo_Party.MyText)
         F.Tb_find.PerformClick() : Pump()
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
@@ -549,6 +552,7 @@ Public Class FinanceTests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Difference Found", Output)
         Assert.Contains("INSTALMENTS: 3 DIFF: 0.00", Output)
+        Assert.Contains("LAST: Customer Alpha", Output)
         Assert.Equal(Before + 1, CLng(Scalar("select count(*) from scheduled_trans_m")))
         Dim Id As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m")
         Assert.Equal(3L, CLng(Scalar("select count(*) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
@@ -825,6 +829,12 @@ Public Class FinanceTests
         ' A line without a subscribable is refused by the dialog.
         OnDialog(Of Global.DORNEMEX.Frm_SubscriptionAddEdit)(Sub(D)
                                                                   Press(D.Cmd_Save)
+                                                                  ' Issue 41 (5): Enter in the open list picks its row, not Save.
+                                                                  D.SlcMultiCombo_Subscribable.MyText = "Internet 10MB"
+                                                                  GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D.SlcMultiCombo_Subscribable, Nothing)
+                                                                  Dim Box As TextBox = D.SlcMultiCombo_Subscribable.Controls.OfType(Of TextBox).First
+                                                                  If Not Box.PreProcessMessage(Message.Create(Box.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero)) Then GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyEventArgs(Keys.Enter)})
+                                                                  Console.WriteLine("PICKED: " & D.SlcMultiCombo_Subscribable.MyId & " " & D.Visible)
                                                                   Press(D.Cmd_Cancel)
                                                               End Sub)
         F.Tb_AddD.PerformClick() : Pump()
@@ -858,6 +868,7 @@ Public Class FinanceTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select the subscribable", Output)
+        Assert.Contains("PICKED: 3951 True", Output)
         Assert.Contains("LINES: 2", Output)
         Assert.Matches("RESULTS: ([2-9]|\d\d)", Output)
         Dim Id As Object = Scalar("select max(subscriptionm_id) from subscription_m where remarks='Alpha services'")

@@ -69,6 +69,7 @@ Public Class Masters1Tests
         Assert.Equal(1L, CLng(Scalar("select count(*) from coa_d where coa_id=@p0", Bank)))
         Assert.Equal(-1200D, CDec(Scalar("select open_amount from coa_d where coa_id=@p0", Bank)))
         Assert.Matches("BALANCE: .*1,200\.00", Output)
+        Assert.Contains("ADD UNDER GROUP: Assets", Output)
     End Sub
 
     ' The open dialog of the given class (a modal window the screen showed).
@@ -232,6 +233,38 @@ Public Class Masters1Tests
         Assert.Equal(0L, CLng(Scalar("select count(*) from employees_m where FirstName='Zubair' and SecondName='E'")))
     End Sub
 
+    ' Issue 41 (7): a level typed in the Qualification Levels list, picked in a qualification row.
+    <Fact>
+    Public Sub EmployeeQualificationLevelIsPickedFromItsList()
+        Scalar("delete from employee_qualifications where Qualification='Degree Q'; delete from employees_m where SecondName='Q'; delete from customer_type where customertype_name='Masters Q'")
+        Scalar("update users set Logged_In=0 where user_name='admin'")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Qualification Levels", "call", "Masters1Tests.QualificationLevel", "open", "Employees", "call", "Masters1Tests.EmployeeLevel", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LEVEL SHOWN: Masters Q", Output)
+        Assert.Equal(CLng(Scalar("select customertype_id from customer_type where customertype_name='Masters Q'")), CLng(Scalar("select QualificationLevel_Id from employee_qualifications where Qualification='Degree Q'")))
+    End Sub
+
+    Public Shared Sub QualificationLevel()
+        OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
+                                                  D.Txt_Name.Text = "Masters Q"
+                                                  Press(D.Cmd_Ok)
+                                              End Sub)
+        Click(Screen(Of Frm_CustomerTypes)().Tb_AddParent)
+    End Sub
+
+    Public Shared Sub EmployeeLevel()
+        Dim F As Frm_Employees = Screen(Of Frm_Employees)()
+        Click(F.Tb_Add)
+        F.Cmb_Salutation.Text = "Mr."
+        F.Txt_FirstName.Text = "Level"
+        F.Txt_SecondName.Text = "Q"
+        Click(F.Tb_AddQualification)
+        TypeCell(F.Grd_Qualification, 0, "Qualification", "Degree Q")
+        TypeCell(F.Grd_Qualification, 0, "Level", "Masters Q")
+        Click(F.Tb_Save)
+        Console.WriteLine("LEVEL SHOWN: " & F.Grd_Qualification.Rows(0).Cells("Level").FormattedValue)
+    End Sub
+
     <Fact>
     Public Sub EmployeesSetupGridEditWritesSettingsRow()
         Dim Kept As Object = Scalar("select ftpServer_address from vouchertype_emp where company_id=1 and fiscalyear_id=1 and vouchertype_id=63")
@@ -359,6 +392,13 @@ Public Class Masters1Tests
         ' The opening line is the account's balance.
         Press(F.Cmd_ShowPartyHistory)
         Console.WriteLine("BALANCE: " & F.Lbl_PartyBalance.Text)
+        ' Issue 41 (6): from the postable account to a group, Add opens its dialog.
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes("T1")
+        OnDialog(Of Frm_CoaAddEdit)(Sub(D)
+                                        Console.WriteLine("ADD UNDER GROUP: " & F.Tvw_COA.SelectedNode.Text)
+                                        Press(D.Cmd_Cancel)
+                                    End Sub)
+        Click(F.Tb_Add)
     End Sub
 #End Region
 
