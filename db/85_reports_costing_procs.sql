@@ -7,6 +7,7 @@ DROP PROCEDURE IF EXISTS proc_ItemPerpetualAVCO_v3 $$
 -- the lines of its stock vouchers (StkLedgerEffect 1) in date order; a line that brings stock in
 -- adds qty x rate to the stock value, a line that takes it out is costed at the running average
 -- (saletax_d.cost, per rate unit, as the screens read it: qty*unit_equalto*cost/rate_unitequalto).
+-- The item's opening (items_opening, as its screen's opening grid enters it) starts the stock and value.
 -- Each line keeps the running balance (balqty, smallest unit), which the screens' error list reads.
 CREATE PROCEDURE proc_ItemPerpetualAVCO_v3(IN v_itemId BIGINT, IN v_FiscalYearId BIGINT, IN v_CompanyId BIGINT)
 BEGIN
@@ -21,6 +22,11 @@ BEGIN
        AND m.StkLedgerEffect = 1 AND d.qty <> 0
      ORDER BY m.dated, d.qty < 0, d.saletaxd_id;
   DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
+  SELECT IFNULL(SUM(qty * IF(unit_equalto = 0, 1, unit_equalto)), 0), IFNULL(SUM(Amount), 0) INTO v_stock, v_value
+    FROM items_opening WHERE item_id = v_itemId;
+  IF v_stock > 0 THEN
+    SET v_avg = v_value / v_stock;
+  END IF;
   OPEN cur;
   walk: LOOP
     FETCH cur INTO v_id, v_qty, v_runit;
