@@ -51,21 +51,25 @@ END $$
 
 DROP PROCEDURE IF EXISTS proc_StockEntry_CompanyFiscalYear $$
 -- Rebuilds the stock table (v_StocksTable_Name) from every stock voucher of a company and fiscal
--- year, as the invoice screens write it for one voucher (proc_StockEntry, entry type 2).
+-- year, as the invoice screens write it for one voucher (proc_StockEntry, entry type 2), and from
+-- the openings of its items, as the item screen writes them where its list posts stock (entry type 1).
 CREATE PROCEDURE proc_StockEntry_CompanyFiscalYear(IN v_companyid INT, IN v_fiscalyearid INT, IN v_StocksTable_Name VARCHAR(64))
 BEGIN
-  DECLARE v_done INT DEFAULT 0;
+  DECLARE v_done, v_type INT DEFAULT 0;
   DECLARE v_id BIGINT;
-  DECLARE cur CURSOR FOR SELECT saletaxm_id FROM saletax_m
-    WHERE companies_id = v_companyid AND fiscalyear_id = v_fiscalyearid AND StkLedgerEffect = 1;
+  DECLARE cur CURSOR FOR SELECT 2, saletaxm_id FROM saletax_m
+    WHERE companies_id = v_companyid AND fiscalyear_id = v_fiscalyearid AND StkLedgerEffect = 1
+    UNION ALL SELECT 1, o.itemsopening_id FROM items_opening o JOIN items i ON i.item_id = o.item_id
+      JOIN vouchertype_item s ON s.vouchertype_id = i.VoucherType_Id AND s.company_id = i.companies_id AND s.fiscalyear_id = i.fiscalyear_id
+    WHERE i.companies_id = v_companyid AND i.fiscalyear_id = v_fiscalyearid AND s.StockEntries = 1;
   DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
   OPEN cur;
   walk: LOOP
-    FETCH cur INTO v_id;
+    FETCH cur INTO v_type, v_id;
     IF v_done = 1 THEN
       LEAVE walk;
     END IF;
-    CALL proc_StockEntry(2, v_id, v_StocksTable_Name);
+    CALL proc_StockEntry(v_type, v_id, v_StocksTable_Name);
   END LOOP;
   CLOSE cur;
 END $$

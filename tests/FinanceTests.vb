@@ -615,7 +615,7 @@ Public Class FinanceTests
                "delete from scheduled_trans_m where Party_Id in (select customer_id from customers where customer_name='Ledger Customer'); " &
                "delete from financials where m_id in (select saletaxm_id from saletax_d where item_id in (select item_id from items where item_name='Ledger Item')); " &
                "delete from saletax_m where saletaxm_id in (select saletaxm_id from saletax_d where item_id in (select item_id from items where item_name='Ledger Item')); " &
-               "delete from saletax_d where item_id in (select item_id from items where item_name='Ledger Item'); delete from items_unit where item_id in (select item_id from items where item_name='Ledger Item'); " &
+               "delete from saletax_d where item_id in (select item_id from items where item_name='Ledger Item'); delete from items_opening where item_id in (select item_id from items where item_name='Ledger Item'); delete from items_unit where item_id in (select item_id from items where item_name='Ledger Item'); " &
                "delete from items where item_name='Ledger Item'; delete from coa where coa_id in (select customer_coaid from customers where customer_name like 'Ledger %'); delete from customers where customer_name like 'Ledger %'")
     End Sub
 
@@ -1049,6 +1049,56 @@ Public Class FinanceTests
             Assert.DoesNotContain("ERROR:", Output)
             Assert.Contains("COSTED: 60.0000", Output)
             Assert.Contains("LOGGED: Purchase Invoice 10 0 | Sale Invoice 4 60", Output)
+        Finally
+            RemoveLedgerData()
+        End Try
+    End Sub
+    ' Issue 40 points 4, 5: the item's opening of 30 at 60 entered in its opening grid, 20 bought at 55,
+    ' 12 sold; then the income statement's Update Costing and the Stock Balance.
+    Public Shared Sub NewOpening()
+        Dim I As Global.DORNEMEX.Frm_Items3 = Screen(Of Global.DORNEMEX.Frm_Items3)()
+        Press(I.Cmd_Refresh) : Pump()
+        I.Tvw_COA.SelectedNode = I.Tvw_COA.Nodes.Cast(Of TreeNode).First(Function(N) N.Text.StartsWith("Ledger Item (")) : Pump()
+        I.Tab_Main.SelectedTab = I.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+        OnDialog(Of Global.DORNEMEX.Frm_ItemsAddEdit3)(Sub(D)
+                                                          D.Txt_Qty.Text = "30" : D.Cmb_Unit.SelectedIndex = 0 : D.Txt_Rate.Text = "60" : D.Cmb_RateUnit.SelectedIndex = 0
+                                                          D.Cmd_Ok.PerformClick()
+                                                      End Sub)
+        I.Tb_AddItemsOpeningD.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub OpeningPurchase()
+        NewInvoice("Ledger Supplier", "20", "55")
+    End Sub
+
+    Public Shared Sub OpeningSale()
+        NewInvoice("Ledger Customer", "12", "100")
+    End Sub
+
+    Public Shared Sub OpeningCostScenario()
+        Dim Item As Object = Scalar("select item_id from items where item_name='Ledger Item'")
+        Press(Screen(Of Global.DORNEMEX.rpt_UpdateCost_Seq)().Cmd_UpdateAverageCosting)
+        WaitFor(Function() Messages.Any(Function(M) M.StartsWith("Started at")), 30)
+        Console.WriteLine("SALE COST: " & Scalar("select concat(round(cost, 2), ' bal ', round(balqty)) from saletax_d where item_id=@p0 and qty<0", Item))
+        Dim B As Global.DORNEMEX.rpt_TrialStock3 = Screen(Of Global.DORNEMEX.rpt_TrialStock3)()
+        Press(B.Cmd_Refresh)
+        B.Tvw_COA.Nodes.Find("C" & Item, True)(0).Checked = True
+        Press(B.Cmd_Level0Report)
+        Console.WriteLine("STOCK BALANCE: " & Scalar("select round(BalQtyC) from tmp_stktrialclosingonly where user_id=1 and item_id=@p0", Item))
+    End Sub
+
+    <Fact>
+    Public Sub OpeningStockSurvivesUpdateCostingAndCountsInTheAverage()
+        RemoveLedgerData()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Suppliers", "call", "FinanceTests.NewSupplier",
+                                       "open", "Items (invoices)", "call", "FinanceTests.NewItem", "call", "FinanceTests.NewOpening", "open", "Purchase Invoice", "call", "FinanceTests.OpeningPurchase",
+                                       "open", "Sale Invoice", "call", "FinanceTests.OpeningSale",
+                                       "open", "Income Statement", "open", "Stock Balance", "call", "FinanceTests.OpeningCostScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            ' (30 x 60 + 20 x 55) / 50 = 58; 30 + 20 - 12 = 38.
+            Assert.Contains("SALE COST: 58.00 bal 38", Output)
+            Assert.Contains("STOCK BALANCE: 38", Output)
         Finally
             RemoveLedgerData()
         End Try
