@@ -232,7 +232,7 @@ IIf(Cmb_VoucherType.Text = "", "", " and log_updatecosting.Vouchertype_Id=" & Cm
 
     End Sub
 
-    Private Sub Grd_Log_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Log.CellContentDoubleClick
+    Private Sub Grd_Log_CellContentDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_Log.CellDoubleClick
         ' Dispatches on the header text, so it depends on the aliases in the result query.
         Select Case Grd_Log.Columns(Grd_Log.CurrentCellAddress.X).HeaderText
             Case "Doc #"

@@ -1109,9 +1109,17 @@ Public Class FinanceTests
         Console.WriteLine("SHOW RESULT IN SIGHT: " & F.ClientRectangle.Contains(F.Cmd_ShowResult.Bounds))
         Press(F.Cmd_ShowResult)
         Console.WriteLine("LOG ROWS: " & F.Grd_Log.Rows.Count)
-        ' Open the logged voucher from its "Doc #" cell.
-        F.Grd_Log.CurrentCell = F.Grd_Log.Rows(0).Cells("Doc #")
-        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Log, {New DataGridViewCellEventArgs(F.Grd_Log.CurrentCell.ColumnIndex, 0)})
+        ' Open the logged voucher by double-clicking its "Doc #" cell: the pointer on the cell, and the
+        ' presses and releases posted to the grid's window and dispatched by the message loop, as X's are.
+        Dim Cell As Drawing.Rectangle = F.Grd_Log.GetCellDisplayRectangle(F.Grd_Log.Columns("Doc #").Index, 0, False)
+        Dim At As New Drawing.Point(Cell.Left + Cell.Width \ 2, Cell.Top + Cell.Height \ 2)
+        Cursor.Position = F.Grd_Log.PointToScreen(At)
+        Dim XplatUI As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Msg As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim Post As MethodInfo = XplatUI.GetMethod("PostMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        For Each M As Integer In {&H201, &H202, &H203, &H202}
+            Post.Invoke(Nothing, {F.Grd_Log.Handle, [Enum].ToObject(Msg, M), New IntPtr(If(M = &H202, 0, 1)), New IntPtr(At.Y << 16 Or At.X)})
+        Next
         Pump(1)
         Dim Opened As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).FirstOrDefault
         Console.WriteLine("OPENED: " & If(Opened Is Nothing, "", Opened.Txt_Description.Text))
