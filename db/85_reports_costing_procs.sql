@@ -7,6 +7,7 @@ DROP PROCEDURE IF EXISTS proc_ItemPerpetualAVCO_v3 $$
 -- the lines of its stock vouchers (StkLedgerEffect 1) in date order; a line that brings stock in
 -- adds qty x rate to the stock value, a line that takes it out is costed at the running average
 -- (saletax_d.cost, per rate unit, as the screens read it: qty*unit_equalto*cost/rate_unitequalto).
+-- The item's opening (items_opening, as its screen's opening grid enters it) starts the stock and value.
 -- Each line keeps the running balance (balqty, smallest unit), which the screens' error list reads.
 CREATE PROCEDURE proc_ItemPerpetualAVCO_v3(IN v_itemId BIGINT, IN v_FiscalYearId BIGINT, IN v_CompanyId BIGINT)
 BEGIN
@@ -21,6 +22,11 @@ BEGIN
        AND m.StkLedgerEffect = 1 AND d.qty <> 0
      ORDER BY m.dated, d.qty < 0, d.saletaxd_id;
   DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
+  SELECT IFNULL(SUM(qty * IF(unit_equalto = 0, 1, unit_equalto)), 0), IFNULL(SUM(Amount), 0) INTO v_stock, v_value
+    FROM items_opening WHERE item_id = v_itemId;
+  IF v_stock > 0 THEN
+    SET v_avg = v_value / v_stock;
+  END IF;
   OPEN cur;
   walk: LOOP
     FETCH cur INTO v_id, v_qty, v_runit;
@@ -45,21 +51,25 @@ END $$
 
 DROP PROCEDURE IF EXISTS proc_StockEntry_CompanyFiscalYear $$
 -- Rebuilds the stock table (v_StocksTable_Name) from every stock voucher of a company and fiscal
--- year, as the invoice screens write it for one voucher (proc_StockEntry, entry type 2).
+-- year, as the invoice screens write it for one voucher (proc_StockEntry, entry type 2), and from
+-- the openings of its items, as the item screen writes them where its list posts stock (entry type 1).
 CREATE PROCEDURE proc_StockEntry_CompanyFiscalYear(IN v_companyid INT, IN v_fiscalyearid INT, IN v_StocksTable_Name VARCHAR(64))
 BEGIN
-  DECLARE v_done INT DEFAULT 0;
+  DECLARE v_done, v_type INT DEFAULT 0;
   DECLARE v_id BIGINT;
-  DECLARE cur CURSOR FOR SELECT saletaxm_id FROM saletax_m
-    WHERE companies_id = v_companyid AND fiscalyear_id = v_fiscalyearid AND StkLedgerEffect = 1;
+  DECLARE cur CURSOR FOR SELECT 2, saletaxm_id FROM saletax_m
+    WHERE companies_id = v_companyid AND fiscalyear_id = v_fiscalyearid AND StkLedgerEffect = 1
+    UNION ALL SELECT 1, o.itemsopening_id FROM items_opening o JOIN items i ON i.item_id = o.item_id
+      JOIN vouchertype_item s ON s.vouchertype_id = i.VoucherType_Id AND s.company_id = i.companies_id AND s.fiscalyear_id = i.fiscalyear_id
+    WHERE i.companies_id = v_companyid AND i.fiscalyear_id = v_fiscalyearid AND s.StockEntries = 1;
   DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
   OPEN cur;
   walk: LOOP
-    FETCH cur INTO v_id;
+    FETCH cur INTO v_type, v_id;
     IF v_done = 1 THEN
       LEAVE walk;
     END IF;
-    CALL proc_StockEntry(2, v_id, v_StocksTable_Name);
+    CALL proc_StockEntry(v_type, v_id, v_StocksTable_Name);
   END LOOP;
   CLOSE cur;
 END $$

@@ -619,7 +619,7 @@ Public Class FinanceTests
                "delete from scheduled_trans_m where Party_Id in (select customer_id from customers where customer_name='Ledger Customer'); " &
                "delete from financials where m_id in (select saletaxm_id from saletax_d where item_id in (select item_id from items where item_name='Ledger Item')); " &
                "delete from saletax_m where saletaxm_id in (select saletaxm_id from saletax_d where item_id in (select item_id from items where item_name='Ledger Item')); " &
-               "delete from saletax_d where item_id in (select item_id from items where item_name='Ledger Item'); delete from items_unit where item_id in (select item_id from items where item_name='Ledger Item'); " &
+               "delete from saletax_d where item_id in (select item_id from items where item_name='Ledger Item'); delete from items_opening where item_id in (select item_id from items where item_name='Ledger Item'); delete from items_unit where item_id in (select item_id from items where item_name='Ledger Item'); " &
                "delete from items where item_name='Ledger Item'; delete from coa where coa_id in (select customer_coaid from customers where customer_name like 'Ledger %'); delete from customers where customer_name like 'Ledger %'")
     End Sub
 
@@ -1064,15 +1064,73 @@ Public Class FinanceTests
             RemoveLedgerData()
         End Try
     End Sub
+    ' Issue 40 points 4, 5: the item's opening of 30 at 60 entered in its opening grid, 20 bought at 55,
+    ' 12 sold; then the income statement's Update Costing and the Stock Balance.
+    Public Shared Sub NewOpening()
+        Dim I As Global.DORNEMEX.Frm_Items3 = Screen(Of Global.DORNEMEX.Frm_Items3)()
+        Press(I.Cmd_Refresh) : Pump()
+        I.Tvw_COA.SelectedNode = I.Tvw_COA.Nodes.Cast(Of TreeNode).First(Function(N) N.Text.StartsWith("Ledger Item (")) : Pump()
+        I.Tab_Main.SelectedTab = I.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+        OnDialog(Of Global.DORNEMEX.Frm_ItemsAddEdit3)(Sub(D)
+                                                          D.Txt_Qty.Text = "30" : D.Cmb_Unit.SelectedIndex = 0 : D.Txt_Rate.Text = "60" : D.Cmb_RateUnit.SelectedIndex = 0
+                                                          D.Cmd_Ok.PerformClick()
+                                                      End Sub)
+        I.Tb_AddItemsOpeningD.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub OpeningPurchase()
+        NewInvoice("Ledger Supplier", "20", "55")
+    End Sub
+
+    Public Shared Sub OpeningSale()
+        NewInvoice("Ledger Customer", "12", "100")
+    End Sub
+
+    Public Shared Sub OpeningCostScenario()
+        Dim Item As Object = Scalar("select item_id from items where item_name='Ledger Item'")
+        Press(Screen(Of Global.DORNEMEX.rpt_UpdateCost_Seq)().Cmd_UpdateAverageCosting)
+        WaitFor(Function() Messages.Any(Function(M) M.StartsWith("Started at")), 30)
+        Console.WriteLine("SALE COST: " & Scalar("select concat(round(cost, 2), ' bal ', round(balqty)) from saletax_d where item_id=@p0 and qty<0", Item))
+        Dim B As Global.DORNEMEX.rpt_TrialStock3 = Screen(Of Global.DORNEMEX.rpt_TrialStock3)()
+        Press(B.Cmd_Refresh)
+        B.Tvw_COA.Nodes.Find("C" & Item, True)(0).Checked = True
+        Press(B.Cmd_Level0Report)
+        Console.WriteLine("STOCK BALANCE: " & Scalar("select round(BalQtyC) from tmp_stktrialclosingonly where user_id=1 and item_id=@p0", Item))
+    End Sub
+
+    <Fact>
+    Public Sub OpeningStockSurvivesUpdateCostingAndCountsInTheAverage()
+        RemoveLedgerData()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Suppliers", "call", "FinanceTests.NewSupplier",
+                                       "open", "Items (invoices)", "call", "FinanceTests.NewItem", "call", "FinanceTests.NewOpening", "open", "Purchase Invoice", "call", "FinanceTests.OpeningPurchase",
+                                       "open", "Sale Invoice", "call", "FinanceTests.OpeningSale",
+                                       "open", "Income Statement", "open", "Stock Balance", "call", "FinanceTests.OpeningCostScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            ' (30 x 60 + 20 x 55) / 50 = 58; 30 + 20 - 12 = 38.
+            Assert.Contains("SALE COST: 58.00 bal 38", Output)
+            Assert.Contains("STOCK BALANCE: 38", Output)
+        Finally
+            RemoveLedgerData()
+        End Try
+    End Sub
     ' --- Frm_LogUpdateCosting (issue 14, job 4) ---
     Public Shared Sub CostingLogScenario()
         Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
         Console.WriteLine("SHOW RESULT IN SIGHT: " & F.ClientRectangle.Contains(F.Cmd_ShowResult.Bounds))
         Press(F.Cmd_ShowResult)
         Console.WriteLine("LOG ROWS: " & F.Grd_Log.Rows.Count)
-        ' Open the logged voucher from its "Doc #" cell.
-        F.Grd_Log.CurrentCell = F.Grd_Log.Rows(0).Cells("Doc #")
-        GetType(DataGridView).GetMethod("OnCellContentDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Log, {New DataGridViewCellEventArgs(F.Grd_Log.CurrentCell.ColumnIndex, 0)})
+        ' Open the logged voucher by double-clicking its "Doc #" cell: the pointer on the cell, and the
+        ' presses and releases posted to the grid's window and dispatched by the message loop, as X's are.
+        Dim Cell As Drawing.Rectangle = F.Grd_Log.GetCellDisplayRectangle(F.Grd_Log.Columns("Doc #").Index, 0, False)
+        Dim At As New Drawing.Point(Cell.Left + Cell.Width \ 2, Cell.Top + Cell.Height \ 2)
+        Cursor.Position = F.Grd_Log.PointToScreen(At)
+        Dim XplatUI As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.XplatUI")
+        Dim Msg As Type = GetType(Control).Assembly.GetType("System.Windows.Forms.Msg")
+        Dim Post As MethodInfo = XplatUI.GetMethod("PostMessage", BindingFlags.NonPublic Or BindingFlags.Static, Nothing, {GetType(IntPtr), Msg, GetType(IntPtr), GetType(IntPtr)}, Nothing)
+        For Each M As Integer In {&H201, &H202, &H203, &H202}
+            Post.Invoke(Nothing, {F.Grd_Log.Handle, [Enum].ToObject(Msg, M), New IntPtr(If(M = &H202, 0, 1)), New IntPtr(At.Y << 16 Or At.X)})
+        Next
         Pump(1)
         Dim Opened As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).FirstOrDefault
         Console.WriteLine("OPENED: " & If(Opened Is Nothing, "", Opened.Txt_Description.Text))
