@@ -17,13 +17,14 @@ VALUES (1, 'DORNEMEX', 'DX', 1, 1, 1, 1);
 
 INSERT INTO units (unit_id, unit_name, equalto, equalunit_id, readonly) VALUES (1, 'Pcs', 1, 1, 1);
 
--- 'Open' is id 6: mdiMain lists menu items for rights.accesstype_id = 6.
+-- 'Open' is id 6: mdiMain lists menu items for rights.accesstype_id = 6. Approval (19) and the limits
+-- (20, 21) are values in rights_detail; they follow the rights ticked per screen (95_seed_admin.sql).
 INSERT INTO access_types (accesstype_id, accesstype_name) VALUES
  (1, 'Add'), (2, 'Edit'), (3, 'Delete'), (4, 'Print'), (5, 'Search'), (6, 'Open'),
- (7, 'Setup'), (8, 'Options'), (9, 'Approval'), (10, 'SMS'), (11, 'Import from Excel'),
+ (7, 'Setup'), (8, 'Options'), (9, 'Rate Locked'), (10, 'SMS'), (11, 'Import from Excel'),
  (12, 'Add Item'), (13, 'Edit Item'), (14, 'Del Item'),
  (15, 'Add Linked Item'), (16, 'Edit Linked Item'), (17, 'Del Linked Item'),
- (18, 'Disc. Locked'), (19, 'Rate Locked'), (20, 'No.of edits allowed'), (21, 'No.of prints allowed');
+ (18, 'Disc. Locked'), (19, 'Approval'), (20, 'No.of edits allowed'), (21, 'No.of prints allowed');
 UPDATE access_types SET type_id = 2 WHERE accesstype_id >= 18;
 
 INSERT INTO menu_type (menutype_id, menutype_name) VALUES

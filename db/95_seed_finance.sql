@@ -105,10 +105,10 @@ INSERT INTO vouchertype_setup (vouchertype_id, FiscalYear_Id, Company_Id, BaseOb
  (314, 1, 1, 'Frm_LogUpdateCosting');
 
 -- admin may approve the vouchers (rights_detail 'Approval').
-INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value) VALUES (301, 1, 9, 1), (302, 1, 9, 1), (304, 1, 9, 1);
+INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value) VALUES (301, 1, 19, 1), (302, 1, 19, 1), (304, 1, 19, 1);
 
 -- admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
 FROM vouchertype v CROSS JOIN access_types a
-WHERE v.vouchertype_id BETWEEN 300 AND 389 AND a.accesstype_id BETWEEN 1 AND 9;
+WHERE v.vouchertype_id BETWEEN 300 AND 389 AND a.accesstype_id BETWEEN 1 AND 8;

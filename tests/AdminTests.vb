@@ -45,6 +45,15 @@ Public Class AdminTests
         Console.WriteLine("RIGHTS ROWS: " & F.Grd_Rights.Rows.Count)
     End Sub
 
+    ' Shows admin, presses Edit, gives it a point-of-sale id (T_POS) and saves.
+    Public Shared Sub SaveAdmin()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        ShowAdmin()
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_FBRPOS_ID.Text = Environment.GetEnvironmentVariable("T_POS")
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
     ' Copies admin with Add Like as T_USER, then presses Edit on admin and on the copy (printing
     ' whether each opened for editing).
     Public Shared Sub EditAdminAndItsCopy()
@@ -115,6 +124,13 @@ Public Class AdminTests
 
                           If D.Lst_Rights.GetItemText(D.Lst_Rights.Items(i)) = "Open" Then D.Lst_Rights.SetItemChecked(i, True)
                       Next
+                      ' T_APPROVAL: the value given to the parameter Approval (double-click, as a user does).
+                      Dim A As DataGridViewRow = D.Grd_RightsDetail.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(R) CStr(R.Cells("Parameter").Value) = "Approval")
+                      If Environment.GetEnvironmentVariable("T_APPROVAL") <> "" AndAlso A IsNot Nothing Then
+                          D.Grd_RightsDetail.CurrentCell = A.Cells("Value")
+                          Invoice4Tests.AnswerInput(Environment.GetEnvironmentVariable("T_APPROVAL"))
+                          GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D.Grd_RightsDetail, {EventArgs.Empty})
+                      End If
                       Press(D.Cmd_Ok)
                   End Sub)
         F.Tb_AddD.PerformClick()
@@ -400,6 +416,28 @@ Public Class AdminTests
         Assert.Contains("CALLED: AdminTests.RevokeFirstRight", Revoke)
         Assert.Equal(1L, CLng(Scalar("select count(*) from rights where user_id=(select user_id from users where user_name='t_made')")))
         Assert.Contains("MAIN: menu 1", Run("login", "t_made", "made1", "quit"))
+    End Sub
+
+    <Fact>
+    Public Sub ApprovalIsKeptWhenAdminIsSavedAndGrantedToANewUser()
+        DropUser("t_approver")
+        FinanceTests.MakeAccounts()
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_POS", "POS-7"}, {"T_USER", "t_approver"}, {"T_PASSWORD", "appr1"}, {"T_DAYS", "10"}, {"T_MODULES", "301"}, {"T_APPROVAL", "1"}},
+                                           "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.SaveAdmin", "call", "AdminTests.AddUser",
+                                           "open", "Payment Voucher", "call", "FinanceTests.ApproveNewPayment", "quit")
+            Assert.DoesNotContain("Don't have enough rights", Output)
+            Assert.Contains("MSG: All selected documents approved", Output)
+            Assert.Equal("POS-7", CStr(Scalar("select FBR_POS_ID from users where user_id=1")))
+            Assert.Equal(1D, CDec(Scalar("select d.Value from rights_detail d join access_types a on a.accesstype_id=d.accesstype_id where a.accesstype_name='Approval' and d.module_id=301 and d.user_id=(select user_id from users where user_name='t_approver')")))
+        Finally
+            DropUser("t_approver")
+            Scalar("delete from vouchers_d where narration='To approve'")
+            ' The save stored admin's unbound letterhead and location as 0 and its password_w, and kept
+            ' of rights_detail only the access types of the detail grid (not the invoices' Excel import).
+            Scalar("update users set FBR_POS_ID='', LetterHead_Id=1, Location_Id=1, password_w='' where user_id=1")
+            Scalar("insert into rights_detail (module_id, user_id, accesstype_id, Value) select v, 1, 11, 1 from (select 200 v union select 201 union select 202) m where not exists (select 1 from rights_detail where module_id=v and user_id=1 and accesstype_id=11)")
+        End Try
     End Sub
 
     <Fact>

@@ -119,11 +119,24 @@ Public Class FinanceTests
         Pump()
     End Sub
 
-    Private Shared Sub MakeAccounts()
+    Friend Shared Sub MakeAccounts()
         Scalar("delete from coa where coa_id between 3900 and 3999")
         Scalar("insert into coa (coa_id, coa_name, ref, head_coaid, ispostable, active, fiscalyear_id, companies_id) values " &
                "(3900,'Assets','A',0,0,1,1,1),(3901,'Cash in Hand','C1',3900,1,1,1,1),(3902,'City Bank','B1',3900,1,1,1,1)," &
                "(3911,'Customer Alpha','R1',3900,1,1,1,1),(3912,'Customer Beta','R2',3900,1,1,1,1)")
+    End Sub
+
+    ' A payment entered, found on the list and approved by ticking it.
+    Public Shared Sub ApproveNewPayment()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        F.Tb_Add.PerformClick() : Pump()
+        VoucherLine(F, "3901", "3911", "300", "To approve", "")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_find.PerformClick() : Pump()
+        F.Txt_Narration.Text = "To approve"
+        Press(F.Cmd_ShowResults)
+        F.Tb_ActionSelectAll.PerformClick()
+        F.Tb_ActionApproveSelected.PerformClick() : Pump()
     End Sub
 
     ' --- Frm_PaymentReceiptVoucher3 (issue 12, jobs 1-3) ---
