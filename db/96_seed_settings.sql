@@ -47,6 +47,9 @@ UPDATE companies SET WA_api_TypeId = 1, WA_api_Param1 = 'WHATSAPP_API_KEY' WHERE
 -- screen's list (151) does.
 UPDATE vouchertype_item SET StockEntries = 1 WHERE vouchertype_id IN (151, 19, 254);
 UPDATE vouchertype_item SET CategoryVoucherType_Id = 152 WHERE vouchertype_id IN (19, 254) AND CategoryVoucherType_Id = 0;
+-- A new item of these lists starts with the stock account (their Setup's ledger account; with 0 an
+-- item saved so had no account, and showing it stopped at its DBNull account name).
+UPDATE vouchertype_item SET LedgerAcc_CoaId = 15901 WHERE vouchertype_id IN (151, 19, 254);
 
 -- Reports: the stock ledger's and stock balance's items (the item lists of the item screen and of
 -- the invoices) under their categories; pending transactions: delivery-note lines (202) not yet

@@ -725,4 +725,23 @@ Public Class ItemsTests
         Assert.Equal(Ids, Text.RegularExpressions.Regex.Match(Output, "item_id\} in \[([0-9,]+)\]").Groups(1).Value.Split(","c).OrderBy(Function(I) CLng(I)).Aggregate(Function(A, B) A & "," & B))
         Assert.Contains("LINE: 25.00 12.0000 Pink", Output)
     End Sub
+
+    ' Issue 40.3: an item of the invoices' list (19) saved with the ledger account the screen starts
+    ' it with, then clicked in the tree.
+    Public Shared Sub InvoiceItemShown()
+        Dim F As Frm_Items3 = Items()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Name.Text = "Invoice Pen"
+        F.Tb_Save.PerformClick() : Pump()
+        Pick(F, "Invoice Pen")
+        Console.WriteLine("SHOWN: " & F.Txt_Name.Text & " | " & F.SlcMultiCombo_Coa.MyText)
+    End Sub
+
+    <Fact>
+    Public Sub AnInvoiceItemIsShownWithItsAccount()
+        Scalar("delete from items where item_name='Invoice Pen'") ' an earlier run's item (the screen's Delete)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items (invoices)", "call", "ItemsTests.InvoiceItemShown", "quit")
+        Assert.DoesNotContain("DBNull", Output)
+        Assert.Contains("SHOWN: Invoice Pen | Stock in Trade", Output)
+    End Sub
 End Class
