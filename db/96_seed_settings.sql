@@ -36,6 +36,9 @@ UPDATE vouchertype_trans SET Tag_VouchertypeId = 392, Rep_VoucherTypeId = 391, C
 UPDATE vouchertype_trans SET ItemHistory_Visible = 1 WHERE vouchertype_id IN (200, 201, 202, 250);
 -- The SMS text the sale invoices send when SMS at print is turned on: the seeded text 4.
 UPDATE vouchertype_trans SET SmsToSend_Id = 4 WHERE vouchertype_id IN (200, 250);
+-- A line's tax % is taken on its value after the discounts (2; 1 before them), on the invoices
+-- that show the tax column (0 left a typed % without its tax).
+UPDATE vouchertype_trans SET GstApplyOnBeforeOrAfterDiscount = 2 WHERE vouchertype_id IN (200, 201, 202, 250);
 
 -- The company's messaging account (API type 1, the only one the senders know): each WhatsApp
 -- button sends through it and stops at its check ("WA-Account Expired").

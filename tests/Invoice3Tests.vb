@@ -88,6 +88,29 @@ Public Class Invoice3Tests
         Assert.Equal(2L, CLng(Scalar("select count(*) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
         Assert.Equal(-5D, CDec(Scalar("select sum(qty) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
     End Sub
+    ' Issue 40.7: a line of 2 x 120 with its tax % typed (17), and the invoice saved.
+    Public Shared Sub AddTaxedLine()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Tb_Add)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit3).Any(Function(E) E.Visible),
+                  Sub()
+                      Dim E As Frm_SaleTaxInvoiceAddEdit3 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit3).First(Function(D) D.Visible)
+                      Pick(E.SlcMultiCombo_Item, "Green")
+                      E.Txt_Qty.Text = "2" : Leave(E.Txt_Qty)
+                      E.Txt_TaxPercent.Text = "17" : Leave(E.Txt_TaxPercent)
+                      Press(E.Cmd_Save)
+                  End Sub)
+        Click(F.Tb_AddD) : Pump(0.5)
+        Pick(F.SlcMultiCombo_Customer, "Test")
+        Click(F.Tb_Save)
+    End Sub
+
+    <Fact>
+    Public Sub ATypedTaxPercentGivesTheLineItsTax()
+        MakeData()
+        Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddTaxedLine", "quit")
+        Assert.Equal("17.0000 40.8000", Scalar("select concat(d.tax_percent, ' ', d.tax_value) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250"))
+    End Sub
     ' Scenario: browse to the saved invoice, change its ref and save, then delete it.
     Public Shared Sub EditAndDeleteInvoice()
         Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
