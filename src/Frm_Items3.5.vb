@@ -715,12 +715,12 @@ Partial Public Class Frm_Items3
 
         ' The columns are dropped and rebuilt on every call. Cells below are addressed by column
         ' name, so they do not depend on the column order.
+        Grd_ItemScanCodes.RowCount = 0
         Grd_ItemScanCodes.ColumnCount = 0
         CreateTextBoxCol(Grd_ItemScanCodes, "itemunitscancode_id", True, 0)
         CreateTextBoxCol(Grd_ItemScanCodes, "itemunit_id", True, 0)
         CreateTextBoxCol(Grd_ItemScanCodes, "Scan Code", True, 0)
         CreateTextBoxCol(Grd_ItemScanCodes, "Edit_Status", True, 0)
-        Grd_ItemScanCodes.RowCount = 0
         For i As Integer = 0 To DcCodes.Tables(0).Rows.Count - 1
             Dim Cmsgrow As New DataGridViewRow
             Cmsgrow.CreateCells(Grd_ItemScanCodes)

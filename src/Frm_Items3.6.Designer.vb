@@ -129,7 +129,7 @@ Partial Class Frm_Items3
         Me.Grd_ItemScanCodes.Name = "Grd_ItemScanCodes"
         Me.Grd_ItemScanCodes.ReadOnly = True
         Me.Grd_ItemScanCodes.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.Grd_ItemScanCodes.Size = New System.Drawing.Size(200, 37)
+        Me.Grd_ItemScanCodes.Size = New System.Drawing.Size(200, 120)
         Me.Grd_ItemScanCodes.TabIndex = 13
         Me.Grd_ItemScanCodes.Visible = False
         '

@@ -744,4 +744,35 @@ Public Class ItemsTests
         Assert.DoesNotContain("DBNull", Output)
         Assert.Contains("SHOWN: Invoice Pen | Stock in Trade", Output)
     End Sub
+
+    ' Issue 41.1: with the list searched, an item whose scan code is typed (Save pressed while the
+    ' code is still in its cell) is saved, and a second one added the same way.
+    Public Shared Sub ScanCodesTyped()
+        Dim F As Frm_Items3 = TradesTests.OpenOnFullScreen(Of Frm_Items3)("Items")
+        AddItem(F, "Basil", "10", True)
+        Press(F.Cmd_Refresh) : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
+        F.Txt_ItemFind.Text = "Basil"
+        Press(F.Cmd_ShowResults) : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainEntry") : Pump()
+        For Each Name In {"Thyme", "Sage"}
+            Ui.Click(F.Tb_Add) : Pump()
+            F.Txt_Name.Text = Name
+            F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+            Press(F.Cmd_ScanCodesUnit1)
+            Console.WriteLine("SCAN ROWS SHOWN: " & F.Grd_ItemScanCodes.DisplayedRowCount(False))
+            F.Grd_ItemScanCodes.EditingControl.Text = "SC-" & Name
+            Ui.Click(F.Tb_Save) : Pump(1)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ScanCodesAreSeenAndAddFollowsASave()
+        Scalar("delete from items where item_name in ('Basil','Thyme','Sage')") ' an earlier run's items (the screen's Delete)
+        Dim Output As String = Run("login", "admin", "admin", "call", "ItemsTests.ScanCodesTyped", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("SCAN ROWS SHOWN: 1", Output)
+        Assert.DoesNotContain("SCAN ROWS SHOWN: 0", Output)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from items where item_name in ('Thyme','Sage')")))
+    End Sub
 End Class
