@@ -36,6 +36,9 @@ UPDATE vouchertype_trans SET Tag_VouchertypeId = 392, Rep_VoucherTypeId = 391, C
 UPDATE vouchertype_trans SET ItemHistory_Visible = 1 WHERE vouchertype_id IN (200, 201, 202, 250);
 -- The SMS text the sale invoices send when SMS at print is turned on: the seeded text 4.
 UPDATE vouchertype_trans SET SmsToSend_Id = 4 WHERE vouchertype_id IN (200, 250);
+-- A line's tax % is taken on its value after the discounts (2; 1 before them), on the invoices
+-- that show the tax column (0 left a typed % without its tax).
+UPDATE vouchertype_trans SET GstApplyOnBeforeOrAfterDiscount = 2 WHERE vouchertype_id IN (200, 201, 202, 250);
 
 -- The company's messaging account (API type 1, the only one the senders know): each WhatsApp
 -- button sends through it and stops at its check ("WA-Account Expired").
@@ -47,6 +50,9 @@ UPDATE companies SET WA_api_TypeId = 1, WA_api_Param1 = 'WHATSAPP_API_KEY' WHERE
 -- screen's list (151) does.
 UPDATE vouchertype_item SET StockEntries = 1 WHERE vouchertype_id IN (151, 19, 254);
 UPDATE vouchertype_item SET CategoryVoucherType_Id = 152 WHERE vouchertype_id IN (19, 254) AND CategoryVoucherType_Id = 0;
+-- A new item of these lists starts with the stock account (their Setup's ledger account; with 0 an
+-- item saved so had no account, and showing it stopped at its DBNull account name).
+UPDATE vouchertype_item SET LedgerAcc_CoaId = 15901 WHERE vouchertype_id IN (151, 19, 254);
 
 -- Reports: the stock ledger's and stock balance's items (the item lists of the item screen and of
 -- the invoices) under their categories; pending transactions: delivery-note lines (202) not yet

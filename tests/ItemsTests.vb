@@ -725,4 +725,54 @@ Public Class ItemsTests
         Assert.Equal(Ids, Text.RegularExpressions.Regex.Match(Output, "item_id\} in \[([0-9,]+)\]").Groups(1).Value.Split(","c).OrderBy(Function(I) CLng(I)).Aggregate(Function(A, B) A & "," & B))
         Assert.Contains("LINE: 25.00 12.0000 Pink", Output)
     End Sub
+
+    ' Issue 40.3: an item of the invoices' list (19) saved with the ledger account the screen starts
+    ' it with, then clicked in the tree.
+    Public Shared Sub InvoiceItemShown()
+        Dim F As Frm_Items3 = Items()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Name.Text = "Invoice Pen"
+        F.Tb_Save.PerformClick() : Pump()
+        Pick(F, "Invoice Pen")
+        Console.WriteLine("SHOWN: " & F.Txt_Name.Text & " | " & F.SlcMultiCombo_Coa.MyText)
+    End Sub
+
+    <Fact>
+    Public Sub AnInvoiceItemIsShownWithItsAccount()
+        Scalar("delete from items where item_name='Invoice Pen'") ' an earlier run's item (the screen's Delete)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Items (invoices)", "call", "ItemsTests.InvoiceItemShown", "quit")
+        Assert.DoesNotContain("DBNull", Output)
+        Assert.Contains("SHOWN: Invoice Pen | Stock in Trade", Output)
+    End Sub
+
+    ' Issue 41.1: with the list searched, an item whose scan code is typed (Save pressed while the
+    ' code is still in its cell) is saved, and a second one added the same way.
+    Public Shared Sub ScanCodesTyped()
+        Dim F As Frm_Items3 = TradesTests.OpenOnFullScreen(Of Frm_Items3)("Items")
+        AddItem(F, "Basil", "10", True)
+        Press(F.Cmd_Refresh) : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
+        F.Txt_ItemFind.Text = "Basil"
+        Press(F.Cmd_ShowResults) : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainEntry") : Pump()
+        For Each Name In {"Thyme", "Sage"}
+            Ui.Click(F.Tb_Add) : Pump()
+            F.Txt_Name.Text = Name
+            F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+            Press(F.Cmd_ScanCodesUnit1)
+            Console.WriteLine("SCAN ROWS SHOWN: " & F.Grd_ItemScanCodes.DisplayedRowCount(False))
+            F.Grd_ItemScanCodes.EditingControl.Text = "SC-" & Name
+            Ui.Click(F.Tb_Save) : Pump(1)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ScanCodesAreSeenAndAddFollowsASave()
+        Scalar("delete from items where item_name in ('Basil','Thyme','Sage')") ' an earlier run's items (the screen's Delete)
+        Dim Output As String = Run("login", "admin", "admin", "call", "ItemsTests.ScanCodesTyped", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("SCAN ROWS SHOWN: 1", Output)
+        Assert.DoesNotContain("SCAN ROWS SHOWN: 0", Output)
+        Assert.Equal(2L, CLng(Scalar("select count(*) from items where item_name in ('Thyme','Sage')")))
+    End Sub
 End Class
