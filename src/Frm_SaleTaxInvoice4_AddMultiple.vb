@@ -242,6 +242,8 @@ Public Class Frm_SaleTaxInvoice4_AddMultiple
                 .Rows(r).Cells(SourceForm.Attrib4_Caption).Value = ""
                 .Rows(r).Cells(SourceForm.Attrib5_Caption).Value = ""
                 .Rows(r).Cells(SourceForm.Qty2_Caption).Value = 1
+                .Rows(r).Cells(SourceForm.Qty3_Caption).Value = 1
+                .Rows(r).Cells(SourceForm.Qty4_Caption).Value = 1
                 rate = iDetail.UnitRateEqualTo
                 .Rows(r).Cells(SourceForm.Qty_Caption).Value = iQty
                 .Rows(r).Cells("QtyUnit_id").Value = iDetail.Units_id

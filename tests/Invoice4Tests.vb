@@ -190,6 +190,19 @@ Public Class Invoice4Tests
         Console.WriteLine("LINES: " & F.Grd_Results.Rows.Count)
     End Sub
 
+    ' In the Add Multiple dialog: the items listed, Qty typed on the last row (Gadget), then OK.
+    Public Shared Sub MultipleQty(ByVal F As Frm_SaleTaxInvoice4, ByVal Qty As String)
+        Dim D As Frm_SaleTaxInvoice4_AddMultiple = Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).First
+        D.Cmd_Show.PerformClick()
+        Console.WriteLine("LISTED: " & D.Grd_UnInvoicedDCs.Rows.Count)
+        ' The user enters the quantity cell, types into the box laid over it and presses Enter.
+        D.Grd_UnInvoicedDCs.CurrentCell = D.Grd_UnInvoicedDCs.Rows(D.Grd_UnInvoicedDCs.Rows.Count - 1).Cells(F.Qty_Caption)
+        Dim Box As TextBox = D.Controls.Find("Holder_TxtBox", True).First.Controls.OfType(Of TextBox).First
+        Box.Text = Qty
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyEventArgs(Keys.Enter)})
+        D.Cmd_Ok.PerformClick()
+    End Sub
+
     ' Lines by scan code (Enter in the barcode box of the entry strip), then several at once:
     ' the Add Multiple dialog lists the items, a quantity is typed on one row, OK copies it.
     Public Shared Sub ScanAndAddMultiple()
@@ -205,17 +218,7 @@ Public Class Invoice4Tests
         Key(F.Tb_TxtItemsBarcode, ChrW(13))
         Console.WriteLine("SCANNED: " & F.Grd_SaleTax.Rows.Count & " qty=" & F.Grd_SaleTax.Rows(0).Cells(F.Qty_Caption).Value)
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).Any(Function(D) D.Visible),
-                  Sub()
-                      Dim D As Frm_SaleTaxInvoice4_AddMultiple = Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).First
-                      D.Cmd_Show.PerformClick()
-                      Console.WriteLine("LISTED: " & D.Grd_UnInvoicedDCs.Rows.Count)
-                      ' The user enters the quantity cell, types into the box laid over it and presses Enter.
-                      D.Grd_UnInvoicedDCs.CurrentCell = D.Grd_UnInvoicedDCs.Rows(D.Grd_UnInvoicedDCs.Rows.Count - 1).Cells(F.Qty_Caption)
-                      Dim Box As TextBox = D.Controls.Find("Holder_TxtBox", True).First.Controls.OfType(Of TextBox).First
-                      Box.Text = "5"
-                      GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Box, {New KeyEventArgs(Keys.Enter)})
-                      D.Cmd_Ok.PerformClick()
-                  End Sub)
+                  Sub() MultipleQty(F, "5"))
         F.Tb_AddMultipleD.PerformClick() : Pump()
         Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
         Shot("scan")
@@ -1145,5 +1148,27 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("MSG: Conversion from type 'DBNull'", Output)
         Assert.Contains("EDITING: Inv4 Widget 2", Output)
         Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+    End Sub
+
+    ' Issue 40.2: a line of Add Multiple saved, then the invoice edited and saved with no change.
+    Public Shared Sub MultipleResaved()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).Any(Function(D) D.Visible), Sub() MultipleQty(F, "2"))
+        F.Tb_AddMultipleD.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub LinesOfAddMultipleKeepTheirAmountWhenShownAndResaved()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.MultipleResaved", "quit")
+        Assert.Contains("SHOWN: 100", Output)
+        Assert.Equal("-2.0000/-1.0000/1.0000", Scalar("select concat(qty,'/',Qty3,'/',Qty4) from saletax_d").ToString)
+        Assert.Equal("100.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
     End Sub
 End Class
