@@ -179,7 +179,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                         .Rows(.Rows.Count - 1).Cells("Against " & SourceForm.job_caption).Value = cmb_AgainstVoucher.Text
                         .Rows(.Rows.Count - 1).Cells("Against_mId").Value = SlcMultiCombo_AgainstVoucher.MyId
                         .Rows(.Rows.Count - 1).Cells("Against " & SourceForm.job_caption & " Detail").Value = SlcMultiCombo_AgainstVoucher.MyText
-                        .Rows(.Rows.Count - 1).Cells("Job_SaleTaxD_id").Value = SlcMultiCombo_Job.MyId
+                        .Rows(.Rows.Count - 1).Cells("Job_SaleTaxD_id").Value = Common.MyConvertToDecimal(SlcMultiCombo_Job.MyId)
                         .Rows(.Rows.Count - 1).Cells(SourceForm.job_caption & " Item").Value = SlcMultiCombo_Job.MyText
                         .Rows(.Rows.Count - 1).Cells(SourceForm.job_caption & " Qty.").Value = Txt_JobQty.Text
                         .Rows(.Rows.Count - 1).Cells(SourceForm.job_caption & " Checked Qty.").Value = Txt_JobQtyChecked.Text

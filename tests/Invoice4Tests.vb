@@ -1150,6 +1150,34 @@ Public Class Invoice4Tests
         Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
     End Sub
 
+    ' Issue 40.1: a line added in the line editor and edited there again before the invoice is saved.
+    Public Shared Sub EditUnsavedLine()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        AddLine(F, "Widget", "2")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                      Console.WriteLine("EDITING: " & D.SlcMultiCombo_Item.MyText & " " & D.Txt_Qty.Text)
+                      D.Txt_Qty.Text = "3"
+                      Leave(D.Txt_Qty)
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_EditD.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub LineNotYetSavedIsEditedInTheLineEditor()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditUnsavedLine", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("EDITING: Inv4 Widget 2", Output)
+        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+    End Sub
+
     ' Issue 40.2: a line of Add Multiple saved, then the invoice edited and saved with no change.
     Public Shared Sub MultipleResaved()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
