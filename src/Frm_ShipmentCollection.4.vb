@@ -54,6 +54,9 @@ Partial Public Class Frm_ShipmentCollection
         adp.SelectCommand = Cmd
         objDataSet.Reset()
         adp.Fill(objDataSet, "couriershipments")
+        ' A list scrolled right is brought back to its first column before its columns go (Mono
+        ' kept drawing from the scrolled-to column, beyond the two that stay, and threw).
+        If Grd_Results.RowCount > 0 Then Grd_Results.CurrentCell = Grd_Results.Rows(0).Cells(0)
         Grd_Results.DataSource = Nothing
         Grd_Results.DataMember = Nothing
 

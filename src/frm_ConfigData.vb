@@ -246,16 +246,17 @@ Public Class Frm_ConfigData
             If companyIdName <> "" Then
                 DataGridView1.DataSource = Nothing
                 DataGridView1.DataMember = Nothing
-                ' Nothing converts to 0 here, so all columns and rows are removed before the Name
-                ' and Value columns are rebuilt.
-                DataGridView1.ColumnCount = Nothing
+                ' Nothing converts to 0 here, so all rows and columns are removed before the Name
+                ' and Value columns are rebuilt. The rows go first (Mono moves the current cell of a
+                ' row whose columns are being removed, and throws drawing a scrolled grid).
                 DataGridView1.RowCount = Nothing
+                DataGridView1.ColumnCount = Nothing
             End If
         Else
             DataGridView1.DataSource = Nothing
             DataGridView1.DataMember = Nothing
-            DataGridView1.ColumnCount = Nothing
             DataGridView1.RowCount = Nothing
+            DataGridView1.ColumnCount = Nothing
 
             ' The column at ordinal position 1 is the record key for every ReadCell call. N.Name
             ' holds that key's value, set when the node was created.

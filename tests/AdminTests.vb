@@ -326,6 +326,21 @@ Public Class AdminTests
     End Sub
 
 
+    ' Issue 41 (1): a record's settings scrolled down (its last field made current), then the next
+    ' record and another table shown.
+    Public Shared Sub ConfigScrollAndSwitch()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        For Each N As TreeNode In {F.Tvw_COA.Nodes("vouchertype_cust").Nodes(0), F.Tvw_COA.Nodes("vouchertype_cust").Nodes(1), F.Tvw_COA.Nodes("vouchertype_item")}
+            If F.DataGridView1.RowCount > 0 Then F.DataGridView1.CurrentCell = F.DataGridView1.Rows(F.DataGridView1.RowCount - 1).Cells(1)
+            Pump()
+            F.Tvw_COA.SelectedNode = N
+            Pump()
+        Next
+        Console.WriteLine("SHOWN: " & F.DataGridView1.RowCount)
+    End Sub
+
     ' Configuration: deletes the row T_ROW of the table T_TABLE.
     Public Shared Sub ConfigDelete()
         Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
@@ -626,6 +641,14 @@ Public Class AdminTests
             P.StandardInput.Close()
             P.WaitForExit()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationRedrawsARecordsSettingsAfterTheyWereScrolled()
+        If Not NamedDatabase Then Return
+        Dim Output As String = Run("login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigScrollAndSwitch", "quit")
+        Assert.DoesNotContain("UNHANDLED", Output)
+        Assert.Contains("CALLED: AdminTests.ConfigScrollAndSwitch", Output)
     End Sub
 
     <Fact>

@@ -463,6 +463,32 @@ Public Class TradesTests
         Assert.Equal("ORD-9002", Scalar("select CollectPacket_Id from couriershipments"))
         Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
     End Sub
+    ' Issue 41 (1): the results scrolled right to their end (the scroll bar's thumb dragged), then
+    ' Show Results pressed again.
+    Public Shared Sub ShipmentsScrolledRight()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        EnterShipments(F)
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        F.Dt_From.Checked = False : F.Dt_To.Checked = False
+        Press(F.Cmd_ShowResults)
+        Dim Bar As ScrollBar = GetType(DataGridView).GetProperty("HorizontalScrollBar", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F.Grd_Results)
+        Bar.Value = Bar.Maximum - Bar.LargeChange
+        GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Bar, {New ScrollEventArgs(ScrollEventType.ThumbPosition, Bar.Value)})
+        Pump()
+        Press(F.Cmd_ShowResults)
+        Pump()
+        Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentResultsScrolledRightAreShownAgain()
+        Scalar("delete from couriershipments")
+        Party(5621, 562, "Shop One")
+        Party(5571, 557, "Courier One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.ShipmentsScrolledRight", "quit")
+        Assert.DoesNotContain("UNHANDLED", Output)
+        Assert.Contains("RESULTS: 2", Output)
+    End Sub
     ' Both shipments booked with the courier in one run, then the last one's status synced (issue 35: 3).
     Public Shared Sub TwoBookingsThenSync()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
