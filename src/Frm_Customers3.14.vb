@@ -271,7 +271,7 @@ Partial Public Class Frm_Customers3
 
         Dim x As Integer
         For x = 0 To Grd_Results.RowCount - 1
-            Grd_Results.Rows(x).Cells("Selected").Value = Not Grd_Results.Rows(x).Cells("Selected").Value
+            Grd_Results.Rows(x).Cells("Selected").Value = Not CBool(Grd_Results.Rows(x).Cells("Selected").Value)
         Next
 
     End Sub

@@ -325,7 +325,7 @@ Partial Public Class Frm_Customers3
         If Grd_Results.CurrentCellAddress.Y = -1 Then Exit Sub
         ' Only a click in the "Selected" column toggles the row.
         If Grd_Results.CurrentCellAddress.X = Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").ColumnIndex Then
-            Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value = Not Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value
+            Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value = Not CBool(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value)
             Dim CurRowValue As Boolean = Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value
             If CurRowValue = True Then
                 ' The count is adjusted one step per toggle made here and is never recounted from

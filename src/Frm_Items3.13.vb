@@ -389,7 +389,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
         If Grd_Results.CurrentCellAddress.X = Grd_Results.Columns("Selected").Index Then
             ' The check box is flipped here by code and the count is kept in step by hand.
             ' Example: two ticks and one untick change a count of 5 to 6.
-            Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value = Not Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value
+            Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value = Not CBool(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value)
             Dim editedCheckState As Boolean = Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value
 
             If editedCheckState = True Then

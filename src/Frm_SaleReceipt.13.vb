@@ -56,12 +56,18 @@ Partial Public Class Frm_SaleReceipt
         Grd_Results.Columns("Cleared by A/c").Visible = (ChqClearanceStatus_Visible = 1)
         Grd_Results.Columns("Cleared On").Visible = (ChqClearanceStatus_Visible = 1)
         Grd_Results.AlternatingRowsDefaultCellStyle.BackColor = Color.Gainsboro
+        Tb_StatusTotalCount.Text = Grd_Results.Rows.Count
         Tb_ActionSelectNone_Click(sender, e)
     End Sub
 
     Private Sub Grd_Results_CellMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles Grd_Results.CellMouseClick
         If e.RowIndex < 0 OrElse Grd_Results.Columns(e.ColumnIndex).Name <> "Selected" Then Exit Sub
         Grd_Results.Rows(e.RowIndex).Cells("Selected").Value = Not CBool(IIf(IsDBNull(Grd_Results.Rows(e.RowIndex).Cells("Selected").Value), False, Grd_Results.Rows(e.RowIndex).Cells("Selected").Value))
+        ' The totals follow the tick, as Select All / Select None set them.
+        Dim Sign As Integer = IIf(Grd_Results.Rows(e.RowIndex).Cells("Selected").Value, 1, -1)
+        Tb_StatusSelectedCount.Text = MyConvertToDecimal(Tb_StatusSelectedCount.Text) + Sign
+        Tb_StatusSelected.Text = MyConvertToCurrency(MyConvertToDecimal(Tb_StatusSelected.Text) + Sign * Grd_Results.Rows(e.RowIndex).Cells("Chq Amount").Value)
+        Tb_StatusUnSelected.Text = MyConvertToDecimal(Tb_StatusUnSelected.Text) - Sign * Grd_Results.Rows(e.RowIndex).Cells("Chq Amount").Value
     End Sub
 
     Private Sub Grd_Results_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Results.DoubleClick, Tb_ActionOpen.Click

@@ -148,6 +148,9 @@ Partial Public Class Frm_SaleTaxInvoice4
 
         Grd_Results.AlternatingRowsDefaultCellStyle.BackColor = Color.SkyBlue
         Grd_Results.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomCenter
+        ' The counts Select All copies from and a click steps, as the other lists set them.
+        Tb_StatusSelectedCount.Text = "0"
+        Tb_StatusTotalCount.Text = Grd_Results.Rows.Count
     End Sub 'Cmd_ShowResults_Click
 
 End Class 'Frm_SaleTaxInvoice4

@@ -12,7 +12,7 @@ Partial Public Class Frm_Subscription
         ' Only a click in the "Selected" column toggles the tick. The space-bar handler passes
         ' Nothing for e, so this reads only CurrentCellAddress and never e.
         If Grd_Results.CurrentCellAddress.X = Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").ColumnIndex Then
-            Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value = Not (Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value)
+            Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value = Not CBool(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("Selected").Value)
 
             Dim myBoolean As Boolean
             ' The value is read back after the toggle, so a new tick adds one to the counter and a

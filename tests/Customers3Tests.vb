@@ -163,6 +163,39 @@ Public Class Customers3Tests
         Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True \| copies 2", Output)
     End Sub
 
+    ' A click in the box of list row Row (the handler reads the current cell, or e); its tick as drawn.
+    Public Shared Function ClickTick(ByVal G As DataGridView, ByVal Row As Integer) As String
+        G.CurrentCell = G.Rows(Row).Cells("Selected")
+        GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(G, {New DataGridViewCellMouseEventArgs(G.CurrentCell.ColumnIndex, Row, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
+        Return G.Rows(Row).Cells("Selected").FormattedValue.ToString
+    End Function
+
+    ' Issue 41 (2): the list's Select Inverse and a click tick rows that Mono draws ticked.
+    Public Shared Sub ListTicks()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Tick Co" : F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "LIC-TICK-1"
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
+        F.Txt_Name.Text = "Tick Co"
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        F.Tb_ActionSelectInverse.PerformClick()
+        Console.WriteLine("INVERSE: " & F.Grd_Results.Rows(0).Cells("Selected").FormattedValue.ToString)
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        Console.WriteLine("TICKED: " & ClickTick(F.Grd_Results, 0) & " " & F.Tb_StatusSelectedCount.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ListRowsAreDrawnTicked()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers3Tests.ListTicks", "quit")
+            Assert.Contains("INVERSE: True" & vbLf, Output)
+            Assert.Contains("TICKED: True 1" & vbLf, Output)
+        Finally
+            Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name='Tick Co'); delete from customers where customer_name='Tick Co'")
+        End Try
+    End Sub
+
     ' A party of the complaints' party list (Trade Parties, whose settings name the buildings list)
     ' is saved with the building picked, then found again by its number.
     Public Shared Sub PartyBuilding()

@@ -876,6 +876,43 @@ Public Class FinanceTests
         Return M
     End Function
 
+    ' Issue 41 (2): a click in a row's box of the subscription list and of the receipt list ticks
+    ' it (drawn ticked under Mono) and counts it, the receipt list its amount too.
+    Public Shared Sub SubscriptionTickScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
+        For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_StartingFrom, F.Dt_StartingTo, F.Dt_EndingFrom, F.Dt_EndingTo, F.Dt_ValidOn}
+            Picker.Checked = False
+        Next
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("SUBSCRIPTION TICKED: " & Customers3Tests.ClickTick(F.Grd_Results, 0) & " " & F.Tb_StatusSelectedCount.Text)
+    End Sub
+
+    Public Shared Sub ReceiptTickScenario()
+        Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = "3912" : F.SlcMultiCombo_Customer.MyText = "Customer Beta"
+        F.Txt_ChqDetail.Text = "TICK-41" : F.Txt_ChqAmount.Text = "900"
+        F.Tb_Save.PerformClick() : Pump()
+        For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_FromChq, F.Dt_ToChq, F.Dt_FromIssue, F.Dt_ToIssue}
+            Picker.Checked = False
+        Next
+        F.Txt_ChqDetailFind.Text = "TICK-41"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("RECEIPT TICKED: " & Customers3Tests.ClickTick(F.Grd_Results, 0) & " " & F.Tb_StatusSelectedCount.Text & " " & F.Tb_StatusSelected.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SubscriptionAndReceiptListsTickAndCountTheClickedRow()
+        MakeSubscription()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionTickScenario", "open", "Sale Receipts", "call", "FinanceTests.ReceiptTickScenario", "quit")
+            Assert.Contains("SUBSCRIPTION TICKED: True 1" & vbLf, Output)
+            Assert.Contains("RECEIPT TICKED: True 1 900.00" & vbLf, Output)
+        Finally
+            Scalar("delete from salereceipt_m where Chq_Detail='TICK-41'")
+        End Try
+    End Sub
+
     ' --- Frm_Subscription list: bulk actions, copy and paste (issue 14, job 1) ---
     Public Shared Sub SubscriptionBulkScenario()
         Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()

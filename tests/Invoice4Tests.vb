@@ -190,6 +190,16 @@ Public Class Invoice4Tests
         Console.WriteLine("LINES: " & F.Grd_Results.Rows.Count)
     End Sub
 
+    ' Issue 41 (2): Select All on the list counts the listed invoices.
+    Public Shared Sub SelectAllCounts()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "ALL-1", "Widget:1")
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        F.Cmd_ShowResults.PerformClick() : Pump()
+        F.Tb_ActionSelectAll.PerformClick() : Pump()
+        Console.WriteLine("ALL: " & F.Tb_StatusSelectedCount.Text & " of " & F.Grd_Results.Rows.Count)
+    End Sub
+
     ' Lines by scan code (Enter in the barcode box of the entry strip), then several at once:
     ' the Add Multiple dialog lists the items, a quantity is typed on one row, OK copies it.
     Public Shared Sub ScanAndAddMultiple()
@@ -699,6 +709,13 @@ Public Class Invoice4Tests
         Assert.Contains("SAVED: id=1 no=1", Output)
         Assert.Equal("10.0000", Scalar("select sum(Qty) from stocks").ToString)
         Assert.Equal("-1200.0000", Scalar("select Amount from financials where coa_id=9004").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub SelectAllCountsTheListedInvoices()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SelectAllCounts", "quit")
+        Assert.Contains("ALL: 1 of 1" & vbLf, Output)
     End Sub
 
     <Fact>

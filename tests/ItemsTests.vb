@@ -467,6 +467,26 @@ Public Class ItemsTests
         Assert.Equal("Coffee", Scalar("select i.item_name from items_commission_item c join items i on i.item_id=c.Item_Id"))
         Assert.Equal(0L, CLng(Scalar("select count(*) from items_commission_rep")))
     End Sub
+    ' Issue 41 (2): a click in the list's box ticks the row, drawn ticked under Mono, and counts it.
+    Public Shared Sub ListTick()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Tick Soap", "50", True)
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
+        Press(F.Cmd_ShowResults) : Pump()
+        Dim Row As Integer = F.Grd_Results.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("Name").Value) = "Tick Soap").Index
+        Console.WriteLine("TICKED: " & Customers3Tests.ClickTick(F.Grd_Results, Row) & " " & F.Tb_StatusSelectedCount.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ListRowIsDrawnTicked()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.ListTick", "quit")
+            Assert.Contains("TICKED: True 1" & vbLf, Output)
+        Finally
+            Scalar("delete from items_unit where item_id in (select item_id from items where item_name='Tick Soap'); delete from items where item_name='Tick Soap'")
+        End Try
+    End Sub
+
     ' Ticks the listed rows of the named items (all their units) and applies one bulk action.
     Private Shared Sub Bulk(ByVal F As Frm_Items3, ByVal Names As String(), ByVal Action As ToolStripButton, Optional ByVal Ok As ToolStripButton = Nothing, Optional ByVal Fill As Action = Nothing)
         Press(F.Cmd_ShowResults) : Pump()
