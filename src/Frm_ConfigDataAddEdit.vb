@@ -153,7 +153,7 @@ Public Class Frm_ConfigDataAddEdit
                             Txt_Text.Focus()
                         Case "DATETIME"
                             Dt_DateTime.Visible = True
-                            Dt_DateTime.Value = SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value
+                            Dt_DateTime.Value = IIf(TypeOf (SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value) Is DBNull, Today, SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value)
                             Dt_DateTime.Focus()
                         Case "NUM_RECENT"
                             Cmb_NumRecent.Visible = True

@@ -341,6 +341,25 @@ Public Class AdminTests
         Console.WriteLine("SHOWN: " & F.DataGridView1.RowCount)
     End Sub
 
+    ' Issue 41 (3): the date field T_FIELD of the row T_ROW of T_TABLE double-clicked: the picker's date.
+    Public Shared Sub ConfigEditDate()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE")).Nodes(Environment.GetEnvironmentVariable("T_ROW"))
+        Pump()
+        F.DataGridView1.Focus()
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_FIELD")).Cells(1)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ConfigDataAddEdit = Application.OpenForms.OfType(Of Frm_ConfigDataAddEdit).First
+                      Console.WriteLine("PICKER: " & D.Dt_DateTime.Visible & " " & (D.Dt_DateTime.Value.Date = Today))
+                      Press(D.Cmd_Cancel)
+                  End Sub)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DataGridView1, {New DataGridViewCellEventArgs(1, F.DataGridView1.CurrentCell.RowIndex)})
+        Pump()
+    End Sub
+
     ' Configuration: deletes the row T_ROW of the table T_TABLE.
     Public Shared Sub ConfigDelete()
         Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
@@ -649,6 +668,16 @@ Public Class AdminTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigScrollAndSwitch", "quit")
         Assert.DoesNotContain("UNHANDLED", Output)
         Assert.Contains("CALLED: AdminTests.ConfigScrollAndSwitch", Output)
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationEditsADateSettingLeftNull()
+        If Not NamedDatabase Then Return
+        Dim Row As String = CStr(Scalar("select Setting_Id from vouchertype_trans where vouchertype_id=250"))
+        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_TABLE", "vouchertype_trans"}, {"T_ROW", Row}, {"T_FIELD", "AgingStarting_Date"}},
+                                       "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigEditDate", "quit")
+        Assert.DoesNotContain("DBNull", Output)
+        Assert.Contains("PICKER: True True", Output)
     End Sub
 
     <Fact>
