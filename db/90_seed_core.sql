@@ -17,15 +17,17 @@ VALUES (1, 'DORNEMEX', 'DX', 1, 1, 1, 1);
 
 INSERT INTO units (unit_id, unit_name, equalto, equalunit_id, readonly) VALUES (1, 'Pcs', 1, 1, 1);
 
--- 'Open' is id 6: mdiMain lists menu items for rights.accesstype_id = 6. Approval (19) and the limits
--- (20, 21) are values in rights_detail; they follow the rights ticked per screen (95_seed_admin.sql).
+-- 'Open' is id 6: mdiMain lists menu items for rights.accesstype_id = 6. Rate Locked (16), Import
+-- from Excel (17), Disc. Locked (18), Approval (19) and the limits (20, 21) are values in
+-- rights_detail; they follow the rights ticked per screen (95_seed_admin.sql).
 INSERT INTO access_types (accesstype_id, accesstype_name) VALUES
  (1, 'Add'), (2, 'Edit'), (3, 'Delete'), (4, 'Print'), (5, 'Search'), (6, 'Open'),
- (7, 'Setup'), (8, 'Options'), (9, 'Rate Locked'), (10, 'SMS'), (11, 'Import from Excel'),
- (12, 'Add Item'), (13, 'Edit Item'), (14, 'Del Item'),
- (15, 'Add Linked Item'), (16, 'Edit Linked Item'), (17, 'Del Linked Item'),
+ (7, 'Setup'), (8, 'Options'), (9, 'SMS'),
+ (10, 'Add Item'), (11, 'Edit Item'), (12, 'Del Item'),
+ (13, 'Add Linked Item'), (14, 'Edit Linked Item'), (15, 'Del Linked Item'),
+ (16, 'Rate Locked'), (17, 'Import from Excel'),
  (18, 'Disc. Locked'), (19, 'Approval'), (20, 'No.of edits allowed'), (21, 'No.of prints allowed');
-UPDATE access_types SET type_id = 2 WHERE accesstype_id >= 18;
+UPDATE access_types SET type_id = 2 WHERE accesstype_id >= 16;
 
 INSERT INTO menu_type (menutype_id, menutype_name) VALUES
  (1, 'Administration'), (2, 'Setup'), (3, 'Masters'), (4, 'Sales'), (5, 'Purchases'),

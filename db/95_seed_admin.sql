@@ -4,7 +4,7 @@
 -- access_types.type_id as Frm_UserRights and Frm_UserRightsAddEdit read it: 0 = a right ticked
 -- per screen (a column of the rights grid, at accesstype_id + 2: so ids 1 to n), 1 = a valued
 -- parameter kept in rights_detail (ids after them). No other code reads type_id.
-UPDATE access_types SET type_id = IF(accesstype_name IN ('Approval', 'No.of edits allowed', 'No.of prints allowed'), 1, 0);
+UPDATE access_types SET type_id = IF(accesstype_name IN ('Rate Locked', 'Import from Excel', 'Disc. Locked', 'Approval', 'No.of edits allowed', 'No.of prints allowed'), 1, 0);
 
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (10, 'Users and Rights', 1, 0, 1, 10),

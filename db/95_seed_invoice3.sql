@@ -76,7 +76,7 @@ SELECT 1, 250, o.Object_Id, o.l, o.t, o.w, o.h
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.id * 100 + a.accesstype_id, 1, v.id, a.accesstype_id
 FROM (SELECT 250 AS id UNION SELECT 251 UNION SELECT 252) v
-JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 12, 13, 14, 15);
+JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11, 12, 13);
 -- Limits: 0 = no limit on edits and prints.
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value)
 VALUES (250, 1, 20, 0), (250, 1, 21, 0), (251, 1, 20, 0), (251, 1, 21, 0), (252, 1, 20, 0), (252, 1, 21, 0);

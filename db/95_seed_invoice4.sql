@@ -61,18 +61,18 @@ UPDATE vouchertype_trans SET ShowResult_Compact = 1 WHERE vouchertype_id IN (200
 UPDATE vouchertype_trans SET InsertFrom_Visible = 0 WHERE vouchertype_id IN (200, 201, 202);
 
 -- admin may use every part of these screens (right_id = vouchertype_id*100 + accesstype_id);
--- 'Disc. Locked' (18) and 'Rate Locked' (9) are restrictions and are not granted; approval and
--- the limits (19-21) are kept in rights_detail below, as Users and Rights keeps them.
+-- 'Rate Locked' (16), Excel import (17), 'Disc. Locked' (18), approval and the limits (19-21) are
+-- kept in rights_detail below, as Users and Rights keeps them.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
   FROM vouchertype v CROSS JOIN access_types a
- WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id NOT IN (9, 18, 19, 20, 21);
+ WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id NOT IN (16, 17, 18, 19, 20, 21);
 
 -- Limits: 0 = no limit on edits and prints; approval and Excel import allowed (1).
 INSERT INTO rights_detail (module_id, user_id, accesstype_id, Value)
-SELECT v.vouchertype_id, 1, a.accesstype_id, CASE a.accesstype_id WHEN 19 THEN 1 WHEN 11 THEN 1 ELSE 0 END
+SELECT v.vouchertype_id, 1, a.accesstype_id, CASE a.accesstype_id WHEN 19 THEN 1 WHEN 17 THEN 1 ELSE 0 END
   FROM vouchertype v CROSS JOIN access_types a
- WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id IN (11, 19, 20, 21);
+ WHERE v.vouchertype_id IN (200, 201, 202) AND a.accesstype_id IN (17, 19, 20, 21);
 
 -- Who pays the freight of an invoice (Blank_All selects the second entry): 1 deducts the freight
 -- from a sale, 2 adds it to the bill (the other way round on a purchase).

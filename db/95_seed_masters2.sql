@@ -78,10 +78,10 @@ INSERT INTO items_fk (fk_TableName, fk_FieldName) VALUES
 INSERT INTO coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, coatype_id, Owner_Id)
 VALUES (1, 110, 1, 1, 'Customers', 0, 0, 1, 1);
 
--- admin: Add 1, Edit 2, Delete 3, Print 4, Search 5, Open 6, Setup 7, SMS 10.
+-- admin: Add 1, Edit 2, Delete 3, Print 4, Search 5, Open 6, Setup 7, SMS 9.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (14001, 1, 140, 1), (14002, 1, 140, 2), (14003, 1, 140, 3), (14004, 1, 140, 4),
- (14005, 1, 140, 5), (14006, 1, 140, 6), (14007, 1, 140, 7), (14010, 1, 140, 10),
+ (14005, 1, 140, 5), (14006, 1, 140, 6), (14007, 1, 140, 7), (14009, 1, 140, 9),
  (14506, 1, 145, 6),
  (14801, 1, 148, 1), (14802, 1, 148, 2), (14803, 1, 148, 3), (14805, 1, 148, 5), (14806, 1, 148, 6),
  (15006, 1, 150, 6);

@@ -19,7 +19,7 @@ INSERT INTO vouchertype_salerice (vouchertype_id, FiscalYear_Id, Company_Id, Bas
 -- Rights of admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
-FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
+FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 9)
 WHERE v.vouchertype_id IN (522, 523, 524);
 
 -- Rice purchase report (rpt_PurchaseRiceReport) over the rice purchases (521): general,

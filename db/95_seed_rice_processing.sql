@@ -19,5 +19,5 @@ INSERT INTO items (item_id, item_name, ispostable, active, VoucherType_Id, fisca
 -- Rights of admin (user 1): right_id = vouchertype_id*100 + accesstype_id.
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id)
 SELECT v.vouchertype_id * 100 + a.accesstype_id, 1, v.vouchertype_id, a.accesstype_id
-FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 10, 11)
+FROM vouchertype v JOIN access_types a ON a.accesstype_id IN (1, 2, 3, 4, 5, 6, 7, 9)
 WHERE v.vouchertype_id = 526;

@@ -120,12 +120,13 @@ Public Class AdminTests
                       Dim D As Frm_UserRightsAddEdit = Application.OpenForms.OfType(Of Frm_UserRightsAddEdit).First
                       D.SlcMultiCombo_Module.MyId = Module_Id
                       D.SlcMultiCombo_Module.MyText = CStr(Scalar("select vouchertype_name from vouchertype where vouchertype_id=@p0", Module_Id))
+                      ' T_RIGHTS: the rights ticked (Open if not given).
                       For i As Integer = 0 To D.Lst_Rights.Items.Count - 1
 
-                          If D.Lst_Rights.GetItemText(D.Lst_Rights.Items(i)) = "Open" Then D.Lst_Rights.SetItemChecked(i, True)
+                          If If(Environment.GetEnvironmentVariable("T_RIGHTS"), "Open").Split(","c).Contains(D.Lst_Rights.GetItemText(D.Lst_Rights.Items(i))) Then D.Lst_Rights.SetItemChecked(i, True)
                       Next
-                      ' T_APPROVAL: the value given to the parameter Approval (double-click, as a user does).
-                      Dim A As DataGridViewRow = D.Grd_RightsDetail.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(R) CStr(R.Cells("Parameter").Value) = "Approval")
+                      ' T_APPROVAL: the value given to the parameter T_PARAMETER, Approval if not given (double-click, as a user does).
+                      Dim A As DataGridViewRow = D.Grd_RightsDetail.Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(R) CStr(R.Cells("Parameter").Value) = If(Environment.GetEnvironmentVariable("T_PARAMETER"), "Approval"))
                       If Environment.GetEnvironmentVariable("T_APPROVAL") <> "" AndAlso A IsNot Nothing Then
                           D.Grd_RightsDetail.CurrentCell = A.Cells("Value")
                           Invoice4Tests.AnswerInput(Environment.GetEnvironmentVariable("T_APPROVAL"))
@@ -467,10 +468,25 @@ Public Class AdminTests
         Finally
             DropUser("t_approver")
             Scalar("delete from vouchers_d where narration='To approve'")
-            ' The save stored admin's unbound letterhead and location as 0 and its password_w, and kept
-            ' of rights_detail only the access types of the detail grid (not the invoices' Excel import).
+            ' The save stored admin's unbound letterhead and location as 0 and its password_w.
             Scalar("update users set FBR_POS_ID='', LetterHead_Id=1, Location_Id=1, password_w='' where user_id=1")
-            Scalar("insert into rights_detail (module_id, user_id, accesstype_id, Value) select v, 1, 11, 1 from (select 200 v union select 201 union select 202) m where not exists (select 1 from rights_detail where module_id=v and user_id=1 and accesstype_id=11)")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportFromExcelIsKeptWhenAdminIsSavedAndRateLockedIsGivenToANewUser()
+        DropUser("t_ratelock")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_POS", ""}, {"T_USER", "t_ratelock"}, {"T_PASSWORD", "rate1"}, {"T_DAYS", "10"}, {"T_MODULES", "200"},
+                                                                                    {"T_RIGHTS", "Open,Add,Add Item"}, {"T_PARAMETER", "Rate Locked"}, {"T_APPROVAL", "1"}},
+                                           "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.SaveAdmin", "call", "AdminTests.AddUser",
+                                           "open", "Sale Invoice", "call", "Invoice4Tests.OpenScreen", "quit")
+            Assert.Contains("excel=True", Output)
+            Assert.Contains("RATE ENABLED: False", Run("login", "t_ratelock", "rate1", "open", "Sale Invoice", "call", "Invoice4Tests.NewLineRate", "quit"))
+        Finally
+            Environment.SetEnvironmentVariable("T_RIGHTS", Nothing) : Environment.SetEnvironmentVariable("T_PARAMETER", Nothing)
+            DropUser("t_ratelock")
+            Scalar("update users set LetterHead_Id=1, Location_Id=1, password_w='' where user_id=1")
         End Try
     End Sub
 

@@ -60,8 +60,21 @@ Public Class Invoice4Tests
 
     Public Shared Sub OpenScreen()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
-        Console.WriteLine("SCREEN: " & F.Lbl_FormCaption.Text & " party=" & F.Lbl_PartyName.Text & " tabs=" & F.Tab_Main.Visible & " columns=" & F.Grd_SaleTax.ColumnCount & " add=" & F.Tb_Add.Visible)
+        Console.WriteLine("SCREEN: " & F.Lbl_FormCaption.Text & " party=" & F.Lbl_PartyName.Text & " tabs=" & F.Tab_Main.Visible & " columns=" & F.Grd_SaleTax.ColumnCount & " add=" & F.Tb_Add.Visible & " excel=" & F.Tb_ImportFromExcel.Available)
         Shot("open_" & F.Tag)
+    End Sub
+
+    ' Add, then the line editor opened by Add of the lines: whether its rate can be typed in.
+    Public Shared Sub NewLineRate()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                      Console.WriteLine("RATE ENABLED: " & D.Txt_Rate.Enabled)
+                      D.Close()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
     End Sub
 
     ' An invoice for the party picked by Party with the lines Items (name:qty, ...), saved.
