@@ -130,10 +130,11 @@ BEGIN
 END $$
 
 DROP PROCEDURE IF EXISTS proc_ItemPerpetualAVCO $$
--- Perpetual weighted average cost of one item in a fiscal year and company: its invoice lines are
--- walked in date order; a line that brings stock in (qty > 0) adds qty x rate to the stock value,
--- a line that takes stock out (qty < 0) is costed at the running average, which it carries in
--- saletax_d.cost, and leaves the stock at that average. Each line walked is marked AvgCosting_Done.
+-- Perpetual weighted average cost of one item in a fiscal year and company: from the item's opening
+-- (items_opening) its invoice lines are walked in date order; a line that brings stock in (qty > 0)
+-- adds qty x rate to the stock value, a line that takes stock out (qty < 0) is costed at the running
+-- average, which it carries in saletax_d.cost, and leaves the stock at that average. Each line
+-- walked is marked AvgCosting_Done.
 -- Called by Frm_UpdateCostofSales for every item of its scope and by the invoice screens after a
 -- save (Frm_SaleTaxInvoice3 / 4).
 CREATE PROCEDURE proc_ItemPerpetualAVCO(IN v_itemId BIGINT, IN v_FiscalYearId BIGINT, IN v_CompanyId BIGINT)
@@ -155,6 +156,11 @@ BEGIN
        AND saletax_m.companies_id = v_CompanyId
      ORDER BY saletax_m.dated, saletax_d.saletaxd_id;
   DECLARE CONTINUE HANDLER FOR NOT FOUND SET v_done = 1;
+  SELECT IFNULL(SUM(qty * IF(unit_equalto = 0, 1, unit_equalto)), 0), IFNULL(SUM(Amount), 0) INTO v_stock, v_value
+    FROM items_opening WHERE item_id = v_itemId;
+  IF v_stock > 0 THEN
+    SET v_avg = v_value / v_stock;
+  END IF;
   OPEN cur;
   walk: LOOP
     FETCH cur INTO v_id, v_qty, v_rate;

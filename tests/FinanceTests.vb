@@ -1164,6 +1164,21 @@ Public Class FinanceTests
             RemoveLedgerData()
         End Try
     End Sub
+    ' Issue 44 point 1: Update Cost of Sales starts the average from the item's opening as well.
+    <Fact>
+    Public Sub UpdateCostOfSalesCountsTheOpeningInTheAverage()
+        RemoveLedgerData()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Suppliers", "call", "FinanceTests.NewSupplier",
+                                       "open", "Items (invoices)", "call", "FinanceTests.NewItem", "call", "FinanceTests.NewOpening", "open", "Purchase Invoice", "call", "FinanceTests.OpeningPurchase",
+                                       "open", "Sale Invoice", "call", "FinanceTests.OpeningSale", "open", "Update Cost of Sales", "call", "FinanceTests.InvoicesCostScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            ' (30 x 60 + 20 x 55) / 50 = 58.
+            Assert.Contains("COSTED: 58.0000", Output)
+        Finally
+            RemoveLedgerData()
+        End Try
+    End Sub
     ' --- Frm_LogUpdateCosting (issue 14, job 4) ---
     Public Shared Sub CostingLogScenario()
         Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
