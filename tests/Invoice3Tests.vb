@@ -318,6 +318,17 @@ Public Class Invoice3Tests
         End Try
     End Sub
 
+    ' Issue 44 point 3: Hide Menu, then Close of the screen gives the side menu and its Quit back.
+    Public Shared Sub HideMenuAndClose()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        ItemsTests.HideMenuAndClose(F, F.Cmd_ShowMenu, F.tb_Close)
+    End Sub
+
+    <Fact>
+    Public Sub HideMenuThenCloseGivesTheMenuBack()
+        Assert.Contains("MENU: Frm_SaleTaxInvoice3 True", Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.HideMenuAndClose", "quit"))
+    End Sub
+
     ' Enters one transaction on the single page: Sale (0) or Purchase (1), party, item, qty, rate.
     Private Shared Sub EnterSinglePage(ByVal F As Frm_SalePurchaseSinglePage, ByVal TransType As Integer, ByVal Party As String, ByVal Item As String, ByVal Qty As String, ByVal Rate As String)
         Click(F.Tb_Add)

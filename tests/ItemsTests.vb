@@ -430,7 +430,7 @@ Public Class ItemsTests
     End Sub
 
     ' The open screen's Hide Menu, then its Close: the main window's side menu and its Quit (issue 35: 6).
-    Private Shared Sub HideMenuAndClose(ByVal F As Form, ByVal ShowMenu As Button, ByVal Close As ToolStripItem)
+    Friend Shared Sub HideMenuAndClose(ByVal F As Form, ByVal ShowMenu As Button, ByVal Close As ToolStripItem)
         Press(ShowMenu)
         Close.PerformClick() : Pump()
         Console.WriteLine("MENU: " & F.GetType.Name & " " & App.mdiMain.Cmd_Quit.Visible)
