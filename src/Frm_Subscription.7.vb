@@ -145,6 +145,9 @@ Partial Public Class Frm_Subscription
         ' The table name here must match the DataMember set on the grid.
         da_Results.Fill(ds_Results, "subscription_m")
 
+        ' Unbound first: Mono dropped the old columns while reading their cells through the new
+        ' DataSet, and threw on a second Show Results.
+        Grd_Results.DataSource = Nothing
         Grd_Results.DataSource = ds_Results
         Grd_Results.DataMember = "subscription_m"
         Grd_Results.RowHeadersVisible = False
@@ -170,6 +173,9 @@ Partial Public Class Frm_Subscription
 
         Grd_Results.AlternatingRowsDefaultCellStyle.BackColor = Color.WhiteSmoke
         Grd_Results.ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomCenter
+        ' The counts Select All copies from and a click steps, as the other lists set them.
+        Tb_StatusSelectedCount.Text = "0"
+        Tb_StatusTotalCount.Text = Grd_Results.Rows.Count
     End Sub
     Private Sub Tb_Copy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_Copy.Click
         ' The id is kept in a form field, not on the system clipboard. An empty or non-numeric

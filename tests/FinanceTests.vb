@@ -891,7 +891,7 @@ Public Class FinanceTests
         Assert.Equal(30000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
     End Sub
     ' A subscription of Beta to the three subscribables for 2026, made directly (test data).
-    Private Shared Function MakeSubscription() As Long
+    Friend Shared Function MakeSubscription() As Long
         MakeSubscribables()
         Dim M As Long = CLng(Scalar("select ifnull(max(subscriptionm_id),0)+1 from subscription_m"))
         Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id, middleman_id, rep_id) values (@p0, 308, 1, 1, @p0, '2026-01-01', '', 3912, 'Beta services', 1, 1, 390, 395, 391)", M)

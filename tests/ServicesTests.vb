@@ -62,4 +62,26 @@ Public Class ServicesTests
         Assert.Contains("X-Auth-User: backup.sender@example.com", Mails(0))
         Assert.Contains(Name, Mails(0))
     End Sub
+    ' Issue 45 (1): the subscription list (Services menu) shown, two rows ticked, shown again and
+    ' two rows ticked: the ticks read "n of total" each time, and the second show ends nothing.
+    Public Shared Sub SubscriptionListShownTwice()
+        Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
+        F.Tab_Main.SelectedTab = F.Tab_List : Pump()
+        For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_StartingFrom, F.Dt_StartingTo, F.Dt_EndingFrom, F.Dt_EndingTo, F.Dt_ValidOn}
+            Picker.Checked = False
+        Next
+        For N = 1 To 2
+            Press(F.Cmd_ShowResults) : Pump()
+            Customers3Tests.ClickTick(F.Grd_Results, 0) : Customers3Tests.ClickTick(F.Grd_Results, 1) : Pump()
+            Console.WriteLine("SELECTED: " & F.Tb_StatusSelectedCount.Text & " of " & F.Tb_StatusTotalCount.Text & " rows " & F.Grd_Results.Rows.Count)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub SubscriptionListCountsItsTicksWhenShownTwice()
+        FinanceTests.MakeSubscription()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "ServicesTests.SubscriptionListShownTwice", "quit")
+        Assert.DoesNotContain("UNHANDLED", Output)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "SELECTED: 2 of (\d+) rows \1" & vbLf).Count)
+    End Sub
 End Class
