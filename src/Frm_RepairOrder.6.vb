@@ -129,7 +129,7 @@ Partial Public Class Frm_RepairOrder
         End If
 
         Log(Me.Tag, "FIND", "")
-        Tab_Main.SelectedTab = Tab_Main.TabPages("tab_List")
+        Tab_Main.SelectedTab = Tab_Main.TabPages("Tab_mainList")
         ' Cancel, empty or non-numeric input gives 0, and nothing is loaded.
         Dim Ctr As Integer = Val(InputBox("Enter " & Lbl_FormCaption.Text & " to find", , , , ))
         If Not Ctr = 0 Then Fill_All(0, 0, Ctr)

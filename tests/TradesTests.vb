@@ -388,6 +388,28 @@ Public Class TradesTests
         Assert.Contains("RO: Laptop B", Output)
         Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505")))
     End Sub
+    ' Issue 45 (3): Find shows the list page; the Status page then clicked shows in place of the entry.
+    Public Shared Sub RepairOrderFound()
+        Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_SelectCustomer.MyId = "5511" : F.SlcMultiCombo_SelectCustomer.MyText = "Party"
+        F.Txt_ProductName.Text = "Laptop A" : F.Txt_Problem.Text = "no power"
+        Tap(F.Tb_Save)
+        AnswerInput("1")
+        Tap(F.Tb_find)
+        Console.WriteLine("FOUND: " & F.Txt_ProductName.Text & " ON " & F.Tab_Main.SelectedTab?.Name & " " & F.Grd_Results.Visible & " " & F.Txt_ProductName.Visible)
+        F.Tab_Main.SelectedTab = F.Tab_mainStatus : Pump()
+        Console.WriteLine("STATUS: " & F.Tab_mainStatus.Visible & " " & F.Txt_ProductName.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub RepairOrderFindShowsTheListAndTheClickedTab()
+        Scalar("delete from repairorder") : Scalar("delete from repairorder_d") : Scalar("delete from repairorder_pic")
+        Party(5511, 551, "Party One")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Repair Orders", "call", "TradesTests.RepairOrderFound", "quit")
+        Assert.Contains("FOUND: Laptop A ON Tab_mainList True False", Output)
+        Assert.Contains("STATUS: True False", Output)
+    End Sub
     ' ---- Shipments (issue 17 job 3) ----
     ' Two shipments entered and saved, as a user does.
     Private Shared Sub EnterShipments(ByVal F As Frm_ShipmentCollection)
