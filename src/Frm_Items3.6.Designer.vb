@@ -120,7 +120,7 @@ Partial Class Frm_Items3
         Me.Grd_ItemScanCodes.AllowUserToAddRows = False
         Me.Grd_ItemScanCodes.AllowUserToDeleteRows = False
         Me.Grd_ItemScanCodes.AllowUserToResizeColumns = False
-        Me.Grd_ItemScanCodes.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.Grd_ItemScanCodes.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Grd_ItemScanCodes.BackgroundColor = System.Drawing.Color.GhostWhite
         Me.Grd_ItemScanCodes.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Grd_ItemScanCodes.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

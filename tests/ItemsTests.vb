@@ -766,7 +766,8 @@ Public Class ItemsTests
     End Sub
 
     ' Issue 41.1: with the list searched, an item whose scan code is typed (Save pressed while the
-    ' code is still in its cell) is saved, and a second one added the same way.
+    ' code is still in its cell) is saved, and a second one added the same way. Issue 45.2: after
+    ' each save, the scan code grid shown by "..." lies in sight (page scrolled to the units).
     Public Shared Sub ScanCodesTyped()
         Dim F As Frm_Items3 = TradesTests.OpenOnFullScreen(Of Frm_Items3)("Items")
         AddItem(F, "Basil", "10", True)
@@ -779,8 +780,10 @@ Public Class ItemsTests
             Ui.Click(F.Tb_Add) : Pump()
             F.Txt_Name.Text = Name
             F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+            F.Tab_mainEntry.AutoScrollPosition = New Drawing.Point(F.Tlp_Units.Right - F.Tab_mainEntry.AutoScrollPosition.X, F.Tlp_Units.Top - F.Tab_mainEntry.AutoScrollPosition.Y) : Pump()
             Press(F.Cmd_ScanCodesUnit1)
             Console.WriteLine("SCAN ROWS SHOWN: " & F.Grd_ItemScanCodes.DisplayedRowCount(False))
+            Console.WriteLine("SCAN GRID IN SIGHT: " & TradesTests.InSight(F.Grd_ItemScanCodes))
             F.Grd_ItemScanCodes.EditingControl.Text = "SC-" & Name
             Ui.Click(F.Tb_Save) : Pump(1)
         Next
@@ -793,6 +796,7 @@ Public Class ItemsTests
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("SCAN ROWS SHOWN: 1", Output)
         Assert.DoesNotContain("SCAN ROWS SHOWN: 0", Output)
+        Assert.DoesNotContain("SCAN GRID IN SIGHT: False", Output)
         Assert.Equal(2L, CLng(Scalar("select count(*) from items where item_name in ('Thyme','Sage')")))
     End Sub
 End Class
