@@ -27,6 +27,11 @@ INSERT INTO customer_type (customertype_id, VoucherType_Id, Display_Id, customer
  (14002, 112, 1, 'RET', 'Retail', 1, 1, 1, 1, 1),
  (14003, 112, 2, 'WHL', 'Wholesale', 0, 1, 1, 1, 1);
 
+-- The sale party types of the customer's Type box (Frm_Customers3 Cmb_Type, saved as PartyType_Id).
+-- No screen enters them (Data Migration reads them, Data Import carries them).
+INSERT INTO salepartytype (company_id, fiscalyear_id, Sale_Party_Type, Sale_party_Detail) VALUES
+ (1, 1, '1', 'Retailer'), (1, 1, '2', 'Wholesaler'), (1, 1, '3', 'Distributor');
+
 -- Frm_Reindex_Customers reads no settings row; it is registered beside the customer screen.
 INSERT INTO vouchertype_cust (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name)
 VALUES (145, 1, 1, 'Frm_Reindex_Customers', '');

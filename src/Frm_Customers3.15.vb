@@ -305,6 +305,19 @@ Partial Public Class Frm_Customers3
         FillComboBox(Cmb_Area, "saleareas", "saleareas.SaleArea_ID", "saleareas.SaleArea_Detail", " where company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " order by SaleArea_Detail", "")
     End Sub
 
+    ''' <summary>The sale party types (salepartytype, as Data Migration reads them); saved as PartyType_Id.</summary>
+    Private Sub Cmb_Type_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Type.DropDown
+        If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
+        Dim cmd As New MySqlCommand("select Sale_Party_Type, Sale_party_Detail from salepartytype where company_id=@company_id and fiscalyear_id=@fiscalyear_id order by Sale_party_Detail", conn)
+        cmd.Parameters.AddWithValue("@company_id", Tb_CmbCompany.SelectedValue)
+        cmd.Parameters.AddWithValue("@fiscalyear_id", Tb_CmbFiscalYear.SelectedValue)
+        Dim dt As New DataTable
+        Call New MySqlDataAdapter(cmd).Fill(dt)
+        Cmb_Type.DataSource = dt
+        Cmb_Type.DisplayMember = "Sale_party_Detail"
+        Cmb_Type.ValueMember = "Sale_Party_Type"
+    End Sub
+
     Private Sub Cmb_Territory_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Territory.DropDown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         FillComboBox(Cmb_Territory, "saleterritories", "saleterritories.SaleTerritory_ID", "saleterritories.SaleTerritory_Detail", " where company_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " order by SaleTerritory_Detail", "")

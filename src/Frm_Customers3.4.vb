@@ -278,6 +278,7 @@ Partial Public Class Frm_Customers3
         Txt_DiscPerPc.Text = ds_customer_fill.Tables(0).DefaultView(0).Item("DiscPerPc")
 
         ShowComboText(Me.Cmb_Company, ds_customer_fill.Tables(0).DefaultView(0).Item("PartyCompany_Id"))
+        Cmb_Type_DropDown(Me, Nothing)
         ShowComboText(Me.Cmb_Type, ds_customer_fill.Tables(0).DefaultView(0).Item("PartyType_Id"))
         ShowComboText(Me.Cmb_ZoneH, ds_customer_fill.Tables(0).DefaultView(0).Item("PartyZone_Id"))
         Cmb_Area_DropDown(Me, Nothing)

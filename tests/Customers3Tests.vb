@@ -163,6 +163,30 @@ Public Class Customers3Tests
         Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True \| copies 2", Output)
     End Sub
 
+    ' Issue 45.4: the Entry tab's Type box lists the sale party types; a customer saved with one
+    ' shows it again when browsed to.
+    Public Shared Sub PartyType()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Type Co" : F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "LIC-TYPE-1"
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_Type, {EventArgs.Empty})
+        Console.WriteLine("TYPES: " & String.Join(",", Enumerable.Range(0, F.Cmb_Type.Items.Count).Select(Function(I) F.Cmb_Type.GetItemText(F.Cmb_Type.Items(I)))))
+        RiceTests.Pick(F.Cmb_Type, "Wholesaler")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Refresh.PerformClick() : Pump()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Txt_CustomerName.Text & " | " & F.Cmb_Type.Text)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub TheTypeBoxListsThePartyTypesAndShowsTheSavedOne()
+        Scalar("delete from customers where customer_name='Type Co'")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers3Tests.PartyType", "quit")
+        Assert.Contains("TYPES: Distributor,Retailer,Wholesaler" & vbLf, Output)
+        Assert.Contains("SHOWN: Type Co | Wholesaler" & vbLf, Output)
+    End Sub
+
     ' A click in the box of list row Row (the handler reads the current cell, or e); its tick as drawn.
     Public Shared Function ClickTick(ByVal G As DataGridView, ByVal Row As Integer) As String
         G.CurrentCell = G.Rows(Row).Cells("Selected")
