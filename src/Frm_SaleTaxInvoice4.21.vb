@@ -106,7 +106,9 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Grd_SaleTax.Rows.Remove(Grd_SaleTax.CurrentRow)
             End If
         End If
-
+        ' Removing the current row starts the grid's CellEnter timer, but under Mono CurrentCellAddress
+        ' can still hold the removed row's index, so the timer would read a row that is gone.
+        Tmr_GridCellEnter.Enabled = False
     End Sub
     Private Sub Grd_SaleTax_CellLeave(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_SaleTax.CellLeave
 

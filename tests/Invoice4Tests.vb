@@ -1216,4 +1216,24 @@ Public Class Invoice4Tests
         Assert.Equal("-2.0000/-1.0000/1.0000", Scalar("select concat(qty,'/',Qty3,'/',Qty4) from saletax_d").ToString)
         Assert.Equal("100.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
     End Sub
+
+    ' Issue 44.4 (a): the first of two lines deleted with the Delete of the line strip.
+    Public Shared Sub DeleteLineInStrip()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        AddLine(F, "Widget", "1") : AddLine(F, "Gadget", "2")
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name") : Pump(1)
+        Click(F.Tb_DeleteD) : Pump(1)
+        Console.WriteLine("LEFT: " & F.Grd_SaleTax.Rows(0).Cells("Item / Product Name").Value & " " & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LineDeletedInTheStripLeavesNoError()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.DeleteLineInStrip", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LEFT: Inv4 Gadget 1", Output)
+    End Sub
+
 End Class
