@@ -189,7 +189,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                         .Rows(.Rows.Count - 1).Cells("Against " & SourceForm.job2_caption).Value = cmb_Against2Voucher.Text
                         .Rows(.Rows.Count - 1).Cells("Against2_mId").Value = SlcMultiCombo_Against2Voucher.MyId
                         .Rows(.Rows.Count - 1).Cells("Against " & SourceForm.job2_caption & " Detail").Value = SlcMultiCombo_Against2Voucher.MyText
-                        .Rows(.Rows.Count - 1).Cells("Job2_SaleTaxD_id").Value = SlcMultiCombo_Job2.MyId
+                        .Rows(.Rows.Count - 1).Cells("Job2_SaleTaxD_id").Value = Common.MyConvertToDecimal(SlcMultiCombo_Job2.MyId)
                         .Rows(.Rows.Count - 1).Cells(SourceForm.job2_caption & " Item").Value = SlcMultiCombo_Job2.MyText
                         .Rows(.Rows.Count - 1).Cells(SourceForm.job2_caption & " Qty.").Value = Txt_Job2Qty.Text
                         .Rows(.Rows.Count - 1).Cells(SourceForm.job2_caption & " Checked Qty.").Value = Txt_Job2QtyChecked.Text

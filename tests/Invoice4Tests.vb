@@ -1236,4 +1236,24 @@ Public Class Invoice4Tests
         Assert.Contains("LEFT: Inv4 Gadget 1", Output)
     End Sub
 
+    ' Issue 44.4 (b): Job 2 turned on in the invoice's Setup tab (off as seeded), the screen closed.
+    Public Shared Sub Job2On()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tab_Main.SelectedTab = F.Tab_Setup : Pump(0.2)
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "Job2_Visible").Cells(1)
+        AnswerInput("1")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+        Pump(0.2)
+        F.Close() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub LineNotYetSavedIsEditedInTheLineEditorWithJob2On()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.Job2On", "open", "Sale Invoice", "call", "Invoice4Tests.EditUnsavedLine", "quit")
+        Scalar("update vouchertype_trans set Job2_Visible=0 where vouchertype_id=200")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("EDITING: Inv4 Widget 2", Output)
+        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+    End Sub
 End Class
