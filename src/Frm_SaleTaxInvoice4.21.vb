@@ -90,6 +90,8 @@ Partial Public Class Frm_SaleTaxInvoice4
                 End If
 
                 Grd_SaleTax.Rows.Remove(Grd_SaleTax.CurrentRow)
+                ' Mono can keep the removed row's index as CurrentCellAddress, which the strip's timer reads.
+                If Grd_SaleTax.CurrentRow IsNot Nothing Then Grd_SaleTax.CurrentCell = Grd_SaleTax.CurrentRow.Cells(Grd_SaleTax.CurrentCell.ColumnIndex)
             End If
         Else 'save directly
             ' In direct-save mode the line must have a database id. An unsaved line (Trans # below
@@ -104,11 +106,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                 ' Yes.
                 ExecuteQuery("delete from saletax_d where saletaxd_id=" & (Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Trans #").Value))
                 Grd_SaleTax.Rows.Remove(Grd_SaleTax.CurrentRow)
+                If Grd_SaleTax.CurrentRow IsNot Nothing Then Grd_SaleTax.CurrentCell = Grd_SaleTax.CurrentRow.Cells(Grd_SaleTax.CurrentCell.ColumnIndex)
             End If
         End If
-        ' Removing the current row starts the grid's CellEnter timer, but under Mono CurrentCellAddress
-        ' can still hold the removed row's index, so the timer would read a row that is gone.
-        Tmr_GridCellEnter.Enabled = False
+
     End Sub
     Private Sub Grd_SaleTax_CellLeave(sender As Object, e As DataGridViewCellEventArgs) Handles Grd_SaleTax.CellLeave
 

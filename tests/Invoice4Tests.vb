@@ -1217,7 +1217,7 @@ Public Class Invoice4Tests
         Assert.Equal("100.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
     End Sub
 
-    ' Issue 44.4 (a): the first of two lines deleted with the Delete of the line strip.
+    ' Issue 44.4 (a): the first of two lines deleted with the Delete of the line strip; the strip then shows the line left.
     Public Shared Sub DeleteLineInStrip()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1225,7 +1225,7 @@ Public Class Invoice4Tests
         AddLine(F, "Widget", "1") : AddLine(F, "Gadget", "2")
         F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name") : Pump(1)
         Click(F.Tb_DeleteD) : Pump(1)
-        Console.WriteLine("LEFT: " & F.Grd_SaleTax.Rows(0).Cells("Item / Product Name").Value & " " & F.Grd_SaleTax.Rows.Count)
+        Console.WriteLine("LEFT: " & F.Grd_SaleTax.Rows(0).Cells("Item / Product Name").Value & " " & F.Grd_SaleTax.Rows.Count & " STRIP: " & F.SlcMultiCombo_ItemAddbyBarcode.MyText)
     End Sub
 
     <Fact>
@@ -1233,7 +1233,7 @@ Public Class Invoice4Tests
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.DeleteLineInStrip", "quit")
         Assert.DoesNotContain("ERROR:", Output)
-        Assert.Contains("LEFT: Inv4 Gadget 1", Output)
+        Assert.Contains("LEFT: Inv4 Gadget 1 STRIP: Inv4 Gadget", Output)
     End Sub
 
     ' Issue 44.4 (b): Job 2 turned on in the invoice's Setup tab (off as seeded), the screen closed.
