@@ -90,6 +90,8 @@ Partial Public Class Frm_SaleTaxInvoice4
                 End If
 
                 Grd_SaleTax.Rows.Remove(Grd_SaleTax.CurrentRow)
+                ' Mono can keep the removed row's index as CurrentCellAddress, which the strip's timer reads.
+                If Grd_SaleTax.CurrentRow IsNot Nothing Then Grd_SaleTax.CurrentCell = Grd_SaleTax.CurrentRow.Cells(Grd_SaleTax.CurrentCell.ColumnIndex)
             End If
         Else 'save directly
             ' In direct-save mode the line must have a database id. An unsaved line (Trans # below
@@ -104,6 +106,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 ' Yes.
                 ExecuteQuery("delete from saletax_d where saletaxd_id=" & (Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Trans #").Value))
                 Grd_SaleTax.Rows.Remove(Grd_SaleTax.CurrentRow)
+                If Grd_SaleTax.CurrentRow IsNot Nothing Then Grd_SaleTax.CurrentCell = Grd_SaleTax.CurrentRow.Cells(Grd_SaleTax.CurrentCell.ColumnIndex)
             End If
         End If
 

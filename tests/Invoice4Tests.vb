@@ -1229,4 +1229,44 @@ Public Class Invoice4Tests
         Assert.Equal("-2.0000/-1.0000/1.0000", Scalar("select concat(qty,'/',Qty3,'/',Qty4) from saletax_d").ToString)
         Assert.Equal("100.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
     End Sub
+
+    ' Issue 44.4 (a): the first of two lines deleted with the Delete of the line strip; the strip then shows the line left.
+    Public Shared Sub DeleteLineInStrip()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        AddLine(F, "Widget", "1") : AddLine(F, "Gadget", "2")
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name") : Pump(1)
+        Click(F.Tb_DeleteD) : Pump(1)
+        Console.WriteLine("LEFT: " & F.Grd_SaleTax.Rows(0).Cells("Item / Product Name").Value & " " & F.Grd_SaleTax.Rows.Count & " STRIP: " & F.SlcMultiCombo_ItemAddbyBarcode.MyText)
+    End Sub
+
+    <Fact>
+    Public Sub LineDeletedInTheStripLeavesNoError()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.DeleteLineInStrip", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LEFT: Inv4 Gadget 1 STRIP: Inv4 Gadget", Output)
+    End Sub
+
+    ' Issue 44.4 (b): Job 2 turned on in the invoice's Setup tab (off as seeded), the screen closed.
+    Public Shared Sub Job2On()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tab_Main.SelectedTab = F.Tab_Setup : Pump(0.2)
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "Job2_Visible").Cells(1)
+        AnswerInput("1")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+        Pump(0.2)
+        F.Close() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub LineNotYetSavedIsEditedInTheLineEditorWithJob2On()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.Job2On", "open", "Sale Invoice", "call", "Invoice4Tests.EditUnsavedLine", "quit")
+        Scalar("update vouchertype_trans set Job2_Visible=0 where vouchertype_id=200")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("EDITING: Inv4 Widget 2", Output)
+        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+    End Sub
 End Class
