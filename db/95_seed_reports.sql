@@ -42,12 +42,13 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40406, 1, 404, 6), (40405, 1, 404, 5), (40407, 1, 404, 7);
 
 -- rpt_LedgerCust: ledger (3, debit/credit sorted), balances (9), bills (1), SMS of balances (1),
--- 4/6-column balances (4); the chart of accounts tree (fill_treeview_id 1).
+-- 4/6-column balances (4); the chart of accounts tree (fill_treeview_id 1); its parties (WhatsApp
+-- numbers) are the sale invoices' customers (210).
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (405, 'Party Ledger', 8, 0, 1, 405);
 INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id, PrintType2_Id,
-    PrintType3_Id, PrintType4_Id, PrintType5_Id, fill_treeview_id)
-VALUES (405, 1, 1, 'rpt_LedgerCust', 3, 9, 1, 1, 4, 1);
+    PrintType3_Id, PrintType4_Id, PrintType5_Id, fill_treeview_id, Party_VoucherTypeId)
+VALUES (405, 1, 1, 'rpt_LedgerCust', 3, 9, 1, 1, 4, 1, 210);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40506, 1, 405, 6), (40505, 1, 405, 5), (40507, 1, 405, 7);
 -- The balance SMS template the ledger screen's SMS button uses (PrintType4_Id 1).

@@ -783,7 +783,7 @@ Public Class ReportsTests
         EnterAccounts()
         EnterStock()
         Scalar("delete from customers where customer_id between 4000 and 4099")
-        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 5, 'Ali Traders', '3001234567', 4013, 1, 1)")
+        Scalar("insert into customers (customer_id, vouchertype_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 210, 5, 'Ali Traders', '3001234567', 4013, 1, 1)")
         Scalar("update vouchertype_reports set PrintType1_Id=20 where vouchertype_id=407")
         Dim Output As String
         Try
@@ -807,6 +807,33 @@ Public Class ReportsTests
         Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioGeneral | Record selection formula: {saletax_m.display_id} >= 2 and {saletax_m.dated} >= Datetime (2026,4,1,0,0,0) and {saletax_m.dated} <= Datetime (2026,4,30,23,59,59) and {saletax_m.fiscalyear_id} = 1 and ", Output)
         Assert.Contains("PDF: 412-1-1-1.pdf Report: Dsr_SaleTaxInvoiceReportGarderioPartySummary", Output)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
+    End Sub
+
+    ' Issue 48.3: a customer saved in Customers (invoices) with a ten-digit cell, its ledger sent.
+    Public Shared Sub NewCellCustomer()
+        Dim C As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        C.Tb_Add.PerformClick() : Pump()
+        C.Txt_CustomerName.Text = "Ledger Customer" : C.Txt_Cellno.Text = "3001234567"
+        C.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub CellCustomerLedgerWA()
+        Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C" & Scalar("select customer_coaid from customers where customer_name='Ledger Customer'"), True)(0).Checked = True
+        SendByWhatsApp(F.Cmd_ShowLedgerWA)
+    End Sub
+
+    <Fact>
+    Public Sub PartyLedgerOfAnInvoiceCustomerSentAsPdfStopsAtTheMessagingAccount()
+        FinanceTests.RemoveLedgerData()
+        Try
+            Dim Output As String = RunAsAdmin("open", "Customers (invoices)", "call", "ReportsTests.NewCellCustomer", "open", "Party Ledger", "call", "ReportsTests.CellCustomerLedgerWA", "quit")
+            Assert.Contains("PDF: 405-1-1-" & Scalar("select display_id from customers where customer_name='Ledger Customer'") & ".pdf Report: Dsr_LedgerAccDrCrSorted_YellowBlack", Output)
+            Assert.Contains("MSG: WA-Account Expired", Output)
+        Finally
+            FinanceTests.RemoveLedgerData()
+        End Try
     End Sub
 
     Public Shared Sub ReverseStock()
