@@ -193,6 +193,11 @@ Partial Public Class Frm_UserRights
                 'Insert The Query
                 Dim insert_user As New MySqlCommand("insert into users (" & FieldNames & ") values (" & FieldValues & ")", conn)
                 insert_user.ExecuteNonQuery()
+                'The new user's screens are laid out as those of the user adding it
+                Dim insert_sizelocation As New MySqlCommand("insert into vouchertype_sizelocation (User_Id,Vouchertype_Id,Object_Id,Width,Height,Top,`Left`,`right`,`bottom`) select @NewUser_Id,Vouchertype_Id,Object_Id,Width,Height,Top,`Left`,`right`,`bottom` from vouchertype_sizelocation where User_Id=@User_Id", conn)
+                insert_sizelocation.Parameters.AddWithValue("@NewUser_Id", MyConvertToDecimal(Txt_UserId.Text))
+                insert_sizelocation.Parameters.AddWithValue("@User_Id", CurrentUser_Id)
+                insert_sizelocation.ExecuteNonQuery()
 
                 'Insert Rights on creating New user
                 If ModuleDetail_visible = 1 Then

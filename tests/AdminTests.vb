@@ -114,6 +114,12 @@ Public Class AdminTests
         Next
     End Sub
 
+    ' Prints the header panel's bounds on the open gen-4 invoice screen.
+    Public Shared Sub ShowHeaderPanel()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        Console.WriteLine("HEADER: " & F.Flp_Master.Bounds.ToString)
+    End Sub
+
     Private Shared Sub GrantOpen(ByVal F As Frm_UserRights, ByVal Module_Id As String)
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_UserRightsAddEdit).Any(Function(D) D.Visible),
                   Sub()
@@ -432,7 +438,20 @@ Public Class AdminTests
     Private Shared Sub DropUser(ByVal Name As String)
         Scalar("delete from rights where user_id in (select user_id from users where user_name=@p0)", Name)
         Scalar("delete from rights_detail where user_id in (select user_id from users where user_name=@p0)", Name)
+        Scalar("delete from vouchertype_sizelocation where user_id in (select user_id from users where user_name=@p0)", Name)
         Scalar("delete from users where user_name=@p0", Name)
+    End Sub
+
+    <Fact>
+    Public Sub UserAddedOnTheUsersScreenOpensTheInvoiceLaidOutAsTheUserWhoAddedIt()
+        DropUser("t_layout")
+        Try
+            RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_layout"}, {"T_PASSWORD", "lay1"}, {"T_DAYS", "10"}, {"T_MODULES", "200"}},
+                    "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUser", "quit")
+            Assert.Contains("HEADER: {X=20,Y=45,Width=1000,Height=230}", Run("login", "t_layout", "lay1", "open", "Sale Invoice", "call", "AdminTests.ShowHeaderPanel", "quit"))
+        Finally
+            DropUser("t_layout")
+        End Try
     End Sub
 
     <Fact>
