@@ -110,7 +110,7 @@ BEGIN
   CALL proc_stkStock_Collect(v_companyid, v_fiscalyearid, v_LocationId, v_itemid, v_serial, v_dt_to, v_StocksTable_Name);
   CALL proc_stkLedger_Fill(v_dt_from, v_UserId, v_ShowValue);
   UPDATE tmp_stkledgerserial t
-    INNER JOIN saletax_m m ON m.saletaxm_id = t.saletaxM_id
+    INNER JOIN saletax_m m ON m.saletaxm_id = t.saletaxM_id AND m.vouchertype_id = t.vouchertype_id
     LEFT JOIN saletax_d d ON d.saletaxd_id = t.saletaxd_id
     LEFT JOIN customers c ON c.customer_id = m.customer_id
      SET t.Display_id = m.display_id, t.customer_id = m.customer_id, t.customer_name = IFNULL(c.customer_name, ''),

@@ -1058,4 +1058,59 @@ Public Class ReportsTests
         Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerialAndValue_Potrait_WithRemarks | ", Output)
         Assert.Contains("ROW: party 200 2 Rpt36 Customers (invoices)", Output)
     End Sub
+
+    ' Issue 49.3: an item with an opening of 30 at 50 entered in its screen, 10 bought on a
+    ' purchase invoice, then the stock ledger in the FIFO layout (15) set in its Setup tab.
+    Public Shared Sub FifoItemWithOpening()
+        Dim I As Frm_Items3 = Screen(Of Frm_Items3)()
+        I.Tvw_COA.SelectedNode = Nothing : I.Tb_Add.PerformClick() : Pump()
+        I.Txt_Name.Text = "Fifo Item" : I.Txt_UoM1.Text = "Each" : I.Txt_RetailPrice1.Text = "60" : I.Txt_DiscPrice1.Text = "60"
+        I.SlcMultiCombo_Coa.MyId = "15901" : I.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+        I.Tb_Save.PerformClick() : Pump()
+        Press(I.Cmd_Refresh) : Pump()
+        I.Tvw_COA.SelectedNode = I.Tvw_COA.Nodes.Cast(Of TreeNode).First(Function(N) N.Text.StartsWith("Fifo Item (")) : Pump()
+        I.Tab_Main.SelectedTab = I.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ItemsAddEdit3).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_ItemsAddEdit3 = Application.OpenForms.OfType(Of Frm_ItemsAddEdit3).First(Function(X) X.Visible)
+                      D.Txt_Qty.Text = "30" : D.Cmb_Unit.SelectedIndex = 0 : D.Txt_Rate.Text = "50" : D.Cmb_RateUnit.SelectedIndex = 0
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        I.Tb_AddItemsOpeningD.PerformClick() : Pump()
+        Invoice4Tests.MakeInvoice(InvoiceScreen(201), "Beta", "FIFO-1", "Fifo Item:10")
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        F.Tb_Setup.PerformClick() : Pump()
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "PrintType1_Id").Cells(1)
+        Invoice4Tests.AnswerInput("15")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+        Pump()
+        F.Close() : Pump()
+    End Sub
+    Public Shared Sub FifoLedger()
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        F.Dt_To.Value = Today.AddDays(1).AddSeconds(-1)
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C" & Scalar("select item_id from items where item_name='Fifo Item'"), True)(0).Checked = True
+        Press(F.Cmd_ShowResults)
+        PrintViewer()
+        PrintRows("select concat('fifo ', round(Qty_Received)), customer_id, customer_name, Cost from tmp_stkledgerfifo where user_id=1 order by Dated")
+    End Sub
+
+    <Fact>
+    Public Sub FifoLedgerShowsTheOpeningAtItsCostWithoutAParty()
+        ' The opening's and the purchase's ids both start at 1, as on a fresh database.
+        Invoice4Tests.MakeData()
+        Scalar("delete from items_opening")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("open", "Items (invoices)", "open", "Purchase Invoice", "open", "Stock Ledger", "call", "ReportsTests.FifoItemWithOpening",
+                                "open", "Stock Ledger", "call", "ReportsTests.FifoLedger", "quit")
+        Finally
+            Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
+            Scalar("delete from items_opening where item_id in (select item_id from items where item_name='Fifo Item'); delete from items_unit where item_id in (select item_id from items where item_name='Fifo Item'); delete from items where item_name='Fifo Item'")
+        End Try
+        Assert.Contains("VIEW: Dsr_LedgerStk_FIFO_Value | ", Output)
+        Assert.Contains("ROW: fifo 30 0  50", Output)
+        Assert.Contains("ROW: fifo 10 502 Inv4 Beta Mills", Output)
+    End Sub
 End Class
