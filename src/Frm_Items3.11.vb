@@ -66,7 +66,10 @@ Partial Public Class Frm_Items3
 
         handle = New Object(2, 3) {}
 
+        ' A code still in its cell is taken; a row left empty is not saved.
+        Grd_ItemScanCodes.EndEdit()
         For nDetails = 0 To Grd_ItemScanCodes.RowCount - 1
+            If Trim(Grd_ItemScanCodes.Rows(nDetails).Cells("Scan Code").Value & "") = "" Then Continue For
 
             ' A new id is fetched for every row, even on edit. Each row's insert runs before the
             ' next id is fetched, and the id is written back into the grid.
@@ -79,7 +82,6 @@ Partial Public Class Frm_Items3
             handle(1, 1) = Grd_ItemScanCodes.Rows(nDetails).Cells("itemunit_id").Value
 
             handle(0, 2) = "scancode"
-            ' Appending "" saves an empty cell as an empty string.
             handle(1, 2) = Grd_ItemScanCodes.Rows(nDetails).Cells("Scan Code").Value & ""
 
             strColumn = ""

@@ -265,7 +265,7 @@ Partial Public Class Frm_Items3
     Private Sub Cmd_ScanCodesUnit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ScanCodesUnit1.Click, Cmd_ScanCodesUnit2.Click, Cmd_ScanCodesUnit3.Click, Cmd_ScanCodesUnit4.Click
         Dim Unit As Label = {Lbl_Unit1, Lbl_Unit2, Lbl_Unit3, Lbl_Unit4}(CInt(Strings.Right(sender.Name, 1)) - 1)
         Grd_ItemScanCodes.Visible = True
-        Grd_ItemScanCodes.Location = New Point(Tlp_Units.Left + sender.Right - Grd_ItemScanCodes.Width, Tlp_Units.Top + sender.Bottom)
+        Grd_ItemScanCodes.Location = New Point(Tlp_Units.Left + sender.Right - Grd_ItemScanCodes.Width, Tlp_Units.Bottom)
         Grd_ItemScanCodes.BringToFront()
         Grd_ItemScanCodes.CurrentCell = Nothing
         For Each Row As DataGridViewRow In Grd_ItemScanCodes.Rows

@@ -715,6 +715,7 @@ Partial Public Class Frm_Items3
 
         ' The columns are dropped and rebuilt on every call. Cells below are addressed by column
         ' name, so they do not depend on the column order.
+        Grd_ItemScanCodes.CurrentCell = Nothing
         Grd_ItemScanCodes.RowCount = 0
         Grd_ItemScanCodes.ColumnCount = 0
         CreateTextBoxCol(Grd_ItemScanCodes, "itemunitscancode_id", True, 0)

@@ -799,4 +799,41 @@ Public Class ItemsTests
         Assert.DoesNotContain("SCAN GRID IN SIGHT: False", Output)
         Assert.Equal(2L, CLng(Scalar("select count(*) from items where item_name in ('Thyme','Sage')")))
     End Sub
+
+    ' Issue 49.1: an item saved with a scan code on unit 2 and two on unit 1 (the last still in its
+    ' cell at Save), shown, edited, unit 1's "..." clicked (a row to type into) and saved untyped.
+    ' Issue 49.2: the grid shown covers no other unit's "...".
+    Public Shared Sub ScanCodesEdited()
+        Dim F As Frm_Items3 = TradesTests.OpenOnFullScreen(Of Frm_Items3)("Items")
+        F.Tvw_COA.SelectedNode = Nothing : Ui.Click(F.Tb_Add) : Pump()
+        F.Txt_Name.Text = "Clove" : F.Txt_UoM1.Text = "Pc" : F.Txt_UoM2.Text = "Box"
+        F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+        For Each Code In {"SC-C2", "SC-A", "SC-B"}
+            Press(If(Code = "SC-C2", F.Cmd_ScanCodesUnit2, F.Cmd_ScanCodesUnit1))
+            F.Grd_ItemScanCodes.EditingControl.Text = Code
+        Next
+        Ui.Click(F.Tb_Save) : Pump(1)
+        Pick(F, "Clove")
+        Ui.Click(F.Tb_Edit) : Pump()
+        Press(F.Cmd_ScanCodesUnit1)
+        Console.WriteLine("CODES SHOWN: " & Cells(F.Grd_ItemScanCodes, 2))
+        For Each B In {F.Cmd_ScanCodesUnit2, F.Cmd_ScanCodesUnit3, F.Cmd_ScanCodesUnit4}
+            If F.Grd_ItemScanCodes.RectangleToScreen(F.Grd_ItemScanCodes.ClientRectangle).IntersectsWith(B.RectangleToScreen(B.ClientRectangle)) Then Console.WriteLine("COVERS: " & B.Name)
+        Next
+        Ui.Click(F.Tb_Save) : Pump(1)
+    End Sub
+
+    <Fact>
+    Public Sub ScanCodesEditedAndSavedAndOtherUnitsReachable()
+        For Each Query As String In {"delete from items_unit_scancodes where itemunit_id in (select itemunit_id from items_unit u join items i on i.item_id=u.item_id where i.item_name='Clove')",
+                         "delete u from items_unit u join items i on i.item_id=u.item_id where i.item_name='Clove'", "delete from items where item_name='Clove'"}
+            Scalar(Query) ' an earlier run's item (what the screen's Delete removes)
+        Next
+        Dim Output As String = Run("login", "admin", "admin", "call", "ItemsTests.ScanCodesEdited", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.DoesNotContain("UNHANDLED", Output)
+        Assert.Contains("CODES SHOWN: SC-A;SC-B;" & vbLf, Output.Replace(vbCr, ""))
+        Assert.DoesNotContain("COVERS:", Output)
+        Assert.Equal("SC-A,SC-B,SC-C2", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name='Clove'"))
+    End Sub
 End Class
