@@ -78,6 +78,9 @@ Partial Public Class Frm_SaleTaxInvoice4
                 End If
                 Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Edit_Status").Value = DORNEMEX.Common.Detail_EditStatus.Deleted
                 Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Visible = False
+                ' Mono leaves the current cell on the hidden row, which the strip's timer reads.
+                Dim Shown As Integer = Grd_SaleTax.Rows.GetFirstRow(DataGridViewElementStates.Visible)
+                Grd_SaleTax.CurrentCell = If(Shown < 0, Nothing, Grd_SaleTax.Rows(Shown).Cells(Grd_SaleTax.CurrentCell.ColumnIndex))
             ElseIf AddorEdit = "Add" Then
                 If Serialized_Inventory_Compact = 1 Then
                     ' The loop runs backwards because RemoveAt shifts later rows up. A forward

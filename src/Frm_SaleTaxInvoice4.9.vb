@@ -30,6 +30,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         ds_QL = New DataSet
         Da = New MySqlDataAdapter
         ' The grid is cleared first, so repeated calls replace rows rather than add to them.
+        Grd.CurrentCell = Nothing
         Grd.RowCount = 0
         ''' End Initaalizations
         ''' ''''''''''''''''''''''''''''''''''''''''''''

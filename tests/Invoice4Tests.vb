@@ -1269,4 +1269,28 @@ Public Class Invoice4Tests
         Assert.Contains("EDITING: Inv4 Widget 2", Output)
         Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
     End Sub
+
+    ' Issue 48.1: a saved invoice of three lines, Edit, its middle line deleted in the line strip, then Save.
+    Public Shared Sub DeleteLineInStripOnEdit()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "PO-48", "Widget:1", "Gadget:2", "Widget:3")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(1).Cells("Item / Product Name") : Pump(1)
+        Click(F.Tb_DeleteD) : Pump(1)
+        Console.WriteLine("STRIP: " & F.SlcMultiCombo_ItemAddbyBarcode.MyText & " TOTAL: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+        Console.WriteLine("SAVED: mode=" & F.AddorEdit & " rows=" & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LineDeletedInTheStripOnEditIsLeftAndSaved()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.DeleteLineInStripOnEdit", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("STRIP: Inv4 Widget TOTAL: 480", Output)
+        Assert.Contains("SAVED: mode= rows=2", Output)
+        Assert.Equal("-1.0000,-3.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
+        Assert.Equal("480.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+    End Sub
 End Class
