@@ -284,7 +284,11 @@ Partial Public Class Frm_Items3
     Private Sub Grd_ItemScanCodes_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Grd_ItemScanCodes.CellEndEdit
         Dim Row As DataGridViewRow = Grd_ItemScanCodes.Rows(e.RowIndex)
         If Trim(Row.Cells("Scan Code").Value & "") = "" And Row.Cells("Edit_Status").Value = Detail_EditStatus.Inserted Then
-            Grd_ItemScanCodes.BeginInvoke(New Action(Sub() Grd_ItemScanCodes.Rows.Remove(Row)))
+            Grd_ItemScanCodes.BeginInvoke(New Action(Sub()
+                                                         ' Mono keeps a removed current row's index as the current cell.
+                                                         If Grd_ItemScanCodes.CurrentCellAddress.Y = Row.Index Then Grd_ItemScanCodes.CurrentCell = Nothing
+                                                         Grd_ItemScanCodes.Rows.Remove(Row)
+                                                     End Sub))
         End If
     End Sub
 

@@ -821,12 +821,24 @@ Public Class ItemsTests
             If F.Grd_ItemScanCodes.RectangleToScreen(F.Grd_ItemScanCodes.ClientRectangle).IntersectsWith(B.RectangleToScreen(B.ClientRectangle)) Then Console.WriteLine("COVERS: " & B.Name)
         Next
         Ui.Click(F.Tb_Save) : Pump(1)
+        ' An item added with an empty code row left open at Save (after the other unit's code), then edited.
+        Ui.Click(F.Tb_Add) : Pump()
+        F.Txt_Name.Text = "Clove 2" : F.Txt_UoM1.Text = "Pc" : F.Txt_UoM2.Text = "Box"
+        F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+        For Each Code In {"SC-F", "SC-G2", ""}
+            Press(If(Code.EndsWith("2"), F.Cmd_ScanCodesUnit2, F.Cmd_ScanCodesUnit1))
+            F.Grd_ItemScanCodes.EditingControl.Text = Code
+        Next
+        Ui.Click(F.Tb_Save) : Pump(1)
+        Ui.Click(F.Tb_Edit) : Pump()
+        Press(F.Cmd_ScanCodesUnit1)
+        Ui.Click(F.Tb_Save) : Pump(1)
     End Sub
 
     <Fact>
     Public Sub ScanCodesEditedAndSavedAndOtherUnitsReachable()
-        For Each Query As String In {"delete from items_unit_scancodes where itemunit_id in (select itemunit_id from items_unit u join items i on i.item_id=u.item_id where i.item_name='Clove')",
-                         "delete u from items_unit u join items i on i.item_id=u.item_id where i.item_name='Clove'", "delete from items where item_name='Clove'"}
+        For Each Query As String In {"delete from items_unit_scancodes where itemunit_id in (select itemunit_id from items_unit u join items i on i.item_id=u.item_id where i.item_name like 'Clove%')",
+                         "delete u from items_unit u join items i on i.item_id=u.item_id where i.item_name like 'Clove%'", "delete from items where item_name like 'Clove%'"}
             Scalar(Query) ' an earlier run's item (what the screen's Delete removes)
         Next
         Dim Output As String = Run("login", "admin", "admin", "call", "ItemsTests.ScanCodesEdited", "quit")
@@ -834,6 +846,6 @@ Public Class ItemsTests
         Assert.DoesNotContain("UNHANDLED", Output)
         Assert.Contains("CODES SHOWN: SC-A;SC-B;" & vbLf, Output.Replace(vbCr, ""))
         Assert.DoesNotContain("COVERS:", Output)
-        Assert.Equal("SC-A,SC-B,SC-C2", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name='Clove'"))
+        Assert.Equal("SC-A,SC-B,SC-C2,SC-F,SC-G2", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name like 'Clove%'"))
     End Sub
 End Class
