@@ -60,8 +60,8 @@ VALUES (1, 'Dear @@2 (@@3), your balance is @@1 as of @@4.');
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (406, 'Account Ledger', 8, 0, 1, 406);
 INSERT INTO vouchertype_reports (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, PrintType1_Id, PrintType2_Id,
-    PrintType5_Id, fill_treeview_id)
-VALUES (406, 1, 1, 'rpt_LedgerCust', 3, 9, 4, 1);
+    PrintType5_Id, fill_treeview_id, Party_VoucherTypeId)
+VALUES (406, 1, 1, 'rpt_LedgerCust', 3, 9, 4, 1, 210);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40606, 1, 406, 6), (40605, 1, 406, 5), (40607, 1, 406, 7);
 

@@ -836,6 +836,29 @@ Public Class ReportsTests
         End Try
     End Sub
 
+    ' Account Ledger (406): a part of the customer's name typed in Find by Name lists the customer,
+    ' then its account ticked is sent by WhatsApp as a PDF.
+    Public Shared Sub CellCustomerFoundByNameAndLedgerWA()
+        Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
+        F.SlcMultiCombo_Customer.MyText = "ledger cust"
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.SlcMultiCombo_Customer, Nothing)
+        Console.WriteLine("FOUND: " & String.Join(", ", F.SlcMultiCombo_Customer.Table.Rows.Cast(Of DataRow).Select(Function(R) R("Name"))))
+        CellCustomerLedgerWA()
+    End Sub
+
+    <Fact>
+    Public Sub AccountLedgerFindsAnInvoiceCustomerByNameAndSendsItsLedgerAsPdf()
+        FinanceTests.RemoveLedgerData()
+        Try
+            Dim Output As String = RunAsAdmin("open", "Customers (invoices)", "call", "ReportsTests.NewCellCustomer", "open", "Account Ledger", "call", "ReportsTests.CellCustomerFoundByNameAndLedgerWA", "quit")
+            Assert.Contains("FOUND: Ledger Customer" & vbLf, Output.Replace(vbCrLf, vbLf))
+            Assert.Contains("PDF: 406-1-1-" & Scalar("select display_id from customers where customer_name='Ledger Customer'") & ".pdf Report: Dsr_LedgerAccDrCrSorted_YellowBlack", Output)
+            Assert.Contains("MSG: WA-Account Expired", Output)
+        Finally
+            FinanceTests.RemoveLedgerData()
+        End Try
+    End Sub
+
     Public Shared Sub ReverseStock()
         Dim F As rpt_TrialReverseStock = Screen(Of rpt_TrialReverseStock)()
         F.Dt_From.Value = #4/1/2026#
