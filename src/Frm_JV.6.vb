@@ -235,11 +235,15 @@ Partial Public Class Frm_JV
         Dim mysetting As New Padding
         mysetting.Left = IIf(mdiMain.TableLayoutPanel1.Visible = False, 230, 0)
         mdiMain.Padding = mysetting
-        mdiMain.TableLayoutPanel1.Visible = Not mdiMain.TableLayoutPanel1.Visible
+        mdiMain.Panel1.Visible = Not mdiMain.TableLayoutPanel1.Visible
         Cmd_ShowMenu.Text = IIf(mdiMain.TableLayoutPanel1.Visible, "Hide &Menu", "Show &Menu")
     End Sub
 
     Private Sub tb_Close_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tb_Close.Click
+        If My.Application.OpenForms.Count = 2 Then
+            mdiMain.Padding = New Padding(230, 0, 0, 0)
+            mdiMain.Panel1.Visible = True
+        End If
         Me.Close()
     End Sub
 

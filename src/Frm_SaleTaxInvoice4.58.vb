@@ -95,6 +95,22 @@ Partial Public Class Frm_SaleTaxInvoice4
         Log(CInt(Me.Tag), "CLOSE", "")
         Me.Dispose()
     End Sub
+
+    Private Sub Cmd_ShowMenu_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click
+        If Not mdiMain.TableLayoutPanel1.Visible Then
+            Dim mypading As Padding
+            mypading.Left = 230
+            mdiMain.Padding = mypading
+            Cmd_ShowMenu.Text = "Hide &Menu"
+            mdiMain.Panel1.Visible = True
+        Else
+            Dim mypading As Padding
+            mypading.Left = 0
+            mdiMain.Padding = mypading
+            Cmd_ShowMenu.Text = "Show &Menu"
+            mdiMain.Panel1.Visible = False
+        End If
+    End Sub
 #End Region
 
 #Region "Add and save"

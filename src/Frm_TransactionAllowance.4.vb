@@ -414,6 +414,10 @@ Partial Public Class Frm_TransactionAllowance
     End Sub
 
     Private Sub tb_Close_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_Close.Click
+        If My.Application.OpenForms.Count = 2 Then
+            mdiMain.Padding = New Padding(230, 0, 0, 0)
+            mdiMain.Panel1.Visible = True
+        End If
         Me.Close()
     End Sub
 

@@ -1293,4 +1293,18 @@ Public Class Invoice4Tests
         Assert.Equal("-1.0000,-3.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
         Assert.Equal("480.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
     End Sub
+
+    ' Issue 53 (2): the invoice's Hide Menu hides the main window's side menu, and Show Menu gives it back.
+    Public Shared Sub HideAndShowMenu()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        For I As Integer = 1 To 2
+            Press(F.Cmd_ShowMenu)
+            Console.WriteLine("MENU: " & F.Cmd_ShowMenu.Text & " " & App.mdiMain.Cmd_Quit.Visible)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub HideMenuHidesTheSideMenuAndShowMenuGivesItBack()
+        Assert.Contains("MENU: Show &Menu False" & vbLf & "MENU: Hide &Menu True" & vbLf, Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.HideAndShowMenu", "quit"))
+    End Sub
 End Class

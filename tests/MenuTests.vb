@@ -121,4 +121,29 @@ Public Class MenuTests
             Scalar("delete from items_unit where item_id in (select item_id from items where item_name like 'Db %'); delete from items where item_name like 'Db %'")
         End Try
     End Sub
+
+    ' Issue 53 (1): Hide Menu, then Close of the only open screen (Trade Schemes, Journal Voucher,
+    ' Invoice Printing) gives the side menu and its Quit back.
+    Public Shared Sub SchemesMenuAndClose()
+        Dim F As Frm_TransactionAllowance = Screen(Of Frm_TransactionAllowance)()
+        ItemsTests.HideMenuAndClose(F, F.Cmd_ShowMenu, F.tb_Close)
+    End Sub
+
+    Public Shared Sub JournalMenuAndClose()
+        Dim F As Frm_JV = Screen(Of Frm_JV)()
+        ItemsTests.HideMenuAndClose(F, F.Cmd_ShowMenu, F.tb_Close)
+    End Sub
+
+    Public Shared Sub PrintingMenuAndClose()
+        Dim F As Frm_SaleTaxInvoice_Printing = Screen(Of Frm_SaleTaxInvoice_Printing)()
+        ItemsTests.HideMenuAndClose(F, F.Cmd_ShowMenu, F.tb_Close)
+    End Sub
+
+    <Fact>
+    Public Sub HideMenuThenCloseOfTheLastScreenGivesTheMenuBack()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "MenuTests.SchemesMenuAndClose", "open", "Journal Voucher", "call", "MenuTests.JournalMenuAndClose", "open", "Invoice Printing", "call", "MenuTests.PrintingMenuAndClose", "quit")
+        Assert.Contains("MENU: Frm_TransactionAllowance True", Output)
+        Assert.Contains("MENU: Frm_JV True", Output)
+        Assert.Contains("MENU: Frm_SaleTaxInvoice_Printing True", Output)
+    End Sub
 End Class
