@@ -272,7 +272,9 @@ Partial Public Class Frm_Items3
             Row.Visible = (CStr(Row.Cells("itemunit_id").Value) = Unit.Text)
         Next
         If AddorEdit <> "Add" And AddorEdit <> "Edit" Then Exit Sub
-        Dim i As Integer = Grd_ItemScanCodes.Rows.Add()
+        ' The new row goes right after the unit's rows: Mono scrolls to a current row by counting the hidden rows before it as shown.
+        Dim i As Integer = Grd_ItemScanCodes.Rows.GetLastRow(DataGridViewElementStates.Visible) + 1
+        Grd_ItemScanCodes.Rows.Insert(i, 1)
         Grd_ItemScanCodes.Rows(i).Cells("itemunit_id").Value = Unit.Text
         Grd_ItemScanCodes.Rows(i).Cells("Edit_Status").Value = Detail_EditStatus.Inserted
         Grd_ItemScanCodes.ReadOnly = False

@@ -800,15 +800,16 @@ Public Class ItemsTests
         Assert.Equal(2L, CLng(Scalar("select count(*) from items where item_name in ('Thyme','Sage')")))
     End Sub
 
-    ' Issue 49.1: an item saved with a scan code on unit 2 and two on unit 1 (the last still in its
+    ' Issue 49.1: an item saved with two scan codes on unit 1 and one on unit 2 (the last still in its
     ' cell at Save), shown, edited, unit 1's "..." clicked (a row to type into) and saved untyped.
-    ' Issue 49.2: the grid shown covers no other unit's "...".
+    ' Issue 49.2: the grid shown covers no other unit's "...". Issue 53.3: both codes of unit 1 are
+    ' in sight in that grid, with the row to type into.
     Public Shared Sub ScanCodesEdited()
         Dim F As Frm_Items3 = TradesTests.OpenOnFullScreen(Of Frm_Items3)("Items")
         F.Tvw_COA.SelectedNode = Nothing : Ui.Click(F.Tb_Add) : Pump()
         F.Txt_Name.Text = "Clove" : F.Txt_UoM1.Text = "Pc" : F.Txt_UoM2.Text = "Box"
         F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
-        For Each Code In {"SC-C2", "SC-A", "SC-B"}
+        For Each Code In {"SC-A", "SC-B", "SC-C2"}
             Press(If(Code = "SC-C2", F.Cmd_ScanCodesUnit2, F.Cmd_ScanCodesUnit1))
             F.Grd_ItemScanCodes.EditingControl.Text = Code
         Next
@@ -817,6 +818,7 @@ Public Class ItemsTests
         Ui.Click(F.Tb_Edit) : Pump()
         Press(F.Cmd_ScanCodesUnit1)
         Console.WriteLine("CODES SHOWN: " & Cells(F.Grd_ItemScanCodes, 2))
+        Console.WriteLine("CODES IN SIGHT: " & String.Join(";", F.Grd_ItemScanCodes.Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Visible And R.Displayed).Select(Function(R) R.Cells(2).Value)))
         For Each B In {F.Cmd_ScanCodesUnit2, F.Cmd_ScanCodesUnit3, F.Cmd_ScanCodesUnit4}
             If F.Grd_ItemScanCodes.RectangleToScreen(F.Grd_ItemScanCodes.ClientRectangle).IntersectsWith(B.RectangleToScreen(B.ClientRectangle)) Then Console.WriteLine("COVERS: " & B.Name)
         Next
@@ -845,6 +847,7 @@ Public Class ItemsTests
         Assert.DoesNotContain("ERROR", Output)
         Assert.DoesNotContain("UNHANDLED", Output)
         Assert.Contains("CODES SHOWN: SC-A;SC-B;" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("CODES IN SIGHT: SC-A;SC-B;" & vbLf, Output.Replace(vbCr, ""))
         Assert.DoesNotContain("COVERS:", Output)
         Assert.Equal("SC-A,SC-B,SC-C2,SC-F,SC-G2", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name like 'Clove%'"))
     End Sub
