@@ -31,7 +31,7 @@ Friend Module Db
     Public Sub MakeUser(ByVal Name As String, ByVal Password As String, ByVal ValidUpto As Date, Optional ByVal SetColumns As String = "")
         Scalar("delete from rights where user_id in (select user_id from users where user_name=@p0)", Name)
         Scalar("delete from users where user_name=@p0", Name)
-        Dim Id As Integer = Scalar("select max(user_id)+1 from users")
+        Dim Id As Long = NextId("users", "user_id")
         Scalar("create temporary table u select * from users where user_name='admin'; " &
                "update u set user_id=@p0, user_name=@p1, password=@p2, Valid_Upto=@p3, Logged_In=0" & SetColumns & "; " &
                "insert into users select * from u; " &
