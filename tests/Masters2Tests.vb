@@ -402,6 +402,10 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub TradeSchemesAreAddedEditedListedAndDeleted()
+        ' An earlier run's schemes (the test numbers and counts its own).
+        Scalar("delete d from transallowance_cust d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Summer Offer', 'Soap Tiers'); " &
+               "delete d from transallowance_item d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Summer Offer', 'Soap Tiers'); " &
+               "delete from transallowance where Name in ('Summer Offer', 'Soap Tiers')")
         ' The party and the item of the schemes (made once, then found by their names).
         Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) select @p0, 140, @p1, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1 from dual where not exists (select 1 from customers where customer_name='Zeta Foods')",
                NextId("customers", "customer_id"), Scalar("select ifnull(max(display_id),0)+1 from customers where vouchertype_id=140"))
