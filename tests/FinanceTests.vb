@@ -133,6 +133,13 @@ Public Class FinanceTests
         Return CStr(Scalar("select max(subscribable_id) from subscribables where subscribable_name=@p0", Name))
     End Function
 
+    ' The id of the first of the fixture's rows that Where finds (an earlier run's: what that run left
+    ' pointing at them, such as receipts and subscriptions, still finds them when they are made
+    ' again), or else the id the program would give the next row (Db.NextId).
+    Private Shared Function KeptId(ByVal Table As String, ByVal Column As String, ByVal Where As String) As Long
+        Return CLng(Scalar("select ifnull((select min(" & Column & ") from " & Table & " where " & Where & "), (select ifnull(max(" & Column & "),0)+1 from " & Table & "))"))
+    End Function
+
     ' The number a screen would show for the next row of the voucher type (max + 1).
     Private Shared Function NextDisplay(ByVal Table As String, ByVal VoucherType As Integer) As Long
         Return CLng(Scalar("select ifnull(max(cast(display_id as unsigned)),0)+1 from " & Table & " where vouchertype_id=@p0", VoucherType))
@@ -149,10 +156,11 @@ Public Class FinanceTests
     End Function
 
     Friend Shared Sub MakeAccounts()
-        Scalar("delete from coa where (coa_name, ref) in (('Assets','A'),('Cash in Hand','C1'),('City Bank','B1'),('Customer Alpha','R1'),('Customer Beta','R2'),('Customer Gamma','R3'))")
+        Dim Id As Long = KeptId("coa", "coa_id", "coa_name='Assets' and ref='A'")
+        Scalar("delete from coa where (coa_name, ref) in (('Assets','A'),('Cash in Hand','C1'),('City Bank','B1'),('Customer Alpha','R1'),('Customer Beta','R2'))")
         Scalar("insert into coa (coa_id, coa_name, ref, head_coaid, ispostable, active, fiscalyear_id, companies_id) values " &
                "(@p0,'Assets','A',0,0,1,1,1),(@p0+1,'Cash in Hand','C1',@p0,1,1,1,1),(@p0+2,'City Bank','B1',@p0,1,1,1,1)," &
-               "(@p0+3,'Customer Alpha','R1',@p0,1,1,1,1),(@p0+4,'Customer Beta','R2',@p0,1,1,1,1)", NextId("coa", "coa_id"))
+               "(@p0+3,'Customer Alpha','R1',@p0,1,1,1,1),(@p0+4,'Customer Beta','R2',@p0,1,1,1,1)", Id)
     End Sub
 
     ' A payment entered, found on the list and approved by ticking it.
@@ -256,8 +264,8 @@ Public Class FinanceTests
     <Fact>
     Public Sub ReceiptVoucherWithTwoLinesSavesEditsFindsApprovesAndPrints()
         MakeAccounts()
+        Dim Sale As Long = KeptId("saletax_m", "saletaxm_id", "remarks='Finance bill 95'")
         Scalar("delete from saletax_m where remarks='Finance bill 95'")
-        Dim Sale As Long = NextId("saletax_m", "saletaxm_id")
         Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id, remarks) values (@p0, 200, @p1, @p2, now(), 1, 1, 'Finance bill 95')", Sale, NextDisplay("saletax_m", 200), Account("Customer Alpha"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.ReceiptVoucherScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
@@ -470,10 +478,11 @@ Public Class FinanceTests
     End Sub
     Private Shared Sub MakeParties()
         MakeAccounts()
+        Dim Id As Long = KeptId("customers", "customer_id", "customer_name='Customer Alpha' and vouchertype_id=394")
         Scalar("delete from customers where customer_name in ('Customer Alpha', 'Customer Beta', 'Customer Gamma') and vouchertype_id=394")
         Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, customer_cellno, letterhead_id, active, fiscalyear_id, companies_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values " &
                "(@p0, @p1, 394, 396, 'Customer Alpha', @p2, '03001234567', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (@p0+1, @p1+1, 394, 396, 'Customer Beta', @p3, '03007654321', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)",
-               NextId("customers", "customer_id"), NextDisplay("customers", 394), Account("Customer Alpha"), Account("Customer Beta"))
+               Id, NextDisplay("customers", 394), Account("Customer Alpha"), Account("Customer Beta"))
     End Sub
 
     ' Enters one cheque through the cheque dialog.
@@ -798,8 +807,9 @@ Public Class FinanceTests
     <Fact>
     Public Sub SaleReceiptIsSavedForACustomer()
         MakeParties()
+        Dim Sale As Long = KeptId("saletax_m", "saletaxm_id", "remarks='Finance bill 96'")
         Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where remarks='Finance bill 96'); delete from saletax_m where remarks='Finance bill 96'")
-        Dim Sale As Long = NextId("saletax_m", "saletaxm_id")
+        Scalar("delete from salereceipt_d where SaleReceiptm_id in (select saleReceiptM_id from salereceipt_m where remarks in ('First receipt', 'Second receipt')); delete from salereceipt_m where remarks in ('First receipt', 'Second receipt')")
         Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id, remarks) values (@p0, 200, @p1, @p2, now(), 1, 1, 'Finance bill 96')", Sale, NextDisplay("saletax_m", 200), Party("Customer Alpha"))
         Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, qty, rate, unit_equalto) values (@p0, @p1, 1, 1000, 1)", NextId("saletax_d", "saletaxd_id"), Sale)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptScenario", "quit")
@@ -851,10 +861,11 @@ Public Class FinanceTests
     End Sub
     Private Shared Sub MakeSubscribables()
         MakeParties()
+        Dim Id As Long = KeptId("subscribables", "subscribable_id", "subscribable_name='Internet 10MB' and VoucherType_Id=309")
         Scalar("delete from subscribables where subscribable_name in ('Internet 10MB', 'Cable TV', 'Maintenance') and VoucherType_Id=309")
         Scalar("insert into subscribables (subscribable_id, VoucherType_Id, Display_Id, subscribable_name, itemscategory_id, BillingMethod_Id, subscription, active, fiscalyear_id, companies_id, subscribable_coaid) values " &
                "(@p0, 309, @p1, 'Internet 10MB', 397, 3, 12000, 1, 1, 1, @p2), (@p0+1, 309, @p1+1, 'Cable TV', 397, 6, 3000, 1, 1, 1, @p2), (@p0+2, 309, @p1+2, 'Maintenance', 397, 2, 500, 1, 1, 1, @p2)",
-               NextId("subscribables", "subscribable_id"), NextDisplay("subscribables", 309), Account("City Bank"))
+               Id, NextDisplay("subscribables", 309), Account("City Bank"))
     End Sub
 
     ' Enters one subscribed service through the line dialog.
@@ -1320,7 +1331,8 @@ Public Class FinanceTests
     <Fact>
     Public Sub PartyLedgerOfChequeComplaintAndSubscriptionScreens()
         MakeParties()
-        Dim Gamma As Long = NextId("coa", "coa_id")
+        Dim Gamma As Long = KeptId("coa", "coa_id", "coa_name='Customer Gamma' and ref='R3'")
+        Scalar("delete from coa where coa_name='Customer Gamma' and ref='R3'")
         Scalar("insert into coa (coa_id, coa_name, ref, head_coaid, ispostable, active, fiscalyear_id, companies_id, currency_id, open_amount, open_date) values (@p0, 'Customer Gamma', 'R3', @p1, 1, 1, 1, 1, 390, 5000, '2026-07-01')", Gamma, Account("Assets"))
         Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, letterhead_id, active, fiscalyear_id, companies_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, @p1, 394, 396, 'Customer Gamma', @p2, 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", NextId("customers", "customer_id"), NextDisplay("customers", 394), Gamma)
         Scalar("delete from vouchers_d where voucher_id in (select voucher_id from vouchers_m where description in ('Gamma pays', 'Gamma charged')); delete from vouchers_m where description in ('Gamma pays', 'Gamma charged')")

@@ -63,14 +63,15 @@ Public Class RiceTests
         Return CStr(Scalar("select max(item_id) from items where VoucherType_Id=575 and item_name=@p0", Name))
     End Function
 
-    ' The parties and articles (an earlier run's of these names go first). The rice orders' tables
-    ' hold only what the rice tests (here and Rice3Tests) write, so they are emptied whole.
+    ' The parties and articles (an earlier run's of these names go first). The rice orders' tables,
+    ' and the processing's loadings against their lines, hold only what the rice tests (here and
+    ' Rice3Tests) write, so they are emptied whole.
     Private Shared Sub Lookups()
         Scalar("delete from customers where vouchertype_id=551 and customer_name in ('Party One', 'Party Two')")
         Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customertype_id, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, 551, 1, 1, 'Party One', '0300', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (@p0+1, 551, 1, 1, 'Party Two', '0301', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", NextId("customers", "customer_id"))
         Scalar("delete from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Sella')")
         Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (@p0, 'Super Basmati', 1, 1, 575, 1, 1), (@p0+1, 'Sella', 1, 1, 575, 1, 1)", NextId("items", "item_id"))
-        Scalar("delete from salerice_m") : Scalar("delete from salerice_articles_d") : Scalar("delete from salerice_services_d")
+        Scalar("delete from salerice_m") : Scalar("delete from salerice_articles_d") : Scalar("delete from salerice_services_d") : Scalar("delete from processrice_loading")
     End Sub
 
     ' ---- Rice sale orders (role 1): header, article and service lines through their dialogs ----
