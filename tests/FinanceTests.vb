@@ -813,22 +813,27 @@ Public Class FinanceTests
         Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id, remarks) values (@p0, 200, @p1, @p2, now(), 1, 1, 'Finance bill 96')", Sale, NextDisplay("saletax_m", 200), Party("Customer Alpha"))
         Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, qty, rate, unit_equalto) values (@p0, @p1, 1, 1000, 1)", NextId("saletax_d", "saletaxd_id"), Sale)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptScenario", "quit")
-        Assert.DoesNotContain("ERROR:", Output)
-        Assert.Contains("MSG: Select Party Search", Output)
-        Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
-        Assert.Equal(400D, CDec(Scalar("select sum(AmountAdjusted) from salereceipt_d where AgainstSaleTaxM_Id=@p0", Sale)))
-        Assert.Matches("SCANNED: \d+ 1", Output)
-        Assert.Contains("MSG: Transaction(s) set to [Void / Cancelled] status", Output)
-        Assert.Contains("REVERTED: 300", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where customer_id=@p0 and Chq_Amount=300", Party("Customer Beta"))))
-        Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
-        Assert.Contains("RESULTS: 2", Output)
-        Assert.Contains("MSG: Forwarded successfully", Output)
-        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and Clearing_CoaId=@p0 and ClearingStatus_Id=3932", Account("City Bank"))))
-        Assert.Contains("NOT CLEARED: 1", Output)
-        Assert.Contains("OPENED: First receipt", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
-        Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
+        Try
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("MSG: Select Party Search", Output)
+            Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
+            Assert.Equal(400D, CDec(Scalar("select sum(AmountAdjusted) from salereceipt_d where AgainstSaleTaxM_Id=@p0", Sale)))
+            Assert.Matches("SCANNED: \d+ 1", Output)
+            Assert.Contains("MSG: Transaction(s) set to [Void / Cancelled] status", Output)
+            Assert.Contains("REVERTED: 300", Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where customer_id=@p0 and Chq_Amount=300", Party("Customer Beta"))))
+            Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
+            Assert.Contains("RESULTS: 2", Output)
+            Assert.Contains("MSG: Forwarded successfully", Output)
+            Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and Clearing_CoaId=@p0 and ClearingStatus_Id=3932", Account("City Bank"))))
+            Assert.Contains("NOT CLEARED: 1", Output)
+            Assert.Contains("OPENED: First receipt", Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
+            Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
+        Finally
+            ' The receipts are taken out again: the receipt lists of the other tests show every receipt.
+            Scalar("delete from salereceipt_d where SaleReceiptm_id in (select saleReceiptM_id from salereceipt_m where remarks in ('First receipt', 'Second receipt')); delete from salereceipt_m where remarks in ('First receipt', 'Second receipt')")
+        End Try
     End Sub
     ' Issue 34 point 5: the bill-adjustment panel is the topmost control at its Add button, in Add
     ' with the side menu shown and hidden, and in Edit of a receipt saved for a party.
