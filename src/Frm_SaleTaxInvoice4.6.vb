@@ -220,7 +220,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                                                      ", saletax_m.saletaxm_total+saletax_m.saletaxm_TaxTotal as SaleMTotalPlusTax  " & _
                                                      "FROM saletax_m_settlement  " & _
                                                      "INNER JOIN vouchertype ON (saletax_m_settlement.Against_VoucherTypeId = vouchertype.vouchertype_id)  " & _
-                                                     "INNER JOIN saletax_m ON (saletax_m_settlement.Against_mId = saletax_m.saletaxm_id)  " & _
+                                                     "INNER JOIN saletax_m ON (saletax_m_settlement.Against_mId = saletax_m.saletaxm_id and saletax_m.vouchertype_id = saletax_m_settlement.Against_VoucherTypeId)  " & _
                                                      "INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id)  " & _
                                                      "INNER JOIN customer_type ON (saletax_m_settlement.currency_id = customer_type.customertype_id)  " & _
                                                      "WHERE (saletax_m_settlement.SaleTaxM_id = " & MyConvertToDecimal(Txt_Id.Text) & ")  " & _
@@ -234,7 +234,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                                                      "FROM saletax_m_settlement  " & _
                                                      "INNER JOIN vouchertype ON (saletax_m_settlement.Against_VoucherTypeId = vouchertype.vouchertype_id)  " & _
                                                      "INNER JOIN vouchers_d ON (saletax_m_settlement.Against_mId = vouchers_d.voucher_id2)  " & _
-                                                     "INNER JOIN vouchers_m ON (vouchers_m.voucher_id = vouchers_d.voucher_id)  " & _
+                                                     "INNER JOIN vouchers_m ON (vouchers_m.voucher_id = vouchers_d.voucher_id and vouchers_m.vouchertype_id = saletax_m_settlement.Against_VoucherTypeId)  " & _
                                                      "INNER JOIN coa ON (vouchers_d.coa_id = coa.coa_id)  " & _
                                                      "INNER JOIN customer_type ON (saletax_m_settlement.currency_id = customer_type.customertype_id)  " & _
                                                      "WHERE (saletax_m_settlement.SaleTaxM_id = " & MyConvertToDecimal(Txt_Id.Text) & ")  " & _

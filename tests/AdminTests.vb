@@ -203,13 +203,16 @@ Public Class AdminTests
         Next
     End Sub
 
-    ' Unlinked data: picks the user admin (which sets company and year) and shows the four lists.
+    ' Unlinked data: picks the user admin (which sets company and year) and shows the four lists
+    ' (their rows of the invoice and ledger ids T_IDS).
     Public Shared Sub ShowUnlinked()
         Dim F As Frm_UnlinkedData = Screen(Of Frm_UnlinkedData)()
         ShowComboText(F.Cmb_UserName, 1)
         Press(F.Cmd_ShowDetail)
+        Dim Ids As String() = Environment.GetEnvironmentVariable("T_IDS").Split(","c)
         For Each G As DataGridView In {F.Grd_ST_Yes_Fin_No, F.Grd_ST_No_Fin_Yes, F.Grd_ST_Yes_Stk_No, F.Grd_ST_No_Stk_Yes}
-            Console.WriteLine("UNLINKED: " & G.Name & " " & String.Join(",", G.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells(If(G.Columns.Contains("Display_Id"), "Display_Id", "m_id")).Value))))
+            Dim Invoices As Boolean = G.Columns.Contains("Display_Id")
+            Console.WriteLine("UNLINKED: " & G.Name & " " & String.Join(",", G.Rows.Cast(Of DataGridViewRow).Where(Function(R) Ids.Contains(CStr(R.Cells(If(Invoices, "saletaxm_id", "m_id")).Value))).Select(Function(R) CStr(R.Cells(If(Invoices, "Display_Id", "m_id")).Value))))
         Next
     End Sub
 
@@ -587,17 +590,18 @@ Public Class AdminTests
     End Sub
     <Fact>
     Public Sub LetterHeadsAreAddedEditedAndDeleted()
-        Scalar("delete from letterheads where letterhead_id>1")
+        Scalar("delete from letterheads where letterhead_name in ('North Branch','South Branch','South Office')")
         Dim Output As String = Run("login", "admin", "admin", "open", "Letter Heads", "call", "AdminTests.LetterHeadsAddEditDelete", "quit")
         Assert.Contains("MSG: Invalid [Name]", Output)
         Assert.Contains("MSG: Record deleted successfully", Output)
         Assert.Contains("LETTERHEAD: North Branch", Output)
         Assert.Contains("LETTERHEAD: South Office", Output)
-        Assert.Equal("South Office|South Branch Road|1|1", CStr(Scalar("select concat(letterhead_name,'|',letterhead_Address,'|',Company_Id,'|',FiscalYear_Id) from letterheads where letterhead_id>1")))
+        Assert.Equal("South Office|South Branch Road|1|1", CStr(Scalar("select concat(letterhead_name,'|',letterhead_Address,'|',Company_Id,'|',FiscalYear_Id) from letterheads where letterhead_name in ('North Branch','South Branch','South Office')")))
     End Sub
 
     <Fact>
     Public Sub CurrencyRateIsAddedThenChanged()
+        ' (no seed row and no other test writes currency_rate: only this screen, in this test)
         Scalar("delete from currency_rate")
         Dim Output As String = Run("login", "admin", "admin", "open", "Currency Rates", "call", "AdminTests.CurrencyRateAddAndEdit", "quit")
         Assert.Contains("MSG: Invalid [Rate]", Output)
@@ -608,15 +612,21 @@ Public Class AdminTests
 
     <Fact>
     Public Sub UnlinkedDataListsInvoicesWithoutPostingsAndPostingsWithoutInvoices()
-        Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks")
-        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, Display_Id, dated, companies_id, fiscalyear_id) values (501, 1, 71, now(), 1, 1), (502, 1, 72, now(), 1, 1)")
-        Scalar("insert into financials (m_id, Dated, Amount) values (501, now(), 10), (909, now(), 5)")
-        Scalar("insert into stocks (m_id, Dated) values (502, now())")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Unlinked Data", "call", "AdminTests.ShowUnlinked", "quit")
-        Assert.Contains("UNLINKED: Grd_ST_Yes_Fin_No 72" & vbLf, Output)
-        Assert.Contains("UNLINKED: Grd_ST_No_Fin_Yes 909" & vbLf, Output)
-        Assert.Contains("UNLINKED: Grd_ST_Yes_Stk_No 71" & vbLf, Output)
-        Assert.Contains("UNLINKED: Grd_ST_No_Stk_Yes " & vbLf, Output)
+        ' Two invoices and a ledger entry under ids that no invoice, ledger or stock entry has yet.
+        Dim Invoice As Long = {NextId("saletax_m", "saletaxm_id"), NextId("financials", "m_id"), NextId("stocks", "m_id")}.Max
+        Dim Orphan As Long = Invoice + 2
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, Display_Id, dated, companies_id, fiscalyear_id) values (@p0, 1, 71, now(), 1, 1), (@p0+1, 1, 72, now(), 1, 1)", Invoice)
+        Scalar("insert into financials (m_id, VoucherType_Id, Dated, Amount) values (@p0, 1, now(), 10), (@p1, 1, now(), 5)", Invoice, Orphan)
+        Scalar("insert into stocks (m_id, VoucherType_Id, Dated) values (@p0+1, 1, now())", Invoice)
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_IDS", Invoice & "," & (Invoice + 1) & "," & Orphan}}, "login", "admin", "admin", "open", "Unlinked Data", "call", "AdminTests.ShowUnlinked", "quit")
+            Assert.Contains("UNLINKED: Grd_ST_Yes_Fin_No 72" & vbLf, Output)
+            Assert.Contains("UNLINKED: Grd_ST_No_Fin_Yes " & Orphan & vbLf, Output)
+            Assert.Contains("UNLINKED: Grd_ST_Yes_Stk_No 71" & vbLf, Output)
+            Assert.Contains("UNLINKED: Grd_ST_No_Stk_Yes " & vbLf, Output)
+        Finally
+            Scalar("delete from saletax_m where saletaxm_id in (@p0, @p0+1); delete from financials where VoucherType_Id=1 and m_id in (@p0, @p1); delete from stocks where VoucherType_Id=1 and m_id=@p0+1", Invoice, Orphan)
+        End Try
     End Sub
     <Fact>
     Public Sub ScheduledBackupDumpsZipsAndSavesToTheUsersFolder()
@@ -672,6 +682,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub DashboardDrawsTheMenuPanelAndItsTileOpensTheScreen()
+        ' (no seed row and no other class writes dashboard: only the dashboard tests here)
         Scalar("delete from dashboard")
         Scalar("insert into dashboard (vouchertype_id, company_id, fiscalyear_id, owner_id, active, Panel_Id, Panel_TypeId, Panel_PeriodId, Tile_Id, Tile_BG_Color, Tile_FG_Color, Tile_Height, Tile_Width, Panel_BG_Color, Panel_FG_Color, Refresh_Time, seq_id) " &
                "values (16, 1, 1, 1, 1, 3101, 3204, 3301, '', '-16744448', '-1', '60', '140', '-8355712', '-1', 30, 1)")
@@ -685,11 +696,12 @@ Public Class AdminTests
     <Fact>
     Public Sub DashboardBalancePanelsShowTheAccountsBalances()
         Scalar("delete from dashboard")
-        Scalar("delete from coa where coa_id=99001")
-        Scalar("insert into coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, open_amount) values (99001, 1, 1, 1, 'Cash Tile', 1, 0, 1500)")
+        Scalar("delete from coa where coa_name='Cash Tile'")
+        Dim Coa As Long = NextId("coa", "coa_id")
+        Scalar("insert into coa (coa_id, VoucherType_Id, fiscalyear_id, companies_id, coa_name, ispostable, head_coaid, open_amount) values (@p0, 1, 1, 1, 'Cash Tile', 1, 0, 1500)", Coa)
         For Each Panel As String In {"3201", "3203"}
             Scalar("insert into dashboard (vouchertype_id, company_id, fiscalyear_id, owner_id, active, Panel_Id, Panel_TypeId, Panel_PeriodId, Tile_Id, Tile_BG_Color, Tile_FG_Color, Tile_Height, Tile_Width, Panel_BG_Color, Panel_FG_Color, Refresh_Time, seq_id) " &
-                   "values (16, 1, 1, 1, 1, 3102, @p0, 3309, '99001', '-16744448', '-1', '60', '140', '-8355712', '-1', 30, @p0)", Panel)
+                   "values (16, 1, 1, 1, 1, 3102, @p0, 3309, @p1, '-16744448', '-1', '60', '140', '-8355712', '-1', 30, @p0)", Panel, CStr(Coa))
         Next
         Try
             Dim Output As String = Run("login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardLabels", "quit")
@@ -698,7 +710,7 @@ Public Class AdminTests
             Assert.DoesNotContain("MSG:", Output)
         Finally
             Scalar("delete from dashboard")
-            Scalar("delete from coa where coa_id=99001")
+            Scalar("delete from coa where coa_id=@p0", Coa)
         End Try
     End Sub
 
@@ -818,14 +830,16 @@ Public Class AdminTests
                 "create table dornemex_import_src.letterheads like `" & Database & "`.letterheads; " &
                 "insert into dornemex_import_src.letterheads (letterhead_id, letterhead_name, Company_Id, FiscalYear_Id) values (1, 'Imported A', 1, 1), (2, 'Imported B', 1, 1); " &
                 "grant all privileges on dornemex_import_src.* to 'dornemex'@'localhost'; grant all privileges on dornemex_import_src.* to 'dornemex'@'127.0.0.1';")
-        Scalar("delete from letterheads where letterhead_id>1")
+        Scalar("delete from letterheads where letterhead_name in ('Imported A','Imported B')")
+        ' (past the letterheads here: the seed's and other tests')
+        Dim Moved As Long = NextId("letterheads", "letterhead_id") - 1
         Try
             Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_SCHEMA", "dornemex_import_src"}}, "login", "admin", "admin", "open", "Data Import", "call", "AdminTests.ImportSchema", "quit")
             Assert.Contains("MSG: Import finished: 2 rows", Output)
-            Assert.Contains("letterheads: 2 rows, ids moved by 1", Output)
-            Assert.Equal("Imported A,Imported B", CStr(Scalar("select group_concat(letterhead_name order by letterhead_id) from letterheads where letterhead_id in (2,3)")))
+            Assert.Contains("letterheads: 2 rows, ids moved by " & Moved, Output)
+            Assert.Equal("Imported A,Imported B", CStr(Scalar("select group_concat(letterhead_name order by letterhead_id) from letterheads where letterhead_id in (@p0+1,@p0+2)", Moved)))
         Finally
-            Scalar("delete from letterheads where letterhead_id>1")
+            Scalar("delete from letterheads where letterhead_name in ('Imported A','Imported B')")
             RootSql("drop database if exists dornemex_import_src;")
         End Try
     End Sub
@@ -858,7 +872,8 @@ Public Class AdminTests
     Public Sub ImportKeepsTheCompanyOfATableWhoseFirstColumnIsNotItsId()
         If Not NamedDatabase Then Return
         ' A vehicle of this database, entered in Vehicles (its first column is company_id, its id Vehicle_Id).
-        Scalar("delete from vehicle")
+        Scalar("delete from vehicle where Reg='IMP-1'")
+        Dim Made As Long = NextId("vehicle", "Vehicle_Id")
         Run("login", "admin", "admin", "open", "Vehicles", "call", "TradesTests.Vehicles", "quit")
         Dim Src As String = "dornemex_import_src."
         RootSql("drop database if exists dornemex_import_src; create database dornemex_import_src; " &
@@ -872,7 +887,8 @@ Public Class AdminTests
             Assert.Equal("1|1|" & (CLng(Scalar("select max(Vehicle_Id) from vehicle where Reg<>'IMP-1'")) + 1), CStr(Scalar("select concat(company_id, '|', fiscalyear_id, '|', Vehicle_Id) from vehicle where Reg='IMP-1'")))
             Assert.Equal(1L, CLng(Scalar("select count(*) from tmp_selected")))
         Finally
-            Scalar("delete from vehicle")
+            ' (the vehicles entered and imported here)
+            Scalar("delete from vehicle where Vehicle_Id>=@p0", Made)
             RootSql("drop database if exists dornemex_import_src;")
         End Try
     End Sub
@@ -889,17 +905,25 @@ Public Class AdminTests
     <Fact>
     Public Sub DeletingTheLastUserOfAProfileDeletesThatProfilesData()
         MakeUser("t_lone", "pw", New Date(2027, 1, 1), ", Company_Id=9, FiscalYear_Id=9, Owner_Id=1")
-        Scalar("delete from vouchers_d where voucher_id in (3991, 3992); delete from vouchers_m where voucher_id in (3991, 3992); delete from coa where coa_id=3991")
-        Scalar("insert into coa (coa_id, coa_name, fiscalyear_id, companies_id) values (3991, 'Profile 9 cash', 9, 9)")
-        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalyear_id, companies_id, vouchertype_id) values (3991, 1, '2026-08-01', 9, 9, 302), (3992, 2, '2026-08-01', 1, 1, 302)")
-        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount) values (3991, 39911, 3991, 10), (3992, 39921, 3901, 10)")
-        Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_USERID", CStr(Scalar("select user_id from users where user_name='t_lone'"))}},
-                                       "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.DeleteUser", "quit")
-        Assert.Contains("MSG: This was the last user existed for this company/fiscal-year profile.", Output)
-        Assert.Contains("MSG: User data deleted", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from users where user_name='t_lone'")))
-        Assert.Equal(0L, CLng(Scalar("select (select count(*) from coa where coa_id=3991) + (select count(*) from vouchers_m where voucher_id=3991) + (select count(*) from vouchers_d where voucher_id=3991)")))
-        ' The other profile keeps its data.
-        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=3992")))
+        ' An account and a voucher of profile 9, and a voucher of profile 1 (its display the next of its type).
+        Dim Coa As Long = NextId("coa", "coa_id")
+        Dim Voucher As Long = NextId("vouchers_m", "voucher_id")
+        Dim Line As Long = NextId("vouchers_d", "voucher_id2")
+        Dim Display As Long = CLng(Scalar("select ifnull(max(display_id),0)+1 from vouchers_m where vouchertype_id=302"))
+        Scalar("insert into coa (coa_id, coa_name, fiscalyear_id, companies_id) values (@p0, 'Profile 9 cash', 9, 9)", Coa)
+        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalyear_id, companies_id, vouchertype_id) values (@p0, 1, '2026-08-01', 9, 9, 302), (@p0+1, @p1, '2026-08-01', 1, 1, 302)", Voucher, Display)
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount) values (@p0, @p1, @p2, 10), (@p0+1, @p1+1, 3901, 10)", Voucher, Line, Coa)
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_USERID", CStr(Scalar("select user_id from users where user_name='t_lone'"))}},
+                                           "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.DeleteUser", "quit")
+            Assert.Contains("MSG: This was the last user existed for this company/fiscal-year profile.", Output)
+            Assert.Contains("MSG: User data deleted", Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from users where user_name='t_lone'")))
+            Assert.Equal(0L, CLng(Scalar("select (select count(*) from coa where coa_id=@p0) + (select count(*) from vouchers_m where voucher_id=@p1) + (select count(*) from vouchers_d where voucher_id=@p1)", Coa, Voucher)))
+            ' The other profile keeps its data.
+            Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0+1", Voucher)))
+        Finally
+            Scalar("delete from vouchers_d where voucher_id in (@p0, @p0+1); delete from vouchers_m where voucher_id in (@p0, @p0+1); delete from coa where coa_id=@p1", Voucher, Coa)
+        End Try
     End Sub
 End Class

@@ -67,19 +67,26 @@ Public Class Customers2Tests
         EditSecondLine(F.Grd_Subscription, F.Tb_SubscriptionEdit)
     End Sub
 
-    ' A customer of the given list with two subscription lines (19501, 19502), and a later
-    ' subscription of another customer (the one a blank subscription screen shows last).
-    Private Shared Sub MakeSubscription(ByVal VoucherTypeId As Integer, ByVal DisplayId As Integer)
-        Scalar("delete from subscription_d where subscriptionm_id in (19501, 19502)")
-        Scalar("delete from subscription_m where subscriptionm_id in (19501, 19502)")
-        Scalar("delete from customers where customer_id=19501")
-        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header, active) values (19501, @p0, @p1, 'Zeta Subscriber', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1, 1)", VoucherTypeId, DisplayId)
-        Scalar("insert into subscribables (subscribable_id, VoucherType_Id, Display_Id, subscribable_name, itemscategory_id, BillingMethod_Id, subscription, active, fiscalyear_id, companies_id, subscribable_coaid) select 19501, 309, 19501, 'Zeta Internet', 397, 3, 1000, 1, 1, 1, 1 from dual where not exists (select 1 from subscribables where subscribable_id=19501)")
+    ' A customer of the given list with two subscription lines, and a later subscription of another
+    ' customer (the one a blank subscription screen shows last), numbered as the program numbers
+    ' them (an earlier run's go first, found by their names). What the screens then show:
+    ' "SUBSCRIPTION: <Zeta's subscription> CUSTOMER: <Zeta's number> LINES: 2 AT: <its second line>".
+    Private Shared Function MakeSubscription(ByVal VoucherTypeId As Integer) As String
+        Scalar("delete from subscription_d where subscriptionm_id in (select subscriptionm_id from subscription_m where remarks in ('Zeta services', 'Other services'))")
+        Scalar("delete from subscription_m where remarks in ('Zeta services', 'Other services')")
+        Scalar("delete from customers where customer_name='Zeta Subscriber'")
+        Dim Customer As Long = NextId("customers", "customer_id"), M As Long = NextId("subscription_m", "subscriptionm_id"), D As Long = NextId("subscription_d", "subscriptiond_id")
+        Dim DisplayId As Long = CLng(Scalar("select ifnull(max(cast(Display_Id as unsigned)),0)+1 from customers where VoucherType_Id=@p0", VoucherTypeId))
+        Dim MNo As Long = CLng(Scalar("select ifnull(max(cast(display_id as unsigned)),0)+1 from subscription_m where vouchertype_id=308"))
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header, active) values (@p2, @p0, @p1, 'Zeta Subscriber', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1, 1)", VoucherTypeId, DisplayId, Customer)
+        Scalar("insert into subscribables (subscribable_id, VoucherType_Id, Display_Id, subscribable_name, itemscategory_id, BillingMethod_Id, subscription, active, fiscalyear_id, companies_id, subscribable_coaid) select @p0, 309, (select ifnull(max(cast(Display_Id as unsigned)),0)+1 from subscribables where VoucherType_Id=309), 'Zeta Internet', 397, 3, 1000, 1, 1, 1, 1 from dual where not exists (select 1 from subscribables where subscribable_name='Zeta Internet')", NextId("subscribables", "subscribable_id"))
+        Dim Service As Long = CLng(Scalar("select max(subscribable_id) from subscribables where subscribable_name='Zeta Internet'"))
         Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id, Owner_Id) values " &
-               "(19501, 308, 1, 1, 19501, '2026-01-01', '', 19501, 'Zeta services', 1, 1, 390, 1), (19502, 308, 1, 1, 19502, '2026-02-01', '', 1, 'Other services', 1, 1, 390, 1)")
+               "(@p0, 308, 1, 1, @p1, '2026-01-01', '', @p2, 'Zeta services', 1, 1, 390, 1), (@p0+1, 308, 1, 1, @p1+1, '2026-02-01', '', 1, 'Other services', 1, 1, 390, 1)", M, MNo, Customer)
         Scalar("insert into subscription_d (subscriptiond_id, subscriptionm_id, subscribable_id, Subscription_StartingDate, Subscription_EndingDate, qty, rate, seq_Id) values " &
-               "(19501, 19501, 19501, '2026-01-01', '2026-12-31', 1, 1000, 0), (19502, 19501, 19501, '2027-01-01', '2027-12-31', 1, 1100, 1), (19503, 19502, 19501, '2026-02-01', '2026-12-31', 1, 900, 0)")
-    End Sub
+               "(@p0, @p1, @p2, '2026-01-01', '2026-12-31', 1, 1000, 0), (@p0+1, @p1, @p2, '2027-01-01', '2027-12-31', 1, 1100, 1), (@p0+2, @p1+1, @p2, '2026-02-01', '2026-12-31', 1, 900, 0)", D, M, Service)
+        Return "SUBSCRIPTION: " & M & " CUSTOMER: " & DisplayId & " LINES: 2 AT: " & (D + 1)
+    End Function
 
     ' Edits the second subscription line of a grid (its line dialog is closed unchanged) and
     ' prints what the subscription screen then shows.
@@ -96,7 +103,7 @@ Public Class Customers2Tests
     ' The receipt screen: the party's subscriptions are listed, and one opens.
     Public Shared Sub ReceiptSubscription()
         Dim F As Frm_SaleReceipt = Screen(Of Frm_SaleReceipt)()
-        F.SlcMultiCombo_Customer.MyId = "19501"
+        F.SlcMultiCombo_Customer.MyId = CStr(Scalar("select max(customer_id) from customers where customer_name='Zeta Subscriber'"))
         F.SlcMultiCombo_Customer.MyText = "Zeta Subscriber"
         Press(F.Cmd_ShowSubscription)
         Console.WriteLine("LINES: " & F.Grd_Subscription.RowCount)
@@ -106,7 +113,7 @@ Public Class Customers2Tests
     ' The cheque screen: the same.
     Public Shared Sub ChequeSubscription()
         Dim F As Frm_ChequeReceiptIssue = Screen(Of Frm_ChequeReceiptIssue)()
-        F.SlcMultiCombo_Customer.MyId = "19501"
+        F.SlcMultiCombo_Customer.MyId = CStr(Scalar("select max(customer_id) from customers where customer_name='Zeta Subscriber'"))
         F.SlcMultiCombo_Customer.MyText = "Zeta Subscriber"
         Press(F.Cmd_ShowSubscription)
         Console.WriteLine("LINES: " & F.Grd_Subscription.RowCount)
@@ -114,13 +121,13 @@ Public Class Customers2Tests
     End Sub
 
     ' Customers a scenario adds are removed first, with their accounts (a test run again on the same database).
-    ' The shipment charges of the shipper 9300 copied to a listed, ticked customer.
+    ' The shipment charges of the shipper "Ship Source" copied to a listed, ticked customer.
     Public Shared Sub BulkShipmentCharges()
         Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
         AddCustomer(F, "Ship One", "03003000001")
         ListAndSelect(F, "Ship One")
         F.Tb_ActionApplyShipmentCharges.PerformClick() : Pump()
-        F.SlcMultiCombo_ShipmentSourceShipper.MyId = "9300" : F.SlcMultiCombo_ShipmentSourceShipper.MyText = "Ship Source"
+        F.SlcMultiCombo_ShipmentSourceShipper.MyId = CStr(Scalar("select max(customer_id) from customers where customer_name='Ship Source'")) : F.SlcMultiCombo_ShipmentSourceShipper.MyText = "Ship Source"
         F.Tb_PanelShipmentOK.PerformClick() : Pump()
     End Sub
 
@@ -144,8 +151,11 @@ Public Class Customers2Tests
     <Fact>
     Public Sub BulkShipmentChargesAreCopiedFromTheChosenShipper()
         Forget("Ship One")
-        Scalar("delete from customer_shipmentcharges where customer_id in ('9300', '')")
-        Scalar("insert into customer_shipmentcharges (customer_id, ShipmentType_CustTypeId, GeoDist_CustTypeId, WeightSlap_CustTypeId, WeightFrom, WeightTo, DeliveryChg, ReturnChg) values ('9300', 1, 2, 3, 0, 5, '150', '75'), ('9300', 1, 2, 4, 5, 10, '250', '95')")
+        Scalar("delete from customer_shipmentcharges where customer_id in (select customer_id from customers where customer_name='Ship Source') or customer_id=''")
+        Scalar("delete from customers where customer_name='Ship Source'")
+        Dim Shipper As Long = NextId("customers", "customer_id")
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header, active) values (@p0, 140, (select ifnull(max(cast(c.Display_Id as unsigned)),0)+1 from customers c where c.VoucherType_Id=140), 'Ship Source', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1, 1)", Shipper)
+        Scalar("insert into customer_shipmentcharges (customer_id, ShipmentType_CustTypeId, GeoDist_CustTypeId, WeightSlap_CustTypeId, WeightFrom, WeightTo, DeliveryChg, ReturnChg) values (@p0, 1, 2, 3, 0, 5, '150', '75'), (@p0, 1, 2, 4, 5, 10, '250', '95')", Shipper)
         Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.BulkShipmentCharges", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LISTED: 1", Output)
@@ -176,23 +186,23 @@ Public Class Customers2Tests
 
     <Fact>
     Public Sub ACustomersSubscriptionOpensFromItsTab()
-        MakeSubscription(140, 99000)
+        Dim Shown As String = MakeSubscription(140)
         Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.OpenSubscription", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("CUSTOMER: Zeta Subscriber LINES: 2", Output)
         Assert.DoesNotContain("MSG: Record ownership conflict", Output)
-        Assert.Contains("SUBSCRIPTION: 19501 CUSTOMER: 99000 LINES: 2 AT: 19502", Output)
+        Assert.Contains(Shown, Output)
     End Sub
 
     <Fact>
     Public Sub ASubscriptionOpensFromTheReceiptAndChequeScreens()
-        MakeSubscription(394, 99001)
+        Dim Shown As String = MakeSubscription(394)
         For Each Screen As String() In {New String() {"Sale Receipts", "ReceiptSubscription"}, New String() {"Cheque Receipts", "ChequeSubscription"}}
             Dim Output As String = Run("login", "admin", "admin", "open", Screen(0), "call", "Customers2Tests." & Screen(1), "quit")
             Assert.DoesNotContain("ERROR:", Output)
             Assert.DoesNotContain("MSG:", Output)
             Assert.Contains("LINES: 2" & vbLf, Output)
-            Assert.Contains("SUBSCRIPTION: 19501 CUSTOMER: 99001 LINES: 2 AT: 19502", Output)
+            Assert.Contains(Shown, Output)
         Next
     End Sub
 End Class

@@ -46,7 +46,7 @@ Public Class Customers3Tests
         F.Txt_Tier3MinQtyFixedRate.Text = "50" : F.Txt_Tier3FixedRate.Text = "80"
         F.Rb_CustomerSingle.Checked = True
         Invoice4Tests.PickFrom(F.SlcMultiCombo_CustomerSingle, "Kappa")
-        AddItem(F, "Soap Bar") : AddItem(F, "Soap Gel")
+        AddItem(F, "Soap Cake") : AddItem(F, "Soap Gel")
         F.Tb_Save.PerformClick() : Pump()
         NewScheme(F, "Buy Ten", 14604)
         F.Txt_TransQty.Text = "10" : F.Txt_QtyFree.Text = "1"
@@ -54,7 +54,7 @@ Public Class Customers3Tests
         Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemFree, "Soap Gel")
         F.Cmb_UnitFree.SelectedIndex = 1
         F.Rb_CustomersAll.Checked = True
-        AddItem(F, "Soap Bar") : AddItem(F, "Soap Gel")
+        AddItem(F, "Soap Cake") : AddItem(F, "Soap Gel")
         F.Tb_Save.PerformClick() : Pump()
         Dim BuyTen As String = F.Txt_DisplayId.Text
         NewScheme(F, "Dist Disc", 14606)
@@ -67,7 +67,7 @@ Public Class Customers3Tests
         F.Rb_CustomerSingle.Checked = True
         Invoice4Tests.PickFrom(F.SlcMultiCombo_CustomerSingle, "Lambda")
         F.Rb_ItemSingle.Checked = True
-        Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemSingle, "Soap Bar")
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_ItemSingle, "Soap Cake")
         F.Tb_Save.PerformClick() : Pump()
 
         Invoice4Tests.AnswerInput(BuyTen)
@@ -246,13 +246,19 @@ Public Class Customers3Tests
 
     <Fact>
     Public Sub SchemesOfTheOtherTypesAreEnteredFoundEditedListedAndDeleted()
-        Scalar("delete from customers where customer_id in (9210, 9211)")
-        For Each C As Object() In {New Object() {9210, 930, "Lambda Foods"}, New Object() {9211, 931, "Kappa Foods"}}
+        ' The parties and items are this test's own (numbered as the program numbers them); an earlier
+        ' run's go first, found by their names.
+        Scalar("delete from customers where customer_name in ('Lambda Foods', 'Kappa Foods') and VoucherType_Id=140")
+        Dim Lambda As Long = NextId("customers", "customer_id"), Kappa As Long = Lambda + 1
+        Dim Display As Long = CLng(Scalar("select ifnull(max(cast(Display_Id as unsigned)),0)+1 from customers where VoucherType_Id=140"))
+        For Each C As Object() In {New Object() {Lambda, Display, "Lambda Foods"}, New Object() {Kappa, Display + 1, "Kappa Foods"}}
             Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header, active) values (@p0, 140, @p1, @p2, 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1, 1)", C)
         Next
-        Scalar("delete from items where item_id in (9001, 9002); delete from items_unit where itemunit_id in (9001, 9101, 9102)")
-        Scalar("insert into items (item_id, item_name, ispostable) values (9001, 'Soap Bar', 1), (9002, 'Soap Gel', 1)")
-        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (9001, 9001, 'Pcs'), (9101, 9002, 'Tube'), (9102, 9002, 'Carton')")
+        Const Items As String = "(select item_id from items where item_name in ('Soap Cake', 'Soap Gel'))"
+        Scalar("delete from items_unit where item_id in " & Items & "; delete from items where item_id in " & Items)
+        Dim Cake As Long = NextId("items", "item_id"), Gel As Long = Cake + 1, Unit As Long = NextId("items_unit", "itemunit_id")
+        Scalar("insert into items (item_id, item_name, ispostable) values (@p0, 'Soap Cake', 1), (@p1, 'Soap Gel', 1)", Cake, Gel)
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (@p2, @p0, 'Pcs'), (@p2+1, @p1, 'Tube'), (@p2+2, @p1, 'Carton')", Cake, Gel, Unit)
         Try
             Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Customers3Tests.SchemeTypes", "quit")
             Assert.Contains("CALLED: Customers3Tests.SchemeTypes", Output)
@@ -263,9 +269,9 @@ Public Class Customers3Tests
             Assert.Matches("KAPPA: .*Gel Tiers,Rate Tiers,Buy Ten,Dist Disc", Output)
             Assert.Contains("TYPE 6: Dist Disc" & vbLf, Output)
             Assert.Contains("LAST: Sole Disc", Output)
-            Assert.Equal("10.0000:1.0000,20.0000:3.0000/9002/9210,9211", Scalar("select concat(Tier1_MinQty,':',Tier1_LessAmount,',',Tier2_MinQty,':',Tier2_LessAmount,'/',Item_Id,'/',(select group_concat(customer_id order by customer_id) from transallowance_cust c where c.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Gel Tiers'"))
-            Assert.Equal("9211/80.0000/9001,9002", Scalar("select concat(Customer_id,'/',Tier3_FixedAmount,'/',(select group_concat(item_id order by item_id) from transallowance_item i where i.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Rate Tiers'"))
-            Assert.Equal("1/9002/9102/2.0000", Scalar("select concat(Customer_All,'/',Free_ItemId,'/',Free_ItemUnitId,'/',Free_Qty) from transallowance where Name='Buy Ten'"))
+            Assert.Equal("10.0000:1.0000,20.0000:3.0000/" & Gel & "/" & Lambda & "," & Kappa, Scalar("select concat(Tier1_MinQty,':',Tier1_LessAmount,',',Tier2_MinQty,':',Tier2_LessAmount,'/',Item_Id,'/',(select group_concat(customer_id order by customer_id) from transallowance_cust c where c.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Gel Tiers'"))
+            Assert.Equal(Kappa & "/80.0000/" & Cake & "," & Gel, Scalar("select concat(Customer_id,'/',Tier3_FixedAmount,'/',(select group_concat(item_id order by item_id) from transallowance_item i where i.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Rate Tiers'"))
+            Assert.Equal("1/" & Gel & "/" & (Unit + 2) & "/2.0000", Scalar("select concat(Customer_All,'/',Free_ItemId,'/',Free_ItemUnitId,'/',Free_Qty) from transallowance where Name='Buy Ten'"))
             Assert.Equal("1/4.0000/2", Scalar("select concat(Item_All,'/',DistDisc_Percent,'/',(select count(*) from transallowance_cust c where c.TransAllowance_Id=t.TransAllowance_Id)) from transallowance t where Name='Dist Disc'"))
             Assert.Equal(0L, CLng(Scalar("select count(*) from transallowance where Name='Sole Disc'")))
         Finally
@@ -273,37 +279,45 @@ Public Class Customers3Tests
             Scalar("delete d from transallowance_cust d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Gel Tiers', 'Rate Tiers', 'Buy Ten', 'Dist Disc', 'Sole Disc'); " &
                    "delete d from transallowance_item d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Gel Tiers', 'Rate Tiers', 'Buy Ten', 'Dist Disc', 'Sole Disc'); " &
                    "delete from transallowance where Name in ('Gel Tiers', 'Rate Tiers', 'Buy Ten', 'Dist Disc', 'Sole Disc')")
+            Scalar("delete from items_unit where item_id in (@p0, @p1); delete from items where item_id in (@p0, @p1); delete from customers where customer_id in (@p2, @p3)", Cake, Gel, Lambda, Kappa)
         End Try
     End Sub
 
     <Fact>
     Public Sub TradeOfferDistributorAndSoleDiscountSchemesAreTakenOffTheInvoiceLine()
         Invoice4Tests.MakeData()
-        ' Only these schemes of the three types the invoice reads (it takes the first that matches).
+        ' The party, its widget, another customer and another item (a seeded one), found by their names.
+        Dim Party As Object = Scalar("select max(customer_id) from customers where customer_name='Inv4 Alpha Stores'"), Other As Object = Scalar("select max(customer_id) from customers where customer_name='Inv4 Beta Mills'")
+        Dim Widget As Object = Scalar("select max(item_id) from items where item_name='Inv4 Widget'"), OtherItem As Object = Scalar("select item_id from items where item_name='Milling' and VoucherType_Id=580")
+        ' Only these schemes of the three types the invoice reads (it takes the first that matches, in
+        ' no order): schemes of these types that another test saved (Masters2Tests' trade offer) go too.
         Scalar("delete d from transallowance_cust d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.TransAllowanceType_Id in (14605, 14606, 14607); " &
                "delete d from transallowance_item d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.TransAllowanceType_Id in (14605, 14606, 14607); " &
                "delete from transallowance where TransAllowanceType_Id in (14605, 14606, 14607)")
         ' Trade offer 5% for every customer and item; distributor discount 4% for the party (one of
         ' several customers) on the widget; sole discount 2% for the party on the widget (one of
         ' several items); one scheme past its date window.
+        Dim Id As Long = NextId("transallowance", "TransAllowance_Id")
+        Dim No As Long = CLng(Scalar("select ifnull(max(cast(display_id as unsigned)),0)+1 from transallowance where VoucherType_Id=148"))
         Scalar("insert into transallowance (TransAllowance_Id, display_id, VoucherType_Id, fiscalyear_id, company_id, Name, From_Dated, To_Dated, TransAllowanceType_Id, Customer_id, Customer_All, Customer_Multiple, Item_Id, Item_All, Item_Multiple, TradeOffer_Percent, DistDisc_Percent, SoleDisc_Percent) values " &
-               "(9301, 9301, 148, 1, 1, 'All TO', @p0, @p1, 14605, 0, 1, 0, 0, 1, 0, 5, 0, 0), (9302, 9302, 148, 1, 1, 'Party DD', @p0, @p1, 14606, 0, 0, 1, 901, 0, 0, 0, 4, 0), " &
-               "(9303, 9303, 148, 1, 1, 'Party SD', @p0, @p1, 14607, 501, 0, 0, 0, 0, 1, 0, 0, 2), (9304, 9304, 148, 1, 1, 'Old TO', '2020-01-01', '2020-12-31', 14605, 0, 1, 0, 0, 1, 0, 50, 0, 0)",
-               Today.AddDays(-1), Today.AddDays(1))
-        Scalar("insert into transallowance_cust (TransAllowance_Id, customer_id) values (9302, 9200), (9302, 501)")
-        Scalar("insert into transallowance_item (TransAllowance_Id, item_id) values (9303, 9001), (9303, 901)")
+               "(@p2, @p3, 148, 1, 1, 'All TO', @p0, @p1, 14605, 0, 1, 0, 0, 1, 0, 5, 0, 0), (@p2+1, @p3+1, 148, 1, 1, 'Party DD', @p0, @p1, 14606, 0, 0, 1, @p4, 0, 0, 0, 4, 0), " &
+               "(@p2+2, @p3+2, 148, 1, 1, 'Party SD', @p0, @p1, 14607, @p5, 0, 0, 0, 0, 1, 0, 0, 2), (@p2+3, @p3+3, 148, 1, 1, 'Old TO', '2020-01-01', '2020-12-31', 14605, 0, 1, 0, 0, 1, 0, 50, 0, 0)",
+               Today.AddDays(-1), Today.AddDays(1), Id, No, Widget, Party)
+        Scalar("insert into transallowance_cust (TransAllowance_Id, customer_id) values (@p0, @p1), (@p0, @p2)", Id + 1, Other, Party)
+        Scalar("insert into transallowance_item (TransAllowance_Id, item_id) values (@p0, @p1), (@p0, @p2)", Id + 2, OtherItem, Widget)
         ' The schemes turned on: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set TO_Active=1, distdisc_Active=1, soledisc_Active=1 where vouchertype_id=200")
+        Dim Invoice As Long = NextId("saletax_m", "saletaxm_id")
         Try
             Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Customers3Tests.SchemeInvoice", "quit")
-            Assert.Contains("SAVED: id=1", Output)
+            Assert.Contains("SAVED: id=" & Invoice & " ", Output)
         Finally
             Scalar("update vouchertype_trans set TO_Active=0, distdisc_Active=0, soledisc_Active=0 where vouchertype_id=200")
-            Scalar("delete from transallowance_cust where TransAllowance_Id between 9301 and 9304; delete from transallowance_item where TransAllowance_Id between 9301 and 9304; delete from transallowance where TransAllowance_Id between 9301 and 9304")
+            Scalar("delete from transallowance_cust where TransAllowance_Id between @p0 and @p0+3; delete from transallowance_item where TransAllowance_Id between @p0 and @p0+3; delete from transallowance where TransAllowance_Id between @p0 and @p0+3", Id)
         End Try
         ' Widget 10 x 120 = 1200: 5% = 60, 4% of 1140 = 46 (no decimals), 2% of 1094 = 22; gadget
         ' 2 x 60 = 120: 5% = 6 only.
-        Assert.Equal("-60.0000/-46.0000/-22.0000/-1072.0000,-6.0000/0.0000/0.0000/-114.0000", Scalar("select group_concat(concat(tradeoffer,'/',DistDiscount,'/',SoleDiscount,'/',amount) order by seq_id) from saletax_d"))
+        Assert.Equal("-60.0000/-46.0000/-22.0000/-1072.0000,-6.0000/0.0000/0.0000/-114.0000", Scalar("select group_concat(concat(tradeoffer,'/',DistDiscount,'/',SoleDiscount,'/',amount) order by seq_id) from saletax_d where saletaxm_id=@p0", Invoice))
     End Sub
 
     <Fact>

@@ -17,6 +17,13 @@ Friend Module Db
         End Using
     End Function
 
+    ' The id that the program would give the next row of Table (it numbers rows as max + 1): a row
+    ' that a test writes by SQL takes it (and Base + 1, + 2 ... for more rows written at once), so
+    ' that no row made by a screen, in this test or another, can stand under the same id.
+    Public Function NextId(ByVal Table As String, ByVal Column As String) As Long
+        Return CLng(Scalar("select ifnull(max(" & Column & "),0)+1 from " & Table))
+    End Function
+
     ' A new application user made like the seeded admin (same bounds and rights), with its own
     ' name, password and validity, stored as the program stores them. SetColumns are the user's
     ' settings of Users and Rights (working hours, backup e-mail, point of sale); the backup's
@@ -24,7 +31,7 @@ Friend Module Db
     Public Sub MakeUser(ByVal Name As String, ByVal Password As String, ByVal ValidUpto As Date, Optional ByVal SetColumns As String = "")
         Scalar("delete from rights where user_id in (select user_id from users where user_name=@p0)", Name)
         Scalar("delete from users where user_name=@p0", Name)
-        Dim Id As Integer = Scalar("select max(user_id)+1 from users")
+        Dim Id As Long = NextId("users", "user_id")
         Scalar("create temporary table u select * from users where user_name='admin'; " &
                "update u set user_id=@p0, user_name=@p1, password=@p2, Valid_Upto=@p3, Logged_In=0" & SetColumns & "; " &
                "insert into users select * from u; " &

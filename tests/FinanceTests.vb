@@ -3,6 +3,15 @@ Imports System.Reflection
 ' Issues 12-14 (finance): vouchers, journal, post-dated cheques, receipts, cheques, schedules,
 ' subscriptions and costing, each run from the program's start through its own screens.
 Public Class FinanceTests
+    Implements IDisposable
+    ' The fixture's bills are sale invoices (200): they go after each test, with the settlements made
+    ' against them, so that no other test's invoice list, browsing or settlement (whose next invoice
+    ' may take a bill's id) finds them.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Scalar("create temporary table b select saletaxm_id from saletax_m where remarks in ('Finance bill 95','Finance bill 96'); " &
+               "delete from vouchers_d_settlement where Against_VoucherTypeId=200 and Against_mId in (select saletaxm_id from b); " &
+               "delete from saletax_d where saletaxm_id in (select saletaxm_id from b); delete from saletax_m where saletaxm_id in (select saletaxm_id from b)")
+    End Sub
     ' Types text into the in-cell editor the grid opened and leaves it with a key, as a user does.
     Private Shared Sub TypeInCell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String, ByVal Leave As Keys)
         Grid.CurrentCell = Grid.Rows(Row).Cells(Column)
@@ -119,18 +128,55 @@ Public Class FinanceTests
         Pump()
     End Sub
 
+    ' The fixture's accounts and parties are numbered as the program numbers them (Db.NextId) and
+    ' found again by their names, also by the scenarios, which run in the program's own process.
+    Friend Shared Function Account(ByVal Name As String) As String
+        Return CStr(Scalar("select max(coa_id) from coa where coa_name=@p0", Name))
+    End Function
+
+    Private Shared Function Party(ByVal Name As String) As String
+        Return CStr(Scalar("select max(customer_id) from customers where customer_name=@p0", Name))
+    End Function
+
+    Private Shared Function Service(ByVal Name As String) As String
+        Return CStr(Scalar("select max(subscribable_id) from subscribables where subscribable_name=@p0", Name))
+    End Function
+
+    ' The id of the first of the fixture's rows that Where finds (an earlier run's: what that run left
+    ' pointing at them, such as receipts and subscriptions, still finds them when they are made
+    ' again), or else the id the program would give the next row (Db.NextId).
+    Private Shared Function KeptId(ByVal Table As String, ByVal Column As String, ByVal Where As String) As Long
+        Return CLng(Scalar("select ifnull((select min(" & Column & ") from " & Table & " where " & Where & "), (select ifnull(max(" & Column & "),0)+1 from " & Table & "))"))
+    End Function
+
+    ' The number a screen would show for the next row of the voucher type (max + 1).
+    Private Shared Function NextDisplay(ByVal Table As String, ByVal VoucherType As Integer) As Long
+        Return CLng(Scalar("select ifnull(max(cast(display_id as unsigned)),0)+1 from " & Table & " where vouchertype_id=@p0", VoucherType))
+    End Function
+
+    ' A bill of the fixture (saletax_m) found by its remarks, and its number.
+    Private Shared Function Bill(ByVal Remarks As String, Optional ByVal Column As String = "saletaxm_id") As String
+        Return CStr(Scalar("select " & Column & " from saletax_m where remarks=@p0", Remarks))
+    End Function
+
+    ' Alpha's receipt (MakeReceipt): the voucher, and its line of Alpha.
+    Private Shared Function AlphaReceipt(Optional ByVal Column As String = "m.voucher_id") As String
+        Return CStr(Scalar("select max(" & Column & ") from vouchers_m m join vouchers_d d on d.voucher_id=m.voucher_id and d.parent_voucherid2<>0 where m.description='Alpha receipt'"))
+    End Function
+
     Friend Shared Sub MakeAccounts()
-        Scalar("delete from coa where coa_id between 3900 and 3999")
+        Dim Id As Long = KeptId("coa", "coa_id", "coa_name='Assets' and ref='A'")
+        Scalar("delete from coa where (coa_name, ref) in (('Assets','A'),('Cash in Hand','C1'),('City Bank','B1'),('Customer Alpha','R1'),('Customer Beta','R2'))")
         Scalar("insert into coa (coa_id, coa_name, ref, head_coaid, ispostable, active, fiscalyear_id, companies_id) values " &
-               "(3900,'Assets','A',0,0,1,1,1),(3901,'Cash in Hand','C1',3900,1,1,1,1),(3902,'City Bank','B1',3900,1,1,1,1)," &
-               "(3911,'Customer Alpha','R1',3900,1,1,1,1),(3912,'Customer Beta','R2',3900,1,1,1,1)")
+               "(@p0,'Assets','A',0,0,1,1,1),(@p0+1,'Cash in Hand','C1',@p0,1,1,1,1),(@p0+2,'City Bank','B1',@p0,1,1,1,1)," &
+               "(@p0+3,'Customer Alpha','R1',@p0,1,1,1,1),(@p0+4,'Customer Beta','R2',@p0,1,1,1,1)", Id)
     End Sub
 
     ' A payment entered, found on the list and approved by ticking it.
     Public Shared Sub ApproveNewPayment()
         Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
         F.Tb_Add.PerformClick() : Pump()
-        VoucherLine(F, "3901", "3911", "300", "To approve", "")
+        VoucherLine(F, Account("Cash in Hand"), Account("Customer Alpha"), "300", "To approve", "")
         F.Tb_Save.PerformClick() : Pump()
         F.Tb_find.PerformClick() : Pump()
         F.Txt_Narration.Text = "To approve"
@@ -147,15 +193,15 @@ Public Class FinanceTests
         ' A line without an account is refused by the dialog.
         OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(
             Sub(D)
-                D.SlcMultiCombo_Books.MyId = "3901"
+                D.SlcMultiCombo_Books.MyId = Account("Cash in Hand")
                 D.SlcMultiCombo_Books.MyText = "Cash in Hand"
                 D.Txt_Amount.Text = "10"
                 Press(D.Cmd_Save)
                 Press(D.Cmd_Cancel)
             End Sub)
         F.Tb_AddJVd.PerformClick() : Pump()
-        VoucherLine(F, "3901", "3911", "1200", "Alpha pays bill 7", "")
-        VoucherLine(F, "3902", "3912", "800", "Beta cheque", "556677")
+        VoucherLine(F, Account("Cash in Hand"), Account("Customer Alpha"), "1200", "Alpha pays bill 7", "")
+        VoucherLine(F, Account("City Bank"), Account("Customer Beta"), "800", "Beta cheque", "556677")
         Console.WriteLine("LINES: " & F.Grd_JV.Rows.Count & " TOTAL: " & F.Txt_AmountTotal.Text)
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("SAVED: " & F.Txt_VoucherId.Text & " LINES: " & F.Grd_JV.Rows.Count & " TOTAL: " & F.Txt_AmountTotal.Text)
@@ -176,14 +222,16 @@ Public Class FinanceTests
         OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3Settlement)(
             Sub(D)
                 Console.WriteLine("AGAINST TYPES: " & String.Join(",", D.cmb_AgainstVoucher.Items.Cast(Of Object).Select(Function(I) D.cmb_AgainstVoucher.GetItemText(I))))
-                D.SlcMultiCombo_AgainstVoucher.MyId = "3995"
-                D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: 95"
+                D.SlcMultiCombo_AgainstVoucher.MyId = Bill("Finance bill 95")
+                D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: " & Bill("Finance bill 95", "display_id")
                 D.Txt_Amount.Text = "1200"
                 Press(D.Cmd_Save)
             End Sub)
         F.Tb_AddSettlementd.PerformClick() : Pump()
-        ' Find, tick all and approve.
+        ' Find this voucher (by its id: other tests' receipts are listed too), tick all and approve.
+        Dim Saved As String = F.Txt_VoucherId.Text
         F.Tb_find.PerformClick() : Pump()
+        F.Txt_VoucherIdFrom.Text = Saved : F.Txt_VoucherIdTo.Text = Saved
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         F.Tb_ActionSelectAll.PerformClick()
@@ -203,7 +251,7 @@ Public Class FinanceTests
     Public Shared Sub ReceiptWithoutDescription()
         Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
         F.Tb_Add.PerformClick() : Pump()
-        VoucherLine(F, "3901", "3911", "300", "", "")
+        VoucherLine(F, Account("Cash in Hand"), Account("Customer Alpha"), "300", "", "")
         F.Tb_Save.PerformClick() : Pump()
         F.Tb_Edit.PerformClick() : Pump()
         F.Tb_Save.PerformClick() : Pump()
@@ -225,8 +273,9 @@ Public Class FinanceTests
     <Fact>
     Public Sub ReceiptVoucherWithTwoLinesSavesEditsFindsApprovesAndPrints()
         MakeAccounts()
-        Scalar("delete from saletax_m where saletaxm_id='3995'")
-        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id) values ('3995', 200, 95, 3911, now(), 1, 1)")
+        Dim Sale As Long = KeptId("saletax_m", "saletaxm_id", "remarks='Finance bill 95'")
+        Scalar("delete from saletax_m where remarks='Finance bill 95'")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id, remarks) values (@p0, 200, @p1, @p2, now(), 1, 1, 'Finance bill 95')", Sale, NextDisplay("saletax_m", 200), Account("Customer Alpha"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.ReceiptVoucherScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select Account", Output)
@@ -240,36 +289,36 @@ Public Class FinanceTests
         Dim Id As Object = Scalar("select max(voucher_id) from vouchers_m where vouchertype_id=302")
         Assert.Equal("Receipts of the day", CStr(Scalar("select description from vouchers_m where voucher_id=@p0", Id)))
         Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
-        Assert.Equal(850D, Math.Abs(CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=3912", Id))))
-        Assert.Equal("556677", CStr(Scalar("select chq_detail from vouchers_d where voucher_id=@p0 and coa_id=3902", Id)))
+        Assert.Equal(850D, Math.Abs(CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=@p1", Id, Account("Customer Beta")))))
+        Assert.Equal("556677", CStr(Scalar("select chq_detail from vouchers_d where voucher_id=@p0 and coa_id=@p1", Id, Account("City Bank"))))
         Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
         Assert.Equal(4L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0 and approved=1", Id)))
-        Assert.Equal(1200D, CDec(Scalar("select amount from vouchers_d_settlement where Against_VoucherTypeId=200 and Against_mId=3995 and voucherd_id in (select voucher_id2 from vouchers_d where voucher_id=@p0)", Id)))
+        Assert.Equal(1200D, CDec(Scalar("select amount from vouchers_d_settlement where Against_VoucherTypeId=200 and Against_mId=@p1 and voucherd_id in (select voucher_id2 from vouchers_d where voucher_id=@p0)", Id, Sale)))
     End Sub
     Public Shared Sub PaymentSettlementScenario()
         Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
         ' A voucher added and reverted (answering No to saving) leaves nothing behind.
         F.Tb_Add.PerformClick() : Pump()
-        VoucherLine(F, "3901", "3912", "75", "Not wanted", "")
+        VoucherLine(F, Account("Cash in Hand"), Account("Customer Beta"), "75", "Not wanted", "")
         Answers.Enqueue(MsgBoxResult.No)
         F.Tb_Revert.PerformClick() : Pump()
         ' A payment to Alpha, settled against Alpha's receipt line.
         F.Tb_Add.PerformClick() : Pump()
         F.Txt_Description.Text = "Refund to Alpha"
-        VoucherLine(F, "3901", "3911", "500", "Refund", "")
+        VoucherLine(F, Account("Cash in Hand"), Account("Customer Alpha"), "500", "Refund", "")
         F.Tb_Save.PerformClick() : Pump()
         F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
         OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3Settlement)(
             Sub(D)
-                D.SlcMultiCombo_AgainstVoucher.MyId = "39802"
-                D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: 98"
+                D.SlcMultiCombo_AgainstVoucher.MyId = AlphaReceipt("d.voucher_id2")
+                D.SlcMultiCombo_AgainstVoucher.MyText = "Trans: " & AlphaReceipt("m.display_id")
                 D.Txt_Amount.Text = "500"
                 Press(D.Cmd_Save)
             End Sub)
         F.Tb_AddSettlementd.PerformClick() : Pump()
         Console.WriteLine("SETTLEMENTS: " & F.Grd_Settlement.Rows.Count)
         ' Browse back to the receipt and try to delete it: the settlement refers to it.
-        Global.DORNEMEX.Common.DefaultTransactionToOpen_Id = 398
+        Global.DORNEMEX.Common.DefaultTransactionToOpen_Id = AlphaReceipt()
         Global.DORNEMEX.Common.Open_Voucher(302) : Pump(1)
         Dim R As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).First(Function(X) X.Tag.ToString = "302")
         Console.WriteLine("BROWSED: " & R.Txt_Description.Text)
@@ -280,13 +329,18 @@ Public Class FinanceTests
         F.Tb_Delete.PerformClick() : Pump()
     End Sub
 
+    ' A receipt voucher of 500 from Alpha (its first line is the cash, its second Alpha's).
+    Private Shared Sub MakeReceipt()
+        Scalar("delete from vouchers_d where voucher_id in (select voucher_id from vouchers_m where description='Alpha receipt'); delete from vouchers_m where description='Alpha receipt'")
+        Dim M As Long = NextId("vouchers_m", "voucher_id"), D As Long = NextId("vouchers_d", "voucher_id2"), Display As Long = NextDisplay("vouchers_m", 302)
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (@p0, @p1, 'Alpha receipt', now(), 1, 1, 302, 'RV', @p1)", M, Display)
+        Scalar("insert into vouchers_d (voucher_id2, voucher_id, seq_id, parent_voucherid2, coa_id, currency_id, amount, rep_id, chq_dated) values (@p1, @p0, 0, 0, @p2, 390, 500, 391, now()), (@p1+1, @p0, 0, @p1, @p3, 390, -500, 391, now())", M, D, Account("Cash in Hand"), Account("Customer Alpha"))
+    End Sub
+
     <Fact>
     Public Sub PaymentIsSettledAgainstAReceiptWhichThenCannotBeDeleted()
         MakeAccounts()
-        Scalar("delete from vouchers_m where voucher_id=398")
-        Scalar("delete from vouchers_d where voucher_id=398")
-        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (398, 98, 'Alpha receipt', now(), 1, 1, 302, 'RV', 98)")
-        Scalar("insert into vouchers_d (voucher_id2, voucher_id, seq_id, parent_voucherid2, coa_id, currency_id, amount, rep_id, chq_dated) values (39801, 398, 0, 0, 3901, 390, 500, 391, now()), (39802, 398, 0, 39801, 3911, 390, -500, 391, now())")
+        MakeReceipt()
         Dim Before As Long = CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Payment Voucher", "call", "FinanceTests.PaymentSettlementScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
@@ -295,8 +349,8 @@ Public Class FinanceTests
         Assert.Contains("MSG: Cannot delete." & vbLf & "Reason: Reference found in Settlement.", Output.Replace(vbCrLf, vbLf))
         Assert.Contains("MSG: Voucher deleted successfully", Output)
         Assert.Equal(Before, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=301")))
-        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=39802")))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where voucher_id=398")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=@p0", AlphaReceipt("d.voucher_id2"))))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where description='Alpha receipt'")))
     End Sub
     ' --- Frm_PaymentReceiptVoucher3 list (issue 12, job 2) ---
     Public Shared Sub VoucherListScenario()
@@ -309,15 +363,15 @@ Public Class FinanceTests
         F.Tb_ActionSelectAll.PerformClick()
         F.Tb_ActionUnApproveSelected.PerformClick() : Pump()
         F.Tb_ActionChangeAccount.PerformClick() : Pump()
-        F.SlcMultiCombo_ChangeAccount.MyId = "3912"
+        F.SlcMultiCombo_ChangeAccount.MyId = Account("Customer Beta")
         F.SlcMultiCombo_ChangeAccount.MyText = "Customer Beta"
         F.Tb_ChangeAccountOK.PerformClick() : Pump()
         F.Tb_ActionChangeRep.PerformClick() : Pump()
-        F.SlcMultiCombo_ChangeRep.MyId = "3991"
+        F.SlcMultiCombo_ChangeRep.MyId = CStr(Scalar("select max(customertype_id) from customer_type where customertype_name='Field rep'"))
         F.SlcMultiCombo_ChangeRep.MyText = "Field rep"
         F.Tb_ChangeRepOK.PerformClick() : Pump()
         F.Tb_ActionChangeTag.PerformClick() : Pump()
-        Global.DORNEMEX.Common.ShowComboText(F.Cmb_ChangeTag, 3992)
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_ChangeTag, CLng(Scalar("select max(customertype_id) from customer_type where customertype_name='Eid sale'")))
         F.Tb_ChangeTagOK.PerformClick() : Pump()
         F.Tb_ActionPrintSelected.PerformClick() : Pump()
         Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
@@ -330,22 +384,24 @@ Public Class FinanceTests
     <Fact>
     Public Sub VoucherListActsOnTheTickedVouchers()
         MakeAccounts()
-        Scalar("delete from customer_type where customertype_id in (3991, 3992)")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name, fiscalyear_id, company_id, ispostable) values (3991, 391, 2, 'FLD', 'Field rep', 1, 1, 1), (3992, 392, 1, 'EID', 'Eid sale', 1, 1, 1)")
-        Scalar("delete from vouchers_d where voucher_id in (393, 394)")
-        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (393, 93, 'L1', now(), 1, 1, 302, 'RV', 93), (394, 94, 'L2', now(), 1, 1, 302, 'RV', 94) on duplicate key update description=values(description)")
+        Scalar("delete from customer_type where customertype_name in ('Field rep', 'Eid sale') and VoucherType_Id in (391, 392)")
+        Dim Rep As Long = NextId("customer_type", "customertype_id")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name, fiscalyear_id, company_id, ispostable) values (@p0, 391, @p1, 'FLD', 'Field rep', 1, 1, 1), (@p0+1, 392, @p2, 'EID', 'Eid sale', 1, 1, 1)", Rep, NextDisplay("customer_type", 391), NextDisplay("customer_type", 392))
+        Scalar("delete from vouchers_d where voucher_id in (select voucher_id from vouchers_m where description in ('L1', 'L2') and vouchertype_id=302); delete from vouchers_m where description in ('L1', 'L2') and vouchertype_id=302")
+        Dim M As Long = NextId("vouchers_m", "voucher_id"), D As Long = NextId("vouchers_d", "voucher_id2"), Display As Long = NextDisplay("vouchers_m", 302)
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (@p0, @p1, 'L1', now(), 1, 1, 302, 'RV', @p1), (@p0+1, @p1+1, 'L2', now(), 1, 1, 302, 'RV', @p1+1)", M, Display)
         Scalar("insert into vouchers_d (voucher_id2, voucher_id, seq_id, parent_voucherid2, coa_id, currency_id, amount, rep_id, narration, approved, chq_dated) values " &
-               "(39301, 393, 0, 0, 3901, 390, 100, 391, 'Listed', 1, now()), (39302, 393, 0, 39301, 3911, 390, -100, 391, 'Listed', 1, now()), (39401, 394, 0, 0, 3901, 390, 200, 391, 'Listed', 1, now()), (39402, 394, 0, 39401, 3911, 390, -200, 391, 'Listed', 1, now())")
+               "(@p1, @p0, 0, 0, @p2, 390, 100, 391, 'Listed', 1, now()), (@p1+1, @p0, 0, @p1, @p3, 390, -100, 391, 'Listed', 1, now()), (@p1+2, @p0+1, 0, 0, @p2, 390, 200, 391, 'Listed', 1, now()), (@p1+3, @p0+1, 0, @p1+2, @p3, 390, -200, 391, 'Listed', 1, now())", M, D, Account("Cash in Hand"), Account("Customer Alpha"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.VoucherListScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("MSG: Nothing selected", Output)
         Assert.Contains("PRINTED: Dsr_VoucherRegAccPaymentReceipt_Outlined_PrintResults", Output)
         Assert.Contains("LEFT: 1", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=394")))
-        Assert.Equal(2L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=393 and approved=0 and rep_id=3991 and tag_id=3992")))
-        Assert.Equal(3912L, CLng(Scalar("select coa_id from vouchers_d where voucher_id2=39302")))
-        Scalar("delete from customer_type where customertype_id in (3991, 3992)")
+        Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", M + 1)))
+        Assert.Equal(2L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0 and approved=0 and rep_id=@p1 and tag_id=@p2", M, Rep, Rep + 1)))
+        Assert.Equal(CLng(Account("Customer Beta")), CLng(Scalar("select coa_id from vouchers_d where voucher_id2=@p0", D + 1)))
+        Scalar("delete from customer_type where customertype_id in (@p0, @p1)", Rep, Rep + 1)
     End Sub
     ' Types a value into a cell of the journal grid, as a user does.
     Private Shared Sub Cell(ByVal Grid As DataGridView, ByVal Row As Integer, ByVal Column As String, ByVal Text As String)
@@ -362,17 +418,17 @@ Public Class FinanceTests
         F.Tb_Add.PerformClick() : Pump()
         F.Txt_Description.Text = "Month-end adjustments"
         F.Tb_AddJVd.PerformClick()
-        Cell(F.Grd_JV, 0, "Account #", "3901")
+        Cell(F.Grd_JV, 0, "Account #", Account("Cash in Hand"))
         Cell(F.Grd_JV, 0, "Debit", "1000")
         Cell(F.Grd_JV, 0, "Narration", "Cash found")
         F.Tb_AddJVd.PerformClick()
-        Cell(F.Grd_JV, 1, "Account #", "3911")
+        Cell(F.Grd_JV, 1, "Account #", Account("Customer Alpha"))
         Cell(F.Grd_JV, 1, "Credit", "600")
         ' Not balanced yet: the save is refused.
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("FOOTER: " & F.Lbl_StatusFooter.Text)
         F.Tb_AddJVd.PerformClick()
-        Cell(F.Grd_JV, 2, "Account #", "3912")
+        Cell(F.Grd_JV, 2, "Account #", Account("Customer Beta"))
         Cell(F.Grd_JV, 2, "Credit", "400")
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("SAVED: " & F.Txt_VoucherId.Text & " LINES: " & F.Grd_JV.Rows.Count & " DR: " & F.Txt_DebitTotal.Text & " CR: " & F.Txt_CreditTotal.Text)
@@ -385,7 +441,7 @@ Public Class FinanceTests
         ' A second voucher, reverted instead of saved.
         F.Tb_Add.PerformClick() : Pump()
         F.Tb_AddJVd.PerformClick()
-        Cell(F.Grd_JV, 0, "Account #", "3902")
+        Cell(F.Grd_JV, 0, "Account #", Account("City Bank"))
         Answers.Enqueue(MsgBoxResult.No)
         F.Tb_Revert.PerformClick() : Pump()
         Console.WriteLine("REVERTED TO: " & F.Txt_Description.Text)
@@ -400,10 +456,10 @@ Public Class FinanceTests
         F.Tb_Add.PerformClick() : Pump()
         F.Txt_Description.Text = "To be deleted"
         F.Tb_AddJVd.PerformClick()
-        Cell(F.Grd_JV, 0, "Account #", "3902")
+        Cell(F.Grd_JV, 0, "Account #", Account("City Bank"))
         Cell(F.Grd_JV, 0, "Debit", "50")
         F.Tb_AddJVd.PerformClick()
-        Cell(F.Grd_JV, 1, "Account #", "3901")
+        Cell(F.Grd_JV, 1, "Account #", Account("Cash in Hand"))
         Cell(F.Grd_JV, 1, "Credit", "50")
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("SECOND: " & F.Txt_Description.Text)
@@ -427,13 +483,15 @@ Public Class FinanceTests
         Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where vouchertype_id=304 and description='Month-end adjustments'")))
         Assert.Equal(3L, CLng(Scalar("select count(*) from vouchers_d where voucher_id=@p0", Id)))
         Assert.Equal(0D, CDec(Scalar("select sum(amount) from vouchers_d where voucher_id=@p0", Id)))
-        Assert.Equal(-700D, CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=3911", Id)))
+        Assert.Equal(-700D, CDec(Scalar("select amount from vouchers_d where voucher_id=@p0 and coa_id=@p1", Id, Account("Customer Alpha"))))
     End Sub
     Private Shared Sub MakeParties()
         MakeAccounts()
-        Scalar("delete from customers where customer_id between 3900 and 3999")
+        Dim Id As Long = KeptId("customers", "customer_id", "customer_name='Customer Alpha' and vouchertype_id=394")
+        Scalar("delete from customers where customer_name in ('Customer Alpha', 'Customer Beta', 'Customer Gamma') and vouchertype_id=394")
         Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, customer_cellno, letterhead_id, active, fiscalyear_id, companies_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values " &
-               "(3911, 1, 394, 396, 'Customer Alpha', 3911, '03001234567', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (3912, 2, 394, 396, 'Customer Beta', 3912, '03007654321', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
+               "(@p0, @p1, 394, 396, 'Customer Alpha', @p2, '03001234567', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (@p0+1, @p1+1, 394, 396, 'Customer Beta', @p3, '03007654321', 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)",
+               Id, NextDisplay("customers", 394), Account("Customer Alpha"), Account("Customer Beta"))
     End Sub
 
     ' Enters one cheque through the cheque dialog.
@@ -453,7 +511,7 @@ Public Class FinanceTests
     Public Shared Sub ChequeReceiptScenario()
         Dim F As Global.DORNEMEX.Frm_ChequeReceiptIssue = Screen(Of Global.DORNEMEX.Frm_ChequeReceiptIssue)()
         F.Tb_Add.PerformClick() : Pump()
-        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyId = Party("Customer Alpha")
         F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
         ' A cheque without an amount is refused by the dialog.
         OnDialog(Of Global.DORNEMEX.Frm_ChequeReceiptIssueAddEdit)(Sub(D)
@@ -484,7 +542,7 @@ Public Class FinanceTests
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         F.Tb_ActionSelectAll.PerformClick()
         F.Tb_ActionBankDepositEncash.PerformClick() : Pump()
-        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3902"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = Account("City Bank")
         F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "City Bank"
         F.Tb_ForwardOK.PerformClick() : Pump()
         Press(F.Cmd_ShowResults)
@@ -496,7 +554,7 @@ Public Class FinanceTests
         Press(F.Cmd_ShowResults)
         F.Grd_Results.Rows(1).Cells("Selected").Value = True
         F.Tb_ActionIssueToAnotherAccount.PerformClick() : Pump()
-        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3912"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = Account("Customer Beta")
         F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "Customer Beta"
         F.Tb_ForwardOK.PerformClick() : Pump()
         Console.WriteLine("STATES: " & Scalar("select group_concat(concat(ClearingStatus_Id, '/', Clearing_CoaId, '/', abs(Chq_Amount)) order by ChequeReceiveIssueD_id) from chequereceiveissue_d where ChequeReceiveIssueM_id=@p0", F.Txt_Id.Text))
@@ -513,7 +571,7 @@ Public Class FinanceTests
         Assert.Contains("MSG: Transaction(s) deposited / encashed", Output)
         Assert.Contains("MSG: Transaction(s) set to [Cleared] status", Output)
         Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
-        Assert.Contains("STATES: 3934/0/2500.0000,3932/3912/1750.0000", Output)
+        Assert.Contains("STATES: 3934/0/2500.0000,3932/" & Account("Customer Beta") & "/1750.0000", Output)
         Assert.Contains("MSG: Item deleted successfully", Output)
         Assert.Equal(0L, CLng(Scalar("select count(*) from chequereceiveissue_d where Chq_Detail in ('CHQ-1001', 'CHQ-1002')")))
     End Sub
@@ -521,10 +579,10 @@ Public Class FinanceTests
     Public Shared Sub ScheduleScenario()
         Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
         F.Tb_Add.PerformClick() : Pump()
-        F.SlcMultiCombo_Party.MyId = "3911"
+        F.SlcMultiCombo_Party.MyId = Party("Customer Alpha")
         F.SlcMultiCombo_Party.MyText = "Customer Alpha"
         Global.DORNEMEX.Common.ShowComboText(F.Cmb_VoucherType, 302)
-        F.SlcMultiCombo_Voucher.MyId = "39802"
+        F.SlcMultiCombo_Voucher.MyId = AlphaReceipt("d.voucher_id2")
         F.SlcMultiCombo_Voucher.MyText = "Alpha receipt"
         F.Txt_EntryAmountTotal.Text = "3,000.00"
         ' One instalment of 1000: the schedule does not add up and the save is refused.
@@ -560,6 +618,7 @@ Public Class FinanceTests
     <Fact>
     Public Sub ScheduleSplitsAnEntryIntoInstalmentsThatMustAddUp()
         MakeParties()
+        MakeReceipt()
         Dim Before As Long = CLng(Scalar("select count(*) from scheduled_trans_m"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Payment Schedules", "call", "FinanceTests.ScheduleScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
@@ -675,7 +734,7 @@ Public Class FinanceTests
         F.Tb_Add.PerformClick() : Pump()
         ' No customer yet: the save is refused.
         F.Tb_Save.PerformClick() : Pump()
-        F.SlcMultiCombo_Customer.MyId = "3912"
+        F.SlcMultiCombo_Customer.MyId = Party("Customer Beta")
         F.SlcMultiCombo_Customer.MyText = "Customer Beta"
         F.Txt_ChqDetail.Text = "BETA-77"
         F.Txt_ChqAmount.Text = "900"
@@ -685,7 +744,7 @@ Public Class FinanceTests
         Hold()
         ' A second receipt, from Alpha; then edit its amount.
         F.Tb_Add.PerformClick() : Pump()
-        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyId = Party("Customer Alpha")
         F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
         F.Txt_ChqDetail.Text = "ALPHA-12"
         F.Txt_ChqAmount.Text = "400"
@@ -695,7 +754,7 @@ Public Class FinanceTests
             Sub(D)
                 GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D.Cmb_VoucherType, {EventArgs.Empty})
                 Global.DORNEMEX.Common.ShowComboText(D.Cmb_VoucherType, 200)
-                D.Txt_DisplayId.Text = "96"
+                D.Txt_DisplayId.Text = Bill("Finance bill 96", "display_id")
                 GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D.Txt_DisplayId, {EventArgs.Empty})
                 D.Txt_AmountAdj.Text = "400"
                 Press(D.Cmd_Save)
@@ -720,7 +779,7 @@ Public Class FinanceTests
         F.Tb_ActionSelectAll.PerformClick()
         F.Tb_ActionSMS.PerformClick() : Pump()
         F.Tb_ActionIssueToAnotherAccount.PerformClick() : Pump()
-        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = "3902"
+        F.SlcMultiCombo_ForwardToAnotherAccount.MyId = Account("City Bank")
         F.SlcMultiCombo_ForwardToAnotherAccount.MyText = "City Bank"
         F.Tb_ForwardOK.PerformClick() : Pump()
         Press(F.Cmd_ShowResults)
@@ -739,10 +798,10 @@ Public Class FinanceTests
         F.Grd_Results.Rows(0).Cells("Selected").Value = True
         F.Tb_ActionDeleteSelected.PerformClick() : Pump()
         ' A receipt by scanning "<party no.> <amount>".
-        F.Txt_ScanCodeEntry.Text = "2 300"
+        F.Txt_ScanCodeEntry.Text = Scalar("select display_id from customers where customer_id=@p0", Party("Customer Beta")) & " 300"
         Key(F.Txt_ScanCodeEntry, Chr(13))
         Press(F.Cmd_ScanCodeSave)
-        Console.WriteLine("SCANNED: " & F.Txt_ScancodeDisplayId.Text & " " & Scalar("select count(*) from salereceipt_m where customer_id=3912 and Chq_Amount=300"))
+        Console.WriteLine("SCANNED: " & F.Txt_ScancodeDisplayId.Text & " " & Scalar("select count(*) from salereceipt_m where customer_id=@p0 and Chq_Amount=300", Party("Customer Beta")))
         ' Void it from the list; edit it and revert; then delete it.
         Press(F.Cmd_ShowResults)
         F.Grd_Results.Rows(0).Cells("Selected").Value = True
@@ -757,27 +816,33 @@ Public Class FinanceTests
     <Fact>
     Public Sub SaleReceiptIsSavedForACustomer()
         MakeParties()
-        Scalar("delete from saletax_m where saletaxm_id='3996'")
-        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id) values ('3996', 200, 96, 3911, now(), 1, 1)")
-        Scalar("delete from saletax_d where saletaxd_id=39961")
-        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, qty, rate, unit_equalto) values (39961, '3996', 1, 1000, 1)")
+        Dim Sale As Long = KeptId("saletax_m", "saletaxm_id", "remarks='Finance bill 96'")
+        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where remarks='Finance bill 96'); delete from saletax_m where remarks='Finance bill 96'")
+        Scalar("delete from salereceipt_d where SaleReceiptm_id in (select saleReceiptM_id from salereceipt_m where remarks in ('First receipt', 'Second receipt')); delete from salereceipt_m where remarks in ('First receipt', 'Second receipt')")
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id, remarks) values (@p0, 200, @p1, @p2, now(), 1, 1, 'Finance bill 96')", Sale, NextDisplay("saletax_m", 200), Party("Customer Alpha"))
+        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, qty, rate, unit_equalto) values (@p0, @p1, 1, 1000, 1)", NextId("saletax_d", "saletaxd_id"), Sale)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptScenario", "quit")
-        Assert.DoesNotContain("ERROR:", Output)
-        Assert.Contains("MSG: Select Party Search", Output)
-        Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
-        Assert.Equal(400D, CDec(Scalar("select sum(AmountAdjusted) from salereceipt_d where AgainstSaleTaxM_Id=3996")))
-        Assert.Matches("SCANNED: \d+ 1", Output)
-        Assert.Contains("MSG: Transaction(s) set to [Void / Cancelled] status", Output)
-        Assert.Contains("REVERTED: 300", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where customer_id=3912 and Chq_Amount=300")))
-        Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
-        Assert.Contains("RESULTS: 2", Output)
-        Assert.Contains("MSG: Forwarded successfully", Output)
-        Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and Clearing_CoaId=3902 and ClearingStatus_Id=3932")))
-        Assert.Contains("NOT CLEARED: 1", Output)
-        Assert.Contains("OPENED: First receipt", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
-        Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
+        Try
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("MSG: Select Party Search", Output)
+            Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
+            Assert.Equal(400D, CDec(Scalar("select sum(AmountAdjusted) from salereceipt_d where AgainstSaleTaxM_Id=@p0", Sale)))
+            Assert.Matches("SCANNED: \d+ 1", Output)
+            Assert.Contains("MSG: Transaction(s) set to [Void / Cancelled] status", Output)
+            Assert.Contains("REVERTED: 300", Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where customer_id=@p0 and Chq_Amount=300", Party("Customer Beta"))))
+            Assert.Contains("PRINTED: Dsr_SaleReceipt", Output)
+            Assert.Contains("RESULTS: 2", Output)
+            Assert.Contains("MSG: Forwarded successfully", Output)
+            Assert.Equal(1L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and Clearing_CoaId=@p0 and ClearingStatus_Id=3932", Account("City Bank"))))
+            Assert.Contains("NOT CLEARED: 1", Output)
+            Assert.Contains("OPENED: First receipt", Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from salereceipt_m where remarks in ('First receipt','Second receipt') and ClearingStatus_Id=3931")))
+            Assert.True(CLng(Scalar("select count(*) from sms where message like '%450%'")) >= 1)
+        Finally
+            ' The receipts are taken out again: the receipt lists of the other tests show every receipt.
+            Scalar("delete from salereceipt_d where SaleReceiptm_id in (select saleReceiptM_id from salereceipt_m where remarks in ('First receipt', 'Second receipt')); delete from salereceipt_m where remarks in ('First receipt', 'Second receipt')")
+        End Try
     End Sub
     ' Issue 34 point 5: the bill-adjustment panel is the topmost control at its Add button, in Add
     ' with the side menu shown and hidden, and in Edit of a receipt saved for a party.
@@ -810,9 +875,11 @@ Public Class FinanceTests
     End Sub
     Private Shared Sub MakeSubscribables()
         MakeParties()
-        Scalar("delete from subscribables where subscribable_id between 3950 and 3959")
+        Dim Id As Long = KeptId("subscribables", "subscribable_id", "subscribable_name='Internet 10MB' and VoucherType_Id=309")
+        Scalar("delete from subscribables where subscribable_name in ('Internet 10MB', 'Cable TV', 'Maintenance') and VoucherType_Id=309")
         Scalar("insert into subscribables (subscribable_id, VoucherType_Id, Display_Id, subscribable_name, itemscategory_id, BillingMethod_Id, subscription, active, fiscalyear_id, companies_id, subscribable_coaid) values " &
-               "(3951, 309, 51, 'Internet 10MB', 397, 3, 12000, 1, 1, 1, 3902), (3952, 309, 52, 'Cable TV', 397, 6, 3000, 1, 1, 1, 3902), (3953, 309, 53, 'Maintenance', 397, 2, 500, 1, 1, 1, 3902)")
+               "(@p0, 309, @p1, 'Internet 10MB', 397, 3, 12000, 1, 1, 1, @p2), (@p0+1, 309, @p1+1, 'Cable TV', 397, 6, 3000, 1, 1, 1, @p2), (@p0+2, 309, @p1+2, 'Maintenance', 397, 2, 500, 1, 1, 1, @p2)",
+               Id, NextDisplay("subscribables", 309), Account("City Bank"))
     End Sub
 
     ' Enters one subscribed service through the line dialog.
@@ -835,7 +902,7 @@ Public Class FinanceTests
     Public Shared Sub SubscriptionScenario()
         Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
         F.Tb_Add.PerformClick() : Pump()
-        F.SlcMultiCombo_Customer.MyId = "3911"
+        F.SlcMultiCombo_Customer.MyId = Party("Customer Alpha")
         F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
         F.Dt_subscription.Value = New Date(2026, 1, 1)
         F.Txt_Remarks.Text = "Alpha services"
@@ -851,8 +918,8 @@ Public Class FinanceTests
                                                                   Press(D.Cmd_Cancel)
                                                               End Sub)
         F.Tb_AddD.PerformClick() : Pump()
-        SubscriptionLine(F, "3951", "Internet 10MB", "12000", "1")
-        SubscriptionLine(F, "3952", "Cable TV", "3000", "2")
+        SubscriptionLine(F, Service("Internet 10MB"), "Internet 10MB", "12000", "1")
+        SubscriptionLine(F, Service("Cable TV"), "Cable TV", "3000", "2")
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("SAVED: " & F.Txt_Id.Text & " LINES: " & F.Grd_Subscription.Rows.Count)
         Hold()
@@ -881,22 +948,22 @@ Public Class FinanceTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select the subscribable", Output)
-        Assert.Contains("PICKED: 3951 True", Output)
+        Assert.Contains("PICKED: " & Service("Internet 10MB") & " True", Output)
         Assert.Contains("LINES: 2", Output)
         Assert.Matches("RESULTS: ([2-9]|\d\d)", Output)
         Dim Id As Object = Scalar("select max(subscriptionm_id) from subscription_m where remarks='Alpha services'")
         Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0", Id)))
         ' Yearly internet: one due date of 12000; half-yearly cable TV x3: two of 9000.
-        Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
-        Assert.Equal(30000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=3911 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id)))
+        Assert.Equal(3L, CLng(Scalar("select count(*) from subscription_duedates where customer_id=@p1 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id, Party("Customer Alpha"))))
+        Assert.Equal(30000D, CDec(Scalar("select sum(amount) from subscription_duedates where customer_id=@p1 and subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0)", Id, Party("Customer Alpha"))))
     End Sub
     ' A subscription of Beta to the three subscribables for 2026, made directly (test data).
     Friend Shared Function MakeSubscription() As Long
         MakeSubscribables()
-        Dim M As Long = CLng(Scalar("select ifnull(max(subscriptionm_id),0)+1 from subscription_m"))
-        Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id, middleman_id, rep_id) values (@p0, 308, 1, 1, @p0, '2026-01-01', '', 3912, 'Beta services', 1, 1, 390, 395, 391)", M)
+        Dim M As Long = NextId("subscription_m", "subscriptionm_id")
+        Scalar("insert into subscription_m (subscriptionm_id, vouchertype_id, letterhead_id, location_id, display_id, dated, ref_no, customer_id, remarks, companies_id, fiscalyear_id, currency_id, middleman_id, rep_id) values (@p0, 308, 1, 1, @p1, '2026-01-01', '', @p2, 'Beta services', 1, 1, 390, 395, 391)", M, NextDisplay("subscription_m", 308), Party("Customer Beta"))
         Scalar("insert into subscription_d (subscriptionm_id, subscribable_id, Subscription_StartingDate, Subscription_EndingDate, qty, rate, seq_Id) values " &
-               "(@p0, 3951, '2026-01-01', '2026-12-31', 1, 12000, 0), (@p0, 3952, '2026-01-01', '2026-06-30', 1, 3000, 1), (@p0, 3953, '2026-01-01', '2026-12-31', 1, 500, 2)", M)
+               "(@p0, @p1, '2026-01-01', '2026-12-31', 1, 12000, 0), (@p0, @p1+1, '2026-01-01', '2026-06-30', 1, 3000, 1), (@p0, @p1+2, '2026-01-01', '2026-12-31', 1, 500, 2)", M, Service("Internet 10MB"))
         Return M
     End Function
 
@@ -914,7 +981,7 @@ Public Class FinanceTests
     Public Shared Sub ReceiptTickScenario()
         Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
         F.Tb_Add.PerformClick() : Pump()
-        F.SlcMultiCombo_Customer.MyId = "3912" : F.SlcMultiCombo_Customer.MyText = "Customer Beta"
+        F.SlcMultiCombo_Customer.MyId = Party("Customer Beta") : F.SlcMultiCombo_Customer.MyText = "Customer Beta"
         F.Txt_ChqDetail.Text = "TICK-41" : F.Txt_ChqAmount.Text = "900"
         F.Tb_Save.PerformClick() : Pump()
         For Each Picker As DateTimePicker In {F.Dt_From, F.Dt_To, F.Dt_FromChq, F.Dt_ToChq, F.Dt_FromIssue, F.Dt_ToIssue}
@@ -989,10 +1056,10 @@ Public Class FinanceTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionBulkScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("RESULTS: 3", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953", M)))
-        Assert.Equal(3100D, CDec(Scalar("select rate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
-        Assert.Equal(CDate("2027-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
-        Assert.Equal(CDate("2028-12-31"), CDate(Scalar("select max(Subscription_EndingDate) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951 and rate=12100", M)))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1", M, Service("Maintenance"))))
+        Assert.Equal(3100D, CDec(Scalar("select rate from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1", M, Service("Cable TV"))))
+        Assert.Equal(CDate("2027-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1", M, Service("Cable TV"))))
+        Assert.Equal(CDate("2028-12-31"), CDate(Scalar("select max(Subscription_EndingDate) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1 and rate=12100", M, Service("Internet 10MB"))))
         Assert.Contains("PASTED LINES: 3", Output)
         Assert.Matches("LAST: (\d+) COPY: \1", Output)
         Assert.Contains("MSG: Item deleted successfully", Output)
@@ -1005,7 +1072,7 @@ Public Class FinanceTests
         Press(F.Cmd_OK)
         F.Cmb_Subscribables.DroppedDown = False
         GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
-        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3953)
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, CLng(Service("Maintenance")))
         F.Dt_ActiveOn.Value = New Date(2026, 6, 15)
         F.Dt_CloseOn.Value = New Date(2026, 6, 30)
         F.Dt_ExtendUpto.Value = New Date(2027, 6, 30)
@@ -1016,7 +1083,7 @@ Public Class FinanceTests
     Public Shared Sub YearlyExtensionScenario()
         Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionYearly = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionYearly)()
         GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
-        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3951)
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, CLng(Service("Internet 10MB")))
         F.Dt_ActiveOn.Value = New Date(2026, 6, 15)
         F.Txt_YearsExtention.Text = "1"
         F.Txt_AddToRate.Text = "13000"
@@ -1029,10 +1096,10 @@ Public Class FinanceTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Close and Extend Subscriptions", "call", "FinanceTests.MonthlyClosureScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Finished Successfully", Output)
-        Assert.Equal(CDate("2026-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953 and rate=500", M)))
-        Assert.Equal(CDate("2026-07-01"), CDate(Scalar("select Subscription_StartingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953 and rate=550", M)))
+        Assert.Equal(CDate("2026-06-30"), CDate(Scalar("select Subscription_EndingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1 and rate=500", M, Service("Maintenance"))))
+        Assert.Equal(CDate("2026-07-01"), CDate(Scalar("select Subscription_StartingDate from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1 and rate=550", M, Service("Maintenance"))))
         ' Monthly: 6 due dates of the closed line (Jan-Jun 2026) and 12 of the extension (Jul 2026 - Jun 2027).
-        Assert.Equal(18L, CLng(Scalar("select count(*) from subscription_duedates where subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0 and subscribable_id=3953)", M)))
+        Assert.Equal(18L, CLng(Scalar("select count(*) from subscription_duedates where subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1)", M, Service("Maintenance"))))
     End Sub
 
     <Fact>
@@ -1040,13 +1107,13 @@ Public Class FinanceTests
         Dim M As Long = MakeSubscription()
         Dim Output As String = Run("login", "admin", "admin", "open", "Extend Yearly Subscriptions", "call", "FinanceTests.YearlyExtensionScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
-        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951", M)))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3951 and rate=13000", M)))
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1", M, Service("Internet 10MB"))))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1 and rate=13000", M, Service("Internet 10MB"))))
     End Sub
     Public Shared Sub HalfYearlyExtensionScenario()
         Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionHalfYearly = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtensionHalfYearly)()
         GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_Subscribables, {EventArgs.Empty})
-        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, 3952)
+        Global.DORNEMEX.Common.ShowComboText(F.Cmb_Subscribables, CLng(Service("Cable TV")))
         F.Dt_ActiveOn.Value = New Date(2026, 3, 15)
         F.Txt_YearsExtention.Text = "1"
         F.Txt_AddToRate.Text = "3300"
@@ -1058,27 +1125,38 @@ Public Class FinanceTests
         Dim M As Long = MakeSubscription()
         Dim Output As String = Run("login", "admin", "admin", "open", "Extend Half-yearly Subscriptions", "call", "FinanceTests.HalfYearlyExtensionScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
-        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952", M)))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=3952 and rate=3300", M)))
+        Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1", M, Service("Cable TV"))))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1 and rate=3300", M, Service("Cable TV"))))
     End Sub
     ' --- Frm_UpdateCostofSales (issue 14, job 4) ---
     Public Shared Sub UpdateCostScenario()
         Dim F As Global.DORNEMEX.Frm_UpdateCostofSales = Screen(Of Global.DORNEMEX.Frm_UpdateCostofSales)()
-        WaitFor(Function() CInt(Scalar("select count(*) from saletax_d where item_id=3990 and AvgCosting_Done=1")) = 3, 20)
-        Console.WriteLine("COSTED: " & Scalar("select cost from saletax_d where saletaxd_id=39903"))
+        Dim Item As Object = Scalar("select item_id from items where item_name='Cable drum'")
+        WaitFor(Function() CInt(Scalar("select count(*) from saletax_d where item_id=@p0 and AvgCosting_Done=1", Item)) = 3, 20)
+        Console.WriteLine("COSTED: " & Scalar("select cost from saletax_d where item_id=@p0 and qty<0", Item))
     End Sub
 
     <Fact>
     Public Sub UpdateCostOfSalesCostsTheIssuesAtThePerpetualAverage()
-        Scalar("delete from items where item_id=3990")
-        Scalar("delete from saletax_d where item_id=3990")
-        Scalar("delete from saletax_m where saletaxm_id in ('3991','3992','3993')")
-        Scalar("insert into items (item_id, item_name, vouchertype_id, fiscalyear_id, companies_id) values (3990, 'Cable drum', 19, 1, 1)")
-        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, dated, fiscalyear_id, companies_id) values ('3991', 201, '2026-02-01', 1, 1), ('3992', 201, '2026-02-10', 1, 1), ('3993', 202, '2026-02-20', 1, 1)")
-        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, rate, unit_equalto) values (39901, '3991', 3990, 10, 100, 1), (39902, '3992', 3990, 10, 120, 1), (39903, '3993', 3990, -5, 150, 1)")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Update Cost of Sales", "call", "FinanceTests.UpdateCostScenario", "quit")
-        Assert.DoesNotContain("ERROR:", Output)
-        Assert.Equal(110D, CDec(Scalar("select cost from saletax_d where saletaxd_id=39903")))
+        DropCableDrum()
+        Dim Item As Long = NextId("items", "item_id"), M As Long = NextId("saletax_m", "saletaxm_id"), D As Long = NextId("saletax_d", "saletaxd_id")
+        ' An item of the invoices' list as its screen saves one (postable, category General), taken out after.
+        Scalar("insert into items (item_id, item_name, vouchertype_id, fiscalyear_id, companies_id, ispostable, itemscategory_id, display_id) select @p0, 'Cable drum', 19, 1, 1, 1, 15201, ifnull(max(display_id),0)+1 from items where vouchertype_id=19", Item)
+        Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, dated, fiscalyear_id, companies_id) values (@p0, 201, '2026-02-01', 1, 1), (@p0+1, 201, '2026-02-10', 1, 1), (@p0+2, 202, '2026-02-20', 1, 1)", M)
+        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, rate, unit_equalto) values (@p0, @p1, @p2, 10, 100, 1), (@p0+1, @p1+1, @p2, 10, 120, 1), (@p0+2, @p1+2, @p2, -5, 150, 1)", D, M, Item)
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Update Cost of Sales", "call", "FinanceTests.UpdateCostScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Equal(110D, CDec(Scalar("select cost from saletax_d where saletaxd_id=@p0", D + 2)))
+        Finally
+            DropCableDrum()
+        End Try
+    End Sub
+
+    Private Shared Sub DropCableDrum()
+        Scalar("delete from saletax_m where saletaxm_id in (select saletaxm_id from saletax_d where item_id in (select item_id from items where item_name='Cable drum'))")
+        Scalar("delete from saletax_d where item_id in (select item_id from items where item_name='Cable drum')")
+        Scalar("delete from items where item_name='Cable drum'")
     End Sub
     ' Issue 37 point 10: the invoices' item costed by Update Cost of Sales (list 19), then by the
     ' income statement's costing sequence with Do Logging ticked; the Costing Log lists its lines.
@@ -1207,10 +1285,10 @@ Public Class FinanceTests
 
     <Fact>
     Public Sub CostingLogListsItsRowsAndOpensTheLoggedVoucher()
-        Scalar("delete from vouchers_m where voucher_id=397")
-        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (397, 97, 'Logged receipt', now(), 1, 1, 302, 'RV', 97)")
-        Scalar("delete from log_updatecosting where m_id=397")
-        Scalar("insert into log_updatecosting (dated, m_id, d_id, vouchertype_id, display_id, qty, rate, cost, bal, case_id, company_id, fiscalyear_id) values (now(), 397, 0, 302, '97', 5, 150, 110, 15, 1, 1, 1)")
+        Scalar("delete from log_updatecosting where vouchertype_id=302 and m_id in (select voucher_id from vouchers_m where description='Logged receipt'); delete from vouchers_m where description='Logged receipt'")
+        Dim M As Long = NextId("vouchers_m", "voucher_id"), Display As Long = NextDisplay("vouchers_m", 302)
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (@p0, @p1, 'Logged receipt', now(), 1, 1, 302, 'RV', @p1)", M, Display)
+        Scalar("insert into log_updatecosting (dated, m_id, d_id, vouchertype_id, display_id, qty, rate, cost, bal, case_id, company_id, fiscalyear_id) values (now(), @p0, 0, 302, @p1, 5, 150, 110, 15, 1, 1, 1)", M, CStr(Display))
         Dim Output As String = Run("login", "admin", "admin", "open", "Costing Log", "call", "FinanceTests.CostingLogScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("SHOW RESULT IN SIGHT: True", Output)
@@ -1228,7 +1306,7 @@ Public Class FinanceTests
             GetType(ComboBox).GetMethod("OnDropDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Cmb_BillingMethod, {EventArgs.Empty})
             Global.DORNEMEX.Common.ShowComboText(F.Cmb_BillingMethod, CLng(Service(1)))
             F.Txt_Subscription.Text = Service(2)
-            F.SlcMultiCombo_SubscriptionCoaId.MyId = "3902"
+            F.SlcMultiCombo_SubscriptionCoaId.MyId = Account("City Bank")
             F.SlcMultiCombo_SubscriptionCoaId.MyText = "City Bank"
             F.Tb_Save.PerformClick() : Pump()
         Next
@@ -1261,7 +1339,7 @@ Public Class FinanceTests
         Dim F As Form = App.mdiMain.MdiChildren.Last(Function(C) C.Visible)
         Dim Find = Function(Name As String) F.Controls.Find(Name, True)(0)
         Dim Customer As Object = Find("SlcMultiCombo_Customer")
-        Customer.MyId = "3913"
+        Customer.MyId = Party("Customer Gamma")
         Customer.MyText = "Customer Gamma"
         Press(Find("Cmd_ShowPartyLedger"))
         Dim Grid As DataGridView = Find("Grd_PartyLedger")
@@ -1276,18 +1354,21 @@ Public Class FinanceTests
     <Fact>
     Public Sub PartyLedgerOfChequeComplaintAndSubscriptionScreens()
         MakeParties()
-        Scalar("insert into coa (coa_id, coa_name, head_coaid, ispostable, active, fiscalyear_id, companies_id, currency_id, open_amount, open_date) values (3913, 'Customer Gamma', 3900, 1, 1, 1, 1, 390, 5000, '2026-07-01')")
-        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, letterhead_id, active, fiscalyear_id, companies_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3913, 3, 394, 396, 'Customer Gamma', 3913, 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("delete from vouchers_d where voucher_id in (3981, 3982) or coa_id=3913; delete from vouchers_m where voucher_id in (3981, 3982)")
+        Dim Gamma As Long = KeptId("coa", "coa_id", "coa_name='Customer Gamma' and ref='R3'")
+        Scalar("delete from coa where coa_name='Customer Gamma' and ref='R3'")
+        Scalar("insert into coa (coa_id, coa_name, ref, head_coaid, ispostable, active, fiscalyear_id, companies_id, currency_id, open_amount, open_date) values (@p0, 'Customer Gamma', 'R3', @p1, 1, 1, 1, 1, 390, 5000, '2026-07-01')", Gamma, Account("Assets"))
+        Scalar("insert into customers (customer_id, display_id, vouchertype_id, customertype_id, customer_name, customer_coaid, letterhead_id, active, fiscalyear_id, companies_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, @p1, 394, 396, 'Customer Gamma', @p2, 1, 1, 1, 1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", NextId("customers", "customer_id"), NextDisplay("customers", 394), Gamma)
+        Scalar("delete from vouchers_d where voucher_id in (select voucher_id from vouchers_m where description in ('Gamma pays', 'Gamma charged')); delete from vouchers_m where description in ('Gamma pays', 'Gamma charged')")
+        Dim M As Long = NextId("vouchers_m", "voucher_id"), D As Long = NextId("vouchers_d", "voucher_id2"), Receipt As Long = NextDisplay("vouchers_m", 302), Journal As Long = NextDisplay("vouchers_m", 301)
         Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix, posted) values " &
-               "(3981, 81, 'Gamma pays', '2026-08-01', 1, 1, 302, 'RV', '', 1), (3982, 82, 'Gamma charged', '2026-09-01', 1, 1, 301, 'JV', '', 1)")
-        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, currency_id, amount, narration) values (3981, 39811, 3901, 390, 1200, ''), " &
-               "(3981, 39812, 3913, 390, -1200, ''), (3982, 39821, 3913, 390, 300, ''), (3982, 39822, 3902, 390, -300, '')")
+               "(@p0, @p1, 'Gamma pays', '2026-08-01', 1, 1, 302, 'RV', '', 1), (@p0+1, @p2, 'Gamma charged', '2026-09-01', 1, 1, 301, 'JV', '', 1)", M, Receipt, Journal)
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, currency_id, amount, narration) values (@p0, @p1, @p2, 390, 1200, ''), " &
+               "(@p0, @p1+1, @p3, 390, -1200, ''), (@p0+1, @p1+2, @p3, 390, 300, ''), (@p0+1, @p1+3, @p4, 390, -300, '')", M, D, Account("Cash in Hand"), Gamma, Account("City Bank"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Cheque Receipts", "call", "FinanceTests.PartyLedgerScenario",
                                    "open", "Complaints", "call", "FinanceTests.PartyLedgerScenario", "open", "Subscriptions", "call", "FinanceTests.PartyLedgerScenario", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         For Each Screen As String In {"Frm_ChequeReceiptIssue", "Frm_Complain", "Frm_Subscription"}
-            Assert.Contains("LEDGER " & Screen & ": 5,000.00 | RV81 -1,200.00 | JV82 300.00 BALANCE: 4,100.00", Output)
+            Assert.Contains("LEDGER " & Screen & ": 5,000.00 | RV" & Receipt & " -1,200.00 | JV" & Journal & " 300.00 BALANCE: 4,100.00", Output)
         Next
     End Sub
     ' --- Issue 25: a party entered in Finance Parties (list 394) and a subscribable entered in its

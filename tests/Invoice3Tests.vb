@@ -4,18 +4,23 @@ Imports System.Reflection
 ' (Frm_SaleTaxInvoice_Printing), single-page entry and the tax authority posting.
 Public Class Invoice3Tests
     ' A customer and two items of the lists the seeded invoice screen reads (253 customers,
-    ' 254 items), each item with one unit.
+    ' 254 items), each item with one unit; their ids are the next the program would give.
+    Private Shared Customer As Long
     Private Shared Sub MakeData()
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where vouchertype_id in (250, 252))")
-        Scalar("delete from saletax_m where vouchertype_id in (250, 252)")
-        Scalar("delete from customers where vouchertype_id=253")
-        Scalar("delete from items_unit where item_id in (select item_id from items where vouchertype_id=254)")
-        Scalar("delete from items where vouchertype_id=254")
-        Scalar("insert into customers (customer_id, vouchertype_id, Display_id, customer_name, customer_cellno, customertype_id, fiscalyear_id, companies_id, active, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (2501, 253, 1, 'Test Customer', '03001234567', 14002, 1, 1, 1, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        For Each It In {New Object() {2541, "Green Tea", 120D, 17D}, New Object() {2542, "Sugar 1kg", 200D, 0D}}
-            Scalar("insert into items (item_id, vouchertype_id, Display_id, item_name, ref, fiscalyear_id, companies_id, active, ispostable, TaxMethod_Id, Tax_Multiplier, Weight) values (@p0, 254, @p0 - 2540, @p1, '', 1, 1, 1, 1, 0, @p3, 0)", It(0), It(1), It(2), It(3))
-            Scalar("insert into items_unit (itemunit_id, item_id, uom_name, level, multiplier, packing, weight, discounted_price, retail_price, min_price, cost_price) values (@p0, @p0, 'Pcs', 1, 1, 1, 0, @p1, @p1, @p1, @p1)", It(0), It(2))
+        ' Leftovers of an earlier run, found by the names of this test's customer and items: the
+        ' invoices of the customer, then the customer, the items and their units.
+        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where customer_id in (select customer_id from customers where customer_name='Test Customer' and vouchertype_id=253))")
+        Scalar("delete from saletax_m where customer_id in (select customer_id from customers where customer_name='Test Customer' and vouchertype_id=253)")
+        Scalar("delete from customers where customer_name='Test Customer' and vouchertype_id=253")
+        Scalar("delete from items_unit where item_id in (select item_id from items where item_name in ('Green Tea', 'Sugar 1kg') and vouchertype_id=254)")
+        Scalar("delete from items where item_name in ('Green Tea', 'Sugar 1kg') and vouchertype_id=254")
+        Customer = NextId("customers", "customer_id")
+        Scalar("insert into customers (customer_id, vouchertype_id, Display_id, customer_name, customer_cellno, customertype_id, fiscalyear_id, companies_id, active, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, 253, (select ifnull(max(c.Display_id),0)+1 from customers c where c.vouchertype_id=253), 'Test Customer', '03001234567', 14002, 1, 1, 1, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", Customer)
+        For Each It In {New Object() {"Green Tea", 120D, 17D}, New Object() {"Sugar 1kg", 200D, 0D}}
+            Dim Item As Long = NextId("items", "item_id")
+            Scalar("insert into items (item_id, vouchertype_id, Display_id, item_name, ref, fiscalyear_id, companies_id, active, ispostable, TaxMethod_Id, Tax_Multiplier, Weight) values (@p0, 254, (select ifnull(max(i.Display_id),0)+1 from items i where i.vouchertype_id=254), @p1, '', 1, 1, 1, 1, 0, @p3, 0)", Item, It(0), It(1), It(2))
+            Scalar("insert into items_unit (itemunit_id, item_id, uom_name, level, multiplier, packing, weight, discounted_price, retail_price, min_price, cost_price) values (@p0, @p1, 'Pcs', 1, 1, 1, 0, @p2, @p2, @p2, @p2)", NextId("items_unit", "itemunit_id"), Item, It(1))
         Next
     End Sub
 
@@ -83,7 +88,7 @@ Public Class Invoice3Tests
         Assert.DoesNotContain("EDITOR HOLDS SAVE: False", Output)
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=250")))
-        Assert.Equal(2501L, CLng(Scalar("select Customer_id from saletax_m where vouchertype_id=250")))
+        Assert.Equal(Customer, CLng(Scalar("select Customer_id from saletax_m where vouchertype_id=250")))
         Assert.Equal(840D, CDec(Scalar("select GrandTotal from saletax_m where vouchertype_id=250")))
         Assert.Equal(2L, CLng(Scalar("select count(*) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
         Assert.Equal(-5D, CDec(Scalar("select sum(qty) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
@@ -366,8 +371,6 @@ Public Class Invoice3Tests
     <Fact>
     Public Sub TheSinglePageEntersSalesAndPurchasesAndShowsTheirResults()
         MakeData()
-        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where vouchertype_id=252)")
-        Scalar("delete from saletax_m where vouchertype_id=252")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale/Purchase Single Page", "call", "Invoice3Tests.EnterSalesAndPurchases", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("SAVE SHOWN: True ADD SHOWN: False", Output)

@@ -5,19 +5,55 @@ Imports System.Reflection
 ' customer, a supplier and two items made here.
 Public Class Invoice4Tests
     ' A customer, a supplier, two items (Pcs, and Box of 12) and their ledger accounts (the sales side
-    ' goes to the seed's Sales account, 9602).
+    ' goes to the seed's Sales account, 9602). Their ids, and the id and number the next invoice takes,
+    ' are kept here; an earlier run's rows (found by these names) go first, with their invoices and postings.
+    Public Shared Alpha, Beta, CashCoa, AlphaCoa, BetaCoa, Widget, Gadget, WidgetPcs, WidgetBox, GadgetPcs, FirstId, FirstNo As Long
     Public Shared Sub MakeData()
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Scalar("delete from saletax_d; delete from saletax_m; delete from financials; delete from stocks; " &
-               "delete from customers where vouchertype_id in (210,211); delete from items where VoucherType_Id=19; " &
-               "delete from items_unit where item_id in (901,902); delete from coa where coa_id between 9001 and 9010")
-        Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (9001,'Cash',1,1),(9003,'Inv4 Alpha Stores',1,1),(9004,'Inv4 Beta Mills',1,1)")
+        Scalar("create temporary table c select customer_id from customers where customer_name in ('Inv4 Alpha Stores','Inv4 Beta Mills'); " &
+               "create temporary table a select coa_id from coa where coa_name in ('Inv4 Cash','Inv4 Alpha Stores','Inv4 Beta Mills'); " &
+               "create temporary table i select item_id from items where item_name in ('Inv4 Widget','Inv4 Gadget'); " &
+               "create temporary table m select saletaxm_id from saletax_m where Customer_id in (select customer_id from c); " &
+               "delete from saletax_d_jobs where saletaxd_id in (select saletaxd_id from saletax_d where saletaxm_id in (select saletaxm_id from m)); " &
+               "delete from saletax_m_settlement where saletaxm_id in (select saletaxm_id from m); " &
+               "delete from financials where coa_id in (select coa_id from a) or vouchertype_id in (200,201,202) and m_id in (select saletaxm_id from m); " &
+               "delete from stocks where item_id in (select item_id from i); " &
+               "delete from saletax_d where saletaxm_id in (select saletaxm_id from m); delete from saletax_m where saletaxm_id in (select saletaxm_id from m); " &
+               "delete from vouchers_m where voucher_id in (select voucher_id from vouchers_d where coa_id in (select coa_id from a)); delete from vouchers_d where coa_id in (select coa_id from a); " &
+               "delete from books where coa_id in (select coa_id from a); " &
+               "delete from items_unit_scancodes where itemunit_id in (select itemunit_id from items_unit where item_id in (select item_id from i)); " &
+               "delete from items_sizes where item_id in (select item_id from i); delete from items_colors where item_id in (select item_id from i); " &
+               "delete from items_unit where item_id in (select item_id from i); delete from items where item_id in (select item_id from i); " &
+               "delete from customers where customer_id in (select customer_id from c); delete from coa where coa_id in (select coa_id from a)")
+        CashCoa = NextId("coa", "coa_id") : AlphaCoa = CashCoa + 1 : BetaCoa = CashCoa + 2
+        Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (@p0,'Inv4 Cash',1,1),(@p1,'Inv4 Alpha Stores',1,1),(@p2,'Inv4 Beta Mills',1,1)", CashCoa, AlphaCoa, BetaCoa)
+        Alpha = NextId("customers", "customer_id") : Beta = Alpha + 1
         Scalar("insert into customers (customer_id, Display_id, customer_name, customer_cellno, customer_address, customertype_id, vouchertype_id, companies_id, fiscalyear_id, active, customer_coaid, LetterHead_id, zone_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values " &
-               "('501','1','Inv4 Alpha Stores','03001234567','Mall Road',14002,210,1,1,1,9003,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1),('502','1','Inv4 Beta Mills','03007654321','Canal Road',14002,211,1,1,1,9004,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (901,'1','Inv4 Widget',19,1,1,1,1,'0'),(902,'2','Inv4 Gadget',19,1,1,1,1,'0')")
+               "(@p0,@p4,'Inv4 Alpha Stores','03001234567','Mall Road',14002,210,1,1,1,@p2,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1),(@p1,@p5,'Inv4 Beta Mills','03007654321','Canal Road',14002,211,1,1,1,@p3,1, 14001, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)",
+               Alpha, Beta, AlphaCoa, BetaCoa, Scalar("select ifnull(max(Display_id),0)+1 from customers where vouchertype_id=210"), Scalar("select ifnull(max(Display_id),0)+1 from customers where vouchertype_id=211"))
+        Widget = NextId("items", "item_id") : Gadget = Widget + 1
+        Dim No As Long = CLng(Scalar("select ifnull(max(display_id),0)+1 from items where VoucherType_Id=19"))
+        Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active, TaxMethod_Id) values (@p0,@p2,'Inv4 Widget',19,1,1,1,1,'0'),(@p1,@p3,'Inv4 Gadget',19,1,1,1,1,'0')", Widget, Gadget, No, No + 1)
+        WidgetPcs = NextId("items_unit", "itemunit_id") : WidgetBox = WidgetPcs + 1 : GadgetPcs = WidgetPcs + 2
         Scalar("insert into items_unit (itemunit_id, item_id, level, uom_name, unit_id, multiplier, head_itemunitid, discounted_price, retail_price, cost_price, packing) values " &
-               "(9011,901,'1','Pcs',1,'1',0,100,120,70,'1'),(9012,901,'2','Box',1,'12',9011,1200,1440,840,'12'),(9021,902,'1','Pcs',1,'1',0,50,60,30,'1')")
+               "(@p2,@p0,'1','Pcs',1,'1',0,100,120,70,'1'),(@p3,@p0,'2','Box',1,'12',@p2,1200,1440,840,'12'),(@p4,@p1,'1','Pcs',1,'1',0,50,60,30,'1')", Widget, Gadget, WidgetPcs, WidgetBox, GadgetPcs)
+        FirstId = NextId("saletax_m", "saletaxm_id")
+        FirstNo = NextNo(200)
     End Sub
+
+    ' The number the program gives the next invoice of voucher type Vt (max + 1 of its type).
+    Public Shared Function NextNo(ByVal Vt As Integer) As Long
+        Return CLng(Scalar("select ifnull(max(display_id),0)+1 from saletax_m where vouchertype_id=@p0", Vt))
+    End Function
+
+    ' An entry of list Vt (customer_type: tags, reps, sizes, colours ...) named Name, numbered as the
+    ' program numbers it; an earlier run's entry of that name goes first.
+    Public Shared Function ListEntry(ByVal Vt As Integer, ByVal Name As String) As Long
+        Scalar("delete from customer_type where VoucherType_Id=@p0 and customertype_name=@p1", Vt, Name)
+        Dim Id As Long = NextId("customer_type", "customertype_id")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) select @p0, @p1, ifnull(max(Display_Id),0)+1, @p2, 1, 1, 1 from customer_type where VoucherType_Id=@p1", Id, Vt, Name)
+        Return Id
+    End Function
 
     ' Types Text into a multi-column combo and picks the first row listed, as a user does.
     Public Shared Sub PickFrom(ByVal Combo As slcMultiCombo.slcMultiCombo, ByVal Text As String)
@@ -111,7 +147,7 @@ Public Class Invoice4Tests
         F.Tb_Edit.PerformClick() : Pump()
         F.Txt_Ref.Text = "PO-78"
         F.Tb_Save.PerformClick() : Pump()
-        Console.WriteLine("EDITED: ref=" & F.Txt_Ref.Text & " mode=" & F.AddorEdit & " db=" & Scalar("select concat(ref_no,'/',edited) from saletax_m")) 
+        Console.WriteLine("EDITED: ref=" & F.Txt_Ref.Text & " mode=" & F.AddorEdit & " db=" & Scalar("select concat(ref_no,'/',edited) from saletax_m where saletaxm_id=@p0", F.Txt_Id.Text)) 
         F.Tb_Edit.PerformClick() : Pump()
         F.Txt_Ref.Text = "WRONG"
         F.Tb_Revert.PerformClick() : Pump()
@@ -485,9 +521,9 @@ Public Class Invoice4Tests
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "HOLD", "Widget:2")
         F.Tb_HoldTrans.PerformClick() : Pump()
-        Console.WriteLine("HELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials")) & "/" & CStr(Scalar("select count(*) from stocks")))
+        Console.WriteLine("HELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials where vouchertype_id=200 and m_id=@p0", F.Txt_Id.Text)) & "/" & CStr(Scalar("select count(*) from stocks where VoucherType_Id=200 and m_id=@p0", F.Txt_Id.Text)))
         F.Tb_HoldTrans.PerformClick() : Pump()
-        Console.WriteLine("UNHELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials")) & "/" & CStr(Scalar("select count(*) from stocks")))
+        Console.WriteLine("UNHELD: " & F.Tb_HoldTrans.BackColor.Name & " " & CStr(Scalar("select count(*) from financials where vouchertype_id=200 and m_id=@p0", F.Txt_Id.Text)) & "/" & CStr(Scalar("select count(*) from stocks where VoucherType_Id=200 and m_id=@p0", F.Txt_Id.Text)))
     End Sub
 
     ' Point-of-sale entry: new sale, item buttons pressed (one twice), saved, printed.
@@ -642,14 +678,14 @@ Public Class Invoice4Tests
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.NewSaleInvoice", "quit")
         Assert.Contains("ROWS: 2 TOTAL: 600", Output)
-        Assert.Contains("SAVED: id=1 no=1 mode=" & vbLf, Output)
-        Assert.Equal("200/501/PO-77/600.0000", Scalar("select concat(vouchertype_id,'/',Customer_id,'/',ref_no,'/',GrandTotal) from saletax_m"))
-        Assert.Equal("-3.0000,-4.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
-        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
-        Assert.Equal("-600.0000", Scalar("select Amount from financials where coa_id=9602").ToString)
+        Assert.Contains("SAVED: id=" & FirstId & " no=" & FirstNo & " mode=" & vbLf, Output)
+        Assert.Equal("200/" & Alpha & "/PO-77/600.0000", Scalar("select concat(vouchertype_id,'/',Customer_id,'/',ref_no,'/',GrandTotal) from saletax_m where saletaxm_id>=@p0", FirstId))
+        Assert.Equal("-3.0000,-4.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d where saletaxm_id>=@p0", FirstId))
+        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
+        Assert.Equal("-600.0000", Scalar("select Amount from financials where coa_id=9602 and vouchertype_id=200 and m_id=@p0", FirstId).ToString)
         ' Posted in the currency the receipt vouchers post in, so the party's ledger nets them.
-        Assert.Equal(Scalar("select CurrencyDefault_Id from vouchertype_transacc where vouchertype_id=302").ToString, Scalar("select group_concat(distinct currency_id) from financials").ToString)
-        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks where m_id=1").ToString)
+        Assert.Equal(Scalar("select CurrencyDefault_Id from vouchertype_transacc where vouchertype_id=302").ToString, Scalar("select group_concat(distinct currency_id) from financials where vouchertype_id=200 and m_id=@p0", FirstId).ToString)
+        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks where VoucherType_Id=200 and m_id=@p0", FirstId).ToString)
     End Sub
 
     <Fact>
@@ -659,7 +695,7 @@ Public Class Invoice4Tests
         Assert.Contains("MSG: Incomplete Data", Output)
         Assert.Contains("ROWS: 0", Output)
         Assert.Contains("MSG: Please select the proper Customer", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m where saletaxm_id>=@p0", FirstId)))
     End Sub
 
     <Fact>
@@ -669,14 +705,14 @@ Public Class Invoice4Tests
         Assert.Contains("EDITED: ref=PO-78 mode= db=PO-78/1", Output)
         Assert.Contains("REVERTED: ref=PO-78 mode=" & vbLf, Output)
         Assert.Contains("MSG: Deleted successfully", Output)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m")) + CLng(Scalar("select count(*) from saletax_d")) + CLng(Scalar("select count(*) from financials")) + CLng(Scalar("select count(*) from stocks")))
+        Assert.Equal(0L, CLng(Scalar("select count(*) from saletax_m where saletaxm_id>=@p0", FirstId)) + CLng(Scalar("select count(*) from saletax_d where saletaxm_id>=@p0", FirstId)) + CLng(Scalar("select count(*) from financials where vouchertype_id=200 and m_id>=@p0", FirstId)) + CLng(Scalar("select count(*) from stocks where item_id in (@p0,@p1)", Widget, Gadget)))
     End Sub
 
     <Fact>
     Public Sub RevertShowsTheInvoiceBeingEdited()
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.RevertSecond", "quit")
-        Assert.Contains("REVERTED: 2 TWO rows=1", Output)
+        Assert.Contains("REVERTED: " & FirstNo + 1 & " TWO rows=1", Output)
     End Sub
 
     <Fact>
@@ -694,7 +730,7 @@ Public Class Invoice4Tests
     Public Sub InvoiceIsPrintedInTheLayoutItsPrintTypePicks()
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintInvoice", "quit")
-        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintLorveza | Parameters: |   id = 1", Output)
+        Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintLorveza | Parameters: |   id = " & FirstId, Output)
     End Sub
 
     <Fact>
@@ -708,23 +744,24 @@ Public Class Invoice4Tests
         Scalar("update vouchertype_trans set PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
         Dim Printed As String() = If(IO.Directory.Exists(Folder), IO.Directory.GetFiles(Folder).Except(Before).ToArray, {})
         Assert.Single(Printed)
-        Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrintLorveza" & vbLf & "Parameters:" & vbLf & "  id = 1", IO.File.ReadAllText(Printed(0)))
+        Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrintLorveza" & vbLf & "Parameters:" & vbLf & "  id = " & FirstId, IO.File.ReadAllText(Printed(0)))
     End Sub
 
     <Fact>
     Public Sub InvoicesAreBrowsedFirstNextLastPrevious()
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.Browse", "quit")
-        Assert.Contains("AT: 1 FIRST" & vbLf & "AT: 2 SECOND" & vbLf & "AT: 3 THIRD" & vbLf & "AT: 2 SECOND", Output)
+        Assert.Contains("AT: " & FirstNo & " FIRST" & vbLf & "AT: " & FirstNo + 1 & " SECOND" & vbLf & "AT: " & FirstNo + 2 & " THIRD" & vbLf & "AT: " & FirstNo + 1 & " SECOND", Output)
     End Sub
 
     <Fact>
     Public Sub PurchaseInvoiceTakesStockInAndCreditsTheSupplier()
         MakeData()
+        Dim No As Long = NextNo(201)
         Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Invoice", "call", "Invoice4Tests.PurchaseInvoice", "quit")
-        Assert.Contains("SAVED: id=1 no=1", Output)
-        Assert.Equal("10.0000", Scalar("select sum(Qty) from stocks").ToString)
-        Assert.Equal("-1200.0000", Scalar("select Amount from financials where coa_id=9004").ToString)
+        Assert.Contains("SAVED: id=" & FirstId & " no=" & No, Output)
+        Assert.Equal("10.0000", Scalar("select sum(Qty) from stocks where item_id in (@p0,@p1)", Widget, Gadget).ToString)
+        Assert.Equal("-1200.0000", Scalar("select Amount from financials where coa_id=@p0", BetaCoa).ToString)
     End Sub
 
     <Fact>
@@ -743,14 +780,14 @@ Public Class Invoice4Tests
         Assert.Contains("FOUND: 1 ref=SECOND", Output)
         Assert.Contains("TICKED: True Boolean 1", Output)
         Assert.Contains("LINES: 2", Output)
-        Assert.Equal("1", Scalar("select approved from saletax_m where ref_no='SECOND'").ToString)
-        Assert.Equal("", Scalar("select approved from saletax_m where ref_no='FIRST'").ToString)
+        Assert.Equal("1", Scalar("select approved from saletax_m where ref_no='SECOND' and saletaxm_id>=@p0", FirstId).ToString)
+        Assert.Equal("", Scalar("select approved from saletax_m where ref_no='FIRST' and saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
     <Fact>
     Public Sub TickedInvoicesAreUploadedAsPdfAndStopAtTheMessagingAccount()
         MakeData()
-        Scalar("update customers set customer_cellno='3001234567' where customer_id=501")
+        Scalar("update customers set customer_cellno='3001234567' where customer_id=@p0", Alpha)
         ' The WhatsApp layout (206): a user's choice in the invoice's Setup tab.
         Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
         Dim Output As String
@@ -765,15 +802,14 @@ Public Class Invoice4Tests
         Assert.Contains("STILL TICKED: 0", Output)
         ' Each uploaded (as the user the screen names) under its number.
         Dim Ftp As New Net.WebClient With {.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")}
-        Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrint_FenveRio_Multiple", Ftp.DownloadString("ftp://127.0.0.1/files/200-1-1-2.pdf"))
+        Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrint_FenveRio_Multiple", Ftp.DownloadString("ftp://127.0.0.1/files/200-1-1-" & FirstNo + 1 & ".pdf"))
     End Sub
 
     <Fact>
     Public Sub LinesAreAddedByScanCodeAndSeveralAtOnce()
         MakeData()
-        Scalar("update items_unit set packing='1' where item_id in (901,902)")
-        Scalar("delete from items_unit_scancodes where itemunit_id=9011")
-        Scalar("insert into items_unit_scancodes (itemunitscancode_id, itemunit_id, scancode) values (9011, 9011, '8964000000011')")
+        Scalar("update items_unit set packing='1' where item_id in (@p0,@p1)", Widget, Gadget)
+        Scalar("insert into items_unit_scancodes (itemunitscancode_id, itemunit_id, scancode) values (@p0, @p1, '8964000000011')", NextId("items_unit_scancodes", "itemunitscancode_id"), WidgetPcs)
         ' Scanning on: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set BarcodeActive=1, ItemReScan_Action=1, AskOnQtyIncrement=1 where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ScanAndAddMultiple", "quit")
@@ -781,10 +817,10 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("MSG: Not Found", Output)
         Assert.Contains("SCANNED: 1 qty=2", Output)
-        Assert.Contains("SAVED: id=1 mode=", Output)
-        Assert.Equal("2", Scalar("select count(*) from saletax_d").ToString)
-        Assert.Equal("-2.0000", Scalar("select qty from saletax_d where item_id=901").ToString)
-        Assert.Equal("450.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Contains("SAVED: id=" & FirstId & " mode=", Output)
+        Assert.Equal("2", Scalar("select count(*) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
+        Assert.Equal("-2.0000", Scalar("select qty from saletax_d where item_id=@p0", Widget).ToString)
+        Assert.Equal("450.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
     End Sub
 
     <Fact>
@@ -797,45 +833,42 @@ Public Class Invoice4Tests
         Assert.Contains("LISTED: 2", Output)
         Assert.Contains("MSG: Already found", Output)
         Assert.Contains("ROWS: 1 TOTAL: 240", Output)
-        Assert.Equal("902/-4.0000", Scalar("select concat(d.item_id,'/',d.qty) from saletax_d d join saletax_d n on n.saletaxd_id=d.DcD_id where d.saletaxm_id=2"))
-        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks").ToString)
+        Assert.Equal(Gadget & "/-4.0000", Scalar("select concat(d.item_id,'/',d.qty) from saletax_d d join saletax_d n on n.saletaxd_id=d.DcD_id where d.saletaxm_id=@p0", FirstId + 1))
+        Assert.Equal("-7.0000", Scalar("select sum(Qty) from stocks where item_id in (@p0,@p1)", Widget, Gadget).ToString)
     End Sub
 
     <Fact>
     Public Sub InvoiceIsSettledAgainstTheReceiptOfItsParty()
         MakeData()
-        Scalar("delete from saletax_m_settlement; delete from vouchers_d where voucher_id=7001; delete from vouchers_m where voucher_id=7001")
-        Scalar("insert into vouchers_m (voucher_id, vouchertype_id, display_id, dated, companies_id, fiscalyear_id) values (7001, 302, 1, now(), 1, 1)")
-        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount, seq_id) values (7001, 70011, 9003, -500, 1), (7001, 70012, 9001, 500, 2)")
+        ' A receipt of the customer (its rows go with the customer's account in MakeData).
+        Dim Receipt As Long = NextId("vouchers_m", "voucher_id"), Detail As Long = NextId("vouchers_d", "voucher_id2+0"), No As Long = CLng(Scalar("select ifnull(max(display_id),0)+1 from vouchers_m where vouchertype_id=302"))
+        Scalar("insert into vouchers_m (voucher_id, vouchertype_id, display_id, dated, companies_id, fiscalyear_id) values (@p0, 302, @p1, now(), 1, 1)", Receipt, No)
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount, seq_id) values (@p0, @p1, @p3, -500, 1), (@p0, @p2, @p4, 500, 2)", Receipt, Detail, Detail + 1, AlphaCoa, CashCoa)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SettleAgainstReceipt", "quit")
-        Assert.Contains("AGAINST: Receipt Voucher # [1]", Output)
+        Assert.Contains("AGAINST: Receipt Voucher # [" & No & "]", Output)
         Assert.Contains("= 500.00", Output)
         Assert.Contains("RELOADED: 1 500", Output)
-        Assert.Equal("1/302/70011/500.0000", Scalar("select concat(saletaxm_id,'/',Against_VoucherTypeId,'/',Against_mId,'/',amount) from saletax_m_settlement"))
+        Assert.Equal(FirstId & "/302/" & Detail & "/500.0000", Scalar("select concat(saletaxm_id,'/',Against_VoucherTypeId,'/',Against_mId,'/',amount) from saletax_m_settlement where saletaxm_id>=@p0", FirstId))
     End Sub
 
     <Fact>
     Public Sub SelectedInvoicesAreRenumberedTaggedGivenARepAndDeleted()
         MakeData()
-        Scalar("delete from customer_type where customertype_id=2331")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2331, 392, 1, 'Urgent', 1, 1, 1)")
-        Scalar("delete from customer_type where customertype_id=2361")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2361, 391, 2, 'Rep Ali', 1, 1, 1)")
+        Dim Tag As Long = ListEntry(392, "Urgent"), Rep As Long = ListEntry(391, "Rep Ali")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ListActions", "quit")
         Assert.Contains("MSG: Done", Output)
         Assert.Contains("MSG: Changed successfully", Output)
         Assert.Contains("MSG: Deleted successfully", Output)
         Assert.Contains("LEFT: 1 FIRST", Output)
-        Assert.Equal("FIRST/7/2331/2361", Scalar("select concat(ref_no,'/',display_id,'/',tag_id,'/',rep_id) from saletax_m"))
-        Assert.Equal("7", Scalar("select distinct ref from financials where m_id=1").ToString)
-        Scalar("delete from customer_type where customertype_id in (2331, 2361)")
+        Assert.Equal("FIRST/7/" & Tag & "/" & Rep, Scalar("select concat(ref_no,'/',display_id,'/',tag_id,'/',rep_id) from saletax_m where saletaxm_id>=@p0", FirstId))
+        Assert.Equal("7", Scalar("select distinct ref from financials where vouchertype_id=200 and m_id=@p0", FirstId).ToString)
+        Scalar("delete from customer_type where customertype_id in (@p0, @p1)", Tag, Rep)
     End Sub
 
     <Fact>
     Public Sub SelectedInvoicesAreKnockedOffAgainstTheCashBookOnce()
         MakeData()
-        Scalar("delete from books where coa_id=9001")
-        Scalar("insert into books (books_name, booktype_id, coa_id, companies_id, fiscalyear_id) values ('Cash Book', 1, 9001, 1, 1)")
+        Scalar("insert into books (books_name, booktype_id, coa_id, companies_id, fiscalyear_id) values ('Cash Book', 1, @p0, 1, 1)", CashCoa)
         ' Knock-off against cash books: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set cashadj_booktype_id='1' where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.KnockOff", "quit")
@@ -843,17 +876,16 @@ Public Class Invoice4Tests
         Assert.Contains("Ref : FIRST", Output)
         Assert.Single(Output.Split({"Already knocked-off"}, StringSplitOptions.None).Skip(1))
         Assert.Contains("KNOCKED: 120.00,120.00", Output)
-        Assert.Equal("-120.0000/9001,-120.0000/9001", Scalar("select group_concat(concat(cash_adjusted,'/',CashCoa_Id) order by saletaxm_id) from saletax_m"))
-        Assert.Equal("240.0000", Scalar("select sum(Amount) from financials where coa_id=9001").ToString)
-        Assert.Equal(0L, CLng(Scalar("select count(*) from financials where coa_id=9003")))
+        Assert.Equal("-120.0000/" & CashCoa & ",-120.0000/" & CashCoa, Scalar("select group_concat(concat(cash_adjusted,'/',CashCoa_Id) order by saletaxm_id) from saletax_m where saletaxm_id>=@p0", FirstId))
+        Assert.Equal("240.0000", Scalar("select sum(Amount) from financials where coa_id=@p0", CashCoa).ToString)
+        Assert.Equal(0L, CLng(Scalar("select count(*) from financials where coa_id=@p0", AlphaCoa)))
     End Sub
 
     <Fact>
     Public Sub SizeAndColourMatrixAddsAndRewritesTheItemsLines()
         MakeData()
-        Scalar("delete from customer_type where customertype_id in (2371, 2372, 2381, 2382); delete from items_sizes where item_id=901; delete from items_colors where item_id=901")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2371, 237, 1, 'S', 1, 1, 1), (2372, 237, 2, 'M', 1, 1, 1), (2381, 238, 1, 'Red', 1, 1, 1), (2382, 238, 2, 'Blue', 1, 1, 1)")
-        Scalar("insert into items_sizes (item_id, size_id, discounted_price) values (901, '2371', 100), (901, '2372', 100); insert into items_colors (item_id, color_id) values (901, '2381'), (901, '2382')")
+        Dim S As Long = ListEntry(237, "S"), M As Long = ListEntry(237, "M"), Red As Long = ListEntry(238, "Red"), Blue As Long = ListEntry(238, "Blue")
+        Scalar("insert into items_sizes (item_id, size_id, discounted_price) values (@p0, @p1, 100), (@p0, @p2, 100); insert into items_colors (item_id, color_id) values (@p0, @p3), (@p0, @p4)", Widget, S, M, Red, Blue)
         ' Sizes and colours on: a user's choice in the item screen's Setup tab (list 19; off as seeded).
         Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=19")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SizeColorLines", "quit")
@@ -863,26 +895,26 @@ Public Class Invoice4Tests
         Assert.Contains("ROWS: 2 TOTAL: 500", Output)
         Assert.Contains("LOADED: qty=5", Output)
         Assert.Contains("EDITED: rows=3 total=600", Output)
-        Assert.Equal("2371/2381/-2.0000,2371/2382/-1.0000,2372/2382/-3.0000", Scalar("select group_concat(concat(size_id,'/',color_id,'/',qty) order by size_id, color_id) from saletax_d"))
-        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
-        Assert.Equal("-6.0000", Scalar("select sum(Qty) from stocks").ToString)
+        Assert.Equal(S & "/" & Red & "/-2.0000," & S & "/" & Blue & "/-1.0000," & M & "/" & Blue & "/-3.0000", Scalar("select group_concat(concat(size_id,'/',color_id,'/',qty) order by size_id, color_id) from saletax_d where saletaxm_id>=@p0", FirstId))
+        Assert.Equal("600.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
+        Assert.Equal("-6.0000", Scalar("select sum(Qty) from stocks where item_id in (@p0,@p1)", Widget, Gadget).ToString)
     End Sub
 
     <Fact>
     Public Sub LinesAreGivenTheirJobsAgainstADeliveryNote()
         MakeData()
-        Scalar("delete from saletax_d_jobs")
+        Dim No As Long = NextNo(202)
         ' Jobs against delivery notes: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set JobMultiple_Visible=1, Job_VoucherTypeId='202' where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Delivery Note", "call", "Invoice4Tests.DeliveryNote", "open", "Sale Invoice", "call", "Invoice4Tests.JobLines", "quit")
         Scalar("update vouchertype_trans set JobMultiple_Visible=0, Job_VoucherTypeId='0' where vouchertype_id=200")
         Assert.Contains("NO DOCUMENT: []", Output)
-        Assert.Contains("JOB: Delivery Note # [1]", Output)
+        Assert.Contains("JOB: Delivery Note # [" & No & "]", Output)
         Assert.Contains("JOBS: Inv4 Widget/3.0000,Inv4 Gadget/4.0000", Output)
         Assert.Contains("EDITING: Beam Inv4 Widget 3.0000", Output)
         Assert.Contains("LEFT: 1 Waft", Output)
-        Assert.Equal("1/202/3.0000/901", Scalar("select concat(j.BeamWaft_Id,'/',j.Against_VoucherTypeId,'/',j.Job_Qty,'/',n.item_id) from saletax_d_jobs j join saletax_d d on d.saletaxd_id=j.saletaxd_id join saletax_d n on n.saletaxd_id=j.Job_SaleTaxdId where d.saletaxm_id=2"))
-        Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_d_jobs")))
+        Assert.Equal("1/202/3.0000/" & Widget, Scalar("select concat(j.BeamWaft_Id,'/',j.Against_VoucherTypeId,'/',j.Job_Qty,'/',n.item_id) from saletax_d_jobs j join saletax_d d on d.saletaxd_id=j.saletaxd_id join saletax_d n on n.saletaxd_id=j.Job_SaleTaxdId where d.saletaxm_id=@p0", FirstId + 1))
+        Assert.Equal(1L, CLng(Scalar("select count(*) from saletax_d_jobs where saletaxd_id in (select saletaxd_id from saletax_d where saletaxm_id>=@p0)", FirstId)))
     End Sub
 
     <Fact>
@@ -899,15 +931,14 @@ Public Class Invoice4Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.HoldAndUnhold", "quit")
         Assert.Contains("HELD: Crimson 0/0", Output)
         Assert.Contains("UNHELD: DarkGray 2/1", Output)
-        Assert.Equal("0", Scalar("select hold_id from saletax_m").ToString)
+        Assert.Equal("0", Scalar("select hold_id from saletax_m where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
     <Fact>
     Public Sub TouchEntryAddsItemsByButtonsSavesAndPrints()
         MakeData()
-        Scalar("delete from customer_type where customertype_id in (2341, 2351)")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2341, 234, 1, 'Counter', 1, 1, 1), (2351, 235, 1, 'Table 1', 1, 1, 1)")
-        Scalar("update items set touch=1, itemscategory_id=2341 where item_id in (901,902)")
+        Dim Counter As Long = ListEntry(234, "Counter") : ListEntry(235, "Table 1")
+        Scalar("update items set touch=1, itemscategory_id=@p0 where item_id in (@p1,@p2)", Counter, Widget, Gadget)
         Const Touch As String = "TouchScreen_Visible=1, EntryTab_Visible=0, Touch_FontName='Segoe UI', Touch_FontSize=10, Touch_ButtonWidth=120, Touch_ButtonHeight=50, ItemReScan_Action=1, AskOnQtyIncrement=1, SaveDirect_Enabled=1, Middleman_VoucherTypeId=235"
         ' Touch entry: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set " & Touch & " where vouchertype_id=200")
@@ -915,9 +946,9 @@ Public Class Invoice4Tests
         Scalar("update vouchertype_trans set TouchScreen_Visible=0, EntryTab_Visible=1, ItemReScan_Action=0, AskOnQtyIncrement=0, SaveDirect_Enabled=0, Middleman_VoucherTypeId=0 where vouchertype_id=200")
         Assert.Contains("TOUCH: 2 200 Inv4 Alpha Stores", Output)
         Assert.Contains("EXPORT: Report: Dsr_SaleTaxInvoicePrintLorveza |", Output)
-        Assert.Equal("-1.0000,-2.0000", Scalar("select group_concat(qty order by item_id) from saletax_d"))
-        Assert.Equal("200.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
-        Assert.Equal("-3.0000", Scalar("select sum(Qty) from stocks").ToString)
+        Assert.Equal("-1.0000,-2.0000", Scalar("select group_concat(qty order by item_id) from saletax_d where saletaxm_id>=@p0", FirstId))
+        Assert.Equal("200.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
+        Assert.Equal("-3.0000", Scalar("select sum(Qty) from stocks where item_id in (@p0,@p1)", Widget, Gadget).ToString)
     End Sub
 
     <Fact>
@@ -931,7 +962,7 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub PrintingSendsTheInvoiceSmsThroughTheGateway()
         MakeData()
-        Scalar("delete from sms")
+        Scalar("delete from sms where number='03001234567' and message like '%: your invoice %'")
         ' SMS at print through the user's gateway: a user's choice in the invoice's Setup tab (off as seeded).
         Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsViaGSM_Enabled=1, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=200")
         Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
@@ -940,8 +971,8 @@ Public Class Invoice4Tests
         Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsViaGSM_Enabled=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=200")
         Assert.Contains("PRINTED: 03001234567", Output)
         ' The seeded text of SmsToSend_Id 4, filled in.
-        Assert.Matches("^03001234567 .*: your invoice 1 of Rs 240 dated .+\.$", Scalar("select distinct concat(number,' ',message) from sms").ToString)
-        Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab) AndAlso L.Contains(": your invoice 1 of Rs 240 dated "))
+        Assert.Matches("^03001234567 .*: your invoice " & FirstNo & " of Rs 240 dated .+\.$", Scalar("select distinct concat(number,' ',message) from sms where number='03001234567' and message like '%: your invoice %'").ToString)
+        Assert.Contains(IO.File.ReadAllLines(LogFile).Skip(Before), Function(L) L.Contains(vbTab & "03001234567" & vbTab) AndAlso L.Contains(": your invoice " & FirstNo & " of Rs 240 dated "))
     End Sub
 
     <Fact>
@@ -950,13 +981,12 @@ Public Class Invoice4Tests
         ' Aging and party history shown (the invoice's Setup tab; off as seeded) and the party's previous
         ' balance (the customer screen's "Prev.Bal in Trans."): a user's choices.
         Scalar("update vouchertype_trans set Aging_Visible=1, PartyHistory_Visible=1 where vouchertype_id=200")
-        Scalar("update customers set PrevBalanceInTrans_Visible=1 where customer_id='501'")
-        Scalar("delete from vouchers_d where voucher_id=7001; delete from vouchers_m where voucher_id=7001")
+        Scalar("update customers set PrevBalanceInTrans_Visible=1 where customer_id=@p0", Alpha)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PartyLedgerAndAging", "quit")
         Scalar("update vouchertype_trans set Aging_Visible=0, PartyHistory_Visible=0 where vouchertype_id=200")
         Assert.Contains("NO PARTY: 0", Output)
         Assert.Contains("PREVIOUS: 420 AGING: 420/420 DETAIL: 2 SHOWN: True", Output)
-        Assert.Contains("LEDGER: 1=240.00,2=180.00 BALANCE: 420.00", Output)
+        Assert.Contains("LEDGER: " & FirstNo & "=240.00," & FirstNo + 1 & "=180.00 BALANCE: 420.00", Output)
         Assert.Contains("BALANCE READABLE: True", Output)
         Assert.Contains("LEDGER PRINT: Dsr_LedgerAccWOchqDate {tmp_accledger.user_id}=1", Output)
     End Sub
@@ -965,8 +995,8 @@ Public Class Invoice4Tests
     Public Sub TickedInvoicesArePrintedTogether()
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.PrintTicked", "quit")
-        Assert.Contains("PRINTED: Dsr_SaleTaxInvoicePrintLorveza_Multiple {saletax_m.saletaxm_id} in [1,2]", Output)
-        Assert.Equal("1,1", Scalar("select group_concat(printed order by saletaxm_id) from saletax_m"))
+        Assert.Contains("PRINTED: Dsr_SaleTaxInvoicePrintLorveza_Multiple {saletax_m.saletaxm_id} in [" & FirstId & "," & FirstId + 1 & "]", Output)
+        Assert.Equal("1,1", Scalar("select group_concat(printed order by saletaxm_id) from saletax_m where saletaxm_id>=@p0", FirstId))
     End Sub
 
     <Fact>
@@ -974,7 +1004,7 @@ Public Class Invoice4Tests
         MakeData()
         ' The WhatsApp layout (206): a user's choice in the invoice's Setup tab.
         Scalar("update vouchertype_trans set PrintType_Id=206 where vouchertype_id=200")
-        Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "200-1-1-2.pdf")
+        Dim Pdf As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "200-1-1-" & FirstNo + 1 & ".pdf")
         IO.File.Delete(Pdf)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.WhatsAppInvoice", "quit")
         Scalar("update vouchertype_trans set PrintType_Id=60 where vouchertype_id=200")
@@ -1060,9 +1090,9 @@ Public Class Invoice4Tests
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.DeleteTickedWithPostings", "quit")
         Assert.Contains("MSG: Deleted successfully", Output)
-        Assert.Equal("KEEP", Scalar("select group_concat(ref_no) from saletax_m").ToString)
-        Assert.Equal("1", Scalar("select group_concat(distinct m_id) from financials").ToString)
-        Assert.Equal("1", Scalar("select group_concat(distinct m_id) from stocks").ToString)
+        Assert.Equal("KEEP", Scalar("select group_concat(ref_no) from saletax_m where saletaxm_id>=@p0", FirstId).ToString)
+        Assert.Equal(FirstId.ToString, Scalar("select group_concat(distinct m_id) from financials where vouchertype_id=200 and m_id>=@p0", FirstId).ToString)
+        Assert.Equal(FirstId.ToString, Scalar("select group_concat(distinct m_id) from stocks where item_id in (@p0,@p1)", Widget, Gadget).ToString)
     End Sub
 
     ' Issue 34.2: a scan code typed in the barcode box and Enter, as the seed's re-scan action has it.
@@ -1079,15 +1109,14 @@ Public Class Invoice4Tests
     <Fact>
     Public Sub ScanCodeAddsALineWithTheSeededReScanAction()
         MakeData()
-        Scalar("delete from items_unit_scancodes where itemunit_id=9011")
-        Scalar("insert into items_unit_scancodes (itemunitscancode_id, itemunit_id, scancode) values (9011, 9011, '8964000000011')")
+        Scalar("insert into items_unit_scancodes (itemunitscancode_id, itemunit_id, scancode) values (@p0, @p1, '8964000000011')", NextId("items_unit_scancodes", "itemunitscancode_id"), WidgetPcs)
         ' Scanning on: a user's choice in the invoice's Setup tab (BarcodeActive; ItemReScan_Action as seeded).
         Scalar("update vouchertype_trans set BarcodeActive=1 where vouchertype_id=200")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ScanWithSeededAction", "quit")
         Scalar("update vouchertype_trans set BarcodeActive=0 where vouchertype_id=200")
         Assert.DoesNotContain("MSG: Index was out of range", Output)
         Assert.Contains("SCANNED: 1 Inv4 Widget=1", Output)
-        Assert.Equal("-1.0000", Scalar("select group_concat(qty) from saletax_d where item_id=901").ToString)
+        Assert.Equal("-1.0000", Scalar("select group_concat(qty) from saletax_d where item_id=@p0", Widget).ToString)
     End Sub
 
     ' Issue 34.3: the entry tab's Insert From, as seeded (no voucher type to insert from); then the
@@ -1177,7 +1206,7 @@ Public Class Invoice4Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditSavedLine", "quit")
         Assert.DoesNotContain("MSG: Conversion from type 'DBNull'", Output)
         Assert.Contains("EDITING: Inv4 Widget 2", Output)
-        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
     ' Issue 40.1: a line added in the line editor and edited there again before the invoice is saved.
@@ -1205,7 +1234,7 @@ Public Class Invoice4Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditUnsavedLine", "quit")
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("EDITING: Inv4 Widget 2", Output)
-        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
     ' Issue 40.2: a line of Add Multiple saved, then the invoice edited and saved with no change.
@@ -1226,8 +1255,8 @@ Public Class Invoice4Tests
         MakeData()
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.MultipleResaved", "quit")
         Assert.Contains("SHOWN: 100", Output)
-        Assert.Equal("-2.0000/-1.0000/1.0000", Scalar("select concat(qty,'/',Qty3,'/',Qty4) from saletax_d").ToString)
-        Assert.Equal("100.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-2.0000/-1.0000/1.0000", Scalar("select concat(qty,'/',Qty3,'/',Qty4) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
+        Assert.Equal("100.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
     End Sub
 
     ' Issue 44.4 (a): the first of two lines deleted with the Delete of the line strip; the strip then shows the line left.
@@ -1267,7 +1296,7 @@ Public Class Invoice4Tests
         Scalar("update vouchertype_trans set Job2_Visible=0 where vouchertype_id=200")
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("EDITING: Inv4 Widget 2", Output)
-        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d").ToString)
+        Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
     ' Issue 48.1: a saved invoice of three lines, Edit, its middle line deleted in the line strip, then Save.
@@ -1290,8 +1319,8 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("STRIP: Inv4 Widget TOTAL: 480", Output)
         Assert.Contains("SAVED: mode= rows=2", Output)
-        Assert.Equal("-1.0000,-3.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d"))
-        Assert.Equal("480.0000", Scalar("select Amount from financials where coa_id=9003").ToString)
+        Assert.Equal("-1.0000,-3.0000", Scalar("select group_concat(qty order by seq_id) from saletax_d where saletaxm_id>=@p0", FirstId))
+        Assert.Equal("480.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
     End Sub
 
     ' Issue 53 (2): the invoice's Hide Menu hides the main window's side menu, and Show Menu gives it back.

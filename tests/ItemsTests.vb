@@ -78,8 +78,18 @@ Public Class ItemsTests
         Console.WriteLine("TREE: " & String.Join(",", F.Tvw_COA.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
     End Sub
 
+    ' An earlier run's items of these names (made on the item screen), taken out with their units
+    ' and scan codes, as the screen's Delete takes them out.
+    Private Shared Sub DropItems(ParamArray Names As String())
+        For Each Name As String In Names
+            Scalar("delete from items_unit_scancodes where itemunit_id in (select u.itemunit_id from items_unit u join items i on i.item_id=u.item_id where i.item_name=@p0); " &
+                   "delete from items_unit where item_id in (select item_id from items where item_name=@p0); delete from items where item_name=@p0", Name)
+        Next
+    End Sub
+
     <Fact>
     Public Sub BrowseEditFindDeleteItems()
+        DropItems("Tea", "Rice")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.BrowseEditFindDelete", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("SHOWN: Tea Box 6,000.00", Output)
@@ -118,6 +128,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub PrintItemListAndBarcodeSticker()
+        DropItems("Sugar")
         Dim Output As String
         Try
             Output = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PrintListAndSetSticker", "open", "Items", "call", "ItemsTests.PrintSticker", "quit")
@@ -163,6 +174,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub AddItemsWithUnits()
+        DropItems("No Unit", "Soap", "Shampoo")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.AddItems", "quit")
         Assert.Contains("CALLED: ItemsTests.AddItems", Output)
         Assert.DoesNotContain("ERROR", Output)
@@ -254,6 +266,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub OpeningBalancesAndSchemeLines()
+        DropItems("Flour")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.OpeningsAndSchemes", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("NO QTY KEPT OPEN: True", Output)
@@ -377,6 +390,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub RecipeLinesAndParameters()
+        DropItems("Yeast", "Bread")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.RecipesAndParameters", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("ZERO QTY KEPT OPEN: True", Output)
@@ -455,6 +469,9 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub CommissionRulesAddEditDeleteList()
+        DropItems("Coffee", "Cocoa")
+        ' (no seed row and no other test writes the commission rules: only this test)
+        Scalar("delete from items_commission_item; delete from items_commission_rep; delete from items_commission")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.CommissionItems", "open", "Item Commission", "call", "ItemsTests.Commissions", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("MSG: Invalid Data", Output)
@@ -536,11 +553,13 @@ Public Class ItemsTests
         Bulk(F, Two, F.Tb_ActionUpdateName2, F.Tb_Name2ChangeOK, Sub() F.Txt_Name2Change.Text = "Care")
         Answers.Enqueue(MsgBoxResult.Yes)
         Bulk(F, {"Lotion"}, F.Tb_ActionDeleteSelected)
-        Console.WriteLine("LISTED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Name").Value).Distinct))
+        ' (the list's rows of these items: it lists the items of other tests and runs too)
+        Console.WriteLine("LISTED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Name").Value).Where(Function(N) {"Toiletries", "Detergent", "Conditioner", "Lotion"}.Contains(CStr(N))).Distinct))
     End Sub
 
     <Fact>
     Public Sub BulkActionsOnSelectedItems()
+        DropItems("Toiletries", "Detergent", "Conditioner", "Lotion")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.BulkActions", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("MSG: Delete selected ?", Output)
@@ -591,6 +610,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub StockBalanceAndLedgerOfAnItem()
+        DropItems("Salt")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.StockBalanceAndLedger",
                                    "open", "Stock Ledger", "open", "Stock Balance", "call", "ItemsTests.StockReportsOfSalt", "quit")
         Assert.DoesNotContain("ERROR", Output)
@@ -643,6 +663,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub AttachmentsOnFtp()
+        DropItems("Kettle")
         Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "items9 " & Database)
         IO.Directory.CreateDirectory(Dir)
         IO.File.Delete(IO.Path.Combine(Dir, "copy.txt"))
@@ -705,6 +726,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub SparePartsArticlesAndComplaints()
+        DropItems("Seal", "Impeller", "Bearing", "Motor", "Pump")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PartsAndComplaints", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("MSG: Not found", Output)
@@ -738,6 +760,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub PrintResultAndUnitLineFigures()
+        DropItems("Chair", "Chaise")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.PrintResultAndUnitLine", "quit")
         Assert.DoesNotContain("ERROR", Output)
         Dim Ids As String = Scalar("select group_concat(item_id order by item_id) from items where item_name like 'Chai%'")
@@ -759,7 +782,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub AnInvoiceItemIsShownWithItsAccount()
-        Scalar("delete from items where item_name='Invoice Pen'") ' an earlier run's item (the screen's Delete)
+        DropItems("Invoice Pen")
         Dim Output As String = Run("login", "admin", "admin", "open", "Items (invoices)", "call", "ItemsTests.InvoiceItemShown", "quit")
         Assert.DoesNotContain("DBNull", Output)
         Assert.Contains("SHOWN: Invoice Pen | Stock in Trade", Output)
@@ -791,7 +814,7 @@ Public Class ItemsTests
 
     <Fact>
     Public Sub ScanCodesAreSeenAndAddFollowsASave()
-        Scalar("delete from items where item_name in ('Basil','Thyme','Sage')") ' an earlier run's items (the screen's Delete)
+        DropItems("Basil", "Thyme", "Sage")
         Dim Output As String = Run("login", "admin", "admin", "call", "ItemsTests.ScanCodesTyped", "quit")
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("SCAN ROWS SHOWN: 1", Output)

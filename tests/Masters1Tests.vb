@@ -151,7 +151,7 @@ Public Class Masters1Tests
 
     <Fact>
     Public Sub ReindexChartOfAccountsRenumbersAndRewritesReferences()
-        Scalar("delete from coa where coa_id>=2147483647 or coa_name like '% R'")
+        Scalar("delete from coa where coa_name like '% R'")
         Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, Vouchertype_Id, companies_id, fiscalyear_id) values (2147483647, 'Big Head R', 0, 1, 110, 1, 1)")
         Dim Child As Long = NewAccount("Child R", 2147483647L, 1)
         Dim Output As String = RunAsAdmin("Re-index Chart of Accounts", "ReindexCoa")
@@ -164,9 +164,10 @@ Public Class Masters1Tests
 
     <Fact>
     Public Sub ReindexLookupListsRenumbersAndRewritesReferences()
-        Scalar("delete from customer_type where customertype_id>=2147483647 or customertype_name like '% R'")
+        Scalar("delete from customer_type where customertype_name like '% R'")
+        Dim Child As Long = NextId("customer_type", "customertype_id")
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, fiscalyear_id, company_id, ispostable) values (2147483647, 112, 'Big Type R', 1, 1, 0)")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, fiscalyear_id, company_id, ispostable, head_coaid) values (900000, 112, 'Child Type R', 1, 1, 1, 2147483647)")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, fiscalyear_id, company_id, ispostable, head_coaid) values (@p0, 112, 'Child Type R', 1, 1, 1, 2147483647)", Child)
         Dim Output As String = RunAsAdmin("Re-index Lookup Lists", "ReindexLists")
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Long = Scalar("select customertype_id from customer_type where customertype_name='Big Type R'")

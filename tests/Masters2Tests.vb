@@ -99,7 +99,7 @@ Public Class Masters2Tests
                       Dim D As Frm_CustomerAddEdit3 = Application.OpenForms.OfType(Of Frm_CustomerAddEdit3).First
                       D.Cmd_Ok.PerformClick()
                       Pump()
-                      PickFirst(D.SlcMultiCombo_Item, "Soap Bar")
+                      PickFirst(D.SlcMultiCombo_Item, "Delta Soap")
                       D.Txt_Price.Text = "12.5"
                       D.Txt_Discount.Text = "2"
                       D.Cmd_Ok.PerformClick()
@@ -317,15 +317,17 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub PriceListAndOpeningBalanceLinesAreStored()
-        Scalar("insert into items (item_id, item_name, ispostable) select 9001, 'Soap Bar', 1 from dual where not exists (select 1 from items where item_id=9001)")
-        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) select 9001, 9001, 'Pcs' from dual where not exists (select 1 from items_unit where itemunit_id=9001)")
+        ' Its item (made once, then found by its name).
+        Scalar("insert into items (item_id, item_name, ispostable) select @p0, 'Delta Soap', 1 from dual where not exists (select 1 from items where item_name='Delta Soap')", NextId("items", "item_id"))
+        Dim Item As Object = Scalar("select item_id from items where item_name='Delta Soap'")
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) select @p0, @p1, 'Pcs' from dual where not exists (select 1 from items_unit where item_id=@p1)", NextId("items_unit", "itemunit_id"), Item)
         Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PriceListAndOpening", "quit")
         Assert.Contains("CALLED: Masters2Tests.PriceListAndOpening", Output)
         Assert.Contains("MSG: Invalid Data", Output)
-        Assert.Contains("PRICE ROWS: 1 Soap Bar 12.5", Output)
+        Assert.Contains("PRICE ROWS: 1 Delta Soap 12.5", Output)
         Assert.Contains("OPENING ROWS: 2", Output)
         Dim CustId As Object = Scalar("select customer_id from customers where customer_name='Delta Mart'")
-        Assert.Equal(12.5D, CDec(Scalar("select trade_price from customer_pricelist where customer_id=@p0 and item_id=9001 and unit_id=9001 and currency_id=3", CustId)))
+        Assert.Equal(12.5D, CDec(Scalar("select trade_price from customer_pricelist where customer_id=@p0 and item_id=@p1 and unit_id=(select itemunit_id from items_unit where item_id=@p1) and currency_id=3", CustId, Item)))
         Assert.Equal(380D, CDec(Scalar("select sum(open_amount) from customer_opening where customer_id=@p0", CustId)))
     End Sub
 
@@ -385,20 +387,29 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub ReindexMovesCustomerIdsOutOfIntRangeWithTheirReferences()
-        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3000000000, 140, 900, 'Far Id', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (9100, 3000000000, 3, 75)")
+        ' A party out of int range (an earlier run's, renumbered, taken out by its name) with an opening line.
+        Scalar("delete from customer_opening where customer_Id in (select customer_id from customers where customer_name='Far Id'); delete from customers where customer_name='Far Id'")
+        Dim Opening As Long = NextId("customer_opening", "customeropening_Id")
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3000000000, 140, @p0, 'Far Id', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", Scalar("select ifnull(max(display_id),0)+1 from customers where vouchertype_id=140"))
+        Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (@p0, 3000000000, 3, 75)", Opening)
         Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "Masters2Tests.Reindex", "quit")
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Object = Scalar("select customer_id from customers where customer_name='Far Id'")
         Assert.True(CLng(NewId) < 2147483647)
-        Assert.Equal(CLng(NewId), CLng(Scalar("select customer_Id from customer_opening where customeropening_Id=9100")))
+        Assert.Equal(CLng(NewId), CLng(Scalar("select customer_Id from customer_opening where customeropening_Id=@p0", Opening)))
         Assert.Equal(1L, CLng(Scalar("select done from customers_reindex where customer_id_Old=3000000000")))
     End Sub
 
     <Fact>
     Public Sub TradeSchemesAreAddedEditedListedAndDeleted()
-        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (9200, 140, 920, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("insert into items (item_id, item_name, ispostable) select 9001, 'Soap Bar', 1 from dual where not exists (select 1 from items where item_id=9001)")
+        ' An earlier run's schemes (the test numbers and counts its own).
+        Scalar("delete d from transallowance_cust d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Summer Offer', 'Soap Tiers'); " &
+               "delete d from transallowance_item d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.Name in ('Summer Offer', 'Soap Tiers'); " &
+               "delete from transallowance where Name in ('Summer Offer', 'Soap Tiers')")
+        ' The party and the item of the schemes (made once, then found by their names).
+        Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) select @p0, 140, @p1, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1 from dual where not exists (select 1 from customers where customer_name='Zeta Foods')",
+               NextId("customers", "customer_id"), Scalar("select ifnull(max(display_id),0)+1 from customers where vouchertype_id=140"))
+        Scalar("insert into items (item_id, item_name, ispostable) select @p0, 'Zeta Soap', 1 from dual where not exists (select 1 from items where item_name='Zeta Soap')", NextId("items", "item_id"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Masters2Tests.TradeSchemes", "quit")
         Assert.Contains("CALLED: Masters2Tests.TradeSchemes", Output)
         Assert.Contains("MSG: Please enter the name and the type", Output)
@@ -415,14 +426,19 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub ItemReindexMovesItemIdsAtTheIntLimitWithTheirUnitsAndPrices()
+        ' An item at the int limit (an earlier run's, renumbered, taken out by its name) with a unit
+        ' and a price line (of no party).
+        Scalar("delete from customer_pricelist where item_id in (select item_id from items where item_name='Far Item'); delete from items_unit where item_id in (select item_id from items where item_name='Far Item'); delete from items where item_name='Far Item'")
+        Dim Unit As Long = NextId("items_unit", "itemunit_id")
+        Dim Price As Long = NextId("customer_pricelist", "customerpricelist_id")
         Scalar("insert into items (item_id, item_name, ispostable) values (2147483647, 'Far Item', 1)")
-        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (9300, 2147483647, 'Box')")
-        Scalar("insert into customer_pricelist (customerpricelist_id, customer_id, item_id) values (9300, 1, 2147483647)")
+        Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (@p0, 2147483647, 'Box')", Unit)
+        Scalar("insert into customer_pricelist (customerpricelist_id, customer_id, item_id) values (@p0, 0, 2147483647)", Price)
         Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Items", "call", "Masters2Tests.ReindexItems", "quit")
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Object = Scalar("select item_id from items where item_name='Far Item'")
         Assert.True(CLng(NewId) < 2147483647)
-        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from items_unit where itemunit_id=9300")))
-        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from customer_pricelist where customerpricelist_id=9300")))
+        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from items_unit where itemunit_id=@p0", Unit)))
+        Assert.Equal(CLng(NewId), CLng(Scalar("select item_id from customer_pricelist where customerpricelist_id=@p0", Price)))
     End Sub
 End Class

@@ -111,9 +111,10 @@ Public Class MenuTests
     <Fact>
     Public Sub TheEleventhNumberFollowsTheTenth()
         Dim Top As Long = CLng(Scalar("select ifnull(max(display_id),0) from items where vouchertype_id=151"))
+        Dim Base As Long = NextId("items", "item_id")
         Try
             For I As Integer = 1 To 10
-                Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active) values (99000+@p0, @p1, concat('Db ', @p0), 151, 1, 1, 1, 1)", I, Top + I)
+                Scalar("insert into items (item_id, display_id, item_name, VoucherType_Id, companies_id, fiscalyear_id, ispostable, active) values (@p2+@p0-1, @p1, concat('Db ', @p0), 151, 1, 1, 1, 1)", I, Top + I, Base)
             Next
             Run("login", "admin", "admin", "open", "Items", "call", "MenuTests.AddEleventhItem", "quit")
             Assert.Equal((Top + 11).ToString, Scalar("select group_concat(display_id) from items where vouchertype_id=151 and display_id>=@p0", Top + 11).ToString)

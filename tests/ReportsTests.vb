@@ -5,6 +5,12 @@ Imports System.Reflection
 ' The chart of accounts, voucher and invoice screens are not in main yet, so the accounts,
 ' vouchers and postings the reports read are entered here through SQL, as those screens store them.
 Public Class ReportsTests
+    Implements IDisposable
+    ' The reports' own invoices go after each test: the invoice screens of other tests browse and
+    ' list every invoice of their types.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='ReportsTests'); delete from saletax_m where ref_no='ReportsTests'")
+    End Sub
 
     ' Accounts (two heads, five postable accounts), an opening balance, two vouchers and one
     ' invoice posting in the financials table:
@@ -12,33 +18,45 @@ Public Class ReportsTests
     '   voucher 2026-03-10  Cash 1000 Dr, Sales 1000 Cr
     '   voucher 2026-04-05  Bank 300 Dr, Cash 300 Cr
     '   posting 2026-04-20  Debtors 500 Dr, Sales 500 Cr
+    Private Shared Voucher As Long
     Private Shared Sub EnterAccounts()
-        ' The reports' own rows (ids 4000-4099); other areas' rows stay.
-        Scalar("delete from vouchers_d where voucher_id between 4000 and 4099")
-        Scalar("delete from vouchers_m where voucher_id between 4000 and 4099")
-        Scalar("delete from financials where m_id between 4000 and 4099")
-        Scalar("delete from coa where coa_id between 4000 and 4099")
+        ' The reports' own rows, left by an earlier run: the vouchers and postings of their accounts,
+        ' then the accounts; other areas' rows stay.
+        Scalar("delete from vouchers_m where voucher_id in (select voucher_id from vouchers_d where " & OwnAccounts & ")")
+        Scalar("delete from vouchers_d where " & OwnAccounts)
+        Scalar("delete from financials where " & OwnAccounts)
+        Scalar("delete from coa where " & OwnAccounts)
         ' The account groups of the seed (the table has no key: each is added only when missing).
         For Each T As Object() In {New Object() {1, "Assets"}, New Object() {3, "Capital"}, New Object() {4, "Revenue"}, New Object() {5, "Expenses"}}
             Scalar("insert into coa_type (coatype_id, coatype_name) select @p0, @p1 from dual where not exists (select 1 from coa_type where coatype_id=@p0)", T)
         Next
         ' Vouchertype_Id: the screen that made the account; the trial balance's own id stands in.
+        Dim Id As Long = NextId("coa", "coa_id")
         Dim Accounts As Object()() = {
-            New Object() {4010, "Current Assets", 0, 1, 0, 0},
-            New Object() {4011, "Cash", 1, 1, 4010, 200},
-            New Object() {4012, "Bank", 1, 1, 4010, 0},
-            New Object() {4013, "Debtors", 1, 1, 4010, 0},
-            New Object() {4020, "Capital and Income", 0, 3, 0, 0},
-            New Object() {4021, "Capital", 1, 3, 4020, -200},
-            New Object() {4022, "Sales", 1, 4, 4020, 0}}
+            New Object() {Id, "Current Assets", 0, 1, 0, 0},
+            New Object() {Id + 1, "Cash", 1, 1, Id, 200},
+            New Object() {Id + 2, "Bank", 1, 1, Id, 0},
+            New Object() {Id + 3, "Debtors", 1, 1, Id, 0},
+            New Object() {Id + 4, "Capital and Income", 0, 3, 0, 0},
+            New Object() {Id + 5, "Capital", 1, 3, Id + 4, -200},
+            New Object() {Id + 6, "Sales", 1, 4, Id + 4, 0}}
         For Each A As Object() In Accounts
             Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) " &
                    "values (@p0, @p1, @p2, @p3, @p4, @p5, '2026-01-01', 400, 1, 1, 1, @p0)", A)
         Next
-        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalYear_id, companies_id, vouchertype_id, posted) values (4001, 1, '2026-03-10', 1, 1, 499, 1), (4002, 2, '2026-04-05', 1, 1, 499, 0)")
-        Scalar("insert into vouchers_d (voucher_id, seq_id, coa_id, amount) values (4001, 1, 4011, 1000), (4001, 2, 4022, -1000), (4002, 1, 4012, 300), (4002, 2, 4011, -300)")
-        Scalar("insert into financials (m_id, EntryType_Id, Dated, coa_id, Amount) values (4007, 4, '2026-04-20', 4013, 500), (4007, 4, '2026-04-20', 4022, -500)")
+        Voucher = NextId("vouchers_m", "voucher_id")
+        Scalar("insert into vouchers_m (voucher_id, display_id, dated, fiscalYear_id, companies_id, vouchertype_id, posted) values (@p0, 1, '2026-03-10', 1, 1, 499, 1), (@p0 + 1, 2, '2026-04-05', 1, 1, 499, 0)", Voucher)
+        Scalar("insert into vouchers_d (voucher_id, seq_id, coa_id, amount) values (@p0, 1, @p1, 1000), (@p0, 2, @p2, -1000), (@p0 + 1, 1, @p3, 300), (@p0 + 1, 2, @p1, -300)", Voucher, Id + 1, Id + 6, Id + 2)
+        ' The posting's invoice id: the next the program would give an invoice.
+        Scalar("insert into financials (m_id, EntryType_Id, Dated, coa_id, Amount) values (@p0, 4, '2026-04-20', @p1, 500), (@p0, 4, '2026-04-20', @p2, -500)", NextId("saletax_m", "saletaxm_id"), Id + 3, Id + 6)
     End Sub
+
+    ' The accounts EnterAccounts enters (and Feed expense), found by their names and the trial
+    ' balance's id they carry; their ids are the next the program gave when they were entered.
+    Private Const OwnAccounts As String = "coa_id in (select coa_id from coa where Vouchertype_Id=400 and coa_name in ('Current Assets', 'Cash', 'Bank', 'Debtors', 'Capital and Income', 'Capital', 'Sales', 'Feed expense'))"
+    Private Shared Function Coa(ByVal Name As String) As Long
+        Return CLng(Scalar("select coa_id from coa where Vouchertype_Id=400 and coa_name=@p0", Name))
+    End Function
 
     ' Logs in as admin and runs the steps; a run that ended in an error leaves admin marked as
     ' logged in, which the login refuses, so that mark is cleared first.
@@ -76,21 +94,21 @@ Public Class ReportsTests
         ' A harmless mistake: nothing ticked.
         Press(F.Cmd_Show2Col)
         F.Tb_ActionSelectAll_Coa.PerformClick()
-        F.Tvw_COA.Nodes.Find("C4021", True)(0).Checked = False
+        F.Tvw_COA.Nodes.Find("C" & Coa("Capital"), True)(0).Checked = False
         Press(F.Cmd_Show2Col)
         PrintViewer()
-        PrintRows("select concat('2col ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
+        PrintRows("select concat('2col ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and " & OwnAccounts & " order by coa_id")
         Press(F.Cmd_Show6Col)
         PrintViewer()
-        PrintRows("select concat('6col ', coa_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
+        PrintRows("select concat('6col ', coa_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 and " & OwnAccounts & " order by coa_id")
         F.Dt_From.Value = #3/1/2026#
         Press(F.Cmd_Show6Col_Monthly)
         PrintViewer()
-        PrintRows("select concat('month ', coa_id, ' ', month(Month_Start)), Opening, Debit, Credit from tmp_acctrial4col_monthly where user_id=1 and coa_id=4011 order by Month_Start")
+        PrintRows("select concat('month ', coa_id, ' ', month(Month_Start)), Opening, Debit, Credit from tmp_acctrial4col_monthly where user_id=1 and coa_id=" & Coa("Cash") & " order by Month_Start")
         F.Dt_To.Value = #3/31/2027 11:59:59 PM#
         Press(F.Cmd_2ColComparitive)
         PrintViewer()
-        PrintRows("select concat('compare ', coa_id), Balance, Balance_2 from tmp_acctrialclosingbalonly_comparitive where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
+        PrintRows("select concat('compare ', coa_id), Balance, Balance_2 from tmp_acctrialclosingbalonly_comparitive where user_id=1 and " & OwnAccounts & " order by coa_id")
     End Sub
 
     ' Issue 36 (4): the trial balance's Monthly and Comparative buttons can be brought into sight
@@ -138,24 +156,24 @@ Public Class ReportsTests
         Assert.Contains("MSG: Nothing selected to show", Output)
         ' Closing balances at 30 April; Capital was not ticked.
         Assert.Contains("VIEW: Dsr_TrialAccPortraitCBonly | ({tmp_acctrialclosingbalonly.balance} < -1 or {tmp_acctrialclosingbalonly.balance} > 1)  and {tmp_acctrialclosingbalonly.user_Id}=1 | dt_to=2026-4-30 23:59:59", Output)
-        Assert.Contains("ROW: 2col 4011 900" & vbLf, Output.Replace(vbCr, ""))
-        Assert.Contains("ROW: 2col 4012 300", Output)
-        Assert.Contains("ROW: 2col 4013 500", Output)
-        Assert.Contains("ROW: 2col 4022 -1500", Output)
-        Assert.DoesNotContain("ROW: 2col 4021", Output)
+        Assert.Contains("ROW: 2col " & Coa("Cash") & " 900" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("ROW: 2col " & Coa("Bank") & " 300", Output)
+        Assert.Contains("ROW: 2col " & Coa("Debtors") & " 500", Output)
+        Assert.Contains("ROW: 2col " & Coa("Sales") & " -1500", Output)
+        Assert.DoesNotContain("ROW: 2col " & Coa("Capital"), Output)
         ' Opening before 1 April, the month's debits and credits.
         Assert.Contains("VIEW: Dsr_TrialAccFourColumn | ", Output)
-        Assert.Contains("ROW: 6col 4011 1200 0 300", Output)
-        Assert.Contains("ROW: 6col 4022 -1000 0 500", Output)
-        Assert.Contains("ROW: 6col 4013 0 500 0", Output)
+        Assert.Contains("ROW: 6col " & Coa("Cash") & " 1200 0 300", Output)
+        Assert.Contains("ROW: 6col " & Coa("Sales") & " -1000 0 500", Output)
+        Assert.Contains("ROW: 6col " & Coa("Debtors") & " 0 500 0", Output)
         ' March and April for Cash.
         Assert.Contains("VIEW: Dsr_TrialAcc_Monthly | {tmp_acctrial4col_monthly.user_Id}=1", Output)
-        Assert.Contains("ROW: month 4011 3 200 1000 0", Output)
-        Assert.Contains("ROW: month 4011 4 1200 0 300", Output)
+        Assert.Contains("ROW: month " & Coa("Cash") & " 3 200 1000 0", Output)
+        Assert.Contains("ROW: month " & Coa("Cash") & " 4 1200 0 300", Output)
         ' 31 March 2027 against 31 March 2026.
         Assert.Contains("VIEW: Dsr_TrialAccPortraitCBonly_Comparitive | ", Output)
-        Assert.Contains("ROW: compare 4011 900 1200", Output)
-        Assert.Contains("ROW: compare 4022 -1500 -1000", Output)
+        Assert.Contains("ROW: compare " & Coa("Cash") & " 900 1200", Output)
+        Assert.Contains("ROW: compare " & Coa("Sales") & " -1500 -1000", Output)
         Assert.Contains("CALLED: ReportsTests.TrialBalance", Output)
     End Sub
     ' The worksheet: the ticked heads under one key for the layout.
@@ -164,13 +182,13 @@ Public Class ReportsTests
         F.Dt_From.Value = #4/1/2026#
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C4010", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & Coa("Current Assets"), True)(0).Checked = True
         Press(F.Cmd_ShowResults)
         PrintViewer()
         Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = App.Frm_PrintPreview.rpt_Viewer.ReportSource
         Console.WriteLine("TEXT: " & CType(Report.ReportDefinition.ReportObjects("Txt_Companies"), CrystalDecisions.CrystalReports.Engine.TextObject).Text)
         Dim Key As Object = App.Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo.First(Function(P) P.ParameterFieldName = "coaid_key").CurrentValues(0)
-        PrintRows("select concat('key ', coa_id) from tmp_coaids where coa_id between 4000 and 4099 and abs(`key` - " & Convert.ToString(CType(Key, CrystalDecisions.Shared.ParameterDiscreteValue).Value, Globalization.CultureInfo.InvariantCulture) & ") < 0.00001 order by coa_id")
+        PrintRows("select concat('key ', coa_id) from tmp_coaids where " & OwnAccounts & " and abs(`key` - " & Convert.ToString(CType(Key, CrystalDecisions.Shared.ParameterDiscreteValue).Value, Globalization.CultureInfo.InvariantCulture) & ") < 0.00001 order by coa_id")
     End Sub
 
     <Fact>
@@ -179,31 +197,41 @@ Public Class ReportsTests
         Dim Output As String = RunAsAdmin("open", "Worksheet", "call", "ReportsTests.Worksheet", "quit")
         Assert.Matches("VIEW: Dsr_WorkSheetAcc \| [^|]*\| Posted=2,dt_from=2026-4-1 0:0:0,dt_to=2026-4-30 23:59:59,coaid_key=0[.,]\d+", Output)
         Assert.Contains("TEXT: DORNEMEX", Output)
-        Assert.Contains("ROW: key 4010", Output)
-        Assert.DoesNotContain("ROW: key 4020", Output)
+        Assert.Contains("ROW: key " & Coa("Current Assets"), Output)
+        Assert.DoesNotContain("ROW: key " & Coa("Capital and Income"), Output)
     End Sub
-    ' Invoices as the invoice screens store them: header (id, number, vouchertype, date) and lines
-    ' (id, header, item, qty, amount, cost, line it delivers or settles).
-    Private Shared Sub EnterInvoices(ByVal Headers As Object()(), ByVal Lines As Object()())
-        ' The reports' own invoices (ids 4000-4999); other areas' invoices stay.
-        Scalar("delete from saletax_d where saletaxd_id between 4000 and 4999 or saletaxm_id between 4000 and 4999")
-        Scalar("delete from saletax_m where saletaxm_id between 4000 and 4999")
+    ' Invoices as the invoice screens store them: header (n, number, vouchertype, date) and lines
+    ' (n, header's n, item, qty, amount, cost, n of the line it delivers or settles), of the party
+    ' given (an item of no row, 4001-4005, has an id below the seed's last, which the program never
+    ' gives). Header n and line n take the ids M0 + n and D0 + n, after the last the program gave;
+    ' an invoice of an invoice screen's own vouchertype (not a stand-in) takes its next number.
+    Private Shared M0, D0 As Long
+    Private Shared Sub EnterInvoices(ByVal Headers As Object()(), ByVal Lines As Object()(), Optional ByVal Customer As Long = 0)
+        ' The reports' own invoices (ref_no 'ReportsTests'), left by an earlier run; other areas' invoices stay.
+        Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='ReportsTests')")
+        Scalar("delete from saletax_m where ref_no='ReportsTests'")
+        M0 = NextId("saletax_m", "saletaxm_id") - 1
+        D0 = NextId("saletax_d", "saletaxd_id") - 1
         For Each H As Object() In Headers
             ' The pending lists join vouchertype: the test's stand-in vouchertypes (483, 484, ...) get a row.
             If H(2) >= 400 AndAlso H(2) <= 499 Then Scalar("insert ignore into vouchertype (vouchertype_id, vouchertype_name) values (@p0, concat('Invoices ', @p0))", H(2))
-            Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id) values (@p0, @p1, @p2, @p3, 1, 1, 4011)", H)
+            Dim Number As Object = If(H(2) >= 400 AndAlso H(2) <= 499, H(1), Scalar("select ifnull(max(display_id),0)+1 from saletax_m where vouchertype_id=@p0", H(2)))
+            Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id, ref_no) values (@p0, @p1, @p2, @p3, 1, 1, @p4, 'ReportsTests')", M0 + H(0), Number, H(2), H(3), Customer)
         Next
         For Each L As Object() In Lines
-            Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, amount, cost, DcD_id, seq_id, unit_equalto, rate_unitequalto) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0, 1, 1)", L)
+            Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, item_id, qty, amount, cost, DcD_id, seq_id, unit_equalto, rate_unitequalto) values (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p0, 1, 1)", D0 + L(0), M0 + L(1), L(2), L(3), L(4), L(5), If(L(6) = 0, 0, D0 + L(6)))
         Next
     End Sub
+
+    ' The lines of the reports' own invoices.
+    Private Const OwnLines As String = "(select saletaxd_id from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='ReportsTests'))"
 
     Public Shared Sub PendingTransactions()
         Dim F As rpt_PendingTransReport3 = Screen(Of rpt_PendingTransReport3)()
         Press(F.Cmd_General)
         PrintViewer()
-        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id between 4000 and 4999 order by saletaxd_id")
-        PrintRows("select concat('delivery ', m_saletaxd_id), saletaxd_id, qty from tmp_pendingtrans_d where m_saletaxd_id between 4000 and 4999")
+        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id in " & OwnLines & " order by saletaxd_id")
+        PrintRows("select concat('delivery ', m_saletaxd_id), saletaxd_id, qty from tmp_pendingtrans_d where m_saletaxd_id in " & OwnLines)
         Press(F.Cmd_Brief_Bal)
         PrintViewer()
     End Sub
@@ -211,16 +239,17 @@ Public Class ReportsTests
     <Fact>
     Public Sub PendingTransactionsShowWhatIsNotYetDelivered()
         ' A delivery note (202) of two lines; a sale invoice (200) of 4 of the first line.
-        EnterInvoices({New Object() {4001, 1, 202, "2026-04-02", 0}, New Object() {4002, 1, 200, "2026-04-03", 0}},
-                      {New Object() {4001, 4001, 4001, 10, 0, 0, 0}, New Object() {4002, 4001, 4002, 5, 0, 0, 0}, New Object() {4003, 4002, 4001, 4, 0, 0, 4001}})
-        Scalar("delete from items where item_id between 4000 and 4099")
-        Scalar("insert into items (item_id, item_name) values (4001, 'Bolt'), (4002, 'Nut')")
+        Scalar("delete from items where item_name in ('Bolt', 'Nut') and vouchertype_id=0")
+        Dim Item As Long = NextId("items", "item_id")
+        Scalar("insert into items (item_id, item_name) values (@p0, 'Bolt'), (@p0 + 1, 'Nut')", Item)
+        EnterInvoices({New Object() {1, 1, 202, "2026-04-02", 0}, New Object() {2, 1, 200, "2026-04-03", 0}},
+                      {New Object() {1, 1, Item, 10, 0, 0, 0}, New Object() {2, 1, Item + 1, 5, 0, 0, 0}, New Object() {3, 2, Item, 4, 0, 0, 1}})
         Dim Output As String = RunAsAdmin("open", "Pending Transactions", "call", "ReportsTests.PendingTransactions", "quit")
         Assert.Contains("VIEW: Dsr_PendingTransReportGeneral_NORTEVO | ", Output)
         Assert.Contains("{saletax_m.vouchertype_id} in [202] and  True and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
-        Assert.Contains("ROW: pending 4001 10 -4 6", Output)
-        Assert.Contains("ROW: pending 4002 5 0 5", Output)
-        Assert.Contains("ROW: delivery 4001 4003 4", Output)
+        Assert.Contains("ROW: pending " & D0 + 1 & " 10 -4 6", Output)
+        Assert.Contains("ROW: pending " & D0 + 2 & " 5 0 5", Output)
+        Assert.Contains("ROW: delivery " & D0 + 1 & " " & D0 + 3 & " 4", Output)
         Assert.Contains("VIEW: Dsr_PendingTransReportBrief_NORTEVO | ", Output)
         Assert.Contains("{tmp_pendingtrans.bal_qty}<>0  |", Output)
     End Sub
@@ -236,15 +265,16 @@ Public Class ReportsTests
     <Fact>
     Public Sub PoultryGrossProfitOfTheDay()
         EnterAccounts()
-        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
-        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
-        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (@p0, 'Feed expense', 5, @p1, 400, 1, 1)", NextId("coa", "coa_id"), Coa("Capital and Income"))
+        Dim V As Long = NextId("vouchers_m", "voucher_id")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (@p0, '2026-04-10 09:00', 1, 1, 499), (@p0 + 1, '2026-04-11', 1, 1, 499)", V)
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (@p0, @p1, 500), (@p0, @p2, -500), (@p0 + 1, @p1, 70), (@p0 + 1, @p2, -70)", V, Coa("Feed expense"), Coa("Cash"))
         ' Purchase 483, sale 484, sale return 485 (the user's choice in Configuration: the report's Setup
         ' tab edits vouchertype_reports); one sale on the next day is not counted.
-        EnterInvoices({New Object() {4001, 1, 483, "2026-04-10 08:00", 0}, New Object() {4002, 1, 484, "2026-04-10 12:00", 0},
-                       New Object() {4003, 1, 485, "2026-04-10 16:00", 0}, New Object() {4004, 2, 484, "2026-04-11 10:00", 0}},
-                      {New Object() {4001, 4001, 4001, 100, 20000, 0, 0}, New Object() {4002, 4002, 4001, 90, 22500, 0, 0},
-                       New Object() {4003, 4003, 4001, 5, 1250, 0, 0}, New Object() {4004, 4004, 4001, 10, 2500, 0, 0}})
+        EnterInvoices({New Object() {1, 1, 483, "2026-04-10 08:00", 0}, New Object() {2, 1, 484, "2026-04-10 12:00", 0},
+                       New Object() {3, 1, 485, "2026-04-10 16:00", 0}, New Object() {4, 2, 484, "2026-04-11 10:00", 0}},
+                      {New Object() {1, 1, 4001, 100, 20000, 0, 0}, New Object() {2, 2, 4001, 90, 22500, 0, 0},
+                       New Object() {3, 3, 4001, 5, 1250, 0, 0}, New Object() {4, 4, 4001, 10, 2500, 0, 0}})
         Scalar("update vouchertype_reversestock set PurchaseVouchertype_id=483, SaleVoucherType_Id=484, SaleReturnVoucherType_Id=485 where vouchertype_id=404")
         Dim Output As String = RunAsAdmin("open", "Poultry Gross Profit", "call", "ReportsTests.PoultryGrossProfit", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Poultry | {tmp_poultrypnlm.User_Id} = 1 | CriteriaText=Date: April 10, 2026,User_Id=1", Output)
@@ -255,23 +285,23 @@ Public Class ReportsTests
         Dim F As rpt_PnL_Battery = Screen(Of rpt_PnL_Battery)()
         Press(F.Cmd_General)
         PrintViewer()
-        PrintRows("select concat('claim ', claimd_id), claimd_qty, claimissue_displayid, claimissue_amount, claimissuetovendor_displayid, claimapproval_amount, ifnull(claimreceipt_displayid, '-') from tmp_claim_gainloss where user_id=1 and claimd_id between 4000 and 4999 order by claimd_id")
+        PrintRows("select concat('claim ', claimd_id), claimd_qty, claimissue_displayid, claimissue_amount, claimissuetovendor_displayid, claimapproval_amount, ifnull(claimreceipt_displayid, '-') from tmp_claim_gainloss where user_id=1 and claimd_id in " & OwnLines & " order by claimd_id")
     End Sub
 
     <Fact>
     Public Sub BatteryClaimFollowedThroughItsStages()
         ' Claim (486) of two batteries; the first was replaced from stock (issue 488, cost 3000),
         ' sent to the vendor (489) and approved (490, 2500); the second is still open.
-        EnterInvoices({New Object() {4001, 1, 486, "2026-04-02", 0}, New Object() {4002, 7, 488, "2026-04-03", 0},
-                       New Object() {4003, 8, 489, "2026-04-04", 0}, New Object() {4004, 9, 490, "2026-04-20", 0}},
-                      {New Object() {4001, 4001, 4005, 1, 0, 0, 0}, New Object() {4002, 4001, 4005, 1, 0, 0, 0}, New Object() {4003, 4002, 4005, 1, 0, 3000, 4001},
-                       New Object() {4004, 4003, 4005, 1, 0, 0, 4001}, New Object() {4005, 4004, 4005, 1, 2500, 0, 4004}})
+        EnterInvoices({New Object() {1, 1, 486, "2026-04-02", 0}, New Object() {2, 7, 488, "2026-04-03", 0},
+                       New Object() {3, 8, 489, "2026-04-04", 0}, New Object() {4, 9, 490, "2026-04-20", 0}},
+                      {New Object() {1, 1, 4005, 1, 0, 0, 0}, New Object() {2, 1, 4005, 1, 0, 0, 0}, New Object() {3, 2, 4005, 1, 0, 3000, 1},
+                       New Object() {4, 3, 4005, 1, 0, 0, 1}, New Object() {5, 4, 4005, 1, 2500, 0, 4}})
         ' The claim's voucher types: a user's choice in Configuration (the report's row).
         Scalar("update vouchertype_report_battclaim_gainloss set baseTrans_VoucherType_Id=486, PaymentOfClaimToCust_VoucherTypeId=487, IssueOfClaimBattToCust_VoucherTypeId=488, IssueOfClaimBattToVendor_VoucherTypeId=489, ApprovalOfClaimFromVendor_VoucherTypeId=490, ReceiptOfClaimBattFromVendor_VoucherTypeId=491, RejectCust_VoucherTypeId=492, RejectVendor_VoucherTypeId=493 where vouchertype_id=403")
         Dim Output As String = RunAsAdmin("open", "Battery Claims Gain/Loss", "call", "ReportsTests.BatteryClaims", "quit")
         Assert.Contains("VIEW: Dsr_PnL_Battery_General | {tmp_claim_gainloss.user_id}=1 | CriteriaText=", Output)
-        Assert.Contains("ROW: claim 4001 1 7 3000 8 2500 -", Output)
-        Assert.Contains("ROW: claim 4002 1     -", Output)
+        Assert.Contains("ROW: claim " & D0 + 1 & " 1 7 3000 8 2500 -", Output)
+        Assert.Contains("ROW: claim " & D0 + 2 & " 1     -", Output)
     End Sub
     Public Shared Sub PartyLedger()
         Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
@@ -280,18 +310,18 @@ Public Class ReportsTests
         Press(F.Cmd_Refresh)
         ' A harmless mistake: no account ticked.
         Press(F.Cmd_ShowLedger)
-        F.Tvw_COA.Nodes.Find("C4011", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & Coa("Cash"), True)(0).Checked = True
         Press(F.Cmd_ShowLedger)
         PrintViewer()
-        PrintRows("select concat('ledger ', coa_id), OB, date_format(Dated, '%m-%d'), vno, debit, credit, balance from tmp_accledger where user_id=1 and coa_id between 4000 and 4099 order by coa_id, OB desc, Dated")
-        F.Tvw_COA.Nodes.Find("C4013", True)(0).Checked = True
+        PrintRows("select concat('ledger ', coa_id), OB, date_format(Dated, '%m-%d'), vno, debit, credit, balance from tmp_accledger where user_id=1 and " & OwnAccounts & " order by coa_id, OB desc, Dated")
+        F.Tvw_COA.Nodes.Find("C" & Coa("Debtors"), True)(0).Checked = True
         Press(F.Cmd_ShowBalances)
         PrintViewer()
-        PrintRows("select concat('balance ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and coa_id between 4000 and 4099 order by coa_id")
+        PrintRows("select concat('balance ', coa_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and " & OwnAccounts & " order by coa_id")
         Press(F.Cmd_ShowBalances_6Col)
         PrintViewer()
         Press(F.Cmd_SendSMS)
-        F.Tvw_COA.Nodes.Find("C4011", True)(0).Checked = False
+        F.Tvw_COA.Nodes.Find("C" & Coa("Cash"), True)(0).Checked = False
         Press(F.Cmd_ShowBills)
         PrintViewer()
     End Sub
@@ -299,22 +329,22 @@ Public Class ReportsTests
     <Fact>
     Public Sub PartyLedgerBalancesBillsAndSms()
         EnterAccounts()
-        Scalar("delete from customers where customer_id between 4000 and 4099") : Scalar("delete from sms where number='03001234567'")
-        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 5, 'Ali Traders', '03001234567', 4013, 1, 1)")
+        Scalar("delete from customers where customer_name='Ali Traders'") : Scalar("delete from sms where message like 'Dear Ali Traders%'")
+        Scalar("insert into customers (customer_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (@p0, 5, 'Ali Traders', '03001234567', @p1, 1, 1)", NextId("customers", "customer_id"), Coa("Debtors"))
         Dim Output As String = RunAsAdmin("open", "Party Ledger", "call", "ReportsTests.PartyLedger", "quit")
         Assert.Contains("MSG: Please select the account to show", Output)
         ' Cash in April: brought forward 1200, voucher 2 pays 300 to the bank.
         Assert.Contains("VIEW: Dsr_LedgerAccDrCrSorted_YellowBlack | {tmp_accLedger.user_Id}=1 | v_dtto=2026-4-30 23:59:59,v_dtfrom=2026-4-1 0:0:0", Output)
-        Assert.Contains("ROW: ledger 4011 OB 04-01  1200 0 1200", Output)
-        Assert.Contains("ROW: ledger 4011  04-05 2 0 300 900", Output)
+        Assert.Contains("ROW: ledger " & Coa("Cash") & " OB 04-01  1200 0 1200", Output)
+        Assert.Contains("ROW: ledger " & Coa("Cash") & "  04-05 2 0 300 900", Output)
         Assert.Contains("VIEW: Dsr_TrialCustCBonly_2 | ", Output)
-        Assert.Contains("ROW: balance 4011 900", Output)
-        Assert.Contains("ROW: balance 4013 500", Output)
+        Assert.Contains("ROW: balance " & Coa("Cash") & " 900", Output)
+        Assert.Contains("ROW: balance " & Coa("Debtors") & " 500", Output)
         Assert.Contains("VIEW: Dsr_TrialAccFourColumn | {@Closing}  <> 0 and {coa.active} = 1 and {tmp_acctrial4col.user_Id}=1", Output)
         Assert.Contains("MSG: Sent to Sms-Engine Successfully", Output)
         Assert.Equal("03001234567", Scalar("select number from sms where message like 'Dear Ali Traders%'"))
-        Assert.StartsWith("Dear Ali Traders (5), your balance is ", CStr(Scalar("select message from sms where number='03001234567'")))
-        Assert.Contains("VIEW: Dsr_LedgerCustBill |  | v_coa_id=4013,v_dt_from=2026-4-1 0:0:0,v_dt_to=2026-4-30 23:59:59,v_Detailed=1,v_InsertIntoTempTable=0,v_UserId=1", Output)
+        Assert.StartsWith("Dear Ali Traders (5), your balance is ", CStr(Scalar("select message from sms where number='03001234567' and message like 'Dear Ali Traders%'")))
+        Assert.Contains("VIEW: Dsr_LedgerCustBill |  | v_coa_id=" & Coa("Debtors") & ",v_dt_from=2026-4-1 0:0:0,v_dt_to=2026-4-30 23:59:59,v_Detailed=1,v_InsertIntoTempTable=0,v_UserId=1", Output)
     End Sub
     Public Shared Sub StockLedger()
         Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
@@ -323,25 +353,34 @@ Public Class ReportsTests
         Press(F.Cmd_Refresh)
         ' A harmless mistake: no item ticked.
         Press(F.Cmd_ShowResults)
-        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Bolt"), True)(0).Checked = True
         F.Cmb_WithValue.SelectedIndex = 1
         Press(F.Cmd_ShowResults)
         PrintViewer()
-        PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 and item_id between 4000 and 4099 order by item_id, OB desc, dated")
+        PrintRows("select concat('stock ', item_id), OB, date_format(dated, '%m-%d'), qty_in, qty_out, balance, value_out, attrib2 from tmp_stkledgerserial where user_id=1 and " & OwnStock & " order by item_id, OB desc, dated")
     End Sub
 
     ' Items and their stock postings as the item and invoice screens store them: Bolt bought 100
     ' on 1 March, sold 30 and 20 in April; Nut bought 50 in April.
+    Private Shared Bolt As Long
     Private Shared Sub EnterStock()
-        Scalar("delete from items where item_id between 4000 and 4099") : Scalar("delete from stocks where item_id between 4000 and 4099")
-        ' Two items of the invoices' item list (19), in the seed's category 'General'.
-        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (4001, 1, 'Bolt', 15201, 19, 1, 1), (4002, 2, 'Nut', 15201, 19, 1, 1)")
-        EnterInvoices({New Object() {4011, 3, 484, "2026-04-05", 0}}, {})
-        Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=4011")
+        Scalar("delete from stocks where " & OwnStock) : Scalar("delete from items where vouchertype_id=19 and item_name in ('Bolt', 'Nut')")
+        ' Two items of the invoices' item list (19), in the seed's category 'General', numbered after the list's last.
+        Bolt = NextId("items", "item_id")
+        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (@p0, @p1, 'Bolt', 15201, 19, 1, 1), (@p0 + 1, @p1 + 1, 'Nut', 15201, 19, 1, 1)", Bolt, Scalar("select ifnull(max(display_id),0)+1 from items where vouchertype_id=19"))
+        ' The invoices of the postings: a purchase and two sales.
+        EnterInvoices({New Object() {1, 1, 483, "2026-03-01", 0}, New Object() {2, 3, 484, "2026-04-05", 0}, New Object() {3, 4, 484, "2026-04-20", 0}}, {})
+        Scalar("update saletax_m set remarks='Cash sale' where saletaxm_id=@p0", M0 + 2)
         ' Stock postings as the invoice screens make them: Bolt bought 100, sold 30 and 20; Nut bought 50.
         Scalar("insert into stocks (m_id, EntryType_Id, vouchertype_id, item_id, dated, qty, rate, companies_id, fiscalyear_id) values " &
-               "(4010, 2, 483, 4001, '2026-03-01', 100, 5, 1, 1), (4011, 2, 484, 4001, '2026-04-05', -30, 5, 1, 1), (4012, 2, 484, 4001, '2026-04-20', -20, 5, 1, 1), (4010, 2, 483, 4002, '2026-04-02', 50, 2, 1, 1)")
+               "(@p0 + 1, 2, 483, @p1, '2026-03-01', 100, 5, 1, 1), (@p0 + 2, 2, 484, @p1, '2026-04-05', -30, 5, 1, 1), (@p0 + 3, 2, 484, @p1, '2026-04-20', -20, 5, 1, 1), (@p0 + 1, 2, 483, @p1 + 1, '2026-04-02', 50, 2, 1, 1)", M0, Bolt)
     End Sub
+
+    ' The items EnterStock enters, found by their names in the list.
+    Private Const OwnStock As String = "item_id in (select item_id from items where vouchertype_id=19 and item_name in ('Bolt', 'Nut'))"
+    Private Shared Function StockItem(ByVal Name As String) As Long
+        Return CLng(Scalar("select item_id from items where vouchertype_id=19 and item_name=@p0", Name))
+    End Function
 
     <Fact>
     Public Sub StockLedgerOfTheTickedItem()
@@ -349,10 +388,10 @@ Public Class ReportsTests
         Dim Output As String = RunAsAdmin("open", "Stock Ledger", "call", "ReportsTests.StockLedger", "quit")
         Assert.Contains("MSG: Please select atleast one article", Output)
         Assert.Contains("VIEW: Dsr_LedgerStkMultiWithoutSerial_Landscape | {tmp_stkledgerserial.user_Id}=1 | v_dtfrom=2026-4-1 0:0:0,v_dtto=2026-4-30 23:59:59", Output)
-        Assert.Contains("ROW: stock 4001 OB 04-01 100 0 100 0 ", Output)
-        Assert.Contains("ROW: stock 4001  04-05 0 30 70 150 Cash sale", Output)
-        Assert.Contains("ROW: stock 4001  04-20 0 20 50 100 ", Output)
-        Assert.DoesNotContain("ROW: stock 4002", Output)
+        Assert.Contains("ROW: stock " & Bolt & " OB 04-01 100 0 100 0 ", Output)
+        Assert.Contains("ROW: stock " & Bolt & "  04-05 0 30 70 150 Cash sale", Output)
+        Assert.Contains("ROW: stock " & Bolt & "  04-20 0 20 50 100 ", Output)
+        Assert.DoesNotContain("ROW: stock " & Bolt + 1, Output)
     End Sub
     Private Shared Sub PrintTexts()
         Dim Report As CrystalDecisions.CrystalReports.Engine.ReportDocument = App.Frm_PrintPreview.rpt_Viewer.ReportSource
@@ -365,23 +404,24 @@ Public Class ReportsTests
         Dim F As Rpt_ContractProduction = Screen(Of Rpt_ContractProduction)()
         Press(F.Cmd_ProdDeptBalanceReport)
         PrintViewer()
-        PrintRows("select concat('dept ', customer_name), RawMaterial01_Qty, RawMaterial02_Qty, FinishedMaterial01_Qty, FinishedMaterial02_Qty from tmp_proddeptbalance where user_id=1 and customer_id between 4000 and 4099 order by customer_id")
+        PrintRows("select concat('dept ', customer_name), RawMaterial01_Qty, RawMaterial02_Qty, FinishedMaterial01_Qty, FinishedMaterial02_Qty from tmp_proddeptbalance where user_id=1 and customer_name in ('Spinning A', 'Spinning B', 'Buyer') order by customer_id")
         Press(F.Cmd_ProdDeptLedgerReport)
         PrintViewer()
-        PrintRows("select concat('line ', customer_name, ' ', display_id), RawMaterial01_Qty, FinishedMaterial01_Qty from tmp_proddeptledger where user_id=1 and customer_id between 4000 and 4099 order by display_id")
+        PrintRows("select concat('line ', customer_name, ' ', display_id), RawMaterial01_Qty, FinishedMaterial01_Qty from tmp_proddeptledger where user_id=1 and customer_name in ('Spinning A', 'Spinning B', 'Buyer') order by display_id")
     End Sub
 
     <Fact>
     Public Sub ContractProductionBalancesAndLedgerPerDepartment()
         ' Two processing departments (parties of the customers list 210); cotton and polyester sent,
         ' yarn and waste received back. A third party of another list is not counted.
-        Scalar("delete from customers where customer_id between 4000 and 4099")
-        Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id) values (4011, 'Spinning A', 210, 1, 1), (4012, 'Spinning B', 210, 1, 1), (4013, 'Buyer', 211, 1, 1)")
-        EnterInvoices({New Object() {4001, 1, 494, "2026-04-02", 0}, New Object() {4002, 2, 495, "2026-04-09", 0}, New Object() {4003, 3, 494, "2026-04-03", 0}, New Object() {4004, 4, 494, "2026-04-04", 0}},
-                      {New Object() {4001, 4001, 4001, 500, 0, 0, 0}, New Object() {4002, 4001, 4002, 100, 0, 0, 0}, New Object() {4003, 4002, 4003, 450, 0, 0, 0},
-                       New Object() {4004, 4002, 4004, 40, 0, 0, 0}, New Object() {4005, 4003, 4001, 200, 0, 0, 0}, New Object() {4006, 4004, 4001, 999, 0, 0, 0}})
-        Scalar("update saletax_m set customer_id=4012 where saletaxm_id=4003")
-        Scalar("update saletax_m set customer_id=4013 where saletaxm_id=4004")
+        Scalar("delete from customers where customer_name in ('Spinning A', 'Spinning B') and vouchertype_id=210 or customer_name='Buyer' and vouchertype_id=211")
+        Dim Party As Long = NextId("customers", "customer_id")
+        Scalar("insert into customers (customer_id, customer_name, vouchertype_id, companies_id, fiscalyear_id) values (@p0, 'Spinning A', 210, 1, 1), (@p0 + 1, 'Spinning B', 210, 1, 1), (@p0 + 2, 'Buyer', 211, 1, 1)", Party)
+        EnterInvoices({New Object() {1, 1, 494, "2026-04-02", 0}, New Object() {2, 2, 495, "2026-04-09", 0}, New Object() {3, 3, 494, "2026-04-03", 0}, New Object() {4, 4, 494, "2026-04-04", 0}},
+                      {New Object() {1, 1, 4001, 500, 0, 0, 0}, New Object() {2, 1, 4002, 100, 0, 0, 0}, New Object() {3, 2, 4003, 450, 0, 0, 0},
+                       New Object() {4, 2, 4004, 40, 0, 0, 0}, New Object() {5, 3, 4001, 200, 0, 0, 0}, New Object() {6, 4, 4001, 999, 0, 0, 0}}, Party)
+        Scalar("update saletax_m set customer_id=@p0 where saletaxm_id=@p1", Party + 1, M0 + 3)
+        Scalar("update saletax_m set customer_id=@p0 where saletaxm_id=@p1", Party + 2, M0 + 4)
         ' The materials and products: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_contprod set RawMaterial01_ItemId=4001, RawMaterial02_ItemId=4002, FinishedMaterial01_ItemId=4003, FinishedMaterial02_ItemId=4004 where vouchertype_id=408")
         Dim Output As String = RunAsAdmin("open", "Contract Production", "call", "ReportsTests.ContractProduction", "quit")
@@ -450,21 +490,21 @@ Public Class ReportsTests
         Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
         Press(F.Cmd_General)
         PrintViewer()
-        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id between 4000 and 4999 order by saletaxd_id")
+        PrintRows("select concat('pending ', saletaxd_id), qty, delivered_qty, bal_qty from tmp_pendingtrans where user_id=1 and saletaxd_id in " & OwnLines & " order by saletaxd_id")
     End Sub
 
     <Fact>
     Public Sub SalesRegisterPendingLayoutStagesTheOrders()
-        EnterInvoices({New Object() {4001, 1, 200, "2026-04-02", 0}, New Object() {4002, 1, 202, "2026-04-03", 0}},
-                      {New Object() {4001, 4001, 4001, 10, 0, 0, 0}, New Object() {4002, 4001, 4002, 5, 0, 0, 0}, New Object() {4003, 4002, 4001, 4, 0, 0, 4001}})
+        EnterInvoices({New Object() {1, 1, 200, "2026-04-02", 0}, New Object() {2, 1, 202, "2026-04-03", 0}},
+                      {New Object() {1, 1, 4001, 10, 0, 0, 0}, New Object() {2, 1, 4002, 5, 0, 0, 0}, New Object() {3, 2, 4001, 4, 0, 0, 1}})
         ' The pending layout (24): a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reports set PrintType1_Id=24 where vouchertype_id=412")
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.PendingOrdersInTheRegister", "quit")
         Scalar("update vouchertype_reports set PrintType1_Id=1 where vouchertype_id=412")
         Assert.Contains("VIEW: Dsr_PendingTransReportGeneral | ", Output)
         Assert.Contains(" and {tmp_pendingtrans.bal_qty}<>0  and {tmp_pendingtrans.user_id}=1 | CriteriaText=", Output)
-        Assert.Contains("ROW: pending 4001 10 -4 6", Output)
-        Assert.Contains("ROW: pending 4002 5 0 5", Output)
+        Assert.Contains("ROW: pending " & D0 + 1 & " 10 -4 6", Output)
+        Assert.Contains("ROW: pending " & D0 + 2 & " 5 0 5", Output)
     End Sub
     Public Shared Sub IncomeStatement()
         Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
@@ -474,7 +514,7 @@ Public Class ReportsTests
         PrintViewer()
         PrintTexts()
         PrintRows("select concat('head ', NetGainLossM_Id), Result from tmp_netgainlossm where v_userid=1 order by NetGainLossM_Id")
-        PrintRows("select concat('account ', NetGainLossM_Id, ' ', Name), Result from tmp_netgainlossd where v_userid=1 and coa_id between 4000 and 4099 order by coa_id")
+        PrintRows("select concat('account ', NetGainLossM_Id, ' ', Name), Result from tmp_netgainlossd where v_userid=1 and " & OwnAccounts & " order by coa_id")
     End Sub
 
     <Fact>
@@ -482,9 +522,10 @@ Public Class ReportsTests
         ' Sales (Revenue, type 4) 1000 in March and 500 in April; feed expense (Expenses, type 5) 500
         ' and 70 in April.
         EnterAccounts()
-        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
-        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
-        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (@p0, 'Feed expense', 5, @p1, 400, 1, 1)", NextId("coa", "coa_id"), Coa("Capital and Income"))
+        Dim V As Long = NextId("vouchers_m", "voucher_id")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (@p0, '2026-04-10 09:00', 1, 1, 499), (@p0 + 1, '2026-04-11', 1, 1, 499)", V)
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (@p0, @p1, 500), (@p0, @p2, -500), (@p0 + 1, @p1, 70), (@p0 + 1, @p2, -70)", V, Coa("Feed expense"), Coa("Cash"))
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.IncomeStatement", "quit")
         Assert.Contains("VIEW: Dsr_NetGainLossDetailed_GLInventory |", Output)
         Assert.Contains("| user_Id=1", Output)
@@ -500,15 +541,15 @@ Public Class ReportsTests
         Press(F.Cmd_Refresh)
         ' A harmless mistake: no item ticked.
         Press(F.Cmd_Level0Report)
-        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
-        F.Tvw_COA.Nodes.Find("C4002", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Bolt"), True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Nut"), True)(0).Checked = True
         F.Cmb_ShowValues.SelectedIndex = 1
         Press(F.Cmd_Level0Report)
         PrintViewer()
-        PrintRows("select concat('closing ', item_name), BalQtyC, QtyC, AvgRateC, CostC from tmp_stktrialclosingonly where user_id=1 and item_id between 4000 and 4099 order by item_id")
+        PrintRows("select concat('closing ', item_name), BalQtyC, QtyC, AvgRateC, CostC from tmp_stktrialclosingonly where user_id=1 and " & OwnStock & " order by item_id")
         Press(F.Cmd_Level0Report6Col)
         PrintViewer()
-        PrintRows("select concat('period ', item_name), OpQty, InQty, OutQty, BalQtyC from tmp_stktrial_4col where user_id=1 and item_id between 4000 and 4099 order by item_id")
+        PrintRows("select concat('period ', item_name), OpQty, InQty, OutQty, BalQtyC from tmp_stktrial_4col where user_id=1 and " & OwnStock & " order by item_id")
     End Sub
 
     <Fact>
@@ -532,13 +573,13 @@ Public Class ReportsTests
         F.Txt_TagName.Text = "Shop"
         Key(F.Txt_TagName, Chr(13))
         Console.WriteLine("TAGS: " & String.Join(",", F.tvw_Tags.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
-        F.tvw_Tags.Nodes.Find("G4071", True)(0).Checked = True
+        F.tvw_Tags.Nodes.Find("G" & Scalar("select customertype_id from customer_type where VoucherType_Id=392 and customertype_name='Shop B'"), True)(0).Checked = True
         Press(F.Cmd_Show2Col)
         PrintViewer()
-        PrintRows("select concat('tag2 ', coa_id, ' ', tag_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and coa_id between 4000 and 4099 order by coa_id, tag_id")
+        PrintRows("select concat('tag2 ', coa_id, ' ', tag_id), Balance from tmp_acctrialclosingbalonly where user_id=1 and " & OwnAccounts & " order by coa_id, tag_id")
         Press(F.Cmd_Show6Col)
         PrintViewer()
-        PrintRows("select concat('tag6 ', coa_id, ' ', tag_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 and coa_id between 4000 and 4099 order by coa_id, tag_id")
+        PrintRows("select concat('tag6 ', coa_id, ' ', tag_id), Opening, Debit, Credit from tmp_acctrial4col where user_id=1 and " & OwnAccounts & " order by coa_id, tag_id")
     End Sub
 
     <Fact>
@@ -546,10 +587,11 @@ Public Class ReportsTests
         ' Two shop tags (rows of the vouchers' tag list 392) and an unrelated one; the April voucher's bank
         ' line is tagged Shop B, its cash line Shop A.
         EnterAccounts()
-        Scalar("delete from customer_type where customertype_id between 4070 and 4079")
-        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (4070, 392, 'Shop A', 1, 1), (4071, 392, 'Shop B', 1, 1), (4072, 392, 'Warehouse', 1, 1)")
-        Scalar("update vouchers_d set tag_id=4071 where voucher_id=4002 and coa_id=4012")
-        Scalar("update vouchers_d set tag_id=4070 where voucher_id=4002 and coa_id=4011")
+        Scalar("delete from customer_type where VoucherType_Id=392 and customertype_name in ('Shop A', 'Shop B', 'Warehouse')")
+        Dim Tag As Long = NextId("customer_type", "customertype_id")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, customertype_name, company_id, fiscalyear_id) values (@p0, 392, 'Shop A', 1, 1), (@p0 + 1, 392, 'Shop B', 1, 1), (@p0 + 2, 392, 'Warehouse', 1, 1)", Tag)
+        Scalar("update vouchers_d set tag_id=@p0 where voucher_id=@p1 and coa_id=@p2", Tag + 1, Voucher + 1, Coa("Bank"))
+        Scalar("update vouchers_d set tag_id=@p0 where voucher_id=@p1 and coa_id=@p2", Tag, Voucher + 1, Coa("Cash"))
         ' The tag layout shown: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reports set PrintType1_Id=7, PrintType3_Id=4, tag_visible=1 where vouchertype_id=400")
         Dim Output As String
@@ -557,17 +599,17 @@ Public Class ReportsTests
             Output = RunAsAdmin("open", "Trial Balance", "call", "ReportsTests.TrialBalanceByTag", "quit")
         Finally
             Scalar("update vouchertype_reports set PrintType1_Id=5, PrintType3_Id=3, tag_visible=0 where vouchertype_id=400")
-            Scalar("delete from customer_type where customertype_id between 4070 and 4079")
+            Scalar("delete from customer_type where VoucherType_Id=392 and customertype_name in ('Shop A', 'Shop B', 'Warehouse')")
         End Try
         Assert.Contains("TAGS: Shop A,Shop B", Output)
         Assert.Contains("VIEW: Dsr_TrialTagPortraitCBonly_Tag | ", Output)
-        Assert.Contains("ROW: tag2 4011 0 1200", Output)
-        Assert.Contains("ROW: tag2 4011 4070 -300", Output)
-        Assert.Contains("ROW: tag2 4012 4071 300", Output)
+        Assert.Contains("ROW: tag2 " & Coa("Cash") & " 0 1200", Output)
+        Assert.Contains("ROW: tag2 " & Coa("Cash") & " " & Tag & " -300", Output)
+        Assert.Contains("ROW: tag2 " & Coa("Bank") & " " & Tag + 1 & " 300", Output)
         ' 4/6 columns by tag keep only the ticked tag.
         Assert.Contains("VIEW: Dsr_TrialAccFourColumn_Tag | ", Output)
-        Assert.Contains("ROW: tag6 4012 4071 0 300 0", Output)
-        Assert.DoesNotContain("ROW: tag6 4011", Output)
+        Assert.Contains("ROW: tag6 " & Coa("Bank") & " " & Tag + 1 & " 0 300 0", Output)
+        Assert.DoesNotContain("ROW: tag6 " & Coa("Cash"), Output)
     End Sub
     ' Costing (issue 16 job 3). Presses a costing button and waits for the screen's "Finished".
     Private Shared Sub Costing(ByVal Button As Control)
@@ -582,7 +624,7 @@ Public Class ReportsTests
         Costing(F.Cmd_UpdateMaterialCosting)
         Costing(F.Cmd_UpdateOilProcessCost)
         Costing(F.Cmd_UpdateFinishedStockPerpetualAvgCosting)
-        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id in " & OwnLines & " order by saletaxd_id")
         F.Dt_From.Value = #4/1/2026#
         F.Dt_To.Value = #4/30/2026#
         For Each Button As Button In {F.Cmd_ProcessStockReport_Daily, F.Cmd_GrossProfitReport, F.Cmd_FinishedStockReport}
@@ -597,19 +639,25 @@ Public Class ReportsTests
     ' Seed (raw material, list 9180) bought 100 at 10 and 100 at 14, 150 debited to the oil
     ' process (consumed by the production line), 30 still in the process at the month end; 60 oil
     ' (list 9181) produced, 40 sold in May.
+    Private Shared Seed As Long
     Private Shared Sub EnterOilProcess()
-        Scalar("delete from items where item_id in (4101, 4102)") : Scalar("delete from items_internalmap where target_itemid=4102")
-        Scalar("insert into items (item_id, item_name, vouchertype_id, companies_id, fiscalyear_id, ispostable) values (4101, 'Seed', 9180, 1, 1, 1), (4102, 'Oil', 9181, 1, 1, 1)")
-        Scalar("insert into items_internalmap (source_itemid, target_itemid, processtype_id) values (4101, 4102, 1)")
-        EnterInvoices({New Object() {4101, 1, 471, "2026-04-01", 0}, New Object() {4102, 2, 471, "2026-04-03", 0}, New Object() {4103, 1, 472, "2026-04-05", 0},
-                       New Object() {4104, 1, 473, "2026-04-30", 0}, New Object() {4105, 1, 474, "2026-04-30", 0}, New Object() {4106, 1, 475, "2026-05-02", 0}},
-                      {New Object() {4101, 4101, 4101, 100, 1000, 0, 0}, New Object() {4102, 4102, 4101, 100, 1400, 0, 0}, New Object() {4103, 4103, 4101, -150, 0, 0, 4105},
-                       New Object() {4104, 4104, 4101, 30, 0, 0, 0}, New Object() {4105, 4105, 4102, 60, 0, 0, 0}, New Object() {4106, 4106, 4102, -40, 2000, 0, 0}})
-        Scalar("update saletax_d set rate=abs(amount/qty) where saletaxd_id between 4101 and 4106")
-        Scalar("update saletax_m set StkLedgerEffect=(vouchertype_id<>473) where saletaxm_id between 4101 and 4106")
+        Scalar("delete from items_internalmap where target_itemid in (select item_id from items where item_name='Oil' and vouchertype_id=9181)") : Scalar("delete from stocks where " & OilItems)
+        Scalar("delete from items where item_name='Seed' and vouchertype_id=9180 or item_name='Oil' and vouchertype_id=9181")
+        Seed = NextId("items", "item_id")
+        Scalar("insert into items (item_id, item_name, vouchertype_id, companies_id, fiscalyear_id, ispostable) values (@p0, 'Seed', 9180, 1, 1, 1), (@p0 + 1, 'Oil', 9181, 1, 1, 1)", Seed)
+        Scalar("insert into items_internalmap (source_itemid, target_itemid, processtype_id) values (@p0, @p0 + 1, 1)", Seed)
+        EnterInvoices({New Object() {1, 1, 471, "2026-04-01", 0}, New Object() {2, 2, 471, "2026-04-03", 0}, New Object() {3, 1, 472, "2026-04-05", 0},
+                       New Object() {4, 1, 473, "2026-04-30", 0}, New Object() {5, 1, 474, "2026-04-30", 0}, New Object() {6, 1, 475, "2026-05-02", 0}},
+                      {New Object() {1, 1, Seed, 100, 1000, 0, 0}, New Object() {2, 2, Seed, 100, 1400, 0, 0}, New Object() {3, 3, Seed, -150, 0, 0, 5},
+                       New Object() {4, 4, Seed, 30, 0, 0, 0}, New Object() {5, 5, Seed + 1, 60, 0, 0, 0}, New Object() {6, 6, Seed + 1, -40, 2000, 0, 0}})
+        Scalar("update saletax_d set rate=abs(amount/qty) where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='ReportsTests')")
+        Scalar("update saletax_m set StkLedgerEffect=(vouchertype_id<>473) where ref_no='ReportsTests'")
         ' The process's lists and voucher types: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, DebitType_VoucherTypeId=472, ClosingBalType_VoucherTypeId=473, ProductionType_VoucherTypeId=474, SaleVoucherType_Id=475 where vouchertype_id=415")
     End Sub
+
+    ' The items EnterOilProcess enters, found by their names in their lists.
+    Private Const OilItems As String = "item_id in (select item_id from items where item_name='Seed' and vouchertype_id=9180 or item_name='Oil' and vouchertype_id=9181)"
 
     <Fact>
     Public Sub ProcessCostingFromMaterialToOilAndItsProfit()
@@ -618,9 +666,9 @@ Public Class ReportsTests
         Assert.Contains("Oil Process Report,Oil Process Report (Single),Oil Process Report (Itemized),Tin Process Report,Plastic Process Report,Finished Stock Report,Show Profit/Loss Report", Output)
         Assert.Contains("MSG: Update Material Cost - Finished: 1 items", Output)
         ' Material at the average 12; April's oil: 1800 debited less 360 still in process = 1440 for 60.
-        Assert.Contains("ROW: line 4103 12 0 50", Output)
-        Assert.Contains("ROW: line 4105 0 24 60", Output)
-        Assert.Contains("ROW: line 4106 24 50 20", Output)
+        Assert.Contains("ROW: line " & D0 + 3 & " 12 0 50", Output)
+        Assert.Contains("ROW: line " & D0 + 5 & " 0 24 60", Output)
+        Assert.Contains("ROW: line " & D0 + 6 & " 24 50 20", Output)
         Assert.Contains("GRID: Cmd_ProcessStockReport_Daily 2026-04 0 0 150 1800 0 0 30 360 60 1440 24", Output)
         Assert.Contains("GRID: Cmd_GrossProfitReport Oil 40 2000 960 1040", Output)
         Assert.Contains("GRID: Cmd_FinishedStockReport Oil 20 480", Output)
@@ -647,8 +695,8 @@ Public Class ReportsTests
     Public Shared Sub SequenceCosting()
         Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
         Costing(F.Cmd_UpdateAverageCosting)
-        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
-        PrintRows("select concat('stock ', item_id), sum(qty) from stocks where item_id in (4101, 4102) group by item_id order by item_id")
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id in " & OwnLines & " order by saletaxd_id")
+        PrintRows("select concat('stock ', item_id), sum(qty) from stocks where " & OilItems & " group by item_id order by item_id")
     End Sub
 
     <Fact>
@@ -661,11 +709,11 @@ Public Class ReportsTests
         Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.SequenceCosting", "quit")
         Scalar("delete from updatecosting_seq where vouchertype_id=413 and seq>2")
         Assert.Contains("MSG: Started at: ", Output)
-        Assert.Contains("ROW: line 4103 12 0 50", Output)
-        Assert.Contains("ROW: line 4105 0 30 60", Output)
-        Assert.Contains("ROW: line 4106 30 50 20", Output)
-        Assert.Contains("ROW: stock 4101 50", Output)
-        Assert.Contains("ROW: stock 4102 20", Output)
+        Assert.Contains("ROW: line " & D0 + 3 & " 12 0 50", Output)
+        Assert.Contains("ROW: line " & D0 + 5 & " 0 30 60", Output)
+        Assert.Contains("ROW: line " & D0 + 6 & " 30 50 20", Output)
+        Assert.Contains("ROW: stock " & Seed & " 50", Output)
+        Assert.Contains("ROW: stock " & Seed + 1 & " 20", Output)
     End Sub
 
     Public Shared Sub BomCosting()
@@ -675,23 +723,23 @@ Public Class ReportsTests
         Costing(F.Cmd_UpdateAverageCosting)
         Costing(F.Cmd_UpdateProductionCosting)
         Costing(F.Cmd_UpdateAverageCosting)
-        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id between 4101 and 4199 order by saletaxd_id")
+        PrintRows("select concat('line ', saletaxd_id), cost, rate, balqty from saletax_d where saletaxd_id in " & OwnLines & " order by saletaxd_id")
     End Sub
 
     <Fact>
     Public Sub BomCostingCostsProductionAtTheMaterialsIssuedAgainstIt()
-        ' The Seed debited (voucher 4103) is issued against the oil production voucher 4105.
+        ' The Seed debited (invoice 3) is issued against the oil production (invoice 5).
         EnterOilProcess()
-        Scalar("update saletax_m set Against_mId=4105 where saletaxm_id=4103")
+        Scalar("update saletax_m set Against_mId=@p0 where saletaxm_id=@p1", M0 + 5, M0 + 3)
         ' The lists and production type: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180, FinishedGoodVoucherType_Id=9181, ProductionType_VoucherTypeId=474 where vouchertype_id=416")
         Dim Output As String = RunAsAdmin("open", "BOM Costing", "call", "ReportsTests.BomCosting", "quit")
         Assert.Contains("MSG: Update Average Cost of Sales - Finished: 0 items", Output)
         Assert.Contains("MSG: Update Production Costing - Finished: 1 vouchers", Output)
         ' 150 Seed at 12 for 60 oil: 30 a unit, the oil sold at that cost.
-        Assert.Contains("ROW: line 4103 12 0 50", Output)
-        Assert.Contains("ROW: line 4105 0 30 60", Output)
-        Assert.Contains("ROW: line 4106 30 50 20", Output)
+        Assert.Contains("ROW: line " & D0 + 3 & " 12 0 50", Output)
+        Assert.Contains("ROW: line " & D0 + 5 & " 0 30 60", Output)
+        Assert.Contains("ROW: line " & D0 + 6 & " 30 50 20", Output)
     End Sub
 
     ' Issue 36 point 1: "Sale Invoice" picked in the options of Reverse Stock Balance and of BOM
@@ -714,7 +762,7 @@ Public Class ReportsTests
         Try
             Dim Output As String = RunAsAdmin("open", "Customers (invoices)", "call", "FinanceTests.NewCustomer", "open", "Items (invoices)", "call", "FinanceTests.NewItem",
                                               "open", "Sale Invoice", "call", "FinanceTests.NewSale", "open", "Reverse Stock Balance", "open", "BOM Costing", "call", "ReportsTests.SaleTypeCosting", "quit")
-            Dim Sold As Object = Scalar("select count(distinct d.item_id) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=200 and m.companies_id=1 and m.fiscalyear_id=1")
+            Dim Sold As Object = Scalar("select count(distinct d.item_id) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id join items i on i.item_id=d.item_id where m.vouchertype_id=200 and m.companies_id=1 and m.fiscalyear_id=1")
             Assert.Contains("MSG: Update Average Costing - Finished: " & Sold & " items", Output)
             Assert.Contains("COST OF SALES ENABLED: True", Output)
             Assert.Contains("MSG: Update Average Cost of Sales - Finished: " & Sold & " items", Output)
@@ -754,7 +802,7 @@ Public Class ReportsTests
         F.Dt_From.Value = #4/1/2026#
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C4013", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & Coa("Debtors"), True)(0).Checked = True
         SendByWhatsApp(F.Cmd_ShowLedgerWA)
     End Sub
 
@@ -763,7 +811,7 @@ Public Class ReportsTests
         F.Dt_From.Value = #4/1/2026#
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Bolt"), True)(0).Checked = True
         SendByWhatsApp(F.Cmd_WA)
     End Sub
 
@@ -782,8 +830,9 @@ Public Class ReportsTests
         ' user's choice in its Setup tab).
         EnterAccounts()
         EnterStock()
-        Scalar("delete from customers where customer_id between 4000 and 4099")
-        Scalar("insert into customers (customer_id, vouchertype_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (4001, 210, 5, 'Ali Traders', '3001234567', 4013, 1, 1)")
+        Scalar("delete from customers where customer_name='Ali Traders'")
+        Dim Number As Long = Scalar("select ifnull(max(Display_Id),0)+1 from customers where vouchertype_id=210")
+        Scalar("insert into customers (customer_id, vouchertype_id, Display_Id, customer_name, customer_cellno, customer_coaid, companies_id, fiscalyear_id) values (@p0, 210, @p1, 'Ali Traders', '3001234567', @p2, 1, 1)", NextId("customers", "customer_id"), Number, Coa("Debtors"))
         Scalar("update vouchertype_reports set PrintType1_Id=20 where vouchertype_id=407")
         Dim Output As String
         Try
@@ -794,7 +843,7 @@ Public Class ReportsTests
         End Try
         Assert.Contains("PDF: 400-1-1-1.pdf Report: Dsr_TrialAccPortraitCBonly", Output)
         Assert.Contains("PDF: 400-1-1-1.pdf Report: Dsr_TrialAccFourColumn", Output)
-        Assert.Contains("PDF: 405-1-1-5.pdf Report: Dsr_LedgerAccDrCrSorted_YellowBlack", Output)
+        Assert.Contains("PDF: 405-1-1-" & Number & ".pdf Report: Dsr_LedgerAccDrCrSorted_YellowBlack", Output)
         Assert.Matches("PDF: 407-1-1-1-\w+\.pdf Report: Dsr_LedgerStkMultiWithoutSerialAndValue_Potrait_WithDecimals", Output)
         Assert.Equal(4, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
         Assert.DoesNotContain("ERROR", Output)
@@ -865,10 +914,10 @@ Public Class ReportsTests
         F.Dt_To.Value = #4/30/2026#
         Press(F.Cmd_ShowIncomeStatement)
         PrintViewer()
-        PrintRows("select concat('account ', Name), Result from tmp_netgainlossd where v_userid=1 and coa_id between 4000 and 4099 order by coa_id")
+        PrintRows("select concat('account ', Name), Result from tmp_netgainlossd where v_userid=1 and " & OwnAccounts & " order by coa_id")
         SendByWhatsApp(F.Cmd_ShowIncomeStatementWA)
         Costing(F.Cmd_UpdateAverageCosting)
-        PrintRows("select concat('line ', saletaxd_id), cost, balqty from saletax_d where saletaxd_id=4103")
+        PrintRows("select concat('line ', saletaxd_id), cost, balqty from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='ReportsTests' and vouchertype_id=472)")
     End Sub
 
     <Fact>
@@ -876,9 +925,10 @@ Public Class ReportsTests
         ' April's sales 500 and feed expense 570 (as in the income statement test); Seed's average 12.
         EnterAccounts()
         EnterOilProcess()
-        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (4031, 'Feed expense', 5, 4020, 400, 1, 1)")
-        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (4003, '2026-04-10 09:00', 1, 1, 499), (4004, '2026-04-11', 1, 1, 499)")
-        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (4003, 4031, 500), (4003, 4011, -500), (4004, 4031, 70), (4004, 4011, -70)")
+        Scalar("insert into coa (coa_id, coa_name, coatype_id, head_coaid, Vouchertype_Id, companies_id, fiscalyear_id) values (@p0, 'Feed expense', 5, @p1, 400, 1, 1)", NextId("coa", "coa_id"), Coa("Capital and Income"))
+        Dim V As Long = NextId("vouchers_m", "voucher_id")
+        Scalar("insert into vouchers_m (voucher_id, dated, fiscalYear_id, companies_id, vouchertype_id) values (@p0, '2026-04-10 09:00', 1, 1, 499), (@p0 + 1, '2026-04-11', 1, 1, 499)", V)
+        Scalar("insert into vouchers_d (voucher_id, coa_id, amount) values (@p0, @p1, 500), (@p0, @p2, -500), (@p0 + 1, @p1, 70), (@p0 + 1, @p2, -70)", V, Coa("Feed expense"), Coa("Cash"))
         ' The raw materials' list: a user's choice in the report's Setup tab.
         Scalar("update vouchertype_reversestock set RawMaterialVoucherType_Id=9180 where vouchertype_id=417")
         Dim Output As String = RunAsAdmin("open", "Reverse Stock Balance", "call", "ReportsTests.ReverseStock", "quit")
@@ -888,25 +938,25 @@ Public Class ReportsTests
         Assert.Contains("PDF: 417-1-1-1.pdf Report: Dsr_NetGainLossDetailed_GLInventory", Output)
         Assert.Contains("MSG: WA-Account Expired", Output)
         Assert.Contains("MSG: Update Average Costing - Finished: 1 items", Output)
-        Assert.Contains("ROW: line 4103 12 50", Output)
+        Assert.Contains("ROW: line " & D0 + 3 & " 12 50", Output)
     End Sub
 
     Public Shared Sub StockBalanceAtLocation()
         Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
-        F.Tvw_COA.Nodes.Find("C4002", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Bolt"), True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Nut"), True)(0).Checked = True
         F.SlcMultiCombo_Location.MyId = "1"
         Press(F.Cmd_Level0Report)
-        PrintRows("select concat('closing ', item_name, ' ', locationd_id), BalQtyC from tmp_stktrialclosingonly where user_id=1 and item_id between 4000 and 4099 order by item_id")
+        PrintRows("select concat('closing ', item_name, ' ', locationd_id), BalQtyC from tmp_stktrialclosingonly where user_id=1 and " & OwnStock & " order by item_id")
     End Sub
 
     <Fact>
     Public Sub StockBalanceOfOneLocation()
         ' Bolt bought and first sold at the Main Store (location 1); the rest has no location.
         EnterStock()
-        Scalar("update stocks set locationd_id=1 where item_id=4001 and dated<'2026-04-10'")
+        Scalar("update stocks set locationd_id=1 where item_id=@p0 and dated<'2026-04-10'", Bolt)
         Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalanceAtLocation", "quit")
         Assert.Contains("ROW: closing Bolt 1 70", Output)
         Assert.DoesNotContain("ROW: closing Nut", Output)
@@ -916,7 +966,7 @@ Public Class ReportsTests
         Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C4001", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Bolt"), True)(0).Checked = True
         SendByWhatsApp(F.Cmd_Level1ReportWA)
         SendByWhatsApp(F.Cmd_Level1Report6ColWA)
     End Sub
@@ -963,8 +1013,8 @@ Public Class ReportsTests
         F.Dt_From.Value = Today
         F.Dt_To.Value = Today.AddDays(1).AddSeconds(-1)
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C901", True)(0).Checked = True
-        F.Tvw_COA.Nodes.Find("C902", True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & Scalar("select item_id from items where item_name='Inv4 Widget'"), True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & Scalar("select item_id from items where item_name='Inv4 Gadget'"), True)(0).Checked = True
         For Each Layout As Integer In {15, 16, 17, 13, 11, 4, 6, 8, 7, 10, 5}
             ' Each layout, as the user picks it in the Setup tab.
             Scalar("update vouchertype_reports set PrintType1_Id=@p0 where vouchertype_id=407", Layout)
@@ -982,13 +1032,14 @@ Public Class ReportsTests
     <Fact>
     Public Sub StockLedgerLayoutsOfBoughtAndSoldItems()
         Invoice4Tests.MakeData()
-        Scalar("update items set itemscategory_id=15201 where item_id in (901, 902)")
+        Dim Widget As Long = Scalar("select item_id from items where item_name='Inv4 Widget'"), Gadget As Long = Scalar("select item_id from items where item_name='Inv4 Gadget'")
+        Scalar("update items set itemscategory_id=15201 where item_id in (@p0, @p1)", Widget, Gadget)
         ' Delivery notes without stock entries, showing the balance: a user's choice in their Setup tab.
         Scalar("update vouchertype_trans set StockEntries=0, ItemBalance_Visible=1 where vouchertype_id=202")
         ' Rice (layout 13): 100 bags bought at godown 11, 40 of them moved to godown 12.
-        Scalar("delete from purchaserice where purchaserice_id=4001; delete from transferrice where transferrice_Id=4001")
-        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, bags, gross_weight, bag_weight, net_weight) values (4001, 500, 1, 1, 1, now(), 11, 901, 7, 100, 5000, 0.5, 4950)")
-        Scalar("insert into transferrice (transferrice_Id, VoucherType_Id, display_id, fiscalyear_id, company_id, dated, locationfrom_id, locationto_id, article_id, crop_id, bags_qty, gross_wt, emptybag_wt, net_wt) values (4001, 501, 1, 1, 1, now(), 11, 12, 901, 7, 40, 2000, 20, 1980)")
+        Dim Rice As Long = NextId("purchaserice", "purchaserice_id"), Transfer As Long = NextId("transferrice", "transferrice_Id")
+        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, bags, gross_weight, bag_weight, net_weight) values (@p0, 500, (select ifnull(max(p.display_id),0)+1 from purchaserice p where p.vouchertype_id=500), 1, 1, now(), 11, @p1, 7, 100, 5000, 0.5, 4950)", Rice, Widget)
+        Scalar("insert into transferrice (transferrice_Id, VoucherType_Id, display_id, fiscalyear_id, company_id, dated, locationfrom_id, locationto_id, article_id, crop_id, bags_qty, gross_wt, emptybag_wt, net_wt) values (@p0, 501, (select ifnull(max(t.display_id),0)+1 from transferrice t where t.VoucherType_Id=501), 1, 1, now(), 11, 12, @p1, 7, 40, 2000, 20, 1980)", Transfer, Widget)
         Dim Output As String
         Try
             Output = RunAsAdmin("open", "Purchase Invoice", "call", "ReportsTests.BuyStock", "open", "Sale Invoice", "call", "ReportsTests.SellStock",
@@ -996,7 +1047,7 @@ Public Class ReportsTests
         Finally
             Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
             Scalar("update vouchertype_trans set StockEntries=1 where vouchertype_id=202")
-            Scalar("delete from purchaserice where purchaserice_id=4001; delete from transferrice where transferrice_Id=4001")
+            Scalar("delete from purchaserice where purchaserice_id=@p0; delete from transferrice where transferrice_Id=@p1", Rice, Transfer)
         End Try
         ' Widget: 10 in, 3 out at 120, 7 left (first in, first out: 3 of the 10 issued); Gadget: 4 in.
         Assert.Contains("BALANCE: 7", Output)
@@ -1006,11 +1057,11 @@ Public Class ReportsTests
             Assert.Contains("VIEW: " & View & ".user_Id}=1", Output)
         Next
         Assert.Contains("ROW: tax Inv4 Widget 0 3 7 0 0 Inv4 Alpha Stores", Output)
-        Assert.Contains("ROW: ledger 901 0 3 7 120 0 360", Output)
+        Assert.Contains("ROW: ledger " & Widget & " 0 3 7 120 0 360", Output)
         ' Layout 11's running balance, worked out in the screen's code row by row.
-        Assert.Contains("ROW: running 901 -3 7", Output)
-        Assert.Contains("ROW: ledger 902 4 0 4 60 240 0", Output)
-        Assert.Contains("ROW: fifo 901 10 3 Inv4 Beta Mills", Output)
+        Assert.Contains("ROW: running " & Widget & " -3 7", Output)
+        Assert.Contains("ROW: ledger " & Gadget & " 4 0 4 60 240 0", Output)
+        Assert.Contains("ROW: fifo " & Widget & " 10 3 Inv4 Beta Mills", Output)
         Assert.Contains("ROW: rice 11 -40 -1980 60 2970", Output)
         Assert.DoesNotContain("ERROR", Output)
     End Sub
@@ -1148,19 +1199,24 @@ Public Class ReportsTests
 
     <Fact>
     Public Sub FifoLedgerShowsTheOpeningAtItsCostWithoutAParty()
-        ' The opening's and the purchase's ids both start at 1, as on a fresh database.
+        ' On a fresh database the opening's and the purchase's ids both start at 1. Here the opening
+        ' takes the next id of items_opening; when no invoice has that id, a purchase of Beta's (as
+        ' the invoice screen stores it) is written under it: no other invoice can take that id then,
+        ' as the program numbers invoices after the last.
         Invoice4Tests.MakeData()
-        Scalar("delete from items_opening")
+        Dim Beta As Long = Scalar("select customer_id from customers where customer_name='Inv4 Beta Mills'")
+        Scalar("delete from saletax_m where ref_no='FIFO-0'")
+        Scalar("insert into saletax_m (saletaxm_id, display_id, vouchertype_id, dated, companies_id, fiscalyear_id, customer_id, ref_no) select @p0, (select ifnull(max(display_id),0)+1 from saletax_m where vouchertype_id=201), 201, now(), 1, 1, @p1, 'FIFO-0' from dual where not exists (select 1 from saletax_m where saletaxm_id=@p0)", NextId("items_opening", "itemsopening_id"), Beta)
         Dim Output As String
         Try
             Output = RunAsAdmin("open", "Items (invoices)", "open", "Purchase Invoice", "open", "Stock Ledger", "call", "ReportsTests.FifoItemWithOpening",
                                 "open", "Stock Ledger", "call", "ReportsTests.FifoLedger", "quit")
         Finally
             Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
-            Scalar("delete from items_opening where item_id in (select item_id from items where item_name='Fifo Item'); delete from items_unit where item_id in (select item_id from items where item_name='Fifo Item'); delete from items where item_name='Fifo Item'")
+            Scalar("delete from saletax_m where ref_no='FIFO-0'; delete from items_opening where item_id in (select item_id from items where item_name='Fifo Item'); delete from items_unit where item_id in (select item_id from items where item_name='Fifo Item'); delete from items where item_name='Fifo Item'")
         End Try
         Assert.Contains("VIEW: Dsr_LedgerStk_FIFO_Value | ", Output)
         Assert.Contains("ROW: fifo 30 0  50", Output)
-        Assert.Contains("ROW: fifo 10 502 Inv4 Beta Mills", Output)
+        Assert.Contains("ROW: fifo 10 " & Beta & " Inv4 Beta Mills", Output)
     End Sub
 End Class

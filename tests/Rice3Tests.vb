@@ -10,21 +10,31 @@ Public Class Rice3Tests
     End Sub
 
     ' Paddy in two godowns (two purchases), the parties, the articles, and a sale order of Party
-    ' One for 100 bags of Super Basmati that the milled rice is loaded against.
-    Public Shared Sub Lookups()
-        Scalar("delete from customers where customer_id in (5511, 5791)")
-        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customer_coaid, customertype_id, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (5511, 551, 1, 1, 'Party One', '0300', 1, 1, 14002, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (5791, 579, 1, 1, 'Mill Contractor', '0301', 1, 5791, 14002, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("delete from coa where coa_id=5791")
-        Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) values (5791, 'Mill Contractor', 1, 3, 0, -7500, '2026-01-01', 579, 1, 1, 1, 5791)")
-        Scalar("delete from items where item_id in (5751, 5753, 5754)")
-        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5753, 'Rice Bran', 1, 1, 575, 1, 1), (5754, 'Paddy', 1, 1, 575, 1, 1)")
-        For Each T In {"processrice", "processrice_input", "processrice_output_core", "processrice_output_by", "processrice_loading", "processrice_output_dustpowder", "processrice_output_service", "purchaserice", "transferrice", "salerice_m", "salerice_articles_d"}
+    ' One for 100 bags of Super Basmati that the milled rice is loaded against (its line's id is
+    ' returned). All numbered as the program numbers them; an earlier run's rows of these names go
+    ' first, with the purchases and transfers of these articles. The processing and rice order tables
+    ' hold only what the rice tests (here and RiceTests) write, so they are emptied whole.
+    Public Shared Function Lookups() As Long
+        Const Articles As String = "(select item_id from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Rice Bran', 'Paddy'))"
+        Scalar("delete from purchaserice where article_id in " & Articles & "; delete from transferrice where article_id in " & Articles)
+        Scalar("delete from coa where coa_id in (select customer_coaid from customers where vouchertype_id=579 and customer_name='Mill Contractor')")
+        Scalar("delete from customers where vouchertype_id=551 and customer_name='Party One' or vouchertype_id=579 and customer_name='Mill Contractor'")
+        Dim Coa As Long = NextId("coa", "coa_id")
+        Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, head_coaid, open_amount, open_date, Vouchertype_Id, active, companies_id, fiscalyear_id, coaCompare_id) values (@p0, 'Mill Contractor', 1, 3, 0, -7500, '2026-01-01', 579, 1, 1, 1, @p0)", Coa)
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customer_coaid, customertype_id, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, 551, 1, 1, 'Party One', '0300', 1, 1, 14002, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (@p0+1, 579, 1, 1, 'Mill Contractor', '0301', 1, @p1, 14002, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", NextId("customers", "customer_id"), Coa)
+        Scalar("delete from items where item_id in " & Articles)
+        Dim Item As Long = NextId("items", "item_id")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (@p0, 'Super Basmati', 1, 1, 575, 1, 1), (@p0+1, 'Rice Bran', 1, 1, 575, 1, 1), (@p0+2, 'Paddy', 1, 1, 575, 1, 1)", Item)
+        For Each T In {"processrice", "processrice_input", "processrice_output_core", "processrice_output_by", "processrice_loading", "processrice_output_dustpowder", "processrice_output_service", "salerice_m", "salerice_articles_d"}
             Scalar("delete from " & T)
         Next
-        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, brand_id, bags, bag_packing, gross_weight, bag_weight, net_weight) values (1, 521, 1, 1, 1, now(), 5161, 5754, 5141, 5151, 100, 49.5, 5000, 0.5, 4950), (2, 521, 2, 1, 1, now(), 5162, 5754, 5141, 5151, 40, 49.5, 2000, 0.5, 1980)")
-        Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (19001, 1, 522, 1, 1, 5511, now())")
-        Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight) values (19001, 19001, 5161, 5751, 5141, 5151, 100, 50, 5000, 50, 4950)")
-    End Sub
+        Scalar("insert into purchaserice (purchaserice_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, location_id, article_id, crop_id, brand_id, bags, bag_packing, gross_weight, bag_weight, net_weight) values (@p0, 521, @p1, 1, 1, now(), 5161, @p2, 5141, 5151, 100, 49.5, 5000, 0.5, 4950), (@p0+1, 521, @p1+1, 1, 1, now(), 5162, @p2, 5141, 5151, 40, 49.5, 2000, 0.5, 1980)",
+               NextId("purchaserice", "purchaserice_id"), Scalar("select ifnull(max(cast(display_id as unsigned)),0)+1 from purchaserice where vouchertype_id=521"), Item + 2)
+        Dim Order As Long = NextId("salerice_m", "salerice_id"), Line As Long = NextId("salerice_articles_d", "salerice_articles_id")
+        Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (@p0, 1, 522, 1, 1, @p1, now())", Order, PartyId("Party One"))
+        Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight) values (@p0, @p1, 5161, @p2, 5141, 5151, 100, 50, 5000, 50, 4950)", Line, Order, Item)
+        Return Line
+    End Function
 
     Private Shared Sub Totals(ByVal F As Frm_ProcessingRice)
         Console.WriteLine("TOTALS: " & String.Join(" | ", {F.Txt_InputWeight, F.Txt_OutputCoreProduct_Weight, F.Txt_OutputCoreProduct_Percent, F.Txt_OutputByProduct_Weight, F.Txt_Loss_Weight, F.Txt_Loss_Percent, F.Txt_RiceMillingCharges, F.Txt_RiceMillingExtraCharges, F.Txt_RiceMillingDustPowderValue, F.Txt_RiceMillingContBill}.Select(Function(L) L.Text)))
@@ -36,8 +46,9 @@ Public Class Rice3Tests
         Dim F As Frm_ProcessingRice = Screen(Of Frm_ProcessingRice)()
         Tap(F.Tb_Add)
         Tap(F.Tb_Save)
-        F.SlcMultiCombo_ProcessingCont.MyId = "5791" : F.SlcMultiCombo_ProcessingCont.MyText = "Mill Contractor"
-        F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+        Dim Contractor As String = CStr(Scalar("select max(customer_id) from customers where vouchertype_id=579 and customer_name='Mill Contractor'"))
+        F.SlcMultiCombo_ProcessingCont.MyId = Contractor : F.SlcMultiCombo_ProcessingCont.MyText = "Mill Contractor"
+        F.SlcMultiCombo_Customer.MyId = PartyId("Party One") : F.SlcMultiCombo_Customer.MyText = "Party One"
         Pick(F.Cmb_ProcessJobType, "Milling")
         Tap(F.Tb_Save)
         For Each Lot In {0, 0}
@@ -103,7 +114,7 @@ Public Class Rice3Tests
         Tap(F.Tb_Save)
         ' A second job, then browse back to the first.
         Tap(F.Tb_Add)
-        F.SlcMultiCombo_ProcessingCont.MyId = "5791" : F.SlcMultiCombo_Customer.MyId = "5511"
+        F.SlcMultiCombo_ProcessingCont.MyId = Contractor : F.SlcMultiCombo_Customer.MyId = PartyId("Party One")
         Tap(F.Tb_Save)
         Tap(F.Move_First)
         Totals(F)
@@ -111,7 +122,7 @@ Public Class Rice3Tests
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
-        F.SlcMultiCombo_FindProcessingCont.MyId = "5791"
+        F.SlcMultiCombo_FindProcessingCont.MyId = Contractor
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         Press(F.Cmd_ShowPartyHistory)
@@ -122,7 +133,7 @@ Public Class Rice3Tests
 
     <Fact>
     Public Sub RiceProcessingContractWithItsLinesIsSavedEditedBrowsedPrintedAndDeleted()
-        Lookups()
+        Dim Line As Long = Lookups()
         Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "Rice3Tests.Processing", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
@@ -138,6 +149,6 @@ Public Class Rice3Tests
         Assert.Equal(1, CInt(Scalar("select count(*) from processrice")))
         Assert.Equal(14500D, CDec(Scalar("select contractor_bill from processrice where processrice_Id=1")))
         Assert.Equal(15D, CDec(Scalar("select emptybag_weight from processrice_input where bags=30")))
-        Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=19001 and processrice_id=1")))
+        Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=@p0 and processrice_id=1", Line)))
     End Sub
 End Class

@@ -53,12 +53,25 @@ Public Class RiceTests
         Return If(V.ReportSource Is Nothing, "", V.ReportSource.GetType.Name) & " | " & String.Join(",", V.ParameterFieldInfo.Cast(Of CrystalDecisions.Shared.ParameterField).Select(Function(P) P.ParameterFieldName & "=" & P.CurrentValues.Cast(Of CrystalDecisions.Shared.ParameterDiscreteValue).First.Value.ToString))
     End Function
 
+    ' The id of the rice party (list 551) or article (list 575) of this name: the rice tests number
+    ' theirs as the program numbers them, and the scenarios find them again by their names.
+    Friend Shared Function PartyId(ByVal Name As String) As String
+        Return CStr(Scalar("select max(customer_id) from customers where vouchertype_id=551 and customer_name=@p0", Name))
+    End Function
+
+    Friend Shared Function ArticleId(ByVal Name As String) As String
+        Return CStr(Scalar("select max(item_id) from items where VoucherType_Id=575 and item_name=@p0", Name))
+    End Function
+
+    ' The parties and articles (an earlier run's of these names go first). The rice orders' tables,
+    ' and the processing's loadings against their lines, hold only what the rice tests (here and
+    ' Rice3Tests) write, so they are emptied whole.
     Private Shared Sub Lookups()
-        Scalar("delete from customers where customer_id in (5511, 5512)")
-        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customertype_id, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (5511, 551, 1, 1, 'Party One', '0300', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (5512, 551, 1, 1, 'Party Two', '0301', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)")
-        Scalar("delete from items where item_id in (5751, 5752)")
-        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5752, 'Sella', 1, 1, 575, 1, 1)")
-        Scalar("delete from salerice_m") : Scalar("delete from salerice_articles_d") : Scalar("delete from salerice_services_d")
+        Scalar("delete from customers where vouchertype_id=551 and customer_name in ('Party One', 'Party Two')")
+        Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customertype_id, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, 551, 1, 1, 'Party One', '0300', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (@p0+1, 551, 1, 1, 'Party Two', '0301', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", NextId("customers", "customer_id"))
+        Scalar("delete from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Sella')")
+        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (@p0, 'Super Basmati', 1, 1, 575, 1, 1), (@p0+1, 'Sella', 1, 1, 575, 1, 1)", NextId("items", "item_id"))
+        Scalar("delete from salerice_m") : Scalar("delete from salerice_articles_d") : Scalar("delete from salerice_services_d") : Scalar("delete from processrice_loading")
     End Sub
 
     ' ---- Rice sale orders (role 1): header, article and service lines through their dialogs ----
@@ -67,8 +80,8 @@ Public Class RiceTests
         ' Without a customer the order is refused.
         Tap(F.Tb_Add)
         Tap(F.Tb_Save)
-        For Each O In {New With {.Customer = "5511", .Name = "Party One", .Article = "Super Basmati", .Gross = "4000", .Rate = "5000"},
-                       New With {.Customer = "5512", .Name = "Party Two", .Article = "Sella", .Gross = "2000", .Rate = "4000"}}
+        For Each O In {New With {.Customer = PartyId("Party One"), .Name = "Party One", .Article = "Super Basmati", .Gross = "4000", .Rate = "5000"},
+                       New With {.Customer = PartyId("Party Two"), .Name = "Party Two", .Article = "Sella", .Gross = "2000", .Rate = "4000"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
             F.SlcMultiCombo_Customer.MyId = O.Customer : F.SlcMultiCombo_Customer.MyText = O.Name
             F.Txt_Brokery.Text = "1000"
@@ -112,7 +125,7 @@ Public Class RiceTests
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
-        F.SlcMultiCombo_PartyFind.MyId = "5512"
+        F.SlcMultiCombo_PartyFind.MyId = PartyId("Party Two")
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         Tap(F.Tb_Delete)
@@ -133,7 +146,7 @@ Public Class RiceTests
         Assert.Contains("REPORT: DSR_SaleOrderRice | Id=2", Output)
         Assert.Contains("RESULTS: 1", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from salerice_m")))
-        Assert.Equal(501500D, CDec(Scalar("select sale_value+services_value-brokery from salerice_m where customer_id=5511")))
+        Assert.Equal(501500D, CDec(Scalar("select sale_value+services_value-brokery from salerice_m where customer_id=@p0", PartyId("Party One"))))
         Assert.Equal(1, CInt(Scalar("select count(*) from salerice_articles_d")))
         Assert.Equal(1, CInt(Scalar("select count(*) from salerice_services_d")))
     End Sub
@@ -142,7 +155,7 @@ Public Class RiceTests
     Public Shared Sub Loading()
         Dim F As Frm_SaleRice = Screen(Of Frm_SaleRice)()
         Tap(F.Tb_Add)
-        F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+        F.SlcMultiCombo_Customer.MyId = PartyId("Party One") : F.SlcMultiCombo_Customer.MyText = "Party One"
         Tap(F.Tb_Save)
         For Each Bags In {"100", "60"}
             Dim B = Bags
@@ -165,15 +178,16 @@ Public Class RiceTests
     Public Sub RiceLoadingTakesOnlyTheOrdersBalance()
         Lookups()
         ' An order (type 522) of Party One for 80 bags of 50 kg, 40 kg of empty bags.
-        Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (1, 1, 522, 1, 1, 5511, now())")
-        Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight, article_rate, net_Amount) values (1, 1, 5161, 5751, 5141, 5151, 80, 50, 4000, 40, 3960, 5000, 495000)")
+        Dim Order As Long = NextId("salerice_m", "salerice_id"), Line As Long = NextId("salerice_articles_d", "salerice_articles_id")
+        Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (@p0, 1, 522, 1, 1, @p1, now())", Order, PartyId("Party One"))
+        Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight, article_rate, net_Amount) values (@p0, @p1, 5161, @p2, 5141, 5151, 80, 50, 4000, 40, 3960, 5000, 495000)", Line, Order, ArticleId("Super Basmati"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Rice Loading", "call", "RiceTests.Loading", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LINE: Super Basmati | 5,000.00 | 4,950.00", Output)
         Assert.Contains("MSG: Entered weight is more than the order's balance", Output)
         Assert.Contains("LINE: Super Basmati | 3,000.00 | 2,970.00", Output)
         Assert.Contains("LOADED: 1 | 60.00 | 2,970.00", Output)
-        Assert.Contains("REPORT: Dsr_LoadingRice | Id=2", Output)
-        Assert.Equal(3000D, CDec(Scalar("select gross_weight from salerice_articles_d where linked_salerice_articles_id=1 and linked_vouchertype_id=522")))
+        Assert.Contains("REPORT: Dsr_LoadingRice | Id=" & Order + 1, Output)
+        Assert.Equal(3000D, CDec(Scalar("select gross_weight from salerice_articles_d where linked_salerice_articles_id=@p0 and linked_vouchertype_id=522", Line)))
     End Sub
 End Class

@@ -62,10 +62,40 @@ Public Class TradesTests
         Return Parent.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(AllControls(C)))
     End Function
 
-    Private Shared Sub Party(ByVal Id As Integer, ByVal VoucherType As Integer, ByVal Name As String)
-        Scalar("delete from customers where customer_id=@p0", Id)
+    ' A party of list VoucherType named Name, numbered as the program numbers customers (one made
+    ' before by a test here is kept, so that the rows made for it stay found by its name); its id is
+    ' returned and kept for the child runs (IdOf).
+    Private Shared Function Party(ByVal VoucherType As Integer, ByVal Name As String) As Long
+        Dim Made As Object = Scalar("select max(customer_id) from customers where vouchertype_id=@p0 and customer_name=@p1", VoucherType, Name)
+        If Not IsDBNull(Made) Then Return Keep(Name, CLng(Made))
+        Dim Id As Long = NextId("customers", "customer_id")
         Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customertype_id, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, @p1, 1, 1, @p2, '0300', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", Id, VoucherType, Name)
+        Return Keep(Name, Id)
+    End Function
+
+    ' Items of list VoucherType named Names, numbered as the program numbers items (as Party: one made
+    ' before is kept); each id kept for the child runs (IdOf).
+    Private Shared Sub Items(ByVal VoucherType As Integer, ParamArray Names As String())
+        For Each Name In Names
+            Dim Made As Object = Scalar("select max(item_id) from items where VoucherType_Id=@p0 and item_name=@p1", VoucherType, Name)
+            If Not IsDBNull(Made) Then Keep(Name, CLng(Made)) : Continue For
+            Keep(Name, NextId("items", "item_id"))
+            Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (@p0, @p1, 1, 1, @p2, 1, 1)", IdOf(Name), Name, VoucherType)
+        Next
     End Sub
+
+    ' The id the test gave the row named Name, as the child runs read it (from their environment).
+    Private Shared Function Keep(ByVal Name As String, ByVal Id As Long) As Long
+        Environment.SetEnvironmentVariable("T_ID " & Name, Id.ToString)
+        Return Id
+    End Function
+
+    Private Shared Function IdOf(ByVal Name As String) As String
+        Return Environment.GetEnvironmentVariable("T_ID " & Name)
+    End Function
+
+    ' Follows a party column in a where clause: the rows of the parties (list 551) Party One and Party Two.
+    Private Const OfParties As String = " in (select customer_id from customers where vouchertype_id=551 and customer_name in ('Party One','Party Two'))"
 
     Private Shared Function Report() As String
         Dim V = App.Frm_PrintPreview.rpt_Viewer
@@ -126,8 +156,8 @@ Public Class TradesTests
         For Each B In {New With {.Guest = "Mr. A", .Qty = "2", .Rate = "100", .Room = "5021"},
                        New With {.Guest = "Ms. B", .Qty = "1", .Rate = "250", .Room = "5022"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_TravelAgent.MyId = "5501" : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
-            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_TravelAgent.MyId = IdOf("Agent One") : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
+            F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
             F.Cmb_Hotel.SelectedValue = 5011
             F.SlcMultiCombo_RoomType.MyId = B.Room : F.SlcMultiCombo_RoomType.MyText = "Room"
             F.Cmb_Currency.SelectedValue = 5002
@@ -172,9 +202,10 @@ Public Class TradesTests
 
     <Fact>
     Public Sub HotelBookingIsAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from hotelroom_trans")
-        Party(5501, 550, "Agent One")
-        Party(5511, 551, "Party One")
+        Scalar("delete from hotelroom_trans where Guest_Name in ('Mr. A', 'Ms. B')")
+        Party(550, "Agent One")
+        Party(551, "Party One")
+        Dim First As Long = NextId("hotelroom_trans", "hotelRoomTrans_id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Hotel Services", "call", "TradesTests.HotelBookings", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
@@ -183,8 +214,8 @@ Public Class TradesTests
         Assert.Contains("LAST: Ms. B", Output)
         Assert.Contains("FOUND: Mr. A Party One", Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Contains("REPORT: Dsr_HotelService_Sale_Guest_Colored | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans")))
+        Assert.Contains("REPORT: Dsr_HotelService_Sale_Guest_Colored | {hotelroom_trans.hotelRoomTrans_id} = " & First, Output)
+        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where Guest_Name in ('Mr. A', 'Ms. B')")))
         Assert.Equal(3, CInt(Scalar("select RoomDays from hotelroom_trans where Guest_Name='Ms. B'")))
         Assert.Equal(900D, CDec(Scalar("select RoomAmount from hotelroom_trans where Guest_Name='Ms. B'")))
     End Sub
@@ -194,8 +225,8 @@ Public Class TradesTests
         For Each T In {New With {.Guest = "Mr. C", .Dest = "Airport", .Rate = "1500"},
                        New With {.Guest = "Ms. D", .Dest = "Harbour", .Rate = "2000"}}
             Tap(F.Tb_Add)
-            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
-            F.SlcMultiCombo_TravelAgent.MyId = "5501" : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
+            F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_TravelAgent.MyId = IdOf("Agent One") : F.SlcMultiCombo_TravelAgent.MyText = "Agent One"
             F.Txt_GuestName.Text = T.Guest : F.Txt_GuestContact.Text = "0301"
             F.Txt_Destination.Text = T.Dest : F.Txt_Vehicle.Text = "LEA-1" : F.Txt_DriverName.Text = "Driver"
             F.Txt_TransportRate.Text = T.Rate
@@ -228,9 +259,10 @@ Public Class TradesTests
 
     <Fact>
     Public Sub TransportServiceIsAddedEditedFoundPrintedResavedAndDeleted()
-        Scalar("delete from hotelroom_trans")
-        Party(5501, 550, "Agent One")
-        Party(5511, 551, "Party One")
+        Scalar("delete from hotelroom_trans where Guest_Name in ('Mr. C', 'Ms. D')")
+        Party(550, "Agent One")
+        Party(551, "Party One")
+        Dim First As Long = NextId("hotelroom_trans", "hotelRoomTrans_id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Transport Services", "call", "TradesTests.TransportServices", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Invalid Currency", Output)
@@ -238,10 +270,10 @@ Public Class TradesTests
         Assert.Contains("NEXT: Railway Station", Output)
         Assert.Contains("FOUND: Mr. C", Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Contains("REPORT: Dsr_TransportService_Sale_Agent | {hotelroom_trans.hotelRoomTrans_id} = 1", Output)
+        Assert.Contains("REPORT: Dsr_TransportService_Sale_Agent | {hotelroom_trans.hotelRoomTrans_id} = " & First, Output)
         Assert.Contains("MSG: Finished Auto-Correction", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where VoucherType_Id=501")))
-        Assert.Equal("Mr. C", Scalar("select Guest_Name from hotelroom_trans"))
+        Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where VoucherType_Id=501 and Guest_Name in ('Mr. C', 'Ms. D')")))
+        Assert.Equal("Mr. C", Scalar("select Guest_Name from hotelroom_trans where VoucherType_Id=501 and Guest_Name in ('Mr. C', 'Ms. D')"))
     End Sub
     ' ---- Purchase contracts (issue 17 job 7) ----
     Public Shared Sub PurchaseContracts()
@@ -251,10 +283,10 @@ Public Class TradesTests
         F.Txt_Wt.Text = "1000" : F.Txt_Rate.Text = "55"
         Tap(F.Tb_Save)
         Console.WriteLine("STILL EDITING: " & F.Tb_Save.Visible)
-        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
         Tap(F.Tb_Save)
         Tap(F.Tb_Add)
-        F.SlcMultiCombo_Party.MyId = "5512" : F.SlcMultiCombo_Party.MyText = "Party Two"
+        F.SlcMultiCombo_Party.MyId = IdOf("Party Two") : F.SlcMultiCombo_Party.MyText = "Party Two"
         F.Txt_Wt.Text = "2500" : F.Txt_Rate.Text = "60" : F.Txt_Remarks.Text = "second"
         Tap(F.Tb_Save)
         Tap(F.Tb_Edit)
@@ -271,7 +303,7 @@ Public Class TradesTests
         Press(F.Cmd_PrintPartyLedger)
         Console.WriteLine("LEDGER: " & Report())
         F.Dt_From.Checked = False : F.Dt_To.Checked = False
-        F.SlcMultiCombo_PartyFind.MyId = "5512"
+        F.SlcMultiCombo_PartyFind.MyId = IdOf("Party Two")
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
         Tap(F.Move_First)
@@ -280,9 +312,9 @@ Public Class TradesTests
 
     <Fact>
     Public Sub PurchaseContractIsAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from contract") : Scalar("delete from contract_pic")
-        Party(5511, 551, "Party One")
-        Party(5512, 551, "Party Two")
+        Scalar("delete from contract_pic where contract_id in (select contract_id from contract where party_id" & OfParties & ")") : Scalar("delete from contract where party_id" & OfParties)
+        Party(551, "Party One")
+        Dim Two As Long = Party(551, "Party Two")
         Dim File As String = AttachmentFile()
         Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Contracts", "call", "TradesTests.PurchaseContracts", "quit")
         Assert.DoesNotContain("ERROR:", Output)
@@ -292,13 +324,13 @@ Public Class TradesTests
         Assert.Contains("REPORT: Dsr_PurchaseContract_BalanceDetail_Invoice | {qry_contract_bal.display_id} = 2", Output)
         Assert.Contains("LEDGER: Dsr_LedgerAccWOchqDate | {tmp_accledger.user_id}=", Output)
         Assert.Contains("RESULTS: 1", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from contract")))
-        Assert.Equal(62D, CDec(Scalar("select Contracted_Rate from contract where Party_Id=5512")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from contract where party_id" & OfParties)))
+        Assert.Equal(62D, CDec(Scalar("select Contracted_Rate from contract where Party_Id=@p0", Two)))
         ' Two attached, one downloaded, one deleted: the other is left, in the table and on the FTP tree.
         Assert.Contains("ATTACHMENTS: True 1", Output)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: Attached Successfully").Count)
         Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
-        Assert.True(IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from contract_pic")))
+        Assert.True(IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from contract_pic where contract_id in (select contract_id from contract where party_id=@p0)", Two)))
     End Sub
     ' ---- Repair orders and bills (issue 17 job 5) ----
     Private Shared Sub Source(ByVal F As Frm_RepairOrder, ByVal Repairer As String, ByVal Detail As String, ByVal Cost As String, Optional ByVal FirstWithoutRepairer As Boolean = False)
@@ -307,7 +339,7 @@ Public Class TradesTests
                       Dim D As Frm_RepairOrderSourcing = Application.OpenForms.OfType(Of Frm_RepairOrderSourcing).First
                       D.Txt_Detail.Text = Detail : D.Txt_Cost.Text = Cost
                       If FirstWithoutRepairer Then D.Cmd_Ok.PerformClick()
-                      D.SlcMultiCombo_Repairer.MyId = Repairer : D.SlcMultiCombo_Repairer.MyText = "Repairer " & Repairer
+                      D.SlcMultiCombo_Repairer.MyId = IdOf(Repairer) : D.SlcMultiCombo_Repairer.MyText = Repairer
                       D.Cmd_Ok.PerformClick()
                   End Sub)
         Tap(F.Tb_Add_RepairSourcing)
@@ -316,16 +348,16 @@ Public Class TradesTests
 
     Public Shared Sub RepairOrders()
         Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
-        For Each O In {New With {.Cust = "5511", .Product = "Laptop A", .Estimate = "5000"},
-                       New With {.Cust = "5512", .Product = "Laptop B", .Estimate = "3000"}}
+        For Each O In {New With {.Cust = "Party One", .Product = "Laptop A", .Estimate = "5000"},
+                       New With {.Cust = "Party Two", .Product = "Laptop B", .Estimate = "3000"}}
             Tap(F.Tb_Add)
-            F.SlcMultiCombo_SelectCustomer.MyId = O.Cust : F.SlcMultiCombo_SelectCustomer.MyText = "Party"
+            F.SlcMultiCombo_SelectCustomer.MyId = IdOf(O.Cust) : F.SlcMultiCombo_SelectCustomer.MyText = "Party"
             F.Txt_CustName.Text = "Walk in" : F.Txt_CustCell.Text = "0302"
             F.Txt_ProductName.Text = O.Product : F.Txt_Problem.Text = "no power"
             F.Txt_RepairingEstimate.Text = O.Estimate : F.Txt_PaidAdvance.Text = "1000"
             ' A sourcing line without a repairer is refused by the dialog.
-            Source(F, "5551", "board repair", "1200", True)
-            Source(F, "5551", "screen", "800")
+            Source(F, "Repairer One", "board repair", "1200", True)
+            Source(F, "Repairer One", "screen", "800")
             Tap(F.Tb_Save)
         Next
         Console.WriteLine("SOURCED: " & F.Txt_RepairSourcingTotal.Text)
@@ -349,7 +381,7 @@ Public Class TradesTests
         Dim Ftp As New Net.WebClient With {.Credentials = New Net.NetworkCredential("<ftp-user>", "<ftp-password>")}
         For N = 1 To 2
             Ftp.UploadString("ftp://127.0.0.1/attachments/ro-" & Database & "-" & N & ".txt", "scan")
-            Scalar("insert into repairorder_pic (repairorderpic_id, repairorder_id, pic_filename) values (@p0, @p1, @p2)", N, F.Txt_Id.Text, "ro-" & Database & "-" & N & ".txt")
+            Scalar("insert into repairorder_pic (repairorderpic_id, repairorder_id, pic_filename) values (@p0, @p1, @p2)", NextId("repairorder_pic", "repairorderpic_id"), F.Txt_Id.Text, "ro-" & Database & "-" & N & ".txt")
         Next
         Tap(F.Tb_Delete)
     End Sub
@@ -367,10 +399,12 @@ Public Class TradesTests
 
     <Fact>
     Public Sub RepairOrderWithSourcingIsSavedFoundPrintedDeletedAndBilled()
-        Scalar("delete from repairorder") : Scalar("delete from repairorder_d") : Scalar("delete from repairorder_pic")
-        Party(5511, 551, "Party One")
-        Party(5512, 551, "Party Two")
-        Party(5551, 555, "Repairer One")
+        Scalar("delete from repairorder_pic where repairorder_id in (select repairorder_Id from repairorder where ProductName in ('Laptop A','Laptop B'))")
+        Scalar("delete from repairorder_d where repairorderM_id in (select repairorder_Id from repairorder where ProductName in ('Laptop A','Laptop B'))") : Scalar("delete from repairorder where ProductName in ('Laptop A','Laptop B')")
+        Party(551, "Party One")
+        Party(551, "Party Two")
+        Party(555, "Repairer One")
+        Dim First As Long = NextId("repairorder", "repairorder_Id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Repair Orders", "call", "TradesTests.RepairOrders", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
@@ -378,21 +412,21 @@ Public Class TradesTests
         Assert.Contains("FOUND: Laptop B 1,200.00 Party Two", Output)
         Assert.Contains("REPORT: Dsr_SaleTaxInvoicePrint_CW_RO", Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder")))
-        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder_d")))
-        Assert.Equal("no power, fan noise", Scalar("select problem from repairorder"))
-        Assert.Equal(0, CInt(Scalar("select count(*) from repairorder_pic")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder where repairorder_Id>=@p0", First)))
+        Assert.Equal(1, CInt(Scalar("select count(*) from repairorder_d where repairorderM_id>=@p0", First)))
+        Assert.Equal("no power, fan noise", Scalar("select problem from repairorder where repairorder_Id>=@p0", First))
+        Assert.Equal(0, CInt(Scalar("select count(*) from repairorder_pic where repairorder_id>=@p0", First)))
         Assert.False(IO.File.Exists("/srv/dornemex-ftp/attachments/ro-" & Database & "-1.txt") OrElse IO.File.Exists("/srv/dornemex-ftp/attachments/ro-" & Database & "-2.txt"))
         Output = Run("login", "admin", "admin", "open", "Repair Bills", "call", "TradesTests.RepairBill", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("RO: Laptop B", Output)
-        Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505")))
+        Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505 and repairorder_Id>=@p0", First)))
     End Sub
     ' Issue 45 (3): Find shows the list page; the Status page then clicked shows in place of the entry.
     Public Shared Sub RepairOrderFound()
         Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
         Tap(F.Tb_Add)
-        F.SlcMultiCombo_SelectCustomer.MyId = "5511" : F.SlcMultiCombo_SelectCustomer.MyText = "Party"
+        F.SlcMultiCombo_SelectCustomer.MyId = IdOf("Party One") : F.SlcMultiCombo_SelectCustomer.MyText = "Party"
         F.Txt_ProductName.Text = "Laptop A" : F.Txt_Problem.Text = "no power"
         Tap(F.Tb_Save)
         AnswerInput("1")
@@ -404,8 +438,8 @@ Public Class TradesTests
 
     <Fact>
     Public Sub RepairOrderFindShowsTheListAndTheClickedTab()
-        Scalar("delete from repairorder") : Scalar("delete from repairorder_d") : Scalar("delete from repairorder_pic")
-        Party(5511, 551, "Party One")
+        Scalar("delete from repairorder_d where repairorderM_id in (select repairorder_Id from repairorder where ProductName in ('Laptop A','Laptop B'))") : Scalar("delete from repairorder where ProductName in ('Laptop A','Laptop B')")
+        Party(551, "Party One")
         Dim Output As String = Run("login", "admin", "admin", "open", "Repair Orders", "call", "TradesTests.RepairOrderFound", "quit")
         Assert.Contains("FOUND: Laptop A ON Tab_mainList True False", Output)
         Assert.Contains("STATUS: True False", Output)
@@ -416,7 +450,7 @@ Public Class TradesTests
         For Each P In {New With {.Packet = "ORD-9001", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
                        New With {.Packet = "ORD-9002", .Consignee = "Sara", .Amount = "1800", .Wt = "1.25"}}
             Tap(F.Tb_Add)
-            F.SlcMultiCombo_Shipper.MyId = "5621" : F.SlcMultiCombo_Shipper.MyText = "Shop One"
+            F.SlcMultiCombo_Shipper.MyId = IdOf("Shop One") : F.SlcMultiCombo_Shipper.MyText = "Shop One"
             F.Txt_ShipperName.Text = "Shop One" : F.Txt_ShipperPhone.Text = "03001234567"
             F.SlcMultiCombo_ShipperCity.MyId = "5051" : F.SlcMultiCombo_ShipperCity.MyText = "Karachi"
             F.Txt_ConsigneeName.Text = P.Consignee : F.Txt_ConsigneePhone.Text = "03017654321"
@@ -466,24 +500,25 @@ Public Class TradesTests
 
     <Fact>
     Public Sub ShipmentIsAddedEditedFoundSearchedAndDeleted()
-        Scalar("delete from couriershipments")
-        Party(5621, 562, "Shop One")
-        Party(5571, 557, "Courier One")
-        Scalar("update customers set ref='7' where customer_id=5621")
-        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=5571")
+        Scalar("delete from couriershipments where shipper_id in (select customer_id from customers where vouchertype_id=562 and customer_name='Shop One')")
+        Dim Shop As Long = Party(562, "Shop One")
+        Dim Courier As Long = Party(557, "Courier One")
+        Scalar("update customers set ref='7' where customer_id=@p0", Shop)
+        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=@p0", Courier)
+        Dim Invoice As Long = CLng(Scalar("select ifnull(max(Invoice_No),0)+1 from couriershipments where vouchertype_id=502"))
         Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.Shipments", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Uploaded successfully", Output)
         Assert.Contains("BOOKED: True Consignment Booked", Output)
         Assert.Contains("SYNCED: Delivered", Output)
-        Assert.Equal("Paid", Scalar("select receipt_status from couriershipments"))
-        Assert.Equal(1, CInt(Scalar("select Invoice_No from couriershipments")))
+        Assert.Equal("Paid", Scalar("select receipt_status from couriershipments where shipper_id=@p0", Shop))
+        Assert.Equal(Invoice, CLng(Scalar("select Invoice_No from couriershipments where shipper_id=@p0", Shop)))
         Assert.Contains("FIRST: ORD-9001 Lahore", Output)
         Assert.Contains("FOUND: Sara fragile", Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments")))
-        Assert.Equal("ORD-9002", Scalar("select CollectPacket_Id from couriershipments"))
-        Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from couriershipments where shipper_id=@p0", Shop)))
+        Assert.Equal("ORD-9002", Scalar("select CollectPacket_Id from couriershipments where shipper_id=@p0", Shop))
+        Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments where shipper_id=@p0", Shop)))
     End Sub
     ' Issue 41 (1): the results scrolled right to their end (the scroll bar's thumb dragged), then
     ' Show Results pressed again.
@@ -504,9 +539,9 @@ Public Class TradesTests
 
     <Fact>
     Public Sub ShipmentResultsScrolledRightAreShownAgain()
-        Scalar("delete from couriershipments")
-        Party(5621, 562, "Shop One")
-        Party(5571, 557, "Courier One")
+        Scalar("delete from couriershipments where shipper_id in (select customer_id from customers where vouchertype_id=562 and customer_name='Shop One')")
+        Party(562, "Shop One")
+        Party(557, "Courier One")
         Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.ShipmentsScrolledRight", "quit")
         Assert.DoesNotContain("UNHANDLED", Output)
         Assert.Contains("RESULTS: 2", Output)
@@ -526,11 +561,11 @@ Public Class TradesTests
 
     <Fact>
     Public Sub StatusIsSyncedAfterTwoBookingsInOneRun()
-        Scalar("delete from couriershipments")
-        Party(5621, 562, "Shop One")
-        Party(5571, 557, "Courier One")
-        Scalar("update customers set ref='7' where customer_id=5621")
-        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=5571")
+        Scalar("delete from couriershipments where shipper_id in (select customer_id from customers where vouchertype_id=562 and customer_name='Shop One')")
+        Dim Shop As Long = Party(562, "Shop One")
+        Dim Courier As Long = Party(557, "Courier One")
+        Scalar("update customers set ref='7' where customer_id=@p0", Shop)
+        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=@p0", Courier)
         Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.TwoBookingsThenSync", "quit")
         Assert.DoesNotContain("Wt/Status Sync Error", Output)
         Assert.Contains("MSG: Status sync successfully", Output)
@@ -543,10 +578,10 @@ Public Class TradesTests
         Tap(F.Tb_Add)
         Console.WriteLine("IN SIGHT: " & InSight(F.FlowLayoutPanel1, F.Cmb_Technician1) & " " & InSight(F.FlowLayoutPanel1, F.Cmb_HowComplainSolved))
         Tap(F.Tb_Save)
-        For Each C In {New With {.Cust = "5513", .Nature = 5071, .Detail = "AC not starting"},
-                       New With {.Cust = "5514", .Nature = 5072, .Detail = "Fan noise"}}
+        For Each C In {New With {.Cust = "Customer A", .Nature = 5071, .Detail = "AC not starting"},
+                       New With {.Cust = "Customer B", .Nature = 5072, .Detail = "Fan noise"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_Customer.MyId = C.Cust : F.SlcMultiCombo_Customer.MyText = "Customer " & C.Cust
+            F.SlcMultiCombo_Customer.MyId = IdOf(C.Cust) : F.SlcMultiCombo_Customer.MyText = C.Cust
             Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
             Drop(F.Cmb_NatureOfComplain) : F.Cmb_NatureOfComplain.SelectedValue = C.Nature
             Drop(F.Cmb_Technician1) : Pick(F.Cmb_Technician1, "Tech One")
@@ -591,13 +626,13 @@ Public Class TradesTests
 
     <Fact>
     Public Sub ComplaintIsRegisteredRevertedVisitedSolvedAndQueuedForSms()
-        Scalar("delete from complain_m") : Scalar("delete from sms")
-        For Each P In {New With {.Id = 5513, .Name = "Customer A", .Cell = "03001112223"}, New With {.Id = 5514, .Name = "Customer B", .Cell = "03004445556"}}
-            Party(P.Id, 551, P.Name)
-            Scalar("update customers set building_id=5091, customer_cellno=@p1 where customer_id=@p0", P.Id, P.Cell)
+        Scalar("delete from complain_m where customer_id in (select customer_id from customers where vouchertype_id=551 and customer_name in ('Customer A','Customer B'))") : Scalar("delete from sms where number in ('03001112223','03004445556')")
+        For Each P In {New With {.Name = "Customer A", .Cell = "03001112223"}, New With {.Name = "Customer B", .Cell = "03004445556"}}
+            Scalar("update customers set building_id=5091, customer_cellno=@p1 where customer_id=@p0", Party(551, P.Name), P.Cell)
         Next
-        Party(5641, 564, "Tech One")
-        Party(5642, 564, "Tech Two")
+        Party(564, "Tech One")
+        Party(564, "Tech Two")
+        Dim A As String = IdOf("Customer A"), B As String = IdOf("Customer B")
         Dim Output As String = Run("login", "admin", "admin", "open", "Complaints", "call", "TradesTests.Complaints", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Select a customer", Output)
@@ -609,11 +644,11 @@ Public Class TradesTests
         Assert.Contains("CANCELLED: False True", Output)
         Assert.Contains("PANEL: True", Output)
         Assert.Contains("PANEL: False", Output)
-        Assert.Equal(2, CInt(Scalar("select count(*) from complain_m")))
-        Assert.Equal("call first", Scalar("select Remarks from complain_m where customer_id=5514"))
-        Assert.Equal(1, CInt(Scalar("select Visited from complain_m where customer_id=5513")))
-        Assert.Equal(1, CInt(Scalar("select Solved from complain_m where customer_id=5514")))
-        Assert.Equal(2, CInt(Scalar("select count(*) from sms")))
+        Assert.Equal(2, CInt(Scalar("select count(*) from complain_m where customer_id in (@p0,@p1)", A, B)))
+        Assert.Equal("call first", Scalar("select Remarks from complain_m where customer_id=@p0", B))
+        Assert.Equal(1, CInt(Scalar("select Visited from complain_m where customer_id=@p0", A)))
+        Assert.Equal(1, CInt(Scalar("select Solved from complain_m where customer_id=@p0", B)))
+        Assert.Equal(2, CInt(Scalar("select count(*) from sms where number in ('03001112223','03004445556')")))
     End Sub
     ' ---- A courier's API account on the customer screen (issue 28) ----
     Public Shared Sub ShowApiPanel()
@@ -649,7 +684,7 @@ Public Class TradesTests
         Tap(F.Tb_Save)
         For Each T In {New With {.No = "T-100", .Cost = "1000", .Freight = "100"}, New With {.No = "T-200", .Cost = "2000", .Freight = "300"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+            F.SlcMultiCombo_Customer.MyId = IdOf("Party One") : F.SlcMultiCombo_Customer.MyText = "Party One"
             F.Txt_TenderNo.Text = T.No : F.Txt_Ref.Text = "F-" & T.No : F.Txt_ItemDetail.Text = "Pumps"
             F.Txt_EstiCost.Text = T.Cost : F.Txt_EstiFreight.Text = T.Freight : F.Txt_ForexRate.Text = "280"
             F.Txt_CustomValuation.Text = "300000" : F.Txt_CustomDuty.Text = "30000" : F.Txt_SalesTax.Text = "54000"
@@ -680,8 +715,9 @@ Public Class TradesTests
 
     <Fact>
     Public Sub TenderIsEnteredCostedFoundPrintedAndDeleted()
-        Scalar("delete from tenders") : Scalar("delete from tenders_pic")
-        Party(5511, 551, "Party One")
+        Scalar("delete from tenders_pic where tender_id in (select tender_id from tenders where tender_no in ('T-100','T-200'))") : Scalar("delete from tenders where tender_no in ('T-100','T-200')")
+        Party(551, "Party One")
+        Dim First As Long = NextId("tenders", "tender_id")
         Dim File As String = AttachmentFile()
         Dim Output As String = Run("login", "admin", "admin", "open", "Tenders", "call", "TradesTests.Tenders", "quit")
         Assert.DoesNotContain("ERROR:", Output)
@@ -691,14 +727,14 @@ Public Class TradesTests
         Assert.Contains("NEXT: T-200 revised", Output)
         Assert.Contains("FOUND: T-100", Output)
         Assert.Contains("PICS IN SIGHT: True", Output)
-        Assert.Contains("REPORT: Dsr_Tender | {tenders.tender_id} = 1", Output)
+        Assert.Contains("REPORT: Dsr_Tender | {tenders.tender_id} = " & First, Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from tenders")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from tenders where tender_no in ('T-100','T-200')")))
         Assert.Equal(728000D, CDec(Scalar("select LandedCost from tenders where tender_no='T-200'")))
         Assert.Contains("ATTACHMENTS: True 1", Output)
         Assert.Contains("PICTURE ON FTP: True", Output)
         Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
-        Assert.Equal(0, CInt(Scalar("select count(*) from tenders_pic")))
+        Assert.Equal(0, CInt(Scalar("select count(*) from tenders_pic where tender_id>=@p0", First)))
     End Sub
     ' ---- Vehicle calibration charts (issue 18 job 5) ----
     Public Shared Sub CalibrationCharts()
@@ -707,9 +743,9 @@ Public Class TradesTests
         Tap(F.Tb_Add)
         F.Txt_Calibration_Ref.Text = "C-1"
         Tap(F.Tb_Save)
-        For Each C In {New With {.Vehicle = "5101", .Ref = "C-1", .Capacity = "40000"}, New With {.Vehicle = "5102", .Ref = "C-2", .Capacity = "25000"}}
+        For Each C In {New With {.Vehicle = "TLA-101", .Ref = "C-1", .Capacity = "40000"}, New With {.Vehicle = "TLB-202", .Ref = "C-2", .Capacity = "25000"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_Vehicle.MyId = C.Vehicle : F.SlcMultiCombo_Vehicle.MyText = "Vehicle " & C.Vehicle
+            F.SlcMultiCombo_Vehicle.MyId = IdOf(C.Vehicle) : F.SlcMultiCombo_Vehicle.MyText = "Vehicle " & C.Vehicle
             Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
             F.Txt_Calibration_Ref.Text = C.Ref : F.Txt_Calibration_At.Text = "Depot"
             F.Txt_calibrated_capacity.Text = C.Capacity : F.Txt_length_of_tank.Text = "9.5"
@@ -734,11 +770,18 @@ Public Class TradesTests
         Tap(F.Tb_Delete)
     End Sub
 
+    ' Two vehicles for the charts, numbered as the program numbers vehicles (an earlier run's go
+    ' first, with their charts); each id kept for the child runs (IdOf).
+    Private Shared Sub MakeVehicles()
+        Scalar("delete from veh_calibration_chart where Calibration_Ref in ('C-1','C-2')")
+        Scalar("delete from vehicle where Reg in ('TLA-101','TLB-202')")
+        Dim Id As Long = NextId("vehicle", "Vehicle_Id")
+        Scalar("insert into vehicle (Vehicle_Id, Reg, Make, Model, company_id, fiscalyear_id) values (@p0, 'TLA-101', 'Hino', '2020', 1, 1), (@p1, 'TLB-202', 'Isuzu', '2021', 1, 1)", Keep("TLA-101", Id), Keep("TLB-202", Id + 1))
+    End Sub
+
     <Fact>
     Public Sub CalibrationChartIsEnteredRevertedBrowsedFoundAndDeleted()
-        Scalar("delete from veh_calibration_chart")
-        Scalar("delete from vehicle where Vehicle_Id in (5101, 5102)")
-        Scalar("insert into vehicle (Vehicle_Id, Reg, Make, Model, company_id, fiscalyear_id) values (5101, 'TLA-101', 'Hino', '2020', 1, 1), (5102, 'TLB-202', 'Isuzu', '2021', 1, 1)")
+        MakeVehicles()
         Dim Output As String = Run("login", "admin", "admin", "open", "Vehicle Calibration Charts", "call", "TradesTests.CalibrationCharts", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Invalid Data", Output)
@@ -746,15 +789,15 @@ Public Class TradesTests
         Assert.Contains("LAST: C-2 TLB-202 Isuzu 2021", Output)
         Assert.Contains("FOUND: C-1 V-9", Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from veh_calibration_chart")))
-        Assert.Equal("C-2", Scalar("select Calibration_Ref from veh_calibration_chart"))
+        Assert.Equal(1, CInt(Scalar("select count(*) from veh_calibration_chart where Calibration_Ref in ('C-1','C-2')")))
+        Assert.Equal("C-2", Scalar("select Calibration_Ref from veh_calibration_chart where Calibration_Ref in ('C-1','C-2')"))
     End Sub
     ' Two charts; the first edited and saved, then Move Last and Delete: the last chart goes (issue 35: 5).
     Public Shared Sub EditThenDeleteLast()
         Dim F As Frm_Veh_CalibrationChart = Screen(Of Frm_Veh_CalibrationChart)()
-        For Each C In {New With {.Vehicle = "5101", .Ref = "C-1"}, New With {.Vehicle = "5102", .Ref = "C-2"}}
+        For Each C In {New With {.Vehicle = "TLA-101", .Ref = "C-1"}, New With {.Vehicle = "TLB-202", .Ref = "C-2"}}
             Tap(F.Tb_Add)
-            F.SlcMultiCombo_Vehicle.MyId = C.Vehicle : F.SlcMultiCombo_Vehicle.MyText = "Vehicle " & C.Vehicle
+            F.SlcMultiCombo_Vehicle.MyId = IdOf(C.Vehicle) : F.SlcMultiCombo_Vehicle.MyText = "Vehicle " & C.Vehicle
             Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
             F.Txt_Calibration_Ref.Text = C.Ref
             Tap(F.Tb_Save)
@@ -770,12 +813,10 @@ Public Class TradesTests
 
     <Fact>
     Public Sub MoveLastAfterSavingAnEditShowsTheLastChart()
-        Scalar("delete from veh_calibration_chart")
-        Scalar("delete from vehicle where Vehicle_Id in (5101, 5102)")
-        Scalar("insert into vehicle (Vehicle_Id, Reg, Make, Model, company_id, fiscalyear_id) values (5101, 'TLA-101', 'Hino', '2020', 1, 1), (5102, 'TLB-202', 'Isuzu', '2021', 1, 1)")
+        MakeVehicles()
         Dim Output As String = Run("login", "admin", "admin", "open", "Vehicle Calibration Charts", "call", "TradesTests.EditThenDeleteLast", "quit")
         Assert.Contains("LAST: C-2", Output)
-        Assert.Equal("C-1", Scalar("select Calibration_Ref from veh_calibration_chart"))
+        Assert.Equal("C-1", Scalar("select Calibration_Ref from veh_calibration_chart where Calibration_Ref in ('C-1','C-2')"))
     End Sub
     ' ---- Vehicles (issue 18 job 4) ----
     Public Shared Sub Vehicles()
@@ -806,27 +847,27 @@ Public Class TradesTests
 
     <Fact>
     Public Sub VehicleIsAddedEditedBrowsedAndDeleted()
-        Scalar("delete from vehicle")
+        Scalar("delete from vehicle where Reg in ('TLA-101','TLB-202')")
         Dim Output As String = Run("login", "admin", "admin", "open", "Vehicles", "call", "TradesTests.Vehicles", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Invalid Data", Output)
         Assert.Contains("FIRST: TLA-101", Output)
         Assert.Contains("NEXT: TLB-202 Fleet Co.", Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from vehicle")))
-        Assert.Equal("Isuzu", Scalar("select Make from vehicle"))
+        Assert.Equal(1, CInt(Scalar("select count(*) from vehicle where Reg in ('TLA-101','TLB-202')")))
+        Assert.Equal("Isuzu", Scalar("select Make from vehicle where Reg in ('TLA-101','TLB-202')"))
     End Sub
     ' ---- Beam inward (issue 18 job 3) ----
     Public Shared Sub BeamInward()
         Dim F As Frm_BeamInward = Screen(Of Frm_BeamInward)()
         ' Without a beam the inward is refused.
         Tap(F.Tb_Add)
-        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
         Tap(F.Tb_Save)
-        For Each B In {New With {.Beam = "5671", .Width = "72", .Weight = "310.5", .Qty = "2"}, New With {.Beam = "5672", .Width = "60", .Weight = "280", .Qty = "3"}}
+        For Each B In {New With {.Beam = "Beam 72in", .Width = "72", .Weight = "310.5", .Qty = "2"}, New With {.Beam = "Beam 60in", .Width = "60", .Weight = "280", .Qty = "3"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
-            F.SlcMultiCombo_Beam.MyId = B.Beam : F.SlcMultiCombo_Beam.MyText = "Beam " & B.Beam
+            F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_Beam.MyId = IdOf(B.Beam) : F.SlcMultiCombo_Beam.MyText = B.Beam
             F.Txt_BeamWidth.Text = B.Width : F.Txt_BeamWeight.Text = B.Weight : F.Txt_BeamQty.Text = B.Qty
             Tap(F.Tb_Save)
         Next
@@ -849,31 +890,31 @@ Public Class TradesTests
 
     <Fact>
     Public Sub BeamInwardIsAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from beaminward")
-        Party(5511, 551, "Party One")
-        Scalar("delete from items where item_id in (5671, 5672)")
-        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5671, 'Beam 72in', 1, 1, 567, 1, 1), (5672, 'Beam 60in', 1, 1, 567, 1, 1)")
+        Scalar("delete from beaminward where party_id" & OfParties)
+        Party(551, "Party One")
+        Items(567, "Beam 72in", "Beam 60in")
+        Dim First As Long = NextId("beaminward", "beaminward_id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Beam Inward", "call", "TradesTests.BeamInward", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("FIRST: 72.0000 Beam 72in", Output)
         Assert.Contains("FOUND: 4.0000", Output)
-        Assert.Contains("REPORT: Dsr_BeamInward | {beaminward.beaminward_id} = 2", Output)
+        Assert.Contains("REPORT: Dsr_BeamInward | {beaminward.beaminward_id} = " & First + 1, Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from beaminward")))
-        Assert.Equal(72D, CDec(Scalar("select beam_width from beaminward")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from beaminward where party_id" & OfParties)))
+        Assert.Equal(72D, CDec(Scalar("select beam_width from beaminward where party_id" & OfParties)))
     End Sub
     ' ---- Yarn inward (issue 18 job 3) ----
     Public Shared Sub YarnInward()
         Dim F As Frm_YarnInward = Screen(Of Frm_YarnInward)()
         ' Without a yarn count the inward is refused.
         Tap(F.Tb_Add)
-        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
         Tap(F.Tb_Save)
-        For Each Y In {New With {.Yarn = "5681", .Cone = "1.5", .Packing = "24", .Bags = "10"}, New With {.Yarn = "5682", .Cone = "2", .Packing = "20", .Bags = "5"}}
+        For Each Y In {New With {.Yarn = "20s Cotton", .Cone = "1.5", .Packing = "24", .Bags = "10"}, New With {.Yarn = "30s Cotton", .Cone = "2", .Packing = "20", .Bags = "5"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
-            F.SlcMultiCombo_YarnCount.MyId = Y.Yarn : F.SlcMultiCombo_YarnCount.MyText = "Yarn " & Y.Yarn
+            F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_YarnCount.MyId = IdOf(Y.Yarn) : F.SlcMultiCombo_YarnCount.MyText = Y.Yarn
             F.SlcMultiCombo_YarnBrand.MyId = "5101" : F.SlcMultiCombo_YarnBrand.MyText = "Kohinoor"
             F.Cmb_Unit.SelectedIndex = 0
             F.Txt_ConeWt.Text = Y.Cone : F.Txt_BagPacking.Text = Y.Packing : F.Txt_Bags.Text = Y.Bags
@@ -899,33 +940,33 @@ Public Class TradesTests
 
     <Fact>
     Public Sub YarnInwardIsWeighedAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from yarninward")
-        Party(5511, 551, "Party One")
-        Scalar("delete from items where item_id in (5681, 5682)")
-        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5681, '20s Cotton', 1, 1, 568, 1, 1), (5682, '30s Cotton', 1, 1, 568, 1, 1)")
+        Scalar("delete from yarninward where party_id" & OfParties)
+        Party(551, "Party One")
+        Items(568, "20s Cotton", "30s Cotton")
+        Dim First As Long = NextId("yarninward", "yarninward_id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Yarn Inward", "call", "TradesTests.YarnInward", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("TOTAL: 360", Output)
         Assert.Contains("FIRST: 10.0000 Kohinoor", Output)
         Assert.Contains("FOUND: 240", Output)
-        Assert.Contains("REPORT: Dsr_YarnInward | {yarninward.yarninward_id} = 2", Output)
+        Assert.Contains("REPORT: Dsr_YarnInward | {yarninward.yarninward_id} = " & First + 1, Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from yarninward")))
-        Assert.Equal(360D, CDec(Scalar("select total_weight from yarninward")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from yarninward where party_id" & OfParties)))
+        Assert.Equal(360D, CDec(Scalar("select total_weight from yarninward where party_id" & OfParties)))
     End Sub
     ' ---- Sizing work orders (issue 18 job 2) ----
     Public Shared Sub SizingWorkOrders()
         Dim F As Frm_SizingWorkOrder = Screen(Of Frm_SizingWorkOrder)()
         ' Without a beam stock the order is refused.
         Tap(F.Tb_Add)
-        F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
+        F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
         Tap(F.Tb_Save)
         For Each W In {New With {.Length = "1200", .Ends = "3600"}, New With {.Length = "1500", .Ends = "4200"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
-            F.SlcMultiCombo_BeamStock.MyId = "1" : F.SlcMultiCombo_BeamStock.MyText = "Beam 1"
-            F.SlcMultiCombo_YarnStock.MyId = "1" : F.SlcMultiCombo_YarnStock.MyText = "Yarn 1"
+            F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_BeamStock.MyId = IdOf("beaminward") : F.SlcMultiCombo_BeamStock.MyText = "Beam 1"
+            F.SlcMultiCombo_YarnStock.MyId = IdOf("yarninward") : F.SlcMultiCombo_YarnStock.MyText = "Yarn 1"
             F.Txt_SizingLength.Text = W.Length : F.Txt_SizingEnds.Text = W.Ends : F.Txt_SizingWidth.Text = "72" : F.Txt_BeamQty.Text = "2"
             Tap(F.Tb_Save)
         Next
@@ -948,20 +989,20 @@ Public Class TradesTests
 
     <Fact>
     Public Sub SizingWorkOrderIsAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from sizingworkorder") : Scalar("delete from beaminward") : Scalar("delete from yarninward")
-        Party(5511, 551, "Party One")
-        Scalar("delete from items where item_id in (5671, 5681)")
-        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5671, 'Beam 72in', 1, 1, 567, 1, 1), (5681, '20s Cotton', 1, 1, 568, 1, 1)")
-        Scalar("insert into beaminward (beaminward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, beam_id, beam_qty) values (1, 509, 1, 1, 1, 5511, 5671, 2)")
-        Scalar("insert into yarninward (yarninward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, yarn_id, bags) values (1, 508, 1, 1, 1, 5511, 5681, 10)")
+        Scalar("delete from sizingworkorder where party_id" & OfParties) : Scalar("delete from beaminward where party_id" & OfParties) : Scalar("delete from yarninward where party_id" & OfParties)
+        Dim One As Long = Party(551, "Party One")
+        Items(567, "Beam 72in") : Items(568, "20s Cotton")
+        Scalar("insert into beaminward (beaminward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, beam_id, beam_qty) select @p0, 509, ifnull(max(display_id),0)+1, 1, 1, @p1, @p2, 2 from beaminward where vouchertype_id=509", Keep("beaminward", NextId("beaminward", "beaminward_id")), One, IdOf("Beam 72in"))
+        Scalar("insert into yarninward (yarninward_id, vouchertype_id, display_id, fiscalyear_id, company_id, party_id, yarn_id, bags) select @p0, 508, ifnull(max(display_id),0)+1, 1, 1, @p1, @p2, 10 from yarninward where vouchertype_id=508", Keep("yarninward", NextId("yarninward", "yarninward_id")), One, IdOf("20s Cotton"))
+        Dim First As Long = NextId("sizingworkorder", "sizingworkorder_id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sizing Work Orders", "call", "TradesTests.SizingWorkOrders", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("FIRST: 3600.0000 | 1 Beam 72in | 1 20s Cotton", Output)
         Assert.Contains("FOUND: 3.0000", Output)
-        Assert.Contains("REPORT: Dsr_SizingWorkOrder | {sizingworkorder.sizingworkorder_id} = 2", Output)
+        Assert.Contains("REPORT: Dsr_SizingWorkOrder | {sizingworkorder.sizingworkorder_id} = " & First + 1, Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from sizingworkorder")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from sizingworkorder where party_id=@p0", One)))
     End Sub
     ' ---- Sizing orders (issue 18 job 1) ----
     Public Shared Sub SizingOrders()
@@ -971,7 +1012,7 @@ Public Class TradesTests
         Tap(F.Tb_Save)
         For Each O In {New With {.Quality = "Poplin", .Ends = "3600", .Weight = "450"}, New With {.Quality = "Lawn", .Ends = "4800", .Weight = "520"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
-            F.SlcMultiCombo_Customer.MyId = "5511" : F.SlcMultiCombo_Customer.MyText = "Party One"
+            F.SlcMultiCombo_Customer.MyId = IdOf("Party One") : F.SlcMultiCombo_Customer.MyText = "Party One"
             F.Txt_RequiredQuality.Text = O.Quality : F.Txt_Ends.Text = O.Ends
             F.SlcMultiCombo_YarnBrand.MyId = "5101" : F.SlcMultiCombo_YarnBrand.MyText = "Kohinoor"
             F.SlcMultiCombo_YarnCount.MyId = "5111" : F.SlcMultiCombo_YarnCount.MyText = "20s"
@@ -998,17 +1039,18 @@ Public Class TradesTests
 
     <Fact>
     Public Sub SizingOrderIsAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from sizingorder")
-        Party(5511, 551, "Party One")
+        Scalar("delete from sizingorder where customer_id" & OfParties)
+        Dim One As Long = Party(551, "Party One")
+        Dim First As Long = NextId("sizingorder", "sizingorder_id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Sizing Orders", "call", "TradesTests.SizingOrders", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("FIRST: Poplin 20s 450.0000", Output)
         Assert.Contains("FOUND: Lawn urgent", Output)
-        Assert.Contains("REPORT: Dsr_SizingOrder | {sizingorder.sizingorder_id} = 2", Output)
+        Assert.Contains("REPORT: Dsr_SizingOrder | {sizingorder.sizingorder_id} = " & First + 1, Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from sizingorder")))
-        Assert.Equal("Poplin", Scalar("select RequiredQuality from sizingorder"))
+        Assert.Equal(1, CInt(Scalar("select count(*) from sizingorder where customer_id=@p0", One)))
+        Assert.Equal("Poplin", Scalar("select RequiredQuality from sizingorder where customer_id=@p0", One))
     End Sub
     ' Issue 35 (1): the entry's second column and the list's Show Results are in sight.
     Public Shared Sub SizingOrderColumns()
@@ -1056,8 +1098,8 @@ Public Class TradesTests
         Dim F As Frm_StockTransferRice = Screen(Of Frm_StockTransferRice)()
         For Each T In {New With {.Bags = "100", .Packing = "50", .Bardana = "20"}, New With {.Bags = "40", .Packing = "25", .Bardana = "8"}}
             Tap(F.Tb_Add)
-            F.SlcMultiCombo_Article.MyId = "5751" : F.SlcMultiCombo_Article.MyText = "Super Basmati"
-            F.SlcMultiCombo_BagType.MyId = "5761" : F.SlcMultiCombo_BagType.MyText = "PP Bag"
+            F.SlcMultiCombo_Article.MyId = IdOf("Super Basmati") : F.SlcMultiCombo_Article.MyText = "Super Basmati"
+            F.SlcMultiCombo_BagType.MyId = IdOf("PP Bag") : F.SlcMultiCombo_BagType.MyText = "PP Bag"
             Pick(F.Cmb_Crop, "Crop 2026") : Pick(F.Cmb_Brand, "Golden")
             Pick(F.Cmb_LocationFrom, "Godown One") : Pick(F.Cmb_LocationTo, "Godown Two")
             F.Txt_Bags.Text = T.Bags : F.Txt_BagPacking.Text = T.Packing : F.Txt_BardanaWeight.Text = T.Bardana
@@ -1083,18 +1125,18 @@ Public Class TradesTests
 
     <Fact>
     Public Sub RiceStockTransferIsAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from transferrice")
-        Scalar("delete from items where item_id in (5751, 5761)")
-        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5761, 'PP Bag', 1, 1, 576, 1, 1)")
+        Scalar("delete from transferrice where emptybag_articleid in (select item_id from items where VoucherType_Id=576 and item_name='PP Bag')")
+        Items(575, "Super Basmati") : Items(576, "PP Bag")
+        Dim First As Long = NextId("transferrice", "transferrice_Id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Rice Stock Transfer", "call", "TradesTests.RiceStockTransfer", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("WEIGHTS: 5,000.00 4,980.00", Output)
         Assert.Contains("FIRST: 100.0000 Godown Two", Output)
         Assert.Contains("FOUND: 1250.0000", Output)
-        Assert.Contains("REPORT: Dsr_StockTransferRice | {transferrice.transferrice_Id} = 2", Output)
+        Assert.Contains("REPORT: Dsr_StockTransferRice | {transferrice.transferrice_Id} = " & First + 1, Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from transferrice")))
-        Assert.Equal(4980D, CDec(Scalar("select net_wt from transferrice")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from transferrice where transferrice_Id>=@p0", First)))
+        Assert.Equal(4980D, CDec(Scalar("select net_wt from transferrice where transferrice_Id>=@p0", First)))
     End Sub
     ' ---- Rice purchase (issue 19 job 1) ----
     Public Shared Sub RicePurchase()
@@ -1105,10 +1147,10 @@ Public Class TradesTests
         For Each P In {New With {.Gp = "GP-1", .Bags = "100", .Gross = "8050", .Rate = "3500"}, New With {.Gp = "GP-2", .Bags = "50", .Gross = "4025", .Rate = "3600"}}
             If Not F.Tb_Save.Visible Then Tap(F.Tb_Add)
             F.Txt_GpNo.Text = P.Gp : F.Txt_VehicleNo.Text = "TLA-101"
-            F.SlcMultiCombo_Party.MyId = "5511" : F.SlcMultiCombo_Party.MyText = "Party One"
-            F.SlcMultiCombo_CommissionAgent.MyId = "5781" : F.SlcMultiCombo_CommissionAgent.MyText = "Agent"
-            F.SlcMultiCombo_Article.MyId = "5751" : F.SlcMultiCombo_Article.MyText = "Super Basmati"
-            F.SlcMultiCombo_BagType.MyId = "5761" : F.SlcMultiCombo_BagType.MyText = "PP Bag"
+            F.SlcMultiCombo_Party.MyId = IdOf("Party One") : F.SlcMultiCombo_Party.MyText = "Party One"
+            F.SlcMultiCombo_CommissionAgent.MyId = IdOf("Agent") : F.SlcMultiCombo_CommissionAgent.MyText = "Agent"
+            F.SlcMultiCombo_Article.MyId = IdOf("Super Basmati") : F.SlcMultiCombo_Article.MyText = "Super Basmati"
+            F.SlcMultiCombo_BagType.MyId = IdOf("PP Bag") : F.SlcMultiCombo_BagType.MyText = "PP Bag"
             Pick(F.Cmb_CropYear, "Crop 2026") : Pick(F.Cmb_Location, "Godown One") : Pick(F.Cmb_Brand, "Golden")
             F.Txt_Bags.Text = P.Bags : F.Txt_GrossWeight.Text = P.Gross : F.Txt_BagWeight.Text = "0.5"
             F.Txt_ArticleRate.Text = P.Rate : F.Txt_BagRate.Text = "40"
@@ -1126,7 +1168,7 @@ Public Class TradesTests
         Tap(F.Tb_find)
         Console.WriteLine("FOUND: " & F.Txt_GpNo.Text & " " & F.Txt_Remarks.Text)
         Attachments(F.Grd_Pics, F.Tb_PicsAdd, F.Tb_PicsDownload, F.Tb_PicsDelete)
-        Dim Picture As String = "/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from purchaserice_pic")
+        Dim Picture As String = "/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from purchaserice_pic where purchaserice_id=@p0", F.Txt_Id.Text)
         Console.WriteLine("PICTURE ON FTP: " & IO.File.Exists(Picture))
         Tap(F.Tb_Print)
         Console.WriteLine("REPORT: " & Report())
@@ -1139,27 +1181,27 @@ Public Class TradesTests
 
     <Fact>
     Public Sub RicePurchaseIsWeighedAddedEditedFoundPrintedAndDeleted()
-        Scalar("delete from purchaserice") : Scalar("delete from purchaserice_pic")
+        Scalar("delete from purchaserice_pic where purchaserice_id in (select purchaserice_id from purchaserice where supplier_id" & OfParties & ")") : Scalar("delete from purchaserice where supplier_id" & OfParties)
         Dim File As String = AttachmentFile()
-        Party(5511, 551, "Party One")
-        Party(5781, 578, "Agent")
-        Scalar("delete from items where item_id in (5751, 5761)")
-        Scalar("insert into items (item_id, item_name, ispostable, active, VoucherType_Id, fiscalyear_id, companies_id) values (5751, 'Super Basmati', 1, 1, 575, 1, 1), (5761, 'PP Bag', 1, 1, 576, 1, 1)")
+        Party(551, "Party One")
+        Party(578, "Agent")
+        Items(575, "Super Basmati") : Items(576, "PP Bag")
+        Dim First As Long = NextId("purchaserice", "purchaserice_id")
         Dim Output As String = Run("login", "admin", "admin", "open", "Rice Purchase", "call", "TradesTests.RicePurchase", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("WEIGHTS: 8,000.00 | 200.000 | 700,000.00 | 704,000.00", Output)
         Assert.Contains("FIRST: GP-1 Godown One Super Basmati", Output)
         Assert.Contains("FOUND: GP-2 moist", Output)
-        Assert.Contains("REPORT: Dsr_PurchaseRice | {purchaserice.purchaserice_id} = 2", Output)
+        Assert.Contains("REPORT: Dsr_PurchaseRice | {purchaserice.purchaserice_id} = " & First + 1, Output)
         Assert.Contains("RESULTS: 2", Output)
-        Assert.Equal(1, CInt(Scalar("select count(*) from purchaserice")))
-        Assert.Equal(8000D, CDec(Scalar("select net_weight from purchaserice")))
+        Assert.Equal(1, CInt(Scalar("select count(*) from purchaserice where purchaserice_id>=@p0", First)))
+        Assert.Equal(8000D, CDec(Scalar("select net_weight from purchaserice where purchaserice_id>=@p0", First)))
         ' The purchase shown (GP-2) is deleted with its picture (row and file).
         Assert.Contains("ATTACHMENTS: True 1", Output)
         Assert.Contains("PICTURE ON FTP: True", Output)
         Assert.Contains("PICTURE AFTER DELETE: False", Output)
         Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
-        Assert.Equal(0, CInt(Scalar("select count(*) from purchaserice_pic")))
+        Assert.Equal(0, CInt(Scalar("select count(*) from purchaserice_pic where purchaserice_id>=@p0", First)))
     End Sub
 End Class
