@@ -3,6 +3,14 @@ Imports DORNEMEX.Tests.RiceTests
 
 ' Issue 19, job 2: rice processing (Frm_ProcessingRice and its line dialogs).
 Public Class Rice3Tests
+    Implements IDisposable
+    Private Const Articles As String = "(select item_id from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Rice Bran', 'Paddy'))"
+
+    ' The paddy purchases and transfers of these articles go after the test: the Rice Purchase
+    ' screen of another test browses every purchase of its type.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Scalar("delete from purchaserice where article_id in " & Articles & "; delete from transferrice where article_id in " & Articles)
+    End Sub
 
     Private Shared Sub DoubleClick(ByVal Grid As DataGridView, ByVal Row As Integer)
         Grid.CurrentCell = Grid.Rows(Row).Cells.Cast(Of DataGridViewCell).First(Function(C) C.Visible)
@@ -15,7 +23,6 @@ Public Class Rice3Tests
     ' first, with the purchases and transfers of these articles. The processing and rice order tables
     ' hold only what the rice tests (here and RiceTests) write, so they are emptied whole.
     Public Shared Function Lookups() As Long
-        Const Articles As String = "(select item_id from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Rice Bran', 'Paddy'))"
         Scalar("delete from purchaserice where article_id in " & Articles & "; delete from transferrice where article_id in " & Articles)
         Scalar("delete from coa where coa_id in (select customer_coaid from customers where vouchertype_id=579 and customer_name='Mill Contractor')")
         Scalar("delete from customers where vouchertype_id=551 and customer_name='Party One' or vouchertype_id=579 and customer_name='Mill Contractor'")
