@@ -311,13 +311,14 @@ Public Class Customers3Tests
         Try
             Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Customers3Tests.SchemeInvoice", "quit")
             Assert.Contains("SAVED: id=" & Invoice & " ", Output)
+            ' Widget 10 x 120 = 1200: 5% = 60, 4% of 1140 = 46 (no decimals), 2% of 1094 = 22; gadget
+            ' 2 x 60 = 120: 5% = 6 only.
+            Assert.Equal("-60.0000/-46.0000/-22.0000/-1072.0000,-6.0000/0.0000/0.0000/-114.0000", Scalar("select group_concat(concat(tradeoffer,'/',DistDiscount,'/',SoleDiscount,'/',amount) order by seq_id) from saletax_d where saletaxm_id=@p0", Invoice))
         Finally
             Scalar("update vouchertype_trans set TO_Active=0, distdisc_Active=0, soledisc_Active=0 where vouchertype_id=200")
             Scalar("delete from transallowance_cust where TransAllowance_Id between @p0 and @p0+3; delete from transallowance_item where TransAllowance_Id between @p0 and @p0+3; delete from transallowance where TransAllowance_Id between @p0 and @p0+3", Id)
+            Invoice4Tests.DropData()
         End Try
-        ' Widget 10 x 120 = 1200: 5% = 60, 4% of 1140 = 46 (no decimals), 2% of 1094 = 22; gadget
-        ' 2 x 60 = 120: 5% = 6 only.
-        Assert.Equal("-60.0000/-46.0000/-22.0000/-1072.0000,-6.0000/0.0000/0.0000/-114.0000", Scalar("select group_concat(concat(tradeoffer,'/',DistDiscount,'/',SoleDiscount,'/',amount) order by seq_id) from saletax_d where saletaxm_id=@p0", Invoice))
     End Sub
 
     <Fact>

@@ -4,27 +4,14 @@ Imports System.Reflection
 ' types (Sale Invoice 200, Purchase Invoice 201, Delivery Note 202), run as a user would, on a
 ' customer, a supplier and two items made here.
 Public Class Invoice4Tests
+    Implements IDisposable
     ' A customer, a supplier, two items (Pcs, and Box of 12) and their ledger accounts (the sales side
     ' goes to the seed's Sales account, 9602). Their ids, and the id and number the next invoice takes,
     ' are kept here; an earlier run's rows (found by these names) go first, with their invoices and postings.
     Public Shared Alpha, Beta, CashCoa, AlphaCoa, BetaCoa, Widget, Gadget, WidgetPcs, WidgetBox, GadgetPcs, FirstId, FirstNo As Long
     Public Shared Sub MakeData()
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Scalar("create temporary table c select customer_id from customers where customer_name in ('Inv4 Alpha Stores','Inv4 Beta Mills'); " &
-               "create temporary table a select coa_id from coa where coa_name in ('Inv4 Cash','Inv4 Alpha Stores','Inv4 Beta Mills'); " &
-               "create temporary table i select item_id from items where item_name in ('Inv4 Widget','Inv4 Gadget'); " &
-               "create temporary table m select saletaxm_id from saletax_m where Customer_id in (select customer_id from c); " &
-               "delete from saletax_d_jobs where saletaxd_id in (select saletaxd_id from saletax_d where saletaxm_id in (select saletaxm_id from m)); " &
-               "delete from saletax_m_settlement where saletaxm_id in (select saletaxm_id from m); " &
-               "delete from financials where coa_id in (select coa_id from a) or vouchertype_id in (200,201,202) and m_id in (select saletaxm_id from m); " &
-               "delete from stocks where item_id in (select item_id from i); " &
-               "delete from saletax_d where saletaxm_id in (select saletaxm_id from m); delete from saletax_m where saletaxm_id in (select saletaxm_id from m); " &
-               "delete from vouchers_m where voucher_id in (select voucher_id from vouchers_d where coa_id in (select coa_id from a)); delete from vouchers_d where coa_id in (select coa_id from a); " &
-               "delete from books where coa_id in (select coa_id from a); " &
-               "delete from items_unit_scancodes where itemunit_id in (select itemunit_id from items_unit where item_id in (select item_id from i)); " &
-               "delete from items_sizes where item_id in (select item_id from i); delete from items_colors where item_id in (select item_id from i); " &
-               "delete from items_unit where item_id in (select item_id from i); delete from items where item_id in (select item_id from i); " &
-               "delete from customers where customer_id in (select customer_id from c); delete from coa where coa_id in (select coa_id from a)")
+        DropData()
         CashCoa = NextId("coa", "coa_id") : AlphaCoa = CashCoa + 1 : BetaCoa = CashCoa + 2
         Scalar("insert into coa (coa_id, coa_name, companies_id, fiscalyear_id) values (@p0,'Inv4 Cash',1,1),(@p1,'Inv4 Alpha Stores',1,1),(@p2,'Inv4 Beta Mills',1,1)", CashCoa, AlphaCoa, BetaCoa)
         Alpha = NextId("customers", "customer_id") : Beta = Alpha + 1
@@ -39,6 +26,31 @@ Public Class Invoice4Tests
                "(@p2,@p0,'1','Pcs',1,'1',0,100,120,70,'1'),(@p3,@p0,'2','Box',1,'12',@p2,1200,1440,840,'12'),(@p4,@p1,'1','Pcs',1,'1',0,50,60,30,'1')", Widget, Gadget, WidgetPcs, WidgetBox, GadgetPcs)
         FirstId = NextId("saletax_m", "saletaxm_id")
         FirstNo = NextNo(200)
+    End Sub
+
+    ' This class's customers, items, accounts and their invoices, found by their names: an earlier
+    ' run's go before each test, and each test's go after it, so that the lists other tests open
+    ' hold only their own rows.
+    Public Shared Sub DropData()
+        Scalar("drop temporary table if exists c, a, i, m; create temporary table c select customer_id from customers where customer_name in ('Inv4 Alpha Stores','Inv4 Beta Mills'); " &
+               "create temporary table a select coa_id from coa where coa_name in ('Inv4 Cash','Inv4 Alpha Stores','Inv4 Beta Mills'); " &
+               "create temporary table i select item_id from items where item_name in ('Inv4 Widget','Inv4 Gadget'); " &
+               "create temporary table m select saletaxm_id from saletax_m where Customer_id in (select customer_id from c); " &
+               "delete from saletax_d_jobs where saletaxd_id in (select saletaxd_id from saletax_d where saletaxm_id in (select saletaxm_id from m)); " &
+               "delete from saletax_m_settlement where saletaxm_id in (select saletaxm_id from m); " &
+               "delete from financials where coa_id in (select coa_id from a) or vouchertype_id in (200,201,202) and m_id in (select saletaxm_id from m); " &
+               "delete from stocks where item_id in (select item_id from i); " &
+               "delete from saletax_d where saletaxm_id in (select saletaxm_id from m); delete from saletax_m where saletaxm_id in (select saletaxm_id from m); " &
+               "delete from vouchers_m where voucher_id in (select voucher_id from vouchers_d where coa_id in (select coa_id from a)); delete from vouchers_d where coa_id in (select coa_id from a); " &
+               "delete from books where coa_id in (select coa_id from a); " &
+               "delete from items_unit_scancodes where itemunit_id in (select itemunit_id from items_unit where item_id in (select item_id from i)); " &
+               "delete from items_sizes where item_id in (select item_id from i); delete from items_colors where item_id in (select item_id from i); " &
+               "delete from items_unit where item_id in (select item_id from i); delete from items where item_id in (select item_id from i); " &
+               "delete from customers where customer_id in (select customer_id from c); delete from coa where coa_id in (select coa_id from a)")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DropData()
     End Sub
 
     ' The number the program gives the next invoice of voucher type Vt (max + 1 of its type).

@@ -6,10 +6,12 @@ Imports System.Reflection
 ' vouchers and postings the reports read are entered here through SQL, as those screens store them.
 Public Class ReportsTests
     Implements IDisposable
-    ' The reports' own invoices go after each test: the invoice screens of other tests browse and
-    ' list every invoice of their types.
+    ' The reports' own invoices, items and parties go after each test: the invoice, item and party
+    ' screens of other tests browse and list every row of their types.
     Public Sub Dispose() Implements IDisposable.Dispose
         Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where ref_no='ReportsTests'); delete from saletax_m where ref_no='ReportsTests'")
+        Scalar("delete from stocks where " & OwnStock) : Scalar("delete from items where item_name in ('Bolt', 'Nut') and vouchertype_id in (0, 19)")
+        Scalar("delete from customers where customer_name in ('Ali Traders', 'Spinning A', 'Spinning B', 'Buyer')")
     End Sub
 
     ' Accounts (two heads, five postable accounts), an opening balance, two vouchers and one
