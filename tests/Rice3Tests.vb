@@ -6,9 +6,15 @@ Public Class Rice3Tests
     Implements IDisposable
     Private Const Articles As String = "(select item_id from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Rice Bran', 'Paddy'))"
 
-    ' The paddy purchases and transfers of these articles go after the test: the Rice Purchase
-    ' screen of another test browses every purchase of its type.
+    ' The processing contracts of its contractor, and the paddy purchases and transfers of these
+    ' articles, go after the test: the Rice Processing and Rice Purchase screens that other tests
+    ' open show every row of their types (a contract whose party another test deleted is an error).
     Public Sub Dispose() Implements IDisposable.Dispose
+        Const Contractor As String = "processingcont_id in (select customer_id from customers where vouchertype_id=579 and customer_name='Mill Contractor')"
+        For Each T In {"processrice_input", "processrice_output_core", "processrice_output_by", "processrice_loading", "processrice_output_dustpowder", "processrice_output_service"}
+            Scalar("delete from " & T & " where processrice_id in (select processrice_Id from processrice where " & Contractor & ")")
+        Next
+        Scalar("delete from processrice where " & Contractor)
         Scalar("delete from purchaserice where article_id in " & Articles & "; delete from transferrice where article_id in " & Articles)
     End Sub
 
