@@ -126,8 +126,11 @@ Public Class Frm_SaleTaxInvoice4_Settlement
                 cmd.Parameters.AddWithValue("@SaleTaxMsettlement_id", Txt_SaleTaxMsettlementId.Text)
                 cmd.ExecuteNonQuery()
         End Select
-        ' Both Ok and Cancel show the parent's settlement panel again.
+        ' Both Ok and Cancel show the parent's settlement panel again, and close the dialog as
+        ' Cancel's DialogResult does (Mono keeps a modal dialog disposed unclosed as the one that
+        ' takes all input).
         SourceForm.Panel_Settlement.Visible = True
+        Me.DialogResult = DialogResult.OK
         Me.Dispose()
     End Sub
     Private Sub Cmd_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Cancel.Click

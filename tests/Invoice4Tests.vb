@@ -339,8 +339,12 @@ Public Class Invoice4Tests
                       Console.WriteLine("AGAINST: " & D.cmb_AgainstVoucher.Text & " " & D.SlcMultiCombo_AgainstVoucher.MyText & " = " & D.Txt_Amount.Text)
                       D.Cmd_Ok.PerformClick()
                   End Sub)
+        F.Tb_Edit.PerformClick() : Pump()
         F.Tb_AddSettlement.PerformClick() : Pump()
         Console.WriteLine("SETTLED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
+        ' The screen takes a click again once the dialog is gone: Save ends the edit.
+        Click(F.Tb_Save) : Pump()
+        Console.WriteLine("SAVED: mode=" & F.AddorEdit)
         F.Move_Last.PerformClick() : Pump()
         Console.WriteLine("RELOADED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
     End Sub
@@ -859,6 +863,7 @@ Public Class Invoice4Tests
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SettleAgainstReceipt", "quit")
         Assert.Contains("AGAINST: Receipt Voucher # [" & No & "]", Output)
         Assert.Contains("= 500.00", Output)
+        Assert.Contains("SAVED: mode=" & vbLf, Output.Replace(vbCr, ""))
         Assert.Contains("RELOADED: 1 500", Output)
         Assert.Equal(FirstId & "/302/" & Detail & "/500.0000", Scalar("select concat(saletaxm_id,'/',Against_VoucherTypeId,'/',Against_mId,'/',amount) from saletax_m_settlement where saletaxm_id>=@p0", FirstId))
     End Sub
