@@ -148,7 +148,7 @@ Partial Public Class rpt_LedgerCust
         If Cmb_Active.SelectedIndex = -1 Then
             Cmb_Active.SelectedIndex = 1
         End If
-
+        Setup_Cb2Col_v4(New Dsr_TrialCustCBonly_2_Summary)
     End Sub
 
     Private Sub Cmd_ShowBalancesWA_Click(sender As Object, e As EventArgs) Handles Cmd_ShowBalancesWA.Click
