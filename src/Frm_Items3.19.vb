@@ -268,6 +268,10 @@ Partial Public Class Frm_Items3
         Grd_ItemScanCodes.Location = New Point(Tlp_Units.Left + sender.Right - Grd_ItemScanCodes.Width, Tlp_Units.Bottom)
         Grd_ItemScanCodes.BringToFront()
         Grd_ItemScanCodes.CurrentCell = Nothing
+        ' A new row left empty is dropped, before the unit's rows are shown and its new row made current.
+        For Each Row As DataGridViewRow In Grd_ItemScanCodes.Rows.Cast(Of DataGridViewRow).Where(Function(R) Trim(R.Cells("Scan Code").Value & "") = "" And R.Cells("Edit_Status").Value = Detail_EditStatus.Inserted).ToList
+            Grd_ItemScanCodes.Rows.Remove(Row)
+        Next
         For Each Row As DataGridViewRow In Grd_ItemScanCodes.Rows
             Row.Visible = (CStr(Row.Cells("itemunit_id").Value) = Unit.Text)
         Next
@@ -280,18 +284,6 @@ Partial Public Class Frm_Items3
         Grd_ItemScanCodes.ReadOnly = False
         Grd_ItemScanCodes.CurrentCell = Grd_ItemScanCodes.Rows(i).Cells("Scan Code")
         Grd_ItemScanCodes.BeginEdit(True)
-    End Sub
-
-    ''' <summary>A new scan code row left empty is dropped.</summary>
-    Private Sub Grd_ItemScanCodes_CellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles Grd_ItemScanCodes.CellEndEdit
-        Dim Row As DataGridViewRow = Grd_ItemScanCodes.Rows(e.RowIndex)
-        If Trim(Row.Cells("Scan Code").Value & "") = "" And Row.Cells("Edit_Status").Value = Detail_EditStatus.Inserted Then
-            Grd_ItemScanCodes.BeginInvoke(New Action(Sub()
-                                                         ' Mono keeps a removed current row's index as the current cell.
-                                                         If Grd_ItemScanCodes.CurrentCellAddress.Y = Row.Index Then Grd_ItemScanCodes.CurrentCell = Nothing
-                                                         Grd_ItemScanCodes.Rows.Remove(Row)
-                                                     End Sub))
-        End If
     End Sub
 
     ''' <summary>Enter in the barcode box shows the item whose unit carries that scan code.</summary>

@@ -412,6 +412,7 @@ Partial Public Class Frm_Items3
             Txt_KgRatio4.Visible = False
             ' The scan code grid is rebuilt from nothing. Rows are dropped, then all columns, then
             ' these four are re-added. Their order here fixes their column indexes 0 to 3.
+            Grd_ItemScanCodes.CurrentCell = Nothing
             Grd_ItemScanCodes.RowCount = 0
             Grd_ItemScanCodes.RowHeadersVisible = False
             Grd_ItemScanCodes.ColumnCount = 0

@@ -858,6 +858,30 @@ Public Class ItemsTests
         Ui.Click(F.Tb_Edit) : Pump()
         Press(F.Cmd_ScanCodesUnit1)
         Ui.Click(F.Tb_Save) : Pump(1)
+        ' Issue 57.2: unit 2's "..." left empty, then unit 1's: unit 1's codes in sight from the first.
+        Pick(F, "Clove")
+        Ui.Click(F.Tb_Edit) : Pump()
+        Press(F.Cmd_ScanCodesUnit2)
+        Press(F.Cmd_ScanCodesUnit1)
+        Console.WriteLine("CODES IN SIGHT AFTER AN EMPTY ROW: " & String.Join(";", F.Grd_ItemScanCodes.Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Visible And R.Displayed).Select(Function(R) R.Cells(2).Value)))
+        Ui.Click(F.Tb_Save) : Pump(1)
+        ' An item added with codes, then edited: a code typed, unit 2's and unit 1's "..." left empty, saved; then Add.
+        Ui.Click(F.Tb_Add) : Pump()
+        F.Txt_Name.Text = "Clove 3" : F.Txt_UoM1.Text = "Pc" : F.Txt_UoM2.Text = "Box"
+        F.SlcMultiCombo_Coa.MyId = "15901" : F.SlcMultiCombo_Coa.MyText = "Stock in Trade"
+        For Each Code In {"SC-H", "SC-I", "SC-J2"}
+            Press(If(Code.EndsWith("2"), F.Cmd_ScanCodesUnit2, F.Cmd_ScanCodesUnit1))
+            F.Grd_ItemScanCodes.EditingControl.Text = Code
+        Next
+        Ui.Click(F.Tb_Save) : Pump(1)
+        Ui.Click(F.Tb_Edit) : Pump()
+        Press(F.Cmd_ScanCodesUnit1)
+        F.Grd_ItemScanCodes.EditingControl.Text = "SC-K"
+        Press(F.Cmd_ScanCodesUnit2)
+        Press(F.Cmd_ScanCodesUnit1)
+        Ui.Click(F.Tb_Save) : Pump(1)
+        Ui.Click(F.Tb_Add) : Pump()
+        Console.WriteLine("ADDED: rows=" & F.Grd_ItemScanCodes.RowCount)
     End Sub
 
     <Fact>
@@ -871,7 +895,9 @@ Public Class ItemsTests
         Assert.DoesNotContain("UNHANDLED", Output)
         Assert.Contains("CODES SHOWN: SC-A;SC-B;" & vbLf, Output.Replace(vbCr, ""))
         Assert.Contains("CODES IN SIGHT: SC-A;SC-B;" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("CODES IN SIGHT AFTER AN EMPTY ROW: SC-A;SC-B;" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("ADDED: rows=0", Output)
         Assert.DoesNotContain("COVERS:", Output)
-        Assert.Equal("SC-A,SC-B,SC-C2,SC-F,SC-G2", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name like 'Clove%'"))
+        Assert.Equal("SC-A,SC-B,SC-C2,SC-F,SC-G2,SC-H,SC-I,SC-J2,SC-K", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name like 'Clove%'"))
     End Sub
 End Class
