@@ -211,6 +211,8 @@ Partial Public Class Frm_Items3
         ' reselected and reloaded.
         dispose_Frm_Child(Tab_OpeningBalance)
         SetRecordStatus("lock")
+        ' An empty value means neither add nor edit is in progress, so the reselect reloads.
+        AddorEdit = ""
         Dim ctrl As Object = Nothing
 
         If Not Me.Tvw_COA.SelectedNode Is Nothing Then
@@ -233,8 +235,6 @@ Partial Public Class Frm_Items3
             Cmd_SelectGraphicFile.Visible = False
             Cmd_ClearGraphicFile.Visible = False
         End If
-        ' An empty value means neither add nor edit is in progress.
-        AddorEdit = ""
         Log(Me.Tag, "REVERT", "")
     End Sub
 
