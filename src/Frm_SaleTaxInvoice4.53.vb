@@ -157,13 +157,13 @@ Partial Public Class Frm_SaleTaxInvoice4
                             ' exported.
                             Dim crParameterFieldDefinitions As ParameterFieldDefinitions = rpt.DataDefinition.ParameterFields
                             Dim crParameterFieldDefinition As ParameterFieldDefinition = crParameterFieldDefinitions("Id")
-                            Dim crParameterValues As ParameterValues = crParameterFieldDefinition.CurrentValues
+                            Dim crParameterValues As ParameterValues = New ParameterValues
                             Dim crParameterDiscreteValue As ParameterDiscreteValue = New ParameterDiscreteValue
                             crParameterDiscreteValue.Value = Grd_Results.Rows(I).Cells("SaletaxM_id").Value
                             crParameterValues.Add(crParameterDiscreteValue)
                             crParameterFieldDefinition.ApplyCurrentValues(crParameterValues)
                             crParameterFieldDefinition = crParameterFieldDefinitions("PreviousBal")
-                            crParameterValues = crParameterFieldDefinition.CurrentValues
+                            crParameterValues = New ParameterValues
                             crParameterDiscreteValue = New ParameterDiscreteValue
                             crParameterDiscreteValue.Value = 0
                             crParameterValues.Add(crParameterDiscreteValue)

@@ -159,7 +159,7 @@ Partial Public Class rpt_LedgerCust
                         crParameterFieldDefinitions = Report.DataDefinition.ParameterFields()
 
                         crParameterFieldDefinition = crParameterFieldDefinitions("v_dtfrom")
-                        crParameterValues = crParameterFieldDefinition.CurrentValues
+                        crParameterValues = New ParameterValues
 
                         crParameterDiscreteValue = New ParameterDiscreteValue()
                         crParameterDiscreteValue.Value = Dt_From.Value
@@ -168,14 +168,14 @@ Partial Public Class rpt_LedgerCust
 
 
                         crParameterFieldDefinition = crParameterFieldDefinitions("v_dtto")
-                        crParameterValues = crParameterFieldDefinition.CurrentValues
+                        crParameterValues = New ParameterValues
                         crParameterDiscreteValue = New ParameterDiscreteValue()
                         crParameterDiscreteValue.Value = Dt_To.Value
                         crParameterValues.Add(crParameterDiscreteValue)
                         crParameterFieldDefinition.ApplyCurrentValues(crParameterValues)
 
                         crParameterFieldDefinition = crParameterFieldDefinitions("v_userid")
-                        crParameterValues = crParameterFieldDefinition.CurrentValues
+                        crParameterValues = New ParameterValues
                         crParameterDiscreteValue = New ParameterDiscreteValue()
                         crParameterDiscreteValue.Value = CurrentUser_Id
                         crParameterValues.Add(crParameterDiscreteValue)
@@ -183,7 +183,7 @@ Partial Public Class rpt_LedgerCust
 
 
                         crParameterFieldDefinition = crParameterFieldDefinitions("v_coaid")
-                        crParameterValues = crParameterFieldDefinition.CurrentValues
+                        crParameterValues = New ParameterValues
                         crParameterDiscreteValue = New ParameterDiscreteValue()
                         crParameterDiscreteValue.Value = arrayCOA(i)
                         crParameterValues.Add(crParameterDiscreteValue)

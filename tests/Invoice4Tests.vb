@@ -819,6 +819,12 @@ Public Class Invoice4Tests
         ' Each uploaded (as the user the screen names) under its number.
         Dim Ftp As New Net.WebClient With {.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")}
         Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrint_FenveRio_Multiple", Ftp.DownloadString("ftp://127.0.0.1/files/200-1-1-" & FirstNo + 1 & ".pdf"))
+        ' Issue 60.2: each carries its own invoice alone.
+        For Each Ref In {"FIRST", "SECOND"}
+            Dim Pdf As String = Ftp.DownloadString("ftp://127.0.0.1/files/200-1-1-" & Scalar("select display_id from saletax_m where ref_no=@p0 and saletaxm_id>=@p1", Ref, FirstId) & ".pdf")
+            Assert.Contains(vbLf & "  Id = " & Scalar("select saletaxm_id from saletax_m where ref_no=@p0 and saletaxm_id>=@p1", Ref, FirstId) & vbLf, Pdf)
+            Assert.Contains(vbLf & "  PreviousBal = 0" & vbLf, Pdf)
+        Next
     End Sub
 
     <Fact>

@@ -864,17 +864,22 @@ Public Class ReportsTests
     End Sub
 
     ' Issue 48.3: a customer saved in Customers (invoices) with a ten-digit cell, its ledger sent.
+    ' Issue 60.2: with a second one, both ticked.
     Public Shared Sub NewCellCustomer()
         Dim C As Frm_Customers3 = Screen(Of Frm_Customers3)()
-        C.Tb_Add.PerformClick() : Pump()
-        C.Txt_CustomerName.Text = "Ledger Customer" : C.Txt_Cellno.Text = "3001234567"
-        C.Tb_Save.PerformClick() : Pump()
+        For Each Name In {"Ledger Customer", "Ledger Second"}
+            C.Tb_Add.PerformClick() : Pump()
+            C.Txt_CustomerName.Text = Name : C.Txt_Cellno.Text = "3001234567"
+            C.Tb_Save.PerformClick() : Pump()
+        Next
     End Sub
 
     Public Shared Sub CellCustomerLedgerWA()
         Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
         Press(F.Cmd_Refresh)
-        F.Tvw_COA.Nodes.Find("C" & Scalar("select customer_coaid from customers where customer_name='Ledger Customer'"), True)(0).Checked = True
+        For Each Coa_Id In {Scalar("select customer_coaid from customers where customer_name='Ledger Customer'"), Scalar("select customer_coaid from customers where customer_name='Ledger Second'")}
+            F.Tvw_COA.Nodes.Find("C" & Coa_Id, True)(0).Checked = True
+        Next
         SendByWhatsApp(F.Cmd_ShowLedgerWA)
     End Sub
 
@@ -885,6 +890,11 @@ Public Class ReportsTests
             Dim Output As String = RunAsAdmin("open", "Customers (invoices)", "call", "ReportsTests.NewCellCustomer", "open", "Party Ledger", "call", "ReportsTests.CellCustomerLedgerWA", "quit")
             Assert.Contains("PDF: 405-1-1-" & Scalar("select display_id from customers where customer_name='Ledger Customer'") & ".pdf Report: Dsr_LedgerAccDrCrSorted_YellowBlack", Output)
             Assert.Contains("MSG: WA-Account Expired", Output)
+            For Each Name In {"Ledger Customer", "Ledger Second"}
+                Dim Pdf As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "405-1-1-" & Scalar("select display_id from customers where customer_name=@p0", Name) & ".pdf"))
+                Assert.Contains(vbLf & "  v_coaid = " & Scalar("select customer_coaid from customers where customer_name=@p0", Name) & vbLf, Pdf)
+                Assert.Matches("\n  v_dtfrom = [^,\n]+\n", Pdf)
+            Next
         Finally
             FinanceTests.RemoveLedgerData()
         End Try
