@@ -105,10 +105,14 @@ Partial Public Class Frm_Items3
     ''' A blank item under the selected head (the head picker takes the selected node when that
     ''' is a head); save_Items inserts it.
     ''' </summary>
+    ''' <summary>The node selected when Add was pressed; revert_Items selects it again.</summary>
+    Private Node_BeforeAdd As TreeNode
+
     Private Sub AddNewRecord()
         If Not HasRight("Add") Then Exit Sub
         If Cmb_FiscalYear.Text = "" Or Cmb_Companies.Text = "" Then Exit Sub
         Log(Me.Tag, "ADD", "")
+        Node_BeforeAdd = Tvw_COA.SelectedNode
         If Tab_Main.SelectedTab IsNot Tab_Main.TabPages("Tab_mainEntry") Then Tab_Main.SelectedTab = Tab_Main.TabPages("Tab_mainEntry")
         Dim HeadId As Long = 0
         Dim HeadName As String = ""

@@ -211,6 +211,8 @@ Partial Public Class Frm_Items3
         ' reselected and reloaded.
         dispose_Frm_Child(Tab_OpeningBalance)
         SetRecordStatus("lock")
+        ' Add moved the selection to the new item's head, or cleared it.
+        If AddorEdit = "Add" Then Tvw_COA.SelectedNode = Node_BeforeAdd
         ' An empty value means neither add nor edit is in progress, so the reselect reloads.
         AddorEdit = ""
         Dim ctrl As Object = Nothing

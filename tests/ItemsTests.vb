@@ -874,6 +874,11 @@ Public Class ItemsTests
         Console.WriteLine("REVERTED: " & F.Txt_Name.Text & " " & Cells(F.Grd_ItemScanCodes, 2))
         Ui.Click(F.Tb_Edit) : Pump()
         Ui.Click(F.Tb_Save) : Pump(1)
+        ' And an Add reverted shows Clove again.
+        Ui.Click(F.Tb_Add) : Pump()
+        F.Txt_Name.Text = "Clove GHOST"
+        Ui.Click(F.Tb_Revert) : Pump()
+        Console.WriteLine("REVERTED ADD: " & F.Txt_Name.Text)
         ' An item added with codes, then edited: a code typed, unit 2's and unit 1's "..." left empty, saved; then Add.
         Ui.Click(F.Tb_Add) : Pump()
         F.Txt_Name.Text = "Clove 3" : F.Txt_UoM1.Text = "Pc" : F.Txt_UoM2.Text = "Box"
@@ -908,6 +913,7 @@ Public Class ItemsTests
         Assert.Contains("ADDED: rows=0", Output)
         Assert.Contains("REVERTED: Clove SC-C2;SC-A;SC-B" & vbLf, Output.Replace(vbCr, ""))
         Assert.Equal(0L, CLng(Scalar("select count(*) from items where item_name='Clove REVERTME'")))
+        Assert.Contains("REVERTED ADD: Clove" & vbLf, Output.Replace(vbCr, ""))
         Assert.DoesNotContain("COVERS:", Output)
         Assert.Equal("SC-A,SC-B,SC-C2,SC-F,SC-G2,SC-H,SC-I,SC-J2,SC-K", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name like 'Clove%'"))
     End Sub
