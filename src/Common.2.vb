@@ -125,7 +125,7 @@ Partial Module Common
                                     TotalAmount = itemsstock_id * cost
                                     itemsstock_id = itemsstock_id + .Item("qty")
                                     If itemsstock_id > 0 Then
-                                        cost = (TotalAmount + (.Item("qty") * .Item("rate") - (.Item("disc_value") / .Item("qty")) + (.Item("tax_value") / .Item("qty")))) / itemsstock_id
+                                        cost = (TotalAmount + .Item("qty") * .Item("rate")) / itemsstock_id
                                     ElseIf itemsstock_id < 0 Then
                                         cost = 0
                                     End If
@@ -159,6 +159,9 @@ Partial Module Common
                             cmd5.Parameters.AddWithValue("@id", .Item("itemsopening_id"))
                             cmd5.ExecuteNonQuery()
                         Case 999
+                            itemsstock_id = 0
+                            cost = 0
+                            TotalAmount = 0
                             Select Case .Item("qty")
                             End Select
                         Case Else
@@ -175,7 +178,7 @@ Partial Module Common
 
                                 Case Is > 0 'Purchase
                                     itemsstock_id = .Item("qty")
-                                    cost = .Item("rate") - (.Item("disc_value") / .Item("qty")) + (.Item("tax_value") / .Item("qty"))
+                                    cost = .Item("rate")
                                     TotalAmount = itemsstock_id * cost
                                     Dim cmd4 As New MySqlCommand("update saletax_D set balqty=@balqty,cost=@cost where saletaxD_id=@id", Common.conn)
                                     cmd4.Parameters.AddWithValue("@balqty", itemsstock_id)

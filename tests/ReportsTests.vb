@@ -1234,4 +1234,33 @@ Public Class ReportsTests
         Assert.Contains("ROW: fifo 30 0  50", Output)
         Assert.Contains("ROW: fifo 10 " & Beta & " Inv4 Beta Mills", Output)
     End Sub
+
+    ' Average costing (Common.Update_AvgCost, which no menu entry joins): run as mdiMain runs it.
+    Public Shared Sub UpdateAverageCost()
+        Update_AvgCost()
+    End Sub
+
+    ' Bolt bought 10 at 10 less 20 discount (landed 8), then 10 at 12, then 5 sold: the running
+    ' balances and costs 10 at 8, 20 at 10 and 15 at 10, the item's 15 at 10. Every other row's
+    ' costing is put back after.
+    <Fact>
+    Public Sub AverageCostingCountsTheDiscountOnce()
+        ' (an id above every item id a line or opening names: a deleted item's lines stay behind)
+        Scalar("delete from items where vouchertype_id=19 and item_name='Bolt'")
+        Bolt = CLng(Scalar("select greatest(ifnull(max(item_id),0), (select ifnull(max(item_id),0) from saletax_d), (select ifnull(max(item_id),0) from items_opening)) + 1 from items"))
+        Scalar("insert into items (item_id, display_id, item_name, itemscategory_id, vouchertype_id, companies_id, fiscalyear_id) values (@p0, @p1, 'Bolt', 15201, 19, 1, 1)", Bolt, Scalar("select ifnull(max(display_id),0)+1 from items where vouchertype_id=19"))
+        EnterInvoices({New Object() {1, 1, 483, "2026-03-01", 0}, New Object() {2, 2, 483, "2026-03-05", 0}, New Object() {3, 3, 484, "2026-04-05", 0}},
+                      {New Object() {1, 1, Bolt, 10, 80, 0, 0}, New Object() {2, 2, Bolt, 10, 120, 0, 0}, New Object() {3, 3, Bolt, -5, -100, 0, 0}})
+        Scalar("update saletax_d set rate=10, disc_value=20 where saletaxd_id=@p0; update saletax_d set rate=12 where saletaxd_id=@p0 + 1; update saletax_d set rate=20 where saletaxd_id=@p0 + 2", D0 + 1)
+        Scalar("drop table if exists keep_d, keep_o, keep_i; create table keep_d select saletaxd_id, balqty, cost from saletax_d; create table keep_o select itemsopening_id, balqty, cost from items_opening; create table keep_i select item_id, current_balqty, current_cost from items")
+        Try
+            Dim Output As String = RunAsAdmin("call", "ReportsTests.UpdateAverageCost", "quit")
+            Assert.Contains("MSG: Updation of Items Costing, finished", Output)
+            Assert.Equal("10 8|20 10|15 10", CStr(Scalar("select group_concat(concat(round(balqty), ' ', round(cost)) order by saletaxd_id separator '|') from saletax_d where item_id=@p0", Bolt)))
+            Assert.Equal("15 10", CStr(Scalar("select concat(round(current_balqty), ' ', round(current_cost)) from items where item_id=@p0", Bolt)))
+        Finally
+            Scalar("update saletax_d d join keep_d k using (saletaxd_id) set d.balqty=k.balqty, d.cost=k.cost; update items_opening o join keep_o k using (itemsopening_id) set o.balqty=k.balqty, o.cost=k.cost; " &
+                   "update items i join keep_i k using (item_id) set i.current_balqty=k.current_balqty, i.current_cost=k.current_cost; drop table keep_d, keep_o, keep_i")
+        End Try
+    End Sub
 End Class
