@@ -34,8 +34,8 @@ Partial Module Common
             request.Method = "POST"
 
             ' The +92 prefix is added here, so "3001234567" is sent as "+923001234567".
-            ' MessageText is appended as is.
-            Dim postData As String = "token=YOUR_API_TOKEN&to=" & "+92" & MobileNumber & "&body=" & MessageText
+            ' MessageText is URL-encoded before it is appended.
+            Dim postData As String = "token=YOUR_API_TOKEN&to=" & "+92" & MobileNumber & "&body=" & WebUtility.UrlEncode(MessageText)
             Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
 
             request.ContentType = "application/x-www-form-urlencoded"
@@ -59,10 +59,12 @@ Partial Module Common
 
             dataStream.Close()
             Dim response As WebResponse
-            ' Any failure from GetResponse, including an error status from the server, ends up
-            ' here and gets the same message.
+            ' An error status from the server still returns the server's reply; any other
+            ' failure from GetResponse ends up here and gets the same message.
             Try
                 response = request.GetResponse()
+            Catch ex As WebException When ex.Response IsNot Nothing
+                response = ex.Response
             Catch
                 WhatsApp_Text = "No Internet Connectivity"
                 Exit Function
@@ -76,6 +78,9 @@ Partial Module Common
             Dim responseFromServer As String = reader.ReadToEnd()
 
             WhatsApp_Text = responseFromServer
+            reader.Close()
+            dataStream.Close()
+            response.Close()
         End If
 
     End Function
@@ -88,7 +93,7 @@ Partial Module Common
         Dim request As WebRequest = WebRequest.Create(My.Settings.WhatsAppUltraMsg_Url & Instance & "/messages/document")
         request.Method = "POST"
 
-        Dim postData As String = "token=" & Token & "&to=" & "+92" & NumberWithoutZero & "&filename=" & PdfName & "&document=" & Doc2Attach & "&caption=Fabrikam Books Accounting Software 555-0100"
+        Dim postData As String = "token=" & Token & "&to=" & "+92" & NumberWithoutZero & "&filename=" & WebUtility.UrlEncode(PdfName) & "&document=" & WebUtility.UrlEncode(Doc2Attach) & "&caption=Fabrikam Books Accounting Software 555-0100"
         Dim byteArray As Byte() = Encoding.UTF8.GetBytes(postData)
 
         request.ContentType = "application/x-www-form-urlencoded"
@@ -110,6 +115,8 @@ Partial Module Common
         Dim response As WebResponse
         Try
             response = request.GetResponse()
+        Catch ex As WebException When ex.Response IsNot Nothing
+            response = ex.Response
         Catch
             MsgBox("No Internet Connectivity", MsgBoxStyle.Critical)
             Exit Sub
