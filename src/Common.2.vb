@@ -194,6 +194,11 @@ Partial Module Common
                 previous_item_id = .Item("item_id")
             End With
         Next i
+        Dim cmd22 As New MySqlCommand("update items set current_balqty=@balqty,current_cost=@cost where item_id=@id", conn)
+        cmd22.Parameters.AddWithValue("@balqty", itemsstock_id)
+        cmd22.Parameters.AddWithValue("@cost", IIf(itemsstock_id < 0, 0, cost))
+        cmd22.Parameters.AddWithValue("@id", previous_item_id)
+        cmd22.ExecuteNonQuery()
         EndTime = Microsoft.VisualBasic.Now
         mdiMain.Text = "The Retailer.Net-Basic"
         ' The last figure is the elapsed time in whole seconds.

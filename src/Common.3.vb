@@ -66,9 +66,9 @@ Partial Module Common
                                 If current_balqty <> 0 Then
                                     ' Discount and tax of type 2 are divided by qty; values of any
                                     ' other type are used as they stand.
-                                    current_cost = (cost + ((.Item("qty") * .Item("rate")) - _
+                                    current_cost = (cost + (.Item("qty") * (.Item("rate") - _
                                                 IIf(.Item("disctype_id") = 2, .Item("disc_value") / .Item("qty"), .Item("disc_value")) + _
-                                                 IIf(.Item("taxtype_id") = 2, .Item("tax_value") / .Item("qty"), .Item("tax_value")))) / current_balqty
+                                                 IIf(.Item("taxtype_id") = 2, .Item("tax_value") / .Item("qty"), .Item("tax_value"))))) / current_balqty
                                 End If
                                 Application.DoEvents()
                                 cmd2 = New MySqlCommand("update Purchase_D set balqty=" & current_balqty & ",cost=" & _
@@ -119,14 +119,14 @@ Partial Module Common
                                                          current_cost & " where purchased_id=" & .Item("purchased_id"), conn)
                             cmd9.ExecuteNonQuery()
                         Case "S2"
-                            current_balqty = .Item("qty")
+                            current_balqty = -.Item("qty")
                             current_cost = .Item("rate")
                             cost = current_balqty * current_cost
                             cmd7 = New MySqlCommand("update saletax_D set balqty=" & current_balqty & ",cost=" & _
                                                      current_cost & " where saletaxD_id=" & .Item("purchased_id"), conn)
                             cmd7.ExecuteNonQuery()
                         Case "PR"
-                            current_balqty = .Item("qty")
+                            current_balqty = -.Item("qty")
                             current_cost = .Item("rate")
                             cost = current_balqty * current_cost
                             cmd8 = New MySqlCommand("update purchase_D set balqty=" & current_balqty & ",cost=" & _
@@ -140,6 +140,11 @@ Partial Module Common
                 current_item_id = .Item("item_id")
             End With
         Next
+        cmd5 = New MySqlCommand("update items set current_balqty=@balqty,current_cost=@cost where item_id=@id", conn)
+        cmd5.Parameters.AddWithValue("@balqty", current_balqty)
+        cmd5.Parameters.AddWithValue("@cost", current_cost)
+        cmd5.Parameters.AddWithValue("@id", current_item_id)
+        cmd5.ExecuteNonQuery()
         dtend = Now
         mdiMain.Text = "The Retailer.Net-Basic"
         ' The message shows the start time, the end time and the elapsed whole minutes.
@@ -179,6 +184,7 @@ Partial Module Common
                 rk = ParentKey.CreateSubKey(SubKeyName)
             End If
             rk.SetValue(ValueName, Value)
+            rk.Close()
             Return True
         Catch ex As Exception
 
@@ -213,8 +219,10 @@ Partial Module Common
             ' An unlisted hive leaves TempKey as Nothing; the exception is caught and its message
             ' goes to ErrInfo.
             rk = TempKey.OpenSubKey(Key)
-            If Not (rk Is Nothing) Then _
+            If Not (rk Is Nothing) Then
                 ValueText = CStr(rk.GetValue(ValueName))
+                rk.Close()
+            End If
         Catch ex As Exception
             ErrInfo = ex.Message
         Finally
@@ -314,7 +322,9 @@ err_ctl:
         ' From here on errors are ignored; data that is not a readable image leaves bm as Nothing,
         ' which is returned.
         On Error Resume Next
-        Dim bm As New Bitmap(mStream, False)
+        Dim src As New Bitmap(mStream, False)
+        Dim bm As Bitmap = New Bitmap(src)
+        src.Dispose()
 
         mStream.Dispose()
 
@@ -344,7 +354,7 @@ err_ctl:
             g.X = 0 : g.Y = 0
         Else
             If g.X < dgvGrid.Columns.Count - 1 Then
-                g.X = g.X + 1 : g.Y = g.Y + 1
+                g.X = g.X + 1
             Else
                 g.X = 0
                 If g.Y < dgvGrid.Rows.Count - 1 Then
@@ -402,8 +412,9 @@ err_ctl:
         'Check if first column was reached
         If Col > grd.ColumnCount - 1 Then Col = 0
 
-        'If last column then increment row
-        If Col = grd.ColumnCount - 1 Then Row = RowNumber + 1
+        'If column wrapped then increment row
+        If Col = 0 Then Row = RowNumber + 1
+        If Row > grd.RowCount - 1 Then Row = 0
 
         With grd
             ' Columns that are hidden or have zero width are skipped by recursing from them; the
