@@ -128,9 +128,10 @@ Partial Module Common
             For i = i To rstTrialbalance.Tables(0).Rows.Count - 1
                 With rstTrialbalance.Tables(0).Rows(i)
                     ' Each row must supply exactly ten values in the order of the ten columns set
-                    ' up above. Attrib1 goes through DateTime.Parse, so a value that is not a
-                    ' parseable date makes this call throw.
-                    Grd.Rows.Add(.Item("Locationd_id"), .Item("Location_name"), MyConvertToDecimal(.Item("QtyC")), ItemBal_CPL(ItemId, .Item("QtyC")), .Item("Serial"), DateTime.Parse(.Item("Attrib1")).ToString("MMM dd, yyyy"), .Item("Attrib2"), .Item("Attrib3"), .Item("Attrib4"), .Item("Attrib5"))
+                    ' up above. Attrib1 is shown as a date when it parses as one, and as stored
+                    ' otherwise.
+                    Dim attrib1Date As Date
+                    Grd.Rows.Add(.Item("Locationd_id"), .Item("Location_name"), MyConvertToDecimal(.Item("QtyC")), ItemBal_CPL(ItemId, .Item("QtyC")), .Item("Serial"), If(DateTime.TryParse(Convert.ToString(.Item("Attrib1")), attrib1Date), attrib1Date.ToString("MMM dd, yyyy"), .Item("Attrib1")), .Item("Attrib2"), .Item("Attrib3"), .Item("Attrib4"), .Item("Attrib5"))
                 End With
             Next
 
