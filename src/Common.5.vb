@@ -247,7 +247,7 @@ Err_Handler:
                         Next
                     End If
 
-                    If dT_packData.Tables(0).Rows.Count > 0 Then
+                    If PackageCount = dT_packDeta.Tables(0).Rows.Count AndAlso dT_packData.Tables(0).Rows.Count > 0 Then
                         ' The set line takes its master id from the last row fetched. Its
                         ' description stacks item names under "Set:", and its rate is the sum of
                         ' one unit's rate from each category.
@@ -308,7 +308,7 @@ Err_Handler:
                                        "SELECT saletax_d.saletaxm_id,saletax_d.saletaxd_id,itemspackage_m.itemsPackageM_Id,saletax_d.item_id,ABS(saletax_d.qty)," & _
                                        "@Rate,saletax_d.grouptag,@DescriptionPrefix,@Description," & CurrentUser_Id & ",saletax_d.grouptag " & _
                                        " FROM ((items INNER JOIN itemspackage_m ON (items.itemscategory_id = itemspackage_m.itemsPackage_CustomerTypeId)) INNER JOIN saletax_d ON (saletax_d.item_id = items.item_id)) INNER JOIN customer_type ON (items.itemscategory_id = customer_type.customertype_id) " & _
-                                       " WHERE(saletax_d.saletaxm_id = " & m_Id & ") AND saletax_d.grouptag = @GroupTag" & _
+                                       " WHERE(saletax_d.saletaxm_id = " & m_Id & ") AND saletax_d.grouptag = @GroupTag AND saletax_d.saletaxd_id = @SaleTaxD_Id" & _
                                        " ORDER BY saletax_d.grouptag ASC, itemspackage_m.itemsPackage_Name DESC", conn)
                 cmd.Parameters.AddWithValue("@Rate", rate)
                 ' The package name is used as a prefix only when at least one loose line was
@@ -316,6 +316,7 @@ Err_Handler:
                 cmd.Parameters.AddWithValue("@DescriptionPrefix", IIf(dT_items2.Tables(0).Rows.Count > 0, itemsPackage_Name, ""))
                 cmd.Parameters.AddWithValue("@Description", item_name)
                 cmd.Parameters.AddWithValue("@GroupTag", dT_items.Tables(0).Rows(Row)("grouptag").ToString)
+                cmd.Parameters.AddWithValue("@SaleTaxD_Id", dT_items.Tables(0).Rows(Row)("saletaxd_id"))
                 cmd.ExecuteNonQuery()
             Next
         End If
