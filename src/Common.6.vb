@@ -91,10 +91,12 @@ ExecuteQueryErr:
             On Error GoTo ReconnectErr
             Conne.Open()
             mdiMain.Lst_Alerts.Items.Add("Connected")
+        Else
+            GoTo ReconnectErr
         End If
         ' Resume runs the failed statement again after the reconnect attempt.
         Resume
-' Reached only when reopening inside the handler fails. On Retry the connection is opened once
+' Reached when reopening inside the handler fails or the connection is still open. On Retry the connection is opened once
 ' more and the query restarts from ExecuteQuery_1.
 ReconnectErr:
         Dim msg As MsgBoxResult
@@ -230,7 +232,12 @@ ReconnectErr:
             Cmd.ExecuteNonQuery()
         End If
         Dim TrialDs As DataSet
-        ' Cust_Coaid is used as passed. It is not looked up from Cust_Id here.
+        ' A zero account id is looked up from the customer.
+        If Cust_Coaid = 0 Then
+            Dim CoaCmd As New MySqlCommand("select customer_coaid from customers where customer_id=@id", conn)
+            CoaCmd.Parameters.AddWithValue("@id", Cust_Id)
+            Cust_Coaid = CoaCmd.ExecuteScalar()
+        End If
         TrialDs = MyDataSetWithConn("select * from tmp_acctrial4col where coa_id=" & Cust_Coaid & " and user_id=" & CurrentUser_Id, "tmp_acctrial4col", conn)
         If TrialDs.Tables(0).Rows.Count > 0 Then
             Lbl_OB.Text = MyConvertToCurrency4(IIf(IsDBNull(TrialDs.Tables(0).Rows(0)("ob")), 0, TrialDs.Tables(0).Rows(0)("ob")))
