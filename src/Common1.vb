@@ -42,6 +42,8 @@ Module Common1
 
         ' Only the first line of the output is read.
         NetResults = myProcess.StandardOutput.ReadLine
+        myProcess.StandardOutput.Dispose()
+        myProcess.Dispose()
 
         ' If the response holds a valid date and time, return it, else return 1/1/1901
         ' Response shoud be in this form:  Current time at \\Machinename is 11/28/2008 1:02 PM
@@ -71,10 +73,12 @@ Module Common1
         Dim ClassItem As String = "Win32_Processor"
 
         Dim objMOS As ManagementObjectSearcher = New ManagementObjectSearcher("select * from " & ClassItem)
+        Dim objMOC As ManagementObjectCollection = Nothing
 
         MoreData = True
         Try
-            For Each mo As ManagementObject In objMOS.Get()
+            objMOC = objMOS.Get()
+            For Each mo As ManagementObject In objMOC
 
                 If mo.Properties.Count <= 0 Then
                     MessageBox.Show("No Information Available", "No Info", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -114,11 +118,15 @@ Module Common1
                         cnt = cnt + 1
                     End If
                 Next
+                mo.Dispose()
             Next
             Return objdata(0, 1)
         Catch Exp As Exception
             MessageBox.Show("can't get data because of the followeing error " & vbLf & Exp.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End
+        Finally
+            If objMOC IsNot Nothing Then objMOC.Dispose()
+            objMOS.Dispose()
         End Try
 
     End Function
