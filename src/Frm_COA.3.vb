@@ -158,6 +158,8 @@ Partial Public Class Frm_COA
                     ds_compare = MyDataSet("select coa_name from coa where coa_id=" & Ds.Tables(0).Rows(0).Item("coaCompare_Id"), "coa")
                     If ds_compare.Tables(0).Rows.Count > 0 Then
                         Txt_CompareWithAccount.Text = ds_compare.Tables(0).Rows(0).Item(0)
+                    Else
+                        Txt_CompareWithAccount.Text = ""
                     End If
                 End If
             End If
