@@ -72,8 +72,8 @@ Public Class Frm_CoaAddEdit
                     Cmd = New MySql.Data.MySqlClient.MySqlCommand("Update coa set coatype_id=" + CStr(coatype_id) + " where coa_id IN (" & SelectedItems & ")", conn)
                     Cmd.ExecuteNonQuery()
                 End If
-                Log(Me.Tag, "UPDATE", Txt_CoaName.Text)
-                SourceForm.Tvw_COA.SelectedNode.Text = Replace(Txt_CoaName.Text, "'", "`")
+                Log(Me.Tag, "UPDATE", IIf(audituser_enabled = 0, Txt_CoaName.Text, Txt_CoaName_Audit.Text))
+                SourceForm.Tvw_COA.SelectedNode.Text = IIf(audituser_enabled = 0, Replace(Txt_CoaName.Text, "'", "`"), Replace(Txt_CoaName_Audit.Text, "'", "`"))
 
 
             Case "Add New " + SourceForm.Text
@@ -116,7 +116,7 @@ Public Class Frm_CoaAddEdit
                 Cmd.Parameters.AddWithValue("@coacompare_id", compare)
                 Cmd.ExecuteNonQuery()
                 Save_LinkedAccount(MaxCOAId)
-                Log(Me.Tag, "APPENDED", Txt_CoaName.Text)
+                Log(Me.Tag, "APPENDED", IIf(audituser_enabled = 0, Txt_CoaName.Text, Txt_CoaName_Audit.Text))
                 ' Tree keys are "C" followed by coa_id for accounts and "T" for group nodes. The
                 ' new node is added under the current selection and then selected, found by that
                 ' key.
@@ -314,12 +314,14 @@ Public Class Frm_CoaAddEdit
     ''' before any index is assigned.
     ''' </summary>
     Public Sub Cmb_IsPostable_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_IsPostable.DropDown
+        Dim PreviousText As String = Cmb_IsPostable.Text
         Cmb_IsPostable.Items.Clear()
         Cmb_IsPostable.Items.Add("No")
         Cmb_IsPostable.Items.Add("Yes")
         If SourceForm.LinkTo_Visible = 1 Then
             Cmb_IsPostable.Items.Add("Yes & Linked")
         End If
+        Cmb_IsPostable.SelectedIndex = Cmb_IsPostable.Items.IndexOf(PreviousText)
 
 
     End Sub
