@@ -34,6 +34,8 @@ Partial Public Class Frm_CandidatesEmployees
                 ' Vouchertype_Id.
                 Txt_DisplayId.Text = NextAvailableID("oep_candidates", "display_id", "where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and company_id=" & Cmb_Company.SelectedValue & " and vouchertype_id=" & Me.Tag)
 
+                Dim AddTrans As MySqlTransaction = conn.BeginTransaction()
+                Try
                 ' The direct passenger's own ledger account is created before the candidate row so
                 ' that Candidate_CoaId already holds the new account id when it is stored below.
                 ' Agent candidates get no account here.
@@ -363,6 +365,11 @@ Partial Public Class Frm_CandidatesEmployees
                     Next
                     cmd.ExecuteNonQuery()
                 End If
+                AddTrans.Commit()
+                Catch
+                AddTrans.Rollback()
+                Throw
+                End Try
 
                 ' Clearing the mode makes a repeated call do nothing until Add or Edit is set
                 ' again.
