@@ -95,7 +95,12 @@ Partial Public Class Frm_ChequeReceiptIssue
         End If
 
         Dim myrpt As Object = Nothing
-        Frm_PrintPreview.rpt_Viewer.SelectionFormula = MakeCriteria()
+        Dim Criteria As String = MakeCriteria()
+        If Criteria.EndsWith("[]") Then
+            MsgBox("No transaction selected", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Frm_PrintPreview.rpt_Viewer.SelectionFormula = Criteria
         myrpt = New Dsr_SaleReceiptReportGeneral
 
         Frm_PrintPreview.MdiParent = mdiMain

@@ -157,7 +157,12 @@ Partial Public Class Frm_SaleReceipt
         End If
         Dim rptDocument As Object = Nothing
         ' The formula limits the report to the ticked receipts.
-        Frm_PrintPreview.rpt_Viewer.SelectionFormula = MakeCriteria()
+        Dim Criteria As String = MakeCriteria()
+        If Criteria.EndsWith("[]") Then
+            MsgBox("No transaction selected", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+        Frm_PrintPreview.rpt_Viewer.SelectionFormula = Criteria
         ' PrintType_Id 1 selects the receipt report and 2 the cheque report. Any other value
         ' leaves the viewer with no report source.
         Select Case PrintType_Id
