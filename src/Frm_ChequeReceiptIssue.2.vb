@@ -19,15 +19,15 @@ Partial Public Class Frm_ChequeReceiptIssue
     Public Sub Fill_Master(ByVal VOucher_Id As Long, ByVal rowPosition As Long, ByVal FiscalYear_id As Integer, ByVal Companies_Id As Integer)
         ' Me.Tag holds the voucher type id and is placed directly into the SQL text, so it must be
         ' a valid id list for IN-style parentheses. The INNER JOINs drop any header that has no
-        ' matching customer or customer_type row, including the middleman, rep and currency joins.
+        ' matching customer or customer_type row; the middleman, rep and currency joins drop none.
         sqlCmd_SaleReceipt = New MySqlCommand("SELECT ChequeReceiveIssue_M.*, customers.display_id as CustDisplay_Id, " & _
         " customers.customer_name, customers.customer_address, customers.customer_cellno, customer_type.customertype_name" & _
         " FROM ChequeReceiveIssue_M " & _
         " INNER JOIN customers ON ChequeReceiveIssue_M.customer_id=customers.customer_id" & _
  " Inner Join customer_type ON customers.customertype_id=customer_type.customertype_id" & _
-" Inner Join customer_type middleman ON ChequeReceiveIssue_M.middleman_id=middleman.customertype_id" & _
-" Inner Join customer_type rep ON ChequeReceiveIssue_M.rep_id=rep.customertype_id" & _
-" Inner Join customer_type currency ON ChequeReceiveIssue_M.currency_id=currency.customertype_id" & _
+" Left Join customer_type middleman ON ChequeReceiveIssue_M.middleman_id=middleman.customertype_id" & _
+" Left Join customer_type rep ON ChequeReceiveIssue_M.rep_id=rep.customertype_id" & _
+" Left Join customer_type currency ON ChequeReceiveIssue_M.currency_id=currency.customertype_id" & _
 " WHERE 1=1 " & _
  " and ChequeReceiveIssue_m.vouchertype_id=(" & Me.Tag & ") " & _
   IIf(VOucher_Id = -1, "", " and ChequeReceiveIssue_M.ChequeReceiveIssueM_id=@VOucher_Id") & _
