@@ -215,6 +215,8 @@ Partial Public Class Frm_ChequeReceiptIssue
         Grd_SaleReceipt.RowCount = 0
 
         Txt_TotalAmount.Text = 0
+        Txt_TotalDiscount.Text = 0
+        Txt_TotalTax.Text = 0
         Lbl_PartyBalance.Text = "0.00"
         Grd_PartyLedger.RowCount = 0
     End Sub
