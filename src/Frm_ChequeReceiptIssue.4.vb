@@ -31,7 +31,7 @@ Partial Public Class Frm_ChequeReceiptIssue
         mc.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
         FinancialYearEnd = mc.ExecuteScalar
         ' Both bounds are inclusive: a date equal to dt_from or dt_to is accepted.
-        If Dt_SaleReceipt.Value < FinancialYearStart Or Dt_SaleReceipt.Value > FinancialYearEnd Then
+        If Dt_SaleReceipt.Value.Date < FinancialYearStart Or Dt_SaleReceipt.Value.Date > FinancialYearEnd Then
             MsgBox("Date is out of selected Fiscal Year", MsgBoxStyle.Critical)
             Dt_SaleReceipt.Focus()
             Exit Sub

@@ -140,7 +140,7 @@ Partial Public Class Frm_SaleReceipt
         End If
         If Not IsNumeric(Cmb_LetterHead.SelectedValue) Then Exit Sub
         Dim fy As DataSet = MyDataSet("select dt_from, dt_to from fiscalyear where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, "fiscalyear")
-        If Dt_SaleReceipt.Value < fy.Tables(0).Rows(0)("dt_from") Or Dt_SaleReceipt.Value > fy.Tables(0).Rows(0)("dt_to") Then
+        If Dt_SaleReceipt.Value.Date < fy.Tables(0).Rows(0)("dt_from") Or Dt_SaleReceipt.Value.Date > fy.Tables(0).Rows(0)("dt_to") Then
             MsgBox("Date is out of selected Fiscal Year", MsgBoxStyle.Critical)
             Dt_SaleReceipt.Focus()
             Exit Sub
