@@ -109,7 +109,7 @@ Partial Public Class Frm_ChequeReceiptIssue
         If Multidimensional_Address = 0 Then
             ' The left joins keep customers that have no letterhead or customer type. The
             ' letterhead filter here comes from the combo selection.
-            Dim Cmd As New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type', letterheads.LetterHead_name as 'Head',customers.LetterHead_id as 'Hid',customers.display_id AS Id2 FROM            customers LEFT OUTER JOIN letterheads ON customers.LetterHead_id = letterheads.LetterHead_id LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE customers.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customers.companies_id = " & Cmb_Company.SelectedValue & " and Customer_name like @CustomerName and customers.vouchertype_id in (" & Party_VoucherTypeId & ")  and customers.letterhead_id=" & Cmb_LetterHead.SelectedValue & " order by customers.customer_name", conn)
+            Dim Cmd As New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type', letterheads.LetterHead_name as 'Head',customers.LetterHead_id as 'Hid',customers.display_id AS Id2 FROM            customers LEFT OUTER JOIN letterheads ON customers.LetterHead_id = letterheads.LetterHead_id LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE customers.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customers.companies_id = " & Cmb_Company.SelectedValue & " and Customer_name like @CustomerName and customers.vouchertype_id in (" & Party_VoucherTypeId & ") " & IIf(IsNumeric(Cmb_LetterHead.SelectedValue), " and customers.letterhead_id=" & Cmb_LetterHead.SelectedValue, "") & " order by customers.customer_name", conn)
             ' Apostrophes are removed from the typed text, and it is wrapped in % so the search
             ' matches any part of the customer name.
             Cmd.Parameters.AddWithValue("@CustomerName", "%" & Replace(SlcMultiCombo_Customer.MyText, "'", "") & "%")
@@ -298,7 +298,8 @@ Partial Public Class Frm_ChequeReceiptIssue
         Cmd_ShowPartyLedger.Enabled = True
     End Sub
 
-    Private Sub TabPage3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabMain_List.Click
+    Private Sub TabPage3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TabMain_List.Click, Tab_Main.SelectedIndexChanged
+        If Tab_Main.SelectedTab IsNot TabMain_List Then Exit Sub
         Dim Cmd As New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = " & _
             "(select user_id from users where user_name=@UserName) ) AND (rights.accesstype_id = " & _
             "(select accesstype_id from access_types where accesstype_name='Search'))", conn)
