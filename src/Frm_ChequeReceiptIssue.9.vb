@@ -109,16 +109,18 @@ Partial Public Class Frm_ChequeReceiptIssue
         Grd_Results.Columns("ChequeReceiveIssueD_id").Visible = False
         Grd_Results.Columns("0").Visible = False
         ' "Party Id" and "Cell No" come from the PartySearch_Visible block of the select.
-        If PartyCodeSearch_Visible = 0 Then
-            Grd_Results.Columns("Party Id").Visible = False
-        Else
-            Grd_Results.Columns("Party Id").Visible = True
-            Grd_Results.Columns("Party Id").Width = 30
-        End If
-        If PartyCellNo_Visible = 0 Then
-            Grd_Results.Columns("Cell No").Visible = False
-        Else
-            Grd_Results.Columns("Cell No").Visible = True
+        If PartySearch_Visible <> 0 Then
+            If PartyCodeSearch_Visible = 0 Then
+                Grd_Results.Columns("Party Id").Visible = False
+            Else
+                Grd_Results.Columns("Party Id").Visible = True
+                Grd_Results.Columns("Party Id").Width = 30
+            End If
+            If PartyCellNo_Visible = 0 Then
+                Grd_Results.Columns("Cell No").Visible = False
+            Else
+                Grd_Results.Columns("Cell No").Visible = True
+            End If
         End If
         If Date_Visible = 1 Then
             Grd_Results.Columns("Date").Width = 100
