@@ -188,9 +188,11 @@ Partial Public Class Frm_Complain
         '--------------- For Creating Subscription Grid -------------------------------------
 
         If Subscription_visible = 0 Then
-            ' Disposing removes the subscription tab for the life of the form. Nothing in this
-            ' method recreates it on a later call with subscriptions turned on.
-            TabMain_Subscription.Dispose()
+            ' Removing the page hides the subscription tab. A later call with subscriptions
+            ' turned on adds it back.
+            Tab_Main.TabPages.Remove(TabMain_Subscription)
+        ElseIf Not Tab_Main.TabPages.Contains(TabMain_Subscription) Then
+            Tab_Main.TabPages.Add(TabMain_Subscription)
         End If
 
 
@@ -253,8 +255,9 @@ Partial Public Class Frm_Complain
                 .RowHeadersVisible = False
 
                 .Columns(0).HeaderText = "Trans #"
-                ' A zero width keeps the transaction id column on the grid but out of sight.
-                .Columns(0).Width = 0
+                ' The least width the grid takes (it refuses 0) keeps the transaction id column on
+                ' the grid but out of sight.
+                .Columns(0).Width = .Columns(0).MinimumWidth
 
                 .Columns(1).HeaderText = "Item #"
 
@@ -315,10 +318,10 @@ Partial Public Class Frm_Complain
         End If
 
 
-        ' This runs whether or not subscriptions are enabled. Only visible columns are auto-sized,
-        ' so hidden ones keep their widths.
+        ' This runs whether or not subscriptions are enabled. Only visible columns after the
+        ' transaction id are auto-sized, so hidden ones and column 0 keep their widths.
         For i As Integer = 0 To Grd_Subscription.ColumnCount - 1
-            If Grd_Subscription.Columns(i).Visible = True Then
+            If Grd_Subscription.Columns(i).Visible = True And i <> 0 Then
                 Grd_Subscription.Columns(i).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
                 Grd_Subscription.Columns(i).DefaultCellStyle.Alignment = DataGridViewContentAlignment.TopCenter
             End If
