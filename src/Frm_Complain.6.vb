@@ -116,26 +116,25 @@ Partial Public Class Frm_Complain
            "Customers.customer_cellno AS 'Cell No',NatureofComplain.customertype_name as 'Nature Of Complain',ForwardedToTechnician1.customer_name as 'Forward to (1)', ForwardedToTechnician2.customer_name  as 'Forward to (2)', DATE_FORMAT(complain_m.ForwardedToTechnician_DateTime,'%M %d, %Y') as 'Complain Forward Date',if(Visited=1,'Yes','No') AS 'Visited', DATE_FORMAT(complain_m.Visited_DateTime,'%M %d, %Y') as 'Visit Date',if(Solved=1,'Yes','No') AS 'Solved', DATE_FORMAT(complain_m.Solved_DateTime,'%M %d, %Y') as 'Solved Date',HowSolved.customertype_name AS 'How Solved', Remarks "
 
         ' Every complaint row is repeated once for each row in tmp_selected, which supplies the
-        ' Selected checkbox column. Because all the other joins are INNER, a complaint with no
-        ' match for either technician, the customer, its building, its nature or how it was solved
-        ' is left out of the results.
+        ' Selected checkbox column. A complaint with no match for the customer or its nature is
+        ' left out of the results.
         SQLstr = SQLstr & " FROM tmp_selected tmp_selected " & _
           " CROSS Join " & _
            " (((((complain_m complain_m " & _
-        " INNER JOIN Customers ForwardedToTechnician2 " & _
+        " LEFT JOIN Customers ForwardedToTechnician2 " & _
         " ON (complain_m.ForwardedToTechnician2_id = " & _
          " ForwardedToTechnician2.customer_id)) " & _
        " INNER JOIN Customers Customers " & _
         " ON (complain_m.customer_id = Customers.customer_id)) " & _
-       " INNER JOIN customer_type Buildings " & _
+       " LEFT JOIN customer_type Buildings " & _
         " ON (Customers.Building_Id = Buildings.customertype_id)) " & _
       " INNER JOIN customer_type NatureofComplain " & _
         " ON (complain_m.NatureOfComplain_id = " & _
          " NatureofComplain.customertype_id)) " & _
-       " INNER JOIN Customers ForwardedToTechnician1 " & _
+       " LEFT JOIN Customers ForwardedToTechnician1 " & _
         " ON (complain_m.ForwardedToTechnician1_id = " & _
          " ForwardedToTechnician1.customer_id)) " & _
-       " INNER JOIN customer_type HowSolved " & _
+       " LEFT JOIN customer_type HowSolved " & _
         " ON (complain_m.HowComplainSolved_Id = HowSolved.customertype_id) "
 
         Dim SQLWhere As String

@@ -650,6 +650,36 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select Solved from complain_m where customer_id=@p0", B)))
         Assert.Equal(2, CInt(Scalar("select count(*) from sms where number in ('03001112223','03004445556')")))
     End Sub
+    ' A complaint not yet forwarded nor solved (no technician, no way solved, a customer with no
+    ' building) is listed among the unsolved ones.
+    Public Shared Sub OpenComplaint()
+        Dim F As Frm_Complain = Screen(Of Frm_Complain)()
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_Customer.MyId = IdOf("Customer C") : F.SlcMultiCombo_Customer.MyText = "Customer C"
+        Drop(F.Cmb_LetterHead) : F.Cmb_LetterHead.SelectedValue = 1
+        Drop(F.Cmb_NatureOfComplain) : F.Cmb_NatureOfComplain.SelectedValue = 5071
+        F.Txt_ComplainDetail.Text = "No cooling"
+        Tap(F.Tb_Save)
+        F.Tab_Main.SelectedTab = F.TabMain_List
+        F.Cmb_ComplainSolvedFind.Text = "No"
+        Press(F.Cmd_ShowResults)
+        Console.WriteLine("UNSOLVED: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Party").Value)))
+    End Sub
+
+    <Fact>
+    Public Sub ComplaintWithoutTechnicianIsListedAsUnsolved()
+        Party(551, "Customer C")
+        Scalar("delete from complain_m where customer_id=@p0", IdOf("Customer C"))
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Complaints", "call", "TradesTests.OpenComplaint", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Equal(1, CInt(Scalar("select count(*) from complain_m where customer_id=@p0", IdOf("Customer C"))))
+            Assert.Matches("UNSOLVED: .*Customer C", Output)
+        Finally
+            ' The complaint goes, so the other complaint tests list only their own.
+            Scalar("delete from complain_m where customer_id=@p0", IdOf("Customer C"))
+        End Try
+    End Sub
     ' ---- A courier's API account on the customer screen (issue 28) ----
     Public Shared Sub ShowApiPanel()
         Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
