@@ -1992,7 +1992,7 @@ Partial Class Frm_Complain
         Me.Cmd_ShowComplainStatus.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.Cmd_ShowComplainStatus.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Cmd_ShowComplainStatus.ForeColor = System.Drawing.Color.White
-        Me.Cmd_ShowComplainStatus.Location = New System.Drawing.Point(1580, 6)
+        Me.Cmd_ShowComplainStatus.Location = New System.Drawing.Point(1244, 6)
         Me.Cmd_ShowComplainStatus.Name = "Cmd_ShowComplainStatus"
         Me.Cmd_ShowComplainStatus.Size = New System.Drawing.Size(29, 28)
         Me.Cmd_ShowComplainStatus.TabIndex = 201
