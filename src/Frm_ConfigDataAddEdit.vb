@@ -118,9 +118,9 @@ Public Class Frm_ConfigDataAddEdit
                             End If
 
                             If IsNumeric(Txt_Find.Text) Then
-                                fill_Tvw_CT(Tvw_CSV_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and " & ds.Tables(0).Rows(0).Item("ForeignField_Id") & "=" & Txt_Find.Text, ""), ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and " & ds.Tables(0).Rows(0).Item("ForeignField_Id") & "=" & Txt_Find.Text, ""))
+                                fill_Tvw_CT(Tvw_CSV_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and " & ds.Tables(0).Rows(0).Item("ForeignField_Id") & "=" & Txt_Find.Text, ""))
                             Else
-                                fill_Tvw_CT(Tvw_CSV_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and instr(" & ds.Tables(0).Rows(0).Item("ForeignField_Name") & ",'" & MySqlHelper.EscapeString(Txt_Find.Text) & "')>0", ""), ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and instr(" & ds.Tables(0).Rows(0).Item("ForeignField_Name") & ",'" & MySqlHelper.EscapeString(Txt_Find.Text) & "')>0", ""))
+                                fill_Tvw_CT(Tvw_CSV_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and instr(" & ds.Tables(0).Rows(0).Item("ForeignField_Name") & ",'" & MySqlHelper.EscapeString(Txt_Find.Text) & "')>0", ""))
                             End If
                             LetSelect_Tvw_CT(Tvw_CSV_CT, SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value)
 
@@ -211,9 +211,9 @@ Public Class Frm_ConfigDataAddEdit
                             End If
 
                             If IsNumeric(Txt_Find.Text) Then
-                                fill_Tvw_CT(Tvw_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and " & ds.Tables(0).Rows(0).Item("ForeignField_Id") & "=" & Txt_Find.Text, ""), ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and " & ds.Tables(0).Rows(0).Item("ForeignField_Id") & "=" & Txt_Find.Text, ""))
+                                fill_Tvw_CT(Tvw_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and " & ds.Tables(0).Rows(0).Item("ForeignField_Id") & "=" & Txt_Find.Text, ""))
                             Else
-                                fill_Tvw_CT(Tvw_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and instr(" & ds.Tables(0).Rows(0).Item("ForeignField_Name") & ",'" & MySqlHelper.EscapeString(Txt_Find.Text) & "')>0", ""), ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and instr(" & ds.Tables(0).Rows(0).Item("ForeignField_Name") & ",'" & MySqlHelper.EscapeString(Txt_Find.Text) & "')>0", ""))
+                                fill_Tvw_CT(Tvw_CT, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria, ds.Tables(0).Rows(0).Item("ForeignTable"), ds.Tables(0).Rows(0).Item("ForeignField_Id"), ds.Tables(0).Rows(0).Item("ForeignField_Name"), WhereCriteria & IIf(Txt_Find.Text.Length > 0, " and instr(" & ds.Tables(0).Rows(0).Item("ForeignField_Name") & ",'" & MySqlHelper.EscapeString(Txt_Find.Text) & "')>0", ""))
                             End If
                             Dim sNode As TreeNode() = Tvw_CT.Nodes.Find("C" & SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value, True)
                             If sNode.Length > 0 Then
@@ -329,13 +329,14 @@ Public Class Frm_ConfigDataAddEdit
                             strFields &= IIf(Len(strFields) = 0, Ds.Tables(0).Rows(i).Item("column_name"), "," & Ds.Tables(0).Rows(i).Item("column_name"))
                         Next
                     End If
+                    If Tvw_VT.SelectedNode Is Nothing Then Exit Sub
                     ExecuteQuery("insert into " & SourceForm.Tvw_COA.SelectedNode.Text & "(" & strFields & ",fiscalyear_id,vouchertype_id) values (" & NextAvailableID(SourceForm.Tvw_COA.SelectedNode.Text, Ds.Tables(0).Rows(0).Item("column_name"), "") & "," & SourceForm.Cmb_Company.SelectedValue & "," & SourceForm.Cmb_FiscalYear.SelectedValue & "," & Mid(Tvw_VT.SelectedNode.Name, 2) & ")")
                 End If
             Case "Edit " & SourceForm.Text
                 If Txt_Text.Visible = True Then
                     SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value = Txt_Text.Text
                     _MySqlCmd = New MySqlCommand("Update " & SourceForm.Tvw_COA.SelectedNode.Parent.Text & " set " & SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(0).Value & "=@value where " & SourceForm.DataGridView1.Rows(0).Cells(0).Value & "=@id", conn)
-                    _MySqlCmd.Parameters.AddWithValue("@value", Replace(SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value, "'", "`"))
+                    _MySqlCmd.Parameters.AddWithValue("@value", SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value)
                 ElseIf Cmb_NUM01.Visible = True Then
                     SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(1).Value = Cmb_NUM01.SelectedIndex
                     _MySqlCmd = New MySqlCommand("Update " & SourceForm.Tvw_COA.SelectedNode.Parent.Text & " set " & SourceForm.DataGridView1.Rows(SourceForm.DataGridView1.CurrentCellAddress.Y).Cells(0).Value & "=@value where " & SourceForm.DataGridView1.Rows(0).Cells(0).Value & "=@id", conn)
@@ -642,7 +643,7 @@ Public Class Frm_ConfigDataAddEdit
 
 
     Private Sub Fill_Node_Level_1_Tvw_Coa(ByVal Node_1 As System.Windows.Forms.TreeNode, Optional ByVal InnerNode_TableName As String = "", Optional ByVal InnerNode_TableIdField As String = "", Optional ByVal InnerNode_TableNameField As String = "", Optional ByVal InnerNode_TableCriteria As String = "")
-        Ds_Coa1.Tables(0).DefaultView.RowFilter = "coatype_id=" & Mid(Node_1.Name, 2) & " and head_coaid=0 " & InnerNode_TableCriteria
+        Ds_Coa1.Tables(0).DefaultView.RowFilter = "coatype_id=" & Mid(Node_1.Name, 2) & " and head_coaid=0 "
         For p As Integer = 0 To Ds_Coa1.Tables(0).DefaultView.Count - 1
             Dim COA_2 As New System.Windows.Forms.TreeNode
             COA_2 = Node_1.Nodes.Add("C" & Ds_Coa1.Tables(0).DefaultView(p).Item(InnerNode_TableIdField), Ds_Coa1.Tables(0).DefaultView(p).Item(InnerNode_TableNameField) & " (" & Ds_Coa1.Tables(0).DefaultView(p).Item(InnerNode_TableIdField) & ")")
@@ -653,7 +654,7 @@ Public Class Frm_ConfigDataAddEdit
 
     Private Sub Fill_Node_Level_n_Tvw_Coa(ByVal Node_n As System.Windows.Forms.TreeNode, Optional ByVal InnerNode_TableCriteria As String = "")
         If IsNothing(Node_n) Then MsgBox("null") : Exit Sub
-        Ds_Coa.Tables(0).DefaultView.RowFilter = "head_coaid=" & Mid(Node_n.Name, 2) & " " & InnerNode_TableCriteria
+        Ds_Coa.Tables(0).DefaultView.RowFilter = "head_coaid=" & Mid(Node_n.Name, 2) & " "
         If Ds_Coa.Tables(0).DefaultView.Count > 0 Then
             For p As Integer = 0 To Ds_Coa.Tables(0).DefaultView.Count - 1
                 Dim COA_n As New System.Windows.Forms.TreeNode
@@ -661,7 +662,7 @@ Public Class Frm_ConfigDataAddEdit
                 Application.DoEvents()
                 If Ds_Coa.Tables(0).DefaultView(p).Item("ispostable") = False Then
                     Fill_Node_Level_n_Tvw_Coa(COA_n, InnerNode_TableCriteria) 'Recursive Statement
-                    Ds_Coa.Tables(0).DefaultView.RowFilter = "head_coaid=" & Mid(Node_n.Name, 2) & " " & InnerNode_TableCriteria
+                    Ds_Coa.Tables(0).DefaultView.RowFilter = "head_coaid=" & Mid(Node_n.Name, 2) & " "
                 End If
             Next
         End If
@@ -696,7 +697,7 @@ Public Class Frm_ConfigDataAddEdit
     End Sub
 
     Private Sub Fill_Node_Level_1_Tvw_Cust(ByVal Node_1 As System.Windows.Forms.TreeNode, Optional ByVal InnerNode_TableName As String = "", Optional ByVal InnerNode_TableIdField As String = "", Optional ByVal InnerNode_TableNameField As String = "", Optional ByVal InnerNode_TableCriteria As String = "")
-        Ds_Coa1.Tables(0).DefaultView.RowFilter = "vouchertype_id=" & Mid(Node_1.Name, 2) & InnerNode_TableCriteria
+        Ds_Coa1.Tables(0).DefaultView.RowFilter = "vouchertype_id=" & Mid(Node_1.Name, 2)
         For c As Integer = 0 To Ds_Coa1.Tables(0).DefaultView.Count - 1
             Dim COA_2 As New System.Windows.Forms.TreeNode
             COA_2 = Node_1.Nodes.Add("C" & Ds_Coa1.Tables(0).DefaultView(c).Item(InnerNode_TableIdField), Ds_Coa1.Tables(0).DefaultView(c).Item(InnerNode_TableNameField) & " (" & Ds_Coa1.Tables(0).DefaultView(c).Item(InnerNode_TableIdField) & ")")
@@ -729,7 +730,7 @@ Public Class Frm_ConfigDataAddEdit
     End Sub
 
     Private Sub Fill_Node_Level_1_Tvw_Item(ByVal Node_1 As System.Windows.Forms.TreeNode, Optional ByVal InnerNode_TableName As String = "", Optional ByVal InnerNode_TableIdField As String = "", Optional ByVal InnerNode_TableNameField As String = "", Optional ByVal InnerNode_TableCriteria As String = "")
-        Ds_Coa1.Tables(0).DefaultView.RowFilter = "vouchertype_id=" & Mid(Node_1.Name, 2) & InnerNode_TableCriteria
+        Ds_Coa1.Tables(0).DefaultView.RowFilter = "vouchertype_id=" & Mid(Node_1.Name, 2)
         For c As Integer = 0 To Ds_Coa1.Tables(0).DefaultView.Count - 1
             Dim COA_2 As New System.Windows.Forms.TreeNode
             COA_2 = Node_1.Nodes.Add("C" & Ds_Coa1.Tables(0).DefaultView(c).Item(InnerNode_TableIdField), Ds_Coa1.Tables(0).DefaultView(c).Item(InnerNode_TableNameField) & " (" & Ds_Coa1.Tables(0).DefaultView(c).Item(InnerNode_TableIdField) & ")")
