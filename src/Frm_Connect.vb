@@ -28,10 +28,20 @@ Public Class Frm_Connect
         ret = Common.WriteToRegistry(RegistryHive.LocalMachine, "SOFTWARE\Belralix\Retailer\", "Server", Trim(Txt_Server.Text))
 
         Dim MySQLDriverStr As String = New String(Space(255))
-        Common.myConnectionString = "server=" + Trim(Txt_Server.Text) + ";uid=" + Txt_Id.Text + ";pwd=" + Txt_Password.Text + ";CharacterSet=utf8;database=" + Txt_Database.Text + ";"
-        Common.myConnectionString_Log = "server=" + Trim(Txt_Server.Text) + ";uid=" + Txt_Id.Text + ";pwd=" + Txt_Password.Text + ";CharacterSet=utf8;database=rb_Log;"
+        Dim csb As New MySqlConnectionStringBuilder()
+        csb.Server = Trim(Txt_Server.Text)
+        csb.UserID = Txt_Id.Text
+        csb.Password = Txt_Password.Text
+        csb.CharacterSet = "utf8"
+        csb.Database = Txt_Database.Text
+        Common.myConnectionString = csb.ConnectionString
+        csb.Database = "rb_Log"
+        Common.myConnectionString_Log = csb.ConnectionString
         ' The log database is opened first. If it fails, the handler runs and the main database is
         ' not tried.
+        If conn_Log.State = ConnectionState.Open AndAlso Not conn.State = ConnectionState.Open Then
+            conn_Log.Close()
+        End If
         If Not conn_Log.State = ConnectionState.Open Then
             conn_Log.ConnectionString = myConnectionString_Log
             conn_Log.Open()
@@ -43,6 +53,7 @@ Public Class Frm_Connect
             ' MakeMySQLDSN as the driver name.
             If Not checkMySQLDriver(MySQLDriverStr) Then
                 MsgBox("MySQL ODBC 5.1 Driver Is Not Installed." + vbNewLine + " Please Install The MySQl ODBC 5.1 Driver First.", MsgBoxStyle.Information, "Create Mysql DSN")
+                conn.Close()
                 Exit Sub
             End If
             MakeMySQLDSN("retailer-basic", "belralix", "", MySQLDriverStr, Trim(Txt_Id.Text), Trim(Txt_Password.Text), Trim(Txt_Server.Text), "3306", 3, "")
@@ -82,6 +93,8 @@ Err:
         response = MsgBox(Err.Description + "(" + CStr(Err.Number) + ")" & vbNewLine & Err.Source, vbRetryCancel, Err.Source)
         Select Case response
             Case vbCancel
+                conn.Close()
+                Show()
                 Exit Sub
             Case vbRetry
                 ' Resume runs the failing statement again, so Retry repeats the same step, for
