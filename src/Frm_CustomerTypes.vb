@@ -145,7 +145,7 @@ Public Class Frm_CustomerTypes
         If LastUsed IsNot Nothing Then LastUsed.Focus()
         If result = DialogResult.Yes Then
             ExecuteQuery("delete from customer_type where customertype_id=" & IdToDelete)
-            Log(Me.Tag, "DELETE", Tvw_COA.SelectedNode.Text)
+            Log(Me.Tag, "DELETE", If(Tvw_COA.Focused, Tvw_COA.SelectedNode.Text, Convert.ToString(DataGridView1.CurrentRow.Cells(4).Value)))
 
             ' The row or node is removed from whichever control had focus, so the view updates
             ' without a reload.
@@ -211,7 +211,7 @@ Public Class Frm_CustomerTypes
                 .Txt_Code.Text = DataGridView1.Rows.Item(DataGridView1.CurrentCellAddress.Y).Cells(3).Value
                 .Txt_Name.Text = DataGridView1.Rows.Item(DataGridView1.CurrentCellAddress.Y).Cells(4).Value
                 .Cmb_Default.Text = IIf(DataGridView1.Rows.Item(DataGridView1.CurrentCellAddress.Y).Cells(5).Value = True, "Yes", "No")
-                .Txt_NameUrdu.Text = DataGridView1.Rows.Item(DataGridView1.CurrentCellAddress.Y).Cells("customertype_nameUrdu").Value
+                .Txt_NameUrdu.Text = IIf(DataGridView1.Rows.Item(DataGridView1.CurrentCellAddress.Y).Cells("customertype_nameUrdu").Value Is DBNull.Value, "", DataGridView1.Rows.Item(DataGridView1.CurrentCellAddress.Y).Cells("customertype_nameUrdu").Value)
                 .SourceForm = Me
                 .ShowDialog()
             End With
@@ -623,6 +623,7 @@ Public Class Frm_CustomerTypes
             ' Changing SelectedNode raises AfterSelect, so the grid reloads for each node the
             ' pointer passes over.
             tv.SelectedNode = node
+        End If
 
             ' Make sure we're not trying to drag a node onto its own
             ' or its children.
@@ -636,7 +637,6 @@ Public Class Frm_CustomerTypes
                 End If
                 node = node.Parent
             End While
-        End If
 
         ' Otherwise, everything's fine...
         e.Effect = DragDropEffects.Move
