@@ -78,7 +78,7 @@ Public Class Frm_CustomerTypesAddEdit
             Case "Add New " & SourceForm.Text
 
                 Lbl_Id.Text = NextAvailableID("customer_type", "customertype_id", "")
-                Display_id = NextAvailableID("customer_type", "Display_Id", "where vouchertype_id=" & SourceForm.Tag & "")
+                Display_id = NextAvailableID("customer_type", "Display_Id", "where vouchertype_id=" & SourceForm.Tag & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and Company_id=" & SourceForm.Cmb_Company.SelectedValue)
                 IsGroup = 0
                 Parent_Node_id = 0
                 If SourceForm.Tvw_COA.SelectedNode Is Nothing Then
@@ -105,6 +105,10 @@ Public Class Frm_CustomerTypesAddEdit
                     End If
                 End If
 
+                If Cmb_Default.Text = "Yes" Then
+                    Dim Cmd4 As New MySqlCommand("Update customer_type set defa=0 WHERE Company_Id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and ispostable=" & IsGroup & " and VOUCHERTYPE_ID=" & SourceForm.Tag & "", Common.conn)
+                    Cmd4.ExecuteNonQuery()
+                End If
                 Dim Cmd3 As New MySqlCommand("insert into customer_type (customertype_id,VoucherType_Id,Display_Id,customertype_code,customertype_name,defa,fiscalyear_id,company_id,owner_Id,customertype_nameUrdu,ispostable,head_coaid) values (" & Lbl_Id.Text & "," & SourceForm.Tag & "," & Display_id & ",@code,@name," & IIf(Cmb_Default.Text = "Yes", 1, 0) & "," & SourceForm.Cmb_FiscalYear.SelectedValue & "," & SourceForm.Cmb_Company.SelectedValue & "," & CurrentUser_Id & ",@nameUrdu," & IsGroup & "," & Parent_Node_id & ")", Common.conn)
                 Cmd3.Parameters.AddWithValue("@code", Replace(Txt_Code.Text, "'", "`"))
                 Cmd3.Parameters.AddWithValue("@name", Trim(Replace(Txt_Name.Text, "'", "`")))

@@ -150,6 +150,20 @@ Public Class Masters1Tests
     End Sub
 
     <Fact>
+    Public Sub LookupListChildAddedAsDefaultIsTheOnlyDefault()
+        Scalar("delete from customer_type where customertype_name like '% D'")
+        Dim Defaults As String = CStr(Scalar("select group_concat(customertype_id) from customer_type where defa=1"))
+        Try
+            RunAsAdmin("Customer Types", "LookupListDefaults")
+            Assert.Equal("0,1", CStr(Scalar("select group_concat(defa order by customertype_name) from customer_type where customertype_name in ('First D','Second D')")))
+        Finally
+            ' The list's own default (Retail, which the child added as default cleared) is put back.
+            Scalar("delete from customer_type where customertype_name like '% D'")
+            Scalar("update customer_type set defa=1 where find_in_set(customertype_id, @p0)", Defaults)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ReindexChartOfAccountsRenumbersAndRewritesReferences()
         Scalar("delete from coa where coa_name like '% R'")
         Scalar("insert into coa (coa_id, coa_name, ispostable, coatype_id, Vouchertype_Id, companies_id, fiscalyear_id) values (2147483647, 'Big Head R', 0, 1, 110, 1, 1)")
@@ -492,6 +506,26 @@ Public Class Masters1Tests
         Console.WriteLine("FOUND: " & F.Tvw_COA.SelectedNode.Text)
         Click(F.Tb_Print)
         Console.WriteLine("REPORT: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
+    ' A parent and two children, each child added as the default.
+    Public Shared Sub LookupListDefaults()
+        Dim F As Frm_CustomerTypes = Screen(Of Frm_CustomerTypes)()
+        OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
+                                                  D.Txt_Name.Text = "Parent D"
+                                                  Press(D.Cmd_Ok)
+                                              End Sub)
+        Click(F.Tb_AddParent)
+        Press(F.Cmd_Refresh)
+        For Each Name As String In {"First D", "Second D"}
+            F.Tvw_COA.SelectedNode = Node(F.Tvw_COA, "Parent D")
+            OnDialog(Of Frm_CustomerTypesAddEdit)(Sub(D)
+                                                      D.Txt_Name.Text = Name
+                                                      D.Cmb_Default.Text = "Yes"
+                                                      Press(D.Cmd_Ok)
+                                                  End Sub)
+            Click(F.Tb_AddChild)
+        Next
     End Sub
 
     Public Shared Sub ReindexCoa()
