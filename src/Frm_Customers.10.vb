@@ -293,6 +293,7 @@ Partial Public Class Frm_Customers
     Private Sub Grd_PartyHistory_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The "m_id" and "vType_Id" columns of the history grid select the transaction and its
         ' voucher type.
+        If Grd_PartyHistory.CurrentCellAddress.Y < 0 Then Exit Sub
         DefaultTransactionToOpen_Id = Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("m_id").Value
         Open_Voucher(Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("vType_Id").Value)
     End Sub
@@ -350,6 +351,7 @@ Partial Public Class Frm_Customers
     Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Column 0 is both the prompt and the column name updated in VOUCHERTYPE_cust. Column 1
         ' holds the current value.
+        If Grd_Setup.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim strX = InputBox(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value, "Edit Setup", Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value)
         ' InputBox returns "" on Cancel, and "" equals Nothing in VB string comparison. So Cancel
         ' or empty input leaves the setting unchanged.
