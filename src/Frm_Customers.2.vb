@@ -580,6 +580,7 @@ Partial Public Class Frm_Customers
                 End If
             End If
             With Grd_PartyHistory
+                .Columns.Clear()
                 .AllowUserToResizeColumns = True
                 .AllowUserToOrderColumns = False
                 .RowHeadersVisible = False
@@ -599,6 +600,7 @@ Partial Public Class Frm_Customers
         End If
 
         With Me.Grd_Customer
+            .Columns.Clear()
             .AutoGenerateColumns = False
             .RowHeadersVisible = False
 
@@ -753,6 +755,7 @@ Partial Public Class Frm_Customers
                 If BarcodeActive = 0 Then
                     .Columns(2).Visible = False
                 Else
+                    .Columns(2).Visible = True
                     .Columns(2).Width = Panel1.Width * 7 / 100
                 End If
                 .Columns(3).HeaderText = "Item / Product Name"
@@ -816,6 +819,7 @@ Partial Public Class Frm_Customers
         End If
 
         With Me.Grd_FamilyMembers
+            .Columns.Clear()
             .AutoGenerateColumns = False
             .RowHeadersVisible = False
             CreateTextBoxCol(Grd_FamilyMembers, "Trans #", False)
