@@ -148,7 +148,8 @@ Partial Public Class Frm_Customers
         Grd_Customer.RowCount = 0
         ' Each price list row carries three price sets, suffixed C, P and L, each with its own
         ' currency, price, unit and discount. Inner joins drop any row whose item, unit or
-        ' currency has no match. Ordering by id keeps rows in insertion order.
+        ' currency has no match; an unset pack or loose unit or currency shows blank. Ordering
+        ' by id keeps rows in insertion order.
         cmd2 = New MySqlCommand("SELECT customer_pricelist.customerpricelist_id, customer_pricelist.ItemId_applicable, " & _
                                 "customer_pricelist.item_id, items.item_name, customer_pricelist.Serial_applicable, customer_pricelist.Serial, " & _
                                 "customer_pricelist.Attrib1_applicable, customer_pricelist.Attrib1, " & _
@@ -170,10 +171,10 @@ Partial Public Class Frm_Customers
                                 " Inner JOIN items  ON customer_pricelist.item_id = items.item_id " & _
                                 " Inner JOIN units unitsC ON customer_pricelist.unit_id=unitsC.unit_id " & _
                                 " Inner JOIN customer_type customer_typeC ON customer_pricelist.Currency_id = customer_typeC.customertype_id " & _
-                                " Inner JOIN units UnitsP ON customer_pricelist.unit_id=unitsP.unit_id " & _
-                                " Inner JOIN customer_type customer_typeP ON customer_pricelist.Currency_id = customer_typeP.customertype_id " & _
-                                " Inner JOIN units UnitsL ON customer_pricelist.unit_id=unitsL.unit_id " & _
-                                " Inner JOIN customer_type customer_typeL ON customer_pricelist.Currency_id = customer_typeL.customertype_id " & _
+                                " Left JOIN units UnitsP ON customer_pricelist.Packunit_id=unitsP.unit_id " & _
+                                " Left JOIN customer_type customer_typeP ON customer_pricelist.PackCurrency_id = customer_typeP.customertype_id " & _
+                                " Left JOIN units UnitsL ON customer_pricelist.Looseunit_id=unitsL.unit_id " & _
+                                " Left JOIN customer_type customer_typeL ON customer_pricelist.LooseCurrency_id = customer_typeL.customertype_id " & _
                                 " WHERE customer_pricelist.customer_id = @customer_id" & _
                                 " ORDER BY customer_pricelist.customerpricelist_id", conn)
         cmd2.Parameters.AddWithValue("@customer_id", ds_customer.Tables(0).DefaultView(RowPosition)("customer_id"))
@@ -303,7 +304,7 @@ Partial Public Class Frm_Customers
             End If
         Next
 
-        For Each col As DataGridViewColumn In Grd_Customer.Columns
+        For Each col As DataGridViewColumn In Grd_FamilyMembers.Columns
             col.SortMode = DataGridViewColumnSortMode.NotSortable
         Next
 
