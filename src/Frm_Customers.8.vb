@@ -1,6 +1,7 @@
 Imports MySql.Data.MySqlClient
 Partial Public Class Frm_Customers
     Inherits System.Windows.Forms.Form
+    Private Shared ReadOnly ROPanelLabelFont As Font = New Font("Segoe UI", CSng(10), FontStyle.Regular)
 
     Private Sub Cmd_ShowResults_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
@@ -259,7 +260,7 @@ Partial Public Class Frm_Customers
                         NewLabel.Height = tblPanel.RowStyles(i1).Height
                         NewLabel.Width = tblPanel.ColumnStyles(j).Width
                         NewLabel.Location = tblPanel.GetControlFromPosition(j, i1).Location
-                        Dim myFont As Font = New Font("Segoe UI", CSng(10), FontStyle.Regular)
+                        Dim myFont As Font = ROPanelLabelFont
                         NewLabel.Font = myFont
                         If i Mod 2 <> 0 Then
 
