@@ -76,7 +76,7 @@ Partial Public Class Frm_Customers
 
     Private Sub ReadOnlyPanel_CellPaint(ByVal sender As Object, ByVal e As TableLayoutCellPaintEventArgs)
         Dim rec As Rectangle = e.CellBounds
-        rec.Inflate(0, -rec.Height)
+        rec.Inflate(0, 0)
 
         ' Only odd columns get a border.
         If e.Column Mod 2 <> 0 Then

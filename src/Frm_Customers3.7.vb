@@ -288,7 +288,7 @@ Partial Public Class Frm_Customers3
 
    Private Sub ReadOnlyPanel_CellPaint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TableLayoutCellPaintEventArgs)
        Dim display As Rectangle = e.CellBounds
-       display.Inflate(0, -display.Height)
+       display.Inflate(0, 0)
        ' A border is drawn only for odd-indexed columns (1, 3, ...).
        If e.Column Mod 2 <> 0 Then
            ControlPaint.DrawBorder(e.Graphics, display, Color.Black, ButtonBorderStyle.Solid)
