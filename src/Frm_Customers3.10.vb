@@ -3,6 +3,7 @@ Partial Public Class Frm_Customers3
     Inherits System.Windows.Forms.Form
 
     Private Sub Grd_Setup_DoubleClick(sender As Object, e As EventArgs) Handles Grd_Setup.DoubleClick
+        If Grd_Setup.CurrentCellAddress.Y < 0 Then Return
         Dim myvalue As String = InputBox(CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value), "Edit Setup", CStr(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value))
         If myvalue <> Nothing Then
             Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = myvalue
@@ -126,12 +127,15 @@ Partial Public Class Frm_Customers3
         Dim b() As Byte = IO.File.ReadAllBytes(fd.FileName)
 
         Dim s As IO.Stream = reqFTP.GetRequestStream()
+        Try
 
-        s.Write(b, 0, b.Length)
+            s.Write(b, 0, b.Length)
 
-        s.Close()
+        Finally
+            s.Close()
 
-        s.Dispose()
+            s.Dispose()
+        End Try
 
         Dim mx As Long = NextAvailableID("customer_pic", "custpic_id", "")
         Dim cmd As New MySqlCommand("insert into customer_pic (custpic_id,customer_id,pic_filename,original_filename) values (@custpic_id,@customer_id,@pic_filename,@original_filename)", conn)
@@ -159,13 +163,13 @@ Partial Public Class Frm_Customers3
         request.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
         request.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
-        Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse(), Net.FtpWebResponse)
         Dim cmd As New MySqlCommand("delete from customer_pic where custpic_id=@custpic_id", conn)
         cmd.Parameters.AddWithValue("@custpic_id", CStr(Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("custpic_id").Value))
         cmd.ExecuteNonQuery()
+        Dim response As Net.FtpWebResponse = DirectCast(request.GetResponse(), Net.FtpWebResponse)
+        response.Close()
         Grd_Pics.Rows.Remove(Grd_Pics.CurrentRow)
 
-        response.Close()
         MsgBox("Deleted Successfully", MsgBoxStyle.Information)
 
 
