@@ -104,7 +104,7 @@ Partial Public Class Frm_Customers3
 
         txt.Visible = True
         txt.BringToFront()
-        txt.Text = Grd_JobParameters.Rows(sender.CurrentCellAddress.Y).Cells(sender.CurrentCellAddress.X).Value
+        txt.Text = Convert.ToString(Grd_JobParameters.Rows(sender.CurrentCellAddress.Y).Cells(sender.CurrentCellAddress.X).Value)
         txt.TextAlign = Grd_JobParameters.Columns(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment
 
         Dim jk As New System.Drawing.Font("Segoe UI", 14, FontStyle.Regular)
