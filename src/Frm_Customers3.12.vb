@@ -22,7 +22,7 @@ Partial Public Class Frm_Customers3
                 Grd_JobParameters.CurrentCell = Grd_JobParameters.Rows(Grd_JobParameters.CurrentCellAddress.Y - 1).Cells(Grd_JobParameters.CurrentCellAddress.X)
             Else
                 If Grd_JobParameters.CurrentCellAddress.Y = Grd_JobParameters.RowCount - 1 Then
-                    Grd_JobParameters.CurrentCell = Grd_JobParameters.Rows(Grd_JobParameters.CurrentCellAddress.Y - 2).Cells(Grd_JobParameters.CurrentCellAddress.X)
+                    Grd_JobParameters.Focus()
                 Else
                     Grd_JobParameters.Focus()
                 End If
@@ -56,7 +56,7 @@ Partial Public Class Frm_Customers3
                     ' Row and Col are read right after this call, so it must leave the target cell
                     ' in them.
                     Call GetNextVisibleCell(Grd_JobParameters, Grd_JobParameters.CurrentCellAddress.X, Grd_JobParameters.CurrentCellAddress.Y, -1)
-                    Grd_JobParameters.CurrentCell = Grd_JobParameters.Rows(Row).Cells(Col)
+                    If Row >= 0 Then Grd_JobParameters.CurrentCell = Grd_JobParameters.Rows(Row).Cells(Col)
                     Grd_JobParameters.Focus()
                 End If
             End If
