@@ -2,6 +2,8 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_Customers3
     Inherits System.Windows.Forms.Form
 
+    Private Shared ReadOnly DiscountEditorFont As New Font("Segoe UI", 14, FontStyle.Regular)
+
     Private Sub Contentcontrol_ComboBox_Keydown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Up Then
             ' Marks the key as handled, so the combo box does not also act on it.
@@ -16,7 +18,7 @@ Partial Public Class Frm_Customers3
 
             If Grd_JobParameters.CurrentCellAddress.Y > 0 Then
                 Grd_JobParameters.CurrentCell = Grd_JobParameters.Rows(Grd_JobParameters.CurrentCellAddress.Y - 1).Cells(Grd_JobParameters.CurrentCellAddress.X)
-            ElseIf Grd_JobParameters.CurrentCellAddress.Y = Grd_JobParameters.RowCount - 1 Then
+            ElseIf Grd_JobParameters.CurrentCellAddress.Y = Grd_JobParameters.RowCount - 1 And Grd_JobParameters.CurrentCellAddress.Y >= 2 Then
                 Grd_JobParameters.CurrentCell = Grd_JobParameters.Rows(Grd_JobParameters.CurrentCellAddress.Y - 2).Cells(Grd_JobParameters.CurrentCellAddress.X)
             Else
                 Grd_JobParameters.Focus()
@@ -83,7 +85,11 @@ Partial Public Class Frm_Customers3
             Else
                 ' stepp must be nonzero: with 0 and a hidden or zero-width column this call
                 ' repeats with the same arguments and never ends.
-                GetNextVisibleCell(grd, Col, Row, stepp)
+                If stepp > 0 And Col = .ColumnCount - 1 Then
+                    GetNextVisibleCell(grd, -stepp, Row, stepp)
+                Else
+                    GetNextVisibleCell(grd, Col, Row, stepp)
+                End If
             End If
         End With
     End Sub
@@ -141,7 +147,7 @@ Partial Public Class Frm_Customers3
         Holder1.BringToFront()
         Holder1.Text = Grd_Discounts.Rows(sender.CurrentCellAddress.Y).Cells(sender.CurrentCellAddress.X).Value
         Holder1.TextAlign = Grd_Discounts.Columns(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment
-        txtFont = New Font("Segoe UI", 14, FontStyle.Regular)
+        txtFont = DiscountEditorFont
         Holder1.Font = txtFont
         ' Focus goes to the box so that its KeyDown handler gets the arrow and Enter keys.
         Holder1.Focus()
