@@ -229,11 +229,15 @@ Partial Public Class Frm_Customers3
             Exit Sub
         End If
 
+        If Not IsNumeric(SlcMultiCombo_ShipmentSourceShipper.MyId) Then
+            Exit Sub
+        End If
+
         Dim x As Integer
         Dim selected As Boolean
         For x = 0 To Grd_Results.RowCount - 1
             selected = Grd_Results.Rows(x).Cells("Selected").Value
-            If selected = True Then
+            If selected = True And CStr(Grd_Results.Rows(x).Cells("customer_id").Value) <> CStr(SlcMultiCombo_ShipmentSourceShipper.MyId) Then
                 Common.ExecuteQuery("delete from customer_shipmentcharges where customer_id=" & Grd_Results.Rows(x).Cells("customer_id").Value)
                 Common.ExecuteQuery("insert into customer_shipmentcharges (customer_id, ShipmentType_CustTypeId, GeoDist_CustTypeId, WeightSlap_CustTypeId, WeightFrom, WeightTo, DeliveryChg, ReturnChg, FuelSurcharge, GST) select " & Grd_Results.Rows(x).Cells("customer_id").Value & ", ShipmentType_CustTypeId, GeoDist_CustTypeId, WeightSlap_CustTypeId, WeightFrom, WeightTo, DeliveryChg, ReturnChg, FuelSurcharge, GST from customer_shipmentcharges where customer_id=" & SlcMultiCombo_ShipmentSourceShipper.MyId)
 

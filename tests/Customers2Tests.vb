@@ -131,6 +131,15 @@ Public Class Customers2Tests
         F.Tb_PanelShipmentOK.PerformClick() : Pump()
     End Sub
 
+    ' The same with the shipper itself listed and ticked too.
+    Public Shared Sub BulkShipmentChargesShipperTicked()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        ListAndSelect(F, "Ship")
+        F.Tb_ActionApplyShipmentCharges.PerformClick() : Pump()
+        F.SlcMultiCombo_ShipmentSourceShipper.MyId = CStr(Scalar("select max(customer_id) from customers where customer_name='Ship Source'")) : F.SlcMultiCombo_ShipmentSourceShipper.MyText = "Ship Source"
+        F.Tb_PanelShipmentOK.PerformClick() : Pump()
+    End Sub
+
     Private Shared Sub Forget(ByVal Name As String)
         Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name like @p0)", Name)
         Scalar("delete from customers where customer_name like @p0", Name)
@@ -161,6 +170,13 @@ Public Class Customers2Tests
         Assert.Contains("LISTED: 1", Output)
         Assert.Contains("MSG: Done successfully", Output)
         Assert.Equal("150,250", CStr(Scalar("select group_concat(DeliveryChg order by WeightFrom) from customer_shipmentcharges where customer_id=(select customer_id from customers where customer_name='Ship One')")))
+        ' The shipper itself listed and ticked too keeps its own charges.
+        Output = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.BulkShipmentChargesShipperTicked", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LISTED: 2", Output)
+        For Each Name As String In {"Ship Source", "Ship One"}
+            Assert.Equal("150,250", CStr(Scalar("select group_concat(DeliveryChg order by WeightFrom) from customer_shipmentcharges where customer_id=(select customer_id from customers where customer_name=@p0)", Name)))
+        Next
     End Sub
 
     <Fact>
