@@ -739,6 +739,7 @@ Partial Public Class Frm_Customers
             With Grd_Subscription
                 ' Sixteen columns: 0 to 14 are set below and the last one, 15, is Edit_Status.
                 ' Columns 4 to 6 keep their default width.
+                .ColumnCount = 0
                 .ColumnCount = 16
                 .RowHeadersVisible = False
 
@@ -755,7 +756,6 @@ Partial Public Class Frm_Customers
                 If BarcodeActive = 0 Then
                     .Columns(2).Visible = False
                 Else
-                    .Columns(2).Visible = True
                     .Columns(2).Width = Panel1.Width * 7 / 100
                 End If
                 .Columns(3).HeaderText = "Item / Product Name"

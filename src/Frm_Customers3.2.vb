@@ -1231,6 +1231,7 @@ Partial Public Class Frm_Customers3
 
 
             With Grd_Pics
+                .ColumnCount = 0
                 .RowCount = 0
                 .RowHeadersVisible = False
                 CreateTextBoxCol(Grd_Pics, "custpic_id", False, 0)
@@ -1311,6 +1312,7 @@ Partial Public Class Frm_Customers3
                 ' = 50.5, which becomes 50; Barcode gets 70.7, which becomes 71; the name column
                 ' gets 202; Qty gets 40.4, which becomes 40. Columns 4 to 6 keep the default
                 ' width.
+                .ColumnCount = 0
                 .ColumnCount = 16
                 .RowHeadersVisible = False
                 .Columns(0).HeaderText = "Trans #"
@@ -1446,7 +1448,7 @@ Partial Public Class Frm_Customers3
 
         ' The job parameter grid is built whatever Job_Visible holds.
         With Grd_JobParameters
-            Dim gridFont As Font = New Font("Segoe UI", 14, FontStyle.Regular)
+            Dim gridFont As Font = If(.Font.Name = "Segoe UI" AndAlso .Font.Size = 14 AndAlso .Font.Style = FontStyle.Regular, .Font, New Font("Segoe UI", 14, FontStyle.Regular))
             .Font = gridFont
             .AutoGenerateColumns = False
             .RowHeadersVisible = False
@@ -1461,7 +1463,7 @@ Partial Public Class Frm_Customers3
 
         If Discounts_Visible = 1 Then
             With Grd_Discounts
-                Dim gridFont As Font = New Font("Segoe UI", 14, FontStyle.Regular)
+                Dim gridFont As Font = If(.Font.Name = "Segoe UI" AndAlso .Font.Size = 14 AndAlso .Font.Style = FontStyle.Regular, .Font, New Font("Segoe UI", 14, FontStyle.Regular))
                 .Font = gridFont
                 .AutoGenerateColumns = False
                 .RowHeadersVisible = False
