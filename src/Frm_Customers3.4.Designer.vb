@@ -794,7 +794,7 @@ Partial Class Frm_Customers3
         '
         Me.Txt_NomineeEmail.Font = New System.Drawing.Font("Segoe UI", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Txt_NomineeEmail.Location = New System.Drawing.Point(192, 163)
-        Me.Txt_NomineeEmail.MaxLength = 15
+        Me.Txt_NomineeEmail.MaxLength = 250
         Me.Txt_NomineeEmail.Name = "Txt_NomineeEmail"
         Me.Txt_NomineeEmail.Size = New System.Drawing.Size(202, 27)
         Me.Txt_NomineeEmail.TabIndex = 6
