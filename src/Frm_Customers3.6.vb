@@ -198,8 +198,13 @@ Partial Public Class Frm_Customers3
                         request.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
                         request.Method = WebRequestMethods.Ftp.DeleteFile
                         ' GetResponse throws if the server refuses the delete. The customer_pic
-                        ' rows are removed only after every file in the loop has been deleted.
-                        Dim resp As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+                        ' rows are removed after the loop, even when a file could not be deleted.
+                        Try
+                            Dim resp As FtpWebResponse = DirectCast(request.GetResponse(), FtpWebResponse)
+                            resp.Close()
+                        Catch ex As WebException
+                            If ex.Response IsNot Nothing Then ex.Response.Close()
+                        End Try
                     Next
 
                     'delete pic information
@@ -415,7 +420,8 @@ Partial Public Class Frm_Customers3
 
         ' The input is converted to Integer, and 0 means nothing is looked up. The value is passed
         ' as the third argument to Fill_All, starting at row 0.
-        Dim Find As Integer = InputBox("Enter " & Lbl_FormCaption.Text & " to find", "", "", -1, -1)
+        Dim Find As Integer
+        If Not Integer.TryParse(InputBox("Enter " & Lbl_FormCaption.Text & " to find", "", "", -1, -1), Find) Then Exit Sub
         If Find <> 0 Then
             'Fill lower grid
             Fill_All(0, 0, Find, 0)
