@@ -85,6 +85,7 @@ Partial Public Class Frm_Customers3
             Case 5
                 ' The temporary rows must be rebuilt before the report reads them, and the report
                 ' is then filtered to this party.
+                If Txt_CustomerId.Text = "" Then Exit Sub
                 calc_to_dd_sd_pricelist()
 
                 Dsr = New Dsr_Customer_Single_PriceList
@@ -243,9 +244,9 @@ Partial Public Class Frm_Customers3
             ' multiplier of the highest-level unit.
             ExecuteQuery("insert into tmp_pricelist (Party_Id,Item_Id,unit_name,MaxRate,DiscRate,tradeoffer,DistDiscount,SoleDiscount,Rate_maxLevel) values(" & partyId & "," & _
                          dsitem.Tables(0).Rows(I)("item_id") & ",'" & MySqlHelper.EscapeString(CStr(dsitem.Tables(0).Rows(I)("packing_name"))) & "'," & _
-                         dsitemrate.Tables(0).Rows(0).Item("retail_price") * dsitemrate.Tables(0).Rows(0).Item("multiplier") & "," & _
-                         dsitemrate.Tables(0).Rows(0).Item("discounted_price") * dsitemrate.Tables(0).Rows(0).Item("multiplier") & "," & _
-                         totferbisachm & "," & finalval & "," & finalval1 & "," & finalval1 * dsitemSMALLmultiplier.Tables(0).Rows(0).Item("multiplier") & ")")
+                         CDec(dsitemrate.Tables(0).Rows(0).Item("retail_price") * dsitemrate.Tables(0).Rows(0).Item("multiplier")).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                         CDec(dsitemrate.Tables(0).Rows(0).Item("discounted_price") * dsitemrate.Tables(0).Rows(0).Item("multiplier")).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
+                         totferbisachm.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & finalval.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & finalval1.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & CDec(finalval1 * dsitemSMALLmultiplier.Tables(0).Rows(0).Item("multiplier")).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
             ' Each item costs five queries, so the loop yields to the message queue to keep the
             ' form repainting.
             Application.DoEvents()
