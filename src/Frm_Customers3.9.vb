@@ -355,6 +355,7 @@ Partial Public Class Frm_Customers3
     End Sub
 
     Private Sub Grd_PartyHistory_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_PartyHistory.DoubleClick
+        If Grd_PartyHistory.CurrentCellAddress.Y < 0 Then Exit Sub
         ' The transaction id is set before Open_Voucher, which receives only the voucher type id
         ' from the same row.
         DefaultTransactionToOpen_Id = Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("m_id").Value
