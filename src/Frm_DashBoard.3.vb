@@ -106,7 +106,7 @@ Partial Public Class Frm_DashBoard
     ''' the Tag of the button that raised the event.
     ''' </summary>
     Private Sub Cmd_SelectColor_Click(sender As Object, e As EventArgs) Handles Cmd_TileBGcolor.Click, Cmd_TileFGcolor.Click, Tb_HeaderFgColor.Click, Tb_HeaderBgColor.Click, Cmd_PanelBGcolor.Click, Cmd_PanelFGcolor.Click
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         sender.tag = ColorDialog1.Color.ToArgb
         ' Either header button writes both header colours from both buttons' Tags, so the two are
         ' always saved together.
@@ -157,6 +157,7 @@ Partial Public Class Frm_DashBoard
             Case "Picture"
 
         End Select
+        If sqlCommand Is Nothing Then Exit Sub
         sqlTable = New DataTable
         sqlAdapter = New MySqlDataAdapter
         sqlAdapter.SelectCommand = sqlCommand
