@@ -152,6 +152,7 @@ Partial Public Class Frm_DashBoard
                         ' Tile_Id is a comma-separated list of coa ids. A non-numeric entry, or an
                         ' id with no coa row, raises an error that goes to the Retry/Cancel
                         ' prompt.
+                        If .Item("Tile_Id") <> "" Then
                         Dim Tiles() As String = .Item("Tile_Id").Split(",")
                         For Z As Integer = 0 To UBound(Tiles)
 
@@ -174,6 +175,7 @@ Partial Public Class Frm_DashBoard
 
                             Draw_Tile(MyConvertToCurrency(lbl_val.Text), Ds1.Tables(0).Rows(0).Item(0), Ctrl, tileSize, .Item("Tile_BG_Color"), .Item("Tile_FG_Color"))
                         Next
+                        End If
                     Case "Stock Balance"
                         If StockBalances2Col_Ready = False Then
                             Run_StockBal2Col_All()
@@ -216,6 +218,7 @@ Partial Public Class Frm_DashBoard
                         End If
 
                         Ctrl = Draw_Panel(.Item("dashboard_id"), .Item("panel_name"), .Item("period_name"), Flp_Main, .Item("Refresh_Time"), .Item("Panel_BG_Color"), .Item("Panel_FG_Color"), True)
+                        If .Item("Tile_Id") <> "" Then
                         Dim Tiles() As String = .Item("Tile_Id").Split(",")
                         For Z As Integer = 0 To UBound(Tiles)
 
@@ -250,6 +253,7 @@ Partial Public Class Frm_DashBoard
 
                             Draw_Tile_DrCrBal("[+] " & MyConvertToCurrency_X(lbl_val1.Text, 0), "[-] " & MyConvertToCurrency_X(lbl_val2.Text, 0), "[=] " & MyConvertToCurrency_X(lbl_val3.Text, 0), Ds1.Tables(0).Rows(0).Item(0), Ctrl, tileSize, .Item("Tile_BG_Color"), .Item("Tile_FG_Color"))
                         Next
+                        End If
 
                     Case "Menu"
 

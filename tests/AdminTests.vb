@@ -298,6 +298,18 @@ Public Class AdminTests
     End Sub
 
 
+    ' Dashboard settings: adds a balance panel with no account picked, closes the settings (the
+    ' dashboard draws it) and prints its labels.
+    Public Shared Sub DashboardAddPanelWithoutAccounts()
+        Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
+        F.Tb_Settings.PerformClick() : Pump()
+        F.Tb_AddPanel.PerformClick() : Pump()
+        F.Txt_TileHeight.Text = "60" : F.Txt_TileWidth.Text = "140" : F.Cmb_Active.Text = "Yes"
+        Press(F.Cmd_SavePanel)
+        Press(F.Cmd_CloseSettings)
+        DashboardLabels()
+    End Sub
+
     ' Configuration: loads the settings tree for admin's company and year, adds a blank row of the
     ' screen T_NEWVT to the table T_TABLE (Add Blank), shows the row T_ROW of that table, edits its
     ' field T_FIELD to T_VALUE (double-click on the field) and copies the row (Add Like).
@@ -722,6 +734,19 @@ Public Class AdminTests
             Assert.Contains("PANEL ROW: Balances | Account Balance | 6701" & vbLf, Output)
             Assert.DoesNotContain("UNHANDLED", Output)
             Assert.Equal("6701", CStr(Scalar("select Tile_Id from dashboard where Panel_TypeId=3201")))
+        Finally
+            Scalar("delete from dashboard")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DashboardDrawsABalancePanelSavedWithoutAccounts()
+        Scalar("delete from dashboard")
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardAddPanelWithoutAccounts", "quit")
+            Assert.Equal("", CStr(Scalar("select Tile_Id from dashboard where Panel_TypeId=3201")))
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Contains("LABEL: Balances", Output)
         Finally
             Scalar("delete from dashboard")
         End Try
