@@ -2,7 +2,9 @@ Partial Public Class Frm_DashBoard
     Inherits System.Windows.Forms.Form
 
     Private Sub Tmr_CheckForREfresh_Tick(sender As System.Object, e As System.EventArgs) Handles Tmr_CheckForREfresh.Tick
-        For Each alrt In Flp_Main.Controls
+        Dim ctrls(Flp_Main.Controls.Count - 1) As Control
+        Flp_Main.Controls.CopyTo(ctrls, 0)
+        For Each alrt In ctrls
             ' Tag holds the panel's next refresh time and Name holds its index, which is passed to
             ' Fill_All to rebuild it.
             If alrt.visible = True And alrt.Tag <= Now() Then
