@@ -20,6 +20,9 @@ Partial Public Class Frm_DataImport
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
+            If disposing AndAlso conn_infoschema IsNot Nothing Then
+                conn_infoschema.Dispose()
+            End If
         Finally
             MyBase.Dispose(disposing)
         End Try

@@ -9,6 +9,9 @@ Partial Class Frm_ConfigData
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
+            If disposing AndAlso conn_infoschema IsNot Nothing Then
+                conn_infoschema.Dispose()
+            End If
         Finally
             MyBase.Dispose(disposing)
         End Try

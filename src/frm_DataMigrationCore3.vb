@@ -53,6 +53,9 @@ Partial Public Class frm_DataMigrationCore3
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
+            If disposing AndAlso conn_infoschema_my IsNot Nothing Then
+                conn_infoschema_my.Dispose()
+            End If
         Finally
             MyBase.Dispose(disposing)
         End Try
