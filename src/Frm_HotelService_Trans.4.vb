@@ -5,7 +5,7 @@ Partial Public Class Frm_HotelService_Trans
         If Txt_Id.Text = "" Then
         ElseIf MyConvertToDecimal(SlcMultiCombo_RoomType.MyId) = 0 Or Cmb_Hotel.SelectedIndex = -1 Or Cmb_Currency.SelectedIndex = -1 Then
             MsgBox("Please select proper value from dropdown list")
-        ElseIf IsNumeric(MyConvertToDecimal(Txt_HotelRate.Text)) = False Or IsNumeric(MyConvertToDecimal(Txt_HotelRoomQty.Text)) = False Then
+        ElseIf IsNumeric(Txt_HotelRate.Text) = False Or IsNumeric(Txt_HotelRoomQty.Text) = False Then
             MsgBox("Incorrect value entered (rate or qty)")
         Else
             Select Case AddorEdit
@@ -20,7 +20,7 @@ Partial Public Class Frm_HotelService_Trans
                     arr(0, 4) = "Owner_Id" : arr(1, 4) = CurrentUser_Id
                     arr(0, 5) = "Display_Id" : arr(1, 5) = MyConvertToDecimal(Txt_DisplayId.Text)
                     arr(0, 6) = "dated" : arr(1, 6) = "'" & MySqlDateTime(Dt_TransDate.Value) & "'"
-                    arr(0, 7) = "Remarks" : arr(1, 7) = "'" & Replace(Txt_Remarks.Text, "'", "`") & "'"
+                    arr(0, 7) = "Remarks" : arr(1, 7) = "'" & Replace(Replace(Txt_Remarks.Text, "\", "\\"), "'", "`") & "'"
                     arr(0, 8) = "TravelAgent_Id" : arr(1, 8) = IIf(SlcMultiCombo_TravelAgent.MyId = "", 0, SlcMultiCombo_TravelAgent.MyId)
                     arr(0, 9) = "Hotel_Id" : arr(1, 9) = Cmb_Hotel.SelectedValue
                     arr(0, 10) = "Party_Id" : arr(1, 10) = IIf(SlcMultiCombo_Party.MyId = "", 0, SlcMultiCombo_Party.MyId)
@@ -31,10 +31,10 @@ Partial Public Class Frm_HotelService_Trans
                     arr(0, 15) = "RoomAmount" : arr(1, 15) = MyConvertToDecimal(Txt_HotelAmount.Text)
                     arr(0, 16) = "Stay_From" : arr(1, 16) = "'" & MySqlDateTime(Dt_StayFrom.Value) & "'"
                     arr(0, 17) = "Stay_Upto" : arr(1, 17) = "'" & MySqlDateTime(Dt_StayTo.Value) & "'"
-                    arr(0, 18) = "Guest_Name" : arr(1, 18) = "'" & Replace(Txt_GuestName.Text, "'", "`") & "'"
-                    arr(0, 19) = "ConfirmationCode" : arr(1, 19) = "'" & Replace(Txt_ConfirmationCode.Text, "'", "`") & "'"
+                    arr(0, 18) = "Guest_Name" : arr(1, 18) = "'" & Replace(Replace(Txt_GuestName.Text, "\", "\\"), "'", "`") & "'"
+                    arr(0, 19) = "ConfirmationCode" : arr(1, 19) = "'" & Replace(Replace(Txt_ConfirmationCode.Text, "\", "\\"), "'", "`") & "'"
                     arr(0, 20) = "currency_id" : arr(1, 20) = Cmb_Currency.SelectedValue
-                    arr(0, 21) = "Detail" : arr(1, 21) = "'" & Replace("Transaction: " & Lbl_FormCaption.Text & " # " & Txt_DisplayId.Text & vbCrLf & _
+                    arr(0, 21) = "Detail" : arr(1, 21) = "'" & Replace(Replace("Transaction: " & Lbl_FormCaption.Text & " # " & Txt_DisplayId.Text & vbCrLf & _
                                                                 "Hotel Name: " & Cmb_Hotel.Text & vbCrLf & _
                                                                 "Guest Name: " & Txt_GuestName.Text & vbCrLf & _
                                                                 "Room Type: " & SlcMultiCombo_RoomType.MyText & vbCrLf & _
@@ -43,7 +43,7 @@ Partial Public Class Frm_HotelService_Trans
                                                                 "Check-out: " & Dt_StayTo.Value.ToString("dd MMMM yyyy") & vbCrLf & _
                                                                 "NTS: " & Txt_HotelDays.Text & vbCrLf & _
                                                                 "Rate: " & Txt_HotelRate.Text & vbCrLf & _
-                                                                "CC: " & Txt_ConfirmationCode.Text, "'", "`") & "'"
+                                                                "CC: " & Txt_ConfirmationCode.Text, "\", "\\"), "'", "`") & "'"
                     Dim field As String = ""
                     Dim value As String = ""
                     For i As Int32 = 0 To 21
@@ -63,7 +63,7 @@ Partial Public Class Frm_HotelService_Trans
                     arr(0, 4) = "Owner_Id" : arr(1, 4) = CurrentUser_Id
                     arr(0, 5) = "Display_Id" : arr(1, 5) = MyConvertToDecimal(Txt_DisplayId.Text)
                     arr(0, 6) = "dated" : arr(1, 6) = "'" & MySqlDateTime(Dt_TransDate.Value) & "'"
-                    arr(0, 7) = "Remarks" : arr(1, 7) = "'" & Replace(Txt_Remarks.Text, "'", "`") & "'"
+                    arr(0, 7) = "Remarks" : arr(1, 7) = "'" & Replace(Replace(Txt_Remarks.Text, "\", "\\"), "'", "`") & "'"
                     arr(0, 8) = "TravelAgent_Id" : arr(1, 8) = IIf(SlcMultiCombo_TravelAgent.MyId = "", 0, SlcMultiCombo_TravelAgent.MyId)
                     arr(0, 9) = "Hotel_Id" : arr(1, 9) = Cmb_Hotel.SelectedValue
                     arr(0, 10) = "Party_Id" : arr(1, 10) = IIf(SlcMultiCombo_Party.MyId = "", 0, SlcMultiCombo_Party.MyId)
@@ -74,10 +74,10 @@ Partial Public Class Frm_HotelService_Trans
                     arr(0, 15) = "RoomAmount" : arr(1, 15) = MyConvertToDecimal(Txt_HotelAmount.Text)
                     arr(0, 16) = "Stay_From" : arr(1, 16) = "'" & MySqlDateTime(Dt_StayFrom.Value) & "'"
                     arr(0, 17) = "Stay_Upto" : arr(1, 17) = "'" & MySqlDateTime(Dt_StayTo.Value) & "'"
-                    arr(0, 18) = "Guest_Name" : arr(1, 18) = "'" & Replace(Txt_GuestName.Text, "'", "`") & "'"
-                    arr(0, 19) = "ConfirmationCode" : arr(1, 19) = "'" & Replace(Txt_ConfirmationCode.Text, "'", "`") & "'"
+                    arr(0, 18) = "Guest_Name" : arr(1, 18) = "'" & Replace(Replace(Txt_GuestName.Text, "\", "\\"), "'", "`") & "'"
+                    arr(0, 19) = "ConfirmationCode" : arr(1, 19) = "'" & Replace(Replace(Txt_ConfirmationCode.Text, "\", "\\"), "'", "`") & "'"
                     arr(0, 20) = "currency_id" : arr(1, 20) = Cmb_Currency.SelectedValue
-                    arr(0, 21) = "Detail" : arr(1, 21) = "'" & Replace("Transaction: " & Lbl_FormCaption.Text & " # " & Txt_DisplayId.Text & vbCrLf & _
+                    arr(0, 21) = "Detail" : arr(1, 21) = "'" & Replace(Replace("Transaction: " & Lbl_FormCaption.Text & " # " & Txt_DisplayId.Text & vbCrLf & _
                                                                 "Hotel Name: " & Cmb_Hotel.Text & vbCrLf & _
                                                                 "Guest Name: " & Txt_GuestName.Text & vbCrLf & _
                                                                 "Room Type: " & SlcMultiCombo_RoomType.MyText & vbCrLf & _
@@ -86,7 +86,7 @@ Partial Public Class Frm_HotelService_Trans
                                                                 "Check-out: " & Dt_StayTo.Value.ToString("dd MMMM yyyy") & vbCrLf & _
                                                                 "NTS: " & Txt_HotelDays.Text & vbCrLf & _
                                                                 "Rate: " & Txt_HotelRate.Text & vbCrLf & _
-                                                                "CC: " & Txt_ConfirmationCode.Text, "'", "`") & "'"
+                                                                "CC: " & Txt_ConfirmationCode.Text, "\", "\\"), "'", "`") & "'"
                     Dim field As String = ""
                     For i As Int32 = 0 To 21
                         field = field & IIf(field = "", "", ",") & arr(0, i) & "=" & arr(1, i)

@@ -10,7 +10,7 @@ Partial Public Class Frm_TransportService_Trans
             MsgBox("Invalid Currency")
             Exit Sub
         End If
-        If IsNumeric(MyConvertToDecimal(Txt_TransportRate.Text)) = False Then
+        If IsNumeric(Txt_TransportRate.Text) = False Then
             MsgBox("Invalid Rate")
             Exit Sub
         End If
