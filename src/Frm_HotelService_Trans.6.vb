@@ -98,7 +98,7 @@ Partial Public Class Frm_HotelService_Trans
         End If
         Log(Me.Tag, "PRINT RESULTS", Txt_DisplayId.Text)
 
-        Cmd_PrintResults.Enabled = False
+        Cmd_PrintResults_2.Enabled = False
 
         Frm_PrintPreview.rpt_Viewer.SelectionFormula = MakeCriteria_List()
         Dim newrpt As Object = Nothing
@@ -141,7 +141,7 @@ Partial Public Class Frm_HotelService_Trans
         Frm_PrintPreview.MdiParent = mdiMain
         Frm_PrintPreview.Show()
 
-        Cmd_PrintResults.Enabled = True
+        Cmd_PrintResults_2.Enabled = True
 
     End Sub
 
