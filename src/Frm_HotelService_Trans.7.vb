@@ -67,7 +67,7 @@ Partial Public Class Frm_HotelService_Trans
                     " order by customers.customer_name",
                     conn)
         ' The % wildcards give a contains match on name, cell number or ref.
-        Dcom.Parameters.AddWithValue("@Find", "%" & Replace(SlcMultiCombo_TravelAgentFind.MyText, "'", "") & "%")
+        Dcom.Parameters.AddWithValue("@Find", "%" & SlcMultiCombo_TravelAgentFind.MyText & "%")
         Ds = New DataTable
         Da = New MySqlDataAdapter
         Da.SelectCommand = Dcom
