@@ -59,7 +59,7 @@ Partial Public Class Frm_Items2
             ' with an empty value.
             If Ds_FormVariables.Tables(0).Rows.Count > 0 Then
                 Dim DrVariable As DataRow = Ds_FormVariables.Tables(0).Rows(0)
-                st_Value = DrVariable.Item(DrField.Item("Field"))
+                st_Value = DrVariable.Item(DrField.Item("Field")).ToString()
             End If
             Grd_Setup.Rows.Add(DrField.Item("Field"), st_Value)
 
@@ -315,6 +315,7 @@ Over_Options:
                     .RowHeadersVisible = False
 
 
+                    .ColumnCount = 0
                     Common.CreateTextBoxCol(Grd_ProcessMapping, "ItemsInternalMap_Id", False, 0)
                     Common.CreateTextBoxCol(Grd_ProcessMapping, "source_itemid", False, 0)
                     Common.CreateTextBoxCol(Grd_ProcessMapping, "Item Name", True, 0)
@@ -519,8 +520,8 @@ Over_Options:
             If Group2_Visible = 1 Then
                 Lbl_Group2.Visible = True
                 Cmb_Group2.Visible = True
-                If Tlp2.GetPositionFromControl(Lbl_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp2.GetPositionFromControl(Lbl_Group2).Row).Height = 26
-                If Tlp2.GetPositionFromControl(Cmb_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp2.GetPositionFromControl(Cmb_Group2).Row).Height = 26
+                If Tlp1.GetPositionFromControl(Lbl_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp1.GetPositionFromControl(Lbl_Group2).Row).Height = 26
+                If Tlp1.GetPositionFromControl(Cmb_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp1.GetPositionFromControl(Cmb_Group2).Row).Height = 26
 
                 Lbl_Group2Find.Visible = True
                 Cmb_Group2Find.Visible = True
