@@ -120,7 +120,7 @@ Partial Public Class Frm_Items2
             ' item with a head does the opposite, and 26 restores the row height.
             If TypeOf MainDs.Tables(0).DefaultView.Item(0).Item("headofaccount") Is DBNull Then
                 Tlp0.Visible = True
-                If MainDs.Tables(0).DefaultView.Item(0).Item("ispostable") = 0 Then
+                If MainDs.Tables(0).DefaultView.Item(0).Item("ispostable") Is DBNull.Value OrElse MainDs.Tables(0).DefaultView.Item(0).Item("ispostable") = 0 Then
                     Tlp1.Visible = False
                     Tlp2.Visible = False
                     Tlp3.Visible = False
@@ -347,7 +347,8 @@ Partial Public Class Frm_Items2
                     With PM_Ds.Tables(0).Rows(I)
 
                         ' ProcessType_Id values 1, 2 and 3 map to Oil, Tin and Plastic. Any other
-                        ' id leaves ProcessName as it was.
+                        ' id leaves ProcessName empty.
+                        ProcessName = ""
                         Select Case .Item("ProcessType_Id")
                             Case 1
                                 ProcessName = "Oil"
