@@ -74,7 +74,8 @@ Partial Public Class Frm_Items2
         End If
 
         ' Builds a .jpg path from a fresh temp file name, e.g. tmp1A2B.tmp becomes tmp1A2B.jpg.
-        jpegImage = Replace(Path.GetTempFileName, ".tmp", ".jpg")
+        Dim tmpFile As String = Path.GetTempFileName
+        jpegImage = Replace(tmpFile, ".tmp", ".jpg")
 
         ' Check for and remove existing images
         If File.Exists(jpegImage) Then
@@ -89,13 +90,15 @@ Partial Public Class Frm_Items2
 
         fsLen = fs.Length
 
-        Dim photo As Byte() = New Byte(fsLen) {}
+        Dim photo As Byte() = New Byte(fsLen - 1) {}
 
         ' Read the picture into the photo variable
         fs.Read(photo, 0, fsLen)
 
         ' Close the stream
         fs.Close()
+        File.Delete(jpegImage)
+        File.Delete(tmpFile)
 
         ' Insert the photo variable into the database
         ' using a ?File parameter
@@ -116,8 +119,12 @@ Partial Public Class Frm_Items2
         Txt_GraphicFileName.Text = OpenFileDialog1.FileName
         ' If the dialog is cancelled and no valid file results, the picture is cleared.
         If IO.File.Exists(Txt_GraphicFileName.Text) Then
-            Dim ImgToOpen As New Bitmap(Txt_GraphicFileName.Text)
-            PictureBox1.Image = ImgToOpen
+            Dim oldImg As Image = PictureBox1.Image
+            Using src As New Bitmap(Txt_GraphicFileName.Text)
+                Dim ImgToOpen As New Bitmap(src)
+                PictureBox1.Image = ImgToOpen
+            End Using
+            If oldImg IsNot Nothing Then oldImg.Dispose()
         Else
             PictureBox1.Image = Nothing
         End If
