@@ -64,7 +64,7 @@ Partial Public Class Frm_Items2
     Private Sub delete_ReceipeD()
         ' Needs a selected header row. The line that is deleted is the current row of the detail
         ' grid.
-        If Grd_ReceipesM.CurrentCellAddress.Y < 0 Then Exit Sub
+        If Grd_ReceipesM.CurrentCellAddress.Y < 0 Or Grd_ReceipesD.CurrentCellAddress.Y < 0 Then Exit Sub
         Log(Tag, "DELETE RECEIPE", Txt_Name.Text & " [" & Txt_DisplayId.Text & "]")
         If Tb_DeleteReceipeD.Visible = False Then Exit Sub
         Dim cmd As MySqlCommand = New MySqlCommand("delete from items_receipe_d where items_receiped_id=@ReceipeDId", conn)
