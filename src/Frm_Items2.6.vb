@@ -57,10 +57,24 @@ Partial Public Class Frm_Items2
             f.Text = ("Edit " + Text + " Process Mapping")
             f.SourceForm = Me
             f.ShowDialog()
+            f.Dispose()
         End If
     End Sub
 
     Private Sub Tb_DeleteProcessMapping_Click(sender As Object, e As EventArgs)
+        If Grd_ProcessMapping.CurrentCellAddress.Y < 0 Then
+            Exit Sub
+        End If
+        Dim cmd_val As MySqlCommand
+        Dim rights As Integer
+        cmd_val = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = @VoucherTypeId) AND (rights.user_id = (select user_id from users where user_name=@UserName) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Delete'))", conn)
+        cmd_val.Parameters.AddWithValue("@VoucherTypeId", Me.Tag)
+        cmd_val.Parameters.AddWithValue("@UserName", Connect_to_Application.Txt_Id.Text)
+        rights = cmd_val.ExecuteScalar
+        If rights = 0 Then
+            MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
         Dim SQLQuery As String
         Dim w As Integer
         w = MessageBox.Show("Are you Sure ?", "Belralix Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
