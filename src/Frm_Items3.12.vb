@@ -100,7 +100,7 @@ IIf(Group2_Visible = 0, "", " INNER JOIN customer_type GROUP2S ON items.GROUP2_i
         IIf(Txt_VoucherIdFrom.Text = "", "", " and items.display_id>=@VoucherIdFrom") &
         IIf(Txt_VoucherIdTo.Text = "", "", " and items.display_id<=@VoucherIdTo") &
         IIf(Txt_ItemFind.Text = "", "", " and items.item_name like @ItemFind ") &
-        IIf(Txt_barcodeFind.Text = "", "", " and items_unit_scancodes.scancode = @BarcodeFind ") &
+        IIf(Txt_barcodeFind.Text = "", "", IIf(Cmb_IsPostableFind.SelectedIndex = 0, " and exists (select 1 from items_unit bu inner join items_unit_scancodes bs on bu.itemunit_id=bs.itemunit_id where bu.item_id=items.item_id and bs.scancode = @BarcodeFind) ", " and items_unit_scancodes.scancode = @BarcodeFind ")) &
         IIf(Txt_RefFind.Text = "", "", " and items.ref like @RefFind ")
         If Chk_ItemCategoryFind.Checked = True And IsNumeric(Cmb_ItemsCategoryFind.SelectedValue) Then
             FilterPart = FilterPart & " and items.itemscategory_id=" & Cmb_ItemsCategoryFind.SelectedValue
@@ -135,7 +135,11 @@ IIf(Group2_Visible = 0, "", " INNER JOIN customer_type GROUP2S ON items.GROUP2_i
         ' The list index is the unit level itself, e.g. index 2 gives level=2. Index 0 means any
         ' level.
         If Cmb_UnitLevel.SelectedIndex <> 0 Then
-            FilterPart = FilterPart & " and items_unit.level=" & Cmb_UnitLevel.SelectedIndex
+            If Cmb_IsPostableFind.SelectedIndex = 0 Then
+                FilterPart = FilterPart & " and exists (select 1 from items_unit lu where lu.item_id=items.item_id and lu.level=" & Cmb_UnitLevel.SelectedIndex & ")"
+            Else
+                FilterPart = FilterPart & " and items_unit.level=" & Cmb_UnitLevel.SelectedIndex
+            End If
         End If
 
         If Chk_ItemsHeadOfAccountFind.Checked = True And IsNumeric(SlcMultiCombo_ItemsHeadOfAccountFind.MyId) Then

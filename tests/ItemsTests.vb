@@ -68,6 +68,10 @@ Public Class ItemsTests
         F.Txt_ItemFind.Text = "Ric"
         Press(F.Cmd_ShowResults) : Pump()
         Console.WriteLine("FOUND: " & String.Join(",", F.Grd_Results.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Name").Value).Distinct))
+        F.Cmb_IsPostableFind.SelectedIndex = 0 : F.Txt_barcodeFind.Text = "8964000123457"
+        Press(F.Cmd_ShowResults) : Pump()
+        Console.WriteLine("HEADS WITH CODE: " & F.Grd_Results.RowCount)
+        F.Cmb_IsPostableFind.SelectedIndex = 1
         F.Txt_ItemFind.Text = ""
         F.Txt_barcodeFind.Text = "nothing"
         Key(F.Txt_barcodeFind, Chr(13))
@@ -94,6 +98,7 @@ Public Class ItemsTests
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("SHOWN: Tea Box 6,000.00", Output)
         Assert.Contains("FOUND: Rice" & vbLf, Output.Replace(vbCr, ""))
+        Assert.Contains("HEADS WITH CODE: 0", Output)
         Assert.Contains("MSG: Not found", Output)
         Assert.Contains("MSG: Delete Rice ?", Output)
         Assert.Equal(550D, CDec(Scalar("select u.retail_price from items_unit u join items i on i.item_id=u.item_id where i.item_name='Tea' and u.uom_name='Pc'")))
