@@ -66,7 +66,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
             Case 7
 
                 Dim NoOfStickers As Integer
-                NoOfStickers = InputBox("Number of Stickers", , 1)
+                NoOfStickers = MyConvertToDecimal(InputBox("Number of Stickers", , 1))
                 ' Entering 0 stops here, before temp_items is cleared or the preview opens.
                 If NoOfStickers = 0 Then Exit Sub
 
@@ -76,11 +76,11 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
             Case 8
 
                 Dim NoOfStickers As Integer
-                NoOfStickers = InputBox("Number of Stickers", , 1)
+                NoOfStickers = MyConvertToDecimal(InputBox("Number of Stickers", , 1))
                 If NoOfStickers = 0 Then Exit Sub
 
                 Dim RateToPrint As Decimal
-                RateToPrint = InputBox("Rate to Print", , MyConvertToDecimal(Txt_DiscPrice1.Text))
+                RateToPrint = MyConvertToDecimal(InputBox("Rate to Print", , MyConvertToDecimal(Txt_DiscPrice1.Text)))
                 If RateToPrint = 0 Then Exit Sub
 
                 ' Only this sticker layout adds barcode_prefix, so its barcode and id differ from

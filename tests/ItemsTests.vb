@@ -126,6 +126,8 @@ Public Class ItemsTests
     Public Shared Sub PrintSticker()
         Dim F As Frm_Items3 = Items()
         Pick(F, "Sugar")
+        AnswerInput("")
+        F.Tb_Print.PerformClick() : Pump()
         AnswerInput("3")
         F.Tb_Print.PerformClick() : Pump()
         Console.WriteLine("STICKER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
