@@ -89,6 +89,7 @@ Partial Public Class Frm_Items3
                         Lbl_Size25.Tag = DS.Tables(0).Rows(i).Item("customertype_id")
                 End Select
             Next
+        End If
             For s As Integer = 25 To i + 1 Step -1
                 Select Case s - 1
                     Case 24
@@ -168,7 +169,6 @@ Partial Public Class Frm_Items3
                         Lbl_Size1.Tag = 0
                 End Select
             Next
-        End If
     End Sub
 
     Private Sub Tb_AddReceipe2M_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_AddReceipe2M.Click
@@ -279,7 +279,7 @@ Partial Public Class Frm_Items3
 
     Private Sub delete_Receipe2D()
         Dim Cmd As MySqlCommand
-        If Grd_Receipes2M.CurrentCellAddress.Y < 0 Then Exit Sub
+        If Grd_Receipes2D.CurrentCellAddress.Y < 0 Then Exit Sub
         If Not Tb_DeleteReceipe2D.Visible Then Exit Sub
         Cmd = New MySqlCommand("delete from items_receipe2_d where items_receiped_id=" & Grd_Receipes2D.Rows(Grd_Receipes2D.CurrentCellAddress.Y).Cells(0).Value, conn)
         Cmd.ExecuteNonQuery()
