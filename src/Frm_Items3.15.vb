@@ -33,7 +33,7 @@ Partial Public Class Frm_Items3
 
         ' The value is read from Grd_Results, so sender is taken to be that grid.
         tbx_TextBox.Text = Grd_Results.Rows.Item(sender.CurrentCellAddress.Y).Cells.Item(sender.CurrentCellAddress.X).Value
-        tbx_TextBox.TextAlign = Grd_Results.Columns.Item(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment
+        tbx_TextBox.TextAlign = ToHorizontalAlignment(Grd_Results.Columns.Item(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment)
         tbx_TextBox.Focus()
 
         If AllowNumericOnly = True Then
@@ -52,5 +52,16 @@ Partial Public Class Frm_Items3
             e.Handled = True
         End If
     End Sub
+
+    Private Function ToHorizontalAlignment(ByVal Alignment As System.Windows.Forms.DataGridViewContentAlignment) As System.Windows.Forms.HorizontalAlignment
+        Select Case Alignment
+            Case System.Windows.Forms.DataGridViewContentAlignment.TopCenter, System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter, System.Windows.Forms.DataGridViewContentAlignment.BottomCenter
+                Return System.Windows.Forms.HorizontalAlignment.Center
+            Case System.Windows.Forms.DataGridViewContentAlignment.TopRight, System.Windows.Forms.DataGridViewContentAlignment.MiddleRight, System.Windows.Forms.DataGridViewContentAlignment.BottomRight
+                Return System.Windows.Forms.HorizontalAlignment.Right
+            Case Else
+                Return System.Windows.Forms.HorizontalAlignment.Left
+        End Select
+    End Function
 
 End Class
