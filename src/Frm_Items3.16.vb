@@ -46,7 +46,7 @@ Partial Public Class Frm_Items3
             If Grd_Results.CurrentCellAddress.Y > 0 Then
                 Grd_Results.CurrentCell = Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y - 1).Cells(Grd_Results.CurrentCellAddress.X)
             Else
-                If Grd_Results.CurrentCellAddress.Y = Grd_Results.RowCount - 1 Then
+                If Grd_Results.CurrentCellAddress.Y = Grd_Results.RowCount - 1 AndAlso Grd_Results.CurrentCellAddress.Y >= 2 Then
                     Grd_Results.CurrentCell = Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y - 2).Cells(Grd_Results.CurrentCellAddress.X)
                 Else
                     Grd_Results.Focus()
@@ -61,7 +61,7 @@ Partial Public Class Frm_Items3
             If Grd_Results.CurrentCellAddress.Y > 0 And Grd_Results.CurrentCellAddress.Y < Grd_Results.RowCount - 1 Then
                 Grd_Results.CurrentCell = Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y + 1).Cells(Grd_Results.CurrentCellAddress.X)
             Else
-                If Grd_Results.CurrentCellAddress.Y = 0 Then
+                If Grd_Results.CurrentCellAddress.Y = 0 AndAlso Grd_Results.RowCount > 1 Then
                     Grd_Results.CurrentCell = Grd_Results.Rows(1).Cells(Grd_Results.CurrentCellAddress.X)
                 Else
                     Grd_Results.Focus()
@@ -104,7 +104,7 @@ Partial Public Class Frm_Items3
         End If
     End Sub
     Private Sub Update_db_afterEdit(ByVal KeyField As Long, ByVal FieldName As String, ByVal FieldData As Decimal)
-        ExecuteQuery("update items_unit set " & FieldName & "=" & FieldData & " where itemunit_id=" & KeyField)
+        ExecuteQuery("update items_unit set " & FieldName & "=" & FieldData.ToString(System.Globalization.CultureInfo.InvariantCulture) & " where itemunit_id=" & KeyField)
         ' When enabled, every price update also posts a notice to users whose owner_id is
         ' CurrentUser_Id.
         If RateChange_Alert = 1 Then ExecuteQuery("update users set message='Rates updated, please check new rates' where owner_id=" & CurrentUser_Id)
@@ -137,9 +137,16 @@ Partial Public Class Frm_Items3
         If Col <= 0 Then Col = 0
 
         If stepp > 0 Then
-
+            If ColumnNumber >= grd.ColumnCount - 1 Then
+                GetNextVisibleCell(grd, grd.ColumnCount, Row, -1)
+                Exit Sub
+            End If
         ElseIf stepp < 0 Then
             If Col = 0 Then
+                If RowNumber <= 0 Then
+                    GetNextVisibleCell(grd, 0, 0, 1)
+                    Exit Sub
+                End If
                 Row = RowNumber - 1
                 Col = grd.ColumnCount - 1
             End If
