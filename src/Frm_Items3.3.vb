@@ -57,7 +57,7 @@ Partial Public Class Frm_Items3
                 If Ds_Setup.Tables(0).Rows.Count > 0 Then
                     ' Only the first settings row is shown, matched to the DESCRIBE row by column
                     ' name. Each value is converted to String for the Value column.
-                    Val = Ds_Setup.Tables(0).Rows(0).Item(Dr_Field("Field"))
+                    If Not IsDBNull(Ds_Setup.Tables(0).Rows(0).Item(Dr_Field("Field"))) Then Val = Ds_Setup.Tables(0).Rows(0).Item(Dr_Field("Field"))
                 End If
                 Grd_Setup.Rows.Add(Dr_Field("Field"), Val)
                 Dr_Field = Nothing
@@ -280,9 +280,9 @@ Partial Public Class Frm_Items3
                     Panel_Pics.Visible = False
                 End If
                 Dim Grd As DataGridView = Grd_Pics
-                ' Rows are cleared before the three columns are added. The first two columns hold
+                ' Rows and columns are cleared before the three columns are added. The first two columns hold
                 ' the ids and stored file name and stay hidden.
-                Grd.RowCount = 0 : Grd.RowHeadersVisible = False
+                Grd.RowCount = 0 : Grd.ColumnCount = 0 : Grd.RowHeadersVisible = False
                 CreateTextBoxCol(Grd_Pics, "custpic_id", False, 0)
                 CreateTextBoxCol(Grd_Pics, "pic_filename", False, 0)
                 CreateTextBoxCol(Grd_Pics, "File Name(s)", True, 0)
@@ -604,6 +604,7 @@ Partial Public Class Frm_Items3
                     '------------------------Receipe Detail
 
                     With Grd_ReceipesD
+                        .ColumnCount = 0
                         .RowHeadersVisible = False
                         ' CreateTextBoxCol adds columns in call order, so this order fixes the
                         ' detail grid's column indexes. The Boolean argument picks which columns
@@ -1136,7 +1137,7 @@ Partial Public Class Frm_Items3
                 Chk_BrandCustFind.Visible = False
 
                 If Tlp_Result.GetPositionFromControl(Lbl_BrandCustFind).Row >= 0 Then Tlp_Result.RowStyles(Tlp_Result.GetPositionFromControl(Lbl_BrandCustFind).Row).Height = 0
-                If Tlp_Result.GetPositionFromControl(SlcMultiCombo_Brand).Row >= 0 Then Tlp_Result.RowStyles(Tlp_Result.GetPositionFromControl(SlcMultiCombo_Brand).Row).Height = 0
+                If Tlp_Result.GetPositionFromControl(SlcMultiCombo_BrandFind).Row >= 0 Then Tlp_Result.RowStyles(Tlp_Result.GetPositionFromControl(SlcMultiCombo_BrandFind).Row).Height = 0
             End If
 
             ' Group1 follows the same entry-plus-search pattern as Origin.
@@ -1167,8 +1168,8 @@ Partial Public Class Frm_Items3
             If Group2_Visible = 1 Then
                 Lbl_Group2.Visible = True
                 Cmb_Group2.Visible = True
-                If Tlp2.GetPositionFromControl(Lbl_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp2.GetPositionFromControl(Lbl_Group2).Row).Height = 26
-                If Tlp2.GetPositionFromControl(Cmb_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp2.GetPositionFromControl(Cmb_Group2).Row).Height = 26
+                If Tlp1.GetPositionFromControl(Lbl_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp1.GetPositionFromControl(Lbl_Group2).Row).Height = 26
+                If Tlp1.GetPositionFromControl(Cmb_Group2).Row >= 0 Then Tlp1.RowStyles(Tlp1.GetPositionFromControl(Cmb_Group2).Row).Height = 26
 
                 Lbl_Group2Find.Visible = True
                 Cmb_Group2Find.Visible = True
