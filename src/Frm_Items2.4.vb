@@ -83,7 +83,7 @@ Partial Public Class Frm_Items2
         End If
 
         ' Write the existing picture to a temporary file
-        If PictureBox1.Image Is Nothing Then Exit Sub
+        If PictureBox1.Image Is Nothing Then File.Delete(tmpFile) : Exit Sub
         PictureBox1.Image.Save(jpegImage, System.Drawing.Imaging.ImageFormat.Png)
 
         Dim fs As New FileStream(jpegImage, FileMode.Open, FileAccess.Read)

@@ -142,17 +142,28 @@ Partial Public Class Frm_Items3
         Dim binaryData() As Byte
         ' GetTempFileName creates an empty .tmp file. The image goes to a sibling path with a .jpg
         ' name, cleared first so Save writes a new file.
-        Dim ImagePath As String = Replace(Path.GetTempFileName, ".tmp", ".jpg")
+        Dim TmpPath As String = Path.GetTempFileName
+        Dim ImagePath As String = Replace(TmpPath, ".tmp", ".jpg")
+        If IO.File.Exists(TmpPath) Then IO.File.Delete(TmpPath)
         If IO.File.Exists(ImagePath) Then IO.File.Delete(ImagePath)
-        If PictureBox1.Image Is Nothing Then Exit Sub
-        PictureBox1.Image.Save(ImagePath, System.Drawing.Imaging.ImageFormat.Png)
-        Fs = New FileStream(ImagePath, FileMode.Open, FileAccess.Read)
-        Dim numBytes As UInteger = Fs.Length
-        ' ReDim takes the upper bound, so numBytes - 1 gives exactly numBytes elements. For
-        ' example, a 2048-byte file gives indices 0 to 2047.
-        ReDim binaryData(numBytes - 1)
-        Fs.Read(binaryData, 0, numBytes)
-        Fs.Close()
+        If PictureBox1.Image Is Nothing Then
+            Dim ClearCmd As New MySqlCommand("update items set picture = NULL where item_id=@ItemId", conn)
+            ClearCmd.Parameters.AddWithValue("@ItemId", MyConvertToDecimal(Txt_ItemId.Text))
+            ClearCmd.ExecuteNonQuery()
+            Exit Sub
+        End If
+        Try
+            PictureBox1.Image.Save(ImagePath, System.Drawing.Imaging.ImageFormat.Png)
+            Fs = New FileStream(ImagePath, FileMode.Open, FileAccess.Read)
+            Dim numBytes As UInteger = Fs.Length
+            ' ReDim takes the upper bound, so numBytes - 1 gives exactly numBytes elements. For
+            ' example, a 2048-byte file gives indices 0 to 2047.
+            ReDim binaryData(numBytes - 1)
+            Fs.Read(binaryData, 0, numBytes)
+        Finally
+            If Fs IsNot Nothing Then Fs.Close()
+            If IO.File.Exists(ImagePath) Then IO.File.Delete(ImagePath)
+        End Try
 
         ' The picture bytes go in through the ?File parameter rather than the SQL text. The row is
         ' chosen by the numeric item id.
@@ -167,9 +178,13 @@ Partial Public Class Frm_Items3
         ' file clears the picture.
         Txt_GraphicFileName.Text = OpenFileDialog1.FileName
         If IO.File.Exists(Txt_GraphicFileName.Text) = True Then
-            ' A Bitmap built from a file keeps that file open while the image lives.
-            Dim oBitmap As New Bitmap(Txt_GraphicFileName.Text)
-            PictureBox1.Image = oBitmap
+            ' The picture is a copy of the file's Bitmap, so the file is not kept open, and the
+            ' picture it replaces is released.
+            Dim oldImg As Image = PictureBox1.Image
+            Using oBitmap As New Bitmap(Txt_GraphicFileName.Text)
+                PictureBox1.Image = New Bitmap(oBitmap)
+            End Using
+            If oldImg IsNot Nothing Then oldImg.Dispose()
 
         Else
             PictureBox1.Image = Nothing
