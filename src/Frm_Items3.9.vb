@@ -129,7 +129,7 @@ Partial Public Class Frm_Items3
                 ReDim Preserve _Str(1, _ColCounter)
                 _Str(0, _ColCounter) = "remarks2" : _Str(1, _ColCounter) = "'" & MySqlHelper.EscapeString(Txt_Remarks2.Text) & "'" : _ColCounter += 1
 
-                If size_visible = 1 Then
+                If size_visible = 1 And IsNumeric(Cmb_Sizes.SelectedValue) Then
                     ReDim Preserve _Str(1, _ColCounter)
                     _Str(0, _ColCounter) = "Size_Id" : _Str(1, _ColCounter) = Cmb_Sizes.SelectedValue : _ColCounter += 1
                 End If
@@ -192,7 +192,7 @@ Partial Public Class Frm_Items3
                 ReDim Preserve _Str(2, _ColCounter)
                 _Str(0, _ColCounter) = "ValuationMethod_Id" : _Str(1, 11) = Cmb_Valuation.SelectedValue : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
-                _Str(0, _ColCounter) = "current_balqty" : _Str(1, 12) = 0 : _ColCounter += 1
+                _Str(0, _ColCounter) = "current_balqty" : _Str(1, 12) = "current_balqty" : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
                 _Str(0, _ColCounter) = "Group1_Id" : _Str(1, 13) = Cmb_Group1.SelectedValue : _ColCounter += 1
                 ReDim Preserve _Str(2, _ColCounter)
@@ -240,7 +240,7 @@ Partial Public Class Frm_Items3
                 ReDim Preserve _Str(2, _ColCounter)
                 _Str(0, _ColCounter) = "remarks2" : _Str(1, 35) = "'" & MySqlHelper.EscapeString(Txt_Remarks2.Text) & "'" : _ColCounter += 1
 
-                If size_visible = 1 Then
+                If size_visible = 1 And IsNumeric(Cmb_Sizes.SelectedValue) Then
                     ReDim Preserve _Str(2, _ColCounter)
                     _Str(0, _ColCounter) = "Size_Id" : _Str(1, 36) = Cmb_Sizes.SelectedValue : _ColCounter += 1
                 End If
