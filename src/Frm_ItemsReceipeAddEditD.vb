@@ -107,16 +107,19 @@ Public Class Frm_ItemsReceipeAddEditD
                 Fields(1, 3) = DG1.Cells(5).Value
                 Fields(0, 4) = "seq_id"
                 Fields(1, 4) = SourceForm.Grd_ReceipesD.Rows.Count - 1
+                ' The table has no auto-increment id, so the grid row's id is written with it.
+                Fields(0, 5) = "items_receiped_id"
+                Fields(1, 5) = DG1.Cells(0).Value
                 Values = ""
                 Update_Values = ""
-                ' For five fields this builds "items_receipem_id,item_id,qty,qty_unitid,seq_id"
-                ' and "@p0,@p1,@p2,@p3,@p4". Names and parameters keep the same index order.
-                For c = 0 To 4
+                ' For six fields this builds "items_receipem_id,item_id,qty,qty_unitid,seq_id,items_receiped_id"
+                ' and "@p0,...,@p5". Names and parameters keep the same index order.
+                For c = 0 To 5
                     Values = Values & IIf(Values = "", "", ",") & Fields(0, c)
                     Update_Values = Update_Values & IIf(Update_Values = "", "", ",") & "@p" & c
                 Next
                 Dim acmd As New MySqlCommand("insert into items_receipe_d (" & Values & ") values (" & Update_Values & ")", Common.conn)
-                For c = 0 To 4
+                For c = 0 To 5
                     acmd.Parameters.AddWithValue("@p" & c, Fields(1, c))
                 Next
                 acmd.ExecuteNonQuery()
