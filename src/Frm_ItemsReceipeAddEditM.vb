@@ -135,7 +135,7 @@ Public Class Frm_ItemsReceipeAddEditM
                     .Rows(.CurrentCellAddress.Y).Cells(3).Value = Txt_Qty.Text
                     .Rows(.CurrentCellAddress.Y).Cells(4).Value = Cmb_Units.SelectedValue
                     .Rows(.CurrentCellAddress.Y).Cells(5).Value = Cmb_Units.Text
-                    .Rows(.CurrentCellAddress.Y).Cells(6).Value = .Rows.Count - 1
+                    .Rows(.CurrentCellAddress.Y).Cells(6).Value = .CurrentCellAddress.Y
                     .Rows(.CurrentCellAddress.Y).Cells(7).Value = Detail_EditStatus.Edited
                 End With
                 With SourceForm.Grd_ReceipesM.Rows(SourceForm.Grd_ReceipesM.CurrentCellAddress.Y)
