@@ -171,10 +171,9 @@ Public Class Frm_ItemsTestParamAddEdit3
                         sqlstring(0, 11) = "Normal_Range_Female_To"
                         sqlstring(1, 11) = Txt_FemaleTo.Text
                         sqlstring(0, 12) = "seq"
-                        ' The database seq is the new row's grid index, while grid cell 13 keeps
-                        ' Txt_Seq. For example, a third row gets seq 2 in the table but 0 in the
-                        ' grid.
-                        sqlstring(1, 12) = .Rows.Count - 1
+                        ' The database seq is the entered Txt_Seq, the same value grid cell 13
+                        ' keeps.
+                        sqlstring(1, 12) = Txt_Seq.Text
                         sqlstring(0, 13) = "Result_Type"
                         ' The table stores the list position (0 Range, 1 Descriptive, 2 Seen/Not
                         ' Seen, 3 Positive/Negative, -1 if none), while the grid stores the text.
