@@ -40,7 +40,7 @@ Partial Public Class Frm_JV
 
         Dim ucriteria As String = ""
         ucriteria = ucriteria & IIf(Txt_VoucherIdFrom.Text = "", "", vbCrLf & "From # " & Txt_VoucherIdFrom.Text)
-        ucriteria = ucriteria & IIf(Txt_VoucherIdTo.Text = "", "", "To # " & Txt_VoucherIdTo.Text)
+        ucriteria = ucriteria & IIf(Txt_VoucherIdTo.Text = "", "", " To # " & Txt_VoucherIdTo.Text)
 
 
         ucriteria = ucriteria & IIf(Dt_From.Checked = False, "", vbCrLf & "From date: " & Dt_From.Text)
@@ -252,6 +252,21 @@ Partial Public Class Frm_JV
     Private Sub ConvertToAnotherVoucher_MenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Does nothing when no voucher is loaded.
         If MyConvertToDecimal(Txt_VoucherId.Text) = 0 Then
+            Exit Sub
+        End If
+        Dim cmd As MySqlCommand = New MySqlCommand( _
+                               "SELECT " & _
+            "ifnull(right_id,0) AS HasXs " & _
+                                  "FROM rights INNER JOIN " & _
+                                       "vouchertype ON rights.module_id = vouchertype.vouchertype_id " & _
+                                 "WHERE (vouchertype.vouchertype_id = @vouchertype_id)" & _
+            " AND (rights.user_id = (select user_id from users where user_name=@user_name) )" & _
+            " AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Edit'))", conn)
+        cmd.Parameters.AddWithValue("@vouchertype_id", Me.Tag)
+        cmd.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
+        Dim wrights As Integer = cmd.ExecuteScalar
+        If wrights = 0 Then
+            MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
             Exit Sub
         End If
         Dim wfiscalyear As Decimal = MyConvertToDecimal(Cmb_FiscalYear.SelectedValue)
