@@ -40,7 +40,7 @@ Partial Public Class Frm_JV
         End If
 
         For index As Integer = 0 To dt_Rights.Tables(0).Rows.Count - 1
-            If dt_Rights.Tables(0).Rows(0).Item(0) = 0 Then
+            If dt_Rights.Tables(0).Rows(index).Item(0) = 0 Then
                 MsgBox("Don't have enough rights")
                 Exit Sub
             End If
