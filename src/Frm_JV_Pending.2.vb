@@ -93,7 +93,9 @@ Partial Public Class Frm_JV_Pending
                 Dim Value As String = ""
                 If ds_Config.Tables(0).Rows.Count > 0 Then
                     Dim dr_Config As DataRow = ds_Config.Tables(0).Rows(0)
-                    Value = dr_Config.Item(dr_Descr.Item("Field"))
+                    If Not IsDBNull(dr_Config.Item(dr_Descr.Item("Field"))) Then
+                        Value = dr_Config.Item(dr_Descr.Item("Field"))
+                    End If
                 End If
                 Grd_Setup.Rows.Add(dr_Descr.Item("Field"), Value)
             Next
