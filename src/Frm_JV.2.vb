@@ -263,6 +263,7 @@ Partial Public Class Frm_JV
                 Tb_DeleteSettlementd.Visible = True
                 Move_First.Visible = True
                 Move_Previous.Visible = True
+                Tb_Refresh.Visible = True
                 Move_Next.Visible = True
                 Move_Last.Visible = True
             Case "unlock"

@@ -170,6 +170,7 @@ Partial Public Class Frm_JV_Pending
                 End If
                 Move_First.Visible = True
                 Move_Previous.Visible = True
+                Tb_Refresh.Visible = True
                 Move_Next.Visible = True
                 Move_Last.Visible = True
             Case "unlock"
