@@ -88,7 +88,7 @@ Partial Public Class Frm_JV_Pending
             .Visible = True
             .BringToFront()
             .Text = Grd_JV.Rows(sender.CurrentCellAddress.Y).Cells.Item(sender.CurrentCellAddress.X).Value
-            .TextAlign = Grd_JV.Columns.Item(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment
+            .TextAlign = ToTextAlign(Grd_JV.Columns.Item(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment)
             .Focus()
         End With
 
@@ -96,5 +96,16 @@ Partial Public Class Frm_JV_Pending
         AddHandler Tb.KeyDown, AddressOf Contentcontrol_TextBox_Keydown
 
     End Sub
+
+    Private Function ToTextAlign(ByVal a As DataGridViewContentAlignment) As HorizontalAlignment
+        Select Case a
+            Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
+                Return HorizontalAlignment.Right
+            Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter
+                Return HorizontalAlignment.Center
+            Case Else
+                Return HorizontalAlignment.Left
+        End Select
+    End Function
 
 End Class
