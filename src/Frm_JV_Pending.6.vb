@@ -23,7 +23,7 @@ Partial Public Class Frm_JV_Pending
             If Grd_JV.CurrentCellAddress.Y > 0 Then
                 Grd_JV.CurrentCell = Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y - 1).Cells(Grd_JV.CurrentCellAddress.X)
             ElseIf Grd_JV.CurrentCellAddress.Y = Grd_JV.RowCount - 1 Then
-                Grd_JV.CurrentCell = Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y - 2).Cells(Grd_JV.CurrentCellAddress.X)
+                Grd_JV.Focus()
             Else
                 Grd_JV.Focus()
             End If
@@ -39,7 +39,7 @@ Partial Public Class Frm_JV_Pending
             ' row focus only returns to the grid.
             If Grd_JV.CurrentCellAddress.Y > 0 And Grd_JV.CurrentCellAddress.Y < Grd_JV.RowCount - 1 Then
                 Grd_JV.CurrentCell = Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y + 1).Cells(Grd_JV.CurrentCellAddress.X)
-            ElseIf Grd_JV.CurrentCellAddress.Y = 0 Then
+            ElseIf Grd_JV.CurrentCellAddress.Y = 0 And Grd_JV.RowCount > 1 Then
                 Grd_JV.CurrentCell = Grd_JV.Rows(1).Cells(Grd_JV.CurrentCellAddress.X)
             Else
                 Grd_JV.Focus()
@@ -113,7 +113,7 @@ Partial Public Class Frm_JV_Pending
             End If
         ElseIf e.KeyCode = Keys.F3 Then
             ' F3 works only on the last row and copies the row directly above it.
-            If Grd_JV.CurrentCellAddress.Y = Grd_JV.RowCount - 1 Then
+            If Grd_JV.CurrentCellAddress.Y = Grd_JV.RowCount - 1 And Grd_JV.CurrentCellAddress.Y > 0 Then
                 Dispose_Holder(Panel1)
                 Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Cells("Chq. No.").Value = Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y - 1).Cells("Chq. No.").Value
                 Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Cells("Bank Name").Value = Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y - 1).Cells("Bank Name").Value
