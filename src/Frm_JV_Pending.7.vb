@@ -47,12 +47,13 @@ Partial Public Class Frm_JV_Pending
         tbox.Visible = True
         tbox.BringToFront()
         tbox.Text = Grd_JV.Rows(sender.CurrentCellAddress.Y).Cells.Item(sender.CurrentCellAddress.X).Value
-        tbox.TextAlign = Grd_JV.Columns.Item(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment
+        tbox.TextAlign = ToTextAlign(Grd_JV.Columns.Item(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment)
         tbox.Focus()
         ' Commit, move, cancel and drop-down all happen in the key handler; the textbox has no
         ' other way to write back.
         AddHandler tbox.KeyDown, AddressOf Contentcontrol_ComboBox_Keydown
     End Sub
+
     ''' <summary>
     ''' Shared by the textbox and the account combo. Left commits only when not in the first column,
     ''' and Right or Enter only when not in the last; at an edge the key goes to the editor and
@@ -200,8 +201,10 @@ Partial Public Class Frm_JV_Pending
                     If Clipboard_GrdSaleTax IsNot Nothing AndAlso (Clipboard_GrdSaleTax(0, 0) = Grd_JV.CurrentCellAddress.X And Clipboard_GrdSaleTax(0, 0) <> Nothing) Then
                         Dim obj As DataGridViewTextBoxCell
                         For Each obj In Grd_JV.SelectedCells
-                            obj.Value = Clipboard_GrdSaleTax(0, 1)
-                            Grd_JV.Rows(obj.RowIndex).Cells(Grd_JV.Columns("Edit_Status").Index).Value = Detail_EditStatus.Edited
+                            If obj.ColumnIndex = Clipboard_GrdSaleTax(0, 0) Then
+                                obj.Value = Clipboard_GrdSaleTax(0, 1)
+                                Grd_JV.Rows(obj.RowIndex).Cells(Grd_JV.Columns("Edit_Status").Index).Value = Detail_EditStatus.Edited
+                            End If
                         Next
                     End If
 
