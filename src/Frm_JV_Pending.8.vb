@@ -184,6 +184,9 @@ Partial Public Class Frm_JV_Pending
     End Sub
 
     Private Sub SlcMultiCombo_Coa_Dropdown() Handles SlcMultiCombo_Coa.Dropdown
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then
+            Exit Sub
+        End If
         Dim cmd As New MySqlCommand("select 0 as Id,table_1.Name from (SELECT distinct coa_name 'Name' FROM vouchers_d_pending inner join vouchers_m_pending on vouchers_m_pending.voucher_id=vouchers_d_pending.voucher_id WHERE  (fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & ") AND (companies_id=" & Cmb_Company.SelectedValue & ") and (coa_name like @coa_name)) as table_1", conn)
         cmd.Parameters.AddWithValue("@coa_name", "%" & SlcMultiCombo_Coa.MyText & "%")
         Dim ds As New DataTable
@@ -340,6 +343,9 @@ Partial Public Class Frm_JV_Pending
 
     Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Setup.DoubleClick
         Dim response As String
+        If Grd_Setup.CurrentCellAddress.Y < 0 Then
+            Exit Sub
+        End If
         response = InputBox(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value, "Edit Setup", Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value)
         If response <> Nothing Then
             Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(1).Value = response
