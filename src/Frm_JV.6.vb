@@ -560,7 +560,7 @@ Partial Public Class Frm_JV
         s &= IIf(Dt_From.Checked, " and {vouchers_m.dated} >= Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & ")", "")
         s &= IIf(Dt_To.Checked, " and {vouchers_m.dated} <= Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & DateAndTime.Day(Dt_To.Value) & ")", "")
         s &= IIf(MyConvertToDecimal(SlcMultiCombo_Coa.MyId) = 0, "", " and {vouchers_d.coa_id} = " & MyConvertToDecimal(SlcMultiCombo_Coa.MyId))
-        s &= IIf(Txt_Narration.Text = "", "", " and {vouchers_d.narration} like '*" & Replace(Txt_Narration.Text, "'", "") & "*'")
+        s &= IIf(Txt_Narration.Text = "", "", " and {vouchers_d.narration} like '*" & Replace(Txt_Narration.Text, "'", "''") & "*'")
         s &= IIf(Txt_AmountFrom.Text = "", "", " and abs({vouchers_d.amount})>=" & MyConvertToDecimal(Txt_AmountFrom.Text)) & IIf(Txt_AmountTo.Text = "", "", " and abs({vouchers_d.amount})<=" & MyConvertToDecimal(Txt_AmountTo.Text))
         s &= IIf(MyConvertToDecimal(SlcMultiCombo_RepFind.MyId) > 0, " and {vouchers_d.rep_id}=" & MyConvertToDecimal(SlcMultiCombo_RepFind.MyId), "")
         s &= IIf(MyConvertToDecimal(SlcMultiCombo_TagFind.MyId) > 0, " and {vouchers_d.tag_id}=" & MyConvertToDecimal(SlcMultiCombo_TagFind.MyId), "")

@@ -51,8 +51,8 @@ Partial Public Class Frm_JV_Pending
                                                 IIf(Cmb_Company.Text = "", "", " and {vouchers_m_pending.companies_id}=" & Cmb_Company.SelectedValue & " ")
         _SelectionFormula = _SelectionFormula & IIf(Dt_From.Checked = True, " and {vouchers_d_pending.chq_dated} >= " & IIf(Dt_From.Checked = True, "Date (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & Microsoft.VisualBasic.DateAndTime.Day(Dt_From.Value) & ")", ""), "")
         _SelectionFormula = _SelectionFormula & IIf(Dt_To.Checked = True, " and {vouchers_d_pending.chq_dated} <= " & IIf(Dt_To.Checked = True, "Date (" & Year(Dt_To.Value) & "," & Month(Dt_To.Value) & "," & Microsoft.VisualBasic.DateAndTime.Day(Dt_To.Value) & ")", ""), "")
-        _SelectionFormula = _SelectionFormula & IIf(SlcMultiCombo_Coa.MyText = "", "", " and {vouchers_d_pending.coa_name} = '" & SlcMultiCombo_Coa.MyText & "'")
-        _SelectionFormula = _SelectionFormula & IIf(Txt_Narration.Text = "", "", " and {vouchers_d_pending.narration} like '*" & Replace(Txt_Narration.Text, "'", "") & "*'")
+        _SelectionFormula = _SelectionFormula & IIf(SlcMultiCombo_Coa.MyText = "", "", " and {vouchers_d_pending.coa_name} = '" & Replace(SlcMultiCombo_Coa.MyText, "'", "''") & "'")
+        _SelectionFormula = _SelectionFormula & IIf(Txt_Narration.Text = "", "", " and {vouchers_d_pending.narration} like '*" & Replace(Txt_Narration.Text, "'", "''") & "*'")
         _SelectionFormula = _SelectionFormula & IIf(Txt_AmountFrom.Text = "", "", " and {vouchers_d_pending.amount}>=" & Txt_AmountFrom.Text) & _
                                             IIf(Txt_AmountTo.Text = "", "", (" and {vouchers_d_pending.amount}<=" & Txt_AmountTo.Text))
         Return _SelectionFormula
@@ -127,12 +127,13 @@ Partial Public Class Frm_JV_Pending
         End If
         ''log it
         Log(Me.Tag, "PRINT RESULTS", Lbl_DisplayId.Text)
-        Cmd_PrintDetail.Enabled = False
+        Cmd_PrintSummary.Enabled = False
 
         ExecuteQuery("delete from tmp_acctrialclosingbalonly where User_Id=" & CurrentUser_Id)
         Dim _SumCmd As New MySqlCommand("insert into tmp_acctrialclosingbalonly (Subscription,Balance,User_Id)  select coa_name,sum(amount)," & CurrentUser_Id & " from vouchers_m_pending inner join vouchers_d_pending on vouchers_m_pending.voucher_id=vouchers_d_pending.voucher_id " & _
-                         " where vouchers_m_pending.companies_id=" & Company_Id &
-                         " and vouchers_m_pending.fiscalyear_id=" & FiscalYear_id &
+                         " where vouchers_m_pending.vouchertype_id=@VoucherTypeId" &
+                         IIf(Cmb_FiscalYear.Text = "", "", " and vouchers_m_pending.fiscalyear_id=@FiscalYearId") &
+                         IIf(Cmb_Company.Text = "", "", " and vouchers_m_pending.companies_id=@CompanyId") &
                          IIf(Txt_VoucherIdFrom.Text = "", "", " and vouchers_m_pending.voucher_id>=" & MyConvertToDecimal(Txt_VoucherIdFrom.Text)) &
                          IIf(Txt_VoucherIdTo.Text = "", "", (" and vouchers_m_pending.voucher_id<=" & MyConvertToDecimal(Txt_VoucherIdTo.Text))) &
                          IIf(Dt_From.Checked = True, " and vouchers_d_pending.chq_dated >= '" & MySqlDateTime(Dt_From.Value) & "'", "") &
@@ -141,11 +142,14 @@ Partial Public Class Frm_JV_Pending
                          IIf(Txt_Narration.Text = "", "", " and vouchers_d_pending.narration like @Narration") &
                          IIf(Txt_AmountFrom.Text = "", "", " and vouchers_d_pending.amount>=@AmountFrom") &
                             IIf(Txt_AmountTo.Text = "", "", " and vouchers_d_pending.amount<=@AmountTo") & " group by coa_name", conn)
+        _SumCmd.Parameters.AddWithValue("@VoucherTypeId", Me.Tag)
+        _SumCmd.Parameters.AddWithValue("@FiscalYearId", Cmb_FiscalYear.SelectedValue)
+        _SumCmd.Parameters.AddWithValue("@CompanyId", Cmb_Company.SelectedValue)
         If SlcMultiCombo_Coa.MyText <> "" Then
             _SumCmd.Parameters.AddWithValue("@CoaName", SlcMultiCombo_Coa.MyText & "")
         End If
         If Txt_Narration.Text <> "" Then
-            _SumCmd.Parameters.AddWithValue("@Narration", "%" & Replace(Txt_Narration.Text, "'", "") & "%")
+            _SumCmd.Parameters.AddWithValue("@Narration", "%" & Txt_Narration.Text & "%")
         End If
         If Txt_AmountFrom.Text <> "" Then
             _SumCmd.Parameters.AddWithValue("@AmountFrom", Txt_AmountFrom.Text)
@@ -187,7 +191,7 @@ Partial Public Class Frm_JV_Pending
         Frm_PrintPreview.rpt_Viewer.ReportSource = ((_Report))
         Frm_PrintPreview.MdiParent = mdiMain
         Frm_PrintPreview.Show()
-        Cmd_PrintDetail.Enabled = True
+        Cmd_PrintSummary.Enabled = True
 
 
     End Sub
