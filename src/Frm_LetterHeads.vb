@@ -74,6 +74,10 @@ Public Class Frm_LetterHeads
         End If
 
 
+        If DataGridView1.CurrentCellAddress.Y < 0 Then
+            Exit Sub
+        End If
+
         'check for reference
         Dim chkletterhead_id As New MySqlCommand("SELECT ifnull(count(letterhead_id),0) FROM customers WHERE letterhead_id=@letterhead_id", conn)
         ' Column 0 must stay letterhead_id, as the SELECT that fills the grid puts it first.
@@ -113,6 +117,10 @@ Public Class Frm_LetterHeads
 
         If HasRights = 0 Then
             MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
+            Exit Sub
+        End If
+
+        If DataGridView1.CurrentCellAddress.Y < 0 Then
             Exit Sub
         End If
 
@@ -157,7 +165,10 @@ Public Class Frm_LetterHeads
     Private Sub tb_FilterTxt_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb_FilterTxt.KeyUp
         ' These local sql and ds shadow the form-level fields, so filter results go into a fresh
         ' DataSet each time and leave the shared one untouched.
-        Dim sql As New MySqlCommand("SELECT * from letterheads where letterhead_name like @letterhead_name", conn)
+        Dim sql As New MySqlCommand("SELECT letterhead_id,letterhead_name,letterhead_Address,letterhead_CellNo,defa,Owner_Id from letterheads where company_id=@company_id" _
+                                    & " and fiscalyear_id=@fiscalyear_id and letterhead_name like @letterhead_name", conn)
+        sql.Parameters.AddWithValue("@company_id", Me.Cmb_Company.SelectedValue)
+        sql.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
         ' The pattern has % on both sides, so it matches names containing the text anywhere; empty
         ' text matches every non-null name.
         sql.Parameters.AddWithValue("@letterhead_name", "%" & Replace(tb_FilterTxt.Text, "'", "`") & "%")
@@ -169,6 +180,13 @@ Public Class Frm_LetterHeads
         DataGridView1.DataSource = ds
 
         DataGridView1.DataMember = "letterheads"
+        DataGridView1.Columns(0).HeaderText = "#"
+        DataGridView1.Columns(1).HeaderText = "letterheads Name"
+        DataGridView1.Columns(2).HeaderText = "Address"
+        DataGridView1.Columns(3).HeaderText = "Cell Number"
+        DataGridView1.Columns(4).HeaderText = "Default"
+        DataGridView1.Columns(5).HeaderText = "Owner_Id"
+        DataGridView1.Columns(5).Visible = False
 
     End Sub
 
