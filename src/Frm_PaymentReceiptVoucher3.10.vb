@@ -157,7 +157,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
         ' orders by date; any other value orders by display_id.
         sqlCmd_JV = New MySqlCommand("SELECT vouchers_m.voucher_id " & _
                                         "FROM vouchers_m " & _
-                                        "WHERE  (vouchers_m.vouchertype_id = (" & Me.Tag & ")) " & _
+                                        "WHERE  (vouchers_m.vouchertype_id in (" & Me.Tag & ")) " & _
                                         " and vouchers_m.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & _
                                         " and vouchers_m.companies_id=" & Cmb_Company.SelectedValue & _
                                         " order by " & IIf(MasterRecord_Sorting = 0, " vouchers_m.dated", " vouchers_m.display_id"), conn)
@@ -171,7 +171,8 @@ Partial Public Class Frm_PaymentReceiptVoucher3
     End Sub
 
     Private Sub Dispose_Holder()
-        For Each ctl As Control In Panel_Detail.Controls
+        For i As Integer = Panel_Detail.Controls.Count - 1 To 0 Step -1
+            Dim ctl As Control = Panel_Detail.Controls(i)
             If InStr(ctl.Name, "Holder") > 0 Then
                 ctl.Dispose()
             End If
@@ -230,6 +231,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
     'Vouchers ----------------------------------------------------------------------------------------------------------
 
     Private Sub Grd_Setup_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_Setup.DoubleClick
+        If Grd_Setup.CurrentCellAddress.Y < 0 Then Exit Sub
         ' Column 0 holds a vouchertype_transacc column name and is used as the prompt; column 1
         ' holds its current value and is the default answer.
         Dim s As String = InputBox(Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value, _
@@ -242,7 +244,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
         ' Only the value is escaped; the column name from cell 0 goes into the statement as
         ' written. The update covers the selected company, the selected fiscal year and the
         ' voucher type ids held in Tag.
-        ExecuteQuery("update vouchertype_transacc set " & Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value & "='" & MySqlHelper.EscapeString(s) & "' where company_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id=(" & Me.Tag & ")")
+        ExecuteQuery("update vouchertype_transacc set " & Grd_Setup.Rows(Grd_Setup.CurrentCellAddress.Y).Cells(0).Value & "='" & MySqlHelper.EscapeString(s) & "' where company_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Me.Tag & ")")
 
     End Sub
 
