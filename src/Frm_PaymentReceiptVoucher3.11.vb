@@ -34,7 +34,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
             Next
             ' A selected tag value of 0 skips the update, but the success message below still
             ' shows.
-            If Cmb_ChangeTag.SelectedValue <> 0 Then
+            If Cmb_ChangeTag.SelectedValue <> 0 AndAlso Len(stifids) > 0 Then
                 ' Lines whose parent_voucherid2 is in the list are retagged too, so child lines
                 ' take the same tag as their voucher.
                 ExecuteQuery("update vouchers_d set tag_id=" & Cmb_ChangeTag.SelectedValue & " where voucher_id2 in (" & stifids & ") or parent_voucherid2 in (" & stifids & ")")
