@@ -351,7 +351,7 @@ Partial Public Class Frm_JV
             Exit Sub
         End If
         Dim fy As DataSet = MyDataSet("select dt_from, dt_to from fiscalyear where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, "fiscalyear")
-        If Dt_Voucher.Value < fy.Tables(0).Rows(0)("dt_from") Or Dt_Voucher.Value > fy.Tables(0).Rows(0)("dt_to") Then
+        If Dt_Voucher.Value.Date < fy.Tables(0).Rows(0)("dt_from") Or Dt_Voucher.Value.Date > fy.Tables(0).Rows(0)("dt_to") Then
             MsgBox("Date is out of selected Fiscal Year", MsgBoxStyle.Critical)
             Exit Sub
         End If

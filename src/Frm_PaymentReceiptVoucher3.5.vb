@@ -28,7 +28,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
         sqlCmd = New MySqlCommand("select dt_to from fiscalyear where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, conn)
         Dim fy_to As Object = sqlCmd.ExecuteScalar
 
-        If Dt_Voucher.Value < fy_from Or Dt_Voucher.Value > fy_to Then
+        If Dt_Voucher.Value.Date < fy_from Or Dt_Voucher.Value.Date > fy_to Then
             MsgBox("Date is out of selected Fiscal Year", MsgBoxStyle.Critical)
             Dt_Voucher.Focus()
             Exit Sub
@@ -211,7 +211,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                         vals(1, icol) = IIf(dr.Cells("tender_id").Value = "", 0, MyConvertToDecimal(dr.Cells("tender_id").Value))
                         icol += 1
                     End If
-                    If Project_Visible = 1 Then
+                    If Project_Visible = 1 And Tender_Visible <> 1 Then
                         ReDim Preserve vals(2, icol)
                         vals(0, icol) = "tender_id"
                         vals(1, icol) = MyConvertToDecimal(dr.Cells("project_id").Value)
@@ -410,7 +410,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                         vals(1, icol) = IIf(dr.Cells("Tender_Id").Value = "", 0, MyConvertToDecimal(dr.Cells("Tender_Id").Value))
                         icol += 1
                     End If
-                    If Project_Visible = 1 Then
+                    If Project_Visible = 1 And Tender_Visible <> 1 Then
                         ReDim Preserve vals(2, icol)
                         vals(0, icol) = "tender_id"
                         vals(1, icol) = MyConvertToDecimal(dr.Cells("project_id").Value)
@@ -663,7 +663,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                             icol += 1
                         End If
 
-                        If Project_Visible = 1 Then
+                        If Project_Visible = 1 And Tender_Visible <> 1 Then
                             ReDim Preserve vals(2, icol)
                             vals(0, icol) = "tender_id"
                             vals(1, icol) = MyConvertToDecimal(dr.Cells("project_id").Value)
@@ -857,7 +857,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                             vals(1, icol) = IIf(dr.Cells("tender_Id").Value = "", 0, MyConvertToDecimal(dr.Cells("tender_Id").Value))
                             icol += 1
                         End If
-                        If Project_Visible = 1 Then
+                        If Project_Visible = 1 And Tender_Visible <> 1 Then
                             ReDim Preserve vals(2, icol)
                             vals(0, icol) = "tender_id"
                             vals(1, icol) = MyConvertToDecimal(dr.Cells("project_id").Value)
@@ -1065,7 +1065,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                             vals(1, icol) = IIf(dr.Cells("tender_Id").Value = "", 0, MyConvertToDecimal(dr.Cells("tender_Id").Value))
                             icol += 1
                         End If
-                        If Project_Visible = 1 Then
+                        If Project_Visible = 1 And Tender_Visible <> 1 Then
                             ReDim Preserve vals(2, icol)
                             vals(0, icol) = "tender_id"
                             vals(1, icol) = MyConvertToDecimal(dr.Cells("project_id").Value)
@@ -1230,7 +1230,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                             vals(1, icol) = IIf(dr.Cells("tender_Id").Value = "", 0, MyConvertToDecimal(dr.Cells("tender_Id").Value))
                             icol += 1
                         End If
-                        If Project_Visible = 1 Then
+                        If Project_Visible = 1 And Tender_Visible <> 1 Then
                             ReDim Preserve vals(2, icol)
                             vals(0, icol) = "tender_id"
                             vals(1, icol) = MyConvertToDecimal(dr.Cells("project_id").Value)

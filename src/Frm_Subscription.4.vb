@@ -11,7 +11,7 @@ Partial Public Class Frm_Subscription
         Dim YearFromDate As Object = sqlCmd_Year.ExecuteScalar
         sqlCmd_Year = New MySqlCommand("select dt_to from fiscalyear where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, conn)
         Dim YearToDate As Object = sqlCmd_Year.ExecuteScalar
-        If Dt_subscription.Value < YearFromDate Or Dt_subscription.Value > YearToDate Then
+        If Dt_subscription.Value.Date < YearFromDate Or Dt_subscription.Value.Date > YearToDate Then
             MsgBox("Date is out of selected Fiscal Year", MsgBoxStyle.Critical)
             Dt_subscription.Focus()
             Exit Sub
