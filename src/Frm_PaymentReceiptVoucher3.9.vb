@@ -58,7 +58,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
             Case 6
                 ' Any answer other than 1 or 2 gives the button back and prints nothing.
                 Dim printopt = InputBox("Do you want to print?" & vbCrLf & "(1) Voucher" & vbCrLf & "(2) Receipt", "Print", 1)
-                Select Case printopt
+                Select Case Val(printopt)
                     Case 1
                         report = New Dsr_VoucherInWords_Tax
                     Case 2
@@ -117,10 +117,13 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                 TxtObj_AmountInWords.Text = UCase(AmountInWords)
             Case 8
                 Dim printtype = InputBox("Do you want to print all transactions in" & vbCrLf & "(1) - Single Page" & vbCrLf & "(2) - Seperate Pages", "Belralix", "1")
-                If printtype = 1 Then
+                If Val(printtype) = 1 Then
                     report = New Dsr_VoucherInWords_Settlement
-                ElseIf printtype = 2 Then
+                ElseIf Val(printtype) = 2 Then
                     report = New Dsr_VoucherInWords_Settlement_SeperatePages
+                Else
+                    Me.Tb_Print.Enabled = True
+                    Exit Sub
                 End If
             Case 9
                 report = New Dsr_VoucherInWords_Obvero
