@@ -89,7 +89,7 @@ Partial Public Class Frm_PaymentReceiptVoucherAddEdit3
             ' With only one book there is nothing to choose, so the plain list and its label are
             ' hidden.
             If Cmb_Books.Items.Count = 1 Then
-                Tlp_1.RowStyles(Tlp_1.GetPositionFromControl(SlcMultiCombo_Books).Row).Height = 0
+                If Tlp_1.GetPositionFromControl(Cmb_Books).Row >= 0 Then Tlp_1.RowStyles(Tlp_1.GetPositionFromControl(Cmb_Books).Row).Height = 0
                 Cmb_Books.Visible = False
                 Lbl_Books.Visible = False
 
