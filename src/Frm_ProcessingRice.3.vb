@@ -222,7 +222,7 @@ Partial Public Class Frm_ProcessingRice
                 ' against 2000 kg of input shows 65.00. It reads Txt_InputWeight as it stands
                 ' after the input grid and Update_Net above, so this grid must be filled after
                 ' them.
-                row.Cells(.Columns("%").Index).Value = MyConvertToCurrency_X(CurrentContractDataSet.Tables(0).Rows(I)("net_weight") / MyConvertToDecimal(Txt_InputWeight.Text) * 100, 2)
+                row.Cells(.Columns("%").Index).Value = MyConvertToCurrency_X(If(MyConvertToDecimal(Txt_InputWeight.Text) = 0, 0, CurrentContractDataSet.Tables(0).Rows(I)("net_weight") / MyConvertToDecimal(Txt_InputWeight.Text) * 100), 2)
 
                 row.Cells(.Columns("seq_id").Index).Value = CurrentContractDataSet.Tables(0).Rows(I)("seq_id")
                 row.Cells(.Columns("Edit_Status").Index).Value = Detail_EditStatus.Original
@@ -273,7 +273,7 @@ Partial Public Class Frm_ProcessingRice
                 row.Cells(.Columns("Cost Amount").Index).Value = MyConvertToCurrency_X(CurrentContractDataSet.Tables(0).Rows(I)("Cost_Amount"), 2)
                 ' Same percent of input weight as the core output grid, and it depends on the same
                 ' Txt_InputWeight value.
-                row.Cells(.Columns("%").Index).Value = MyConvertToCurrency_X(CurrentContractDataSet.Tables(0).Rows(I)("net_weight") / MyConvertToDecimal(Txt_InputWeight.Text) * 100, 2)
+                row.Cells(.Columns("%").Index).Value = MyConvertToCurrency_X(If(MyConvertToDecimal(Txt_InputWeight.Text) = 0, 0, CurrentContractDataSet.Tables(0).Rows(I)("net_weight") / MyConvertToDecimal(Txt_InputWeight.Text) * 100), 2)
                 row.Cells(.Columns("seq_id").Index).Value = CurrentContractDataSet.Tables(0).Rows(I)("seq_id")
                 row.Cells(.Columns("Edit_Status").Index).Value = Detail_EditStatus.Original
                 Grd_OutputBy.Rows.Add(row)
@@ -313,11 +313,12 @@ Partial Public Class Frm_ProcessingRice
                 Dim dsTemp As DataSet
                 ' Looks up the sale article this loading line is tied to, one query per loading
                 ' row. Brand is a left join, and MySQL CONCAT yields NULL when any part is NULL,
-                ' so Detail comes back as DBNull for a sale line without a brand.
+                ' so the brand is wrapped in ifnull and Detail is still filled for a sale line
+                ' without a brand.
                 dsTemp = MyDataSet("SELECT salerice_articles_d.salerice_articles_id, " & _
                                 "salerice_m.vouchertype_id, " & _
                                 "vouchertype.vouchertype_name ," & _
-                                "concat(salerice_m.Display_Id,'/',location.customertype_name,'/',items.item_name,'/',brand.customertype_name) Detail" & _
+                                "concat(salerice_m.Display_Id,'/',location.customertype_name,'/',items.item_name,'/',ifnull(brand.customertype_name,'')) Detail" & _
                                 " FROM (salerice_m INNER JOIN vouchertype ON (salerice_m.vouchertype_id = vouchertype.vouchertype_id)) " & _
                                 " inner JOIN salerice_articles_d ON (salerice_m.salerice_Id = salerice_articles_d.salerice_id)" & _
                                 " inner join items on salerice_articles_d.item_id=items.item_id " & _

@@ -164,4 +164,29 @@ Public Class Rice3Tests
         Assert.Equal(15D, CDec(Scalar("select emptybag_weight from processrice_input where bags=30")))
         Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=@p0 and processrice_id=1", Line)))
     End Sub
+
+    ' A job whose core output is entered before any input lot loads again (its % of no input is 0).
+    Public Shared Sub OutputBeforeInput()
+        Dim F As Frm_ProcessingRice = Screen(Of Frm_ProcessingRice)()
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_ProcessingCont.MyId = CStr(Scalar("select max(customer_id) from customers where vouchertype_id=579 and customer_name='Mill Contractor'"))
+        F.SlcMultiCombo_Customer.MyId = PartyId("Party One")
+        Tap(F.Tb_Save)
+        OnDialog(Of Frm_ProcessingRiceOutputCoreAddEdit)(Sub(D)
+                                                              Pick(D.Cmb_Location, "Godown One") : Pick(D.Cmb_Article, "Super Basmati") : Pick(D.Cmb_Crop, "Crop 2026") : Pick(D.Cmb_Brand, "Golden")
+                                                              D.Txt_Bags.Text = "60" : D.Txt_WeightPerBag.Text = "50" : D.Txt_BardanaWeight.Text = "30"
+                                                              D.Cmd_Ok.PerformClick()
+                                                          End Sub)
+        Tap(F.Tb_Add_OutputCore)
+        Tap(F.Move_First)
+        Console.WriteLine("RELOADED: " & F.Grd_OutputCore.Rows.Count & " | " & F.Grd_OutputCore.Rows(0).Cells("%").Value)
+    End Sub
+
+    <Fact>
+    Public Sub RiceProcessingJobWithOutputBeforeInputLoads()
+        Lookups()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "Rice3Tests.OutputBeforeInput", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("RELOADED: 1 | 0.00", Output)
+    End Sub
 End Class
