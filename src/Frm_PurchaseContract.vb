@@ -467,6 +467,7 @@ Public Class Frm_PurchaseContract
         AddorEdit = ""
 
         Call Fill_All(MyConvertToDecimal(Txt_Id.Text), 0, 0)
+        ds_contract.Tables(0).DefaultView.RowFilter = ""
         Call SetRecordStatus("lock")
     End Sub
 
@@ -502,6 +503,7 @@ Public Class Frm_PurchaseContract
                 AddorEdit = ""
                 Call Tb_Refresh_Click(Me, Nothing)
                 Call Fill_All(MyConvertToDecimal(Txt_Id.Text), 0, 0)
+                ds_contract.Tables(0).DefaultView.RowFilter = ""
             Case "Edit"
                 Dim newar(2, 11) As String
                 newar(0, 0) = "contract_id" : newar(1, 0) = MyConvertToDecimal(Txt_Id.Text)
@@ -524,6 +526,7 @@ Public Class Frm_PurchaseContract
                 AddorEdit = ""
                 Call Tb_Refresh_Click(Me, Nothing)
                 Call Fill_All(MyConvertToDecimal(Txt_Id.Text), 0, 0)
+                ds_contract.Tables(0).DefaultView.RowFilter = ""
         End Select
         Call SetRecordStatus("lock")
     End Sub
@@ -601,7 +604,7 @@ Public Class Frm_PurchaseContract
 
         Dim saveit As New SaveFileDialog
         saveit.FileName = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
-        saveit.ShowDialog()
+        If saveit.ShowDialog() <> DialogResult.OK Then Exit Sub
         If saveit.FileName = "" Then Exit Sub
 
         wc.DownloadFile(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value, saveit.FileName)
@@ -751,6 +754,7 @@ Public Class Frm_PurchaseContract
         Dim Id As Integer = Convert.ToInt32(MyConvertToDecimal(InputBox("Enter " & Lbl_FormCaption.Text & " to find", "")))
         If Not Id = 0 Then
             Call Fill_All(0, 0, Id)
+            ds_contract.Tables(0).DefaultView.RowFilter = ""
         End If
     End Sub
 

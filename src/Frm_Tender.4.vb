@@ -344,6 +344,7 @@ Partial Public Class Frm_Tender
         Tb_Refresh_Click(Me, Nothing)
         AddorEdit = ""
         Fill_All(MyConvertToDecimal(Txt_Id.Text), 0, 0)
+        ds_contract.Tables(0).DefaultView.RowFilter = ""
         SetRecordStatus("lock")
     End Sub
 
@@ -399,6 +400,7 @@ Partial Public Class Frm_Tender
         AddorEdit = ""
         Tb_Refresh_Click(Me, Nothing)
         Fill_All(MyConvertToDecimal(Txt_Id.Text), 0, 0)
+        ds_contract.Tables(0).DefaultView.RowFilter = ""
         SetRecordStatus("lock")
     End Sub
 
@@ -444,7 +446,7 @@ Partial Public Class Frm_Tender
         If Not HasRight("Search") Then Exit Sub
         Log(Me.Tag, "FIND", "")
         Dim Id As Integer = Convert.ToInt32(MyConvertToDecimal(InputBox("Enter " & Lbl_FormCaption.Text & " to find", "")))
-        If Not Id = 0 Then Fill_All(0, 0, Id)
+        If Not Id = 0 Then Fill_All(0, 0, Id) : ds_contract.Tables(0).DefaultView.RowFilter = ""
     End Sub
 
     Private Sub Tb_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tb_Print.Click
@@ -628,7 +630,7 @@ Partial Public Class Frm_Tender
         wc.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
         Dim saveit As New SaveFileDialog
         saveit.FileName = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
-        saveit.ShowDialog()
+        If saveit.ShowDialog() <> DialogResult.OK Then Exit Sub
         If saveit.FileName = "" Then Exit Sub
         wc.DownloadFile(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value, saveit.FileName)
         MsgBox("Downloaded Successfully", MsgBoxStyle.Information)
