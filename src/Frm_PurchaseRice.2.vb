@@ -150,7 +150,7 @@ Partial Public Class Frm_PurchaseRice
                 If RsO.Tables(0).Rows.Count > 0 Then
                     With RsO.Tables(0).Rows(0)
                         ' Only the first settings row is shown in the grid.
-                        X = .Item(r("Field"))
+                        If Not IsDBNull(.Item(r("Field"))) Then X = .Item(r("Field"))
                     End With
                 End If
                 Grd_Setup.Rows.Add(r("Field"), X)
