@@ -61,11 +61,11 @@ Public Class Frm_Reindex_CustomerType
         Next
 
         EndTime = Now
+        Cmd_StartReindex.Visible = True
         MsgBox("Started at: " & FormatDateTime(StartTime, DateFormat.ShortTime) & vbCrLf & "Finished at: " & FormatDateTime(EndTime, DateFormat.ShortTime) & vbCrLf & "Time spent: " & DateDiff(DateInterval.Minute, StartTime, EndTime) & " minutes")
     End Sub
 
     Private Sub Cmd_StopReindex_Click(sender As System.Object, e As System.EventArgs) Handles Cmd_StopReindex.Click
-        Cmd_StartReindex.Visible = True
         Cmd_StopReindex.Visible = False
         Status = "Not Running"
     End Sub
