@@ -3,8 +3,11 @@ Public Class Frm_Reindex_Items
     Dim StartTime As DateTime
     Dim EndTime As DateTime
     Dim Status As String = ""
+    Dim IsReindexing As Boolean = False
 
     Private Sub Cmd_StartReindex_Click(sender As Object, e As EventArgs) Handles Cmd_StartReindex.Click
+        If IsReindexing Then Exit Sub
+        IsReindexing = True
         Cmd_StartReindex.Visible = False
         Status = "Running"
         StartTime = Now
@@ -37,6 +40,10 @@ NextId:
             Application.DoEvents()
         Next
         EndTime = Now
+        IsReindexing = False
+        Cmd_StartReindex.Visible = True
+        Cmd_StopReindex.Visible = False
+        Status = "Not Running"
         MsgBox("Started at: " & FormatDateTime(StartTime, vbShortTime) & vbCrLf &
                "Finished at: " & FormatDateTime(EndTime, vbShortTime) & vbCrLf &
                "Time spent: " & DateDiff(DateInterval.Minute, StartTime, EndTime) & " minutes")
