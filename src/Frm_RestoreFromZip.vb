@@ -9,8 +9,9 @@ Public Class Frm_RestoreFromZip
             Cursor.Current = Cursors.Arrow
             Exit Sub
         End If
-        Dim zip As New ZipFile(OpenFileDialog1.FileName)
-        zip.ExtractAll(Application.StartupPath, ExtractExistingFileAction.OverwriteSilently)
+        Using zip As New ZipFile(OpenFileDialog1.FileName)
+            zip.ExtractAll(Application.StartupPath, ExtractExistingFileAction.OverwriteSilently)
+        End Using
         Shell(Application.StartupPath & "\restore.bat", AppWinStyle.NormalFocus, True)
         Cursor.Current = Cursors.Arrow
     End Sub
