@@ -163,6 +163,9 @@ Partial Public Class Frm_SaleReceipt
                                     "AGENT : " & SlcMultiCombo_Candidates.SelectedRow.Item("Agent")
     End Sub
     Private Sub SlcMultiCombo_Candidates_Dropdown() Handles SlcMultiCombo_Candidates.Dropdown
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then
+            Exit Sub
+        End If
 
         ' The search is always applied to name, CNIC and passport together. Empty text becomes
         ' "%%", which matches every non-null value. The left join keeps candidates without an
