@@ -47,7 +47,7 @@ Partial Public Class Frm_SaleReceipt
                     If Selected = True Then list = IIf(Len(list) = 0, Me.Grd_Results.Rows(i).Cells("saleReceiptM_id").Value, list & "," & Me.Grd_Results.Rows(i).Cells("saleReceiptM_id").Value)
                 Next
                 ' A tag value of 0 leaves the receipts unchanged.
-                If Me.Cmb_ChangeTag.SelectedValue <> 0 Then ExecuteQuery("update SaleReceipt_m set tag_id=" & Me.Cmb_ChangeTag.SelectedValue & " where saleReceiptM_id in (" & list & ")")
+                If Len(list) > 0 AndAlso Me.Cmb_ChangeTag.SelectedValue <> 0 Then ExecuteQuery("update SaleReceipt_m set tag_id=" & Me.Cmb_ChangeTag.SelectedValue & " where saleReceiptM_id in (" & list & ")")
                 MessageBox.Show("Changed successfully", "Belralix Accounting", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
             ' Runs on both Yes and No, hiding the panel and re-enabling the grid and toolbar.
