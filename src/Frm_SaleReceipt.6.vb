@@ -14,7 +14,7 @@ Partial Public Class Frm_SaleReceipt
 
         ElseIf Multidimensional_Address = 0 Then
             Dim Cmd As MySqlCommand
-            Cmd = New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type', letterheads.LetterHead_name as 'Head',customers.LetterHead_id as 'Hid',customers.display_id AS Id2 FROM            customers LEFT OUTER JOIN letterheads ON customers.LetterHead_id = letterheads.LetterHead_id LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE customers.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customers.companies_id = " & Cmb_Company.SelectedValue & " and Customer_name like @customer_name and customers.vouchertype_id in (" & Party_VoucherTypeId & ") " & " and customers.letterhead_id=" & Cmb_LetterHead.SelectedValue & " order by customers.customer_name", conn)
+            Cmd = New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type', letterheads.LetterHead_name as 'Head',customers.LetterHead_id as 'Hid',customers.display_id AS Id2 FROM            customers LEFT OUTER JOIN letterheads ON customers.LetterHead_id = letterheads.LetterHead_id LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE customers.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & " AND customers.companies_id = " & Cmb_Company.SelectedValue & " and Customer_name like @customer_name and customers.vouchertype_id in (" & Party_VoucherTypeId & ") " & IIf(IsNumeric(Cmb_LetterHead.SelectedValue), " and customers.letterhead_id=" & Cmb_LetterHead.SelectedValue, "") & " order by customers.customer_name", conn)
             ' Quotes are removed and the text wrapped in % for a contains match, so typing ali
             ' searches %ali%.
             Cmd.Parameters.AddWithValue("@customer_name", "%" & Replace(SlcMultiCombo_Customer.MyText, "'", "") & "%")
@@ -225,7 +225,8 @@ Partial Public Class Frm_SaleReceipt
         Call Show_PartyLedger(Grd_PartyLedger, Now, SlcMultiCombo_Customer.MyId, 0, IIf(FinancialEntries = 0, 1, 4))
         Cmd_ShowPartyLedger.Enabled = True
     End Sub
-    Private Sub TabPage3_Click(sender As Object, e As System.EventArgs) Handles TabMain_List.Click
+    Private Sub TabPage3_Click(sender As Object, e As System.EventArgs) Handles TabMain_List.Click, Tab_Main.SelectedIndexChanged
+        If Tab_Main.SelectedTab IsNot TabMain_List Then Exit Sub
         Dim HasRights As Integer
         Dim Cmd As MySqlCommand
         Cmd = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name)" & " ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
