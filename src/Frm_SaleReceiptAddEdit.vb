@@ -71,16 +71,16 @@ Public Class Frm_SaleReceiptAddEdit
     Private Sub SavetoMasterGrid()
         ' If any required field is empty or zero, nothing is written to the parent grid. Save
         ' still closes the form, and Save/New still clears it.
+        Dim e As System.EventArgs = New System.EventArgs()
+        ' Repeats the bill lookup so the stored bill id matches the voucher type and bill number
+        ' now on screen.
+        Txt_DisplayId_LostFocus(Me, e)
         If Txt_DisplayId.Text = "" Or MyConvertToDecimal(Txt_DisplayId.Text) = 0 _
         Or Cmb_VoucherType.Text = "" _
         Or MyConvertToDecimal(Lbl_AgainstSaleTaxMId.Text) = 0 _
         Or MyConvertToDecimal(Txt_AmountAdj.Text) = 0 Then
             Exit Sub
         End If
-        Dim e As System.EventArgs = New System.EventArgs()
-        ' Repeats the bill lookup so the stored bill id matches the voucher type and bill number
-        ' now on screen.
-        Txt_DisplayId_LostFocus(Me, e)
         Select Case Me.Text
 
             Case "Add New " & SourceForm.Text
@@ -188,12 +188,15 @@ Public Class Frm_SaleReceiptAddEdit
 
         Grd_BillHistory.RowCount = 0
         ' The first row is the bill itself, showing the absolute value of its total and no date.
-        Grd_BillHistory.Rows.Add(Cmb_VoucherType.Text, Txt_DisplayId.Text, "", MyConvertToCurrency(System.Math.Abs(cmd.ExecuteScalar)))
+        Dim BillTotal As Decimal = System.Math.Abs(MyConvertToDecimal(CStr(cmd.ExecuteScalar)))
+        Grd_BillHistory.Rows.Add(Cmb_VoucherType.Text, Txt_DisplayId.Text, "", MyConvertToCurrency(BillTotal))
         Dim I As Int32
         For I = 0 To ds.Tables(0).Rows.Count - 1 Step 1
             Dim dr As DataRow = ds.Tables(0).Rows.Item(I)
             Grd_BillHistory.Rows.Add(dr("vouchertype_name"), dr("Display_Id"), dr("dated"), MyConvertToCurrency(dr("amt")))
+            BillTotal -= MyConvertToDecimal(dr("amt").ToString)
         Next
+        Lbl_BillBalance.Text = MyConvertToCurrency(BillTotal)
         For Each col As DataGridViewColumn In Grd_BillHistory.Columns
             ' Sorting is turned off so the bill row stays above its receipts.
             col.SortMode = DataGridViewColumnSortMode.NotSortable

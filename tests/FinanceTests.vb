@@ -756,6 +756,8 @@ Public Class FinanceTests
                 Global.DORNEMEX.Common.ShowComboText(D.Cmb_VoucherType, 200)
                 D.Txt_DisplayId.Text = Bill("Finance bill 96", "display_id")
                 GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D.Txt_DisplayId, {EventArgs.Empty})
+                Press(D.Cmd_ShowBillHistory)
+                Console.WriteLine("BILL BALANCE: " & D.Lbl_BillBalance.Text)
                 D.Txt_AmountAdj.Text = "400"
                 Press(D.Cmd_Save)
             End Sub)
@@ -820,13 +822,15 @@ Public Class FinanceTests
         Scalar("delete from saletax_d where saletaxm_id in (select saletaxm_id from saletax_m where remarks='Finance bill 96'); delete from saletax_m where remarks='Finance bill 96'")
         Scalar("delete from salereceipt_d where SaleReceiptm_id in (select saleReceiptM_id from salereceipt_m where remarks in ('First receipt', 'Second receipt')); delete from salereceipt_m where remarks in ('First receipt', 'Second receipt')")
         Scalar("insert into saletax_m (saletaxm_id, VoucherType_Id, display_id, customer_id, dated, fiscalyear_id, companies_id, remarks) values (@p0, 200, @p1, @p2, now(), 1, 1, 'Finance bill 96')", Sale, NextDisplay("saletax_m", 200), Party("Customer Alpha"))
-        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, qty, rate, unit_equalto) values (@p0, @p1, 1, 1000, 1)", NextId("saletax_d", "saletaxd_id"), Sale)
+        Scalar("insert into saletax_d (saletaxd_id, saletaxm_id, qty, rate, unit_equalto, amount) values (@p0, @p1, 1, 1000, 1, 1000)", NextId("saletax_d", "saletaxd_id"), Sale)
         Dim Output As String = Run("login", "admin", "admin", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptScenario", "quit")
         Try
             Assert.DoesNotContain("ERROR:", Output)
             Assert.Contains("MSG: Select Party Search", Output)
             Assert.Equal(450D, CDec(Scalar("select Chq_Amount from salereceipt_m where remarks='Second receipt'")))
             Assert.Equal(400D, CDec(Scalar("select sum(AmountAdjusted) from salereceipt_d where AgainstSaleTaxM_Id=@p0", Sale)))
+            ' The bill's balance is its total less the receipts adjusted against it (none yet).
+            Assert.Contains("BILL BALANCE: " & Global.DORNEMEX.Common.MyConvertToCurrency(1000D), Output)
             Assert.Matches("SCANNED: \d+ 1", Output)
             Assert.Contains("MSG: Transaction(s) set to [Void / Cancelled] status", Output)
             Assert.Contains("REVERTED: 300", Output)
