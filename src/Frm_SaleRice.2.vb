@@ -141,7 +141,8 @@ Partial Public Class Frm_SaleRice
 
                 Dim val As String = ""
                 If MasterData.Tables(0).Rows.Count > 0 Then
-                    val = MasterData.Tables(0).Rows(0).Item(dr.Item("Field"))
+                    Dim cellVal As Object = MasterData.Tables(0).Rows(0).Item(dr.Item("Field"))
+                    If Not IsDBNull(cellVal) Then val = cellVal
                 End If
                 Grd_Setup.Rows.Add(dr.Item("Field"), val)
                 dr = Nothing
