@@ -155,9 +155,9 @@ Partial Public Class Frm_SaleRice
         Dim sqlCmd As New MySqlCommand
         Dim ds As New DataSet
         Dim da As New MySqlDataAdapter
-        ' The INNER JOIN returns no row when the sale's customer is missing, and row 0 is read
-        ' below.
-        sqlCmd = New MySqlCommand("SELECT salerice_m.*, customers.customer_name FROM salerice_m INNER JOIN customers ON (salerice_m.customer_id = customers.customer_id) WHERE salerice_m.salerice_Id =@salerice_Id", conn)
+        ' The LEFT JOIN still returns the sale when its customer is missing, with an empty
+        ' customer name, and row 0 is read below.
+        sqlCmd = New MySqlCommand("SELECT salerice_m.*, IFNULL(customers.customer_name,'') AS customer_name FROM salerice_m LEFT OUTER JOIN customers ON (salerice_m.customer_id = customers.customer_id) WHERE salerice_m.salerice_Id =@salerice_Id", conn)
         sqlCmd.Parameters.AddWithValue("@salerice_Id", ds_contract.Tables(0).DefaultView(RowPosition).Item("salerice_Id"))
         da.SelectCommand = sqlCmd
         ds.Reset()
