@@ -94,6 +94,7 @@ Partial Public Class Frm_SaleRice
     Private Sub Grd_PartyHistory_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Grd_PartyHistory.DoubleClick
         ' The transaction id is stored before Open_Voucher is called, so it is in place when that
         ' voucher form opens.
+        If Grd_PartyHistory.CurrentCellAddress.Y < 0 Then Exit Sub
         Common.DefaultTransactionToOpen_Id = Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("m_id").Value
         Common.Open_Voucher(Grd_PartyHistory.Rows(Grd_PartyHistory.CurrentCellAddress.Y).Cells("vType_Id").Value)
     End Sub
