@@ -199,14 +199,6 @@ Partial Public Class Frm_SaleTaxInvoice3
         End If
 
 
-        If UpdateBalanceAtEveryTransaction = 1 Then
-            ' There is one call per grid row, so an item that appears on several rows is
-            ' recalculated once for each row.
-            For row = 0 To Grd_SaleTax.Rows.Count - 1
-                Call ItemBalanceUpdate(Grd_SaleTax.Rows(row).Cells("Item #").Value)
-            Next
-        End If
-
         Dim iResult As Integer = MessageBox.Show("Are you Sure ?", "DORNEMEX Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         ' Any answer but Yes stops here, before any row is deleted.
         If iResult <> DialogResult.Yes Then Exit Sub
@@ -244,6 +236,14 @@ Partial Public Class Frm_SaleTaxInvoice3
         ' These are the same flags that skipped the reference check above.
         If BoM_Voucher_Delete = 1 Then Call delete_BoM()
         If BoM2_Voucher_Delete = 1 Then Call delete_BoM2()
+
+        If UpdateBalanceAtEveryTransaction = 1 Then
+            ' There is one call per grid row, so an item that appears on several rows is
+            ' recalculated once for each row.
+            For row = 0 To Grd_SaleTax.Rows.Count - 1
+                Call ItemBalanceUpdate(Grd_SaleTax.Rows(row).Cells("Item #").Value)
+            Next
+        End If
 
         If AgainstVoucherType_Visible = 1 Then
             ' The against-voucher id is converted to an Integer before it is passed on.

@@ -71,14 +71,6 @@ Partial Public Class Frm_SaleTaxInvoice4
             Exit Sub
         End If
 
-        ' Recomputes each grid item's balance, one call per row, so repeated items are updated
-        ' more than once.
-        If UpdateBalanceAtEveryTransaction = 1 Then
-            For n = 0 To Grd_SaleTax.Rows.Count - 1
-                ItemBalanceUpdate(Grd_SaleTax.Rows(n).Cells("Item #").Value)
-            Next
-        End If
-
         answer = MessageBox.Show("Are you Sure ?", "Belralix Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If answer = vbYes Then
             ' Only financial rows whose EntryType_id floors to 4 are removed, so 4.1 and 4.5 both
@@ -96,6 +88,13 @@ Partial Public Class Frm_SaleTaxInvoice4
             ExecuteQuery("delete from saletaxm_pic where saletaxm_id=" & MyConvertToDecimal(Txt_Id.Text))
             If BoM_Voucher_Delete = 1 Then delete_BoM()
             If BoM2_Voucher_Delete = 1 Then delete_BoM2()
+            ' Recomputes each grid item's balance, one call per row, so repeated items are updated
+            ' more than once.
+            If UpdateBalanceAtEveryTransaction = 1 Then
+                For n = 0 To Grd_SaleTax.Rows.Count - 1
+                    ItemBalanceUpdate(Grd_SaleTax.Rows(n).Cells("Item #").Value)
+                Next
+            End If
             ' Recomputes using the voucher chosen in the against-voucher combo.
             If AgainstVoucherType_Visible = 1 Then Update_ValueAdditionRationalized(MyConvertToDecimal(SlcMultiCombo_AgainstVoucher.MyId))
             MessageBox.Show("Deleted successfully", "Belralix Accounting", MessageBoxButtons.OK, MessageBoxIcon.Information)

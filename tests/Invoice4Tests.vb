@@ -1359,4 +1359,39 @@ Public Class Invoice4Tests
     Public Sub HideMenuHidesTheSideMenuAndShowMenuGivesItBack()
         Assert.Contains("MENU: Show &Menu False" & vbLf & "MENU: Hide &Menu True" & vbLf, Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.HideAndShowMenu", "quit"))
     End Sub
+
+    ' Issue 63: a purchase and a sale of part of its stock, each saved and closed; then the purchase,
+    ' shown again in its screen, deleted.
+    Public Shared Sub BuyAndClose()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Beta", "B-63", "Widget:10")
+        F.Close() : Pump()
+    End Sub
+
+    Public Shared Sub SellAndClose()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "S-63", "Widget:3")
+        F.Close() : Pump()
+    End Sub
+
+    Public Shared Sub DeleteShown()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Txt_Ref.Text)
+        Answers.Enqueue(MsgBoxResult.Yes)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub DeletedPurchaseIsNoLongerInTheCostOfTheSale()
+        MakeData()
+        ' Balances recalculated at every save and delete: a user's choice in the invoices' Setup tab (off as seeded).
+        Scalar("update vouchertype_trans set UpdateBalanceAtEveryTransaction=1 where vouchertype_id in (200,201)")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Purchase Invoice", "call", "Invoice4Tests.BuyAndClose", "open", "Sale Invoice", "call", "Invoice4Tests.SellAndClose",
+                                   "open", "Purchase Invoice", "call", "Invoice4Tests.DeleteShown", "quit")
+        Scalar("update vouchertype_trans set UpdateBalanceAtEveryTransaction=0 where vouchertype_id in (200,201)")
+        Assert.Contains("SHOWN: B-63", Output)
+        Assert.Contains("MSG: Deleted successfully", Output)
+        Assert.Equal("0.0000", Scalar("select cost from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
+    End Sub
 End Class
