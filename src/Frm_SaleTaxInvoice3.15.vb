@@ -6,23 +6,6 @@ Partial Public Class Frm_SaleTaxInvoice3
     Private Sub SlcMultiCombo_Customer_AfterSelectEvent() Handles SlcMultiCombo_Customer.AfterSelectEvent
         Dim MyDataSet As DataSet
 
-        ' GetPositionFromControl returns row -1 when the box is not in the panel, so the >= 0 test
-        ' keeps RowStyles from being indexed out of range. An empty box collapses its row to
-        ' height 0.
-        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row >= 0 And Txt_CustomerDetail.Text.Length = 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row).Height = 0
-        End If
-        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row >= 0 And Txt_CustomerDetail.Text.Length > 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row).Height = 26
-        End If
-
-        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row >= 0 And Txt_CustomerCellNo.Text.Length = 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row).Height = 0
-        End If
-        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row >= 0 And Txt_CustomerCellNo.Text.Length > 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row).Height = 26
-        End If
-
         ' When detail lines are linked, all lines are dropped on every customer change, so the
         ' repricing further down finds no rows.
         If DetailLinked = 1 Then
@@ -47,6 +30,23 @@ Partial Public Class Frm_SaleTaxInvoice3
         ' This must follow the block above, because Update_PreviousBalance reads the
         ' PrevBalanceInTrans_Visible value set there.
         doAfterSelectingCustomer()
+
+        ' GetPositionFromControl returns row -1 when the box is not in the panel, so the >= 0 test
+        ' keeps RowStyles from being indexed out of range. An empty box collapses its row to
+        ' height 0.
+        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row >= 0 And Txt_CustomerDetail.Text.Length = 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row).Height = 0
+        End If
+        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row >= 0 And Txt_CustomerDetail.Text.Length > 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerDetail, Control)).Row).Height = 26
+        End If
+
+        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row >= 0 And Txt_CustomerCellNo.Text.Length = 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row).Height = 0
+        End If
+        If Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row >= 0 And Txt_CustomerCellNo.Text.Length > 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(CType(Txt_CustomerCellNo, Control)).Row).Height = 26
+        End If
 
         ' The payment term comes from the customer's most recent invoice by date. With no earlier
         ' invoice, the combo keeps its current choice.
