@@ -85,7 +85,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             Arr_Fields(0, 2) = "name"
             Arr_Fields(1, 2) = "'" & MySqlHelper.EscapeString("" & Replace(GrdRow.Cells("Item / Product Name").Value, "'", "`")) & "'"
             Arr_Fields(0, 3) = "mrp"
-            Arr_Fields(1, 3) = GrdRow.Cells(Me.RetailPrice_Caption).Value
+            Arr_Fields(1, 3) = MyConvertToDecimal(GrdRow.Cells(Me.RetailPrice_Caption).Value)
             Arr_Fields(0, 4) = "disc_rate"
             Arr_Fields(1, 4) = MyConvertToDecimal(GrdRow.Cells(Me.DiscPrice_Caption).Value)
             Str_Row = "("
@@ -102,6 +102,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 Copies = (Copies + Decimal.One)
             Loop
         Next
+        If Str_Values = "" Then Exit Sub
         Dim k As Integer = 0
         Do
             Str_Columns = Str_Columns & IIf(Str_Columns = "", "", ",") & Arr_Fields(0, k)
