@@ -36,7 +36,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 ' are.
                 Dim aa As DataSet = MyDataSet("select items.display_id, items.item_name, items_sizes.retail_price, items_sizes.discounted_price, sizes.customertype_id as size_id, colors.customertype_id as color_id, heads.item_name as head_name,category.customertype_name as category_name  " & _
                                                 " from items  inner join items_sizes  on items.item_id= items_sizes.item_id   inner join items_colors on items.item_id=items_colors.item_id  inner join customer_type sizes on sizes.customertype_id=items_sizes.size_id   inner join customer_type colors on colors.customertype_id=items_colors.color_id   inner join items heads on heads.Item_id=items.head_Itemid   inner join customer_type category on category.customertype_id=items.itemscategory_id  " & _
-                                                " where items.vouchertype_id in (" & Item_VoucherTypeId & ") and  items.item_id=" & MyConvertToDecimal(SlcMultiCombo_ItemAddbyBarcode.MyId) & " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and items.companies_id=" & Cmb_Company.SelectedValue & " and  items_sizes.size_id=" & Cmb_Sizes.SelectedValue & " and  items_colors.color_id=" & Cmb_Colors.SelectedValue, "items")
+                                                " where items.vouchertype_id in (" & Item_VoucherTypeId & ") and  items.item_id=" & MyConvertToDecimal(SlcMultiCombo_ItemAddbyBarcode.MyId) & " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and items.companies_id=" & Cmb_Company.SelectedValue & " and  items_sizes.size_id=" & MyConvertToDecimal(Cmb_Sizes.SelectedValue) & " and  items_colors.color_id=" & MyConvertToDecimal(Cmb_Colors.SelectedValue), "items")
 
                 If aa.Tables(0).Rows.Count > 0 Then
                     SlcMultiCombo_ItemAddbyBarcode.MyText = aa.Tables(0).Rows(0)("head_name") & " / " & aa.Tables(0).Rows(0)("item_name")
@@ -88,8 +88,8 @@ Partial Public Class Frm_SaleTaxInvoice3
                                 " items.active=1 and items.ispostable=1 and items.vouchertype_Id in (" & Item_VoucherTypeId & ") " & _
                                 " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and items.companies_id=" & Cmb_Company.SelectedValue & " and (items.item_name like @search " & " or items.ref like @search)", conn)
 
-                ElseIf color_visible = 1 And Size_Visible = 1 Then
-                    ' With sizes and colours on, the search matches the head name instead of the
+                Else
+                    ' With sizes or colours on, the search matches the head name instead of the
                     ' reference.
                     cmd = New MySqlCommand("SELECT items.item_id as 'Id' ,items.item_name as Name, item_heads.item_name as Head,items.PackingName as Packing ,items.display_id as 'Local Id'  " & _
                                 " FROM items  " & _
