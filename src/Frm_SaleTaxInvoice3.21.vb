@@ -26,27 +26,27 @@ Partial Public Class Frm_SaleTaxInvoice3
         Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Stick Count").Value = MyConvertToCurrency_X((Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value * Item_Det.Packing), Decimals)
         Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Weight").Value = MyConvertToCurrency_X((Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value * Item_Det.Weight), Decimals)
         ' Editing a percent column recomputes its value. Editing a value column recomputes its
-        ' percent, but only when the stored Amount is nonzero. The per count and per weight tax
-        ' columns change nothing here.
+        ' percent, but only when the stored Amount is nonzero (for the discount and tax values
+        ' also the price and qty). The per count and per weight tax columns change nothing here.
         Select Case Grd_SaleTax.Columns(Grd_SaleTax.CurrentCellAddress.X).HeaderText
             Case "Disc.%"
                 Calc_DiscValue(UnitQtyEqualTo, UnitRateEqualTo)
             Case "Disc. Value"
-                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 Then Calc_DiscPercent(UnitQtyEqualTo, UnitRateEqualTo)
+                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) <> 0 Then Calc_DiscPercent(UnitQtyEqualTo, UnitRateEqualTo)
             Case "Disc2.%"
                 Calc_Disc2Value(UnitQtyEqualTo, UnitRateEqualTo)
             Case "Disc2. Value"
-                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 Then Calc_Disc2Percent(UnitQtyEqualTo, UnitRateEqualTo)
+                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) <> 0 Then Calc_Disc2Percent(UnitQtyEqualTo, UnitRateEqualTo)
             Case Tax_Caption & " %"
                 Calc_TaxValue(UnitQtyEqualTo, UnitRateEqualTo)
             Case Tax_Caption & " Value"
-                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 Then Calc_TaxPercent(UnitQtyEqualTo, UnitRateEqualTo)
+                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) <> 0 Then Calc_TaxPercent(UnitQtyEqualTo, UnitRateEqualTo)
             Case Tax_Caption & " / Count"
             Case Tax_Caption & " / Weight"
             Case Tax2_Caption & " %"
                 Calc_Tax2Value(UnitQtyEqualTo, UnitRateEqualTo)
             Case Tax2_Caption & " Value"
-                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 Then Calc_Tax2Percent(UnitQtyEqualTo, UnitRateEqualTo)
+                If Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Amount").Value <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) <> 0 AndAlso MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) <> 0 Then Calc_Tax2Percent(UnitQtyEqualTo, UnitRateEqualTo)
             Case WHT1_Caption & " %"
                 Calc_Wht1Value(UnitQtyEqualTo, UnitRateEqualTo)
             Case WHT1_Caption & " Value"
