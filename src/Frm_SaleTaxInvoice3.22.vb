@@ -28,7 +28,8 @@ Partial Public Class Frm_SaleTaxInvoice3
             sender.name = "Tb_TxtItemsDisc2Percent" Or
             sender.name = "Tb_TxtItemsDisc2Value" Or
             sender.name = "Tb_TxtItemsTaxPercent" Or
-            sender.name = "Tb_TxtItemsTaxValue") And Grd_SaleTax.CurrentCellAddress.Y < 0 Then
+            sender.name = "Tb_TxtItemsTaxValue" Or
+            sender.name = "Tb_CmbTransType") And Grd_SaleTax.CurrentCellAddress.Y < 0 Then
             Exit Sub
         Else
             '==================================================================
@@ -157,6 +158,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                                             ob.TextBox1.Text = qty + 1
                                             ob.ShowDialog()
                                             qty = MyConvertToDecimal(ob.Result)
+                                            ob.Dispose()
                                         End If
                                 End Select
 
@@ -359,13 +361,22 @@ Partial Public Class Frm_SaleTaxInvoice3
                     End If
                     Select Case sender.name
                         Case "Tb_TxtItemsTaxPercent"
-                            Tax_Amount = (MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo) * MyConvertToDecimal(Tb_TxtItemsTaxPercent.Text)) / 100
+                            Tax_Amount = ((MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo) - MyConvertToDecimal(Tb_TxtItemsDiscValue.Text) - MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text)) * MyConvertToDecimal(Tb_TxtItemsTaxPercent.Text)) / 100
                             Tb_TxtItemsTaxValue.Text = MyConvertToCurrency_X(Tax_Amount, Decimals)
+                            .Rows(CurrentRow).Cells(Tax_Caption & " " & "%").Value = MyConvertToCurrency(Tb_TxtItemsTaxPercent.Text)
+                            .Rows(CurrentRow).Cells(Tax_Caption & " " & "Value").Value = MyConvertToCurrency_X(Tax_Amount, Decimals)
                         Case "Tb_TxtItemsTaxValue"
-                            ' The percentage is recovered from the typed value, so 2.70 on a gross
-                            ' of 54 gives 5.
-                            Tax_Amount = MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / (MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) * 100
+                            ' The percentage is recovered from the typed value, so 2.70 on a net
+                            ' amount of 54 gives 5.
+                            Dim Tax_Base As Decimal = MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo) - MyConvertToDecimal(Tb_TxtItemsDiscValue.Text) - MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text)
+                            If Tax_Base = 0 Then
+                                Tax_Amount = Nothing
+                            Else
+                                Tax_Amount = MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / Tax_Base * 100
+                            End If
                             Tb_TxtItemsTaxPercent.Text = MyConvertToCurrency_X(Tax_Amount, Decimals)
+                            .Rows(CurrentRow).Cells(Tax_Caption & " " & "%").Value = MyConvertToCurrency(Tax_Amount)
+                            .Rows(CurrentRow).Cells(Tax_Caption & " " & "Value").Value = MyConvertToCurrency_X(Tb_TxtItemsTaxValue.Text, Decimals)
 
                         Case Else
                             ' Any other sender on an edited line, or with the tax column hidden,
