@@ -166,6 +166,12 @@ Partial Public Class Frm_SaleTaxInvoice3
                                 .Rows.Add()
                                 CurrentRow = .Rows.Count - 1
                                 qty = 1
+                                Tb_TxtItemsDiscPercent.Text = 0
+                                Tb_TxtItemsDiscValue.Text = 0
+                                Tb_TxtItemsDisc2Percent.Text = 0
+                                Tb_TxtItemsDisc2Value.Text = 0
+                                Tb_TxtItemsTaxPercent.Text = 0
+                                Tb_TxtItemsTaxValue.Text = 0
                                 LineAddedorEdited = 1
                         End Select
                     End If

@@ -23,7 +23,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         Dim Magnitude5 As Decimal = 0
         Dim Magnitude6 As Decimal = 0
         '------------GetItem Detail
-        If sender.name = "Tb_TxtItemsRateC" Or sender.name = "Cmb_UnitRate" Or sender.name = "Tb_TxtItemsQtyC" Or sender.name = "Cmb_Units" Or sender.name = "Tb_TxtItemsDiscPercent" Or sender.name = "Tb_TxtItemsDiscValue" Or sender.name = "Tb_TxtItemsDisc2Percent" Or sender.name = "Tb_TxtItemsDisc2Value" Or sender.name = "Tb_TxtItemsTaxPercent" Or sender.name = "Tb_TxtItemsTaxValue" Then
+        If sender.name = "Tb_TxtItemsRateC" Or sender.name = "Cmb_UnitRate" Or sender.name = "Tb_TxtItemsQtyC" Or sender.name = "Cmb_Units" Or sender.name = "Tb_TxtItemsDiscPercent" Or sender.name = "Tb_TxtItemsDiscValue" Or sender.name = "Tb_TxtItemsDisc2Percent" Or sender.name = "Tb_TxtItemsDisc2Value" Or sender.name = "Tb_TxtItemsTaxPercent" Or sender.name = "Tb_TxtItemsTaxValue" Or sender.name = "Tb_CmbTransType" Then
             If Grd_SaleTax.CurrentCellAddress.Y < 0 Then
                 Exit Sub
             End If
@@ -106,12 +106,19 @@ Partial Public Class Frm_SaleTaxInvoice3
                                         f.TextBox1.Text = Qty + 1
                                         f.ShowDialog()
                                         Qty = Common.MyConvertToDecimal(f.Result)
+                                        f.Dispose()
                                     End If
                             End Select
                         Case 2
                             .Rows.Add()
                             j = .Rows.Count - 1
                             Qty = 1
+                            Tb_TxtItemsDiscPercent.Text = 0
+                            Tb_TxtItemsDiscValue.Text = 0
+                            Tb_TxtItemsDisc2Percent.Text = 0
+                            Tb_TxtItemsDisc2Value.Text = 0
+                            Tb_TxtItemsTaxPercent.Text = 0
+                            Tb_TxtItemsTaxValue.Text = 0
                             LineAddedorEdited = 1
                     End Select
                 End If
@@ -299,13 +306,22 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                 Select Case sender.name
                     Case "Tb_TxtItemsTaxPercent"
-                        ' Tax percent to value on the same base as the discounts. The result goes
-                        ' to the boxes only, not to the row here.
-                        Magnitude3 = ((MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo) * MyConvertToDecimal(Tb_TxtItemsTaxPercent.Text)) / 100)
+                        ' Tax percent to value on the net after both discounts, as the tax method
+                        ' below. The result goes to the boxes and to the row.
+                        Magnitude3 = (((MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) - MyConvertToDecimal(Tb_TxtItemsDiscValue.Text) - MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text)) * MyConvertToDecimal(Tb_TxtItemsTaxPercent.Text)) / 100
                         Tb_TxtItemsTaxValue.Text = MyConvertToCurrency_X(Magnitude3, Decimals)
+                        .Rows(j).Cells(Tax_Caption & " %").Value = MyConvertToCurrency(Tb_TxtItemsTaxPercent.Text)
+                        .Rows(j).Cells(Tax_Caption & " Value").Value = MyConvertToCurrency_X(Magnitude3, Decimals)
                     Case "Tb_TxtItemsTaxValue"
-                        Magnitude4 = ((MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / (MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo))) * 100)
+                        Magnitude5 = (MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo * (MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) - MyConvertToDecimal(Tb_TxtItemsDiscValue.Text) - MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text)
+                        If Magnitude5 = 0 Then
+                            Magnitude4 = 0
+                        Else
+                            Magnitude4 = (MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / Magnitude5) * 100
+                        End If
                         Tb_TxtItemsTaxPercent.Text = MyConvertToCurrency(Magnitude4)
+                        .Rows(j).Cells(Tax_Caption & " %").Value = MyConvertToCurrency(Magnitude4)
+                        .Rows(j).Cells(Tax_Caption & " Value").Value = MyConvertToCurrency_X(Tb_TxtItemsTaxValue.Text, Decimals)
                 End Select
                 ' The tax method fills the tax cells only on new lines. Edited lines keep their
                 ' tax cells, and an unlisted method leaves them untouched.
