@@ -97,7 +97,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 PBar.Minimum = 0
                 ' Maximum is RowCount - 1 so that PBar.Value = x stays in range for every loop
                 ' index.
-                PBar.Maximum = Me.Grd_Results.RowCount - 1
+                If Grd_Results.RowCount > 0 Then PBar.Maximum = Me.Grd_Results.RowCount - 1
                 For x As Integer = 0 To Grd_Results.RowCount - 1
                     PBar.Value = x
                     ' Equals against True treats a checkbox cell that was never set (Nothing) as
