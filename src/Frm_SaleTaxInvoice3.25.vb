@@ -50,7 +50,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             Cmd_ResizeTotals.Location = New Point(Cmd_ResizeTotals.Location.X + e.X - beginX, Cmd_ResizeTotals.Location.Y + e.Y - beginY)
             ' Size is measured from the panel's own Left and Top, so resizing moves only its
             ' bottom-right corner.
-            Flp_Totals.Size = New Size(Cmd_ResizeTotals.Location.X + e.X - beginX - Flp_Totals.Left, Cmd_ResizeTotals.Location.Y + e.Y - beginY - Flp_Totals.Top)
+            Flp_Totals.Size = New Size(Cmd_ResizeTotals.Location.X - Flp_Totals.Left, Cmd_ResizeTotals.Location.Y - Flp_Totals.Top)
             Me.Refresh()
         End If
     End Sub
@@ -201,10 +201,10 @@ Partial Public Class Frm_SaleTaxInvoice3
         Fill_ItemDetail(Tb_CmbTransType, "", MyConvertToDecimal(SlcMultiCombo_ItemAddbyBarcode.MyId), Cmb_Units.SelectedValue, 0)
     End Sub
     Sub HTTPrequest_Handler()
-        Dim CustomerName As String = Txt_Name.Text
-        Dim SaleTt_DisplayID As String = Txt_DisplayId.Text
-        Dim SaleTt_NetAmount As String = Txt_TotalAfterSpecialDiscount.Text
-        Dim SaleTt_Date As String = Dt_SaleTax.Text
+        Dim CustomerName As String = UiText(Txt_Name)
+        Dim SaleTt_DisplayID As String = UiText(Txt_DisplayId)
+        Dim SaleTt_NetAmount As String = UiText(Txt_TotalAfterSpecialDiscount)
+        Dim SaleTt_Date As String = UiText(Dt_SaleTax)
         Dim SmsString As String = ""
         ' If there is no sms_Strings row for SmsToSend_Id, the message stays empty and is still
         ' sent.
@@ -213,17 +213,17 @@ Partial Public Class Frm_SaleTaxInvoice3
             SmsString = DsSmsString.Tables(0).Rows(0).Item("SmsString_Text")
             ' Here @@1 is the customer name. The queued SMS in SmsGsm uses the letterhead text for
             ' @@1 instead.
-            SmsString = Replace(SmsString, "@@1", CustomerName)     'Customer Name
-            SmsString = Replace(SmsString, "@@2", SaleTt_DisplayID) 'Sale Invoice Id
-            SmsString = Replace(SmsString, "@@3", SaleTt_NetAmount) 'Sale Invoice Net Amount
-            SmsString = Replace(SmsString, "@@4", SaleTt_Date)      'Sale Invoice Date
+            SmsString = Replace(SmsString, "@@1", Uri.EscapeDataString(CustomerName))     'Customer Name
+            SmsString = Replace(SmsString, "@@2", Uri.EscapeDataString(SaleTt_DisplayID)) 'Sale Invoice Id
+            SmsString = Replace(SmsString, "@@3", Uri.EscapeDataString(SaleTt_NetAmount)) 'Sale Invoice Net Amount
+            SmsString = Replace(SmsString, "@@4", Uri.EscapeDataString(SaleTt_Date))      'Sale Invoice Date
         End If
-        ' Spaces are encoded only after the placeholders are filled, so spaces inside the inserted
-        ' values are encoded as well. Other characters go into the address as they are.
+        ' The inserted values are escaped as they are filled in; spaces left in the template text
+        ' are encoded here. Other template characters go into the address as they are.
         SmsString = Replace(SmsString, " ", "%20")  'Space=%20 in HTTP address
         Dim HTTP_Address As String = SmsGateway
         ' The gateway template takes the cell number at @@1 and the message at @@2.
-        HTTP_Address = Replace(HTTP_Address, "@@1", Txt_CellNumber.Text) 'Customer Cellphone Number
+        HTTP_Address = Replace(HTTP_Address, "@@1", UiText(Txt_CellNumber)) 'Customer Cellphone Number
         HTTP_Address = Replace(HTTP_Address, "@@2", SmsString)      'Sms String Text
 
         Dim request As WebRequest
@@ -244,7 +244,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             ' If the request stream cannot be opened, the user is told and nothing is sent.
             dataStream = request.GetRequestStream()               ' Send Data From dataStream In request.GetRequestStream
         Catch          ' In case Of Error with Sending Alert Message
-            MsgBox("No internet connection", MsgBoxStyle.Critical)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox("No internet connection", MsgBoxStyle.Critical)))
             Exit Sub
         End Try
 
@@ -257,23 +257,30 @@ Partial Public Class Frm_SaleTaxInvoice3
             ' If no response comes back, the user is told and the handler returns.
             response = request.GetResponse()   ' Send And Get Response WebResponse
         Catch             ' Check Internet And Web connect Of Response
-            MsgBox("No Internet Connectivity", MsgBoxStyle.Critical)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox("No Internet Connectivity", MsgBoxStyle.Critical)))
             Exit Sub
         End Try
-        dataStream = response.GetResponseStream()  ' dataStream = Get Response
-        Dim reader As StreamReader = New StreamReader(dataStream)
-        Dim responseFromServer As String = reader.ReadToEnd()
-        Console.WriteLine(responseFromServer)
+        Try
+            dataStream = response.GetResponseStream()  ' dataStream = Get Response
+            Dim reader As StreamReader = New StreamReader(dataStream)
+            Dim responseFromServer As String = reader.ReadToEnd()
+            Console.WriteLine(responseFromServer)
 
-        reader.Close()
-        dataStream.Close()
-        response.Close()
+            reader.Close()
+        Finally
+            dataStream.Close()
+            response.Close()
+        End Try
 
     End Sub
+    Private Function UiText(ByVal c As Control) As String
+        Return CStr(Me.Invoke(New Func(Of String)(Function() c.Text)))
+    End Function
     Private Sub Bw_SmsHttp_DoWork(sender As Object, e As ComponentModel.DoWorkEventArgs) Handles Bw_SmsHttp.DoWork
         ' A number must be exactly 11 characters, start with "03" and be numeric. Otherwise no
         ' request is made.
-        If Len(Txt_CellNumber.Text) = 11 And Mid(Txt_CellNumber.Text, 1, 2) = "03" And IsNumeric(Txt_CellNumber.Text) Then
+        Dim CellNumber As String = UiText(Txt_CellNumber)
+        If Len(CellNumber) = 11 And Mid(CellNumber, 1, 2) = "03" And IsNumeric(CellNumber) Then
             HTTPrequest_Handler()
         End If
     End Sub
