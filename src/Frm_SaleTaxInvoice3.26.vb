@@ -18,6 +18,8 @@ Imports System.Net.Cache.HttpRequestCacheLevel
 Partial Public Class Frm_SaleTaxInvoice3
     Inherits System.Windows.Forms.Form
 
+    Private BlinkSwapped As Boolean = False
+
     ''' <summary>
     ''' Formats a figure with thousands separators and as many decimals as Decimals, e.g. Decimals=2
     ''' turns 1234.5 into "1,234.50". With Decimals=0 no decimal point is added.
@@ -37,7 +39,7 @@ L0:     MyConvertToCurrency = 0
     ''' and leaves the result in Pbal for the completed handler to show.
     ''' </summary>
     Private Sub Bw_PartyBalance_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles Bw_PartyBalance.DoWork
-        Dim MyConn3 As New MySqlConnection(myConnectionString)
+        Using MyConn3 As New MySqlConnection(myConnectionString)
         MyConn3.Open()
         Dim MyCmd1 As New MySqlCommand("proc_acctrialClosingBalOnly_MultiCurrency_SingleAcc", MyConn3)
         MyCmd1.CommandType = CommandType.StoredProcedure
@@ -64,6 +66,7 @@ L0:     MyConvertToCurrency = 0
             ' A customer with no closing-balance row shows a previous balance of 0.
             Pbal = 0
         End If
+        End Using
     End Sub
 
     ''' <summary>
@@ -71,12 +74,14 @@ L0:     MyConvertToCurrency = 0
     ''' only once the fetched balance is in the text box.
     ''' </summary>
     Private Sub Bw_PartyBalance_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Bw_PartyBalance.RunWorkerCompleted
+        If e.Error IsNot Nothing Then Pbal = 0
         Txt_PreviousBal.Text = 0
         Txt_PreviousBal.Text = MyConvertToCurrency(Pbal)
         Update_net()
         update_Net_2()
         ' Stops the blinking of the previous-balance label once the balance has loaded.
         Tmr_BlinkObject.Enabled = False
+        If BlinkSwapped Then Tmr_BlinkObject_Tick(Nothing, Nothing)
     End Sub
 
     ''' <summary>
@@ -88,6 +93,7 @@ L0:     MyConvertToCurrency = 0
             Dim c1 As Color = .ForeColor
             .BackColor = c1
             .ForeColor = c
+            BlinkSwapped = Not BlinkSwapped
         End With
     End Sub
 
