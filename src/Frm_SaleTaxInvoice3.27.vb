@@ -191,7 +191,7 @@ Partial Public Class Frm_SaleTaxInvoice3
     ''' using the shared conn.
     ''' </summary>
     Private Sub PartyBalance()
-        Dim cmd_proc As New MySqlConnection(myConnectionString)
+        Using cmd_proc As New MySqlConnection(myConnectionString)
         cmd_proc.Open()
 
         Dim _ComposedPartnerTrialBalanceProc = New MySqlCommand("proc_acctrialClosingBalOnly", cmd_proc)
@@ -228,7 +228,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             End If
         Next
 
-
+        End Using
     End Sub
 
 #End Region

@@ -43,7 +43,7 @@ Partial Public Class Frm_SaleTaxInvoice4
     End Sub
 
     Private Sub PartyBalance()
-        Dim conn As New MySqlConnection(myConnectionString)
+        Using conn As New MySqlConnection(myConnectionString)
         conn.Open()
         Dim da1 As MySqlDataAdapter
         Dim dsBal As DataSet
@@ -79,6 +79,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Exit For
             End If
         Next
+        End Using
     End Sub
 #End Region
 
