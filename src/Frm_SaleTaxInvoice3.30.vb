@@ -843,13 +843,10 @@ Partial Public Class Frm_SaleTaxInvoice3
                             SqlValues = SqlValues & ")"
                             DelQuery = DelQuery & IIf(DelQuery = "", "", ",") & SqlValues
                     End Select
-                    ' This is called for every row whatever its status, and before the gathered
-                    ' insert and delete below are executed.
-                    ItemBalanceUpdate(Grd_SaleTax_Touch.Rows.Item(i).Cells("Item #").Value)
                 Next
 
                 If Len(SqlQuery) > 0 Then
-                    For St_Br As Integer = 0 To ArrLen - 1
+                    For St_Br As Integer = 0 To UBound(TmpArrIns, 2)
                         SqlColsIns = SqlColsIns & IIf(SqlColsIns = "", "", ",") & TmpArrIns(0, St_Br)
                     Next
 
@@ -866,6 +863,10 @@ Partial Public Class Frm_SaleTaxInvoice3
                     cmddelete.ExecuteNonQuery()
 
                 End If
+                ' Balances are recalculated for every row once its insert and delete have run.
+                For i As Integer = 0 To Grd_SaleTax_Touch.Rows.Count - 1
+                    ItemBalanceUpdate(Grd_SaleTax_Touch.Rows.Item(i).Cells("Item #").Value)
+                Next
 
                 AddorEdit = ""
 
