@@ -319,7 +319,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             Tb_Touch_Txt_Qty.Text = 0
             Fill_ItemDetail_to_TouchDGV(sender, MyConvertToDecimal(sender.tag), Tb_Touch_Cmb_QtyUnit.SelectedValue)
 
-            If Grd_SaleTax_Touch.CurrentCellAddress.Y > 0 Then
+            If Grd_SaleTax_Touch.CurrentCellAddress.Y >= 0 Then
                 Tb_Touch_Txt_Qty.Text = Grd_SaleTax_Touch.Rows(Grd_SaleTax_Touch.CurrentCellAddress.Y).Cells("Qty").Value
             End If
 
