@@ -98,9 +98,8 @@ Partial Public Class Frm_SaleTaxInvoice3
                     If Me.SaveDirect_Enabled = False Then
                         .Rows(task_row).Cells("Trans #").Value = Rnd()
                     Else
-                        ' The insert in Fill_Item_of_TouchDGV_to_Db does not write saletaxd_id, so
-                        ' later updates by Trans # depend on the table assigning this same id to
-                        ' the new row.
+                        ' The insert in Fill_Item_of_TouchDGV_to_Db does not write saletaxd_id, and
+                        ' replaces this id with the one the table assigned to the new row.
                         .Rows(task_row).Cells("Trans #").Value = NextAvailableID("saletax_d", "saletaxd_id", "")
                     End If
                 ElseIf Me.LineAddedorEdited = 2 Then
@@ -123,9 +122,9 @@ Partial Public Class Frm_SaleTaxInvoice3
                 ' An edited line keeps the rate already shown in the grid instead of the looked-up
                 ' price.
                 If Me.LineAddedorEdited = 2 Then iDetail.discounted_price = .Rows(task_row).Cells(Me.DiscPrice_Caption).Value
-                ' A typed rate is used as entered; otherwise the price is scaled by
-                ' UnitRateEqualTo.
-                iDetail.discounted_price = IIf(sender.name = "Tb_Touch_Txt_Rate", Me.Tb_Touch_Txt_Rate.Text, iDetail.discounted_price * Me.UnitRateEqualTo)
+                ' A typed rate is used as entered, and an edited line's grid rate is already
+                ' scaled; otherwise the price is scaled by UnitRateEqualTo.
+                iDetail.discounted_price = IIf(sender.name = "Tb_Touch_Txt_Rate", Me.Tb_Touch_Txt_Rate.Text, IIf(Me.LineAddedorEdited = 2, iDetail.discounted_price, iDetail.discounted_price * Me.UnitRateEqualTo))
                 .Rows(task_row).Cells(Me.DiscPrice_Caption).Value = MyConvertToCurrency_X(iDetail.discounted_price, Me.Decimals)
                 .Rows(task_row).Cells("RateUnit_id").Value = IIf(sender.name = "Tb_Touch_Cmb_RateUnit", Me.Tb_Touch_Cmb_RateUnit.SelectedValue, iDetail.Units_id)
                 .Rows(task_row).Cells("Rate Unit").Value = IIf(sender.name = "Tb_Touch_Cmb_RateUnit", Me.Tb_Touch_Cmb_RateUnit.Text, iDetail.Units_name)
@@ -179,7 +178,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             Dim Req_Cols
             Dim sqlstring As String = ""
             Dim sqlstring_cols As String = ""
-            Dim ar1(,) As String = New String(,) {}
+            Dim ar1(,) As Object = New Object(,) {}
             Dim ar1_cnt As Integer = 0
             Dim temp_Int As Int32
             For temp_Int = row_num To row_num
@@ -285,11 +284,12 @@ Partial Public Class Frm_SaleTaxInvoice3
                         Next
                         Dim sc As New MySqlCommand("insert into saletax_d (" & sqlstring_cols & ") values " & Req_Cols, conn)
                         For i As Int32 = 0 To ar1_cnt - 1
-                            ' ar1 is a String array, so every value is already text here,
-                            ' including decimals that were converted with the current culture.
+                            ' ar1 keeps each value with its own type, so decimals are passed
+                            ' as numbers rather than culture-formatted text.
                             sc.Parameters.AddWithValue("@p" & i, ar1(1, i))
                         Next
                         sc.ExecuteNonQuery()
+                        Grd_SaleTax_Touch.Rows(row_num).Cells("Trans #").Value = sc.LastInsertedId
                     End If
                 Case 2
                     Req_Cols = ""

@@ -9,7 +9,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         ' Only senders whose Tag holds an item id add a line. That Tag is passed on as item_id.
         If Len(sender.tag) > 0 Then
             Call Fill_ItemDetail_to_TouchDGV(sender, sender.tag, Tb_Touch_Cmb_QtyUnit.SelectedValue)
-            If Grd_SaleTax_Touch.CurrentCellAddress.Y > 0 Then
+            If Grd_SaleTax_Touch.CurrentCellAddress.Y >= 0 Then
                 Tb_Touch_Txt_Qty.Text = Grd_SaleTax_Touch.Rows.Item(Grd_SaleTax_Touch.CurrentCellAddress.Y).Cells("Qty").Value
             End If
             Set_GridColumnAutoSizeMode(Grd_SaleTax_Touch)
@@ -120,8 +120,9 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' On an edit the rate already on the row is kept instead of the item's price.
             If LineAddedorEdited = 2 Then idet.discounted_price = grd.Rows.Item(i).Cells(DiscPrice_Caption).Value
 
-            ' A typed rate is taken as entered. Any other rate is scaled by UnitRateEqualTo.
-            idet.discounted_price = IIf(sender.name = "Tb_Touch_Txt_Rate", Tb_Touch_Txt_Rate.Text, idet.discounted_price * UnitRateEqualTo)
+            ' A typed rate is taken as entered, and an edited line's rate is already scaled. Any
+            ' other rate is scaled by UnitRateEqualTo.
+            idet.discounted_price = IIf(sender.name = "Tb_Touch_Txt_Rate", Tb_Touch_Txt_Rate.Text, IIf(LineAddedorEdited = 2, idet.discounted_price, idet.discounted_price * UnitRateEqualTo))
             grd.Rows.Item(i).Cells(DiscPrice_Caption).Value = MyConvertToCurrency_X(idet.discounted_price, Decimals)
             grd.Rows.Item(i).Cells("RateUnit_id").Value = IIf(sender.name = "Tb_Touch_Cmb_RateUnit", Tb_Touch_Cmb_RateUnit.SelectedValue, idet.Units_id)
             grd.Rows.Item(i).Cells("Rate Unit").Value = IIf(sender.name = "Tb_Touch_Cmb_RateUnit", Tb_Touch_Cmb_RateUnit.Text, idet.Units_name)
