@@ -193,10 +193,10 @@ Partial Public Class Frm_SaleTaxInvoice3
 
     Private Sub Grd_SaleTax_Touch_RowEnter(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_SaleTax_Touch.RowEnter
         'on each row chaged 
-        Txt_StandingAt.Text = Grd_SaleTax_Touch.CurrentCellAddress.Y
+        Txt_StandingAt.Text = e.RowIndex
         ' The position shown counts only visible rows. For example, current index 5 with 2 hidden
         ' rows above it shows 3.
-        For r As Integer = 0 To Grd_SaleTax_Touch.CurrentCellAddress.Y - 1
+        For r As Integer = 0 To e.RowIndex - 1
             If Not Grd_SaleTax_Touch.Rows(r).Visible Then
                 Txt_StandingAt.Text = Common.MyConvertToDecimal(Txt_StandingAt.Text) - 1
             End If
@@ -294,7 +294,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 End If
             Next
 
-            If Common.MyConvertToDecimal(SlcMultiCombo_ChangeRep.MyId) <> 0 Then
+            If Common.MyConvertToDecimal(SlcMultiCombo_ChangeRep.MyId) <> 0 And Len(saletaxm_ids) > 0 Then
                 Dim oCmd = New MySql.Data.MySqlClient.MySqlCommand("update saletax_m set rep_id=" & Common.MyConvertToDecimal(CType(SlcMultiCombo_ChangeRep.MyId, String)) & " where saletaxm_id in (" & saletaxm_ids & ")", conn) : oCmd.ExecuteNonQuery()
             End If
 
