@@ -213,14 +213,14 @@ Partial Public Class Frm_SaleTaxInvoice3
             SmsString = DsSmsString.Tables(0).Rows(0).Item("SmsString_Text")
             ' Here @@1 is the customer name. The queued SMS in SmsGsm uses the letterhead text for
             ' @@1 instead.
-            SmsString = Replace(SmsString, "@@1", Uri.EscapeDataString(CustomerName))     'Customer Name
-            SmsString = Replace(SmsString, "@@2", Uri.EscapeDataString(SaleTt_DisplayID)) 'Sale Invoice Id
-            SmsString = Replace(SmsString, "@@3", Uri.EscapeDataString(SaleTt_NetAmount)) 'Sale Invoice Net Amount
-            SmsString = Replace(SmsString, "@@4", Uri.EscapeDataString(SaleTt_Date))      'Sale Invoice Date
+            SmsString = Replace(SmsString, "@@1", CustomerName)     'Customer Name
+            SmsString = Replace(SmsString, "@@2", SaleTt_DisplayID) 'Sale Invoice Id
+            SmsString = Replace(SmsString, "@@3", SaleTt_NetAmount) 'Sale Invoice Net Amount
+            SmsString = Replace(SmsString, "@@4", SaleTt_Date)      'Sale Invoice Date
         End If
-        ' The inserted values are escaped as they are filled in; spaces left in the template text
-        ' are encoded here. Other template characters go into the address as they are.
-        SmsString = Replace(SmsString, " ", "%20")  'Space=%20 in HTTP address
+        ' The whole message is encoded after the placeholders are filled, so no character of
+        ' the template or of the inserted values can end or change the gateway's parameters.
+        SmsString = Uri.EscapeDataString(SmsString)  'Space=%20 in HTTP address
         Dim HTTP_Address As String = SmsGateway
         ' The gateway template takes the cell number at @@1 and the message at @@2.
         HTTP_Address = Replace(HTTP_Address, "@@1", UiText(Txt_CellNumber)) 'Customer Cellphone Number

@@ -102,6 +102,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         thisform.SourceControl = Tb_ItemAndThisVTypeHistory1
         thisform.StartPosition = FormStartPosition.CenterScreen
         thisform.ShowDialog()
+        thisform.Dispose()
     End Sub
     ' **************************************************************************
     '   Routine contains the code for Add Option in toolstip .
@@ -180,7 +181,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             ' to (107,53).
             Cmd_MoveSettlement.Location = New Point(Cmd_MoveSettlement.Location.X + e.X - beginX, Cmd_MoveSettlement.Location.Y + e.Y - beginY)
             ' The panel follows the just-moved button, offset by the button's width and height.
-            Panel_Settlement.Location = New Point(Cmd_MoveSettlement.Location.X + e.X - beginX + Cmd_MoveSettlement.Width, Cmd_MoveSettlement.Location.Y + e.Y - beginY + Cmd_MoveSettlement.Height)
+            Panel_Settlement.Location = New Point(Cmd_MoveSettlement.Location.X + Cmd_MoveSettlement.Width, Cmd_MoveSettlement.Location.Y + Cmd_MoveSettlement.Height)
             ' The resize handle sits on the panel's bottom-right corner and is brought to the
             ' front so the panel does not cover it.
             Cmd_ResizeSettlement.Left = Panel_Settlement.Left + Panel_Settlement.Width - 0
@@ -230,7 +231,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             ' The size runs from the panel's top-left to the handle. With panel left 200, handle X
             ' 700 and a move of 5, the width becomes 505. A handle dragged left of or above the
             ' panel gives a negative size.
-            Panel_Settlement.Size = New Size(Cmd_ResizeSettlement.Location.X + e.X - beginX - Panel_Settlement.Left, Cmd_ResizeSettlement.Location.Y + e.Y - beginY - Panel_Settlement.Top)
+            Panel_Settlement.Size = New Size(Cmd_ResizeSettlement.Location.X - Panel_Settlement.Left, Cmd_ResizeSettlement.Location.Y - Panel_Settlement.Top)
             Me.Refresh()
         End If
     End Sub

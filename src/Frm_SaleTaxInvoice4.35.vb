@@ -86,6 +86,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         ob.SourceControl = Tb_ItemHistory1
         ob.StartPosition = FormStartPosition.CenterScreen
         ob.ShowDialog()
+        ob.Dispose()
     End Sub
     Private Sub Grd_Setup_DoubleClick(sender As Object, e As System.EventArgs) Handles Grd_Setup.DoubleClick
         ' The prompt is the setup row's first cell and the default answer is its current value.
@@ -325,7 +326,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' e.X and e.Y are relative to the button, so subtracting the grab point moves it by
             ' how far the mouse has travelled.
             Cmd_MoveFlpMaster.Location = New Point(Cmd_MoveFlpMaster.Location.X + e.X - beginX, Cmd_MoveFlpMaster.Location.Y + e.Y - beginY)
-            Flp_Master.Location = New Point(Cmd_MoveFlpMaster.Location.X + e.X - beginX + Cmd_MoveFlpMaster.Width, Cmd_MoveFlpMaster.Location.Y + e.Y - beginY + Cmd_MoveFlpMaster.Height)
+            Flp_Master.Location = New Point(Cmd_MoveFlpMaster.Location.X + Cmd_MoveFlpMaster.Width, Cmd_MoveFlpMaster.Location.Y + Cmd_MoveFlpMaster.Height)
             ULabelX1.Location = Flp_Master.Location
             ' The resize button is kept at the master panel's bottom-right corner and brought to
             ' the front so the panel does not cover it.

@@ -12,10 +12,10 @@ Partial Public Class Frm_SaleTaxInvoice4
     Inherits System.Windows.Forms.Form
 
     Public Sub HTTPrequest_Handler()
-        Dim b_Customer As String = Txt_Name.Text
-        Dim b_Invoice As String = Txt_DisplayId.Text
-        Dim b_Amount As String = Txt_TotalAfterSpecialDiscount.Text
-        Dim b_Date As String = Dt_SaleTax.Text
+        Dim b_Customer As String = UiText(Txt_Name)
+        Dim b_Invoice As String = UiText(Txt_DisplayId)
+        Dim b_Amount As String = UiText(Txt_TotalAfterSpecialDiscount)
+        Dim b_Date As String = UiText(Dt_SaleTax)
         Dim str_NumberSMS As String = ""
         Dim ds_Sms As System.Data.DataSet
         ds_Sms = Common.MyDataSet("select * from sms_Strings where smsString_id=" & SmsToSend_Id, "sms_Strings")
@@ -26,9 +26,9 @@ Partial Public Class Frm_SaleTaxInvoice4
             str_NumberSMS = Replace(str_NumberSMS, "@@3", b_Amount)
             str_NumberSMS = Replace(str_NumberSMS, "@@4", b_Date)
         End If
-        str_NumberSMS = Replace(str_NumberSMS, " ", "%20")
+        str_NumberSMS = Uri.EscapeDataString(str_NumberSMS)
         Dim myStreeUrl As String = SmsGateway
-        myStreeUrl = Replace(myStreeUrl, "@@1", Txt_CellNumber.Text)
+        myStreeUrl = Replace(myStreeUrl, "@@1", UiText(Txt_CellNumber))
         myStreeUrl = Replace(myStreeUrl, "@@2", str_NumberSMS)
         Dim TermRequest As System.Net.WebRequest = System.Net.WebRequest.Create(myStreeUrl)
         TermRequest.Method = "POST"
@@ -40,7 +40,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         Try
             dataStream = TermRequest.GetRequestStream()
         Catch ex As Exception
-            MsgBox("No internet connection", MsgBoxStyle.Critical)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox("No internet connection", MsgBoxStyle.Critical)))
             Exit Sub
         End Try
 
@@ -50,19 +50,26 @@ Partial Public Class Frm_SaleTaxInvoice4
         Try
             TermResponse = TermRequest.GetResponse()
         Catch ex As Exception
-            MsgBox("No Internet Connectivity", MsgBoxStyle.Critical)
+            Me.Invoke(New MethodInvoker(Sub() MsgBox("No Internet Connectivity", MsgBoxStyle.Critical)))
             Exit Sub
         End Try
-        dataStream = TermResponse.GetResponseStream()
-        Dim os_sreader As StreamReader = New StreamReader(dataStream)
-        Dim TermResponseFromServer As String = os_sreader.ReadToEnd()
-        Console.WriteLine(TermResponseFromServer)
-        os_sreader.Close()
-        dataStream.Close()
-        TermResponse.Close()
+        Try
+            dataStream = TermResponse.GetResponseStream()
+            Dim os_sreader As StreamReader = New StreamReader(dataStream)
+            Dim TermResponseFromServer As String = os_sreader.ReadToEnd()
+            Console.WriteLine(TermResponseFromServer)
+            os_sreader.Close()
+        Finally
+            dataStream.Close()
+            TermResponse.Close()
+        End Try
     End Sub
+    Private Function UiText(ByVal c As Control) As String
+        Return CStr(Me.Invoke(New Func(Of String)(Function() c.Text)))
+    End Function
     Private Sub Bw_SmsHttp_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles Bw_SmsHttp.DoWork
-        If Len(Txt_CellNumber.Text) = 11 And Mid(Txt_CellNumber.Text, 1, 2) = "03" And IsNumeric(Txt_CellNumber.Text) Then
+        Dim CellNumber As String = UiText(Txt_CellNumber)
+        If Len(CellNumber) = 11 And Mid(CellNumber, 1, 2) = "03" And IsNumeric(CellNumber) Then
             HTTPrequest_Handler()
         End If
     End Sub

@@ -230,6 +230,7 @@ Partial Class Frm_SaleTaxInvoice4
             SIF.SourceControl = Tb_ItemAndThisVTypeThisCustHistory1
             SIF.StartPosition = FormStartPosition.CenterScreen
             SIF.ShowDialog()
+            SIF.Dispose()
         End If
     End Sub
 

@@ -148,7 +148,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
         If dragging Then
             Cmd_Qt2100Resize.Location = New Point(Cmd_Qt2100Resize.Location.X + e.X - beginX, Cmd_Qt2100Resize.Location.Y + e.Y - beginY)
-            Panel_QT2100.Size = New Size(Cmd_Qt2100Resize.Location.X + e.X - beginX - Panel_QT2100.Left, Cmd_Qt2100Resize.Location.Y + e.Y - beginY - Panel_QT2100.Top)
+            Panel_QT2100.Size = New Size(Cmd_Qt2100Resize.Location.X - Panel_QT2100.Left, Cmd_Qt2100Resize.Location.Y - Panel_QT2100.Top)
             Me.Refresh()
         End If
 

@@ -107,7 +107,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' to (107,53).
             Cmd_MoveSettlement.Location = New Point(Cmd_MoveSettlement.Location.X + e.X - beginX, Cmd_MoveSettlement.Location.Y + e.Y - beginY)
             ' The panel follows the just-moved button, offset by the button's width and height.
-            Panel_Settlement.Location = New Point(Cmd_MoveSettlement.Location.X + e.X - beginX + Cmd_MoveSettlement.Width, Cmd_MoveSettlement.Location.Y + e.Y - beginY + Cmd_MoveSettlement.Height)
+            Panel_Settlement.Location = New Point(Cmd_MoveSettlement.Location.X + Cmd_MoveSettlement.Width, Cmd_MoveSettlement.Location.Y + Cmd_MoveSettlement.Height)
             ' The resize handle sits on the panel's bottom-right corner and is brought to the
             ' front so the panel does not cover it.
             Cmd_ResizeSettlement.Left = Panel_Settlement.Left + Panel_Settlement.Width - 0
@@ -157,7 +157,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             Cmd_ResizeTotals.Location = New Point(Cmd_ResizeTotals.Location.X + e.X - beginX, Cmd_ResizeTotals.Location.Y + e.Y - beginY)
             ' Size is measured from the panel's own Left and Top, so resizing moves only its
             ' bottom-right corner.
-            Flp_Totals.Size = New Size(Cmd_ResizeTotals.Location.X + e.X - beginX - Flp_Totals.Left, Cmd_ResizeTotals.Location.Y + e.Y - beginY - Flp_Totals.Top)
+            Flp_Totals.Size = New Size(Cmd_ResizeTotals.Location.X - Flp_Totals.Left, Cmd_ResizeTotals.Location.Y - Flp_Totals.Top)
             Me.Refresh()
         End If
     End Sub
@@ -271,10 +271,10 @@ Partial Public Class Frm_SaleTaxInvoice4
 
     Private Sub Grd_SaleTax_Touch_RowEnter(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_SaleTax_Touch.RowEnter
         'on each row chaged 
-        Txt_StandingAt.Text = Grd_SaleTax_Touch.CurrentCellAddress.Y
+        Txt_StandingAt.Text = e.RowIndex
         ' The position shown counts only visible rows. For example, current index 5 with 2 hidden
         ' rows above it shows 3.
-        For r As Integer = 0 To Grd_SaleTax_Touch.CurrentCellAddress.Y - 1
+        For r As Integer = 0 To e.RowIndex - 1
             If Not Grd_SaleTax_Touch.Rows(r).Visible Then
                 Txt_StandingAt.Text = Common.MyConvertToDecimal(Txt_StandingAt.Text) - 1
             End If
@@ -796,7 +796,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 End If
             Next
 
-            If Common.MyConvertToDecimal(SlcMultiCombo_ChangeRep.MyId) <> 0 Then
+            If Common.MyConvertToDecimal(SlcMultiCombo_ChangeRep.MyId) <> 0 And Len(saletaxm_ids) > 0 Then
                 Dim oCmd = New MySql.Data.MySqlClient.MySqlCommand("update saletax_m set rep_id=" & Common.MyConvertToDecimal(CType(SlcMultiCombo_ChangeRep.MyId, String)) & " where saletaxm_id in (" & saletaxm_ids & ")", conn) : oCmd.ExecuteNonQuery()
             End If
 
@@ -902,6 +902,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         thisform.SourceControl = Tb_ItemAndThisVTypeHistory1
         thisform.StartPosition = FormStartPosition.CenterScreen
         thisform.ShowDialog()
+        thisform.Dispose()
     End Sub
 
     Private Sub Tb_PicsAdd_Click(sender As Object, e As EventArgs) Handles Tb_PicsAdd.Click
