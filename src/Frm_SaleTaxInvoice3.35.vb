@@ -94,6 +94,10 @@ Partial Public Class Frm_SaleTaxInvoice3
                     If checkCell = True Then ids &= IIf(ids = "", "", ",") & Grd_Results.Rows(i).Cells("SaletaxM_id").Value
                     Application.DoEvents()
                 Next
+                If ids = "" Then
+                    MsgBox("No record selected", MsgBoxStyle.Information)
+                    Exit Sub
+                End If
                 Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{saletax_m.saletaxm_id} in [" & ids & "]"
                 myReport = New Dsr_SaleTaxInvoiceManifestBrief()
                 txtTitle = myReport.ReportDefinition.ReportObjects.Item("Txt_Heading1")
