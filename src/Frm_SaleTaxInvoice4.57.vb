@@ -937,10 +937,12 @@ Partial Public Class Frm_SaleTaxInvoice4
         ' The file is uploaded before the database row is inserted. If the upload throws, no row
         ' or grid entry is created.
         requestStream = request.GetRequestStream()
-        requestStream.Write(fileContents, 0, fileContents.Length)
-
-        requestStream.Close()
-        requestStream.Dispose()
+        Try
+            requestStream.Write(fileContents, 0, fileContents.Length)
+        Finally
+            requestStream.Close()
+            requestStream.Dispose()
+        End Try
 
         Dim Pictureman_id As Long = NextAvailableID("saletaxm_pic", "saletaxmpic_id", "")
         Dim MyCmd As New MySqlCommand("insert into saletaxm_pic (saletaxmpic_id,saletaxm_id,pic_filename,original_filename) values (" & Pictureman_id & "," & MyConvertToDecimal(Txt_Id.Text) & ",'" & MySqlHelper.EscapeString(NewFileName) & "','" & MySqlHelper.EscapeString(inFile.Name) & "')", conn)
@@ -964,13 +966,16 @@ Partial Public Class Frm_SaleTaxInvoice4
         ' The server file is deleted first. If GetResponse throws, the database row and the grid
         ' row stay in place.
         Dim response As FtpWebResponse = request.GetResponse()
-        '-- delete the file in database
+        Try
+            '-- delete the file in database
 
-        Dim MyCmd As New MySqlCommand("delete from saletaxm_pic where saletaxmpic_id=" & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("custpic_id").Value, conn)
-        MyCmd.ExecuteNonQuery()
+            Dim MyCmd As New MySqlCommand("delete from saletaxm_pic where saletaxmpic_id=" & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("custpic_id").Value, conn)
+            MyCmd.ExecuteNonQuery()
 
-        Grd_Pics.Rows.Remove(Grd_Pics.CurrentRow)
-        response.Close()
+            Grd_Pics.Rows.Remove(Grd_Pics.CurrentRow)
+        Finally
+            response.Close()
+        End Try
         MsgBox("Deleted Successfully", MsgBoxStyle.Information)
 
 
