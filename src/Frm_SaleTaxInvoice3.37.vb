@@ -220,8 +220,8 @@ Partial Public Class Frm_SaleTaxInvoice3
 
         On Error GoTo Fbr_Err
 
-        ' Any error from here on, whether network, HTTP or JSON, jumps to Fbr_Err and the sub ends
-        ' silently, so the invoice keeps its old ref_no and nothing tells the user.
+        ' Any error from here on, whether network, HTTP or JSON, jumps to Fbr_Err, which tells the
+        ' user; the invoice keeps its old ref_no.
         Dim fbr_Response As HttpResponseMessage = fbr_Client.PostAsync("http://" & My.Settings.FBR_API_URL & "/api/IMSFiscal/GetInvoiceNumberByModel", fbr_Request).Result
         If fbr_Response.IsSuccessStatusCode Then
             ' Result blocks the form's thread until the fiscal service answers.
@@ -234,8 +234,14 @@ Partial Public Class Frm_SaleTaxInvoice3
 
             Txt_Ref.Text = fbr_InvoiceResponse.InvoiceNumber
             Txt_Remarks.Text = fbr_RData
+        Else
+            MsgBox("Fiscal invoice number could not be obtained: " & fbr_Response.StatusCode.ToString())
         End If
+        fbr_Client.Dispose()
+        Exit Sub
 Fbr_Err:
+        fbr_Client.Dispose()
+        MsgBox("Fiscal invoice number could not be obtained: " & Err.Description)
     End Sub
     Friend Function fbr_Invoice_Items() As List(Of InvoiceItems)
         Dim fbr_Items As New List(Of InvoiceItems)
