@@ -37,8 +37,12 @@ Partial Public Class Frm_SaleTaxInvoice3
             ' stays.
             Try
                 'create the image
+                Dim oldImg As Object = QRimg
+                Dim oldBitmap As Object = QRbitmap
                 QRimg = QRCodeEncoder.Encode(Text2Convert)
                 QRbitmap = New Bitmap(QRimg)
+                If oldBitmap IsNot Nothing Then oldBitmap.Dispose()
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 Dim img As Object = QRbitmap
                 Dim w As Object = QRbitmap.Width
                 Dim h As Object = QRbitmap.Height
@@ -59,7 +63,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         Dim arrImage As Byte()
         Dim intImageSize As UInt32
         intImageSize = fs.Length
-        arrImage = New Byte(intImageSize) {}
+        arrImage = New Byte(intImageSize - 1) {}
         fs.Read(arrImage, 0, intImageSize)
         fs.Close()
         'Byte array is fill with the image byte
