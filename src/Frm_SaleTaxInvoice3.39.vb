@@ -70,7 +70,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                     ' The label is looked up before the answer is checked, so it must exist even
                     ' if the user then cancels.
                     CrDisciplines = rptDocument.ReportDefinition.ReportObjects("Lbl_OriginalDuplicate")
-                    Select Case strInput
+                    Select Case Val(strInput)
                         Case 1
                             CrDisciplines.Text = "CUSTOMER COPY"
                         Case 2
@@ -460,9 +460,9 @@ Partial Public Class Frm_SaleTaxInvoice3
                         End If
                     End If
                 Case 23
-                    ' This formula is set on the preview form's viewer, not on rptDocument. It
-                    ' limits rows of tmp_saleretailprint to the current user's id.
-                    Frm_PrintPreview.rpt_Viewer.SelectionFormula = "{tmp_saleretailprint.user_Id}=" & CurrentUser_Id
+                    ' This formula is set on rptDocument itself. It limits rows of
+                    ' tmp_saleretailprint to the current user's id.
+                    rptDocument.RecordSelectionFormula = "{tmp_saleretailprint.user_Id}=" & CurrentUser_Id
                 Case 28
                     If TouchScreen_Visible = 0 Then
                         If MyConvertToDecimal(Txt_SpecialDiscount.Text) = 0 Then
