@@ -1544,7 +1544,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         If Me.DiscTender2_Visible = 0 Then
             Me.Tlp_SpecialDiscount2.Visible = False
             Me.Tlp_TotalAfterSpecialDiscount.Visible = False
-        ElseIf Me.DiscTender_Visible = 1 Then
+        ElseIf Me.DiscTender2_Visible = 1 Then
             Me.Tlp_SpecialDiscount2.Visible = True
             Me.Tlp_TotalAfterSpecialDiscount.Visible = True
         End If
