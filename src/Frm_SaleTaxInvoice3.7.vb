@@ -101,10 +101,10 @@ Partial Public Class Frm_SaleTaxInvoice3
             txt_CustType.Text = ""
             PrevBalanceInTrans_Visible = 0
         End If
-        ' This reads SlcMultiCombo_Customer.MyId, so it has to stay after the customer block.
+        ' This reads the customer id stored on the invoice header.
         If SubListOptions_Visible = 1 Then
             Dim ds4 As DataSet = MyDataSet("select SubList_ServerType,SubList_ConnectionString,SubList_DbName,SubList_TableName,SubList_IdFieldName,SubList_DetailFieldName  " _
-                                           & " from customers where customer_id=" & SlcMultiCombo_Customer.MyId, "customers")
+                                           & " from customers where customer_id=" & ds.Tables(0).Rows(0)("Customer_id"), "customers")
             If ds4.Tables(0).Rows.Count > 0 Then
                 ' A server type that is neither empty nor "-" means the customer has a sub list.
                 ' Its employee panel then replaces the name and cell panel. The employee id stays
