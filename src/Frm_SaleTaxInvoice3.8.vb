@@ -65,7 +65,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             ' With no cross-check voucher types, the balance comes from joining child lines whose
             ' DcD_id points at this line and grouping by saletaxd_id. The GROUP BY keeps one row
             ' per line however many children it has. Example: qty 10 with children of 3 and 2
-            ' gives (10 - 5) times the child unit multiplier. Rate, carry and zakat units are
+            ' gives 10 - 5 = 5 in the line's own unit. Rate, carry and zakat units are
             ' outer-joined, so lines without them still load.
             SQL = "SELECT saletax_d.*,saletax_m.* " & _
                ",LocationFrom.customertype_name as LocationD_Name " & _
@@ -79,7 +79,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 ",items_RateUnit.uom_name as UomRate_Name " & _
                ",func_itemMultiplier(saletax_d.item_id, saletax_d.rate_unitid) as multiplier_rate " & _
                IIf(Linked_Grid, ",saletax_d_1.DcD_id " & _
-               ",(abs(saletax_d.Qty) - sum(abs(ifnull(saletax_d_1.qty, 0))))* func_itemMultiplier(saletax_d_1.item_id, saletax_d_1.unit_id) AS LinkedBalQty ", "") & _
+               ",(abs(saletax_d.Qty) - sum(abs(ifnull(saletax_d_1.qty, 0)))) AS LinkedBalQty ", "") & _
                IIf(Size_Visible = 0, "", ",saletax_d.size_id, sizes.customertype_name as size_name    ") & _
                IIf(color_visible = 0, "", ",saletax_d.color_id, colors.customertype_name as color_name    ") & _
                "FROM " & _
@@ -392,7 +392,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 End If
 
                 'ValueAdditionNetAmount
-                Dim ValueAdditionNetAmount = 0
+                Dim ValueAdditionNetAmount As Decimal = Dec0
                 ' Weight is the same local as weight, since VB names ignore case. In the linked
                 ' grid it holds the item master weight.
                 If Linked_Grid Then
@@ -552,13 +552,13 @@ Partial Public Class Frm_SaleTaxInvoice3
                 DGR.Cells(Grd.Columns(WHT1_Caption & " Value").Index).Value = MyConvertToCurrency_X(Abs(Wht1_Value), Decimals)
 
 
-                ' Only a zero qty is guarded, so multiplier must be non-zero. Example: 240 / (2 x
-                ' 12) = 10 a piece.
-                If Abs(.Item("qty")) = 0 Then
+                ' Only a zero qty (the balance in the linked grid) is guarded, so multiplier must
+                ' be non-zero. Example: 240 / (2 x 12) = 10 a piece.
+                If Abs(.Item(IIf(Not Linked_Grid, "Qty", "LinkedBalQty"))) = 0 Then
                     DGR.Cells(Grd.Columns("Rate/Pc").Index).Value = 0
                 Else
 
-                    DGR.Cells(Grd.Columns("Rate/Pc").Index).Value = MyConvertToCurrency_X(Abs(Amount) / (Abs(.Item("qty")) * .Item("multiplier")), Decimals)
+                    DGR.Cells(Grd.Columns("Rate/Pc").Index).Value = MyConvertToCurrency_X(Abs(Amount) / (Abs(.Item(IIf(Not Linked_Grid, "Qty", "LinkedBalQty"))) * .Item("multiplier")), Decimals)
                 End If
                 DGR.Cells(Grd.Columns("Amount").Index).Value = MyConvertToCurrency_X(Abs(Amount), Decimals)
                 ' Qty2 and ExchangeRate must be non-zero here. Example: 67200 / 1 / 280 = 240.

@@ -97,7 +97,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                     & ",func_itemMultiplier(saletax_d.item_id, saletax_d.rate_unitid) as multiplier_rate " _
                     & IIf(DiscOnRate_Visible = 0, "", ",func_itemMultiplier(saletax_d.item_id, saletax_d.DiscOnRate_unitid) as multiplier_disc ") _
                     & IIf(Linked_Grid, ",saletax_d_1.DcD_id " _
-                    & ",(abs(saletax_d.Qty) - sum(abs(ifnull(saletax_d_1.qty, 0))))* func_itemMultiplier(saletax_d_1.item_id, saletax_d_1.unit_id) AS LinkedBalQty ", "") _
+                    & ",(abs(saletax_d.Qty) - sum(abs(ifnull(saletax_d_1.qty, 0)))) AS LinkedBalQty ", "") _
                     & IIf(Size_Visible = 0, "", ",saletax_d.size_id, sizes.customertype_name as size_name    ") _
                     & IIf(color_visible = 0, "", ",saletax_d.color_id, colors.customertype_name as color_name    ") _
                     & "FROM " & "saletax_d " _

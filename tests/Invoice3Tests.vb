@@ -3,6 +3,37 @@ Imports System.Reflection
 ' Issue 11: the gen-3 invoice screen (Frm_SaleTaxInvoice3), invoice printing
 ' (Frm_SaleTaxInvoice_Printing), single-page entry and the tax authority posting.
 Public Class Invoice3Tests
+    ' Issue 63: an invoice to a name with "&" is printed; its SMS goes through the HTTP gateway
+    ' with the name whole (the text is encoded into the gateway's address).
+    Public Shared Sub PrintInvoiceWithSmsToAName()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Tb_Add)
+        AddLine(F, "Green", "2")
+        Pick(F.SlcMultiCombo_Customer, "Test")
+        F.Txt_Name.Text = "Ali & Sons"
+        F.Txt_CellNumber.Text = "03001234567"
+        Click(F.Tb_Save)
+        Click(F.Tb_Print)
+        WaitFor(Function() Not F.Bw_SmsHttp.IsBusy, 15)
+        Console.WriteLine("PRINTED: " & F.Txt_DisplayId.Text & " " & F.Txt_Name.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnSmsToANameWithAnAmpersandIsSentWhole()
+        MakeData()
+        Scalar("update vouchertype_trans set SmsAtPrint=1, SmsViaHTTP_Enabled=1, SmsGateway='http://127.0.0.1:8731/sms/send?to=@@1&text=@@2', PrintWithoutPreview_Enabled=1 where vouchertype_id=250")
+        Dim LogFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "sms", "sms.log")
+        Dim Before As Integer = If(IO.File.Exists(LogFile), IO.File.ReadAllLines(LogFile).Length, 0)
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.PrintInvoiceWithSmsToAName", "quit")
+            Assert.Contains("PRINTED: 1 Ali & Sons", Output)
+            Dim Sent As String() = IO.File.ReadAllLines(LogFile).Skip(Before).ToArray()
+            Assert.Contains(Sent, Function(L) L.Contains(vbTab & "03001234567" & vbTab & "Ali & Sons: your invoice 1 of Rs 240.00 dated "))
+        Finally
+            Scalar("update vouchertype_trans set SmsAtPrint=0, SmsViaHTTP_Enabled=0, SmsGateway='', PrintWithoutPreview_Enabled=0 where vouchertype_id=250")
+        End Try
+    End Sub
+
     ' A customer and two items of the lists the seeded invoice screen reads (253 customers,
     ' 254 items), each item with one unit; their ids are the next the program would give.
     Private Shared Customer As Long
@@ -382,5 +413,45 @@ Public Class Invoice3Tests
         Assert.Equal(3L, CLng(Scalar("select count(*) from saletax_m where vouchertype_id=252")))
         Assert.Equal(11D, CDec(Scalar("select sum(qty) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=252")))
         Assert.Equal(0L, CLng(Scalar("select QtyPositve from saletax_m where vouchertype_id=252 and Display_Id='3'")))
+    End Sub
+
+    ' Issue 63: a saved line's weight (its qty times the unit's weight) keeps its decimals.
+    Public Shared Sub ShowWeight()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Move_First)
+        Console.WriteLine("WEIGHT: " & CStr(F.Grd_SaleTax.Rows(0).Cells("Weight").Value))
+    End Sub
+
+    <Fact>
+    Public Sub ASavedLineShowsItsWeightWithDecimals()
+        MakeData()
+        ' The unit's weight, as the item screen saves it.
+        Scalar("update items_unit set weight=0.3 where item_id=(select item_id from items where item_name='Green Tea' and vouchertype_id=254)")
+        Assert.Contains("SAVED: 1", Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddInvoice", "quit"))
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.ShowWeight", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("WEIGHT: 0.60" & vbLf, Output)
+    End Sub
+
+    ' Issue 63: a line added from the item box, then deleted; leaving the line's type box with no
+    ' line left changes nothing.
+    Public Shared Sub LeaveTypeWithoutLine()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Tb_Add)
+        Pick(F.SlcMultiCombo_ItemAddbyBarcode, "Green")
+        Console.WriteLine("ADDED: " & F.Grd_SaleTax.Rows.Count)
+        Click(F.Tb_DeleteD)
+        Leave(F.Tb_CmbTransType)
+        Console.WriteLine("LINES: " & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheTypeBoxWithNoLineChangesNothing()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.LeaveTypeWithoutLine", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("ADDED: 1" & vbLf, Output)
+        Assert.Contains("LINES: 0" & vbLf, Output)
     End Sub
 End Class
