@@ -424,11 +424,10 @@ Partial Public Class Frm_SaleTaxInvoice3
                 DGR.Cells(Grd.Columns("Job_SaleTaxD_id").Index).Value = .Item("Job_SaleTaxdId")
                 If Job_Visible = 1 Then
                     Dim dsJob As DataSet
-                    ' The row is read without a count check, so when Job_Visible is 1,
-                    ' Job_SaleTaxdId must point at an existing line.
+                    ' When Job_SaleTaxdId points at no line, the cell is left empty.
                     dsJob = MyDataSet("SELECT concat('Job: ',saletax_m.Display_Id,' Dt: ', DATE_FORMAT(saletax_m.dated,'%d %b %Y'),' ',saletax_m.ref_no,' ', saletax_m.remarks) as Ref  " & _
                        " FROM ((saletax_d INNER JOIN items ON (saletax_d.item_id = items.item_id)) INNER JOIN saletax_m ON (saletax_m.saletaxm_id = saletax_d.saletaxm_id)) INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id) WHERE saletax_d.saletaxd_id = " & .Item("Job_SaleTaxdId"), "saletax_d")
-                    DGR.Cells(Grd.Columns("Job").Index).Value = dsJob.Tables(0).Rows(0)(0)
+                    If dsJob.Tables(0).Rows.Count > 0 Then DGR.Cells(Grd.Columns("Job").Index).Value = dsJob.Tables(0).Rows(0)(0)
                     dsJob = Nothing
                 Else
                     DGR.Cells(Grd.Columns("Job").Index).Value = ""
@@ -437,11 +436,10 @@ Partial Public Class Frm_SaleTaxInvoice3
                 DGR.Cells(Grd.Columns("Order_SaleTaxD_id").Index).Value = .Item("Order_SaleTaxdId")
                 If Order_Visible = 1 Then
                     Dim dsOrder As DataSet
-                    ' When Order_Visible is 1, Order_SaleTaxdId must point at an existing line for
-                    ' the same reason.
+                    ' Likewise when Order_SaleTaxdId points at no line.
                     dsOrder = MyDataSet("SELECT concat('Order: ',saletax_m.Display_Id,' Dt: ', DATE_FORMAT(saletax_m.dated,'%d %b %Y'),' ',saletax_m.ref_no,' ', saletax_m.remarks) as Ref  " & _
                        " FROM ((saletax_d INNER JOIN items ON (saletax_d.item_id = items.item_id)) INNER JOIN saletax_m ON (saletax_m.saletaxm_id = saletax_d.saletaxm_id)) INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id) WHERE saletax_d.saletaxd_id = " & .Item("Order_SaleTaxdId"), "saletax_d")
-                    DGR.Cells(Grd.Columns("Order").Index).Value = dsOrder.Tables(0).Rows(0)(0)
+                    If dsOrder.Tables(0).Rows.Count > 0 Then DGR.Cells(Grd.Columns("Order").Index).Value = dsOrder.Tables(0).Rows(0)(0)
                     dsOrder = Nothing
                 Else
                     DGR.Cells(Grd.Columns("Order").Index).Value = ""

@@ -249,12 +249,13 @@ Partial Public Class Frm_SaleTaxInvoice3
             dg.Cells(Grd.Columns("Job_SaleTaxD_id").Index).Value = r("Job_SaleTaxdId")
 
             If Job_Visible = 1 Then
-                ' Rows(0) is read without a count check. When jobs are shown, Job_SaleTaxdId must
-                ' refer to an existing line. Each grid row costs one extra query here, and one
-                ' more for orders.
+                ' When Job_SaleTaxdId matches no line, the cell is left empty. Each grid row
+                ' costs one extra query here, and one more for orders.
                 Dim dt_Job As DataSet = Common.MyDataSet("SELECT concat('Job: ',saletax_m.Display_Id,' Dt: ', DATE_FORMAT(saletax_m.dated,'%d %b %Y'),' ',saletax_m.ref_no,' ', saletax_m.remarks) as Ref  " & _
 " FROM ((saletax_d INNER JOIN items ON (saletax_d.item_id = items.item_id)) INNER JOIN saletax_m ON (saletax_m.saletaxm_id = saletax_d.saletaxm_id)) INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id) WHERE saletax_d.saletaxd_id = " & r("Job_SaleTaxdId"), "saletax_d")
-                dg.Cells(Grd.Columns("Job").Index).Value = dt_Job.Tables(0).Rows(0).Item(0)
+                If dt_Job.Tables(0).Rows.Count > 0 Then
+                    dg.Cells(Grd.Columns("Job").Index).Value = dt_Job.Tables(0).Rows(0).Item(0)
+                End If
             Else
                 dg.Cells(Grd.Columns("Job").Index).Value = ""
             End If
@@ -262,11 +263,13 @@ Partial Public Class Frm_SaleTaxInvoice3
             dg.Cells(Grd.Columns("Order_SaleTaxD_id").Index).Value = r("Order_SaleTaxdId")
 
             If Order_Visible = 1 Then
-                ' Same rule as the job lookup: Order_SaleTaxdId must refer to an existing line
-                ' whenever orders are shown.
+                ' Same rule as the job lookup: when Order_SaleTaxdId matches no line, the cell
+                ' is left empty.
                 Dim dt_Order As DataSet = Common.MyDataSet("SELECT concat('Order: ',saletax_m.Display_Id,' Dt: ', DATE_FORMAT(saletax_m.dated,'%d %b %Y'),' ',saletax_m.ref_no,' ', saletax_m.remarks) as Ref  " & _
 " FROM ((saletax_d INNER JOIN items ON (saletax_d.item_id = items.item_id)) INNER JOIN saletax_m ON (saletax_m.saletaxm_id = saletax_d.saletaxm_id)) INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id) WHERE saletax_d.saletaxd_id = " & r("Order_SaleTaxdId"), "saletax_d")
-                dg.Cells(Grd.Columns("Order").Index).Value = dt_Order.Tables(0).Rows(0).Item(0)
+                If dt_Order.Tables(0).Rows.Count > 0 Then
+                    dg.Cells(Grd.Columns("Order").Index).Value = dt_Order.Tables(0).Rows(0).Item(0)
+                End If
             Else
                 dg.Cells(Grd.Columns("Order").Index).Value = ""
             End If
