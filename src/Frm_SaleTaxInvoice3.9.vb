@@ -120,11 +120,11 @@ Partial Public Class Frm_SaleTaxInvoice3
 
         Dim strOrderBy As String = ""
 
-        strOrderBy = " order by saletax_m.display_id, saletax_d.seq_id "
+        strOrderBy = " order by display_id, seq_id "
 
         Dim strFull As String = ""
 
-        strFull = strsql & " union " & strsql1
+        strFull = strsql & " union " & strsql1 & strOrderBy
 
         cmd = New MySqlCommand(strFull, conn)
         da.SelectCommand = cmd
@@ -235,8 +235,8 @@ Partial Public Class Frm_SaleTaxInvoice3
                 Amount = Amount + (Math.Abs(r("wht1_value")))
             End If
 
-            ' The Integer target rounds the result half to even, so a weight of 2.5 shows as 2.
-            Dim r_qty As Integer = 0
+            ' The weight keeps its fraction, so a weight of 2.5 shows as 2.5.
+            Dim r_qty As Decimal = 0
             r_qty = Math.Abs(r("qty")) * MultiplierCarry
 
             Dim Weight_Count As Integer = 0

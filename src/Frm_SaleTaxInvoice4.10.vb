@@ -112,10 +112,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                        " GROUP BY saletax_d.item_id,QtyIMEI_Id "
 
 
-        Dim qry2 As Object = " order by saletax_m.display_id, saletax_d.seq_id "
+        Dim qry2 As Object = " order by display_id, seq_id "
 
         ' Joins the serial and plain halves into one result, which the loop treats alike.
-        StrQuery = Query & " union " & Query1
+        StrQuery = Query & " union " & Query1 & qry2
         cmd = New MySqlCommand(StrQuery, Common.conn)
         Adp.SelectCommand = cmd
         ds.Reset()
@@ -151,7 +151,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Dim DblCostAmount As Decimal = 0
                 Dim DblAmountMax As Decimal = 0
                 Dim DblAmountMin As Decimal = 0
-                Dim TotalWeight As Integer
+                Dim TotalWeight As Decimal
                 If Linked_Grid = False Then
                     ' Amount at retail rate is qty × multiplier × (rate / multiplier_rate) × Qty2.
                     ' For example, 2 × 12 × (120 / 12) × 1 = 240. In a linked grid this stays 0.
@@ -215,9 +215,8 @@ Partial Public Class Frm_SaleTaxInvoice4
                 End If
 
                 TotalWeight = 0
-                ' TotalWeight is an Integer, so qty × weight is rounded to a whole number, half to
-                ' even. For example, 3 × 1.5 = 4.5 becomes 4. It uses qty alone, not the unit
-                ' multiplier.
+                ' TotalWeight keeps the fractional part of qty × weight. For example, 3 × 1.5 = 4.5.
+                ' It uses qty alone, not the unit multiplier.
                 TotalWeight = Abs(ds.Tables(0).Rows(i)("qty")) * ItemWeight_Id
                 Dim intRowIndex As Integer
                 intRowIndex = 0
@@ -227,25 +226,29 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Row.Cells(Grd.Columns("Temp Trans #").Index).Value = .Item("TempSaletaxd_id")
                 Row.Cells(Grd.Columns("Job_SaleTaxD_id").Index).Value = .Item("Job_SaleTaxdId")
 
-                ' Rows(0) requires the job line to exist and its invoice to have a matching
-                ' customer row, because of the inner joins.
+                ' The caption needs the job line to exist and its invoice to have a matching
+                ' customer row, because of the inner joins. Otherwise the cell stays empty.
                 If Job_Visible = 1 Then
                     Dim ds_job_caption As DataSet
                     ds_job_caption = Common.MyDataSet("SELECT concat('Job: ',saletax_m.Display_Id,' Dt: ', DATE_FORMAT(saletax_m.dated,'%d %b %Y'),' ',saletax_m.ref_no,' ', saletax_m.remarks) as Ref  " & _
                                                     " FROM ((saletax_d INNER JOIN items ON (saletax_d.item_id = items.item_id)) INNER JOIN saletax_m ON (saletax_m.saletaxm_id = saletax_d.saletaxm_id)) INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id) WHERE saletax_d.saletaxd_id = " & .Item("Job_SaleTaxdId"), "saletax_d")
-                    Row.Cells(Grd.Columns(job_caption).Index).Value = ds_job_caption.Tables(0).Rows(0)(0)
+                    If ds_job_caption.Tables(0).Rows.Count > 0 Then
+                        Row.Cells(Grd.Columns(job_caption).Index).Value = ds_job_caption.Tables(0).Rows(0)(0)
+                    End If
                 Else
                     Row.Cells(Grd.Columns(job_caption).Index).Value = ""
                 End If
 
                 Row.Cells(Grd.Columns("Order_SaleTaxD_id").Index).Value = .Item("Order_SaleTaxdId")
                 ' Like the job caption, this needs the order line, its invoice and its customer
-                ' all present.
+                ' all present, or the cell stays empty.
                 If Order_Visible = 1 Then
                     Dim ds_order_caption As DataSet
                     ds_order_caption = Common.MyDataSet("SELECT concat('Order: ',saletax_m.Display_Id,' Dt: ', DATE_FORMAT(saletax_m.dated,'%d %b %Y'),' ',saletax_m.ref_no,' ', saletax_m.remarks) as Ref  " & _
                                                     " FROM ((saletax_d INNER JOIN items ON (saletax_d.item_id = items.item_id)) INNER JOIN saletax_m ON (saletax_m.saletaxm_id = saletax_d.saletaxm_id)) INNER JOIN customers ON (saletax_m.customer_id = customers.customer_id) WHERE saletax_d.saletaxd_id = " & .Item("Order_SaleTaxdId"), "saletax_d")
-                    Row.Cells(Grd.Columns("Order").Index).Value = ds_order_caption.Tables(0).Rows(0)(0)
+                    If ds_order_caption.Tables(0).Rows.Count > 0 Then
+                        Row.Cells(Grd.Columns("Order").Index).Value = ds_order_caption.Tables(0).Rows(0)(0)
+                    End If
                 Else
                     Row.Cells(Grd.Columns("Order").Index).Value = ""
                 End If
