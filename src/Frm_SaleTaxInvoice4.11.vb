@@ -178,9 +178,13 @@ Partial Public Class Frm_SaleTaxInvoice4
         Common.FillComboBox(Cmb_PaymentTerms, "PaymentTerms", "PaymentTerms.PaymentTerm_Id", "PaymentTerms.PaymentTerm_Name", "", "")
 
         Common.FillComboBox(Cmb_CashCarryDiscount, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where ispostable=1 and company_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & CashCarryDiscountVouchertype_Id & " order by customertype_name", "")
-        Cmb_CashCarryDiscount.SelectedIndex = 0
+        If Cmb_CashCarryDiscount.Items.Count > 0 Then
+            Cmb_CashCarryDiscount.SelectedIndex = 0
+        End If
         Common.FillComboBox(Cmb_CashCarryDiscount2, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " where ispostable=1 and company_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & CashCarryDiscount2Vouchertype_Id & " order by customertype_name", "")
-        Cmb_CashCarryDiscount2.SelectedIndex = 0
+        If Cmb_CashCarryDiscount2.Items.Count > 0 Then
+            Cmb_CashCarryDiscount2.SelectedIndex = 0
+        End If
 
         Txt_FreightCharges.Text = 0
         Txt_Vehicle.Text = ""
