@@ -85,8 +85,9 @@ Partial Public Class Frm_SaleTaxInvoice4
         End Select
 
 
-        ' The transporter balance also deducts the cheque amount and TotalTransport.
-        TotalAfterPaidByChqBalance = TotalAfterPaid - AmountAdjustedChq - TotalTransport
+        ' The transporter balance also deducts TotalTransport and applies the cheque amount, which
+        ' is added back when the signs are reversed.
+        TotalAfterPaidByChqBalance = TotalAfterPaid - IIf(QtyPositve = 1, 0 - AmountAdjustedChq, AmountAdjustedChq) - TotalTransport
 
         Txt_AmountAfterValueAddion.Text = Common.MyConvertToCurrency_X(AmountAfterValueAddion, Decimals)
         Txt_TotalAfterSpecialDiscount.Text = Common.MyConvertToCurrency_X(TotalAfterSpecialDiscount, Decimals)
