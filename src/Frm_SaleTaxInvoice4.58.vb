@@ -1478,10 +1478,10 @@ Partial Public Class Frm_SaleTaxInvoice4
 
 
                 ' This spreads both special discounts over the lines by each line's share of
-                ' GrandTotal. The block runs when TotalAfterFreight is above 0, but it divides by
-                ' GrandTotal. Example: amount 200 of grand total 1,000, with discounts 30 + 20,
+                ' GrandTotal. The block runs when TotalAfterFreight is above 0 and GrandTotal is
+                ' not 0, as it divides by GrandTotal. Example: amount 200 of grand total 1,000, with discounts 30 + 20,
                 ' gives 200 / 1,000 × 50 = 10, stored as -10 when QtyPositve is 0.
-                If Common.MyConvertToDecimal(Txt_TotalAfterFreight.Text) > 0 Then
+                If Common.MyConvertToDecimal(Txt_TotalAfterFreight.Text) > 0 AndAlso Common.MyConvertToDecimal(Txt_GrandTotal.Text) <> 0 Then
                     Dim FreightRationalized As Decimal
 
                     FreightRationalized = ((Common.MyConvertToDecimal(Grd_SaleTax.Rows(r).Cells("Amount").Value) / Common.MyConvertToDecimal(Txt_GrandTotal.Text)) * (Common.MyConvertToDecimal(Txt_SpecialDiscount.Text) + Common.MyConvertToDecimal(Txt_SpecialDiscount2.Text)))
@@ -1693,7 +1693,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                             ' This is the weight share against TotalWeight. Example: a row of 40
                             ' in a total weight of 200, with charges 115, gives 40 / 200 × 115 =
                             ' 23.
-                            TransportationWeightRationalized = ((Common.MyConvertToDecimal(Grd_SaleTax.Rows(r).Cells(Weight_Caption).Value) / Common.MyConvertToDecimal(Txt_TotalWeight.Text)) * Common.MyConvertToDecimal(Txt_TransportCharges.Text))
+                            TransportationWeightRationalized = If(Common.MyConvertToDecimal(Txt_TotalWeight.Text) = 0, 0D, ((Common.MyConvertToDecimal(Grd_SaleTax.Rows(r).Cells(Weight_Caption).Value) / Common.MyConvertToDecimal(Txt_TotalWeight.Text)) * Common.MyConvertToDecimal(Txt_TransportCharges.Text)))
 
                             ReDim Preserve Trans2_Master(2, cnt)
                             Trans2_Master(0, cnt) = "Transportation_rationalized"
