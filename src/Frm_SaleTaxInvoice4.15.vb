@@ -42,9 +42,10 @@ Partial Public Class Frm_SaleTaxInvoice4
         ' Voucher settings come from the first vouchertype_trans row for the selected fiscal year,
         ' company and BoM voucher type.
         Dim TransDataSet As DataSet = MyDataSet("select * from vouchertype_trans where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and Company_Id=" & Cmb_Company.SelectedValue & " and vouchertype_id=" & BoM_Vouchertype_Id, "vouchertype_trans")
-        Dim BoMRow As DataRow = TransDataSet.Tables(0).Rows(0)
+        Dim BoMRow As DataRow = Nothing
 
         If TransDataSet.Tables(0).Rows.Count > 0 Then
+            BoMRow = TransDataSet.Tables(0).Rows(0)
             Dim d_Party_VoucherTypeId As Integer
             Dim d_Item_VoucherTypeId As String
             Dim d_QtyPositve As Integer
