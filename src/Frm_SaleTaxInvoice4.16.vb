@@ -10,8 +10,8 @@ Partial Public Class Frm_SaleTaxInvoice4
     Private Sub Save_BoM2()
         ' Settings come from the voucher type's setup for the chosen fiscal year and company.
         Dim RcdSet As DataSet = Common.MyDataSet("select * from vouchertype_trans where fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and Company_Id=" & Cmb_Company.SelectedValue & " and vouchertype_id=" & BoM2_Vouchertype_Id, "vouchertype_trans")
-        With RcdSet.Tables(0).Rows(0)
-            If RcdSet.Tables(0).Rows.Count > 0 Then
+        If RcdSet.Tables(0).Rows.Count > 0 Then
+            With RcdSet.Tables(0).Rows(0)
                 ' These locals hide the form's fields of the same names, so everything below uses
                 ' the values from the voucher type row and not the fields.
                 Dim Party_VoucherTypeId As Integer = .Item("Party_VoucherTypeId")
@@ -134,8 +134,8 @@ Partial Public Class Frm_SaleTaxInvoice4
                         Next
                     End With
                 Next
-            End If
-        End With
+            End With
+        End If
         ' Postings are made for the new voucher only after its header and all its lines have been
         ' written.
         If FinancialEntries = 1 Then Common.update_financials(4, BoM2_SaleTaxM_Id)
