@@ -34,7 +34,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                         For i As Integer = 0 To DsDespatchD.Tables(0).Rows.Count - 1
                             ' Example: Qty 10, unit_equalto 2, weight 1.5 gives 30 of a
                             ' TotalWeight of 120, so charges of 80 give a share of 20.
-                            Dim TransportCharges As Decimal = ((DsDespatchD.Tables(0).Rows(i).Item("Qty") * DsDespatchD.Tables(0).Rows(i).Item("unit_equalto") * DsDespatchD.Tables(0).Rows(i).Item(Weight_Caption)) / DsST.Tables(0).Rows(0).Item("TotalWeight")) * DsST.Tables(0).Rows(0).Item("Transportation_Charges")
+                            Dim TransportCharges As Decimal = 0
+                            If DsST.Tables(0).Rows(0).Item("TotalWeight") <> 0 Then
+                                TransportCharges = ((DsDespatchD.Tables(0).Rows(i).Item("Qty") * DsDespatchD.Tables(0).Rows(i).Item("unit_equalto") * DsDespatchD.Tables(0).Rows(i).Item(Weight_Caption)) / DsST.Tables(0).Rows(0).Item("TotalWeight")) * DsST.Tables(0).Rows(0).Item("Transportation_Charges")
+                            End If
                             Common.ExecuteQuery("update saletax_d set transportation_Rationalized=" & IIf(QtyPositve = 0, -TransportCharges, TransportCharges) & " where saletaxd_id = " & DsDespatchD.Tables(0).Rows(i).Item("saletaxd_id"))
                         Next
                     End If
