@@ -167,7 +167,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             CreateTextBoxCol(Grd, "Print" & vbCrLf & Attrib4_Caption, IIf(Serialized_Inventory = 1 And (Len(Attrib4_Caption) > 0 And Attrib4_Visible = 1 And Serialized_Inventory_Print = 1 And Attrib4_Print_Visible = 1), True, False), 0)
             CreateTextBoxCol(Grd, Attrib4_Caption, IIf(Serialized_Inventory = 1 And (Len(Attrib4_Caption) > 0 And Attrib4_Visible = 1), True, False), 0)
 
-            CreateTextBoxCol(Grd, "Print" & vbCrLf & Attrib5_Caption, IIf(Serialized_Inventory = 1 And (Len(Attrib5_Caption) > 0 And Attrib5_Visible = 1 And Serialized_Inventory_Print = 1 And Attrib4_Print_Visible = 1), True, False), 0)
+            CreateTextBoxCol(Grd, "Print" & vbCrLf & Attrib5_Caption, IIf(Serialized_Inventory = 1 And (Len(Attrib5_Caption) > 0 And Attrib5_Visible = 1 And Serialized_Inventory_Print = 1 And Attrib5_Print_Visible = 1), True, False), 0)
             CreateTextBoxCol(Grd, Attrib5_Caption, IIf(Serialized_Inventory = 1 And (Len(Attrib5_Caption) > 0 And Attrib5_Visible = 1), True, False), 0)
 
             ' Grd_Serial is used in both branches, so it must already exist before this runs.
