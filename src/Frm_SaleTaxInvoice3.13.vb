@@ -122,10 +122,10 @@ Partial Public Class Frm_SaleTaxInvoice3
         If ds.Tables(0).Rows.Count > 0 Then
             Dim ds2 As DataSet = MyDataSet("select edited from saletax_m where saletaxm_id=" & MyConvertToDecimal(Txt_Id.Text), "saletax_m")
             ' A "No.of edits allowed" value of 0 means unlimited edits. Otherwise the edit is
-            ' refused once the stored edited count equals the limit. With a limit of 3, an invoice
+            ' refused once the stored edited count reaches the limit. With a limit of 3, an invoice
             ' edited 3 times is refused and one edited 2 times is allowed.
             If ds2.Tables(0).Rows.Count > 0 And ds.Tables(0).Rows(0)("value") > 0 Then
-                If ds2.Tables(0).Rows(0)(0) = ds.Tables(0).Rows(0)(0) Then
+                If ds2.Tables(0).Rows(0)(0) >= ds.Tables(0).Rows(0)(0) Then
                     MsgBox("Dont have enough rights to edit more times", MsgBoxStyle.Critical)
                     Exit Sub
                 End If

@@ -143,9 +143,9 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' The value test runs only once the row check above has found a row, so Rows(0) exists
             ' here.
             If ds1.Tables(0).Rows.Count > 0 And ds.Tables(0).Rows(0).Item("value") > 0 Then
-                ' Only an exact match between the stored edited count and the allowed value blocks
+                ' A stored edited count equal to or above the allowed value blocks
                 ' the edit. With 3 allowed, an edited count of 3 is refused and 2 is allowed.
-                If ds1.Tables(0).Rows(0).Item(0) = ds.Tables(0).Rows(0).Item(0) Then
+                If ds1.Tables(0).Rows(0).Item(0) >= ds.Tables(0).Rows(0).Item(0) Then
                     MsgBox("Dont have enough rights to edit more times", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
