@@ -156,9 +156,11 @@ Partial Public Class Frm_SaleTaxInvoice4
                     ' Pasting only happens into the same column the value was copied from.
                     If Clipboard_GrdSaleTax(0, 0) = Grd_SaleTax.CurrentCellAddress.X And Not Clipboard_GrdSaleTax(0, 0) = Nothing Then  'copy and paste in same column
                         For Each vardtgrdtxtcol As DataGridViewTextBoxCell In Grd_SaleTax.SelectedCells
-                            vardtgrdtxtcol.Value = Clipboard_GrdSaleTax(0, 1)
-                            ' Each pasted row is marked Edited so the save writes it.
-                            Grd_SaleTax.Rows(vardtgrdtxtcol.RowIndex).Cells(Grd_SaleTax.Columns("Edit_Status").Index).Value = Common.Detail_EditStatus.Edited
+                            If vardtgrdtxtcol.ColumnIndex = Grd_SaleTax.CurrentCellAddress.X Then
+                                vardtgrdtxtcol.Value = Clipboard_GrdSaleTax(0, 1)
+                                ' Each pasted row is marked Edited so the save writes it.
+                                Grd_SaleTax.Rows(vardtgrdtxtcol.RowIndex).Cells(Grd_SaleTax.Columns("Edit_Status").Index).Value = Common.Detail_EditStatus.Edited
+                            End If
                         Next
                     End If
             End Select
@@ -318,25 +320,11 @@ Partial Public Class Frm_SaleTaxInvoice4
         End Select
     End Sub
     ''' <summary>
-    ''' The row heights are set from the text already in these boxes, before the newly picked
+    ''' The row heights are set from the text in these boxes, after the newly picked
     ''' customer's details are loaded below. An empty box collapses its row to 0, and a filled one
     ''' gets 26.
     ''' </summary>
     Private Sub SlcMultiCombo_Customer_AfterSelectEvent() Handles SlcMultiCombo_Customer.AfterSelectEvent
-        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row >= 0 And Txt_CustomerDetail.Text.Length = 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row).Height = 0
-        End If
-        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row >= 0 And Txt_CustomerDetail.Text.Length > 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row).Height = 26
-        End If
-
-        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row >= 0 And Txt_CustomerCellNo.Text.Length = 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row).Height = 0
-        End If
-        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row >= 0 And Txt_CustomerCellNo.Text.Length > 0 Then
-            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row).Height = 26
-        End If
-
         ' Linked detail lines are cleared when a customer is picked.
         If DetailLinked = 1 Then Grd_SaleTax.RowCount = 0
 
@@ -364,6 +352,19 @@ Partial Public Class Frm_SaleTaxInvoice4
 
         Else
             PrevBalanceInTrans_Visible = 0
+        End If
+        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row >= 0 And Txt_CustomerDetail.Text.Length = 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row).Height = 0
+        End If
+        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row >= 0 And Txt_CustomerDetail.Text.Length > 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerDetail).Row).Height = 26
+        End If
+
+        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row >= 0 And Txt_CustomerCellNo.Text.Length = 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row).Height = 0
+        End If
+        If Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row >= 0 And Txt_CustomerCellNo.Text.Length > 0 Then
+            Tlp_PartyName.RowStyles(Tlp_PartyName.GetPositionFromControl(Txt_CustomerCellNo).Row).Height = 26
         End If
         doAfterSelectingCustomer()
 
