@@ -177,7 +177,7 @@ Common.MyConvertToDecimal(Vouchertype_id) & " AND {items.fiscalyear_id} = " & Cm
 
             Dim fs As New IO.FileStream(IO.Path.GetTempPath() & "\" & ds.Tables(0).Rows(k).Item("ID") & ".jpg", IO.FileMode.Open, IO.FileAccess.Read)
             Dim Length As UInteger = fs.Length
-            Dim ImageFile(Length) As Byte
+            Dim ImageFile(CInt(Length) - 1) As Byte
             fs.Read(ImageFile, 0, Length)
             fs.Close()
 

@@ -126,7 +126,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             Dim fs As New FileStream(Path.GetTempPath & "\" & bds.Tables(0).Rows(r)("ID") & ".jpg", FileMode.Open, FileAccess.Read)
 
             Dim l As UInteger = fs.Length
-            Dim img(l) As Byte
+            Dim img(CInt(l) - 1) As Byte
 
             fs.Read(img, 0, l)
             fs.Close()
