@@ -44,7 +44,11 @@ Partial Public Class Frm_SaleTaxInvoice4
         For i = 0 To rsMain.Tables(0).Rows.Count - 1
             ' Tag text is escaped before it goes into the filter, so rstmp holds only detail lines
             ' carrying this tag.
-            strCondition = " and saletax_d.grouptag='" & SqlText(rsMain.Tables(0).Rows(i).Item(0)) & "'"
+            If IsDBNull(rsMain.Tables(0).Rows(i).Item(0)) Then
+                strCondition = " and saletax_d.grouptag is null"
+            Else
+                strCondition = " and saletax_d.grouptag='" & SqlText(rsMain.Tables(0).Rows(i).Item(0)) & "'"
+            End If
             rstmp = Common.MyDataSet("SELECT  saletax_m.saletaxm_id, saletax_d.item_id, items.item_name, items.Ref, saletax_d.qty, saletax_d.unit_equalto, saletax_d.rate, saletax_d.rate_unitequalto," _
                                         & " saletax_d.Serial, saletax_d.Attrib1, saletax_d.tax_percent, saletax_d.tax_value, saletax_d.seq_Id, dc_m.Display_Id," _
                                         & " dc_m.dated, saletax_d.grouptag_itemid, items_grouptag.item_name items_grouptag_item_name, saletax_d.grouptag " _
@@ -218,7 +222,9 @@ Partial Public Class Frm_SaleTaxInvoice4
         For j As Integer = 0 To 4
             s2 = s2 & IIf(s2 = "", "", ",") & Newform(0, j)
         Next
-        Common.ExecuteQuery("insert into temp_items (" & s2 & ") values " & s)
+        If Len(s) > 0 Then
+            Common.ExecuteQuery("insert into temp_items (" & s2 & ") values " & s)
+        End If
     End Sub
     Private Sub Cmb_LetterHead_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_LetterHead.DropDown
         ' The list is rebuilt on every open for the selected company and fiscal year. A nonzero
