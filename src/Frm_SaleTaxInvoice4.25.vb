@@ -277,8 +277,8 @@ Partial Public Class Frm_SaleTaxInvoice4
                                  " where items.vouchertype_id in (" & Item_VoucherTypeId & ") and  items.item_id=" & MyConvertToDecimal(SlcMultiCombo_ItemAddbyBarcode.MyId) & _
                                  " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & _
                                  " and items.companies_id=" & Cmb_Company.SelectedValue & _
-                                 " and  items_sizes.size_id=" & Cmb_Sizes.SelectedValue & _
-                                 " and  items_colors.color_id=" & Cmb_Colors.SelectedValue _
+                                 " and  items_sizes.size_id=" & MyConvertToDecimal(Cmb_Sizes.SelectedValue) & _
+                                 " and  items_colors.color_id=" & MyConvertToDecimal(Cmb_Colors.SelectedValue) _
                                  , "items")
 
                 If ds.Tables(0).Rows.Count > 0 Then
