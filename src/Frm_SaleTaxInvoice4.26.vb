@@ -12,7 +12,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         Dim cmd As New MySqlCommand
         Select Case PostableItem_Visible
             Case 1
-                If color_visible = 0 And Size_Visible = 0 Then
+                If color_visible = 0 Or Size_Visible = 0 Then
                     ' Ref_Caption is quoted with backticks as a column alias, so the table column
                     ' carries the same name that the display list uses for it.
                     cmd = New MySqlCommand("SELECT items.item_id as 'Id' ,items.item_name as Name, items.Ref as `" & Ref_Caption & "`, item_heads.item_name as Head, items.display_id as 'Local Id' " & _
@@ -53,7 +53,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                                 " items.active=1 and items.ispostable=1 and items.vouchertype_Id in (" & Item_VoucherTypeId & ") " & _
                                 " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and items.companies_id=" & Cmb_Company.SelectedValue & " and items.item_name like @search"
                 ' UNION drops rows that are exact duplicates across the two halves.
-                Query_string = Query_string & "union SELECT items.item_id as 'Id' ,concat('[CLS] '," & "items.item_name)" & _
+                Query_string = Query_string & " union SELECT items.item_id as 'Id' ,concat('[CLS] '," & "items.item_name)" & _
                                 " as Name, concat('[CAT] '," & "customer_type.customertype_name) " & _
                                 " as 'CLS/CAT' ,items.display_id as 'Local Id' " & _
                                 " FROM items " & _
