@@ -113,6 +113,9 @@ Partial Public Class Frm_SaleTaxInvoice3
     End Sub
 
     Private Sub Cmb_LetterHead_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_LetterHead.DropDown
+        If Not IsNumeric(Me.Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Me.Cmb_Company.SelectedValue) Then
+            Exit Sub
+        End If
         FillComboBox(Me.Cmb_LetterHead, "LetterHeads", "LetterHeads.letterhead_id", "LetterHeads.letterhead_name", " where LetterHeads.Company_Id=" & Me.Cmb_Company.SelectedValue & " and LetterHeads.FiscalYear_Id=" & Me.Cmb_FiscalYear.SelectedValue & IIf(LetterHead_Id = 0, "", " and LetterHeads.letterhead_id=" & LetterHead_Id), "")
     End Sub
     Private Sub Cmb_LetterHead_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_LetterHead.SelectedIndexChanged

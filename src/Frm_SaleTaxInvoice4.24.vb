@@ -227,6 +227,9 @@ Partial Public Class Frm_SaleTaxInvoice4
         End If
     End Sub
     Private Sub Cmb_LetterHead_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_LetterHead.DropDown
+        If (Not IsNumeric(Cmb_FiscalYear.SelectedValue)) Or (Not IsNumeric(Cmb_Company.SelectedValue)) Then
+            Exit Sub
+        End If
         ' The list is rebuilt on every open for the selected company and fiscal year. A nonzero
         ' LetterHead_Id narrows it to that one letterhead.
         Common.FillComboBox(Cmb_LetterHead, "LetterHeads", "LetterHeads.letterhead_id", "LetterHeads.letterhead_name", " where LetterHeads.Company_Id=" & Cmb_Company.SelectedValue & " and LetterHeads.FiscalYear_Id=" & Cmb_FiscalYear.SelectedValue & IIf(LetterHead_Id = 0, "", " and LetterHeads.letterhead_id=" & LetterHead_Id), "")
