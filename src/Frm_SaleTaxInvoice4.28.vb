@@ -39,6 +39,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         End While
 
         reader.Close()
+        myCon.Dispose()
         sender.Sorted = True
     End Sub
     Private Sub Grd_SaleTax_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_SaleTax.RowEnter
@@ -109,7 +110,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         txt.Visible = True
         txt.BringToFront()
         txt.Text = Grd_SaleTax.Rows(sender.CurrentCellAddress.Y).Cells(sender.CurrentCellAddress.X).Value
-        txt.TextAlign = Grd_SaleTax.Columns(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment
+        txt.TextAlign = ToTextAlign(Grd_SaleTax.Columns(sender.CurrentCellAddress.X).DefaultCellStyle.Alignment)
         txt.Focus()
         ' The key filter is attached only for numeric columns, but every editor gets the KeyDown
         ' handler.
@@ -120,5 +121,16 @@ Partial Public Class Frm_SaleTaxInvoice4
 
 
     End Sub
+
+    Private Function ToTextAlign(ByVal align As DataGridViewContentAlignment) As HorizontalAlignment
+        Select Case align
+            Case DataGridViewContentAlignment.TopRight, DataGridViewContentAlignment.MiddleRight, DataGridViewContentAlignment.BottomRight
+                Return HorizontalAlignment.Right
+            Case DataGridViewContentAlignment.TopCenter, DataGridViewContentAlignment.MiddleCenter, DataGridViewContentAlignment.BottomCenter
+                Return HorizontalAlignment.Center
+            Case Else
+                Return HorizontalAlignment.Left
+        End Select
+    End Function
    
 End Class
