@@ -35,7 +35,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y - 1).Cells(Grd_SaleTax.CurrentCellAddress.X)
             Else
                 If Grd_SaleTax.CurrentCellAddress.Y = Grd_SaleTax.RowCount - 1 Then
-                    Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y - 2).Cells(Grd_SaleTax.CurrentCellAddress.X)
+                    Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Grd_SaleTax.CurrentCellAddress.X)
                 Else
                     Grd_SaleTax.Focus()
                 End If
@@ -54,7 +54,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             If Grd_SaleTax.CurrentCellAddress.Y > 0 And Grd_SaleTax.CurrentCellAddress.Y < Grd_SaleTax.RowCount - 1 Then
                 Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y + 1).Cells(Grd_SaleTax.CurrentCellAddress.X)
             Else
-                If Grd_SaleTax.CurrentCellAddress.Y = 0 Then
+                If Grd_SaleTax.CurrentCellAddress.Y = 0 And Grd_SaleTax.RowCount > 1 Then
                     Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(1).Cells(Grd_SaleTax.CurrentCellAddress.X)
                 Else
                     Grd_SaleTax.Focus()
