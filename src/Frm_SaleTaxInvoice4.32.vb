@@ -63,9 +63,9 @@ Partial Public Class Frm_SaleTaxInvoice4
     End Sub
 
     Private Sub Calc_Tax2Percent(ByVal UnitQtyEqualTo, ByVal UnitRateEqualTo)
-        ' This base always deducts both discounts, whatever GstApplyOnBeforeOrAfterDiscount is,
-        ' and adds the tax value only when ApplyTax2onValueAfterTax1_enabled is nonzero.
-        Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " %").Value = (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " Value").Value) / ((MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) / UnitRateEqualTo) * (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) * UnitQtyEqualTo) - MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc. Value").Value) - MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc2. Value").Value) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax_Caption + " Value").Value))) * 100
+        ' This base deducts both discounts unless GstApplyOnBeforeOrAfterDiscount is 1 (tax before
+        ' discount), and adds the tax value only when ApplyTax2onValueAfterTax1_enabled is nonzero.
+        Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " %").Value = (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " Value").Value) / ((MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) / UnitRateEqualTo) * (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) * UnitQtyEqualTo) - IIf(Me.GstApplyOnBeforeOrAfterDiscount = 1, 0, MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc. Value").Value) + MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc2. Value").Value)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax_Caption + " Value").Value))) * 100
 
         If AddByBarcode_Visible = 1 Then
             Tb_TxtItemsTax2Percent.Text = Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " %").Value
@@ -115,9 +115,10 @@ Partial Public Class Frm_SaleTaxInvoice4
 
         If stepp > 0 Then
             ' Stepping forward onto the last column moves Row to the next row, while Col stays on
-            ' the last column.
+            ' the last column unless it is hidden or zero width, when Col wraps to column 0.
             If Col = grd.ColumnCount - 1 Then
                 Row = RowNumber + 1
+                If Not (grd.Columns(Col).Visible = True And grd.Columns(Col).Width <> 0) Then Col = 0
             End If
         ElseIf stepp < 0 Then
             ' Stepping back onto column 0 wraps to the last column of the row above. Row is taken
