@@ -237,9 +237,9 @@ Partial Public Class Frm_SaleTaxInvoice3
                 .Rows(j).Cells(DiscPrice_Caption).Value = MyConvertToCurrency_X(detail.discounted_price, Decimals)
                 .Rows(j).Cells("RateUnit_id(C)").Value = IIf(sender.name = "Cmb_UnitRate", Cmb_UnitRate.SelectedValue, detail.Units_id)
                 .Rows(j).Cells("Rate Unit" & vbCrLf & "(C)").Value = IIf(sender.name = "Cmb_UnitRate", Cmb_UnitRate.Text, detail.Units_name)
-                ' Saving is the base-unit price difference times the pieces, e.g. (120/12 -
+                ' Saving is the base-unit price difference times the pieces, e.g. (10 -
                 ' 108/12) * 2 * 12 = 24.
-                .Rows(j).Cells("Saving" & vbCrLf & "(C)").Value = MyConvertToCurrency_X(((detail.retail_price / UnitRateEqualTo) - (detail.discounted_price / UnitRateEqualTo)) * Qty * UnitQtyEqualTo, Decimals)
+                .Rows(j).Cells("Saving" & vbCrLf & "(C)").Value = MyConvertToCurrency_X((detail.retail_price - (detail.discounted_price / UnitRateEqualTo)) * Qty * UnitQtyEqualTo, Decimals)
                 .Rows(j).Cells("Trade Offer").Value = 0
                 .Rows(j).Cells("Dist. Disc.").Value = 0
                 .Rows(j).Cells("Sole Disc.").Value = 0

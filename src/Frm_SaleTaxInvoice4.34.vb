@@ -22,6 +22,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 		sender.name = "Tb_TxtItemsTaxPercent" Or _
 		sender.name = "Tb_TxtItemsTaxValue" Or _
 		sender.name = "Tb_TxtItemsTax2Percent" Or _
+		sender.name = "Tb_CmbTransType" Or _
 		sender.name = "Tb_TxtItemsTax2Value") And Grd_SaleTax.CurrentCellAddress.Y < 0 Then
 		Else
 			Dim TxBarcode As String = barcode
@@ -126,6 +127,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 										Opr.TextBox1.Text = qty + 1
 										Opr.ShowDialog()
 										qty = Common.MyConvertToDecimal(Opr.Result)
+										Opr.Dispose()
 									End If
 								Case 0
 									qty = qty
@@ -139,6 +141,14 @@ Partial Public Class Frm_SaleTaxInvoice4
 
 							qty = 1
 
+							Tb_TxtItemsDiscPercent.Text = 0
+							Tb_TxtItemsDiscValue.Text = 0
+							Tb_TxtItemsDisc2Percent.Text = 0
+							Tb_TxtItemsDisc2Value.Text = 0
+							Tb_TxtItemsTaxPercent.Text = 0
+							Tb_TxtItemsTaxValue.Text = 0
+							Tb_TxtItemsTax2Percent.Text = 0
+							Tb_TxtItemsTax2Value.Text = 0
 							LineAddedorEdited = 1
 					End Select
 
@@ -262,7 +272,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 				v.Rows(i).Cells(DiscPrice_Caption).Value = MyConvertToCurrency_X(iDt.discounted_price, Decimals)
 				v.Rows(i).Cells("RateUnit_id(C)").Value = IIf(sender.name = "Cmb_UnitRate", Cmb_UnitRate.SelectedValue, iDt.Units_id)
 				v.Rows(i).Cells("Rate Unit" & vbCrLf & "(C)").Value = IIf(sender.name = "Cmb_UnitRate", Cmb_UnitRate.Text, iDt.Units_name)
-				v.Rows(i).Cells("Saving" & vbCrLf & "(C)").Value = MyConvertToCurrency_X((((iDt.retail_price / UnitRateEqualTo) - (iDt.discounted_price / UnitRateEqualTo)) * qty) * UnitQtyEqualTo, Decimals)
+				v.Rows(i).Cells("Saving" & vbCrLf & "(C)").Value = MyConvertToCurrency_X(((iDt.retail_price - (iDt.discounted_price / UnitRateEqualTo)) * qty) * UnitQtyEqualTo, Decimals)
 				v.Rows(i).Cells("Trade Offer").Value = 0
 				v.Rows(i).Cells("Dist. Disc.").Value = 0
 				v.Rows(i).Cells("Sole Disc.").Value = 0
@@ -334,7 +344,12 @@ Partial Public Class Frm_SaleTaxInvoice4
 						Tb_TxtItemsTaxValue.Text = Common.MyConvertToCurrency_X(lineTaxValue, Decimals)
 					Case "Tb_TxtItemsTaxValue"
 
-						Dim lastvaluechanged As Decimal = (((Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo))) * 100))
+						Dim lastvaluechanged As Decimal
+						If Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) = 0 Then
+							lastvaluechanged = 0
+						Else
+							lastvaluechanged = (((Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo))) * 100))
+						End If
 
 
 						Tb_TxtItemsTaxPercent.Text = MyConvertToCurrency(lastvaluechanged)
