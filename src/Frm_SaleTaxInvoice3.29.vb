@@ -31,10 +31,11 @@ Partial Public Class Frm_SaleTaxInvoice3
         Dim qry1 As String = ""
         Dim cmd As MySqlCommand = New MySqlCommand()
         ' A non-empty barcode takes precedence, and item_id, Size_Id and Color_Id are then
-        ' ignored. It must hold at least three dash-separated parts (item, size and colour display
-        ' ids); any parts after the third are ignored.
+        ' ignored. It holds three dash-separated parts (item, size and colour display ids); with
+        ' fewer nothing is found, and any parts after the third are ignored.
         If barcode.Length > 0 Then
             Dim BarCodeArr() As String = barcode.Split("-")
+            If BarCodeArr.Length < 3 Then Exit Function
             qry1 = qry1 & " and items.display_id=@ItemDisplayId and sizes.display_id=@SizeDisplayId and colors.display_id=@ColorDisplayId"
             cmd.Parameters.AddWithValue("@ItemDisplayId", BarCodeArr(0))
             cmd.Parameters.AddWithValue("@SizeDisplayId", BarCodeArr(1))
@@ -276,8 +277,7 @@ Partial Public Class Frm_SaleTaxInvoice3
     End Sub
     ''' <summary>
     ''' Opens conn_Cloud only when it is Closed or Broken, so an already open connection is reused.
-    ''' A MySqlException during open is caught here, so the first failure surfaces in the caller's
-    ''' next command.
+    ''' A MySqlException during open is thrown on to the caller.
     ''' </summary>
     Private Sub Connect_Cloud()
 
@@ -289,6 +289,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 conn_Cloud.Open()
             End If
         Catch myerror As MySql.Data.MySqlClient.MySqlException
+            Throw
         End Try
     End Sub
 #End Region

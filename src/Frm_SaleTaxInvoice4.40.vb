@@ -44,6 +44,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         ' items.display_id='1001', sizes.display_id='2' and colors.display_id='5'.
         If barcode.Length > 0 Then
             Dim Code As String() = barcode.Split("-")
+            If Code.Length < 3 Then Return iDet
             f1 = f1 & " and items.display_id='" & MySqlHelper.EscapeString(Code(0)) & "' and sizes.display_id='" & MySqlHelper.EscapeString(Code(1)) & "' and colors.display_id='" & MySqlHelper.EscapeString(Code(2)) & "'"
         Else
 
@@ -242,7 +243,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                         Message = Trim(Replace(Message, "@@1", VoucherNo))
                         Message = Trim(Replace(Message, "@@2", DateTimeAdd))
                         Message = Trim(Replace(Message, "@@3", CustomerName))
-                        Message = Trim(Replace(Message, "@@4", CustomerName))
+                        Message = Trim(Replace(Message, "@@4", AddorAmmend))
                     End If
 
                     Dim ocmd As MySqlCommand = New MySqlCommand("insert into sms (number,message,owner_id,Create_DateTime)values (@number,@message," & CurrentUser_Id & ",now())", conn_Cloud)
@@ -339,6 +340,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             End If
 
         Catch myerror As MySqlException
+            Throw
         End Try
     End Sub
 
