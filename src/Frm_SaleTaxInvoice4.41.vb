@@ -162,7 +162,8 @@ Partial Public Class Frm_SaleTaxInvoice4
             arr_count += 1
 
             Dim RsLetterHeadDefault As DataSet = Common.MyDataSet("select ifnull(letterhead_id,0) from letterheads where Company_Id=" & Common.Company_Id & " and fiscalyear_id=" & Common.FiscalYear_id & " and defa=1", "letterheads")
-            Dim LetterHead_id As Integer = RsLetterHeadDefault.Tables(0).Rows(0).Item(0)
+            Dim LetterHead_id As Integer = 0
+            If RsLetterHeadDefault.Tables(0).Rows.Count > 0 Then LetterHead_id = RsLetterHeadDefault.Tables(0).Rows(0).Item(0)
 
             ReDim Preserve arr_Data(2, arr_count)
             arr_Data(0, arr_count) = "LetterHead_id"
