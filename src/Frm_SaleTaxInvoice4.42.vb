@@ -38,12 +38,6 @@ Partial Public Class Frm_SaleTaxInvoice4
             End If
         Next
 
-        If UpdateBalanceAtEveryTransaction = 1 Then
-            For I As Integer = 0 To Grd_SaleTax_Touch.Rows.Count - 1
-                ItemBalanceUpdate(CLng(Grd_SaleTax_Touch.Rows(I).Cells("Item #").Value))
-            Next
-        End If
-
         L_ans = MessageBox.Show("Are you Sure ?", "Belralix Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If L_ans = vbYes Then
             If FinancialEntries = 1 Then
@@ -55,6 +49,12 @@ Partial Public Class Frm_SaleTaxInvoice4
 
             ExecuteQuery("delete from saletax_m where saletaxm_id=" & L_Id.ToString())
             ExecuteQuery("delete from saletax_d where saletaxm_id=" & L_Id.ToString())
+
+            If UpdateBalanceAtEveryTransaction = 1 Then
+                For I As Integer = 0 To Grd_SaleTax_Touch.Rows.Count - 1
+                    ItemBalanceUpdate(CLng(Grd_SaleTax_Touch.Rows(I).Cells("Item #").Value))
+                Next
+            End If
             MessageBox.Show("Deleted successfully", "Belralix Accounting", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
             If AutoRefreshAfterDataManipulation = 1 Then
