@@ -319,9 +319,9 @@ Partial Public Class Frm_SaleTaxInvoice4
                             j = j + 1
 
 
-                            If MyConvertToDecimal(Txt_TotalAfterFreight.Text) > 0 Then
+                            If MyConvertToDecimal(Txt_TouchTotalB4Disc.Text) <> 0 Then
 
-                                LastExVat = MyConvertToDecimal(Grd_SaleTax.Rows(i).Cells("Amount").Value) / MyConvertToDecimal(Txt_TouchTotalB4Disc.Text) * MyConvertToDecimal(Txt_TouchSpecialDiscount.Text)
+                                LastExVat = MyConvertToDecimal(Grd_SaleTax_Touch.Rows(i).Cells("Amount").Value) / MyConvertToDecimal(Txt_TouchTotalB4Disc.Text) * MyConvertToDecimal(Txt_TouchSpecialDiscount.Text)
                                 ReDim Preserve TransArr(2, j)
                                 TransArr(0, j) = "Disc_Rationalized"
                                 TransArr(1, j) = IIf(QtyPositve = 0, 0 - LastExVat, LastExVat)
@@ -730,7 +730,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
 
                     If Len(InsStr2) > 0 Then
-                        For k = 0 To j - 1
+                        For k = 0 To UBound(InsTransArr, 2)
                             InsCols = InsCols & IIf(InsCols = "", "", ",") & InsTransArr(0, k)
                         Next k
                         Common.ExecuteQuery("insert into saletax_d (" & InsCols & ") values " & InsStr2)
