@@ -1282,11 +1282,11 @@ Partial Public Class Frm_SaleTaxInvoice3
         ColumnCount = ColumnCount + 1
 
         Dim LetterHead_id As Integer
-        ' A default letterhead row must exist for Company_Id and FiscalYear_id. ifnull only covers
-        ' a null letterhead_id, and with no row Rows(0) fails. These are the module values, not
-        ' the combo selections used for companies_id and fiscalyear_id.
+        ' The default letterhead of Company_Id and FiscalYear_id; with none (or a null id) it is 0.
+        ' These are the module values, not the combo selections used for companies_id and
+        ' fiscalyear_id.
         Dim Dt1 As DataSet = MyDataSet("select ifnull(letterhead_id,0) from letterheads where Company_Id=" & Company_Id & " and fiscalyear_id=" & FiscalYear_id & " and defa=1", "letterheads")
-        LetterHead_id = Dt1.Tables(0).Rows(0).Item(0)
+        If Dt1.Tables(0).Rows.Count > 0 Then LetterHead_id = Dt1.Tables(0).Rows(0).Item(0)
 
         ReDim Preserve SqlCol(2, ColumnCount)
         SqlCol(0, ColumnCount) = "LetterHead_id" : SqlCol(1, ColumnCount) = LetterHead_id
@@ -1489,7 +1489,8 @@ Partial Public Class Frm_SaleTaxInvoice3
             arr_count += 1
 
             Dim RsLetterHeadDefault As DataSet = Common.MyDataSet("select ifnull(letterhead_id,0) from letterheads where Company_Id=" & Common.Company_Id & " and fiscalyear_id=" & Common.FiscalYear_id & " and defa=1", "letterheads")
-            Dim LetterHead_id As Integer = RsLetterHeadDefault.Tables(0).Rows(0).Item(0)
+            Dim LetterHead_id As Integer = 0
+            If RsLetterHeadDefault.Tables(0).Rows.Count > 0 Then LetterHead_id = RsLetterHeadDefault.Tables(0).Rows(0).Item(0)
 
             ReDim Preserve arr_Data(2, arr_count)
             arr_Data(0, arr_count) = "LetterHead_id"

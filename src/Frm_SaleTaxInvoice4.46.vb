@@ -38,7 +38,7 @@ Partial Class Frm_SaleTaxInvoice4
             Cmd_ResizeSettlement.Location = Sop
             ' The size is measured from the panel's top-left to the moved handle, so dragging
             ' changes only width and height and the panel's top-left stays where it is.
-            Ssi = New Size(Cmd_ResizeSettlement.Location.X + e.X - BeginX - Panel_Settlement.Left, Cmd_ResizeSettlement.Location.Y + e.Y - BeginY - Panel_Settlement.Top)
+            Ssi = New Size(Cmd_ResizeSettlement.Location.X - Panel_Settlement.Left, Cmd_ResizeSettlement.Location.Y - Panel_Settlement.Top)
             Panel_Settlement.Size = Ssi
             Me.Refresh()
         End If
@@ -136,11 +136,11 @@ Partial Class Frm_SaleTaxInvoice4
         ColumnCount = ColumnCount + 1
 
         Dim LetterHead_id As Integer
-        ' A default letterhead row must exist for Company_Id and FiscalYear_id. ifnull only covers
-        ' a null letterhead_id, and with no row Rows(0) fails. These are the module values, not
-        ' the combo selections used for companies_id and fiscalyear_id.
+        ' The default letterhead of Company_Id and FiscalYear_id; with none (or a null id) it is 0.
+        ' These are the module values, not the combo selections used for companies_id and
+        ' fiscalyear_id.
         Dim Dt1 As DataSet = MyDataSet("select ifnull(letterhead_id,0) from letterheads where Company_Id=" & Company_Id & " and fiscalyear_id=" & FiscalYear_id & " and defa=1", "letterheads")
-        LetterHead_id = Dt1.Tables(0).Rows(0).Item(0)
+        If Dt1.Tables(0).Rows.Count > 0 Then LetterHead_id = Dt1.Tables(0).Rows(0).Item(0)
 
         ReDim Preserve SqlCol(2, ColumnCount)
         SqlCol(0, ColumnCount) = "LetterHead_id" : SqlCol(1, ColumnCount) = LetterHead_id
@@ -200,6 +200,7 @@ Partial Class Frm_SaleTaxInvoice4
                 ' save runs.
                 Application.DoEvents()
                 Do Until Tb_Navigation.Visible = True
+                    Application.DoEvents()
                 Loop
                 save_saletax(True, True, e)
             Next
