@@ -5,6 +5,7 @@ Partial Public Class Frm_SaleTaxInvoice4
     Inherits System.Windows.Forms.Form
 
     'Data Member For Linking with other Forms
+    Private LinkedItemFillGen As Integer
 
 
     Private Sub Grd_LinkedTransM_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grd_LinkedTransM.CellEnter
@@ -186,6 +187,8 @@ Partial Public Class Frm_SaleTaxInvoice4
         With Me.Grd_LinkedTransItemM
             Dim Grd As DataGridView
             Grd = Grd_LinkedTransItemD
+            LinkedItemFillGen += 1
+            Dim myFillGen As Integer = LinkedItemFillGen
             Dim cmd As New MySqlCommand
             cmd.CommandTimeout = 0
             Dim ds As New DataSet
@@ -268,6 +271,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 ' This lets the form repaint during a long fill. It also allows other events,
                 ' including another CellEnter, to run before the loop ends.
                 Application.DoEvents()
+                If myFillGen <> LinkedItemFillGen Then Exit Sub
             Next
             Common.Set_GridColumnAutoSizeMode(Grd)
             Grd.AlternatingRowsDefaultCellStyle.BackColor = Color.LightGray
@@ -331,6 +335,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' Rows pulled in are saved as new detail rows.
             Me.Grd_SaleTax.Rows(Me.Grd_SaleTax.Rows.Count - 1).Cells("Edit_Status").Value = Common.Detail_EditStatus.Inserted
         Next
+        ObjFrm_Child.Dispose()
     End Sub
 
     Private Sub PartyAging_Toggle()
