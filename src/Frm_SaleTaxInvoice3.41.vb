@@ -1031,8 +1031,9 @@ Partial Public Class Frm_SaleTaxInvoice3
     End Sub
 
     Private Sub Calc_Tax2Percent(ByVal UnitQtyEqualTo, ByVal UnitRateEqualTo)
-        ' This base always deducts both discounts, whatever GstApplyOnBeforeOrAfterDiscount is.
-        Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " %").Value = (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " Value").Value) / ((MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) / UnitRateEqualTo) * (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) * UnitQtyEqualTo) - MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc. Value").Value) - MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc2. Value").Value))) * 100
+        ' This base deducts both discounts unless GstApplyOnBeforeOrAfterDiscount is 1 (tax before
+        ' discount).
+        Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " %").Value = (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Tax2_Caption + " Value").Value) / ((MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(DiscPrice_Caption).Value) / UnitRateEqualTo) * (MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value) * UnitQtyEqualTo) - IIf(Me.GstApplyOnBeforeOrAfterDiscount = 1, 0, MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc. Value").Value) + MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells("Disc2. Value").Value)))) * 100
 
     End Sub
 
@@ -1058,9 +1059,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         cmd = New MySqlCommand("proc_accLedger_Multicurrency_SingleAcc_v4", conn)
         cmd.CommandType = CommandType.StoredProcedure
         Dim coa_ID As MySqlParameter = cmd.Parameters.Add("v_coa_id", MySqlDbType.Int64)
-        ' The ledger procedure runs for the first matching customer's account only. With no
-        ' matching customer, Rows(0) throws.
-        coa_ID.Value = ds.Tables(0).Rows(0).Item(0)
+        ' The ledger procedure runs once for each matching customer's account, set in the loop below.
         Dim dtTo As MySqlParameter = cmd.Parameters.Add("v_dt_to", MySqlDbType.DateTime)
         dtTo.Value = MySqlDateTime(Now)
         Dim InsertIntoTempTable As MySqlParameter = cmd.Parameters.Add("v_InsertIntoTempTable", MySqlDbType.Int64)
@@ -1083,20 +1082,24 @@ Partial Public Class Frm_SaleTaxInvoice3
         cmd.Parameters.Add("v_ZeroTransInclude", MySqlDbType.Int16).Value = 0
         ' 0 lets the procedure run with no time limit.
         cmd.CommandTimeout = 0
-        cmd.ExecuteNonQuery()
-        Application.DoEvents()
         ' This user's previous aging rows are removed first so repeated runs do not add
         ' duplicates.
         ExecuteQuery("delete from tmp_accledger_aging where user_id=" & CurrentUser_Id & "")
-        ' Copies this user's ledger rows as the procedure left them, so the procedure must run
-        ' before this step.
-        ExecuteQuery("insert into tmp_accledger_aging (coa_id,Dated,voucher_id,voucher_id2,seq_id,vno,OB,Detail" & _
+        Dim c As Integer
+        For c = 0 To ds.Tables(0).Rows.Count - 1
+            coa_ID.Value = ds.Tables(0).Rows(c).Item(0)
+            cmd.ExecuteNonQuery()
+            Application.DoEvents()
+            ' Copies this user's ledger rows for the account as the procedure left them, so the
+            ' procedure must run before this step.
+            ExecuteQuery("insert into tmp_accledger_aging (coa_id,Dated,voucher_id,voucher_id2,seq_id,vno,OB,Detail" & _
                                ",Narration,Open_Amount,chq_Detail,seq,User_Id,Currency_Id,Contra_CoaId,Rep_Id" & _
                                ",chq_dated,Vouchertype_Id,DepositSlip_Detail,Tag_Id,Due_Date,Settled_Amount)" & _
                                " select coa_id,Dated,voucher_id,voucher_id2,seq_id,vno,OB,Detail" & _
                                ",Narration,Open_Amount,chq_Detail,seq,User_Id,Currency_Id,Contra_CoaId,Rep_Id" & _
                                ",chq_dated,Vouchertype_Id,DepositSlip_Detail,Tag_Id,Due_Date,Settled_Amount" & _
                                " from tmp_accledger where tmp_accledger.user_id=" & CurrentUser_Id)
+        Next
 
         Dim a As Integer
         For a = 0 To ds.Tables(0).Rows.Count - 1
