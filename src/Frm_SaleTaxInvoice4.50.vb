@@ -8,10 +8,11 @@ Partial Public Class Frm_SaleTaxInvoice4
         If Asc(e.KeyChar) = Keys.Enter Then
             e.Handled = True
             Dim Dr As Object = Nothing
-            If Txt_IgpId.Text <> "" Then
+            Dim IgpId As Long
+            If Long.TryParse(Txt_IgpId.Text, IgpId) Then
 
                 Txt_IgpId.Visible = False
-                AddbyIGPcode(Txt_IgpId.Text)
+                AddbyIGPcode(IgpId)
                 Txt_IgpId.Visible = True
                 Tb_TxtItemsQtyC.Focus()
 
@@ -79,6 +80,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         Dim Rpt_Sal As Object = Nothing
 
 
+        If Grd_SaleTax.CurrentCellAddress.Y < 0 Then Exit Sub
         ExecuteQuery("delete from temp_items")
         x = MyConvertToDecimal(InputBox("Enter Qty. to print?", "Print Qty.", MyConvertToDecimal(Grd_SaleTax.Rows(Grd_SaleTax.CurrentCellAddress.Y).Cells(Qty_Caption).Value)))
         If x = 0 Then Exit Sub
@@ -91,6 +93,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Rpt_Sal = New Dsr_ArticleTag_2up_Code128_FOR_Store
         End Select
 
+        If Rpt_Sal Is Nothing Then Exit Sub
         Dim txtitemname As CrystalDecisions.CrystalReports.Engine.TextObject
         txtitemname = Rpt_Sal.ReportDefinition.ReportObjects.Item("TxtCompanyName")
         txtitemname.Text = Cmb_Company.Text
