@@ -65,13 +65,16 @@ Partial Public Class Frm_SaleTaxInvoice4
                         .Font = SelectedFont
                         If Not IsDBNull(Touch_ItemsDs.Tables(0).Rows(i).Item("pic_filename")) Then
                             If System.IO.File.Exists(Touch_ItemsDs.Tables(0).Rows(i).Item("pic_filename")) Then ' if the item decriptive image file exists so load the image into the touch-button
-                                .BackgroundImage = Image.FromFile(Touch_ItemsDs.Tables(0).Rows(i).Item("pic_filename")) 'put the item descriptive image in the tocuh - button
+                                Using FileImage As Image = Image.FromFile(Touch_ItemsDs.Tables(0).Rows(i).Item("pic_filename"))
+                                    .BackgroundImage = New Bitmap(FileImage) 'put the item descriptive image in the tocuh - button
+                                End Using
                             End If
                         End If
                         .FlatStyle = FlatStyle.Flat
                         .ForeColor = Color.White
                         .BackColor = GetColor(colorIndex)
                         AddHandler .Click, AddressOf TouchButton_QT2100_Clicked
+                        AddHandler .Disposed, AddressOf TouchButton_QT2100_Disposed
                         Application.DoEvents()
                     End With
                 Next
@@ -101,8 +104,15 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Return Color.SlateGray
             Case 8, 17
                 Return Color.Tan
+            Case Else
+                Return GetColor(Id Mod 18)
         End Select
     End Function
+    Private Sub TouchButton_QT2100_Disposed(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Btn As Button = CType(sender, Button)
+        If Btn.BackgroundImage IsNot Nothing Then Btn.BackgroundImage.Dispose()
+        If Btn.Font IsNot Nothing Then Btn.Font.Dispose()
+    End Sub
     Private Sub TouchButton_QT2100_Clicked(ByVal sender As Object, ByVal e As System.EventArgs)
         If MyConvertToDecimal(Txt_Id.Text) = 0 Then Exit Sub
         Tb_TxtItemsBarcode.Text = sender.tag
