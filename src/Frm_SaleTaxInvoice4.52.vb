@@ -55,7 +55,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         Dim x As Integer
         PBar.Visible = True
         PBar.Minimum = 0
-        PBar.Maximum = R.Tables(0).Rows.Count - 1
+        PBar.Maximum = Math.Max(0, R.Tables(0).Rows.Count - 1)
 
         For x = 0 To R.Tables(0).Rows.Count - 1
 
@@ -147,7 +147,7 @@ Partial Public Class Frm_SaleTaxInvoice4
     Private Sub Tb_ActionApproveSelected_Click(sender As Object, e As EventArgs) Handles Tb_ActionApproveSelected.Click
         Dim ds As DataSet = MyDataSet("SELECT ifnull(rights_detail.value,0) FROM rights_detail inner join access_types on rights_detail.accesstype_id=access_types.accesstype_id WHERE rights_detail.module_id= " & Me.Tag & " AND rights_detail.user_id = " & CurrentUser_Id & " AND accesstype_name='Approval'", "rights_detail")
         For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
-            If ds.Tables(0).Rows(0)(0) = 0 Then
+            If ds.Tables(0).Rows(i)(0) = 0 Then
                 MsgBox("Don't have enough rights")
                 Exit Sub
             End If
@@ -162,7 +162,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
             PBar.Visible = True
             PBar.Minimum = 0
-            PBar.Maximum = Grd_Results.RowCount - 1
+            PBar.Maximum = Math.Max(0, Grd_Results.RowCount - 1)
 
             For i = 0 To Grd_Results.RowCount - 1
                 PBar.Value = i
