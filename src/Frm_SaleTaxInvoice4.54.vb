@@ -25,7 +25,7 @@ Partial Public Class Frm_SaleTaxInvoice4
     Private Sub Tb_KnockOffOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_KnockOffOk.Click
         Dim ds_right_prev As DataSet = MyDataSet("SELECT ifnull(rights_detail.value,0) FROM rights_detail inner join access_types on rights_detail.accesstype_id=access_types.accesstype_id WHERE rights_detail.module_id= " & Me.Tag & " AND rights_detail.user_id = " & CurrentUser_Id & " AND accesstype_name='Edit Item'", "rights_detail")
         For g As Integer = 0 To ds_right_prev.Tables(0).Rows.Count - 1
-            If ds_right_prev.Tables(0).Rows(0).Item(0) = 0 Then
+            If ds_right_prev.Tables(0).Rows(g).Item(0) = 0 Then
                 MsgBox("Don't have enough rights")
                 Exit Sub
             End If
@@ -37,7 +37,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             For i As Integer = 0 To Grd_Results.RowCount - 1
                 Dim cell As Point = Grd_Results.CurrentCellAddress
                 Select Case cell.X
-                    Case Grd_Results.Columns("Selected").Index
+                    Case Else
                         If CBool(Grd_Results.Rows(i).Cells("Selected").Value) And MyConvertToDecimal(Grd_Results.Rows(i).Cells(CashAdj_caption).Value) = 0 Then
                             If TotalAfterSpecialDiscount_visible = 1 And RateColumnVisible = 1 And CashAdj_Visible = 1 Then
                                 ExecuteQuery("update saletax_m set TotalAfterPaid=0,CashCoa_Id=" & SlcMultiCombo_KnockOff.MyId & ",cash_dated='" & MySqlDateTime(Dt_KnockOff.Value) & "', cash_adjusted=" & IIf(QtyPositve = 0, -MyConvertToDecimal(Grd_Results.Rows(i).Cells(TotalAfterSpecialDiscount_Caption).Value), MyConvertToDecimal(Grd_Results.Rows(i).Cells(TotalAfterSpecialDiscount_Caption).Value)) & " where saletaxm_id=" & Grd_Results.Rows(i).Cells("saletaxm_id").Value)
@@ -122,7 +122,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 bsel = CBool(Grd_Results.Rows(i).Cells("Selected").Value)
                 If bsel Then SelectedIds = IIf(Len(SelectedIds) = 0, Grd_Results.Rows(i).Cells("saletaxm_id").Value, SelectedIds & "," & Grd_Results.Rows(i).Cells("saletaxm_id").Value)
             Next
-            If Cmb_ChangeTag.SelectedValue <> 0 Then
+            If Cmb_ChangeTag.SelectedValue <> 0 And Len(SelectedIds) > 0 Then
                 ExecuteQuery("update saletax_m set tag_id=" & Cmb_ChangeTag.SelectedValue & " where saletaxm_id in (" & SelectedIds & ")")
             End If
             MessageBox.Show("Changed successfully", "Belralix Accounting", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -168,8 +168,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Calc_Amount() 'Calculate Amount of This Row
             End If
         Next
-        Grd_SaleTax.Rows(cnt_row).Selected = True
-        Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(cnt_row).Cells(r)
+        If cnt_row >= 0 And r >= 0 Then
+            Grd_SaleTax.Rows(cnt_row).Selected = True
+            Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(cnt_row).Cells(r)
+        End If
         Me.Cursor = Cursors.Default
     End Sub
     Private Sub Txt_m_WHTpercent_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_m_WHTpercent.LostFocus
@@ -188,8 +190,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Calc_Amount() 'Calculate Amount of This Row
             End If
         Next
-        Grd_SaleTax.Rows(cnt_row).Selected = True
-        Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(cnt_row).Cells(cnt_col)
+        If cnt_row >= 0 And cnt_col >= 0 Then
+            Grd_SaleTax.Rows(cnt_row).Selected = True
+            Grd_SaleTax.CurrentCell = Grd_SaleTax.Rows(cnt_row).Cells(cnt_col)
+        End If
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -202,7 +206,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                            & "Data Source='" & ofdImportExcel.FileName & "'; " _
                            & "Extended Properties='Excel 12.0 Xml;HDR=YES;IMEX=1';"
 
-        Dim objOledbConn As New OleDb.OleDbConnection(strConn)
+        Using objOledbConn As New OleDb.OleDbConnection(strConn)
         Dim objOledbAdapter As OleDb.OleDbDataAdapter
         Dim StrSQL As String
         Dim ds_sheet As DataSet
@@ -230,13 +234,14 @@ Partial Public Class Frm_SaleTaxInvoice4
                     Next
                 End If
                 For Each field As String In FieldList
-                    sheet_result &= IIf(sheet_result.Length = 0, "", ",") & Table_row.Item(field).ToString
+                    sheet_result &= IIf(sheet_result.Length = 0 OrElse sheet_result.EndsWith(vbCrLf), "", ",") & Table_row.Item(field).ToString
                 Next
                 sheet_result &= vbCrLf
             Next
 
             Debug.Print(sheet_result)
         Next
+        End Using
         Debug.Print("-- Finished --")
     End Sub
 End Class
