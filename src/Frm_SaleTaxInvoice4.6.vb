@@ -74,7 +74,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
         If NavigationBar_Visible = 1 Then Exit Sub
 
-        sqlCmd_saletax = New MySqlCommand("SELECT saletax_m.saletaxm_Id,saletax_m.display_Id " & _
+        sqlCmd_saletax = New MySqlCommand("SELECT saletax_m.saletaxm_Id,saletax_m.display_Id,saletax_m.ref_no " & _
                                     " FROM saletax_m " & _
                                     " WHERE (saletax_m.VoucherType_Id = " & Me.Tag & ")" & _
                                     " and saletax_m.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and saletax_m.companies_id=" & Cmb_Company.SelectedValue & _
@@ -121,7 +121,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         ElseIf Display_Id > 0 Then
             ds_saletax.Tables(0).DefaultView.RowFilter = "Display_Id=" & Display_Id
         ElseIf Ref <> "" Then
-            ds_saletax.Tables(0).DefaultView.RowFilter = "ref_no='" & Ref & "'"
+            ds_saletax.Tables(0).DefaultView.RowFilter = "ref_no='" & Ref.Replace("'", "''") & "'"
         Else
             ds_saletax.Tables(0).DefaultView.RowFilter = ""
         End If
