@@ -161,7 +161,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 
         If SubListOptions_Visible = 1 Then
             myds_PartyMaster = Common.MyDataSet("select SubList_ServerType,SubList_ConnectionString,SubList_DbName,SubList_TableName,SubList_IdFieldName,SubList_DetailFieldName  " &
-                                                " from customers where customer_id=" & SlcMultiCombo_Customer.MyId, "customers")
+                                                " from customers where customer_id=" & myds.Tables(0).Rows(0)("Customer_id"), "customers")
             If myds_PartyMaster.Tables(0).Rows.Count > 0 Then
                 ' A server type other than empty or "-" marks a customer with an external
                 ' sub-list. The sub-list employee row then replaces the name and cell number row:
