@@ -86,9 +86,9 @@ Public Class Frm_SaleTaxInvoice4_AddMultiple
                 End With
             Next
             If TotalReceivedAmount > TotalPaidAmount Then
-                Grd_CustJobTrans.Rows.Add("", "EXCESS PAID :-", Common.MyConvertToCurrency(TotalReceivedAmount + TotalPaidAmount))
+                Grd_CustJobTrans.Rows.Add("", "EXCESS RECEIVED :-", Common.MyConvertToCurrency(TotalReceivedAmount - TotalPaidAmount))
             Else
-                Grd_CustJobTrans.Rows.Add("", "EXCESS RECEIVED :-", Common.MyConvertToCurrency(TotalPaidAmount + TotalReceivedAmount))
+                Grd_CustJobTrans.Rows.Add("", "EXCESS PAID :-", Common.MyConvertToCurrency(TotalPaidAmount - TotalReceivedAmount))
             End If
 
             Grd_CustJobTrans.Rows.Add("")
@@ -596,7 +596,7 @@ Public Class Frm_SaleTaxInvoice4_AddMultiple
             If Grd_UnInvoicedDCs.CurrentCellAddress.Y > 0 Then
                 Grd_UnInvoicedDCs.CurrentCell = Grd_UnInvoicedDCs.Rows(Grd_UnInvoicedDCs.CurrentCellAddress.Y - 1).Cells(Grd_UnInvoicedDCs.CurrentCellAddress.X)
             ElseIf Grd_UnInvoicedDCs.CurrentCellAddress.Y = Grd_UnInvoicedDCs.RowCount - 1 Then
-                Grd_UnInvoicedDCs.CurrentCell = Grd_UnInvoicedDCs.Rows(Grd_UnInvoicedDCs.CurrentCellAddress.Y - 2).Cells(Grd_UnInvoicedDCs.CurrentCellAddress.X)
+                Grd_UnInvoicedDCs.Focus()
             Else
                 Grd_UnInvoicedDCs.Focus()
             End If
@@ -655,13 +655,22 @@ Public Class Frm_SaleTaxInvoice4_AddMultiple
         If Col < 0 Then Col = 0
 
         If stepp > 0 Then
-            If Col = grd.ColumnCount - 1 Then
-                Row = RowNumber + 1
+            If ColumnNumber + stepp > grd.ColumnCount - 1 Then
+                If Row < grd.RowCount - 1 Then
+                    Row = Row + 1
+                    Col = 0
+                Else
+                    stepp = -stepp
+                End If
             End If
         ElseIf stepp < 0 Then
-            If Col = 0 Then
-                Row = RowNumber - 1
-                Col = grd.ColumnCount - 1
+            If ColumnNumber + stepp < 0 Then
+                If Row > 0 Then
+                    Row = Row - 1
+                    Col = grd.ColumnCount - 1
+                Else
+                    stepp = -stepp
+                End If
             End If
         End If
 
