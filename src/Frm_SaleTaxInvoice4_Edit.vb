@@ -255,8 +255,10 @@ Partial Public Class Frm_SaleTaxInvoice4
 
                 ' The printed count goes up as soon as the preview opens, whether or not the user
                 ' actually prints. It covers the same id list as the selection formula.
-                Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
-                                    & " where saletaxm_id in (" & Selected & ") ")
+                If Selected <> "" Then
+                    Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
+                                        & " where saletaxm_id in (" & Selected & ") ")
+                End If
 
 
             Case 68, 210
@@ -288,8 +290,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Frm_PrintPreview.rpt_Viewer.ReportSource = rpt
                 Frm_PrintPreview.Show()
 
-                Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
-                                    & " where saletaxm_id in (" & Selected & ") ")
+                If Selected <> "" Then
+                    Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
+                                        & " where saletaxm_id in (" & Selected & ") ")
+                End If
 
             Case 121
                 Dim Selected As String = ""
@@ -337,8 +341,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Frm_PrintPreview.rpt_Viewer.ReportSource = rpt
                 Frm_PrintPreview.Show()
 
-                Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
-                                    & " where saletaxm_id in (" & Selected & ") ")
+                If Selected <> "" Then
+                    Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
+                                        & " where saletaxm_id in (" & Selected & ") ")
+                End If
             Case 207
                 Dim Selected As String = ""
                 Dim IsChecked As Boolean
@@ -369,8 +375,10 @@ Partial Public Class Frm_SaleTaxInvoice4
                 Frm_PrintPreview.rpt_Viewer.ReportSource = rpt
                 Frm_PrintPreview.Show()
 
-                Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
-                                    & " where saletaxm_id in (" & Selected & ") ")
+                If Selected <> "" Then
+                    Common.ExecuteQuery("update saletax_m set printed=printed+1 " _
+                                        & " where saletaxm_id in (" & Selected & ") ")
+                End If
 
         End Select
 
