@@ -99,6 +99,7 @@ Public Class Frm_SaleTaxInvoice4_Settlement
                 cmd.Parameters.AddWithValue("@amount", MyConvertToDecimal(Txt_Amount.Text))
                 cmd.Parameters.AddWithValue("@seq_id", MyConvertToDecimal(Txt_Seq.Text))
                 cmd.ExecuteNonQuery()
+                dgGr.Rows(dgGr.Rows.Count - 1).Cells(0).Value = cmd.LastInsertedId
 
             Case "Edit " & SourceForm.Text & " Settlement"
                 Dim dgGr As DataGridView
@@ -155,12 +156,13 @@ Public Class Frm_SaleTaxInvoice4_Settlement
         End If
     End Sub
     ''' <summary>
-    ''' The amount defaults to the chosen voucher's Bal column. The user may overwrite it.
+    ''' The amount defaults to the chosen voucher's Bal column (Amount in the list of type 0, which
+    ''' has no Bal). The user may overwrite it.
     ''' </summary>
     Private Sub SlcMultiCombo_AgainstVoucher_AfterSelectEvent() Handles SlcMultiCombo_AgainstVoucher.AfterSelectEvent
         SlcMultiCombo_AgainstVoucher.MyId = SlcMultiCombo_AgainstVoucher.SelectedRow("Id")
         SlcMultiCombo_AgainstVoucher.MyText = SlcMultiCombo_AgainstVoucher.SelectedRow("Detail")
-        Txt_Amount.Text = MyConvertToCurrency(SlcMultiCombo_AgainstVoucher.SelectedRow("Bal"))
+        Txt_Amount.Text = MyConvertToCurrency(SlcMultiCombo_AgainstVoucher.SelectedRow(IIf(SourceForm.Against_DropdownDetailTypeId = 0, "Amount", "Bal")))
     End Sub
     ''' <summary>
     ''' The row source depends on Against_DropdownDetailTypeId: 0 queries invoices directly, 1 uses
