@@ -348,6 +348,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
             ' This block runs after the row-reset loops, so each zero height set here stays. Each
             ' row collapses on the same flag that hid its controls.
             If TLP_Item.GetPositionFromControl(Lbl_TransType).Row >= 0 And .LineItemTransType_Visible = 0 Then TLP_Item.RowStyles(TLP_Item.GetPositionFromControl(Lbl_TransType).Row).Height = 0
+            If TLP_Item.GetPositionFromControl(Cmb_QtyIMEI).Row >= 0 And .QtyIMEI_Visible = 0 Then TLP_Item.RowStyles(TLP_Item.GetPositionFromControl(Cmb_QtyIMEI).Row).Height = 0
             If TLP_Item.GetPositionFromControl(SlcMultiCombo_FromLocation).Row >= 0 And .FromLocationD_Visible = 0 Then TLP_Item.RowStyles(TLP_Item.GetPositionFromControl(SlcMultiCombo_FromLocation).Row).Height = 0
             If TLP_Item.GetPositionFromControl(SlcMultiCombo_ToLocation).Row >= 0 And .ToLocationD_Visible = 0 Then TLP_Item.RowStyles(TLP_Item.GetPositionFromControl(SlcMultiCombo_ToLocation).Row).Height = 0
             If TLP_Item.GetPositionFromControl(SlcMultiCombo_Job).Row >= 0 And .Job_Visible = 0 Then TLP_Item.RowStyles(TLP_Item.GetPositionFromControl(SlcMultiCombo_Job).Row).Height = 0
@@ -491,8 +492,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
                     Fill_Serial()
                 End If
 
-                ' The weight lookup runs before Cmb_Units is set from the row's QtyUnit_id below,
-                ' so it uses the unit selected at this moment. Common.conn must already be open.
+                ' Cmb_Units is set from the row's QtyUnit_id before the weight lookup,
+                ' so it uses the row's unit. Common.conn must already be open.
+                Common.ShowComboText(Cmb_Units, SourceForm.Grd_SaleTax.Rows(SourceForm.Grd_SaleTax.CurrentCellAddress.Y).Cells("QtyUnit_id").Value)
                 ' ifnull turns a null weight into 0, and no matching row returns Nothing, which
                 ' leaves the box empty.
                 Dim Cmd_Weight As Object = New MySqlCommand("select ifnull(weight,0) from items_unit where itemunit_id=@itemunit_id and item_id=@item_id", Common.conn)
