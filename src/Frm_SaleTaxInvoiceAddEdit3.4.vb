@@ -209,9 +209,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
                 ' weight is written.
                 Application.DoEvents()
 
-                ' MyWeight is an Integer, so the decimal product is rounded to a whole number
-                ' before it is formatted. For example, qty 3 × weight 2.5 = 7.5 is stored as 8.
-                Dim MyWeight As Integer = 0
+                ' MyWeight is a Decimal, so the product keeps its fraction before it is
+                ' formatted. For example, qty 3 × weight 2.5 = 7.5 is stored as 7.5.
+                Dim MyWeight As Decimal = 0
                 Dim UnitEquals = Common.UnitEqualTo(SlcMultiCombo_Item.MyId, Cmb_Units.SelectedValue)
                 MyWeight += Common.MyConvertToDecimal(Txt_Qty.Text) * Common.MyConvertToDecimal(Txt_Weight.Text)
                 Application.DoEvents()
@@ -347,9 +347,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
                     ' example, a line total of 5,000 with Qty2 of 10 stores 500.
                     DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Amount" & vbNewLine & "(Forex)").Value = (Common.MyConvertToDecimal(Txt_LineTotalAfterWHT.Text) / Common.MyConvertToDecimal(Txt_Qty2.Text))
                 End If
-                ' The edit branch stores the line total text as entered, with no exchange-rate
-                ' factor applied.
-                DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Amount").Value = Txt_LineTotalAfterWHT.Text
+                ' The edit branch stores the line total multiplied by the invoice exchange rate,
+                ' as the add branch does.
+                DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Amount").Value = (Common.MyConvertToDecimal(Txt_LineTotalAfterWHT.Text) * Common.MyConvertToDecimal(SourceForm.Txt_ExchangeRate.Text))
                 DGV.Rows(DGV.CurrentCellAddress.Y).Cells("DC").Value = Common.MyConvertToDecimal(Txt_DcdId.Text)
                 DGV.Rows(DGV.CurrentCellAddress.Y).Cells("S.No.").Value = Txt_Seq.Text
                 DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Type").Value = Cmb_TransType.Text
@@ -358,8 +358,8 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
                 ' target the row under the current cell.
                 Application.DoEvents()
 
-                ' Rounds the same way as the add branch: qty 3 × weight 2.5 gives 8.
-                Dim MyWeight As Integer = 0
+                ' Computed the same way as the add branch: qty 3 × weight 2.5 gives 7.5.
+                Dim MyWeight As Decimal = 0
                 Dim UnitEquals = Common.UnitEqualTo(SlcMultiCombo_Item.MyId, Cmb_Units.SelectedValue)
                 MyWeight += Common.MyConvertToDecimal(Txt_Qty.Text) * Common.MyConvertToDecimal(Txt_Weight.Text)
                 DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Weight").Value = Common.MyConvertToCurrency_X(MyWeight, SourceForm.Decimals)
