@@ -10,7 +10,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
     Private Sub Cmd_SaveNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_SaveNew.Click
         If SavetoMasterGrid() Then
             Me.Text = "Add New " & SourceForm.Text
-            blank_all(sender, True)
+            blank_all(Me, True)
             ' Non-serialized stock returns focus to the first visible entry field, either barcode,
             ' category or item. Serialized stock returns it to the serial picker.
             If SourceForm.Serialized_Inventory = 0 Then
@@ -184,9 +184,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
         If Cmb_QtyType.Text = "FOC" Then Exit Sub
         Select Case SourceForm.GstApplyOnBeforeOrAfterDiscount
             Case 1
-                Txt_Tax2Value.Text = MyConvertToCurrency_X(MyConvertToDecimal(Txt_LineTotalAfterDiscount.Text) * (MyConvertToDecimal(Txt_Tax2Percent.Text) / 100), SourceForm.Decimals)
-            Case 2
                 Txt_Tax2Value.Text = MyConvertToCurrency_X(MyConvertToDecimal(Txt_LineTotal.Text) * (MyConvertToDecimal(Txt_Tax2Percent.Text) / 100), SourceForm.Decimals)
+            Case 2
+                Txt_Tax2Value.Text = MyConvertToCurrency_X(MyConvertToDecimal(Txt_LineTotalAfterDiscount.Text) * (MyConvertToDecimal(Txt_Tax2Percent.Text) / 100), SourceForm.Decimals)
         End Select
     End Sub
     Private Sub calc_Tax2Percent()
