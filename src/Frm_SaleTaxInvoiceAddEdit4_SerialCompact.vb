@@ -107,6 +107,7 @@ Public Class Frm_SaleTaxInvoiceAddEdit4_SerialCompact
     Private Sub Cmd_SaveNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmd_SaveNew.Click
         If SavetoMasterGrid() Then
             blank_all()
+            Me.Text = "Add Detail"
 
             If Me.Txt_Serial.Visible Then
                 Me.Txt_Serial.Focus()
@@ -179,7 +180,7 @@ Public Class Frm_SaleTaxInvoiceAddEdit4_SerialCompact
         If Asc(e.KeyChar) = 13 Then 'if enter key press
             Dim im As Object = Nothing
             Me.Cmd_SaveNew_Click(sender, im)
-            e = Nothing
+            e.Handled = True
         End If
     End Sub
 End Class
