@@ -105,9 +105,14 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
 
     End Sub
 
+    Private StockInTransit_LoadId As Integer = 0
+
     Private Sub Grd_StockInTransit_M_SelectionChanged(sender As Object, e As System.EventArgs) Handles Grd_StockInTransit_M.SelectionChanged
         ' Clears old detail rows so a new master selection does not append to the previous list.
         Grd_StockInTransit_D.RowCount = 0
+        StockInTransit_LoadId += 1
+        Dim ThisLoadId As Integer = StockInTransit_LoadId
+        If Grd_StockInTransit_M.CurrentCellAddress.Y < 0 Then Exit Sub
 
         Dim CMD As MySql.Data.MySqlClient.MySqlCommand
 
@@ -149,6 +154,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                     ' DoEvents repaints the grid while rows are added, so other UI events can run
                     ' inside this loop.
                     Application.DoEvents()
+                    If ThisLoadId <> StockInTransit_LoadId Then Exit Sub
                     DR = Nothing
                 Next
             End If
