@@ -198,8 +198,8 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                 Txt_WastagePercent.Text = MyConvertToCurrency_X(0, SourceForm.Decimals)
             Else
                 ' This reads back the rounded wastage text, so the Decimals setting affects the
-                ' percentage. With wastage 1, factor 1 and against 10, (1*1/10)*1*100 gives 10.
-                Txt_WastagePercent.Text = MyConvertToCurrency_X((((MyConvertToDecimal(Txt_WastageQty.Text) * UnitAgainstQtyEqualTo) / MyConvertToDecimal(Txt_AgainstQty.Text)) * UnitAgainstQtyEqualTo) * 100, SourceForm.Decimals)
+                ' percentage. With wastage 1, factor 1 and against 10, 1/(10*1)*100 gives 10.
+                Txt_WastagePercent.Text = MyConvertToCurrency_X((MyConvertToDecimal(Txt_WastageQty.Text) / (MyConvertToDecimal(Txt_AgainstQty.Text) * UnitAgainstQtyEqualTo)) * 100, SourceForm.Decimals)
             End If
         End If
     End Sub
