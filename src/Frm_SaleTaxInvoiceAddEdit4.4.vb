@@ -189,7 +189,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
         End Select
 
 
-        SlcMultiCombo_GroupName.MyText = 0
+        SlcMultiCombo_GroupName.MyId = 0
         SlcMultiCombo_GroupName.MyText = ""
 
         Txt_GroupTag.Text = ""
