@@ -368,7 +368,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                         ' DoEvents processes pending window messages, so the grid can repaint
                         ' partway through the update.
                         Application.DoEvents()
-                        Dim totWeight1 As Integer = 0
+                        Dim totWeight1 As Decimal = 0
                         Dim UM_ID As Object
                         UM_ID = Common.UnitEqualTo(SlcMultiCombo_Item.MyId, Cmb_Units.SelectedValue)
                         totWeight1 += Common.MyConvertToDecimal(Txt_Qty.Text) * Common.MyConvertToDecimal(Txt_Weight.Text)
@@ -444,6 +444,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                         .Rows(.CurrentCellAddress.Y).Cells(SourceForm.FromLocationD_Caption).Value = SlcMultiCombo_FromLocation.MyText
                         .Rows(.CurrentCellAddress.Y).Cells("To Location #").Value = SlcMultiCombo_ToLocation.MyId
                         .Rows(.CurrentCellAddress.Y).Cells(SourceForm.ToLocationD_Caption).Value = SlcMultiCombo_ToLocation.MyText
+                        Dim OldItem_Id As Object = .Rows(.CurrentCellAddress.Y).Cells("Item #").Value
                         .Rows(.CurrentCellAddress.Y).Cells("Item #").Value = SlcMultiCombo_Item.MyId
                         .Rows(.CurrentCellAddress.Y).Cells(SourceForm.Barcode_Caption).Value = Txt_Barcode.Text
                         .Rows(.CurrentCellAddress.Y).Cells("Item / Product Name").Value = SlcMultiCombo_Item.MyText
@@ -487,17 +488,15 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                         Else
                             If SourceForm.Serialized_Inventory_Compact = 1 Then
                                 ' Serials are replaced only when Cmb_QtyIMEI has index 1 selected.
-                                ' By this point "Item #" on the current row already holds the
-                                ' newly chosen item, because it was written above. So serial rows
-                                ' are matched against the new item id, not the one the line had
-                                ' before. Rows in SourceForm.Grd_Serial are matched on "Item #"
-                                ' alone.
+                                ' Serial rows are matched against the item id the line had
+                                ' before this edit, captured above. Rows in SourceForm.Grd_Serial
+                                ' are matched on "Item #" alone.
                                 If Cmb_QtyIMEI.SelectedIndex = 1 Then
                                     ' The loop walks backwards because RemoveAt shifts later rows
                                     ' up. A forward loop would skip the row that follows each
                                     ' removed one.
                                     For ictr = SourceForm.Grd_Serial.Rows.Count - 1 To 0 Step -1
-                                        If SourceForm.Grd_Serial.Rows(ictr).Cells("Item #").Value = SourceForm.Grd_SaleTax.Rows(.CurrentCellAddress.Y).Cells("Item #").Value Then
+                                        If SourceForm.Grd_Serial.Rows(ictr).Cells("Item #").Value = OldItem_Id Then
                                             SourceForm.Grd_Serial.Rows.RemoveAt(ictr)
                                         End If
                                     Next
@@ -596,13 +595,13 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                         If SourceForm.Qty2_Visible = 1 Then
                             .Rows(.CurrentCellAddress.Y).Cells("Amount" & vbCrLf & "(Forex)").Value = Common.MyConvertToDecimal(Txt_LineTotalAfterWHT.Text) / Common.MyConvertToDecimal(Txt_Qty2.Text)
                         End If
-                        .Rows(.CurrentCellAddress.Y).Cells("Amount").Value = Txt_LineTotalAfterWHT.Text
+                        .Rows(.CurrentCellAddress.Y).Cells("Amount").Value = Common.MyConvertToDecimal(Txt_LineTotalAfterWHT.Text) * Common.MyConvertToDecimal(SourceForm.Txt_ExchangeRate.Text)
                         .Rows(.CurrentCellAddress.Y).Cells("DC").Value = Common.MyConvertToDecimal(Txt_DcdId.Text)
                         .Rows(.CurrentCellAddress.Y).Cells("S.No.").Value = Txt_Seq.Text
                         .Rows(.CurrentCellAddress.Y).Cells("Type").Value = Cmb_TransType.Text
                         .Rows(.CurrentCellAddress.Y).Cells("Qty. Type").Value = Cmb_QtyType.Text
                         Application.DoEvents()
-                        Dim totWeight2 As Integer = 0
+                        Dim totWeight2 As Decimal = 0
                         Dim UM_ID As Object
                         UM_ID = Common.UnitEqualTo(SlcMultiCombo_Item.MyId, Cmb_Units.SelectedValue)
                         totWeight2 += Common.MyConvertToDecimal(Txt_Qty.Text) * Common.MyConvertToDecimal(Txt_Weight.Text)
