@@ -18,7 +18,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
     Private Sub Cmd_SaveNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_SaveNew.Click
         If SavetoMasterGrid() = True Then
             Me.Text = "Add New " & SourceForm.Text
-            blank_all(sender, True)
+            blank_all(Me, True)
 
             ' Focus goes to the first visible control, in entry order, so the next line can be
             ' keyed straight away.
@@ -107,7 +107,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                     ' 1 x 2 x 5 x (100 - 10) = 900.
                     Txt_LineTotal.Text = MyConvertToCurrency_X(MyConvertToDecimal(Txt_Qty4.Text) * MyConvertToDecimal(Txt_Qty3.Text) * MyConvertToDecimal(Txt_Qty2.Text) * (MyConvertToDecimal(Txt_Qty.Text) * UnitQtyEqualTo) * (MyConvertToDecimal(Txt_Rate.Text) / UnitRateEqualTo - MyConvertToDecimal(Txt_DiscOnRate.Text) / UnitDiscEqualTo), SourceForm.Decimals)
                 Case 3
-                    Txt_LineTotal.Text = MyConvertToCurrency_X(MyConvertToDecimal(Txt_Qty4.Text) * MyConvertToDecimal(Txt_Qty3.Text) * MyConvertToDecimal(Txt_Qty2.Text) * (MyConvertToDecimal(Txt_Qty.Text) * UnitQtyEqualTo) * (MyConvertToDecimal(Txt_Rate.Text) / UnitRateEqualTo - MyConvertToDecimal(Txt_DiscOnRate.Text) / UnitDiscEqualTo), SourceForm.Decimals)
+                    Txt_LineTotal.Text = MyConvertToCurrency_X(MyConvertToDecimal(Txt_Qty4.Text) * MyConvertToDecimal(Txt_Qty3.Text) * MyConvertToDecimal(Txt_Qty2.Text) * (MyConvertToDecimal(Txt_Qty.Text) * UnitQtyEqualTo) * ((MyConvertToDecimal(Txt_Rate.Text) / (100 + MyConvertToDecimal(Txt_TaxPercent.Text))) * 100 / UnitRateEqualTo - MyConvertToDecimal(Txt_DiscOnRate.Text) / UnitDiscEqualTo), SourceForm.Decimals)
             End Select
 
             ' The discounts compound, each taken from what the previous one left, and each is
@@ -312,7 +312,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
             Txt_Tax2Percent.Text = 0
             Txt_Tax2Value.Text = 0
         Else
-            Select Case SourceForm.GstApplyOnBeforeOrAfterDiscount
+            Select Case SourceForm.Gst2ApplyOnBeforeOrAfterDiscount
                 Case 1
                     Txt_Tax2Percent.Text = MyConvertToCurrency_X((MyConvertToDecimal(Txt_Tax2Value.Text) / (MyConvertToDecimal(Txt_LineTotal.Text) + IIf(SourceForm.ApplyTax2onValueAfterTax1_enabled = 0, 0, MyConvertToDecimal(Txt_TaxValue.Text)))) * 100, SourceForm.Decimals)
                 Case 2
