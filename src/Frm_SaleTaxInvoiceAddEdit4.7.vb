@@ -109,6 +109,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
         Txt_Barcode.Text = ""
         Txt_Weight.Text = 0
         Txt_RateMax.Text = 0
+        Txt_SaleRate.Text = 0
 
         Txt_CostRateC.Text = 0
         Txt_MinRateC.Text = 0
@@ -153,6 +154,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
         If SourceForm.itemAttachmentViewer_Visible = 1 And SlcMultiCombo_Item.MyId <> "" Then
             ' The grid is emptied first so pictures of the previous item never remain.
             Grd_Pics.RowCount = 0
+            SetPicImage(Nothing)
 
             Dim ds_pic As DataSet = MyDataSet("SELECT * from items_pic  WHERE item_id = " & SlcMultiCombo_Item.MyId & " ORDER BY itempic_id", "items_pic")
             For i = 0 To ds_pic.Tables(0).Rows.Count - 1
@@ -201,7 +203,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
         If SourceForm.DiscOnRate_Visible = 1 Then
             ' The customer's per-piece discount is used. It is 0 when the customer has no row or
             ' the feature is hidden.
-            Dim DsDisc As DataSet = MyDataSet("select DiscPerPc from customers where customer_id=" & SourceForm.SlcMultiCombo_Customer.MyId, "customers")
+            Dim DsDisc As DataSet = MyDataSet("select DiscPerPc from customers where customer_id=" & MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId), "customers")
             If DsDisc.Tables(0).Rows.Count > 0 Then
                 Txt_DiscOnRate.Text = DsDisc.Tables(0).Rows(0).Item(0)
             Else
@@ -243,18 +245,27 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
         Try
             ' The grid has no current row, shown as -1, when it is empty.
             If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
-            Dim myWebClient As WebClient = New WebClient
-            myWebClient.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD")
-            Dim fileName As String = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
-            If fileName = "" Then Return
-            ' A file already in the temp folder under this name is reused and not downloaded
-            ' again.
-            If File.Exists(Path.GetTempPath + "\" + fileName) = False Then
-                myWebClient.DownloadFile(SourceForm.ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value, Path.GetTempPath + "\" + fileName)
-            End If
-            Pic_Pics.Image = Image.FromFile(Path.GetTempPath + "\" + fileName)
+            Using myWebClient As WebClient = New WebClient
+                myWebClient.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD")
+                Dim fileName As String = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
+                If fileName = "" Then Return
+                ' A file already in the temp folder under its server file name is reused and not
+                ' downloaded again.
+                Dim tempFile As String = Path.GetTempPath + "\" + Path.GetFileName("" & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value)
+                If File.Exists(tempFile) = False Then
+                    myWebClient.DownloadFile(SourceForm.ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value, tempFile)
+                End If
+                Using img As Image = Image.FromFile(tempFile)
+                    SetPicImage(New Bitmap(img))
+                End Using
+            End Using
         Catch
-            Pic_Pics.Image = Nothing
+            SetPicImage(Nothing)
         End Try
+    End Sub
+    Private Sub SetPicImage(ByVal newImage As Image)
+        Dim oldImage As Image = Pic_Pics.Image
+        Pic_Pics.Image = newImage
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 End Class
