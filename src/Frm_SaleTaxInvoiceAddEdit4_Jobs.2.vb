@@ -258,9 +258,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4_Jobs
         If SavetoMasterGrid() Then
             blank_all()
             Me.Close()
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
         End If
-        Me.DialogResult = DialogResult.OK
-        Me.Close()
     End Sub
     ''' <summary>
     ''' Save &amp; New keeps the dialog open for the next line. When saving fails, the entries stay
