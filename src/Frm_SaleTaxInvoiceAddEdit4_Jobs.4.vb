@@ -121,11 +121,19 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4_Jobs
             ' Same balance query as the job dropdown, narrowed to the selected job through @JobId.
             ' It yields a row only while the job still has an open balance.
             Dim assetCoaRow_m As DataSet = JobLineDataSet("select Id,Name,Qty,Checked, qty-checked as Balance from (SELECT saletax_d.saletaxd_id as 'Id', items.item_name as 'Name', abs(saletax_d.qty*saletax_d.unit_equalto) as 'Qty' ,ifnull((select ifnull(sum(saletax_d_jobs.AgainstQty),0)  from saletax_d_jobs inner join saletax_d checked_d on saletax_d_jobs.saletaxd_id=checked_d.saletaxd_id inner join saletax_m checked_m on checked_m.saletaxm_id=checked_d.saletaxm_id where checked_m.vouchertype_id=" & Me.SourceForm.Tag & " and saletax_d_jobs.Job_SaleTaxdId=saletax_d.saletaxd_id ),0) as Checked " & "FROM (saletax_d LEFT OUTER JOIN saletax_m ON (saletax_d.saletaxm_id = saletax_m.saletaxm_id))  " & "LEFT OUTER JOIN items ON (saletax_d.item_id = items.item_id)  WHERE 1=1 " & " and saletax_d.saletaxd_id=@JobId" & " and  saletax_m.VoucherType_Id  in (" & Me.SourceForm.Job_VoucherTypeId & ") " & " and saletax_m.fiscalyear_id = " & Me.SourceForm.Cmb_FiscalYear.SelectedValue & " AND saletax_m.companies_id = " & Me.SourceForm.Cmb_Company.SelectedValue & ") table_1 where qty-checked>0", "saletax_d")
-            Txt_JobId.Text = assetCoaRow_m.Tables(0).Rows(0)("Id")
-            Txt_JobName.Text = assetCoaRow_m.Tables(0).Rows(0)("Name")
-            Txt_JobQty.Text = MyConvertToCurrency_X(assetCoaRow_m.Tables(0).Rows(0)("Qty"), Me.SourceForm.Decimals)
-            Txt_JobQtyChecked.Text = MyConvertToCurrency_X(assetCoaRow_m.Tables(0).Rows(0)("Checked"), Me.SourceForm.Decimals)
-            Txt_JobQtyBal.Text = MyConvertToCurrency_X(assetCoaRow_m.Tables(0).Rows(0)("Balance"), Me.SourceForm.Decimals)
+            If assetCoaRow_m.Tables(0).Rows.Count > 0 Then
+                Txt_JobId.Text = assetCoaRow_m.Tables(0).Rows(0)("Id")
+                Txt_JobName.Text = assetCoaRow_m.Tables(0).Rows(0)("Name")
+                Txt_JobQty.Text = MyConvertToCurrency_X(assetCoaRow_m.Tables(0).Rows(0)("Qty"), Me.SourceForm.Decimals)
+                Txt_JobQtyChecked.Text = MyConvertToCurrency_X(assetCoaRow_m.Tables(0).Rows(0)("Checked"), Me.SourceForm.Decimals)
+                Txt_JobQtyBal.Text = MyConvertToCurrency_X(assetCoaRow_m.Tables(0).Rows(0)("Balance"), Me.SourceForm.Decimals)
+            Else
+                Txt_JobId.Text = ""
+                Txt_JobName.Text = ""
+                Txt_JobQty.Text = ""
+                Txt_JobQtyChecked.Text = ""
+                Txt_JobQtyBal.Text = ""
+            End If
 
             ' The job line's item drives all three unit lists below.
             Dim assetCoaRow_2 As DataSet = JobLineDataSet("select item_id from saletax_d where saletaxd_id=@JobId", "saletax_d")
