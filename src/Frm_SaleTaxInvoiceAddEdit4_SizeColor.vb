@@ -296,12 +296,12 @@ Public Class Frm_SaleTaxInvoiceAddEdit4_SizeColor
                     Dispose_Holder(Me)
                     GetNextVisibleCell(Me.Grd_Items_SizeColor, Me.Grd_Items_SizeColor.CurrentCellAddress.X, Me.Grd_Items_SizeColor.CurrentCellAddress.Y, -1)
                     Me.Grd_Items_SizeColor.CurrentCell = Me.Grd_Items_SizeColor.Rows(Row).Cells(Col)
+                    Me.Grd_Items_SizeColor.Focus()
                 End If
             End If
-            Me.Grd_Items_SizeColor.Focus()
         ElseIf e.KeyCode = Keys.Right Then
             If Me.Grd_Items_SizeColor.CurrentCellAddress.X < Me.Grd_Items_SizeColor.ColumnCount - 1 Then
-                start = sender.SelectionLength
+                start = sender.SelectionStart
                 Line = sender.GetLineFromCharIndex(start)
                 DistfromLineStart = start - sender.GetFirstCharIndexFromLine(Line)
                 If start = Len(sender.Text) Then
@@ -310,10 +310,10 @@ Public Class Frm_SaleTaxInvoiceAddEdit4_SizeColor
                     Dispose_Holder(Me)
                     GetNextVisibleCell(Me.Grd_Items_SizeColor, Me.Grd_Items_SizeColor.CurrentCellAddress.X, Me.Grd_Items_SizeColor.CurrentCellAddress.Y, 1)
                     Me.Grd_Items_SizeColor.CurrentCell = Me.Grd_Items_SizeColor.Rows(Row).Cells(Col)
+                    Me.Grd_Items_SizeColor.Focus()
 
                 End If
             End If
-            Me.Grd_Items_SizeColor.Focus()
 
         ElseIf e.KeyCode = Keys.Escape Then
             Dispose_Holder(Me)
