@@ -96,6 +96,7 @@ Public Class Frm_SaleTaxInvoiceAddEdit_Dc
             sender.Items.Add(dr(0))
         Loop
         dr.Close()
+        myConn.Close()
         sender.Sorted = True
     End Sub
 
@@ -106,9 +107,9 @@ Public Class Frm_SaleTaxInvoiceAddEdit_Dc
         strCriteria = strCriteria & IIf(Txt_Serial.Text = "", "", " and saletax_d.Serial = '" & SqlText(Txt_Serial.Text) & "' ")
         Dim condition As Boolean = (Dt_ExpiryFrom.Checked = True Or Dt_ExpiryTo.Checked = True)
         strCriteria = strCriteria & IIf(condition, " and saletax_d.Attrib1 between '" & _
-                                         IIf(Dt_ExpiryFrom.Checked, MySqlDateTime(CDate(Date.Parse(Dt_ExpiryFrom.Value.ToString).ToString("MM/dd/yyyy"))), MySqlDateTime(CDate("1901/1/1"))) & _
+                                         IIf(Dt_ExpiryFrom.Checked, MySqlDateTime(Dt_ExpiryFrom.Value.Date), MySqlDateTime(CDate("1901/1/1"))) & _
                                          "' and '" & _
-                                         IIf(Dt_ExpiryTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, CDate(Date.Parse(Dt_ExpiryTo.Value.ToString).ToString("MM/dd/yyyy"))))), MySqlDateTime(CDate("2999/1/1"))) & _
+                                         IIf(Dt_ExpiryTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, Dt_ExpiryTo.Value.Date))), MySqlDateTime(CDate("2999/1/1"))) & _
                                          "' ", "")
         strCriteria = strCriteria & IIf(Cmb_Attrib2.Text = "", "", " and saletax_d.Attrib2 = '" & SqlText(Cmb_Attrib2.Text) & "' ")
         strCriteria = strCriteria & IIf(Cmb_Attrib3.Text = "", "", " and saletax_d.Attrib3 = '" & SqlText(Cmb_Attrib3.Text) & "' ")

@@ -113,6 +113,7 @@ Public Class Frm_SaleTaxInvoiceAddEdit_Dc4
             sender.Items.Add(drd.Item(0))
         End While
         drd.Close()
+        cn.Close()
         sender.Sorted = True
     End Sub
 
