@@ -147,6 +147,8 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                         obj_rpt = New Dsr_SaleTaxInvoicePrintKMF_Dc
                     Case ""
                         Exit Sub
+                    Case Else
+                        Exit Sub
                 End Select
             Case 18
                 obj_rpt = New Dsr_SaleTaxInvoicePrintPrinoLorDC
@@ -162,6 +164,8 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                     Case "3"
                         obj_rpt = New Dsr_SaleTaxInvoicePrintPrinoLorTaxInvCommercialInv
                     Case ""
+                        Exit Sub
+                    Case Else
                         Exit Sub
                 End Select
             Case 21
@@ -218,6 +222,8 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                         obj_rpt = New Dsr_SaleInvoicePrintMelneToUndertaking
                     Case ""
                         Exit Sub
+                    Case Else
+                        Exit Sub
                 End Select
             Case 40
                 rep_txt = InputBox("Print Options:" + vbNewLine + "1=Invoice" + vbNewLine + "2=Undertaking").ToString
@@ -227,6 +233,8 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
                     Case "2"
                         obj_rpt = New Dsr_SaleInvoicePrintMelneToUndertaking
                     Case ""
+                        Exit Sub
+                    Case Else
                         Exit Sub
                 End Select
             Case 41
