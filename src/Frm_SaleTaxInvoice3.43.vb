@@ -69,7 +69,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             IIf(AgainstVoucherType_Visible = 1, "left outer join vouchertype AgainstVoucherType on saletax_m.Against_VoucherTypeId = AgainstVoucherType.vouchertype_id left outer join saletax_m against_saletaxm on saletax_m.Against_mId = against_saletaxm.saletaxm_id ", "") &
             IIf(FromLocationD_Visible = 1, "INNER JOIN customer_type location_from ON saletax_d.locationD_id   = location_from.customertype_id ", "") &
             IIf(ToLocationD_Visible = 1, "INNER JOIN customer_type location_to   ON saletax_d.locationDto_id = location_to.customertype_id ", "") &
-            IIf(Party_Visible = 1, "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ", "")
+            IIf(Party_Visible = 1, "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ", IIf(SearchBy_CustCellNumber = 1 And Cell_Visible = 1 And Len(Trim(Txt_FindCustCellNumber.Text)) > 0, "LEFT OUTER JOIN customers ON saletax_m.customer_id = customers.customer_id ", ""))
 
             ''Append Filtering Criteria
             WhereFilterLeftExpr = " and vouchertype.vouchertype_id=@vt " &
@@ -113,7 +113,7 @@ Partial Public Class Frm_SaleTaxInvoice3
             ",saletax_m.remarks as Remarks  " &
             "FROM vouchertype " &
             "INNER JOIN saletax_m ON vouchertype.vouchertype_id = saletax_m.VoucherType_Id " &
-            IIf(Party_Visible = 0, "", "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ") &
+            IIf(Party_Visible = 0, IIf(PartyId_Visible = 1 Or Multidimensional_Address = 1 Or (SearchBy_CustCellNumber = 1 And Cell_Visible = 1 And Len(Trim(Txt_FindCustCellNumber.Text)) > 0), "LEFT OUTER JOIN customers ON saletax_m.customer_id = customers.customer_id ", ""), "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ") &
             "INNER JOIN paymentterms ON saletax_m.PaymentTerm_Id = paymentterms.PaymentTerm_Id " &
             IIf(AgainstVoucherType_Visible = 1, "left outer join vouchertype AgainstVoucherType on saletax_m.Against_VoucherTypeId = AgainstVoucherType.vouchertype_id left outer join saletax_m against_saletaxm on saletax_m.Against_mId = against_saletaxm.saletaxm_id ", "") &
             IIf(Multidimensional_Address = 0, "", "INNER JOIN customer_type ON customers.building_id = customer_type.customertype_id  ")

@@ -52,7 +52,7 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
             IIf(AgainstVoucherType_Visible = 1, "left outer join vouchertype AgainstVoucherType on saletax_m.Against_VoucherTypeId = AgainstVoucherType.vouchertype_id left outer join saletax_m against_saletaxm on saletax_m.Against_mId = against_saletaxm.saletaxm_id ", "") &
             IIf(FromLocationD_Visible = 1, "INNER JOIN customer_type location_from ON saletax_d.locationD_id   = location_from.customertype_id ", "") &
             IIf(ToLocationD_Visible = 1, "INNER JOIN customer_type location_to   ON saletax_d.locationDto_id = location_to.customertype_id ", "") &
-            IIf(Party_Visible = 1, "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ", "")
+            IIf(Party_Visible = 1, "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ", IIf(SearchBy_CustCellNumber = 1 And Cell_Visible = 1 And Len(Trim(Txt_FindCustCellNumber.Text)) > 0, "LEFT OUTER JOIN customers ON saletax_m.customer_id = customers.customer_id ", ""))
 
             ''Append Filtering Criteria
             WhereFilterLeftExpr = " and vouchertype.vouchertype_id=" & vouchertypeTrans_id2 & " " &
@@ -68,7 +68,7 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
             IIf(Len(Txt_RemarksFind.Text) = 0, "", " and ucase(saletax_m.remarks)  like '%" & MySqlHelper.EscapeString(UCase(Txt_RemarksFind.Text)) & "%'") &
             IIf(Len(Txt_RefFind.Text) = 0, "", " and ucase(saletax_m.ref_no)  like '%" & MySqlHelper.EscapeString(UCase(Txt_RefFind.Text)) & "%'") &
             IIf(Txt_Serial.Text = "", "", " and saletax_d.Serial = '" & MySqlHelper.EscapeString(Txt_Serial.Text) & "' ") &
-            IIf((Dt_ExpiryFrom.Checked Or Dt_ExpiryTo.Checked), " and saletax_d.Attrib1 between '" & IIf(Dt_ExpiryFrom.Checked, MySqlDateTime(CDate(Date.Parse(Dt_ExpiryFrom.Value.ToString).ToString("MM/dd/yyyy"))), MySqlDateTime(CDate("1901/1/1"))) & "' and '" & IIf(Dt_ExpiryTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, CDate(Date.Parse(Dt_ExpiryTo.Value.ToString).ToString("MM/dd/yyyy"))))), MySqlDateTime(CDate("2999/1/1"))) & "' ", "") &
+            IIf((Dt_ExpiryFrom.Checked Or Dt_ExpiryTo.Checked), " and saletax_d.Attrib1 between '" & IIf(Dt_ExpiryFrom.Checked, MySqlDateTime(Dt_ExpiryFrom.Value.Date), MySqlDateTime(CDate("1901/1/1"))) & "' and '" & IIf(Dt_ExpiryTo.Checked, MySqlDateTime(DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, Dt_ExpiryTo.Value.Date))), MySqlDateTime(CDate("2999/1/1"))) & "' ", "") &
             IIf(Cmb_Attrib2.Text = "", "", " and saletax_d.Attrib2 = '" & MySqlHelper.EscapeString(Cmb_Attrib2.Text) & "' ") &
             IIf(Cmb_Attrib3.Text = "", "", " and saletax_d.Attrib3 = '" & MySqlHelper.EscapeString(Cmb_Attrib3.Text) & "' ") &
             IIf(Cmb_Attrib4.Text = "", "", " and saletax_d.Attrib4 = '" & MySqlHelper.EscapeString(Cmb_Attrib4.Text) & "' ") &
@@ -102,7 +102,7 @@ Partial Public Class Frm_SaleTaxInvoice_Printing
         ",saletax_m.remarks as Remarks  " &
             "FROM vouchertype " &
             "INNER JOIN saletax_m ON vouchertype.vouchertype_id = saletax_m.VoucherType_Id " &
-            IIf(Party_Visible = 0, "", "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ") &
+            IIf(Party_Visible = 0, IIf(PartyId_Visible = 1 Or Multidimensional_Address = 1 Or (SearchBy_CustCellNumber = 1 And Cell_Visible = 1 And Len(Trim(Txt_FindCustCellNumber.Text)) > 0), "LEFT OUTER JOIN customers ON saletax_m.customer_id = customers.customer_id ", ""), "INNER JOIN customers ON saletax_m.customer_id = customers.customer_id ") &
             "INNER JOIN paymentterms ON saletax_m.PaymentTerm_Id = paymentterms.PaymentTerm_Id " &
             IIf(AgainstVoucherType_Visible = 1, "left outer join vouchertype AgainstVoucherType on saletax_m.Against_VoucherTypeId = AgainstVoucherType.vouchertype_id left outer join saletax_m against_saletaxm on saletax_m.Against_mId = against_saletaxm.saletaxm_id ", "") &
         IIf(Multidimensional_Address = 0, "", "INNER JOIN customer_type ON customers.building_id = customer_type.customertype_id  ")
