@@ -248,6 +248,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
 
         End While
         MyDataReader.Close()
+        AttribConn.Dispose()
         ' Sorting is switched on after filling, so values show alphabetically rather than in query
         ' order.
         sender.Sorted = True
