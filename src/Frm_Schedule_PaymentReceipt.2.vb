@@ -74,7 +74,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
             Dim Value As String
             For Each Row In ds_Schtrans_Structure.Tables(0).Rows
                 Value = ""
-                If ds_Schtrans_Master.Tables(0).Rows.Count > 0 Then
+                If ds_Schtrans_Master.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(ds_Schtrans_Master.Tables(0).Rows(0).Item(Row("Field"))) Then
                     Value = ds_Schtrans_Master.Tables(0).Rows(0).Item(Row("Field"))
                 End If
                 Grd_Setup.Rows.Add(Row("Field"), Value)
