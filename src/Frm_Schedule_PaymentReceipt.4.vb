@@ -61,6 +61,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
                     MycmdD.ExecuteNonQuery()
                 Next
                 '---end Save Details
+                ds_JV.Reset()
                 da_JV.SelectCommand = sqlCmd_JV
                 da_JV.Fill(ds_JV, "scheduled_trans_m")
                 ' Fill_All is pointed at the last row of the refilled table.
