@@ -6,6 +6,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
 
     Private Sub Grd_PartyHistory_DoubleClick(sender As Object, e As EventArgs) Handles Grd_PartyLedger.DoubleClick
         ' The id is set before Open_Voucher runs, from the row of the current cell.
+        If Grd_PartyLedger.CurrentCellAddress.Y < 0 Then Exit Sub
         DefaultTransactionToOpen_Id = Grd_PartyLedger.Rows(Grd_PartyLedger.CurrentCellAddress.Y).Cells("m_id").Value
         Open_Voucher(Grd_PartyLedger.Rows(Grd_PartyLedger.CurrentCellAddress.Y).Cells("vType_Id").Value)
     End Sub
@@ -19,7 +20,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
         Command.Parameters.AddWithValue("@companies_id", Cmb_Company.SelectedValue)
         ' The typed text is wrapped in % so any name containing it matches. Empty text lists every
         ' customer.
-        Command.Parameters.AddWithValue("@customer_name", "%" & Replace(SlcMultiCombo_Party.MyText, "'", "") & "%")
+        Command.Parameters.AddWithValue("@customer_name", "%" & SlcMultiCombo_Party.MyText & "%")
         Dim table As New DataTable()
         Dim adp As New MySqlDataAdapter()
         adp.SelectCommand = Command
