@@ -32,7 +32,7 @@ Partial Public Class Frm_ShipmentCollection
 
                 Dim CustomerDs As DataSet
                 CustomerDs = MyDataSet("select customers.customer_cellno from couriershipments inner join customers on couriershipments.shipper_id=customers.customer_id where Invoice_No=" & VoucherNum & " and couriershipments.vouchertype_id=" & Me.Tag & " and couriershipments.company_id=" & Cmb_Company.SelectedValue & " and couriershipments.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, "couriershipments")
-                If Not check4validnumber(CustomerDs.Tables(0).Rows(0)("customer_cellno")) Then
+                If CustomerDs.Tables(0).Rows.Count = 0 OrElse Not check4validnumber(CustomerDs.Tables(0).Rows(0)("customer_cellno")) Then
                 Else
 
                     If check4validnumber(CustomerDs.Tables(0).Rows(0)("customer_cellno")) Then
@@ -77,6 +77,8 @@ Partial Public Class Frm_ShipmentCollection
                     CRParamFDef.ApplyCurrentValues(CrParameterValues)
 
                     CrReportDocument.Export()
+                    CrReportDocument.Close()
+                    CrReportDocument.Dispose()
 
                     Dim request As FtpWebRequest = WebRequest.Create(My.Settings.DocsFtp_Url & "htdocs/pdf/" & FN)
                     request.Credentials = New Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
