@@ -95,7 +95,7 @@ Partial Public Class Frm_ShipmentCollection
             For Each dr In dsU.Tables(0).Rows
                 str = ""
                 If dsT.Tables(0).Rows.Count > 0 Then
-                    str = dsT.Tables(0).Rows(0).Item(dr.Item("Field"))
+                    str = dsT.Tables(0).Rows(0).Item(dr.Item("Field")).ToString()
                 End If
                 Grd_Setup.Rows.Add(dr.Item("Field"), str)
             Next
