@@ -57,7 +57,7 @@ Partial Public Class Frm_ShipmentCollection
             fields_1(0, 12) = "shipper_email"
             fields_1(1, 12) = SqlText(Txt_ShipperEmail.Text)
             fields_1(0, 13) = "shipper_city"
-            fields_1(1, 13) = SlcMultiCombo_ShipperCity.MyId
+            fields_1(1, 13) = IIf(SlcMultiCombo_ShipperCity.MyId = "", 0, SlcMultiCombo_ShipperCity.MyId)
             fields_1(0, 14) = "consignee_name"
             fields_1(1, 14) = SqlText(Txt_ConsigneeName.Text)
             fields_1(0, 15) = "consignee_email"
@@ -67,7 +67,7 @@ Partial Public Class Frm_ShipmentCollection
             fields_1(0, 17) = "consignee_address"
             fields_1(1, 17) = SqlText(Txt_ConsigneeAddress.Text)
             fields_1(0, 18) = "consignee_city"
-            fields_1(1, 18) = SlcMultiCombo_ConsigneeCity.MyId
+            fields_1(1, 18) = IIf(SlcMultiCombo_ConsigneeCity.MyId = "", 0, SlcMultiCombo_ConsigneeCity.MyId)
             fields_1(0, 19) = "CollectedAmount"
             fields_1(1, 19) = MyConvertToDecimal(Txt_BookedPacketCollectAmount.Text)
             fields_1(0, 20) = "CollectPacket_Id"
@@ -179,7 +179,7 @@ Partial Public Class Frm_ShipmentCollection
             fields_1(0, 12) = "shipper_email"
             fields_1(1, 12) = SqlText(Txt_ShipperEmail.Text)
             fields_1(0, 13) = "shipper_city"
-            fields_1(1, 13) = SlcMultiCombo_ShipperCity.MyId
+            fields_1(1, 13) = IIf(SlcMultiCombo_ShipperCity.MyId = "", 0, SlcMultiCombo_ShipperCity.MyId)
             fields_1(0, 14) = "consignee_name"
             fields_1(1, 14) = SqlText(Txt_ConsigneeName.Text)
             fields_1(0, 15) = "consignee_email"
@@ -189,7 +189,7 @@ Partial Public Class Frm_ShipmentCollection
             fields_1(0, 17) = "consignee_address"
             fields_1(1, 17) = SqlText(Txt_ConsigneeAddress.Text)
             fields_1(0, 18) = "consignee_city"
-            fields_1(1, 18) = SlcMultiCombo_ConsigneeCity.MyId
+            fields_1(1, 18) = IIf(SlcMultiCombo_ConsigneeCity.MyId = "", 0, SlcMultiCombo_ConsigneeCity.MyId)
             fields_1(0, 19) = "CollectedAmount"
             fields_1(1, 19) = MyConvertToDecimal(Txt_BookedPacketCollectAmount.Text)
             fields_1(0, 20) = "CollectPacket_Id"

@@ -571,6 +571,25 @@ Public Class TradesTests
         Assert.Contains("MSG: Status sync successfully", Output)
         Assert.Contains("SYNCED: Consignment Booked", Output)
     End Sub
+    ' A shipment saved with neither shipper nor consignee city picked (issue 65).
+    Public Shared Sub ShipmentWithoutCities()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        Tap(F.Tb_Add)
+        F.Txt_ConsigneeName.Text = "No City" : F.Txt_PacketId.Text = "ORD-9100"
+        F.Cmb_ShipmentType.SelectedValue = 5031
+        Pick(F.Cmb_CourierCompanySentVia, "Courier One")
+        Tap(F.Tb_Save)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentWithoutCitiesIsSaved()
+        Scalar("delete from couriershipments where CollectPacket_Id='ORD-9100'")
+        Party(557, "Courier One")
+        Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.ShipmentWithoutCities", "quit")
+        Dim Saved As Integer = CInt(Scalar("select count(*) from couriershipments where CollectPacket_Id='ORD-9100'"))
+        Scalar("delete from couriershipments where CollectPacket_Id='ORD-9100'")
+        Assert.Equal(1, Saved)
+    End Sub
     ' ---- Complaints (issue 17 job 4) ----
     Public Shared Sub Complaints()
         Dim F As Frm_Complain = Screen(Of Frm_Complain)()
