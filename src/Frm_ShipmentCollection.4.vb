@@ -16,8 +16,8 @@ Partial Public Class Frm_ShipmentCollection
             & " left outer JOIN customer_type Shipper_City ON couriershipments.shipper_city = Shipper_City.customertype_id " _
             & " left outer JOIN customer_type Consignee_City ON couriershipments.consignee_city = Consignee_City.customertype_id "
 
-        Dt_From.Value = Format(Dt_From.Value, "MM/dd/yyyy")
-        Dt_To.Value = Format(Dt_To.Value, "MM/dd/yyyy 23:59:59")
+        Dt_From.Value = Dt_From.Value.Date
+        Dt_To.Value = Dt_To.Value.Date.AddDays(1).AddSeconds(-1)
         Dim StrDlvStatus As String = ""
 
         For Each item In Lst_DelStatus_n.CheckedItems
@@ -156,13 +156,13 @@ Partial Public Class Frm_ShipmentCollection
     Private Sub SlcMultiCombo_Shipper_AfterSelectEvent() Handles SlcMultiCombo_Shipper.AfterSelectEvent
         Dim customers_DS As DataSet = MyDataSet("select *,customertype_name from customers inner join customer_type on customers.zone_id=customer_type.customertype_id where customers.customer_id=" & SlcMultiCombo_Shipper.MyId, "customers")
         If customers_DS.Tables(0).Rows.Count > 0 Then
-            Txt_ShipperName.Text = customers_DS.Tables(0).Rows(0).Item("customer_name")
-            Txt_ShipperAddress.Text = customers_DS.Tables(0).Rows(0).Item("customer_address")
+            Txt_ShipperName.Text = customers_DS.Tables(0).Rows(0).Item("customer_name").ToString
+            Txt_ShipperAddress.Text = customers_DS.Tables(0).Rows(0).Item("customer_address").ToString
             SlcMultiCombo_ShipperCity.MyId = customers_DS.Tables(0).Rows(0).Item("zone_id")
             SlcMultiCombo_ShipperCity.MyText = customers_DS.Tables(0).Rows(0).Item("customertype_name")
             SlcMultiCombo_ShipperCity_AfterSelectEvent()
-            Txt_ShipperEmail.Text = customers_DS.Tables(0).Rows(0).Item("customer_email")
-            Txt_ShipperPhone.Text = customers_DS.Tables(0).Rows(0).Item("customer_cellno")
+            Txt_ShipperEmail.Text = customers_DS.Tables(0).Rows(0).Item("customer_email").ToString
+            Txt_ShipperPhone.Text = customers_DS.Tables(0).Rows(0).Item("customer_cellno").ToString
 
         Else
             Txt_ShipperName.Text = ""
