@@ -77,8 +77,8 @@ Partial Public Class Frm_ShipmentCollection
             P_rtititle = P_rtititle & IIf(Txt_ConsigneeNameFind.Text = "", "", vbCr & vbLf & "Guest: " & Txt_ConsigneeNameFind.Text)
             ' Each delivery status line depends on its panel being visible, so only the visible
             ' status picker contributes.
-            P_rtititle = P_rtititle & IIf(MyConvertToDecimal(SlcMultiCombo_DelStatus.MyId) <> 0 And Tlp_DelStatus.Visible = True, vbCr & vbLf & "Delivery Status: " & MyConvertToDecimal(SlcMultiCombo_DelStatus.MyText), "")
-            P_rtititle = P_rtititle & IIf(delStatus <> "" And Tlp_DelStatus_n.Visible = True, vbCr & vbLf & "Delivery Status: " & delStatus & ") ", "")
+            P_rtititle = P_rtititle & IIf(MyConvertToDecimal(SlcMultiCombo_DelStatus.MyId) <> 0 And Tlp_DelStatus.Visible = True, vbCr & vbLf & "Delivery Status: " & SlcMultiCombo_DelStatus.MyText, "")
+            P_rtititle = P_rtititle & IIf(delStatus <> "" And Tlp_DelStatus_n.Visible = True, vbCr & vbLf & "Delivery Status: " & delStatus & " ", "")
 
 
             Frm_PrintPreview.rpt_Viewer.ReportSource = rptDocument
@@ -188,7 +188,7 @@ Partial Public Class Frm_ShipmentCollection
                     Return False
                 End If
             Case "ZeroNumeric"
-                If IsNumeric(MyConvertToDecimal(Inp)) Then
+                If IsNumeric(Inp) Then
                     Return True
                 Else
                     Return False
