@@ -103,8 +103,8 @@ Partial Public Class Frm_ShipmentCollection
             ' Each field in the layout row holds a zero-based sheet column index, and "Col #"
             ' shows it one-based. A field is checked for null first, then for its expected kind,
             ' and the first failure ends the whole import.
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("dated"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("dated") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("dated")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("dated") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("dated") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("dated"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("dated") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("dated") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("dated")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("dated") + 1) : Return False
             ' 99 marks a field the layout does not import. Its column is left out of the insert.
             If l_ds.Tables(0).Rows(0).Item("dated") <> 99 Then
                 ReDim Preserve vals(1, a)
@@ -115,8 +115,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Remarks"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Remarks") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Remarks")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Remarks") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Remarks") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Remarks"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Remarks") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Remarks") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Remarks")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Remarks") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("Remarks") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "Remarks"
@@ -124,8 +124,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_name"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_name") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_name")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_name") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_name") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_name"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_name") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_name") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_name")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_name") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("shipper_name") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "shipper_name"
@@ -133,8 +133,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_phone"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_phone") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_phone")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_phone") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_phone") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_phone"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_phone") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_phone") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_phone")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_phone") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("shipper_phone") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "shipper_phone"
@@ -143,8 +143,8 @@ Partial Public Class Frm_ShipmentCollection
             End If
 
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_address"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_address") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_address")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_address") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_address") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_address"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_address") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_address") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_address")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_address") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("shipper_address") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "shipper_address"
@@ -153,8 +153,8 @@ Partial Public Class Frm_ShipmentCollection
             End If
 
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_email"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_email") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_email")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_email") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_email") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_email"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_email") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_email") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_email")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_email") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("shipper_email") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "shipper_email"
@@ -162,8 +162,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_name"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_name") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_name")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_name") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_name") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_name"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_name") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_name") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_name")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_name") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("consignee_name") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "consignee_name"
@@ -171,8 +171,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_email"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_email") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_email")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_email") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_email") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_email"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_email") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_email") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_email")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_email") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("consignee_email") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "consignee_email"
@@ -180,8 +180,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_phone") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_phone") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("consignee_phone") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "consignee_phone"
@@ -189,8 +189,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone2"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone2") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone2")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone2") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_phone2") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone2"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone2") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_phone2") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_phone2")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_phone2") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("consignee_phone2") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "consignee_phone2"
@@ -198,8 +198,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_address"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_address") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_address")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_address") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_address") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_address"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_address") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_address") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_address")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_address") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("consignee_address") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "consignee_address"
@@ -207,8 +207,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectedAmount"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectedAmount") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectedAmount")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectedAmount") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CollectedAmount") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectedAmount"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectedAmount") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CollectedAmount") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectedAmount")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectedAmount") + 1) : Return False
             ' Declared before the mapping check so the total below sees 0 when the field is not
             ' imported. Numeric fields are inserted unquoted, as read from the sheet.
             Dim CollectedAmount As Decimal = 0.0
@@ -220,8 +220,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Id") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CollectPacket_Id") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CollectPacket_Id") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Id") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("CollectPacket_Id") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "CollectPacket_Id"
@@ -230,8 +230,8 @@ Partial Public Class Frm_ShipmentCollection
             End If
 
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Product_Description"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Product_Description") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Product_Description")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Product_Description") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Product_Description") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Product_Description"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Product_Description") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Product_Description") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Product_Description")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Product_Description") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("Product_Description") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "Product_Description"
@@ -239,8 +239,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pieces"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pieces") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pieces")), "NonZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pieces") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Pieces") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pieces"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pieces") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Pieces") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pieces")), "NonZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pieces") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("Pieces") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "Pieces"
@@ -249,8 +249,8 @@ Partial Public Class Frm_ShipmentCollection
             End If
 
             Dim CollectPacketWt As Decimal = 0.0
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt")), "NonZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt")), "NonZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("CollectPacket_Wt") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "CollectPacket_Wt"
@@ -260,8 +260,8 @@ Partial Public Class Frm_ShipmentCollection
             End If
 
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_city"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_city") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_city")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_city") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_city") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_city"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_city") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_city") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_city")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_city") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("shipper_city") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "shipper_city"
@@ -281,8 +281,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_city"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_city") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_city")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_city") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_city") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_city"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_city") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("consignee_city") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("consignee_city")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("consignee_city") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("consignee_city") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "consignee_city"
@@ -298,8 +298,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_id") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_id") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("shipper_id") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("shipper_id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("shipper_id") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("shipper_id") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "shipper_id"
@@ -314,8 +314,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Id") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierCompany_Id") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierCompany_Id") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Id") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("CourierCompany_Id") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "CourierCompany_Id"
@@ -331,8 +331,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("ShipmentType_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("ShipmentType_Id") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("ShipmentType_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("ShipmentType_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("ShipmentType_Id") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("ShipmentType_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("ShipmentType_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("ShipmentType_Id") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("ShipmentType_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("ShipmentType_Id") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("ShipmentType_Id") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "ShipmentType_Id"
@@ -349,8 +349,8 @@ Partial Public Class Frm_ShipmentCollection
             End If
 
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("DeliveryStatus_Id") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "DeliveryStatus_Id"
@@ -365,8 +365,8 @@ Partial Public Class Frm_ShipmentCollection
             End If
 
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt") + 1) : Return False
             Dim CourierCompanyWt As Decimal = 0.0
             If l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt") <> 99 Then
                 ReDim Preserve vals(1, a)
@@ -376,8 +376,8 @@ Partial Public Class Frm_ShipmentCollection
                 CourierCompanyWt = mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCompany_Wt"))
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("PerPickup_Rate"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("PerPickup_Rate") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("PerPickup_Rate")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("PerPickup_Rate") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("PerPickup_Rate") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("PerPickup_Rate"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("PerPickup_Rate") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("PerPickup_Rate") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("PerPickup_Rate")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("PerPickup_Rate") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("PerPickup_Rate") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "PerPickup_Rate"
@@ -385,8 +385,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Amount"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Amount") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Amount")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Amount") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Pickup_Amount") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Amount"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Amount") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Pickup_Amount") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Amount")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Amount") + 1) : Return False
             Dim PickupAmount As Decimal = 0.0
             If l_ds.Tables(0).Rows(0).Item("Pickup_Amount") <> 99 Then
                 ReDim Preserve vals(1, a)
@@ -396,8 +396,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Packing_Charges"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Packing_Charges") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Packing_Charges")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Packing_Charges") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Packing_Charges") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Packing_Charges"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Packing_Charges") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Packing_Charges") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Packing_Charges")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Packing_Charges") + 1) : Return False
             Dim PackingCharges As Decimal = 0.0
             If l_ds.Tables(0).Rows(0).Item("Packing_Charges") <> 99 Then
                 ReDim Preserve vals(1, a)
@@ -407,8 +407,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Count"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Count") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Count")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Count") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Pickup_Count") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Count"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Count") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("Pickup_Count") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("Pickup_Count")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("Pickup_Count") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("Pickup_Count") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "Pickup_Count"
@@ -416,8 +416,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierTracking_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierTracking_Id") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierTracking_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierTracking_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierTracking_Id") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierTracking_Id"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierTracking_Id") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierTracking_Id") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierTracking_Id")), "String") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierTracking_Id") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("CourierTracking_Id") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "CourierTracking_Id"
@@ -470,8 +470,8 @@ Partial Public Class Frm_ShipmentCollection
                 a += 1
             End If
 
-            If Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCharges_04"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCharges_04") + 1) : Return False
-            If Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCharges_04")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCharges_04") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierCharges_04") <> 99 AndAlso Not validate_null(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCharges_04"))) Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCharges_04") + 1) : Return False
+            If l_ds.Tables(0).Rows(0).Item("CourierCharges_04") <> 99 AndAlso Not validate_data(mydata.Tables(0).Rows(i).Item(l_ds.Tables(0).Rows(0).Item("CourierCharges_04")), "ZeroNumeric") Then MsgBox("Not valid data at Row # " & i + 1 & " Col # " & l_ds.Tables(0).Rows(0).Item("CourierCharges_04") + 1) : Return False
             If l_ds.Tables(0).Rows(0).Item("CourierCharges_04") <> 99 Then
                 ReDim Preserve vals(1, a)
                 vals(0, a) = "CourierCharges_04"
