@@ -133,7 +133,6 @@ Partial Public Class Frm_ShipmentCollection
             MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
             Exit Sub
         End If
-        Log(Me.Tag, "DELETE SELECTED", Txt_DisplayId.Text)
         Dim strId As String = ""
         Dim Selected As Boolean
         For i As Integer = 0 To Grd_Results.RowCount - 1 Step 1
@@ -159,6 +158,7 @@ Partial Public Class Frm_ShipmentCollection
 
             If strId.Length > 0 Then
                 ExecuteQuery("delete from couriershipments where courierShipment_id in (" & strId & ")")
+                Log(Me.Tag, "DELETE SELECTED", Txt_DisplayId.Text)
                 MessageBox.Show("Deleted successfully", "Belralix Accounting", MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
         End If
