@@ -98,7 +98,11 @@ check_again:
                         ' skipped and stays ticked.
                         Dim rsCompanyKey As DataSet = MyDataSet("select * from customers where customer_id=" & Grd_Results.Rows(i).Cells("CourierCompany_Id").Value & " and API_ManualConnected=1 and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue & " and vouchertype_id=" & CourierCompany_VoucherTypeId, "customers")
                         If rsCompanyKey.Tables(0).Rows.Count > 0 Then
-                            isValid = Request_Leopard_Payment_Status(rsCompanyKey.Tables(0).Rows(0).Item("API_Key"), rsCompanyKey.Tables(0).Rows(0).Item("API_Password"), Grd_Results.Rows(i).Cells("Courier Tracking Id").Value, Grd_Results.Rows(i).Cells("courierShipment_id").Value)
+                            Try
+                                isValid = Request_Leopard_Payment_Status(rsCompanyKey.Tables(0).Rows(0).Item("API_Key"), rsCompanyKey.Tables(0).Rows(0).Item("API_Password"), Grd_Results.Rows(i).Cells("Courier Tracking Id").Value, Grd_Results.Rows(i).Cells("courierShipment_id").Value)
+                            Catch ex As Exception
+                                isValid = False
+                            End Try
                             If Not isValid Then
                                 ans = MessageBox.Show("Error at shipment " & Grd_Results.Rows(i).Cells("Courier Tracking Id").Value, "Belralix DorneMex.Net", MessageBoxButtons.AbortRetryIgnore)
                                 ' Abort ends the whole run. Shipments already updated keep
@@ -109,7 +113,11 @@ check_again:
                             End If
                             ' Shipping charges are requested only after the payment status
                             ' call returned True.
-                            isValid = Request_Leopard_ShippingCharges(rsCompanyKey.Tables(0).Rows(0).Item("API_Key"), rsCompanyKey.Tables(0).Rows(0).Item("API_Password"), Grd_Results.Rows(i).Cells("Courier Tracking Id").Value, Grd_Results.Rows(i).Cells("courierShipment_id").Value)
+                            Try
+                                isValid = Request_Leopard_ShippingCharges(rsCompanyKey.Tables(0).Rows(0).Item("API_Key"), rsCompanyKey.Tables(0).Rows(0).Item("API_Password"), Grd_Results.Rows(i).Cells("Courier Tracking Id").Value, Grd_Results.Rows(i).Cells("courierShipment_id").Value)
+                            Catch ex As Exception
+                                isValid = False
+                            End Try
                             If Not isValid Then
                                 ans = MessageBox.Show("Error at shipment " & Grd_Results.Rows(i).Cells("Courier Tracking Id").Value, "Belralix DorneMex.Net", MessageBoxButtons.AbortRetryIgnore)
                                 If ans = vbAbort Then Exit Sub
