@@ -121,13 +121,13 @@ Public Class Frm_ShowItemDetails
 
             ' Item_VoucherTypeId is placed inside "in (...)", so it may hold a comma-separated
             ' list of ids. The captions come from the last row returned.
-            Dim dataset2 = MyDataSet("select * from vouchertype_item where company_id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Item_VoucherTypeId & ")", "vouchertype_item")
+            Dim dataset2 = MyDataSet("select * from vouchertype_item where company_id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & If(Convert.ToString(Item_VoucherTypeId) = "", "NULL", Item_VoucherTypeId) & ")", "vouchertype_item")
             For a = 0 To dataset2.Tables(0).Rows.Count - 1
                 With dataset2.Tables(0).Rows(a)
                     DiscPrice_Caption = .Item("DiscPrice_Caption")
                     DiscPricePerPiece_Caption = .Item("DiscPricePerPiece_Caption") : DiscPricePerPack_Caption = .Item("DiscPricePerPack_Caption")
                     RetailPrice_Caption = .Item("RetailPrice_Caption") : RetailPricePerPiece_Caption = .Item("RetailPricePerPiece_Caption") : RetailPricePerPack_Caption = .Item("RetailPricePerPack_Caption")
-                    Barcode_Caption = .Item("BarcodePerPiece_Caption") : BarcodePerPiece_Caption = .Item("BarcodePerPiece_Caption") : BarcodePerPack_Caption = .Item("BarcodePerPack_Caption")
+                    Barcode_Caption = .Item("Barcode_Caption") : BarcodePerPiece_Caption = .Item("BarcodePerPiece_Caption") : BarcodePerPack_Caption = .Item("BarcodePerPack_Caption")
                     Weight_Caption = .Item("Weight_Caption") : WeightPerPiece_Caption = .Item("WeightPerPiece_Caption") : WeightPerPack_Caption = .Item("WeightPerPack_Caption")
                 End With
             Next
@@ -269,7 +269,7 @@ Public Class Frm_ShowItemDetails
     ''' </summary>
     Sub Fill_Detail(ByVal Grd As DataGridView, ByVal Vouchertype_Id As Integer, ByVal Item_Code As Long)
         Dim mySqlCmd As New MySqlCommand, Amount, AmountMax As Decimal, sql As String, mySqlDA As New MySqlDataAdapter, mySqlDs As New DataSet, Cond As String
-        Dim Disc_Value, Tax_Value, Tax2_Value, WHT1_Value, TotalWeight As Integer, ItemBarcode, ItemId, ItemName, Rate, RateMax, ItemWeight As Object
+        Dim Disc_Value, Tax_Value, Tax2_Value, WHT1_Value, TotalWeight As Decimal, ItemBarcode, ItemId, ItemName, Rate, RateMax, ItemWeight As Object
         If Item_Code <> 0 Then Cond = " and saletax_d.item_id=" & Item_Code & " and saletax_m.vouchertype_id=" & Vouchertype_Id
         ' The inner joins drop any line whose customer, item, from-location or any of its three
         ' units has no matching row. units is joined three times: units_1 for the quantity unit,
@@ -298,7 +298,7 @@ Public Class Frm_ShowItemDetails
                 ' Gross at the max rate is |qty| × qty-unit factor × (max rate ÷ rate-unit
                 ' factor). For example, 2 in a unit equal to 12 at 35 per unit equal to 6 gives 2
                 ' × 12 × (35 / 6) = 140. The pack and loose parts stay 0.
-                AmountMaxC = Math.Abs(.Item("qty")) * .Item("Qty_Equalto") * (RateMax / .Item("Rate_Equalto"))
+                AmountMaxC = Math.Abs(.Item("qty")) * .Item("Qty_Equalto") * (RateMax / .Item("MaxRate_Equalto"))
                 AmountMax = AmountMaxC + AmountMaxP + AmountMaxL
                 ' Qty2 multiplies the whole gross, so a Qty2 of 0 makes the amount 0.
                 AmountMax = AmountMax * Math.Abs(.Item("Qty2"))
@@ -321,9 +321,9 @@ Public Class Frm_ShowItemDetails
                 WHT1_Value = Math.Abs(.Item("wht1_value"))
                 Amount = Amount + WHT1_Value
 
-                Dim WeightC As Integer = 0
-                Dim WeightP As Integer = 0
-                Dim WeightL As Integer = 0
+                Dim WeightC As Decimal = 0
+                Dim WeightP As Decimal = 0
+                Dim WeightL As Decimal = 0
                 ' Weight is |qty| × qty-unit factor × item weight. For example, 2 × 12 × 0.5 = 12.
                 WeightC = Math.Abs(.Item("qty")) * .Item("Qty_Equalto") * ItemWeight
                 TotalWeight = WeightC + WeightP + WeightL
@@ -361,9 +361,9 @@ Public Class Frm_ShowItemDetails
                 Row.Cells(Grd.Columns("Item / Product Name").Index).Value = ItemName
                 Row.Cells(Grd.Columns("Particulars/Description").Index).Value = .Item("Line_Remarks")
                 Row.Cells(Grd.Columns(SerialNumber_Caption).Index).Value = .Item("serial")
-                ' attrib1 is parsed as a date, so every listed line needs a value DateTime.Parse
-                ' accepts, or the load throws.
-                Row.Cells(Grd.Columns(Attrib1_Caption).Index).Value = DateTime.Parse(.Item("attrib1")).ToString("MMM dd, yyyy")
+                ' attrib1 is parsed as a date when it holds a value, so every non-empty value needs
+                ' to be one DateTime.Parse accepts, or the load throws.
+                Row.Cells(Grd.Columns(Attrib1_Caption).Index).Value = If(Convert.ToString(.Item("attrib1")) = "", "", DateTime.Parse(.Item("attrib1")).ToString("MMM dd, yyyy"))
 
                 Row.Cells(Grd.Columns(Attrib2_Caption).Index).Value = .Item("attrib2")
                 Row.Cells(Grd.Columns(Attrib3_Caption).Index).Value = .Item("attrib3")
@@ -388,7 +388,7 @@ Public Class Frm_ShowItemDetails
 
                 ' Saving is the max rate minus the transaction rate per rate unit. For example, 35
                 ' − 30 = 5.
-                Row.Cells(Grd.Columns("Saving" & vbCrLf & "(C)").Index).Value = MyConvertToCurrency(Math.Abs(RateMax)) - Math.Abs(Rate)
+                Row.Cells(Grd.Columns("Saving" & vbCrLf & "(C)").Index).Value = MyConvertToCurrency(Math.Abs(RateMax) - Math.Abs(Rate))
                 Row.Cells(Grd.Columns("SavingUnitC_id").Index).Value = .Item("rate_unitid")
                 Row.Cells(Grd.Columns("Saving Unit" & vbCrLf & "(C)").Index).Value = .Item("RateUnit_name")
 
@@ -477,7 +477,7 @@ Public Class Frm_ShowItemDetails
                     ' voucher type set for this tab's voucher type, and only the first settings
                     ' row is used.
                     Common.DefaultTransactionToOpen_Id = .Rows(.CurrentCellAddress.Y).Cells("Item #").Value
-                    Dim dataSet = MyDataSet("select Item_VoucherTypeId from vouchertype_trans where vouchertype_id=" & Tab_History.SelectedTab.Name, "vouchertype_trans")
+                    Dim dataSet = MyDataSet("select Item_VoucherTypeId from vouchertype_trans where company_id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & Tab_History.SelectedTab.Name, "vouchertype_trans")
                     If dataSet.Tables(0).Rows.Count > 0 Then
                         Common.Open_Voucher(dataSet.Tables(0).Rows(0).Item("Item_VoucherTypeId"))
                     End If
