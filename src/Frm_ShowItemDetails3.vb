@@ -199,6 +199,7 @@ Public Class Frm_ShowItemDetails3
                 DetailLinked_VoucherTypeId = vouchertype_dr.Item("DetailLinked_VoucherTypeId")
                 TO_Active = vouchertype_dr.Item("TO_Active")                                ' 1 - Yes, 0 - No
                 TO_Editable = vouchertype_dr.Item("TO_Editable")                            ' 1 - Yes, 0 - No
+                FOC_Active = vouchertype_dr.Item("FOC_Active")                              ' 1 - Yes, 0 - No
                 PrintType_Id = vouchertype_dr.Item("PrintType_Id")
                 PaymentTermsVisible = vouchertype_dr.Item("PaymentTermsVisible")            ' 1 - Yes, 0 - No
                 VehicleVisible = vouchertype_dr.Item("VehicleVisible")                    ' 1 - Yes, 0 - No
@@ -214,6 +215,8 @@ Public Class Frm_ShowItemDetails3
                 ItemBalance_Visible = vouchertype_dr.Item("ItemBalance_Visible")            ' 1 - Yes, 0 - No
                 ItemBalanceQtySerial_Load = vouchertype_dr.Item("ItemBalanceQtySerial_Load")    ' 1 - Yes, 0 - No
                 ClipBoard_Enabled = vouchertype_dr.Item("ClipBoard_Enabled")                ' 1 - Yes, 0 - No
+                Packing_Enabled = vouchertype_dr.Item("Packing_Enabled")                    ' 1 - Yes, 0 - No
+                PackingLoose_Enabled = vouchertype_dr.Item("PackingLoose_Enabled")          ' 1 - Yes, 0 - No
                 Picture_Enabled = vouchertype_dr.Item("Picture_Enabled")                    ' 1 - Yes, 0 - No
                 Description_Enabled = vouchertype_dr.Item("Description_Enabled")                    ' 1 - Yes, 0 - No
 
@@ -369,6 +372,8 @@ Public Class Frm_ShowItemDetails3
                 ' These fields are String, so a NULL caption column raises a cast error here.
                 DiscPrice_Caption = items_dr.Item("DiscPrice_Caption")
                 RetailPrice_Caption = items_dr.Item("RetailPrice_Caption")
+                DiscPricePerPack_Caption = items_dr.Item("DiscPricePerPack_Caption")
+                DiscPricePerPiece_Caption = items_dr.Item("DiscPricePerPiece_Caption")
                 Barcode_Caption = items_dr.Item("BarcodePerPiece_Caption")
                 Weight_Caption = items_dr.Item("Weight_Caption")
                 items_dr = Nothing
@@ -628,9 +633,11 @@ Public Class Frm_ShowItemDetails3
             row.Cells(Grd.Columns("Item / Product Name").Index).Value = ItemName
             row.Cells(Grd.Columns("Particulars/Description").Index).Value = dr.Item("Line_Remarks")
             row.Cells(Grd.Columns(SerialNumber_Caption).Index).Value = dr.Item("serial")
-            ' attrib1 is parsed as a date on every line, whether or not its column is visible.
-            ' Each line must therefore carry a parseable value there, or the load throws.
-            row.Cells(Grd.Columns(Attrib1_Caption).Index).Value = Date.Parse(dr.Item("attrib1")).ToString("MMM dd, yyyy")
+            ' attrib1 is parsed as a date on every line that has a value there, whether or not its
+            ' column is visible. A non-empty value must therefore be parseable, or the load throws.
+            If Not IsDBNull(dr.Item("attrib1")) AndAlso Len(dr.Item("attrib1").ToString()) > 0 Then
+                row.Cells(Grd.Columns(Attrib1_Caption).Index).Value = Date.Parse(dr.Item("attrib1")).ToString("MMM dd, yyyy")
+            End If
             row.Cells(Grd.Columns(Attrib2_Caption).Index).Value = dr.Item("attrib2")
             row.Cells(Grd.Columns(Attrib3_Caption).Index).Value = dr.Item("attrib3")
             row.Cells(Grd.Columns(Attrib4_Caption).Index).Value = dr.Item("attrib4")
