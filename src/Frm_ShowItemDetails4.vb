@@ -262,8 +262,8 @@ Public Class Frm_ShowItemDetails4
             AddHandler DGV.CellDoubleClick, AddressOf ToolStripButton1_Click
             Dim DettailDataS As DataSet
             DettailDataS = Common.MyDataSet("select * from vouchertype_trans where company_id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & MasterDataS.Tables(0).Rows(I).Item("v_id"), "vouchertype_trans")
-            ' If several rows match, the last row's values win. If none match, the fields keep the
-            ' previous tab's values.
+            ' If several rows match, the last row's values win. If none match, the voucher type
+            ' gets no tab.
             For J As Integer = 0 To DettailDataS.Tables(0).Rows.Count - 1
                 With DettailDataS.Tables(0).Rows(J)
                     Serialized_Inventory = SourceForm.Serialized_Inventory
@@ -312,6 +312,7 @@ Public Class Frm_ShowItemDetails4
                     Middleman_Caption = .Item("Middleman_Caption")
                     Representative_caption = .Item("Representative_caption")
                     Inline_Editing = .Item("Inline_Editing")
+                    FOC_Active = .Item("FOC_Active")
                     AddByCategory_Visible = .Item("AddByCategory_Visible")
                     AutoRefreshAfterDataManipulation = .Item("AutoRefreshAfterDataManipulation")
                     CurrencyVoucherType_Id = .Item("CurrencyVoucherType_Id")
@@ -405,6 +406,10 @@ Public Class Frm_ShowItemDetails4
                     PartyId_Visible = .Item("PartyId_Visible")
                 End With
             Next
+            If DettailDataS.Tables(0).Rows.Count = 0 Then
+                Tab_History.TabPages.RemoveByKey(CStr(MasterDataS.Tables(0).Rows(I).Item("v_id").ToString))
+                Continue For
+            End If
             ' Item_VoucherTypeId goes inside IN (...), so it may hold one id or a comma-separated
             ' list. It must be set by the loop above.
             Dim DtsItemParameters As DataSet = Common.MyDataSet("select * from vouchertype_item where company_id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Item_VoucherTypeId & ")", "vouchertype_item")
@@ -642,9 +647,14 @@ Public Class Frm_ShowItemDetails4
                 Row.Cells(Grd.Columns("Item / Product Name").Index).Value = Item_Name
                 Row.Cells(Grd.Columns("Particulars/Description").Index).Value = .Item("Line_Remarks")
                 Row.Cells(Grd.Columns(SerialNumber_Caption).Index).Value = .Item("serial")
-                ' attrib1 is parsed as a date. A value that CStr or DateTime.Parse rejects stops
-                ' the fill with an exception.
-                Row.Cells(Grd.Columns(Attrib1_Caption).Index).Value = DateTime.Parse(CStr(.Item("attrib1"))).ToString("MMM dd, yyyy")
+                ' attrib1 is shown as a date when it parses as one; otherwise it is shown as
+                ' stored.
+                Dim Attrib1_Date As DateTime
+                If DateTime.TryParse(Convert.ToString(.Item("attrib1")), Attrib1_Date) Then
+                    Row.Cells(Grd.Columns(Attrib1_Caption).Index).Value = Attrib1_Date.ToString("MMM dd, yyyy")
+                Else
+                    Row.Cells(Grd.Columns(Attrib1_Caption).Index).Value = .Item("attrib1")
+                End If
                 Row.Cells(Grd.Columns(Attrib2_Caption).Index).Value = .Item("attrib2")
                 Row.Cells(Grd.Columns(Attrib3_Caption).Index).Value = .Item("attrib3")
                 Row.Cells(Grd.Columns(Attrib4_Caption).Index).Value = .Item("attrib4")
