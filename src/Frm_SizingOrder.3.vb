@@ -13,8 +13,8 @@ Partial Public Class Frm_SizingOrder
             If ds.Tables(0).Rows.Count > 0 Then
                 SlcMultiCombo_Customer.MyId = ds.Tables(0).Rows(0).Item("id")
                 SlcMultiCombo_Customer.MyText = ds.Tables(0).Rows(0).Item("name")
-                Txt_CustomerCellNo.Text = ds.Tables(0).Rows(0).Item("Contact")
-                Txt_CustomerDetail.Text = ds.Tables(0).Rows(0).Item("Address")
+                Txt_CustomerCellNo.Text = ds.Tables(0).Rows(0).Item("Contact").ToString()
+                Txt_CustomerDetail.Text = ds.Tables(0).Rows(0).Item("Address").ToString()
             Else
                 SlcMultiCombo_Customer.MyId = ""
                 SlcMultiCombo_Customer.MyText = ""
@@ -48,7 +48,7 @@ Partial Public Class Frm_SizingOrder
         'move control
         If dragging Then
             Cmd_MoveFlpMaster.Location = New Point(Cmd_MoveFlpMaster.Location.X + e.X - beginX, Cmd_MoveFlpMaster.Location.Y + e.Y - beginY)
-            Flp_Master.Location = New Point(Cmd_MoveFlpMaster.Location.X + e.X - beginX + Cmd_MoveFlpMaster.Width, Cmd_MoveFlpMaster.Location.Y + e.Y - beginY + Cmd_MoveFlpMaster.Height)
+            Flp_Master.Location = New Point(Cmd_MoveFlpMaster.Location.X + Cmd_MoveFlpMaster.Width, Cmd_MoveFlpMaster.Location.Y + Cmd_MoveFlpMaster.Height)
             ULabelX1.Location = Flp_Master.Location
             Cmd_ResizeFlpMaster.Left = Flp_Master.Left + Flp_Master.Width - 0
             Cmd_ResizeFlpMaster.Top = Flp_Master.Top + Flp_Master.Height - 0
@@ -81,7 +81,7 @@ Partial Public Class Frm_SizingOrder
         'move control
         If dragging Then
             Cmd_ResizeFlpMaster.Location = New Point(Cmd_ResizeFlpMaster.Location.X + e.X - beginX, Cmd_ResizeFlpMaster.Location.Y + e.Y - beginY)
-            Flp_Master.Size = New Size(Cmd_ResizeFlpMaster.Location.X + e.X - beginX - Flp_Master.Left, Cmd_ResizeFlpMaster.Location.Y + e.Y - beginY - Flp_Master.Top)
+            Flp_Master.Size = New Size(Cmd_ResizeFlpMaster.Location.X - Flp_Master.Left, Cmd_ResizeFlpMaster.Location.Y - Flp_Master.Top)
             Refresh()
         End If
     End Sub
