@@ -209,6 +209,7 @@ Partial Public Class Frm_Subscribables
                 AddCommand.Parameters.AddWithValue("@companies_id", Tb_CmbCompany.SelectedValue)
                 AddCommand.Parameters.AddWithValue("@subscribable_coaid", SlcMultiCombo_SubscriptionCoaId.MyId)
                 AddCommand.ExecuteNonQuery()
+                ds_subscribables.Reset()
                 da_subscribables.SelectCommand = sqlCmd_subscribables
                 da_subscribables.Fill(ds_subscribables, "subscribables")
                 ' The position moves to the last row of the refilled table, and the form then
