@@ -16,6 +16,7 @@ Partial Public Class Frm_Subscription
             Dt_subscription.Focus()
             Exit Sub
         End If
+        Dim OldCustomerId As String = ""
         Select Case AddorEdit
             Case "Add"
                 Txt_Id.Text = NextAvailableID("subscription_m", "subscriptionm_id", "")
@@ -72,6 +73,9 @@ Partial Public Class Frm_Subscription
                 RowPosition = ds_subscription.Tables(0).Rows.Count - 1
             Case "Edit"
                 'Update master data
+                Dim sqlCmd_OldCustomer As New MySqlCommand("select Customer_id from subscription_m where subscriptionm_id = @subscriptionm_id", conn)
+                sqlCmd_OldCustomer.Parameters.AddWithValue("@subscriptionm_id", Txt_Id.Text)
+                OldCustomerId = Convert.ToString(sqlCmd_OldCustomer.ExecuteScalar)
 
                 Dim sqlCmd As New MySqlCommand("update subscription_m set currency_id=" & Cmb_Currency.SelectedValue & ", vouchertype_id=(" & Me.Tag & "), letterhead_id=" & _
                     Cmb_LetterHead.SelectedValue & ", location_id=" & Cmb_Location.SelectedValue & _
@@ -171,6 +175,15 @@ Partial Public Class Frm_Subscription
         _pFromDate.Value = MySqlDateTime(YearFromDate)
         _pUpToDate.Value = MySqlDateTime(YearToDate)
         sql_InvTransaction.ExecuteNonQuery()
+        If OldCustomerId <> "" AndAlso OldCustomerId <> Convert.ToString(SlcMultiCombo_Customer.MyId) Then
+            sqlCmd_duedates = New MySqlCommand("delete from subscription_duedates where customer_id=@customer_id", conn)
+            sqlCmd_duedates.Parameters.AddWithValue("@customer_id", OldCustomerId)
+            sqlCmd_duedates.ExecuteNonQuery()
+            sqlcmd_coaId = New MySqlCommand("select customer_coaid from customers where customer_id=@customer_id", conn)
+            sqlcmd_coaId.Parameters.AddWithValue("@customer_id", OldCustomerId)
+            _pCoaId.Value = sqlcmd_coaId.ExecuteScalar
+            sql_InvTransaction.ExecuteNonQuery()
+        End If
         Fill_All(RowPosition)
         SetRecordStatus("lock")
         AddorEdit = ""

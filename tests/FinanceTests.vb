@@ -1069,6 +1069,31 @@ Public Class FinanceTests
         Assert.Contains("MSG: Item deleted successfully", Output)
         Assert.Equal(M, CLng(Scalar("select max(subscriptionm_id) from subscription_m")))
     End Sub
+    ' A saved subscription moved to another customer, its last line deleted: the first customer keeps no due dates of it.
+    Public Shared Sub SubscriptionMoveScenario()
+        Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
+        F.Fill_Master(CLng(Scalar("select max(subscriptionm_id) from subscription_m where remarks='Beta services'")), 0, 0, 0)
+        Console.WriteLine("OPENED: " & F.Txt_Id.Text)
+        F.Tb_Edit.PerformClick() : Pump()
+        F.SlcMultiCombo_Customer.MyId = Party("Customer Alpha") : F.SlcMultiCombo_Customer.MyText = "Customer Alpha"
+        F.Grd_Subscription.Rows(2).Cells(F.Grd_Subscription.ColumnCount - 1).Value = 2 ' Detail_EditStatus.Deleted
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub SubscriptionMovedToAnotherCustomerLeavesTheFirstNoDueDates()
+        Dim M As Long = MakeSubscription()
+        Try
+            Scalar("update subscription_m set Owner_Id=(select user_id from users where user_name='admin') where subscriptionm_id=@p0; call proc_AccSubscriptionTransCoa((select customer_coaid from customers where customer_id=@p1), '2026-01-01', '2026-12-31')", M, Party("Customer Beta"))
+            Dim Lines As String = CStr(Scalar("select group_concat(subscriptiond_id) from subscription_d where subscriptionm_id=@p0", M))
+            Dim Output As String = Run("login", "admin", "admin", "open", "Subscriptions", "call", "FinanceTests.SubscriptionMoveScenario", "quit")
+            Assert.Contains("OPENED: " & M, Output)
+            Assert.Equal(CLng(Party("Customer Alpha")), CLng(Scalar("select customer_id from subscription_m where subscriptionm_id=@p0", M)))
+            Assert.Equal(0L, CLng(Scalar("select count(*) from subscription_duedates where customer_id=@p1 and find_in_set(subscriptiond_id, @p0)", Lines, Party("Customer Beta"))))
+        Finally
+            Scalar("delete from subscription_duedates where subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0) or customer_id=@p1 and subscriptiond_id not in (select subscriptiond_id from subscription_d); delete from subscription_d where subscriptionm_id=@p0; delete from subscription_m where subscriptionm_id=@p0", M, Party("Customer Beta"))
+        End Try
+    End Sub
     ' --- closure screens (issue 14, job 2) ---
     Public Shared Sub MonthlyClosureScenario()
         Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtension = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtension)()
