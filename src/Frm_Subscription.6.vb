@@ -144,13 +144,12 @@ Partial Public Class Frm_Subscription
             MsgBox("Dont have enough rights", MsgBoxStyle.Critical)
             Exit Sub
         Else
-
+            MsgBox("Sent to SMS Queue", MsgBoxStyle.OkOnly)
 
         End If
     End Sub
     Private Sub Tb_SMS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         SMSq()
-        MsgBox("Sent to SMS Queue", MsgBoxStyle.OkOnly)
     End Sub
     Private Sub SlcMultiCombo_Customer_AfterSelectEvent() Handles SlcMultiCombo_Customer.AfterSelectEvent
         Txt_CustId.Text = SlcMultiCombo_Customer.SelectedRow("Id")
