@@ -5,13 +5,17 @@ Public Class Frm_SubscriptionClosureAndExtension
         fill_fiscalyear()
     End Sub
     Private Sub fill_fiscalyear()
-        ' The list is refilled each time it opens, and the reset leaves it with nothing chosen.
+        ' The list is refilled each time it opens, and the earlier choice is kept.
+        Dim sel As Object = Cmb_FiscalYear.SelectedValue
         Common.FillComboBox(Cmb_FiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", "fiscalyear.fiscalyear_name", "", "")
         Cmb_FiscalYear.SelectedIndex = -1
+        If sel IsNot Nothing Then Cmb_FiscalYear.SelectedValue = sel
     End Sub
     Private Sub fill_Companies()
+        Dim sel As Object = Cmb_Company.SelectedValue
         Common.FillComboBox(Cmb_Company, "companies", "companies.companies_id", "companies.companies_name", "", "")
         Cmb_Company.SelectedIndex = -1
+        If sel IsNot Nothing Then Cmb_Company.SelectedValue = sel
     End Sub
 
     Private Sub Cmb_Company_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Company.DropDown
@@ -82,6 +86,7 @@ Public Class Frm_SubscriptionClosureAndExtension
         v_AddTorate = cmd.Parameters.Add("V_AddToRate", MySqlDbType.Decimal)
 
         ' SelectedValue is Nothing when a list has no selection.
+        Try
         v_Company_Id.Value = Cmb_Company.SelectedValue
         v_FiscalYear_Id.Value = Cmb_FiscalYear.SelectedValue
         v_Subscribable_Id.Value = Cmb_Subscribables.SelectedValue
@@ -90,6 +95,11 @@ Public Class Frm_SubscriptionClosureAndExtension
         v_ExtendUpto_Dated.Value = MySqlDateTime(Dt_ExtendUpto.Value)
         v_AddTorate.value = Txt_AddToRate.Text
         cmd.ExecuteNonQuery()
+        Catch ex As Exception
+            Cursor = Cursors.Arrow
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
+        End Try
 
         Cursor = Cursors.Arrow
         MsgBox("Finished Successfully", MsgBoxStyle.Information)
