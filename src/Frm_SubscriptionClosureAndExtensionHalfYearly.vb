@@ -7,16 +7,20 @@ Public Class Frm_SubscriptionClosureAndExtensionHalfYearly
 
 
     Private Sub fill_fiscalyear()
+        Dim PrevFiscalYear As Object = Cmb_FiscalYear.SelectedValue
         Common.FillComboBox(Cmb_FiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", _
                            "fiscalyear.fiscalyear_name", "", "")
-        ' Clearing the index means that reopening the list drops the previous choice.
+        ' Refilling keeps any earlier choice; on Load, the default is selected afterwards.
         Cmb_FiscalYear.SelectedIndex = -1
+        If PrevFiscalYear IsNot Nothing Then Cmb_FiscalYear.SelectedValue = PrevFiscalYear
     End Sub
 
     Private Sub fill_Companies()
+        Dim PrevCompany As Object = Cmb_Company.SelectedValue
         Common.FillComboBox(Cmb_Company, "companies", "companies.companies_id", _
                               "companies.companies_name", "", "")
         Cmb_Company.SelectedIndex = -1
+        If PrevCompany IsNot Nothing Then Cmb_Company.SelectedValue = PrevCompany
     End Sub
 
     Private Sub Cmb_Company_DropDown(ByVal sender As Object, ByVal e As EventArgs) Handles Cmb_Company.DropDown

@@ -6,13 +6,17 @@ Public Class Frm_SubscriptionClosureAndExtensionYearly
         fill_fiscalyear()
     End Sub
     Private Sub fill_fiscalyear()
+        Dim PrevFiscalYear As Object = Cmb_FiscalYear.SelectedValue
         FillComboBox(Cmb_FiscalYear, "fiscalyear", "fiscalyear.fiscalyear_id", "fiscalyear.fiscalyear_name", "", "")
-        ' Refilling clears the selection; Load then reselects the default.
+        ' Refilling keeps any earlier selection; on Load, the default is selected afterwards.
         Cmb_FiscalYear.SelectedIndex = -1
+        If PrevFiscalYear IsNot Nothing Then Cmb_FiscalYear.SelectedValue = PrevFiscalYear
     End Sub
     Private Sub fill_Companies()
+        Dim PrevCompany As Object = Cmb_Company.SelectedValue
         FillComboBox(Cmb_Company, "companies", "companies.companies_id", "companies.companies_name", "", "")
         Cmb_Company.SelectedIndex = -1
+        If PrevCompany IsNot Nothing Then Cmb_Company.SelectedValue = PrevCompany
     End Sub
 
     Private Sub Cmb_Company_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Cmb_Company.DropDown
