@@ -212,7 +212,8 @@ Partial Public Class Frm_Subscription
         Cmd_ShowPartyLedger.Enabled = True
     End Sub
 
-    Private Sub TabPage3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tab_List.Click
+    Private Sub TabPage3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tab_List.Click, Tab_Main.SelectedIndexChanged
+        If Tab_Main.SelectedTab IsNot Tab_List Then Exit Sub
         Dim SQLCmdR = New MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@UserName) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
         SQLCmdR.Parameters.AddWithValue("@UserName", Connect_to_Application.Txt_Id.Text)
         'Search Right
