@@ -34,8 +34,8 @@ Partial Public Class Frm_Subscription
         ' The copy is dated now, not with the source subscription's date.
         Dt_subscription.Value = Now
         Txt_Ref.Text = Old_DataSet.Tables(0).Rows(0)("ref_no").ToString
-        SlcMultiCombo_Customer.MyId = Old_DataSet.Tables(0).Rows(0)("Customer_id")
-        SlcMultiCombo_Customer.MyText = Old_DataSet.Tables(0).Rows(0)("Customer_name")
+        SlcMultiCombo_Customer.MyId = Old_DataSet.Tables(0).Rows(0)("Customer_id").ToString
+        SlcMultiCombo_Customer.MyText = Old_DataSet.Tables(0).Rows(0)("Customer_name").ToString
         Lbl_CustomerCellNo.Text = Old_DataSet.Tables(0).Rows(0)("Customer_cellno").ToString
         lbl_CustomerDetail.Text = Old_DataSet.Tables(0).Rows(0)("Customer_address").ToString
         Lbl_CustType.Text = IIf(IsDBNull(Old_DataSet.Tables(0).Rows(0)("customertype_name")), "", Old_DataSet.Tables(0).Rows(0)("customertype_name"))
