@@ -281,8 +281,12 @@ Partial Public Class Frm_TransactionAllowance
         End If
         Dim findid As Integer
         ' Convert.ToInt32 on a Decimal rounds half to even, so 2.5 finds 2 and 3.5 finds 4, and a
-        ' value beyond the Integer range throws OverflowException.
-        findid = Convert.ToInt32(MyConvertToDecimal(InputBox("Enter " & Me.Lbl_FormCaption.Text & " to find")))
+        ' value beyond the Integer range is treated as 0.
+        Try
+            findid = Convert.ToInt32(MyConvertToDecimal(InputBox("Enter " & Me.Lbl_FormCaption.Text & " to find")))
+        Catch ex As OverflowException
+            findid = 0
+        End Try
         ' A result of 0 skips the lookup.
         If findid <> 0 Then
             ' The id is passed as the third argument, with position 0.
