@@ -65,7 +65,7 @@ Partial Public Class Frm_HotelService_Trans
                                      IIf(Dt_CheckoutTo.Checked, " and hotelroom_trans.Stay_Upto <= '" & Common.MySqlDateTime(Dt_CheckoutTo.Value) & "'", "")
         ' The "where true" lets every optional filter in Where_Clause begin with " and", whichever
         ' of them are present.
-        Dim Cmd As New MySqlCommand(OrderBy & " where true " & Where_Clause & " order by Dated", conn)
+        Dim Cmd As New MySqlCommand(OrderBy & " where true " & Where_Clause & " order by hotelroom_trans.Dated", conn)
         ' All four parameters are always added, even when their filter is left out of the SQL. The
         ' LIKE values are wrapped in % so the code and guest match anywhere in the field.
         Cmd.Parameters.AddWithValue("@IdFrom", Txt_IdFrom.Text)
@@ -135,31 +135,31 @@ Partial Public Class Frm_HotelService_Trans
         ' while case 1 uses the colored ones.
         Select Case PrintType_Id
             Case 1
-                ' The default answer 2 preselects the guest copy. A numeric answer other than 1 or
+                ' The default answer 2 preselects the guest copy. Any answer other than 1 or
                 ' 2 ends without printing.
                 Sale_AnsW = InputBox("1 = Agent Copy" & vbNewLine & "2 = Guest Copy", "Print Options", 2)
                 Select Case Sale_AnsW
-                    Case 1
+                    Case "1"
                         ReportTable_DSet = New Dsr_HotelService_Sale_Agent_Colored
-                    Case 2
+                    Case "2"
                         ReportTable_DSet = New Dsr_HotelService_Sale_Guest_Colored
                     Case Else : Exit Sub
                 End Select
             Case 2
                 purchase_AnsW = InputBox("1 = Agent Copy" & vbNewLine & "2 = Guest Copy", "Print Options", 2)
                 Select Case purchase_AnsW
-                    Case 1
+                    Case "1"
                         ReportTable_DSet = New Dsr_HotelService_Purchase_Agent
-                    Case 2
+                    Case "2"
                         ReportTable_DSet = New Dsr_HotelService_Purchase_Guest
                     Case Else : Exit Sub
                 End Select
             Case 3
                 SaleReturn_AnsW = InputBox("1 = Agent Copy" & vbNewLine & "2 = Guest Copy", "Print Options", 2)
                 Select Case SaleReturn_AnsW
-                    Case 1
+                    Case "1"
                         ReportTable_DSet = New Dsr_HotelService_Sale_Agent
-                    Case 2
+                    Case "2"
                         ReportTable_DSet = New Dsr_HotelService_Sale_Guest
                     Case Else : Exit Sub
                 End Select

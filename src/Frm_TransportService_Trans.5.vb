@@ -56,7 +56,7 @@ Partial Public Class Frm_TransportService_Trans
 
 
         ' "where true" lets qry_search add its clauses without tracking which one comes first.
-        Dim qry As New MySqlCommand(qry_Main & " where true " & qry_search & " order by Dated", conn)
+        Dim qry As New MySqlCommand(qry_Main & " where true " & qry_search & " order by hotelroom_trans.Dated", conn)
         ' All six parameters are always bound, but the SQL names each one only when its text box
         ' is not empty.
         qry.Parameters.AddWithValue("@IdFrom", Txt_IdFrom.Text)
@@ -130,9 +130,9 @@ Partial Public Class Frm_TransportService_Trans
                 Select Case input
                     ' Only the answers 1 and 2 open a report. The default answer 0 leaves without
                     ' printing.
-                    Case 1
+                    Case "1"
                         report_name = New Dsr_TransportService_Sale_Agent
-                    Case 2
+                    Case "2"
                         report_name = New Dsr_TransportService_Sale_Guest
                     Case Else
                         Exit Sub
