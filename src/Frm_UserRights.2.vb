@@ -301,6 +301,7 @@ LogError:
             Case vbRetry
                 Resume
             Case vbCancel
+                Tvw_COA.Enabled = True
         End Select
     End Sub
 End Class
