@@ -114,7 +114,7 @@ Partial Public Class Frm_UserRights
             End If
             ' If the tree still has a selection after the removal, the form is reloaded for that
             ' node through AfterSelect.
-            Me.Tvw_COA.SelectedNode.Remove()
+            If Not Me.Tvw_COA.SelectedNode Is Nothing Then Me.Tvw_COA.SelectedNode.Remove()
             If Not Tvw_COA.SelectedNode Is Nothing Then
                 Me.Tvw_COA.Focus()
                 Tvw_COA_AfterSelect(Me, Nothing)
@@ -213,6 +213,7 @@ ErrHandler:
             ' the dialog closes.
             If AddorEdit = "Add" Then Grd_Rights.Rows(cp.Y).Cells(Grd_Rights.ColumnCount - 1).Value = Detail_EditStatus.Inserted
         End With
+        FrmNew.Dispose()
 
     End Sub
 
