@@ -154,7 +154,7 @@ Partial Public Class Frm_UserRights
         ' DeliveryRoute_VouchertypeId is an Integer field, so until it is assigned the query
         ' filters on vouchertype_id 0.
         Dim command As MySqlCommand = New MySqlCommand("SELECT customer_type.customertype_id as Id, customer_type.customertype_name as Name " &
-                                                                       "FROM customer_type where customer_type.company_id=" & SlcMultiCombo_Company.MyId & " and customer_type.fiscalyear_id=" & SlcMultiCombo_FiscalYear.MyId & " and customer_type.vouchertype_id=" & DeliveryRoute_VouchertypeId & IIf(SlcMultiCombo_DeductionBook.MyId = "", "", " and customer_type.customertype_name like @SearchText "), Common.conn)
+                                                                       "FROM customer_type where customer_type.company_id=" & SlcMultiCombo_Company.MyId & " and customer_type.fiscalyear_id=" & SlcMultiCombo_FiscalYear.MyId & " and customer_type.vouchertype_id=" & DeliveryRoute_VouchertypeId & IIf(SlcMultiCombo_DeliveryRoutes.MyText = "", "", " and customer_type.customertype_name like @SearchText "), Common.conn)
         command.Parameters.AddWithValue("@SearchText", "%" & Replace(SlcMultiCombo_DeliveryRoutes.MyText, "'", "") & "%")
         Dim table As DataTable = New DataTable
         Dim da As MySqlDataAdapter = New MySqlDataAdapter
