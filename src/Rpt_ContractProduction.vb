@@ -44,6 +44,7 @@ Public Class Rpt_ContractProduction
         rights.Parameters.AddWithValue("@user_name", Connect_to_Application.Txt_Id.Text)
         Dim MyUser_has_rights As Integer = rights.ExecuteScalar
         If MyUser_has_rights = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
+        Setup_VoucherType()
         sender.Enabled = False
         ' Dispatch goes by control name, so renaming either button in the designer stops its
         ' report from running.
@@ -274,7 +275,7 @@ Public Class Rpt_ContractProduction
                 Dim MyValue As String = ""
                 If Ds_setup.Tables(0).Rows.Count > 0 Then
                     Dim dr1 As DataRow = Ds_setup.Tables(0).Rows(0)
-                    MyValue = dr1.Item(dr("Field"))
+                    If Not IsDBNull(dr1.Item(dr("Field"))) Then MyValue = dr1.Item(dr("Field"))
                 End If
                 Grd_Setup.Rows.Add(dr("Field"), MyValue)
                 dr = Nothing
