@@ -148,6 +148,7 @@ Public Class Rpt_PnL_Poultry
             cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
             Dt_To.Value = cmd.ExecuteScalar
             MyFiscalyear_id = Cmb_FiscalYear.SelectedValue
+            Setup_VoucherType()
         End If
     End Sub
     Private Sub Cmd_ShowMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_ShowMenu.Click
@@ -215,7 +216,7 @@ Public Class Rpt_PnL_Poultry
                 With DS_Fields.Tables(0).Rows(i)
                     Dim FieldValue As String = ""
                     If DS_Values.Tables(0).Rows.Count > 0 Then
-                        FieldValue = DS_Values.Tables(0).Rows(0).Item(.Item("Field"))
+                        FieldValue = DS_Values.Tables(0).Rows(0).Item(.Item("Field")).ToString()
                     End If
                     Grd_Setup.Rows.Add(.Item("Field"), FieldValue)
                 End With
@@ -275,6 +276,7 @@ Public Class Rpt_PnL_Poultry
     Private Sub Cmb_Companies_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmb_Companies.SelectedIndexChanged
         If IsNumeric(Cmb_Companies.SelectedValue) Then
             MyCompanies_id = Cmb_Companies.SelectedValue
+            Setup_VoucherType()
         End If
 
     End Sub
