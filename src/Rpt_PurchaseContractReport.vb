@@ -127,8 +127,9 @@ Public Class Rpt_PurchaseContractReport
                                & "vouchertype_id in (" & baseTrans_VoucherType_Id & ") and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and company_id=" & Cmb_Companies.SelectedValue, "vouchertype_contract")
         If dsTrans_Category.Tables(0).Rows.Count > 0 Then
             Dim i4 As Integer
+            Party_VoucherTypeId = ""
             For i4 = 0 To dsTrans_Category.Tables(0).Rows.Count - 1
-                Party_VoucherTypeId = dsTrans_Category.Tables(0).Rows(0).Item("Party_VoucherTypeId")
+                Party_VoucherTypeId = Party_VoucherTypeId & IIf(i4 = 0, "", ",") & dsTrans_Category.Tables(0).Rows(i4).Item("Party_VoucherTypeId")
             Next
         End If
     End Sub
@@ -173,6 +174,10 @@ Public Class Rpt_PurchaseContractReport
                 End If
         End Select
 
+        If rpt Is Nothing Then
+            sender.Enabled = True
+            Exit Sub
+        End If
         Dim txtHeading1 As CrystalDecisions.CrystalReports.Engine.TextObject = rpt.ReportDefinition.ReportObjects.Item("Txt_Heading1")
         txtHeading1.Text = Text & " - " & Replace(sender.text, "&", "")
         Dim str As String
