@@ -151,6 +151,11 @@ Public Class Rpt_RepairOrderReport
                 End Select
         End Select
 
+        If RepObject Is Nothing Then
+            sender.Enabled = True
+            Exit Sub
+        End If
+
         CType(RepObject.ReportDefinition.ReportObjects.Item("Txt_Heading1"), TextObject).Text = Me.Text & " - " & Replace(sender.text, "&", "")
 
         Dim MyCriteriaText As String = ""
