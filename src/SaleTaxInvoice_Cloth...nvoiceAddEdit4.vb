@@ -493,7 +493,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                 Lbl_QtyType.Visible = True
                 Cmb_QtyType.Visible = True
                 Cmb_QtyType.SelectedIndex = 0
-                If TLP_QtyRate.GetPositionFromControl(Cmb_QtyType).Row >= 0 Then TLP_QtyRate.RowStyles(TLP_QtyRate.GetPositionFromControl(Cmb_QtyType).Row).Height = 0
+                If TLP_QtyRate.GetPositionFromControl(Cmb_QtyType).Row >= 0 Then TLP_QtyRate.RowStyles(TLP_QtyRate.GetPositionFromControl(Cmb_QtyType).Row).Height = 27
             Else
                 Lbl_QtyType.Visible = False
                 Cmb_QtyType.Visible = False
@@ -756,7 +756,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
                     LockTextbox(Txt_Disc2Percent)
                     LockTextbox(Txt_Disc2Value)
                     LockTextbox(Txt_TaxPercent)
-                    LockTextbox(Lbl_TaxValue)
+                    LockTextbox(Txt_TaxValue)
                     LockTextbox(Txt_TaxByWeightMultiplier)
                     LockTextbox(Txt_TaxByWeightValue)
                     LockTextbox(Txt_TaxByCountMultiplier)
