@@ -16,15 +16,17 @@ Public Class WinsockFileTransfer
         Next
     End Sub
     Sub dispose()
-        sock.Shutdown(SocketShutdown.Both)
-        sock.Close()
+        If sock IsNot Nothing Then
+            If sock.Connected Then sock.Shutdown(SocketShutdown.Both)
+            sock.Close()
+        End If
     End Sub
     Sub SendFile(ByVal fileName As String, ByVal TargetIP As String)
+        Dim clientSock As Socket = Nothing
         Try
             Dim clientEnd As IPEndPoint
-            Dim clientSock As Socket
             Dim ipHostInfo() As IPAddress = Dns.GetHostAddresses(TargetIP)
-            clientEnd = New IPEndPoint(ipHostInfo(0), 5656)
+            clientEnd = New IPEndPoint(ipHostInfo(0), Port)
             clientSock = New Socket(AddressFamily.InterNetwork, SocketType.Stream, ProtocolType.IP)
             Dim folder As String = ""
             fileName = fileName.Replace("\", "/")
@@ -68,6 +70,8 @@ Public Class WinsockFileTransfer
             Else
                 curMsg = "File Sending fail." & ex.Message
             End If
+        Finally
+            If clientSock IsNot Nothing Then clientSock.Close()
         End Try
     End Sub
 
@@ -77,13 +81,14 @@ Public Class WinsockFileTransfer
         sock.Bind(ipEnd)
 
         Me.backgroundWorker1.WorkerReportsProgress = True
-        If SaveInFolder.Length > 0 Then
+        AddHandler backgroundWorker1.DoWork, AddressOf backgroundWorker1_DoWork
+        AddHandler backgroundWorker1.RunWorkerCompleted, AddressOf backgroundWorker1_RunWorkerCompleted
+        AddHandler backgroundWorker1.ProgressChanged, AddressOf backgroundWorker1_ProgressChanged
+        If SaveInFolder IsNot Nothing AndAlso SaveInFolder.Length > 0 Then
             backgroundWorker1.RunWorkerAsync()
         Else
             MessageBox.Show("Please select file receiving path")
         End If
-        AddHandler backgroundWorker1.DoWork, AddressOf backgroundWorker1_DoWork
-        AddHandler backgroundWorker1.RunWorkerCompleted, AddressOf backgroundWorker1_RunWorkerCompleted
     End Sub
 
     Private backgroundWorker1 As New System.ComponentModel.BackgroundWorker
@@ -95,21 +100,31 @@ Public Class WinsockFileTransfer
             backgroundWorker1.RunWorkerAsync()
         End If
     End Sub
+    Private Sub backgroundWorker1_ProgressChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ProgressChangedEventArgs)
+        mdiMain.Lst_Alerts.Items.Insert(0, CStr(e.UserState))
+    End Sub
     Private Sub StartIteratingReceivingServer(ByVal ReceiveAtFolder As String)
+        Dim clientSock As Socket = Nothing
+        Dim bWrite As BinaryWriter = Nothing
         Try
             curMsg = "Starting..."
             sock.Listen(100)
             curMsg = "Running and waiting to receive file."
-            mdiMain.Lst_Alerts.Items.Insert(0, curMsg & "-" & Now)
+            backgroundWorker1.ReportProgress(0, curMsg & "-" & Now)
 
-            Dim clientSock As Socket = sock.Accept()
+            clientSock = sock.Accept()
 
             Dim clientData(1024 * 5000 - 1) As Byte
 
-            Dim receivedBytesLen As Integer = clientSock.Receive(clientData)
+            Dim receivedBytesLen As Integer = 0
+            Dim readLen As Integer
+            Do
+                readLen = clientSock.Receive(clientData, receivedBytesLen, clientData.Length - receivedBytesLen, SocketFlags.None)
+                receivedBytesLen += readLen
+            Loop While readLen > 0 AndAlso receivedBytesLen < clientData.Length
 
             curMsg = "Receiving data..."
-            mdiMain.Lst_Alerts.Items.Insert(0, curMsg & "-" & Now)
+            backgroundWorker1.ReportProgress(0, curMsg & "-" & Now)
 
             Dim fileNameLen As Integer = BitConverter.ToInt32(clientData, 0)
             Dim fileName As String = Path.GetFileName(Text.Encoding.ASCII.GetString(clientData, 4, fileNameLen))
@@ -117,21 +132,24 @@ Public Class WinsockFileTransfer
                 Throw New InvalidDataException("Invalid file name.")
             End If
 
-            Dim bWrite As BinaryWriter = New BinaryWriter(File.Open(Convert.ToString(ReceiveAtFolder & Convert.ToString("/")) & fileName, FileMode.Append))
+            bWrite = New BinaryWriter(File.Open(Convert.ToString(ReceiveAtFolder & Convert.ToString("/")) & fileName, FileMode.Create))
 
             bWrite.Write(clientData, 4 + fileNameLen, receivedBytesLen - 4 - fileNameLen)
 
             curMsg = "Saving file..."
-            mdiMain.Lst_Alerts.Items.Insert(0, curMsg & "-" & Now)
+            backgroundWorker1.ReportProgress(0, curMsg & "-" & Now)
             bWrite.Close()
 
             clientSock.Shutdown(SocketShutdown.Both)
             clientSock.Close()
             curMsg = "Reeived & Saved file; Server Stopped."
-            mdiMain.Lst_Alerts.Items.Insert(0, curMsg & "-" & Now)
+            backgroundWorker1.ReportProgress(0, curMsg & "-" & Now)
         Catch ex As Exception
-            curMsg = "File Receving error."
+            curMsg = "File Receving error." & ex.Message
             MsgBox(curMsg)
+        Finally
+            If bWrite IsNot Nothing Then bWrite.Close()
+            If clientSock IsNot Nothing Then clientSock.Close()
         End Try
     End Sub
 End Class
