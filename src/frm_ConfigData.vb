@@ -65,6 +65,7 @@ Public Class Frm_ConfigData
         End If
         Dim cmd As MySqlCommand
         cmd = Nothing
+        If Tvw_COA.SelectedNode Is Nothing Then Exit Sub
         If (Tvw_COA.SelectedNode.Parent Is Nothing) = False Then
             ' At record level, grid row 0 holds the key column name in cell 0 and the key value in
             ' cell 1, as Fill_All lays it out. After the delete the node is removed and the grid
@@ -98,6 +99,7 @@ Public Class Frm_ConfigData
         End If
         ' With a record node, the editor opens only while the grid has focus and a row is current.
         ' With a table node the call goes to the double-click handler instead.
+        If Tvw_COA.SelectedNode Is Nothing Then Exit Sub
         If (Tvw_COA.SelectedNode.Parent Is Nothing) = False Then
             If Me.DataGridView1.Focused = True Then
                 If Me.DataGridView1.CurrentCellAddress.Y < 0 Then Exit Sub
