@@ -185,7 +185,7 @@ Partial Public Class frm_DataMigrationCore3
                 ' quotes so it drops into the values list as a literal. For example, a
                 ' 300-character serial keeps characters 1 to 255. Because the cut happens before
                 ' escaping, the escaped string can end up longer than 255.
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Serial")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Serial")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib1") <> 999 Then
@@ -200,25 +200,25 @@ Partial Public Class frm_DataMigrationCore3
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib2") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "Attrib2"
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib2")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib2")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib3") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "Attrib3"
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib3")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib3")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib4") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "Attrib4"
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib4")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib4")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib5") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "Attrib5"
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib5")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Attrib5")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("MaxRate") <> 999 Then
@@ -230,7 +230,7 @@ Partial Public Class frm_DataMigrationCore3
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Line_Remarks") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "Line_Remarks"
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Line_Remarks")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Line_Remarks")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Job_SaleTaxdId") <> 999 Then
@@ -358,7 +358,7 @@ Partial Public Class frm_DataMigrationCore3
                 Col(0, Col_count) = "scancode"
                 ' scancode is stored as text, so leading zeros and letters in the cell are kept.
                 ' The same 255-character cut as the other text fields applies.
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("scancode")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("scancode")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Amount") <> 999 Then
@@ -430,7 +430,7 @@ Partial Public Class frm_DataMigrationCore3
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Line_Remarks2") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "Line_Remarks2"
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Line_Remarks2")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Line_Remarks2")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("disc2_percent") <> 999 Then
@@ -588,7 +588,7 @@ Partial Public Class frm_DataMigrationCore3
                 Col(0, Col_count) = "Qty_CPL"
                 ' Qty_CPL goes through the text path, not the decimal one. Its value is quoted,
                 ' and the 255-character limit applies, unlike the other quantity fields.
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Qty_CPL")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("Qty_CPL")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("chamber") <> 999 Then
@@ -606,7 +606,7 @@ Partial Public Class frm_DataMigrationCore3
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("seal") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "seal"
-                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("seal")), "'", "`"), 1, 255)) & "'"
+                Col(1, Col_count) = "'" & MySqlHelper.EscapeString(Mid(Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("seal")) & "", "'", "`"), 1, 255)) & "'"
                 Col_count = Col_count + 1
             End If
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("loading_temperature") <> 999 Then
