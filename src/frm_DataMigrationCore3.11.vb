@@ -216,7 +216,7 @@ Partial Public Class frm_DataMigrationCore3
         NewHeadId = 0
         ' Reuses the first non-postable item of the same category as the head. A "New Head" is
         ' created only when none exists.
-        Ds = MyDataSet("select head_Itemid from items where ispostable=0 and itemscategory_id=" & ItemCategory_Id & " and VoucherType_Id=" & Vouchertype_Id & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue & "", "items")
+        Ds = MyDataSet("select item_id from items where ispostable=0 and itemscategory_id=" & ItemCategory_Id & " and VoucherType_Id=" & Vouchertype_Id & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue & "", "items")
         If Ds.Tables(0).Rows.Count > 0 Then
             NewHeadId = Ds.Tables(0).Rows(0)(0)
         Else
