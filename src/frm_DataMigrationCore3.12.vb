@@ -151,14 +151,14 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_name"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_name")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_name")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_coaid"
             _Arr(1, _Count) = ""
-            _Arr(2, _Count) = Insert_Into_COA(_LedgerAccHead_CoaId, Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_name")), "'", "`"), 1, 255))
+            _Arr(2, _Count) = Insert_Into_COA(_LedgerAccHead_CoaId, Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_name")).ToString(), "'", "`"), 1, 255))
             _Arr(3, _Count) = ""
             _Count += 1
 
@@ -200,28 +200,28 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "ContactPerson"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ContactPerson")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ContactPerson")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_address"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_address")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_address")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "State_Id"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("State_Id")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("State_Id")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "ZipCode"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ZipCode")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ZipCode")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
@@ -235,42 +235,42 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_phone"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_phone")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_phone")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_fax"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_fax")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_fax")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_email"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_email")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_email")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "defa"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("defa")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("defa")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_address1"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_address1")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_address1")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "NTN"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("NTN")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("NTN")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
@@ -291,7 +291,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "LicienceNumber"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("LicienceNumber")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("LicienceNumber")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
@@ -305,14 +305,14 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "ResaleNumber"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ResaleNumber")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ResaleNumber")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_address2"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_address2")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_address2")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
@@ -320,56 +320,56 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Nominee_Name"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_Name")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_Name")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Nominee_CNIC"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_CNIC")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_CNIC")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Nominee_ContactRes"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_ContactRes")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_ContactRes")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Nominee_ContactOff"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_ContactOff")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_ContactOff")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Nominee_Cell"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_Cell")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_Cell")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Nominee_Email"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_Email")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Nominee_Email")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Credit_Limit"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Credit_Limit")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Credit_Limit")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "PrevBalanceInTrans_Visible"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PrevBalanceInTrans_Visible")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PrevBalanceInTrans_Visible")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
@@ -377,63 +377,63 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "shipto_ContactPerson"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_ContactPerson")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_ContactPerson")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "shipto_name"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_name")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_name")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "shipto_address"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_address")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_address")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "ShipTo_State_Id"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ShipTo_State_Id")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ShipTo_State_Id")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "ShipTo_ZipCode"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ShipTo_ZipCode")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ShipTo_ZipCode")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "shipto_cellno"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_cellno")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_cellno")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "shipto_phone"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_phone")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_phone")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "shipto_fax"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_fax")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_fax")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "shipto_email"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_email")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("shipto_email")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -441,7 +441,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "ref"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ref")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("ref")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -449,7 +449,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Lead_Days"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Lead_Days")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Lead_Days")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -457,7 +457,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "OurAccount_Number"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("OurAccount_Number")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("OurAccount_Number")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -465,7 +465,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "TaxJurisdiction_Id"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("TaxJurisdiction_Id")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("TaxJurisdiction_Id")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -473,7 +473,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Print_Header"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Print_Header")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Print_Header")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -481,7 +481,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "SubList_ConnectionString"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_ConnectionString")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_ConnectionString")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -489,7 +489,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "SubList_DbName"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_DbName")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_DbName")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -497,7 +497,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "SubList_TableName"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_TableName")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_TableName")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -505,7 +505,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "SubList_IdFieldName"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_IdFieldName")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_IdFieldName")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -513,7 +513,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "SubList_DetailFieldName"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_DetailFieldName")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_DetailFieldName")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -521,7 +521,7 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "SubList_ServerType"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_ServerType")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("SubList_ServerType")).ToString(), "'", "`"), 1, 255)
 
             _Arr(3, _Count) = "'"
             _Count += 1
@@ -529,21 +529,21 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "cust_nameUrdu"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("cust_nameUrdu")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("cust_nameUrdu")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "relation"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("relation")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("relation")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "customer_sname"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_sname")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("customer_sname")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
@@ -557,42 +557,42 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "Saluatation"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Saluatation")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("Saluatation")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "PartyFiler"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyFiler")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyFiler")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "PartyCreditDays"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyCreditDays")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyCreditDays")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "PartyReDistAllowance"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyReDistAllowance")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyReDistAllowance")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "PartyLeakageAllowancee"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyLeakageAllowancee")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyLeakageAllowancee")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "PartyUnloadingAllowance"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyUnloadingAllowance")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("PartyUnloadingAllowance")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
@@ -600,21 +600,21 @@ Partial Public Class frm_DataMigrationCore3
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "API_ManualConnected"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("API_ManualConnected")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("API_ManualConnected")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "API_Key"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("API_Key")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("API_Key")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
             ReDim Preserve _Arr(3, _Count)
             _Arr(0, _Count) = "API_Password"
             _Arr(1, _Count) = "'"
-            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("API_Password")), "'", "`"), 1, 255)
+            _Arr(2, _Count) = Mid(Replace(_Excel_DS.Tables(0).Rows(_Rows).Item(_ColumnList.Tables(0).Rows(0).Item("API_Password")).ToString(), "'", "`"), 1, 255)
             _Arr(3, _Count) = "'"
             _Count += 1
 
