@@ -201,6 +201,7 @@ Partial Public Class frm_DataMigrationCore3
 
         ' The double-click applies to the current cell, not to the point clicked.
         FileColIdx = Grd_VType_Items.CurrentCellAddress.X
+        If FileColIdx < 0 Then Exit Sub
 
         HeaderValue = Grd_VType_Items.Columns(FileColIdx).HeaderText
         If HeaderValue = "Import from Excel file" Then
@@ -211,8 +212,12 @@ Partial Public Class frm_DataMigrationCore3
             ofd.ShowDialog()
 
             ' Cancelling leaves FileName empty, so any path already in the cell is kept.
-            If ofd.FileName = "" Then Exit Sub
+            If ofd.FileName = "" Then
+                ofd.Dispose()
+                Exit Sub
+            End If
             Grd_VType_Items.Rows(Grd_VType_Items.CurrentCellAddress.Y).Cells(Grd_VType_Items.CurrentCellAddress.X).Value = ofd.FileName
+            ofd.Dispose()
         End If
     End Sub
 
