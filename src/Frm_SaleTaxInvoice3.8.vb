@@ -489,9 +489,13 @@ Partial Public Class Frm_SaleTaxInvoice3
                 DGR.Cells(Grd.Columns(LineRemark_Caption).Index).Value = .Item("Line_Remarks")
                 DGR.Cells(Grd.Columns(LineRemark2_Caption).Index).Value = .Item("Line_Remarks2")
                 DGR.Cells(Grd.Columns(SerialNumber_Caption).Index).Value = .Item("serial")
-                ' attrib1 must hold a date string that DateTime.Parse can read in the current
-                ' culture.
-                DGR.Cells(Grd.Columns(Attrib1_Caption).Index).Value = DateTime.Parse(.Item("attrib1")).ToString("MMM dd, yyyy")
+                ' attrib1 is shown as "MMM dd, yyyy" when it holds a date, and as stored otherwise.
+                Dim Attrib1_Date As DateTime
+                If DateTime.TryParse(Convert.ToString(.Item("attrib1")), Attrib1_Date) Then
+                    DGR.Cells(Grd.Columns(Attrib1_Caption).Index).Value = Attrib1_Date.ToString("MMM dd, yyyy")
+                Else
+                    DGR.Cells(Grd.Columns(Attrib1_Caption).Index).Value = .Item("attrib1")
+                End If
                 DGR.Cells(Grd.Columns(Attrib2_Caption).Index).Value = .Item("attrib2")
                 DGR.Cells(Grd.Columns(Attrib3_Caption).Index).Value = .Item("attrib3")
                 DGR.Cells(Grd.Columns(Attrib4_Caption).Index).Value = .Item("attrib4")

@@ -671,10 +671,10 @@ Partial Public Class Frm_SaleTaxInvoice4
 
             Ds_Tag = MyDataSet("select customertype_name from customer_type where customertype_id=" & ds_QL.Tables(0).Rows(I)("tag_id"), "customer_type")
             If Ds_Tag.Tables(0).Rows.Count > 0 Then
+                eg.Cells(Grd.Columns("Tag_id").Index).Value = ds_QL.Tables(0).Rows(I)("tag_id")
                 eg.Cells(Grd.Columns("Tag").Index).Value = Ds_Tag.Tables(0).Rows(0)("customertype_name")
             Else
-                ' On a hit the tag_id cell is not written here; it is set to 0 only when the tag
-                ' is not found.
+                ' The tag_id cell is set to 0 when the tag is not found.
                 eg.Cells(Grd.Columns("Tag_id").Index).Value = 0
                 eg.Cells(Grd.Columns("Tag").Index).Value = ""
             End If
@@ -708,8 +708,13 @@ Partial Public Class Frm_SaleTaxInvoice4
             eg.Cells(Grd.Columns(LineRemark2_Caption).Index).Value = ds_QL.Tables(0).Rows(I)("Line_Remarks2")
             eg.Cells(Grd.Columns(LineRemark3_Caption).Index).Value = ds_QL.Tables(0).Rows(I)("Line_Remarks3")
             eg.Cells(Grd.Columns(SerialNumber_Caption).Index).Value = ds_QL.Tables(0).Rows(I)("serial")
-            ' attrib1 is treated as a date and shown as "MMM dd, yyyy".
-            eg.Cells(Grd.Columns(Attrib1_Caption).Index).Value = Date.Parse(ds_QL.Tables(0).Rows(I)("attrib1")).ToString("MMM dd, yyyy")
+            ' attrib1 is shown as "MMM dd, yyyy" when it holds a date, and as stored otherwise.
+            Dim Attrib1_Date As Date
+            If Date.TryParse(ds_QL.Tables(0).Rows(I)("attrib1").ToString(), Attrib1_Date) Then
+                eg.Cells(Grd.Columns(Attrib1_Caption).Index).Value = Attrib1_Date.ToString("MMM dd, yyyy")
+            Else
+                eg.Cells(Grd.Columns(Attrib1_Caption).Index).Value = ds_QL.Tables(0).Rows(I)("attrib1")
+            End If
             eg.Cells(Grd.Columns(Attrib2_Caption).Index).Value = ds_QL.Tables(0).Rows(I)("attrib2")
             eg.Cells(Grd.Columns(Attrib3_Caption).Index).Value = ds_QL.Tables(0).Rows(I)("attrib3")
             eg.Cells(Grd.Columns(Attrib4_Caption).Index).Value = ds_QL.Tables(0).Rows(I)("attrib4")
@@ -799,12 +804,13 @@ Partial Public Class Frm_SaleTaxInvoice4
             eg.Cells(Grd.Columns(WHT1_Caption & " %").Index).Value = MyConvertToCurrency_X(Abs(Wht1Percent), Decimals)
             eg.Cells(Grd.Columns(WHT1_Caption & " Value").Index).Value = MyConvertToCurrency_X(Abs(Wht1Value), Decimals)
 
-            ' Rate/Pc = |Amount| / (|qty| * multiplier), for example 2280 / 60 = 38. A zero
-            ' quantity or amount shows 0 rather than dividing.
-            If Abs(ds_QL.Tables(0).Rows(I)("qty")) = 0 Or Amount = 0 Then
+            ' Rate/Pc = |Amount| / (|qty| * multiplier), for example 2280 / 60 = 38, with the
+            ' linked balance as qty in the linked grid. A zero quantity or amount shows 0 rather
+            ' than dividing.
+            If Abs(ds_QL.Tables(0).Rows(I)(IIf(Linked_Grid = False, "qty", "LinkedBalQty"))) = 0 Or Amount = 0 Then
                 eg.Cells(Grd.Columns("Rate/Pc").Index).Value = 0
             Else
-                eg.Cells(Grd.Columns("Rate/Pc").Index).Value = MyConvertToCurrency_X(Abs(Amount) / (Abs(ds_QL.Tables(0).Rows(I)("qty")) * ds_QL.Tables(0).Rows(I)("multiplier")), Decimals)
+                eg.Cells(Grd.Columns("Rate/Pc").Index).Value = MyConvertToCurrency_X(Abs(Amount) / (Abs(ds_QL.Tables(0).Rows(I)(IIf(Linked_Grid = False, "qty", "LinkedBalQty"))) * ds_QL.Tables(0).Rows(I)("multiplier")), Decimals)
             End If
 
             eg.Cells(Grd.Columns("Amount").Index).Value = MyConvertToCurrency_X(Abs(Amount), Decimals)

@@ -33,7 +33,7 @@ Public Class Frm_SaleTaxInvoice4_Settlement
         fill_AgainstVoucher()
         If Me.Text = "Add New " & SourceForm.Text & " Settlement" Then
             Lbl_Id.Text = SourceForm.Txt_Id.Text
-            ' This is a temporary id for the grid only. The insert below does not write it.
+            ' A temporary id for the grid only, until Ok's insert puts the stored id in its place.
             Txt_SaleTaxMsettlementId.Text = Rnd()
             SlcMultiCombo_AgainstVoucher.MyId = 0
             SlcMultiCombo_AgainstVoucher.MyText = ""

@@ -349,6 +349,30 @@ Public Class Invoice4Tests
         Console.WriteLine("RELOADED: " & F.Grd_Settlement.Rows.Count & " " & F.Txt_SettlementTotal.Text)
     End Sub
 
+    ' A settlement added, then edited to 300 before the invoice is reloaded.
+    Public Shared Sub SettleThenEdit()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "SET-2", "Widget:5")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoice4_Settlement = Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).First
+                      D.cmb_AgainstVoucher.SelectedIndex = 0
+                      PickFrom(D.SlcMultiCombo_AgainstVoucher, "")
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Tb_AddSettlement.PerformClick() : Pump()
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoice4_Settlement = Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_Settlement).First
+                      D.Txt_Amount.Text = "300"
+                      D.Cmd_Ok.PerformClick()
+                  End Sub)
+        F.Grd_Settlement.CurrentCell = F.Grd_Settlement.Rows(0).Cells.Cast(Of DataGridViewCell).First(Function(C) C.Visible)
+        F.Tb_EditSettlement.PerformClick() : Pump()
+        Click(F.Tb_Save) : Pump()
+    End Sub
+
     ' Answers the next InputBox with Text.
     Public Shared Sub AnswerInput(ByVal Text As String)
         Dim Box As Func(Of TextBox) = Function() Application.OpenForms.Cast(Of Form).Where(Function(D) D.Visible AndAlso D.Modal AndAlso D.GetType.Name <> "MessageBoxForm").SelectMany(Function(D) D.Controls.OfType(Of TextBox)).FirstOrDefault
@@ -557,6 +581,16 @@ Public Class Invoice4Tests
         Catch ex As ComponentModel.Win32Exception
         End Try
         Console.WriteLine("EXPORT: " & IO.File.ReadAllText(IO.Path.Combine(Application.StartupPath, "temptest.pdf")).Replace(vbLf, " | "))
+    End Sub
+
+    ' Point-of-sale entry: one of each item, a special discount of 30, saved.
+    Public Shared Sub TouchSaleWithDiscount()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_AddTouch.PerformClick() : Pump()
+        Dim Buttons As List(Of Button) = F.Tab_TouchItems.TabPages(0).Controls(0).Controls.OfType(Of Button).ToList
+        Buttons(0).PerformClick() : Buttons(1).PerformClick() : Pump()
+        F.Txt_TouchSpecialDiscount.Text = "30"
+        F.Tb_SaveTouch.PerformClick() : Pump()
     End Sub
 
     ' Issue 35 (1): the totals and the Grand Total are in sight on a 1280 x 1024 screen.
@@ -875,6 +909,17 @@ Public Class Invoice4Tests
     End Sub
 
     <Fact>
+    Public Sub SettlementAddedAndThenEditedKeepsTheEditedAmount()
+        MakeData()
+        Dim Receipt As Long = NextId("vouchers_m", "voucher_id"), Detail As Long = NextId("vouchers_d", "voucher_id2+0"), No As Long = CLng(Scalar("select ifnull(max(display_id),0)+1 from vouchers_m where vouchertype_id=302"))
+        Scalar("insert into vouchers_m (voucher_id, vouchertype_id, display_id, dated, companies_id, fiscalyear_id) values (@p0, 302, @p1, now(), 1, 1)", Receipt, No)
+        Scalar("insert into vouchers_d (voucher_id, voucher_id2, coa_id, amount, seq_id) values (@p0, @p1, @p3, -500, 1), (@p0, @p2, @p4, 500, 2)", Receipt, Detail, Detail + 1, AlphaCoa, CashCoa)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SettleThenEdit", "quit")
+        Assert.Contains("CALLED: Invoice4Tests.SettleThenEdit", Output)
+        Assert.Equal("300.0000", Scalar("select group_concat(amount) from saletax_m_settlement where saletaxm_id>=@p0", FirstId).ToString)
+    End Sub
+
+    <Fact>
     Public Sub SelectedInvoicesAreRenumberedTaggedGivenARepAndDeleted()
         MakeData()
         Dim Tag As Long = ListEntry(392, "Urgent"), Rep As Long = ListEntry(391, "Rep Ali")
@@ -972,6 +1017,18 @@ Public Class Invoice4Tests
         Assert.Equal("-1.0000,-2.0000", Scalar("select group_concat(qty order by item_id) from saletax_d where saletaxm_id>=@p0", FirstId))
         Assert.Equal("200.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
         Assert.Equal("-3.0000", Scalar("select sum(Qty) from stocks where item_id in (@p0,@p1)", Widget, Gadget).ToString)
+    End Sub
+
+    <Fact>
+    Public Sub TouchSaleSharesItsSpecialDiscountOverItsLines()
+        MakeData()
+        Dim Counter As Long = ListEntry(234, "Counter") : ListEntry(235, "Table 1")
+        Scalar("update items set touch=1, itemscategory_id=@p0 where item_id in (@p1,@p2)", Counter, Widget, Gadget)
+        Scalar("update vouchertype_trans set TouchScreen_Visible=1, EntryTab_Visible=0, Touch_FontName='Segoe UI', Touch_FontSize=10, Touch_ButtonWidth=120, Touch_ButtonHeight=50, ItemReScan_Action=1, AskOnQtyIncrement=1, Middleman_VoucherTypeId=235 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.TouchSaleWithDiscount", "quit")
+        Scalar("update vouchertype_trans set TouchScreen_Visible=0, EntryTab_Visible=1, ItemReScan_Action=0, AskOnQtyIncrement=0, SaveDirect_Enabled=0, Middleman_VoucherTypeId=0 where vouchertype_id=200")
+        Assert.Contains("CALLED: Invoice4Tests.TouchSaleWithDiscount", Output)
+        Assert.Equal("-20.0000,-10.0000", Scalar("select group_concat(Disc_Rationalized order by item_id) from saletax_d where saletaxm_id>=@p0", FirstId))
     End Sub
 
     <Fact>
@@ -1260,6 +1317,35 @@ Public Class Invoice4Tests
         Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
+    ' Issue 65: a line added at an exchange rate of 2 (Widget 120) and edited again before the save keeps its amount converted.
+    Public Shared Sub EditUnsavedLineAtRate2()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        F.Txt_ExchangeRate.Text = "2"
+        AddLine(F, "Widget", "2")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                      D.Txt_Qty.Text = "3"
+                      Leave(D.Txt_Qty)
+                      D.Cmd_Save.PerformClick()
+                  End Sub)
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name")
+        F.Tb_EditD.PerformClick() : Pump()
+        Console.WriteLine("TOTAL: " & F.Txt_GrandTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub LineEditedAtAnExchangeRateKeepsItsAmountConverted()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.EditUnsavedLineAtRate2", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("TOTAL: 720", Output)
+        Assert.Equal("720.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
+    End Sub
+
     ' Issue 40.2: a line of Add Multiple saved, then the invoice edited and saved with no change.
     Public Shared Sub MultipleResaved()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -1393,5 +1479,46 @@ Public Class Invoice4Tests
         Assert.Contains("SHOWN: B-63", Output)
         Assert.Contains("MSG: Deleted successfully", Output)
         Assert.Equal("0.0000", Scalar("select cost from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
+    End Sub
+
+    ' Issue 65: a saved line whose attrib1 holds no date (the touch entry saves none) is shown.
+    Public Shared Sub LineWithoutDateShown()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "NODATE", "Widget:2")
+        Scalar("update saletax_d set attrib1='' where saletaxm_id=@p0", F.Txt_Id.Text)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Grd_SaleTax.Rows.Count & " " & F.Txt_Ref.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LineWithoutADateIsShown()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.LineWithoutDateShown", "quit")
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("SHOWN: 1 NODATE", Output)
+    End Sub
+
+    ' Issue 65: with the navigation bar off, an invoice is found by its reference.
+    Public Shared Sub FindByRef()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        MakeInvoice(F, "Alpha", "R-1", "Widget:1")
+        MakeInvoice(F, "Alpha", "R-2", "Gadget:1")
+        AnswerInput("R-1")
+        F.Tb_find.PerformClick() : Pump()
+        Console.WriteLine("FOUND: " & F.Txt_Ref.Text)
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceIsFoundByItsReferenceWithTheNavigationBarOff()
+        MakeData()
+        Scalar("update vouchertype_trans set NavigationBar_Visible=0, find_idref=1 where vouchertype_id=200")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.FindByRef", "quit")
+        Finally
+            Scalar("update vouchertype_trans set NavigationBar_Visible=1, find_idref=0 where vouchertype_id=200")
+        End Try
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("FOUND: R-1", Output)
     End Sub
 End Class
