@@ -84,7 +84,7 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                 MyChild.BackColor = Me.Panel1.BackColor
                 MyChild.BringToFront()
-                MyChild.ShowDialog()
+                If MyChild.TopLevel Then MyChild.ShowDialog() Else MyChild.Show()
 
         End Select
 
@@ -321,10 +321,12 @@ Partial Public Class Frm_SaleTaxInvoice3
                     ' from. A value is never carried across columns.
                     If Clipboard_GrdSaleTax(0, 0) = Grd_SaleTax.CurrentCellAddress.X And Clipboard_GrdSaleTax(0, 0) <> Nothing Then
                         For Each c As DataGridViewTextBoxCell In Grd_SaleTax.SelectedCells
-                            c.Value = Clipboard_GrdSaleTax(0, 1)
-                            ' Each pasted row is flagged Edited, so the save step writes it back
-                            ' along with the other changed rows.
-                            Grd_SaleTax.Rows(c.RowIndex).Cells(Grd_SaleTax.Columns("Edit_Status").Index).Value = Common.Detail_EditStatus.Edited
+                            If c.ColumnIndex = Grd_SaleTax.CurrentCellAddress.X Then
+                                c.Value = Clipboard_GrdSaleTax(0, 1)
+                                ' Each pasted row is flagged Edited, so the save step writes it back
+                                ' along with the other changed rows.
+                                Grd_SaleTax.Rows(c.RowIndex).Cells(Grd_SaleTax.Columns("Edit_Status").Index).Value = Common.Detail_EditStatus.Edited
+                            End If
                         Next
                     End If
             End Select

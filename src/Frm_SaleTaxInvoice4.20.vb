@@ -30,22 +30,6 @@ Partial Public Class Frm_SaleTaxInvoice4
             Exit Sub
         End If
 
-        ' The second-party record's id is held in Tlp_PartyName2.Tag; its master, detail,
-        ' financial and stock rows are removed by that id.
-        If party2trans_visible = 1 Then
-            ExecuteQuery("delete from saletax_m where saletaxm_id=" & Tlp_PartyName2.Tag)
-            ExecuteQuery("delete from saletax_d where saletaxm_id=" & Tlp_PartyName2.Tag)
-            ExecuteQuery("delete from " & FinancialsTable_Name & " where m_id=" & Tlp_PartyName2.Tag)
-            ExecuteQuery("delete from " & StocksTable_Name & " where m_id=" & Tlp_PartyName2.Tag)
-        End If
-        ' Same removal for the wastage record kept in wastage_saletaxmId.
-        If Wastage_Visible = 1 Then
-            ExecuteQuery("delete from saletax_m where saletaxm_id=" & wastage_saletaxmId)
-            ExecuteQuery("delete from saletax_d where saletaxm_id=" & wastage_saletaxmId)
-            ExecuteQuery("delete from " & FinancialsTable_Name & " where m_id=" & wastage_saletaxmId)
-            ExecuteQuery("delete from " & StocksTable_Name & " where m_id=" & wastage_saletaxmId)
-        End If
-
         ' Runs only when neither BoM delete flag is set; the first invoice detail found whose
         ' DcD_id equals a grid row's Trans # stops the delete.
         If BoM_Voucher_Delete = 0 And BoM2_Voucher_Delete = 0 Then
@@ -73,6 +57,21 @@ Partial Public Class Frm_SaleTaxInvoice4
 
         answer = MessageBox.Show("Are you Sure ?", "Belralix Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         If answer = vbYes Then
+            ' The second-party record's id is held in Tlp_PartyName2.Tag; its master, detail,
+            ' financial and stock rows are removed by that id.
+            If party2trans_visible = 1 Then
+                ExecuteQuery("delete from saletax_m where saletaxm_id=" & Tlp_PartyName2.Tag)
+                ExecuteQuery("delete from saletax_d where saletaxm_id=" & Tlp_PartyName2.Tag)
+                ExecuteQuery("delete from " & FinancialsTable_Name & " where m_id=" & Tlp_PartyName2.Tag)
+                ExecuteQuery("delete from " & StocksTable_Name & " where m_id=" & Tlp_PartyName2.Tag)
+            End If
+            ' Same removal for the wastage record kept in wastage_saletaxmId.
+            If Wastage_Visible = 1 Then
+                ExecuteQuery("delete from saletax_m where saletaxm_id=" & wastage_saletaxmId)
+                ExecuteQuery("delete from saletax_d where saletaxm_id=" & wastage_saletaxmId)
+                ExecuteQuery("delete from " & FinancialsTable_Name & " where m_id=" & wastage_saletaxmId)
+                ExecuteQuery("delete from " & StocksTable_Name & " where m_id=" & wastage_saletaxmId)
+            End If
             ' Only financial rows whose EntryType_id floors to 4 are removed, so 4.1 and 4.5 both
             ' go while other entry types sharing this m_id stay.
             If FinancialEntries = 1 Then ExecuteQuery("DELETE FROM " & FinancialsTable_Name & "  WHERE (m_id = " & MyConvertToDecimal(Txt_Id.Text) & ") AND floor(EntryType_id)=4")
@@ -188,7 +187,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                 End Select
                 ObjNewChild.BackColor = Panel1.BackColor
                 ObjNewChild.BringToFront()
-                ObjNewChild.ShowDialog()
+                If ObjNewChild.TopLevel Then ObjNewChild.ShowDialog() Else ObjNewChild.Show()
         End Select
         Set_GridColumnAutoSizeMode(Grd_SaleTax)
     End Sub
@@ -236,7 +235,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                     End Select
                     ObjNewChild.BackColor = Panel1.BackColor
                     ObjNewChild.BringToFront()
-                    ObjNewChild.ShowDialog()
+                    If ObjNewChild.TopLevel Then ObjNewChild.ShowDialog() Else ObjNewChild.Show()
                 End With
                 Update_net()
             Case 1
