@@ -77,6 +77,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                                         myform.TextBox1.Text = task_qty + 1
                                         myform.ShowDialog()
                                         task_qty = MyConvertToDecimal(myform.Result)
+                                        myform.Dispose()
                                     End If
                                 Case 0
                             End Select

@@ -36,6 +36,7 @@ Partial Public Class Frm_SaleTaxInvoice4
          Or sender.name = "Tb_TxtItemsTaxPercent" _
          Or sender.name = "Tb_TxtItemsTaxValue" _
          Or sender.name = "Tb_TxtItemsTax2Percent" _
+         Or sender.name = "Tb_CmbTransType" _
          Or sender.name = "Tb_TxtItemsTax2Value") _
      And
      Temp_Current.Y < 0 Then
@@ -232,6 +233,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                                     Inpt.TextBox1.Text = Qty + 1
                                     Inpt.ShowDialog()
                                     Qty = Common.MyConvertToDecimal(Inpt.Result)
+                                    Inpt.Dispose()
                                 End If
                             Case 0 'Do Nothing
                         End Select
@@ -240,6 +242,14 @@ Partial Public Class Frm_SaleTaxInvoice4
                         x.Rows.Add()
                         row_index = x.Rows.Count - 1
                         Qty = 1
+                        Tb_TxtItemsDiscPercent.Text = 0
+                        Tb_TxtItemsDiscValue.Text = 0
+                        Tb_TxtItemsDisc2Percent.Text = 0
+                        Tb_TxtItemsDisc2Value.Text = 0
+                        Tb_TxtItemsTaxPercent.Text = 0
+                        Tb_TxtItemsTaxValue.Text = 0
+                        Tb_TxtItemsTax2Percent.Text = 0
+                        Tb_TxtItemsTax2Value.Text = 0
                         LineAddedorEdited = 1
                 End Select
             End If

@@ -85,6 +85,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                                     FBox1.TextBox1.Text = q + 1
                                     FBox1.ShowDialog()
                                     q = MyConvertToDecimal(FBox1.Result)
+                                    FBox1.Dispose()
                                 End If
                             Case 0
 

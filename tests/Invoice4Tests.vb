@@ -1521,4 +1521,45 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("FOUND: R-1", Output)
     End Sub
+
+    ' Issue 65: the strip's only line deleted, then the line type changed and left (no line is current).
+    Public Shared Sub TransTypeLeftWithNoLine()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        PickFrom(F.SlcMultiCombo_ItemAddbyBarcode, "Widget")
+        F.Grd_SaleTax.CurrentCell = F.Grd_SaleTax.Rows(0).Cells("Item / Product Name") : Pump(1)
+        Click(F.Tb_DeleteD) : Pump(1)
+        F.Tb_CmbTransType.SelectedItem = "Return"
+        Leave(F.Tb_CmbTransType)
+        Console.WriteLine("LINES: " & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TransTypeLeftWithNoLineLeavesNoError()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.TransTypeLeftWithNoLine", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("LINES: 0", Output)
+    End Sub
+
+    ' Issue 65: a line picked in the strip given 10% discount there, then a second item picked.
+    Public Shared Sub StripDiscountThenNextItem()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        PickFrom(F.SlcMultiCombo_ItemAddbyBarcode, "Widget")
+        F.Tb_TxtItemsDiscPercent.Text = "10"
+        Leave(F.Tb_TxtItemsDiscPercent)
+        PickFrom(F.SlcMultiCombo_ItemAddbyBarcode, "Gadget")
+        Console.WriteLine("DISC: " & String.Join(",", F.Grd_SaleTax.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Item / Product Name").Value & "=" & R.Cells("Disc.%").Value & "/" & R.Cells("Disc. Value").Value)))
+    End Sub
+
+    <Fact>
+    Public Sub NextItemInTheStripTakesNoDiscountOfTheLineBefore()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.StripDiscountThenNextItem", "quit")
+        Assert.Contains("DISC: Inv4 Widget=10/", Output)
+        Assert.Contains(",Inv4 Gadget=0/0" & vbLf, Output)
+    End Sub
 End Class
