@@ -133,7 +133,7 @@ L0:
         Return 0
     End Function
     Private Sub Bw_PartyBalance_DoWork(sender As System.Object, e As System.ComponentModel.DoWorkEventArgs) Handles Bw_PartyBalance.DoWork
-        Dim conn1 As New MySql.Data.MySqlClient.MySqlConnection(Common.myConnectionString)
+        Using conn1 As New MySql.Data.MySqlClient.MySqlConnection(Common.myConnectionString)
         conn1.Open()
         Dim ds As System.Data.DataSet
 
@@ -162,9 +162,11 @@ L0:
         Else
             Pbal = Nothing
         End If
+        End Using
     End Sub
     Private Sub Bw_PartyBalance_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles Bw_PartyBalance.RunWorkerCompleted
         Txt_PreviousBal.Text = 0
+        If e.Error IsNot Nothing Then Pbal = Nothing
         Txt_PreviousBal.Text = MyConvertToCurrency(Pbal)
         Update_net()
         update_Net_2()
