@@ -220,7 +220,8 @@ Partial Public Class Frm_SaleTaxInvoice3
         trialsda.Fill(trialtable, "proc_acctrialClosingBalOnly")
 
         ' Takes the first row whose coa_id equals the customer's account. If no row matches, Pbal
-        ' keeps whatever value it held before.
+        ' stays zero.
+        Pbal = 0
         For i As Integer = 0 To trialtable.Tables(0).Rows.Count - 1
             If trialtable.Tables(0).Rows(i).Item("coa_id") = v_coa_id.Value Then
                 Pbal = trialtable.Tables(0).Rows(i).Item("balance")
@@ -235,8 +236,8 @@ Partial Public Class Frm_SaleTaxInvoice3
 
     ''' <summary>
     ''' Selects row r, or the nearest visible row above it, and puts the current cell on the item
-    ''' name column. r must be below RowCount, and a visible row must exist at or above r, or the
-    ''' indexer throws.
+    ''' name column. r must be below RowCount; with no visible row at or above r, nothing is
+    ''' selected.
     ''' </summary>
     Private Sub SetFocusOnGrdSaletax(ByVal r As Integer)
         With Grd_SaleTax
@@ -244,9 +245,10 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                 ' Hidden rows cannot become the current cell, so the loop walks upward until it
                 ' finds a visible one.
-                While Not .Rows(r).Visible
+                While r >= 0 AndAlso Not .Rows(r).Visible
                     r = r - 1
                 End While
+                If r < 0 Then Exit Sub
                 .Rows(r).Selected = True
                 .CurrentCell = .Rows(r).Cells("Item / Product Name")
                 .Focus()

@@ -32,9 +32,10 @@ Partial Public Class Frm_SaleTaxInvoice4
         With Grd_SaleTax
             If .RowCount > 0 And r >= 0 Then
                 ' Walks upward to the nearest visible row at or above r.
-                While Not .Rows.Item(r).Visible
+                While r >= 0 AndAlso Not .Rows.Item(r).Visible
                     r -= 1
                 End While
+                If r < 0 Then Exit Sub
                 .Rows(r).Selected = True
                 .CurrentCell = .Rows(r).Cells("Item / Product Name")
                 .Focus()
@@ -72,7 +73,8 @@ Partial Public Class Frm_SaleTaxInvoice4
         da1 = New MySqlDataAdapter
         da1.SelectCommand = cmd
         da1.Fill(ds1, "proc_acctrialClosingBalOnly")
-        ' If no row carries the customer's account id, Pbal keeps its previous value.
+        ' If no row carries the customer's account id, Pbal stays zero.
+        Pbal = 0
         For i = 0 To ds1.Tables(0).Rows.Count - 1
             If ds1.Tables(0).Rows(i)("coa_id") = v_coa_id.Value Then
                 Pbal = ds1.Tables(0).Rows(i)("balance")

@@ -425,11 +425,10 @@ Partial Public Class Frm_SaleTaxInvoice4
 
                 'make focus on same row if the current row is visible 
                 'if not go to the upper row until you reach a visible row
-                Do Until .Rows(r).Visible = True
-                    ' Callers must pass an r within the grid with a visible row at or above it.
-                    ' Otherwise the index runs below 0.
+                Do Until r < 0 OrElse .Rows(r).Visible = True
                     r = r - 1
                 Loop
+                If r < 0 Then Exit Sub
                 .Rows(r).Selected = True
                 .CurrentCell = .Rows(r).Cells("Item / Product Name")
                 .Focus()

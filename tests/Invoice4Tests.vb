@@ -1562,4 +1562,67 @@ Public Class Invoice4Tests
         Assert.Contains("DISC: Inv4 Widget=10/", Output)
         Assert.Contains(",Inv4 Gadget=0/0" & vbLf, Output)
     End Sub
+
+    ' Issue 65: a touch sale of one item edited, its line deleted, then Down in the touch quantity box.
+    Public Shared Sub TouchDownAfterLineDeleted()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_AddTouch.PerformClick() : Pump()
+        F.Tab_TouchItems.TabPages(0).Controls(0).Controls.OfType(Of Button).First.PerformClick() : Pump()
+        F.Tb_SaveTouch.PerformClick() : Pump()
+        F.Tb_EditTouch.PerformClick() : Pump()
+        F.Grd_SaleTax_Touch.CurrentCell = F.Grd_SaleTax_Touch.Rows(0).Cells("Item / Product Name") : Pump(0.5)
+        Click(F.Tb_DeleteD_Touch) : Pump(0.5)
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Tb_Touch_Txt_Qty, {New KeyEventArgs(Keys.Down)})
+        Console.WriteLine("SHOWN: " & F.Grd_SaleTax_Touch.Rows.GetRowCount(DataGridViewElementStates.Visible))
+    End Sub
+
+    <Fact>
+    Public Sub TouchLineDeletedOnEditLeavesNoErrorOnDown()
+        MakeData()
+        Dim Counter As Long = ListEntry(234, "Counter") : ListEntry(235, "Table 1")
+        Scalar("update items set touch=1, itemscategory_id=@p0 where item_id in (@p1,@p2)", Counter, Widget, Gadget)
+        ' Touch entry: a user's choice in the invoice's Setup tab (off as seeded).
+        Scalar("update vouchertype_trans set TouchScreen_Visible=1, EntryTab_Visible=0, Touch_FontName='Segoe UI', Touch_FontSize=10, Touch_ButtonWidth=120, Touch_ButtonHeight=50, ItemReScan_Action=1, AskOnQtyIncrement=1, Middleman_VoucherTypeId=235 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.TouchDownAfterLineDeleted", "quit")
+        Scalar("update vouchertype_trans set TouchScreen_Visible=0, EntryTab_Visible=1, ItemReScan_Action=0, AskOnQtyIncrement=0, Middleman_VoucherTypeId=0 where vouchertype_id=200")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SHOWN: 0", Output)
+    End Sub
+
+    ' Issue 65: the strip's item list, where the setup lists items and classes together (PostableItem_Visible 2).
+    Public Shared Sub StripListOfItemsAndClasses()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_ItemAddbyBarcode.MyText = "Inv4"
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.SlcMultiCombo_ItemAddbyBarcode, Nothing)
+        Console.WriteLine("LISTED: " & String.Join(",", F.SlcMultiCombo_ItemAddbyBarcode.Table.Rows.Cast(Of DataRow).Select(Function(R) R("Name"))))
+    End Sub
+
+    <Fact>
+    Public Sub StripListsItemsAndClassesTogether()
+        MakeData()
+        Scalar("update vouchertype_trans set PostableItem_Visible=2 where vouchertype_id=200")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.StripListOfItemsAndClasses", "quit")
+        Scalar("update vouchertype_trans set PostableItem_Visible=1 where vouchertype_id=200")
+        Assert.Contains("LISTED: [ITM] Inv4 Widget,[ITM] Inv4 Gadget", Output)
+    End Sub
+
+    ' Issue 65: an item without sizes or colours picked in the strip, with sizes and colours on.
+    Public Shared Sub StripItemWithoutSizes()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        PickFrom(F.SlcMultiCombo_ItemAddbyBarcode, "Widget")
+        Console.WriteLine("PICKED: " & F.SlcMultiCombo_ItemAddbyBarcode.MyText & " " & F.Grd_SaleTax.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub StripItemWithoutSizesLeavesNoError()
+        MakeData()
+        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238 where vouchertype_id=19")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.StripItemWithoutSizes", "quit")
+        Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0 where vouchertype_id=19")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("PICKED: Inv4 Widget 0", Output)
+    End Sub
 End Class
