@@ -305,7 +305,7 @@ Partial Public Class frm_DataMigrationCore3
             DynamicArray(2, arrayIndex) = DefaultHead.Tables(0).Rows(0)(0)
             DynamicArray(3, arrayIndex) = ""
             arrayIndex = arrayIndex + 1
-        Else
+        ElseIf Ispostable <> 0 Then
             'Create a Default Head
             Dim VoucherName As DataSet = Common.MyDataSet("select vouchertype_name from vouchertype where vouchertype_id=" & vouchertypeid, "vouchertype")
             ' When the voucher type has no row, no head is created and head_coaid is left out of
@@ -313,7 +313,18 @@ Partial Public Class frm_DataMigrationCore3
             If VoucherName.Tables(0).Rows.Count > 0 Then
                 ' The default head's name is "My " followed by the voucher type name, for example
                 ' "My Sales".
-                Insert_Into_Customer_Type(Vouchertype_Id, "My " & VoucherName.Tables(0).Rows(0)(0), 0)
+                Dim NewHead_Id As Long = Insert_Into_Customer_Type(Vouchertype_Id, "My " & VoucherName.Tables(0).Rows(0)(0), 0)
+                Headcoaid = Common.NextAvailableID("customer_type", "customertype_id", "")
+                DynamicArray(2, 0) = Headcoaid
+                DynamicArray(2, 3) = Common.NextAvailableID("customer_type", "Display_Id", " where vouchertype_id=" & vouchertypeid & _
+                                                             " and company_id=" & Cmb_Company.SelectedValue & _
+                                                             " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue)
+                ReDim Preserve DynamicArray(3, arrayIndex)
+                DynamicArray(0, arrayIndex) = "head_coaid"
+                DynamicArray(1, arrayIndex) = ""
+                DynamicArray(2, arrayIndex) = NewHead_Id
+                DynamicArray(3, arrayIndex) = ""
+                arrayIndex = arrayIndex + 1
             End If
         End If
 
