@@ -302,9 +302,9 @@ Partial Public Class frm_DataMigrationCore3
         ReDim Preserve l_Array(3, l_RecordCount)
         l_Array(Common.RecFlds.fld_Name, l_RecordCount) = "level_id"
         l_Array(Common.RecFlds.fld_OpQuote, l_RecordCount) = ""
-        ' The level is one more than the head's Vouchertype_Id. For example, a head with
-        ' Vouchertype_Id 3 gives level_id 4.
-        l_Array(Common.RecFlds.fld_Values, l_RecordCount) = l_DataSet.Tables(0).Rows(0).Item("Vouchertype_Id") + 1
+        ' The level is one more than the head's level_id. For example, a head with
+        ' level_id 3 gives level_id 4.
+        l_Array(Common.RecFlds.fld_Values, l_RecordCount) = l_DataSet.Tables(0).Rows(0).Item("level_id") + 1
         l_Array(Common.RecFlds.fld_ClQuote, l_RecordCount) = ""
         l_RecordCount += 1
         For i = 0 To l_RecordCount - 1
