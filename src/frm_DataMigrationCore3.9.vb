@@ -117,7 +117,7 @@ Partial Public Class frm_DataMigrationCore3
 
         Dim DtColumns As DataSet = MyDataSet("select * from trans_manifestcolumns where VoucherType_Id=" & VouchertypeId & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue, "trans_manifestcolumns")
         For count = 0 To ImportDs.Tables(0).Rows.Count - 1
-            Dim Prev_Saletaxm As DataSet = MyDataSet("select saletaxm_id from saletax_m where vouchertype_id=" & VouchertypeId & " and fiscalYear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue & " and ref_no='" & Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ref_no")), "'", "`") & "'", "saletax_m")
+            Dim Prev_Saletaxm As DataSet = MyDataSet("select saletaxm_id from saletax_m where vouchertype_id=" & VouchertypeId & " and fiscalYear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue & " and ref_no='" & MySqlHelper.EscapeString(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ref_no")), "'", "`")) & "'", "saletax_m")
             If Prev_Saletaxm.Tables(0).Rows.Count > 0 Then
             Else
                 Dim ref_no As String = ""
@@ -154,31 +154,31 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("Inv_Folio") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Inv_Folio"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Inv_Folio")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Inv_Folio")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("dated") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "dated"
-                    Arr_Values(1, A) = "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("dated")), "'", "`"), 1, 255)) & "'"
+                    Arr_Values(1, A) = If(IsDBNull(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("dated"))), "NULL", "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("dated")), "'", "`"), 1, 255)) & "'")
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("ref_no") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "ref_no"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ref_no")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ref_no")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("remarks") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "remarks"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("remarks")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("remarks")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("Vehicle") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Vehicle"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Vehicle")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Vehicle")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
 
@@ -197,13 +197,13 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("customer_name") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "customer_name"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_name")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_name")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("customer_cellno") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "customer_cellno"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_cellno")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_cellno")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("cash_tendered") <> 999 Then
@@ -239,32 +239,32 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("ref_date") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "ref_date"
-                    Arr_Values(1, A) = "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ref_date")), "'", "`"), 1, 255)) & "'"
+                    Arr_Values(1, A) = If(IsDBNull(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ref_date"))), "NULL", "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ref_date")), "'", "`"), 1, 255)) & "'")
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("Delivery") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Delivery"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("Validity") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Validity"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Validity")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Validity")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
 
                 If DtColumns.Tables(0).Rows(0)("chq_Detail") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "chq_Detail"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("chq_Detail")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("chq_Detail")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("chq_dated") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "chq_dated"
-                    Arr_Values(1, A) = "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("chq_dated")), "'", "`"), 1, 255)) & "'"
+                    Arr_Values(1, A) = If(IsDBNull(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("chq_dated"))), "NULL", "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("chq_dated")), "'", "`"), 1, 255)) & "'")
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("chq_adjusted") <> 999 Then
@@ -288,25 +288,25 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("card_detail") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "card_detail"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("card_detail"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("card_detail"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("card_detail"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("card_detail"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("cardApproval_detail") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "cardApproval_detail"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("cardApproval_detail"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("cardApproval_detail"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("cardApproval_detail"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("cardApproval_detail"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("customer_Address") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "customer_Address"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Address"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Address"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Address"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Address"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("customer_Email") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "customer_Email"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Email"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Email"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Email"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_Email"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("Printed") <> 999 Then
@@ -525,25 +525,25 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("Delivery_Date") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Delivery_Date"
-                    Arr_Values(1, A) = "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery_Date")), "'", "`"), 1, 255)) & "'"
+                    Arr_Values(1, A) = If(IsDBNull(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery_Date"))), "NULL", "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery_Date")), "'", "`"), 1, 255)) & "'")
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("Delivery_Validity") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Delivery_Validity"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery_Validity"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery_Validity"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery_Validity"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Delivery_Validity"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("PO_No") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "PO_No"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PO_No"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PO_No"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PO_No"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PO_No"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("PO_Date") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "PO_Date"
-                    Arr_Values(1, A) = "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PO_Date")), "'", "`"), 1, 255)) & "'"
+                    Arr_Values(1, A) = If(IsDBNull(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PO_Date"))), "NULL", "'" & MySqlDateTime(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PO_Date")), "'", "`"), 1, 255)) & "'")
                     A = A + 1
                 End If
 
@@ -556,13 +556,13 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("rtf1") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "rtf1"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf1"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf1"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf1"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf1"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("rtf2") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "rtf2"
-                    Arr_Values(1, A) = "'" & Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf2"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf2"))), "'", "`") & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Replace(IIf(TypeOf (ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf2"))) Is DBNull, 0, ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("rtf2"))), "'", "`")) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("TouchTransType_Id") <> 999 Then
@@ -592,13 +592,13 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("SubList_EmpName") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "SubList_EmpName"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("SubList_EmpName")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("SubList_EmpName")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("SubList_EmpDetail") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "SubList_EmpDetail"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("SubList_EmpDetail")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("SubList_EmpDetail")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("ParentSaletaxM_Id") <> 999 Then
@@ -610,7 +610,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("PartyFolio") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "PartyFolio"
-                    Arr_Values(1, A) = "'" & Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PartyFolio")), "'", "`"), 1, 255) & "'"
+                    Arr_Values(1, A) = "'" & MySqlHelper.EscapeString(Mid(Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PartyFolio")) & "", "'", "`"), 1, 255)) & "'"
                     A = A + 1
                 End If
                 If DtColumns.Tables(0).Rows(0)("customer2_saletaxmId") <> 999 Then
@@ -780,7 +780,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("customer_id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "customer_id"
-                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer_id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     DtSetting = MyDataSet("select customer_id from customers where defa=1 and VoucherType_Id=" & Party_VoucherTypeId & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue, "customers")
@@ -799,7 +799,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("Transporter_Id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Transporter_Id"
-                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Transporter_Id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Transporter_Id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     DtSetting = MyDataSet("select customer_id from customers where defa=1 and VoucherType_Id=" & Party_VoucherTypeId & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue, "customers")
@@ -818,7 +818,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("Carrier_Id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "Carrier_Id"
-                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Carrier_Id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("Carrier_Id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     DtSetting = MyDataSet("select customer_id from customers where defa=1 and VoucherType_Id=" & Party_VoucherTypeId & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue, "customers")
@@ -837,7 +837,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("customer2_id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "customer2_id"
-                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer2_id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Customers(Party_VoucherTypeId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("customer2_id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     DtSetting = MyDataSet("select customer_id from customers where defa=1 and VoucherType_Id=" & Party_VoucherTypeId & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and companies_id=" & Cmb_Company.SelectedValue, "customers")
@@ -857,7 +857,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("CashCoa_Id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "CashCoa_Id"
-                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("CashCoa_Id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("CashCoa_Id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     ReDim Preserve Arr_Values(1, A)
@@ -868,7 +868,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("BankCoa_Id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "BankCoa_Id"
-                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("BankCoa_Id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("BankCoa_Id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     ReDim Preserve Arr_Values(1, A)
@@ -879,7 +879,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("CreditCardCoa_Id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "CreditCardCoa_Id"
-                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("CreditCardCoa_Id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("CreditCardCoa_Id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     ReDim Preserve Arr_Values(1, A)
@@ -891,7 +891,7 @@ Partial Public Class frm_DataMigrationCore3
                 If DtColumns.Tables(0).Rows(0)("ContraCoa_Id") <> 999 Then
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "ContraCoa_Id"
-                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ContraCoa_Id")), "'", "`")))
+                    Arr_Values(1, A) = CStr(get_from_Coa(CustomerAutoCreateAccHead_CoaId, Replace(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("ContraCoa_Id")) & "", "'", "`")))
                     A = A + 1
                 Else
                     ReDim Preserve Arr_Values(1, A)
@@ -904,7 +904,7 @@ Partial Public Class frm_DataMigrationCore3
                     DtSetting = MyDataSet("select PaymentTerm_Id from paymentterms where PaymentTerm_Name='" & MySqlHelper.EscapeString(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("PaymentTerm_Id")) & "") & "'", "paymentterms")
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "PaymentTerm_Id"
-                    Arr_Values(1, A) = CStr(DtSetting.Tables(0).Rows(0).Item(0))
+                    Arr_Values(1, A) = If(DtSetting.Tables(0).Rows.Count > 0, CStr(DtSetting.Tables(0).Rows(0).Item(0)), CStr(0))
                     A = A + 1
                 Else
                     DtSetting = MyDataSet("select PaymentTerm_Id from paymentterms where defa=1", "paymentterms")
@@ -924,7 +924,7 @@ Partial Public Class frm_DataMigrationCore3
                     DtSetting = MyDataSet("select FreightPaidBy_Id from freightpaidby where FreightPaidBy_Name='" & MySqlHelper.EscapeString(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("freightpaidby_Id")) & "") & "'", "freightpaidby")
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "freightpaidby_Id"
-                    Arr_Values(1, A) = CStr(DtSetting.Tables(0).Rows(0).Item(0))
+                    Arr_Values(1, A) = If(DtSetting.Tables(0).Rows.Count > 0, CStr(DtSetting.Tables(0).Rows(0).Item(0)), CStr(0))
                     A = A + 1
                 Else
                     DtSetting = MyDataSet("select FreightPaidBy_Id from freightpaidby where defa=1", "freightpaidby")
@@ -944,7 +944,7 @@ Partial Public Class frm_DataMigrationCore3
                     DtSetting = MyDataSet("select LetterHead_id from letterheads where Company_Id=" & Company_Id & " and FiscalYear_Id=" & FiscalYear_id & " and LetterHead_name='" & MySqlHelper.EscapeString(ImportDs.Tables(0).Rows(count).Item(DtColumns.Tables(0).Rows(0)("LetterHead_id")) & "") & "'", "letterheads")
                     ReDim Preserve Arr_Values(1, A)
                     Arr_Values(0, A) = "LetterHead_id"
-                    Arr_Values(1, A) = CStr(DtSetting.Tables(0).Rows(0).Item(0))
+                    Arr_Values(1, A) = If(DtSetting.Tables(0).Rows.Count > 0, CStr(DtSetting.Tables(0).Rows(0).Item(0)), CStr(0))
                     A = A + 1
                 Else
                     DtSetting = MyDataSet("select LetterHead_id from letterheads where Company_Id=" & Company_Id & " and FiscalYear_Id=" & FiscalYear_id & " and defa=1", "freightpaidby")
@@ -991,7 +991,7 @@ Partial Public Class frm_DataMigrationCore3
         If TypeOf value Is String Then
             Return "'" & MySqlHelper.EscapeString(CStr(value)) & "'"
         End If
-        Return CStr(value)
+        Return If(IsDBNull(value), "DEFAULT", CStr(value))
     End Function
 
 End Class
