@@ -216,9 +216,12 @@ Partial Public Class rpt_LedgerCust
 
                         Dim retFileData As Byte() = System.IO.File.ReadAllBytes(pdfpath)
                         Dim retfileStream As Stream = request.GetRequestStream()
-                        retfileStream.Write(retFileData, 0, retFileData.Length)
-                        retfileStream.Close()
-                        retfileStream.Dispose()
+                        Try
+                            retfileStream.Write(retFileData, 0, retFileData.Length)
+                        Finally
+                            retfileStream.Close()
+                            retfileStream.Dispose()
+                        End Try
 
                         Select Case Common.WA_api_TypeId
                             Case 1

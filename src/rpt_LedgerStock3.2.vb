@@ -948,9 +948,10 @@ Partial Public Class rpt_LedgerStock3
                     Case "Cmd_ShowResults"
                         Frm_PrintPreview.Show()
                     Case "Cmd_WA"
-' The prompt repeats until check4validnumber accepts the input.
+' The prompt repeats until check4validnumber accepts the input or the prompt is cancelled.
 relookwtsapno:
                         Dim phoneNumber As String = InputBox("Enter WhatsApp No. in the format (3001234567)", "WhatsApp No.", "3001234567")
+                        If phoneNumber = "" Then sender.Enabled = True : Exit Sub
                         If check4validnumber(phoneNumber) = False Then GoTo relookwtsapno
 
                         ' Export renders the report document itself, not the viewer. The two date
@@ -1020,9 +1021,12 @@ relookwtsapno:
                         ' The whole PDF is read into memory and written in one go.
                         Dim FileBytes() As Byte = IO.File.ReadAllBytes(ftppath)
                         Dim UploadStream As IO.Stream = OpenReq.GetRequestStream()
-                        UploadStream.Write(FileBytes, 0, FileBytes.Length)
-                        UploadStream.Close()
-                        UploadStream.Dispose()
+                        Try
+                            UploadStream.Write(FileBytes, 0, FileBytes.Length)
+                        Finally
+                            UploadStream.Close()
+                            UploadStream.Dispose()
+                        End Try
 
                         ' Only WA_api_TypeId 1 sends a message. Any other value uploads the file
                         ' without sending a link. The send comes after the upload so the link
@@ -1100,9 +1104,10 @@ relookwtsapno:
                     Case "Cmd_ShowResults"
                         Frm_PrintPreview.Show()
                     Case "Cmd_WA"
-' The prompt repeats until check4validnumber accepts the input.
+' The prompt repeats until check4validnumber accepts the input or the prompt is cancelled.
 relookwtsapno2:
                         Dim phoneNumber As String = InputBox("Enter WhatsApp No. in the format (3001234567)", "WhatsApp No.", "3001234567")
+                        If phoneNumber = "" Then sender.Enabled = True : Exit Sub
                         If check4validnumber(phoneNumber) = False Then GoTo relookwtsapno2
 
                         ' The dates are applied again on the document because Export does not use
@@ -1164,9 +1169,12 @@ relookwtsapno2:
                         OpenReq.Method = Net.WebRequestMethods.Ftp.UploadFile
                         Dim FileBytes() As Byte = IO.File.ReadAllBytes(ftppath)
                         Dim UploadStream As IO.Stream = OpenReq.GetRequestStream()
-                        UploadStream.Write(FileBytes, 0, FileBytes.Length)
-                        UploadStream.Close()
-                        UploadStream.Dispose()
+                        Try
+                            UploadStream.Write(FileBytes, 0, FileBytes.Length)
+                        Finally
+                            UploadStream.Close()
+                            UploadStream.Dispose()
+                        End Try
 
                         ' Only WA_api_TypeId 1 sends the link. The send follows the upload so the
                         ' link already resolves.

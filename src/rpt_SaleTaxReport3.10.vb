@@ -6,6 +6,7 @@ Partial Public Class rpt_SaleTaxReport3
     Private Sub Send_WA(ByVal Report As Object, ByVal CriteriaText As String)
 tryagain:
         Dim whatsappnumber As String = InputBox("Enter WhatsApp No. in the format (3001234567)", "WhatsApp No.", "3001234567")
+        If whatsappnumber = "" Then Exit Sub
         If Not check4validnumber(whatsappnumber) Then GoTo tryagain
         ' Export renders the document itself: the viewer's formula and parameter go on it too.
         Dim parameterField As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinition = Report.DataDefinition.ParameterFields("CriteriaText")

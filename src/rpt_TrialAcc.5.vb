@@ -69,6 +69,7 @@ Partial Public Class rpt_TrialAcc
             Case "WA"
 tryagain:
                 Dim whatsappnumber As String = InputBox("Enter WhatsApp No. in the format (3001234567)", "WhatsApp No.", "3001234567")
+                If whatsappnumber = "" Then Exit Sub
                 If Not check4validnumber(whatsappnumber) Then GoTo tryagain
                 Dim parameterFields As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinitions
                 Dim parameterField As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinition
@@ -258,6 +259,7 @@ tryagain:
             Case "WA"
 tryagain:
                 Dim whatsappnumber As String = InputBox("Enter WhatsApp No. in the format (3001234567)", "WhatsApp No.", "3001234567")
+                If whatsappnumber = "" Then Exit Sub
                 If Not check4validnumber(whatsappnumber) Then GoTo tryagain
                 Dim parameterFields As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinitions
                 Dim parameterField As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinition

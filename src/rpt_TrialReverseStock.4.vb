@@ -207,6 +207,7 @@ Partial Public Class rpt_TrialReverseStock
         End If
 tryagain:
         Dim whatsappnumber As String = InputBox("Enter WhatsApp No. in the format (3001234567)", "WhatsApp No.", "3001234567")
+        If whatsappnumber = "" Then Exit Sub
         If Not check4validnumber(whatsappnumber) Then GoTo tryagain
         Dim parameterField As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinition = Rpt_obj.DataDefinition.ParameterFields("user_Id")
         Dim parameterValues As CrystalDecisions.Shared.ParameterValues = parameterField.CurrentValues

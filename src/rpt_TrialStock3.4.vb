@@ -228,10 +228,11 @@ Partial Public Class rpt_TrialStock3
             Case "Print"
                 Frm_PrintPreview.Show()
             Case "WA"
-' Asks again until check4validnumber accepts the number; the loop has no other exit.
+' Asks again until check4validnumber accepts the number or the prompt is cancelled.
 go_WhatsappNo1:
                 Dim WhatsAppNo As String
                 WhatsAppNo = InputBox("Enter WhatsApp No. in the format (3001234567)", "WhatsApp No.", "3001234567")
+                If WhatsAppNo = "" Then Exit Sub
                 If Not check4validnumber(WhatsAppNo) Then GoTo go_WhatsappNo1
 
                 Dim pCrms1 As CrystalDecisions.CrystalReports.Engine.ParameterFieldDefinitions

@@ -854,6 +854,38 @@ Public Class ReportsTests
         Assert.DoesNotContain("ERROR", Output)
     End Sub
 
+    ' Cancels the number prompt of the stock ledger's WA button; a second prompt gets a number.
+    Public Shared Sub StockLedgerWACancelled()
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Bolt"), True)(0).Checked = True
+        Dim Prompts As Integer = 0, Last As Form = Nothing, Answer As Action = Nothing
+        Dim Prompt As Func(Of Form) = Function() Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(X) X.Modal AndAlso X.Visible AndAlso X.GetType.Name <> "MessageBoxForm" AndAlso X IsNot Last)
+        Answer = Sub() WhenReady(Function() Prompt() IsNot Nothing,
+                                 Sub()
+                                     Last = Prompt() : Prompts += 1
+                                     If Prompts = 1 Then Last.DialogResult = DialogResult.Cancel : Answer() : Exit Sub
+                                     Last.Controls.OfType(Of TextBox).First.Text = "3001234567" : Last.DialogResult = DialogResult.OK
+                                 End Sub)
+        Answer()
+        Press(F.Cmd_WA)
+        Pump(1)
+        Console.WriteLine("PROMPTS: " & Prompts & " ENABLED: " & F.Cmd_WA.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub StockLedgerSendEndsWhenTheNumberPromptIsCancelled()
+        EnterStock()
+        Scalar("update vouchertype_reports set PrintType1_Id=20 where vouchertype_id=407")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("open", "Stock Ledger", "call", "ReportsTests.StockLedgerWACancelled", "quit")
+        Finally
+            Scalar("update vouchertype_reports set PrintType1_Id=3 where vouchertype_id=407")
+        End Try
+        Assert.Contains("PROMPTS: 1 ENABLED: True", Output)
+    End Sub
+
     <Fact>
     Public Sub SalesRegisterSentAsPdfStopsAtTheMessagingAccount()
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.SalesRegisterWA", "quit")
