@@ -19,6 +19,7 @@ Partial Public Class rpt_LedgerStock3
         If SelectedItems = "" Then
             MsgBox("Please select atleast one article")
             Sender.Enabled = True
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
