@@ -1,6 +1,8 @@
 Partial Public Class rpt_LedgerStock3
     Inherits System.Windows.Forms.Form
 
+    Private SelectCascading As Boolean
+
 
     Public Sub fill_treeview()
         Dim sqGetRigths As New MySql.Data.MySqlClient.MySqlCommand("SELECT ifnull(right_id,0) AS HasXs FROM rights INNER JOIN vouchertype ON rights.module_id = vouchertype.vouchertype_id WHERE (vouchertype.vouchertype_id = " & Me.Tag & ") AND (rights.user_id = (select user_id from users where user_name=@user_name) ) AND (rights.accesstype_id = (select accesstype_id from access_types where accesstype_name='Search'))", conn)
@@ -86,7 +88,13 @@ Partial Public Class rpt_LedgerStock3
     Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_COA.AfterCheck
         ' Only the descendants of the changed node are visited, so the node itself does not change
         ' the count.
-        OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
+        If SelectCascading Then Exit Sub
+        SelectCascading = True
+        Try
+            OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
+        Finally
+            SelectCascading = False
+        End Try
     End Sub
 
     ' Helper function for select and deselect operations
@@ -153,9 +161,9 @@ Partial Public Class rpt_LedgerStock3
         Next
     End Sub
     Private Sub PrintRecursive(ByVal n As TreeNode, ByVal txt As String)
-        ' Both "T" and "C" nodes are compared on the part after the prefix. Every other node is
+        ' Only "C" nodes are compared on the part after the prefix. Every other node is
         ' reset to white, which clears earlier highlights, but checks set on earlier matches stay.
-        If Mid(n.Name, 2) = txt Then
+        If Mid(n.Name, 1, 1) = "C" AndAlso Mid(n.Name, 2) = txt Then
             Me.Tvw_COA.SelectedNode = n
             n.Checked = True
             n.BackColor = Color.Aquamarine

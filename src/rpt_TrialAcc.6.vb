@@ -137,12 +137,20 @@ Partial Public Class rpt_TrialAcc
         Cursor = Cursors.Arrow
     End Sub
 
+    Private SelectCascading As Boolean
+
     ''' <summary>
-    ''' Setting Checked on each descendant raises this event again for that node, so the whole
-    ''' subtree always ends up with the clicked node's state.
+    ''' The whole subtree of the clicked node takes its state; the Checked set on each descendant
+    ''' raises this event again, which SelectCascading stops.
     ''' </summary>
     Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_COA.AfterCheck
-        OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
+        If SelectCascading Then Exit Sub
+        SelectCascading = True
+        Try
+            OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
+        Finally
+            SelectCascading = False
+        End Try
     End Sub
 
     Private Sub OuterSelectRecursive(ByVal sNode As TreeNodeCollection, ByVal Status As Boolean)

@@ -184,8 +184,16 @@ Partial Public Class rpt_TrialStock3
         End If
     End Sub
 
+    Private SelectCascading As Boolean
+
     Private Sub Tvw_COA_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles Tvw_COA.AfterCheck
-        OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
+        If SelectCascading Then Exit Sub
+        SelectCascading = True
+        Try
+            OuterSelectRecursive(e.Node.Nodes, e.Node.Checked)
+        Finally
+            SelectCascading = False
+        End Try
     End Sub
 
     Private Sub OuterSelectRecursive(ByVal sNode As TreeNodeCollection, ByVal Status As Boolean)
@@ -264,9 +272,9 @@ Partial Public Class rpt_TrialStock3
     End Sub
     Private Sub PrintRecursive(ByVal n As TreeNode, ByVal txt As String)
 
-        ' The prefix is dropped, so the match uses the numeric id alone. Every other node is reset
-        ' to white, so only the latest match stays highlighted.
-        If Mid(n.Name, 2) = txt Then
+        ' Only the item node ("C" and the id) matches. Every other node is reset to white, so only
+        ' the latest match stays highlighted.
+        If n.Name = "C" & txt Then
             Tvw_COA.SelectedNode = n
             n.Checked = True
             n.BackColor = Color.Aquamarine
