@@ -57,8 +57,8 @@ Partial Public Class rpt_LedgerStock3
                 Dt_To.Value = GetLastDayOfMonth(Today)
             Case 2
                 Dt_From.Value = New Date(Date.Now.Year, 1, 1)
-                ' Both ends are at midnight, so Dec 31 contributes only its first instant.
-                Dt_To.Value = New Date(Date.Now.Year, 12, 31)
+                ' The range ends one second before midnight, so all of Dec 31 is covered.
+                Dt_To.Value = New Date(Date.Now.Year, 12, 31, 23, 59, 59)
             Case 3
                 If IsNumeric(Global_FiscalYearId) Then
                     Dim Cmd As New MySqlCommand("select dt_from from fiscalyear where fiscalyear_id=" & Global_FiscalYearId, conn)

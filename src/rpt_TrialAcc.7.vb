@@ -76,7 +76,7 @@ Partial Public Class rpt_TrialAcc
                 Dt_To.Value = Common.GetLastDayOfMonth(Today)
             Case 2 'This year
                 Dt_From.Value = New Date(Date.Now.Year, 1, 1)
-                Dt_To.Value = New Date(Date.Now.Year, 12, 31)
+                Dt_To.Value = New Date(Date.Now.Year, 12, 31, 23, 59, 59)
             Case 3 'This Fiscal Yr
                 If IsNumeric(Global_FiscalYearId) Then
                     Dim Cmd_fromdt As New MySqlCommand("select dt_from from fiscalyear where fiscalyear_id=" & Global_FiscalYearId, conn)

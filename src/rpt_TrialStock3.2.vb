@@ -186,7 +186,7 @@ Partial Public Class rpt_TrialStock3
                 Dt_To.Value = GetLastDayOfMonth(Today)
             Case 2 'This Year
                 Dt_From.Value = New Date(Date.Now.Year, 1, 1)
-                Dt_To.Value = New Date(Date.Now.Year, 12, 31)
+                Dt_To.Value = New Date(Date.Now.Year, 12, 31, 23, 59, 59)
             Case 3  'Fiscal Year
                 If IsNumeric(Global_FiscalYearId) Then
                     Dim command As MySqlCommand = New MySqlCommand("select dt_from from fiscalyear where fiscalyear_id=@fiscalyear_id", conn)

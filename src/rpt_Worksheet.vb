@@ -541,7 +541,7 @@ Public Class rpt_Worksheet
             Dt_To.Value = GetLastDayOfMonth(Today)
         ElseIf indx = 2 Then
             Dt_From.Value = New Date(Date.Now.Year, 1, 1)
-            Dt_To.Value = New Date(Date.Now.Year, 12, 31)
+            Dt_To.Value = New Date(Date.Now.Year, 12, 31, 23, 59, 59)
         ElseIf indx = 3 Then
             If IsNumeric(Global_FiscalYearId) Then
                 Dim Sql_From As New MySqlCommand("select dt_from from fiscalyear where fiscalyear_id=@fiscalyear_id", conn)

@@ -886,6 +886,23 @@ Public Class ReportsTests
         Assert.Contains("PROMPTS: 1 ENABLED: True", Output)
     End Sub
 
+    ' Picks the year from the stock ledger's period list as a user does: the label, then the entry.
+    Public Shared Sub StockLedgerYearPeriod()
+        Dim F As rpt_LedgerStock3 = Screen(Of rpt_LedgerStock3)()
+        Press(F.Label9)
+        Dim L As ListBox = F.Label9.Parent.Controls.OfType(Of ListBox).First(Function(X) X.Name = "Lst_periods")
+        L.Focus()
+        L.SelectedIndex = 2
+        Pump(0.5)
+        Console.WriteLine("PERIOD: " & F.Dt_From.Value.ToString("yyyy-MM-dd HH:mm:ss") & " - " & F.Dt_To.Value.ToString("yyyy-MM-dd HH:mm:ss"))
+    End Sub
+
+    <Fact>
+    Public Sub StockLedgerYearPeriodTakesAllOfDec31()
+        Dim Output As String = RunAsAdmin("open", "Stock Ledger", "call", "ReportsTests.StockLedgerYearPeriod", "quit")
+        Assert.Contains("PERIOD: " & Today.Year & "-01-01 00:00:00 - " & Today.Year & "-12-31 23:59:59", Output)
+    End Sub
+
     <Fact>
     Public Sub SalesRegisterSentAsPdfStopsAtTheMessagingAccount()
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.SalesRegisterWA", "quit")
