@@ -42,9 +42,7 @@ Partial Public Class Frm_HotelService_Trans
         ' empty or its date is unchecked.
         Dim criteria As String = ""
 
-        ' The To part has no line break. For example, From 5 and To 9 give "From # 5To # 9" on one
-        ' line.
-        criteria &= IIf(Txt_IdFrom.Text = "", "", vbCrLf & "From # " & Txt_IdFrom.Text) & IIf(Txt_IdTo.Text = "", "", "To # " & Txt_IdTo.Text)
+        criteria &= IIf(Txt_IdFrom.Text = "", "", vbCrLf & "From # " & Txt_IdFrom.Text) & IIf(Txt_IdTo.Text = "", "", vbCrLf & "To # " & Txt_IdTo.Text)
 
         ' Checked is False when the picker's checkbox is cleared, so that date is left out of the
         ' summary.
@@ -112,7 +110,7 @@ Partial Public Class Frm_HotelService_Trans
 
         Dim criteria As String = ""
 
-        criteria &= IIf(Txt_IdFrom.Text = "", "", vbCrLf & "From # " & Txt_IdFrom.Text) & IIf(Txt_IdTo.Text = "", "", "To # " & Txt_IdTo.Text)
+        criteria &= IIf(Txt_IdFrom.Text = "", "", vbCrLf & "From # " & Txt_IdFrom.Text) & IIf(Txt_IdTo.Text = "", "", vbCrLf & "To # " & Txt_IdTo.Text)
 
         criteria &= IIf(Dt_From.Checked = False, "", vbCrLf & "From date: " & Dt_From.Text) & IIf(Dt_To.Checked = False, "", vbCrLf & "To Date: " & Dt_To.Text)
 

@@ -134,9 +134,8 @@ Partial Public Class Frm_PaymentReceiptVoucher3
         Dim s As String = ""
 
 
-        ' This is display text only and echoes the raw field text. "To #" has no line break, so it
-        ' follows "From #" on the same line.
-        s = s & IIf(Txt_VoucherIdFrom.Text = "", "", vbCrLf & "From # " & Txt_VoucherIdFrom.Text) & IIf(Txt_VoucherIdTo.Text = "", "", "To # " & Txt_VoucherIdTo.Text)
+        ' This is display text only and echoes the raw field text.
+        s = s & IIf(Txt_VoucherIdFrom.Text = "", "", vbCrLf & "From # " & Txt_VoucherIdFrom.Text) & IIf(Txt_VoucherIdTo.Text = "", "", vbCrLf & "To # " & Txt_VoucherIdTo.Text)
         s = s & IIf(Dt_From.Checked = False, "", vbCrLf & "From date: " & Dt_From.Text) & IIf(Dt_To.Checked = False, "", vbCrLf & "To Date: " & Dt_To.Text)
         s = s & IIf(SlcMultiCombo_Coa.MyText = "", "", vbCrLf & "Account: " & SlcMultiCombo_Coa.MyText & "(" & SlcMultiCombo_Coa.MyId & ")")
         s = s & IIf(Txt_Narration.Text = "", "", vbCrLf & "Narration: " & Txt_Narration.Text)

@@ -65,10 +65,9 @@ Partial Public Class Frm_ShipmentCollection
             Next
             Dim P_rtititle As String = ""
 
-            ' Each title part starts with CR LF so it prints on its own line. "To #" has no break,
-            ' so it continues the "From #" line.
+            ' Each title part starts with CR LF so it prints on its own line.
             P_rtititle = P_rtititle & IIf(Txt_IdFrom.Text = "", "", vbCr & vbLf & "From # " & Txt_IdFrom.Text)
-            P_rtititle = P_rtititle & IIf(Txt_IdTo.Text = "", "", "To # " & Txt_IdTo.Text)
+            P_rtititle = P_rtititle & IIf(Txt_IdTo.Text = "", "", vbCr & vbLf & "To # " & Txt_IdTo.Text)
 
             P_rtititle = P_rtititle & IIf(Not Dt_From.Checked, "", vbCr & vbLf & "From date: " & Dt_From.Text)
             P_rtititle = P_rtititle & IIf(Not Dt_To.Checked, "", vbCr & vbLf & "To Date: " & Dt_To.Text)

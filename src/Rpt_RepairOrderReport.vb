@@ -160,7 +160,7 @@ Public Class Rpt_RepairOrderReport
 
         Dim MyCriteriaText As String = ""
 
-        MyCriteriaText = MyCriteriaText & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", "To # " & Txt_InvTo.Text)
+        MyCriteriaText = MyCriteriaText & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", vbCrLf & "To # " & Txt_InvTo.Text)
         MyCriteriaText = MyCriteriaText & IIf(Dt_From.Checked = False, "", vbCrLf & "From date: " & Dt_From.Text) & IIf(Dt_To.Checked = False, "", vbCrLf & "To Date: " & Dt_To.Text)
         MyCriteriaText = MyCriteriaText & IIf(Txt_Ref.Text = "", "", vbCrLf & "G.P.: " & Txt_Ref.Text)
         MyCriteriaText = MyCriteriaText & IIf(Txt_CustName.Text = "", "", vbCrLf & "Vehicle: " & Txt_CustName.Text)

@@ -92,7 +92,7 @@ Partial Public Class rpt_PendingTransReport3
         Next
 
         Dim ParamStr As String = ""
-        ParamStr = ParamStr & IIf(Txt_InvFrom.Text = "", "", vbNewLine & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", "To # " & Txt_InvTo.Text)
+        ParamStr = ParamStr & IIf(Txt_InvFrom.Text = "", "", vbNewLine & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", vbNewLine & "To # " & Txt_InvTo.Text)
         ParamStr = ParamStr & IIf(Dt_From.Checked = False, "", vbNewLine & "From date: " & Dt_From.Text) & IIf(Dt_To.Checked = False, "", vbNewLine & "To Date: " & Dt_To.Text)
         ParamStr = ParamStr & IIf(SlcMultiCombo_Customer.MyText = "", "", vbNewLine & "Party: " & SlcMultiCombo_Customer.MyText & "(" & SlcMultiCombo_Customer.MyId & ")")
         ParamStr = ParamStr & IIf(SlcMultiCombo_Item.MyId = "", "", vbNewLine & "Item: " & SlcMultiCombo_Item.MyText & "(" & SlcMultiCombo_Item.MyId & ")")

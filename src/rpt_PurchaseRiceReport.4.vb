@@ -48,7 +48,7 @@ Partial Public Class rpt_PurchaseRiceReport
 
         Dim MyCriteriaText As String = ""
 
-        MyCriteriaText = MyCriteriaText & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", "To # " & Txt_InvTo.Text)
+        MyCriteriaText = MyCriteriaText & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", vbCrLf & "To # " & Txt_InvTo.Text)
         MyCriteriaText = MyCriteriaText & IIf(Dt_From.Checked = False, "", vbCrLf & "From date: " & Dt_From.Text) & IIf(Dt_To.Checked = False, "", vbCrLf & "To Date: " & Dt_To.Text)
         MyCriteriaText = MyCriteriaText & IIf(Txt_GP.Text = "", "", vbCrLf & "G.P.: " & Txt_GP.Text)
         MyCriteriaText = MyCriteriaText & IIf(Txt_Vehicle.Text = "", "", vbCrLf & "Vehicle: " & Txt_Vehicle.Text)

@@ -232,7 +232,7 @@ Public Class rpt_SaleReceiptReport
                     "Company Name: " & Cmb_Companies.Text & vbNewLine & _
                    "Head: " & Cmb_LetterHeadFind.Text & vbNewLine & _
                     IIf(Txt_VoucherIdFrom.Text = "", "", "From # " & Txt_VoucherIdFrom.Text) & _
-                   IIf(Txt_VoucherIdTo.Text = "", "", "To # " & Txt_VoucherIdTo.Text) & _
+                   IIf(Txt_VoucherIdTo.Text = "", "", " To # " & Txt_VoucherIdTo.Text) & _
                    vbNewLine & IIf(Dt_From.Checked = False, "", "From date " & Dt_From.Text) & IIf(Dt_To.Checked = False, "", " to date " & Dt_To.Text) & vbNewLine & _
                    IIf(SlcMultiCombo_ForwardToAnotherAccountFind.MyText = "", "", "Issued to: " & SlcMultiCombo_ForwardToAnotherAccountFind.MyText & "(" & SlcMultiCombo_ForwardToAnotherAccountFind.MyId & ")") & vbNewLine & _
                    IIf(Cmb_ChqStatusFind.Text = "", "", "Bank/Cash: " & Cmb_ChqStatusFind.Text)

@@ -443,9 +443,8 @@ Partial Public Class rpt_SaleTaxReport3
 
         Dim _Criteria As String = ""
         ' Each filter line is added only when its field has a value, and each starts with a line
-        ' break. From and To share one line with no space between them, for example "From # 10To #
-        ' 20".
-        _Criteria = _Criteria & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", "To # " & Txt_InvTo.Text)
+        ' break.
+        _Criteria = _Criteria & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", vbCrLf & "To # " & Txt_InvTo.Text)
         ' The dates appear only when the picker's check box is ticked, and they use the picker's
         ' display text.
         _Criteria = _Criteria & IIf(Dt_From.Checked = False, "", vbCrLf & "From date: " & Dt_From.Text) & IIf(Dt_To.Checked = False, "", vbCrLf & "To Date: " & Dt_To.Text)
