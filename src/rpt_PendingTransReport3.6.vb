@@ -22,6 +22,7 @@ Partial Public Class rpt_PendingTransReport3
             sender.Items.Add(dtr(0))
         End While
         dtr.Close()
+        cn.Close()
         ' Sorting is switched on after filling, which also orders the items already added.
         sender.Sorted = True
     End Sub
