@@ -43,6 +43,7 @@ Partial Public Class rpt_PurchaseRiceReport
                         RepObject = New Dsr_PurchaseRiceReportPartyWise
                 End Select
         End Select
+        If RepObject Is Nothing Then sender.Enabled = True : Exit Sub
 
         CType(RepObject.ReportDefinition.ReportObjects.Item("Txt_Heading1"), TextObject).Text = Me.Text & " - " & Replace(sender.text, "&", "")
 

@@ -225,6 +225,7 @@ Public Class rpt_SaleReceiptReport
                         myReport = New Dsr_SaleReceiptReportSubJob_OneTen
                 End Select
         End Select
+        If myReport Is Nothing Then sender.Enabled = True : Exit Sub
         Dim txt1 As CrystalDecisions.CrystalReports.Engine.TextObject = myReport.ReportDefinition.ReportObjects.Item("Txt_Heading1")
         txt1.Text = Text & " - " & Replace(sender.text, "&", "")
         Dim txt As CrystalDecisions.CrystalReports.Engine.TextObject = myReport.ReportDefinition.ReportObjects.Item("Txt_filter")

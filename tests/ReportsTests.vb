@@ -480,6 +480,25 @@ Public Class ReportsTests
         Assert.Contains("TEXT: Txt_Heading1=Sale Receipts Report - ", Output)
         Assert.Contains("TEXT: Txt_filter=Fiscal Year: 2026-2027|Company Name: DORNEMEX|Head: DORNEMEX", Output)
     End Sub
+    Public Shared Sub SaleReceiptsByParty()
+        Dim F As rpt_SaleReceiptReport = Screen(Of rpt_SaleReceiptReport)()
+        Press(F.Cmd_Party)
+        Console.WriteLine("PARTY BUTTON ENABLED: " & F.Cmd_Party.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SaleReceiptsByPartyInALayoutTypeWithoutReportLeavesTheButtonUsable()
+        ' Party layout type 1, which no layout of the screen takes (a user's choice in the report's Setup tab).
+        Dim Was As Object = Scalar("select PrintType2_Id from vouchertype_reports where vouchertype_id=411 limit 1")
+        Scalar("update vouchertype_reports set PrintType2_Id=1 where vouchertype_id=411")
+        Try
+            Dim Output As String = RunAsAdmin("open", "Sale Receipts Report", "call", "ReportsTests.SaleReceiptsByParty", "quit")
+            Assert.Contains("PARTY BUTTON ENABLED: True", Output)
+        Finally
+            Scalar("update vouchertype_reports set PrintType2_Id=@p0 where vouchertype_id=411", Was)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub SalesRegisterInEachFamily()
         Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.RegisterButtons", "quit")
