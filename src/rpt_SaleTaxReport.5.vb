@@ -17,12 +17,13 @@ Partial Public Class rpt_SaleTaxReport
         ' The last character of the combo's name picks the column, so Cmb_Attrib3 lists attrib3.
         ' Values come from both opening stock and sale-tax detail rows, limited to items of the
         ' selected company and fiscal year.
-        Dim Com1 As MySqlCommand = New MySqlCommand("SELECT DISTINCT derivedtbl_1.attrib" + Microsoft.VisualBasic.Right(sender.name, 1) + " FROM (SELECT attrib" + Microsoft.VisualBasic.Right(sender.name, 1) + ",item_id FROM items_opening UNION Select attrib" + Microsoft.VisualBasic.Right(sender.name, 1) + ",item_id FROM saletax_d) derivedtbl_1 INNER JOIN items ON derivedtbl_1.item_id = items.item_id where items.companies_id=" & MyConvertToDecimal(Cmb_Companies.SelectedValue) & " and items.fiscalyear_Id=" & MyConvertToDecimal(Cmb_FiscalYear.SelectedValue) & " ", conn)
+        Dim Com1 As MySqlCommand = New MySqlCommand("SELECT DISTINCT derivedtbl_1.attrib" + Microsoft.VisualBasic.Right(sender.name, 1) + " FROM (SELECT attrib" + Microsoft.VisualBasic.Right(sender.name, 1) + ",item_id FROM items_opening UNION Select attrib" + Microsoft.VisualBasic.Right(sender.name, 1) + ",item_id FROM saletax_d) derivedtbl_1 INNER JOIN items ON derivedtbl_1.item_id = items.item_id where items.companies_id=" & MyConvertToDecimal(Cmb_Companies.SelectedValue) & " and items.fiscalyear_Id=" & MyConvertToDecimal(Cmb_FiscalYear.SelectedValue) & " ", conx)
         Dim Reader As MySqlDataReader = Com1.ExecuteReader
         While Reader.Read
             sender.Items.Add(Reader.Item(0))
         End While
         Reader.Close()
+        conx.Close()
         sender.Sorted = True
     End Sub
 
