@@ -50,10 +50,9 @@ Partial Public Class rpt_SaleTaxReport3
         ' Y is only used when Dt_From is checked. The Datetime literal carries the picker's time
         ' of day as well as its date.
         Dim Y As String = ""
-        ' The lower date bound never falls before AgingStarting_Date: a later Dt_From is used as
-        ' picked, and an earlier one is raised to the opening date. If Dt_From exactly equals it,
-        ' none of these branches runs and Y stays empty.
-        If Dt_From.Checked And Dt_From.Value > AgingStarting_Date Then
+        ' The lower date bound never falls before AgingStarting_Date: a later or equal Dt_From is
+        ' used as picked, and an earlier one is raised to the opening date.
+        If Dt_From.Checked And Dt_From.Value >= AgingStarting_Date Then
             Y = "{saletax_m.dated} >= Datetime (" & Year(Dt_From.Value) & "," & Month(Dt_From.Value) & "," & DateAndTime.Day(Dt_From.Value) & "," & Hour(Dt_From.Value) & "," & Minute(Dt_From.Value) & "," & Second(Dt_From.Value) & ") and "
         ElseIf Dt_From.Checked And Dt_From.Value < AgingStarting_Date Then
             Y = "{saletax_m.dated} >= Datetime (" & Year(AgingStarting_Date) & "," & Month(AgingStarting_Date) & "," & DateAndTime.Day(AgingStarting_Date) & "," & Hour(AgingStarting_Date) & "," & Minute(AgingStarting_Date) & "," & Second(AgingStarting_Date) & ") and "
