@@ -60,9 +60,9 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT items.item_id AS Id, items.item_name AS Name,customer_type.customertype_name as Category FROM items LEFT OUTER JOIN customer_type ON items.itemscategory_id = customer_type.customertype_id WHERE items.active=1 and items.companies_id=@company_id and items.fiscalyear_id=@fiscalyear_id and items.vouchertype_id in (" & Item_VoucherTypeId & ") and items.item_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        ' Single quotes are removed from the typed text before it is wrapped in % for a contains
+        ' The typed text is wrapped in % for a contains
         ' match. Empty text gives "%%", which lists every row that passes the other filters.
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Item.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Item.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -79,7 +79,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id=" & ItemType_VoucherTypeId & " and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_ItemType.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_ItemType.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -93,7 +93,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id=" & PartyType_VoucherTypeId & " and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_CustType.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_CustType.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -107,7 +107,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id=" & BrandVoucherType_Id & " and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Brand.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Brand.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -121,7 +121,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id=" & OriginVoucherType_Id & " and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Origin.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Origin.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -135,7 +135,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id=" & Group1VoucherType_Id & " and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Group1.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Group1.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -149,7 +149,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id=" & Group2VoucherType_Id & " and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Group2.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Group2.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -169,7 +169,7 @@ Partial Public Class rpt_SaleTaxReport
  IIf(Cmb_LetterHeads.SelectedIndex = -1, "", " and customers.letterhead_id = @letterhead_id"), conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Customer.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Customer.MyText & "%")
         ' This test must match the IIf in the query text. Adding the condition without the
         ' parameter, or the reverse, breaks the command.
         If Cmb_LetterHeads.SelectedIndex <> -1 Then
@@ -190,7 +190,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id in (" & location_VoucherTypeId & ") and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Location.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Location.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -205,7 +205,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id in (" & rep_VoucherTypeId & ") and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Representative.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Representative.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -219,7 +219,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id in (" & middleman_VoucherTypeId & ") and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Middleman.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Middleman.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -233,7 +233,7 @@ Partial Public Class rpt_SaleTaxReport
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE customer_type.company_id=@company_id and customer_type.fiscalyear_id=@fiscalyear_id and vouchertype_id in (" & zone_VoucherTypeId & ") and customertype_name like @search", conn)
         cmd.Parameters.AddWithValue("@company_id", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Zone.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Zone.MyText & "%")
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd

@@ -59,7 +59,7 @@ Partial Public Class rpt_SaleTaxReport3
         Dim cmd As New MySqlCommand("SELECT items.item_id AS Id, items.item_name AS Name,customer_type.customertype_name as Category FROM items LEFT OUTER JOIN customer_type ON items.itemscategory_id = customer_type.customertype_id WHERE items.ispostable=1 and items.companies_id=" & Cmb_Companies.SelectedValue & " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and items.vouchertype_id in (" & Item_VoucherTypeId & ") and items.item_name like @search", conn)
         ' The text is wrapped in % so it matches anywhere in the name. Empty text gives "%%",
         ' which lists every item with a non-null name in the company and year.
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Item.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Item.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -75,7 +75,7 @@ Partial Public Class rpt_SaleTaxReport3
         ' representatives all read customer_type; only the voucher type id list tells them
         ' apart.
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id In (" & ItemType_VoucherTypeId & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_ItemType.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_ItemType.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -87,7 +87,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_CustType_Dropdown() Handles SlcMultiCombo_CustType.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & PartyType_VoucherTypeId & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_CustType.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_CustType.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -99,7 +99,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_Brand_Dropdown() Handles SlcMultiCombo_Brand.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & BrandVoucherType_Id & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Brand.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Brand.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -113,7 +113,7 @@ Partial Public Class rpt_SaleTaxReport3
         ' Unlike the customer_type lists, this reads customers, has no ispostable filter and
         ' is sorted by name.
         Dim cmd As New MySqlCommand("SELECT customer_id as 'Id', customer_name as Name FROM customers WHERE vouchertype_id in (" & BrandcustVoucherType_Id & ") and customers.companies_id=" & Cmb_Companies.SelectedValue & " and customers.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and customer_name like @search order by customer_name", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_BrandCust.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_BrandCust.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -125,7 +125,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_Origin_Dropdown() Handles SlcMultiCombo_Origin.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & OriginVoucherType_Id & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Origin.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Origin.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -137,7 +137,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_Group1_Dropdown() Handles SlcMultiCombo_Group1.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Group1VoucherType_Id & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Group1.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Group1.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -149,7 +149,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_Group2_Dropdown() Handles SlcMultiCombo_Group2.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Group2VoucherType_Id & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Group2.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Group2.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -163,7 +163,7 @@ Partial Public Class rpt_SaleTaxReport3
         ' Both joins are left joins, so customers with no letterhead or no type still appear
         ' with Head or Cust Type null. Hid shows the raw LetterHead_id next to the name.
         Dim cmd As New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type', letterheads.LetterHead_name as 'Head',customers.LetterHead_id as 'Hid' FROM            customers LEFT OUTER JOIN letterheads ON customers.LetterHead_id = letterheads.LetterHead_id LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE  customers.companies_id=" & Cmb_Companies.SelectedValue & " and customers.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and customers.Customer_name like @search and customers.vouchertype_id in (" & Party_VoucherTypeId & ") ", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Customer.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Customer.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -177,7 +177,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_Location_Dropdown() Handles SlcMultiCombo_Location.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & location_VoucherTypeId & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Location.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Location.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -189,7 +189,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_LocationTo_Dropdown() Handles SlcMultiCombo_LocationTo.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & LocationTo_VoucherTypeId & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_LocationTo.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_LocationTo.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -201,7 +201,7 @@ Partial Public Class rpt_SaleTaxReport3
 
     Private Sub SlcMultiCombo_Representative_Dropdown() Handles SlcMultiCombo_Representative.Dropdown
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & rep_VoucherTypeId & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_Representative.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_Representative.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd
@@ -215,7 +215,7 @@ Partial Public Class rpt_SaleTaxReport3
         ' Same voucher types as the representative list but ispostable=0, so this lists the
         ' non-postable head entries, while representatives are the postable ones.
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=0 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & rep_VoucherTypeId & ") and customertype_name like @search", conn)
-        cmd.Parameters.AddWithValue("@search", "%" & Replace(SlcMultiCombo_RepHead.MyText, "'", "") & "%")
+        cmd.Parameters.AddWithValue("@search", "%" & SlcMultiCombo_RepHead.MyText & "%")
         Dim ds As New DataTable
         Dim da As New MySqlDataAdapter
         da.SelectCommand = cmd

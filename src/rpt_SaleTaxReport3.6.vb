@@ -8,9 +8,8 @@ Partial Public Class rpt_SaleTaxReport3
     Private Sub SlcMultiCombo_Middleman_Dropdown() Handles SlcMultiCombo_Middleman.Dropdown
 
         Dim cmdDropdown As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & middleman_VoucherTypeId & ") and customertype_name like @SearchText", conn)
-        ' Apostrophes are removed and the text is wrapped in % so the LIKE search finds a match
-        ' anywhere in the name.
-        cmdDropdown.Parameters.AddWithValue("@SearchText", "%" & Replace(SlcMultiCombo_Middleman.MyText, "'", "") & "%")
+        ' The text is wrapped in % so the LIKE search finds a match anywhere in the name.
+        cmdDropdown.Parameters.AddWithValue("@SearchText", "%" & SlcMultiCombo_Middleman.MyText & "%")
         Dim dtbDropdown As New DataTable
         Dim daDropdown As New MySqlDataAdapter
         daDropdown.SelectCommand = cmdDropdown
@@ -26,7 +25,7 @@ Partial Public Class rpt_SaleTaxReport3
     Private Sub SlcMultiCombo_Zone_Dropdown() Handles SlcMultiCombo_Zone.Dropdown
 
         Dim cmdDropdown As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & zone_VoucherTypeId & ") and customertype_name like @SearchText", conn)
-        cmdDropdown.Parameters.AddWithValue("@SearchText", "%" & Replace(SlcMultiCombo_Zone.MyText, "'", "") & "%")
+        cmdDropdown.Parameters.AddWithValue("@SearchText", "%" & SlcMultiCombo_Zone.MyText & "%")
         Dim dtbDropdown As New DataTable
         Dim daDropdown As New MySqlDataAdapter
         daDropdown.SelectCommand = cmdDropdown
@@ -240,8 +239,7 @@ Partial Public Class rpt_SaleTaxReport3
         ' This list only includes items with ispostable = 0, while the item search list below only
         ' includes ispostable = 1.
         Dim cmdDropdown As New MySqlCommand("SELECT items.item_id as 'Id', items.item_name as 'Name' FROM items INNER JOIN companies ON items.companies_id = companies.companies_Id INNER JOIN fiscalyear ON items.fiscalyear_id = fiscalyear.fiscalyear_id WHERE (items.ispostable = 0) AND (fiscalyear.fiscalyear_id = " & Cmb_FiscalYear.SelectedValue & ") AND (companies.companies_id = " & Cmb_Companies.SelectedValue & ") and (items.item_name like @SearchText) and items.vouchertype_id in (" & Item_VoucherTypeId & ") ORDER BY items.item_name ", conn)
-        ' Here apostrophes become backticks instead of being removed.
-        cmdDropdown.Parameters.AddWithValue("@SearchText", "%" & Replace(SlcMultiCombo_ItemClass.MyText, "'", "`") & "%")
+        cmdDropdown.Parameters.AddWithValue("@SearchText", "%" & SlcMultiCombo_ItemClass.MyText & "%")
         Dim dtbDropdown As New DataTable
         Dim daDropdown As New MySqlDataAdapter
         daDropdown.SelectCommand = cmdDropdown
@@ -267,9 +265,7 @@ Partial Public Class rpt_SaleTaxReport3
     End Sub
     Private Sub Txt_Representative_n_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Representative_n.TextChanged
         Dim Condstr As String
-        ' Apostrophes are removed before escaping, so a name typed with one still matches by its
-        ' other letters.
-        Condstr = " WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & rep_VoucherTypeId & ") and customertype_name like '%" & MySqlHelper.EscapeString(Replace(Txt_Representative_n.Text, "'", "")) & "%'"
+        Condstr = " WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & rep_VoucherTypeId & ") and customertype_name like '%" & MySqlHelper.EscapeString(Txt_Representative_n.Text) & "%'"
         FillListBox(Lst_Representative_n, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", Condstr, "")
     End Sub
 #End Region
@@ -286,7 +282,7 @@ Partial Public Class rpt_SaleTaxReport3
     End Sub
     Private Sub Txt_Item_n_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Item_n.TextChanged
         Dim Condstr As String
-        Condstr = " WHERE  items.ispostable=1 and items.companies_id=" & Cmb_Companies.SelectedValue & " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Item_VoucherTypeId & ") and item_name like '%" & MySqlHelper.EscapeString(Replace(Txt_Item_n.Text, "'", "")) & "%' order by item_name"
+        Condstr = " WHERE  items.ispostable=1 and items.companies_id=" & Cmb_Companies.SelectedValue & " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Item_VoucherTypeId & ") and item_name like '%" & MySqlHelper.EscapeString(Txt_Item_n.Text) & "%' order by item_name"
         FillListBox(Lst_Item_n, "items", "items.item_id", "items.item_name", Condstr, "")
     End Sub
 #End Region
@@ -304,7 +300,7 @@ Partial Public Class rpt_SaleTaxReport3
     Private Sub Txt_Party_n_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_Party_n.TextChanged
         Dim Condstr As String
         ' Unlike the other lists, parties are not filtered on ispostable.
-        Condstr = " WHERE  customers.companies_id=" & Cmb_Companies.SelectedValue & " and customers.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Party_VoucherTypeId & ") and customer_name like '%" & MySqlHelper.EscapeString(Replace(Txt_Party_n.Text, "'", "")) & "%' order by customer_name"
+        Condstr = " WHERE  customers.companies_id=" & Cmb_Companies.SelectedValue & " and customers.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Party_VoucherTypeId & ") and customer_name like '%" & MySqlHelper.EscapeString(Txt_Party_n.Text) & "%' order by customer_name"
         FillListBox(Lst_Party_n, "customers", "customers.customer_id", "customers.customer_name", Condstr, "")
     End Sub
 #End Region
@@ -321,7 +317,7 @@ Partial Public Class rpt_SaleTaxReport3
     End Sub
     Private Sub Txt_Itemtype_n_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Txt_ItemType_n.TextChanged
         Dim Condstr As String
-        Condstr = " WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & ItemType_VoucherTypeId & ") and customertype_name like '%" & MySqlHelper.EscapeString(Replace(Txt_ItemType_n.Text, "'", "")) & "%' order by customertype_name"
+        Condstr = " WHERE  customer_type.ispostable=1 and customer_type.company_id=" & Cmb_Companies.SelectedValue & " and customer_type.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & ItemType_VoucherTypeId & ") and customertype_name like '%" & MySqlHelper.EscapeString(Txt_ItemType_n.Text) & "%' order by customertype_name"
         FillListBox(Lst_ItemType_n, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", Condstr, "")
     End Sub
 #End Region

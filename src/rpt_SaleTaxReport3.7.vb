@@ -12,8 +12,7 @@ Partial Public Class rpt_SaleTaxReport3
         Dim cmd As New MySqlCommand("SELECT customertype_id as 'Id', customertype_name as Name FROM customer_type WHERE  customer_type.ispostable=1 and customer_type.company_id=@CompanyId and customer_type.fiscalyear_id=@FiscalYearId and vouchertype_id in (" & DeliveryRoute_VouchertypeId & ") and customertype_name like CONCAT('%', @RouteName, '%')", conn)
         cmd.Parameters.AddWithValue("@CompanyId", Cmb_Companies.SelectedValue)
         cmd.Parameters.AddWithValue("@FiscalYearId", Cmb_FiscalYear.SelectedValue)
-        ' Apostrophes are removed from the typed text before it is matched.
-        cmd.Parameters.AddWithValue("@RouteName", Replace(SlcMultiCombo_DeliveryRoutes.MyText, "'", ""))
+        cmd.Parameters.AddWithValue("@RouteName", SlcMultiCombo_DeliveryRoutes.MyText)
         Dim DA As New MySqlDataAdapter
         With DA
             .SelectCommand = cmd
