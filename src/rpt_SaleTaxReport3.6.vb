@@ -58,6 +58,7 @@ Partial Public Class rpt_SaleTaxReport3
             sender.Items.Add(rd(0))
         End While
         rd.Close()
+        cn.Close()
 
         ' Sorting is switched on after the fill, so the values the reader returned are shown in
         ' alphabetical order.
