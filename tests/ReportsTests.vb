@@ -530,6 +530,41 @@ Public Class ReportsTests
         Assert.Contains("ROW: pending " & D0 + 1 & " 10 -4 6", Output)
         Assert.Contains("ROW: pending " & D0 + 2 & " 5 0 5", Output)
     End Sub
+
+    Public Shared Sub AgainstVoucherDetailPressed()
+        Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
+        Press(F.Cmd_AgainstVoucherDetail)
+        Console.WriteLine("ENABLED: " & F.Cmd_AgainstVoucherDetail.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub SalesRegisterLayoutWithoutACaseIsNotApplicable()
+        ' Against-voucher detail has a layout for 1 only; 2 is a user's choice in the Setup tab.
+        Scalar("update vouchertype_reports set PrintType8_Id=2 where vouchertype_id=412")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.AgainstVoucherDetailPressed", "quit")
+        Finally
+            Scalar("update vouchertype_reports set PrintType8_Id=1 where vouchertype_id=412")
+        End Try
+        Assert.Contains("MSG: Not Applicable", Output)
+        Assert.Contains("ENABLED: True", Output)
+        Assert.DoesNotContain("ERROR:", Output)
+    End Sub
+
+    Public Shared Sub CompanyListOpenedAndClosed()
+        Dim F As rpt_SaleTaxReport3 = Screen(Of rpt_SaleTaxReport3)()
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_Companies, {EventArgs.Empty})
+        Press(F.Cmd_General)
+        PrintViewer()
+    End Sub
+
+    <Fact>
+    Public Sub SalesRegisterKeepsTheCompanyWhenItsListIsOpenedAndClosed()
+        Dim Output As String = RunAsAdmin("open", "Sales Register", "call", "ReportsTests.CompanyListOpenedAndClosed", "quit")
+        Assert.Contains("{saletax_m.companies_id} = 1 and ", Output)
+    End Sub
+
     Public Shared Sub IncomeStatement()
         Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
         F.Dt_From.Value = #4/1/2026#
