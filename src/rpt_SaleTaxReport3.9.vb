@@ -411,7 +411,7 @@ Partial Public Class rpt_SaleTaxReport3
                 End Select
             Case Cmd_ItemDayWise.Name
                 ' Item day-wise also uses PrintType5_Id. Ids with no case here leave I_Print as
-                ' Nothing.
+                ' Nothing, and the check after this Select says "Not Applicable".
                 Select Case PrintType5_Id
                     Case 1
                         I_Print = New Dsr_SaleTaxInvoiceReportGarderioDayItem
@@ -422,6 +422,7 @@ Partial Public Class rpt_SaleTaxReport3
                 End Select
 
         End Select
+        If I_Print Is Nothing Then MsgBox("Not Applicable") : sender.Enabled = True : Exit Sub
 
         ' This joins the customertype_name of each checked item with commas, for example
         ' "Retail,Wholesale". With nothing checked it stays empty and adds no line.
