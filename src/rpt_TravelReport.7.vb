@@ -66,6 +66,7 @@ Partial Public Class rpt_TravelReport
             sender.Items.Add(myReader.Item(0))
         End While
         myReader.Close()
+        myConnection.Close()
         sender.Sorted = True
 
     End Sub
