@@ -68,7 +68,7 @@ Partial Public Class rpt_TrialAcc
             For i As Integer = 0 To Ds.Tables(0).Rows.Count - 1
                 dr = Ds.Tables(0).Rows.Item(i)
                 Dim chk As String = ""
-                If dsSetup.Tables(0).Rows.Count > 0 Then chk = dsSetup.Tables(0).Rows(0).Item(dr.Item("Field"))
+                If dsSetup.Tables(0).Rows.Count > 0 Then chk = dsSetup.Tables(0).Rows(0).Item(dr.Item("Field")).ToString()
                 Me.Grd_Setup.Rows.Add(dr.Item("Field"), chk)
                 dr = Nothing
             Next
