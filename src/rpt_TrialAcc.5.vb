@@ -114,11 +114,11 @@ tryagain:
 
                 request.Method = System.Net.WebRequestMethods.Ftp.UploadFile
                 Dim fileContents() As Byte = System.IO.File.ReadAllBytes(FileName)
-                Dim requestStream As IO.Stream = request.GetRequestStream()
-
-                requestStream.Write(fileContents, 0, fileContents.Length)
-                requestStream.Close()
-                requestStream.Dispose()
+                Using requestStream As IO.Stream = request.GetRequestStream()
+                    requestStream.Write(fileContents, 0, fileContents.Length)
+                End Using
+                Using response As System.Net.FtpWebResponse = DirectCast(request.GetResponse(), System.Net.FtpWebResponse)
+                End Using
                 Select Case WA_api_TypeId
                     Case 1
                         Whatsapp_Doc2(Link, whatsappnumber, WA_api_Param1, "Belralix")
@@ -312,11 +312,11 @@ tryagain:
 
                 request.Method = System.Net.WebRequestMethods.Ftp.UploadFile
                 Dim fileContents() As Byte = System.IO.File.ReadAllBytes(FileName)
-                Dim requestStream As IO.Stream = request.GetRequestStream()
-
-                requestStream.Write(fileContents, 0, fileContents.Length)
-                requestStream.Close()
-                requestStream.Dispose()
+                Using requestStream As IO.Stream = request.GetRequestStream()
+                    requestStream.Write(fileContents, 0, fileContents.Length)
+                End Using
+                Using response As System.Net.FtpWebResponse = DirectCast(request.GetResponse(), System.Net.FtpWebResponse)
+                End Using
                 Select Case WA_api_TypeId
                     Case 1
                         Whatsapp_Doc2(Link, whatsappnumber, WA_api_Param1, "Belralix")
