@@ -45,6 +45,7 @@ Partial Public Class rpt_TrialAcc
         Lst_periods.BringToFront()
         AddHandler Lst_periods.SelectedIndexChanged, AddressOf ShowPeriodsList_SelectedIndexChanged
         AddHandler Lst_periods.LostFocus, AddressOf ShowPeriodsList_LostFocus
+        Lst_periods.Focus()
     End Sub
 
     'ShowPeriods: Selected index change handle
@@ -85,6 +86,9 @@ Partial Public Class rpt_TrialAcc
                     Dt_To.Value = Date.Parse(Cmd_todt.ExecuteScalar).ToString("MMM dd, yyyy")
                 End If
         End Select
+
+        ' Leaving the list without a choice also closes it.
+        If Not sender.Disposing AndAlso Not sender.IsDisposed Then sender.Dispose()
     End Sub
 #End Region
 
