@@ -83,6 +83,7 @@ Partial Public Class rpt_TrialStock3
             sender.Items.Add(command(0))
         End While
         command.Close()
+        mysqlconn.Close()
         ' Sorting is switched on after loading, so the values show in order whatever order the
         ' reader returned.
         sender.Sorted = True
