@@ -30,7 +30,6 @@ Partial Public Class rpt_TrialStock3
         Param_V_dtto.CurrentValues.Add(Param_V_DtControllavel)
 
         Param.Add(Param_V_dtto)
-        Param.Add(Param_V_dtto)
         Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo = Param
 
 
@@ -157,7 +156,7 @@ Partial Public Class rpt_TrialStock3
         ' Runs after the procedure has filled the table, and removes rows outside the checked
         ' locations. With no location checked, no rows are removed.
         If LocationString.Length > 0 And Tlp_Location_n.Visible = True Then
-            ExecuteQuery("delete from tmp_stktrialclosingonly where user_id=" & CurrentUser_Id & " and locationd_id not in (" & LocationString & ")")
+            ExecuteQuery("delete from " & IIf(Columns = 6, "tmp_stktrial_4col", "tmp_stktrialclosingonly") & " where user_id=" & CurrentUser_Id & " and locationd_id not in (" & LocationString & ")")
         End If
         PdvTmpCtrl = Rpt
         If Columns = 6 Then

@@ -157,9 +157,9 @@ Partial Public Class rpt_TrialStock3
         End If
 
 
-        ' This location filter always acts on the closing-only table, even when Columns is 6.
+        ' The location filter acts on the table that the chosen procedure filled.
         If _Where.Length > 0 And Tlp_Location_n.Visible Then
-            ExecuteQuery("delete from tmp_stktrialclosingonly where user_id=" & CurrentUser_Id & " and locationd_id not in (" & _Where & ")")
+            ExecuteQuery("delete from " & IIf(Columns = 6, "tmp_stktrial_4col", "tmp_stktrialclosingonly") & " where user_id=" & CurrentUser_Id & " and locationd_id not in (" & _Where & ")")
         End If
 
         ' Collapses locations into one row per item through the staging table, e.g. 5 and 3 of an

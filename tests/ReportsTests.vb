@@ -1080,6 +1080,34 @@ Public Class ReportsTests
         Assert.DoesNotContain("ROW: closing Nut", Output)
     End Sub
 
+    Public Shared Sub StockBalanceAtTickedLocations()
+        Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        F.Dt_From.Value = #4/1/2026#
+        F.Dt_To.Value = #4/30/2026 11:59:59 PM#
+        Press(F.Cmd_Refresh)
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Bolt"), True)(0).Checked = True
+        F.Tvw_COA.Nodes.Find("C" & StockItem("Nut"), True)(0).Checked = True
+        ' The list of locations instead of the single one, filtered by name, with the Main Store ticked.
+        F.Txt_Location_n.Text = "Main"
+        Press(F.Pic_Location)
+        F.Lst_Location_n.SetItemChecked(0, True)
+        Press(F.Cmd_Level0Report6Col)
+        PrintRows("select concat('period ', item_name, ' ', locationd_id), OpQty, OutQty, BalQtyC from tmp_stktrial_4col where user_id=1 and " & OwnStock & " order by item_id, locationd_id")
+    End Sub
+
+    <Fact>
+    Public Sub StockBalanceInSixColumnsOfTheTickedLocations()
+        EnterStock()
+        Scalar("update stocks set locationd_id=1 where item_id=@p0 and dated<'2026-04-10'", Bolt)
+        ' The locations' list (the Main Store's): a user's choice in the report's Setup tab.
+        Scalar("update vouchertype_reports set location_VoucherTypeId=101 where vouchertype_id=414")
+        Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalanceAtTickedLocations", "quit")
+        Scalar("update vouchertype_reports set location_VoucherTypeId=0 where vouchertype_id=414")
+        Assert.Contains("ROW: period Bolt 1 100 30 70", Output)
+        Assert.DoesNotContain("ROW: period Bolt 0", Output)
+        Assert.DoesNotContain("ROW: period Nut", Output)
+    End Sub
+
     Public Shared Sub StockBalanceWA()
         Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
