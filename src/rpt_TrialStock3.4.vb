@@ -130,12 +130,12 @@ Partial Public Class rpt_TrialStock3
         If Columns = 6 Then
             ' Keeps only the selected items, which matters when the procedure was given 0 instead
             ' of an item id.
-            ExecuteQuery("delete from tmp_stktrial_4col where user_id=" & CurrentUser_Id & " and item_id not in (" & SelectedItems & ")")
+            If SelectedItems <> "" Then ExecuteQuery("delete from tmp_stktrial_4col where user_id=" & CurrentUser_Id & " and item_id not in (" & SelectedItems & ")")
         Else
-            ExecuteQuery("delete from tmp_stktrialclosingonly where user_id=" & CurrentUser_Id & " and item_id not in (" & SelectedItems & ")")
+            If SelectedItems <> "" Then ExecuteQuery("delete from tmp_stktrialclosingonly where user_id=" & CurrentUser_Id & " and item_id not in (" & SelectedItems & ")")
 
             If LastSaleRate_Valuation Then
-                ExecuteQuery("update tmp_stktrialclosingonly set CostC=(select items_unit.discounted_price from items_unit inner join items on items_unit.item_id=items_unit.item_id where items_unit.item_id=tmp_stktrialclosingonly.item_id and level=1 limit 1 ) where tmp_stktrialclosingonly.user_Id=" & CurrentUser_Id)
+                ExecuteQuery("update tmp_stktrialclosingonly set CostC=(select items_unit.discounted_price from items_unit inner join items on items.item_id=items_unit.item_id where items_unit.item_id=tmp_stktrialclosingonly.item_id and level=1 limit 1 ) where tmp_stktrialclosingonly.user_Id=" & CurrentUser_Id)
             End If
         End If
 
@@ -296,10 +296,13 @@ go_WhatsappNo1:
 
                 ' Reads the file the export just wrote; Export must finish before this line.
                 Dim fileContents As Byte() = IO.File.ReadAllBytes(FullPath_local)
-                Dim requestStream As IO.Stream = requestFTP.GetRequestStream()
-                requestStream.Write(fileContents, 0, fileContents.Length)
-                requestStream.Close()
-                requestStream.Dispose()
+                Using requestStream As IO.Stream = requestFTP.GetRequestStream()
+                    requestStream.Write(fileContents, 0, fileContents.Length)
+                    requestStream.Close()
+                    requestStream.Dispose()
+                End Using
+                Using responseFTP As FtpWebResponse = CType(requestFTP.GetResponse(), FtpWebResponse)
+                End Using
 
                 ' Only API type 1 sends a message; with other types the file is still uploaded but
                 ' nothing is sent.
