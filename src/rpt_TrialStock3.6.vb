@@ -99,9 +99,9 @@ Partial Public Class rpt_TrialStock3
     End Sub
     Private Sub PrintRecursive_Party(ByVal n As TreeNode, ByVal txt As String)
         Dim aNode As TreeNode
-        ' The prefix is dropped here, so letterhead, zone and customer nodes with the same number
-        ' all match and get checked and highlighted.
-        If Mid(n.Name, 2) = txt Then
+        ' Only the customer node whose key is "C" followed by this number matches and gets
+        ' checked and highlighted.
+        If n.Name = "C" & txt Then
             Tvw_Party.SelectedNode = n
             n.Checked = True
             n.BackColor = Color.Aquamarine
@@ -139,6 +139,7 @@ Partial Public Class rpt_TrialStock3
         ' Drops the leading comma. The list is empty when no customer node is checked.
         SelectedParties = Mid(SelectedParties, 2)
         SelectedItems = ""
+        If SelectedParties = "" Then Exit Sub
         ' Articles are taken from sale-tax voucher lines whose voucher type has QtyPositve=1,
         ' limited to the checked customers.
         Dim DA As DataSet = MyDataSet("select distinct item_id from saletax_d inner join saletax_m on saletax_m.saletaxm_id=saletax_d.saletaxm_id inner join vouchertype_trans on saletax_m.companies_id=vouchertype_trans.Company_Id and saletax_m.FiscalYear_Id=vouchertype_trans.FiscalYear_Id and saletax_m.vouchertype_id=vouchertype_trans.vouchertype_id where vouchertype_trans.QtyPositve=1 and saletax_m.companies_id=" & Cmb_Companies.SelectedValue & " and saletax_m.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_trans.Party_VoucherTypeId=" & Party_VoucherTypeId & " and saletax_m.customer_id in (" & SelectedParties & ")", "saletax_m")

@@ -1108,6 +1108,21 @@ Public Class ReportsTests
         Assert.DoesNotContain("ROW: period Nut", Output)
     End Sub
 
+    Public Shared Sub StockBalanceOfNoTickedParty()
+        Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
+        F.Tab_Source.SelectedTab = F.Tab_SelectParty
+        Press(F.Cmd_Level0Report)
+        PrintViewer()
+    End Sub
+
+    <Fact>
+    Public Sub StockBalanceByPartyWithNoPartyTickedShowsAnEmptyReport()
+        Dim Output As String = RunAsAdmin("open", "Stock Balance", "call", "ReportsTests.StockBalanceOfNoTickedParty", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("VIEW: Dsr_TrialStkPortrait2Col_NameQty | {tmp_stktrialclosingonly.user_Id}=1", Output)
+    End Sub
+
     Public Shared Sub StockBalanceWA()
         Dim F As rpt_TrialStock3 = Screen(Of rpt_TrialStock3)()
         F.Dt_To.Value = #4/30/2026 11:59:59 PM#
