@@ -46,6 +46,8 @@ Partial Public Class rpt_BOMupdateCosting
         Lbl_FormCaption.Text = sender.Text
         StartTime = Now
         rowPosition = -1
+        ' The workers cost the items for the company and year picked now, not those of the form's start.
+        MyFiscalyear_id = CInt(Cmb_FiscalYear.SelectedValue) : MyCompanies_id = CInt(Cmb_Companies.SelectedValue)
         Queued = Count : Started = 0 : Finished = 0
         Dim Workers As ComponentModel.BackgroundWorker() = {BackgroundWorker1, BackgroundWorker2, BackgroundWorker3, BackgroundWorker4, BackgroundWorker5, BackgroundWorker6, BackgroundWorker7, BackgroundWorker8, BackgroundWorker9, BackgroundWorker10, BackgroundWorker11, BackgroundWorker12, BackgroundWorker13, BackgroundWorker14, BackgroundWorker15, BackgroundWorker16, BackgroundWorker17, BackgroundWorker18, BackgroundWorker19, BackgroundWorker20, BackgroundWorker21, BackgroundWorker22, BackgroundWorker23, BackgroundWorker24, BackgroundWorker25, BackgroundWorker26, BackgroundWorker27, BackgroundWorker28, BackgroundWorker29, BackgroundWorker30, BackgroundWorker31, BackgroundWorker32, BackgroundWorker33, BackgroundWorker34, BackgroundWorker35, BackgroundWorker36, BackgroundWorker37, BackgroundWorker38, BackgroundWorker39, BackgroundWorker40, BackgroundWorker41, BackgroundWorker42, BackgroundWorker43, BackgroundWorker44, BackgroundWorker45, BackgroundWorker46, BackgroundWorker47, BackgroundWorker48, BackgroundWorker49, BackgroundWorker50}
         For i As Integer = 0 To Math.Min(MaxParallelUpdates, Count) - 1

@@ -190,6 +190,7 @@ Public Class rpt_UpdateCost_Seq
         Cmd_UpdateAverageCostingErrors.Visible = False
         If UpdateMethod_id = 10 Then
             ExecuteQuery("delete from log_updatecosting where company_id=" & Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue)
+            ds_UpdateCostSeq = ParamDataSet("select updatecosting_seq.*,vouchertype.vouchertype_name  from updatecosting_seq inner join vouchertype on vouchertype.vouchertype_id=updatecosting_seq.item_prod_vouchertypeid where updatecosting_seq.vouchertype_id=@p0 and updatecosting_seq.company_id=@p1 and updatecosting_seq.fiscalyear_id=@p2 order by updatecosting_seq.seq", "updatecosting_seq", Me.Tag, Cmb_Companies.SelectedValue, Cmb_FiscalYear.SelectedValue)
             Dim RawMaterial_VoucherTypeId = 0
             For i As Integer = 0 To ds_UpdateCostSeq.Tables(0).Rows.Count - 1
                 Select Case ds_UpdateCostSeq.Tables(0).Rows(i).Item("item_prod")
@@ -237,10 +238,10 @@ Public Class rpt_UpdateCost_Seq
                             Dim dsM As DataSet = MyDataSet(" select ifnull(sum(qty*unit_equalto*(cost/rate_unitequalto)),0) as CostAmountOfProd from saletax_d inner join saletax_m on saletax_m.saletaxm_id=saletax_d.saletaxm_id where saletax_m.Against_mId=" & ds_saletaxM.Tables(0).Rows(j).Item("saletaxm_id"), "saletax_m")
                             If dsM.Tables(0).Rows.Count > 0 Then
                                 Dim dsTotQty As DataSet = MyDataSet("select ifnull(sum(qty*unit_equalto),0) as TotQtyOfProd from saletax_d inner join saletax_m on saletax_m.saletaxm_id=saletax_d.saletaxm_id where saletax_m.saletaxm_id=" & ds_saletaxM.Tables(0).Rows(j).Item("saletaxm_id"), "saletax_m")
-                                If dsTotQty.Tables(0).Rows.Count > 0 Then
+                                If dsTotQty.Tables(0).Rows.Count > 0 AndAlso CDbl(dsTotQty.Tables(0).Rows(0)(0)) <> 0 Then
                                     ExecuteQuery("update saletax_d set cost=0, rate=0-(" & (dsM.Tables(0).Rows(0)(0) / dsTotQty.Tables(0).Rows(0)(0)) & ")  where saletaxm_id=" & ds_saletaxM.Tables(0).Rows(j).Item(0))
                                     If Chk_LogUpdate.Checked Then
-                                        ExecuteQuery("insert into log_updatecosting (company_id,fiscalyear_id,vouchertype_id,dated,m_id,d_id,display_id,party_id,item_id,qty,rate,cost,bal,case_id,against_m_id)  select companies_id, fiscalyear_id, vouchertype_id, dated, saletax_m.saletaxm_id,saletax_d.saletaxd_id,display_id,customer_id,item_id ,qty*qty2*qty3*qty4*unit_equalto ,rate/rate_unitequalto ,cost,balqty ," & ds_UpdateCostSeq.Tables(0).Rows(i).Item("item_prod") & ",saletax_m.Against_mId " & " from saletax_m inner join saletax_d on saletax_m.saletaxm_id=saletax_d.saletaxm_id  " & " where saletaxd_id=" & ds_saletaxM.Tables(0).Rows(j)(0))
+                                        ExecuteQuery("insert into log_updatecosting (company_id,fiscalyear_id,vouchertype_id,dated,m_id,d_id,display_id,party_id,item_id,qty,rate,cost,bal,case_id,against_m_id)  select companies_id, fiscalyear_id, vouchertype_id, dated, saletax_m.saletaxm_id,saletax_d.saletaxd_id,display_id,customer_id,item_id ,qty*qty2*qty3*qty4*unit_equalto ,rate/rate_unitequalto ,cost,balqty ," & ds_UpdateCostSeq.Tables(0).Rows(i).Item("item_prod") & ",saletax_m.Against_mId " & " from saletax_m inner join saletax_d on saletax_m.saletaxm_id=saletax_d.saletaxm_id  " & " where saletax_m.saletaxm_id=" & ds_saletaxM.Tables(0).Rows(j)(0))
                                     End If
 
                                     Grd_Results.Rows(Grd_Results.Rows.Count - 1).Cells("Description").Value = j + 1 & "/" & ds_saletaxM.Tables(0).Rows.Count & " ... Done"
@@ -391,6 +392,7 @@ Public Class rpt_UpdateCost_Seq
     Private Sub Do_Costing_Work()
         Dim myclone As New MySqlConnection(myConnectionString)
         myclone.Open()
+        Try
 
         For i As Integer = 0 To ds_items.Tables(0).Rows.Count - 1
             Dim Cmd As MySqlCommand = Nothing
@@ -402,7 +404,7 @@ Public Class rpt_UpdateCost_Seq
             Dim itemId As MySqlParameter = Cmd.Parameters.Add("v_itemId", MySqlDbType.Int64)
             itemId.Value = ds_items.Tables(0).Rows(i).Item("item_id")
             Dim FiscalYearId As MySqlParameter = Cmd.Parameters.Add("v_FiscalYearId", MySqlDbType.Int64)
-            FiscalYearId.Value = Me.MyFiscalyear_id
+            FiscalYearId.Value = Cmb_FiscalYear.SelectedValue
             Dim CompanyId As MySqlParameter = Cmd.Parameters.Add("v_CompanyId", MySqlDbType.Int64)
             CompanyId.Value = Me.MyCompanies_id
             Grd_Results.Rows.Add(Grd_Results.Rows.Count + 1, "", ds_items.Tables(0).Rows(i).Item("item_name"), Now)
@@ -410,18 +412,20 @@ Public Class rpt_UpdateCost_Seq
             Cmd.CommandTimeout = 0
             Cmd.ExecuteNonQuery()
         Next
+        Finally
         myclone.Close()
         myclone.Dispose()
+        End Try
     End Sub
     Public Sub Update_StocksTable()
-        Common.ExecuteQuery("delete from " & Common.StocksTable_Name & " where item_id in (select item_id from items where companies_id=" & Common.Company_Id & " and fiscalyear_id=" & Common.FiscalYear_id & ")")
+        Common.ExecuteQuery("delete from " & Common.StocksTable_Name & " where item_id in (select item_id from items where companies_id=" & Cmb_Companies.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & ")")
         Dim proc As String = "proc_StockEntry_CompanyFiscalYear"
         Dim StocksCmd As New MySqlCommand(proc, Common.conn)
         StocksCmd.CommandType = CommandType.StoredProcedure
         Dim companyid As MySqlParameter = StocksCmd.Parameters.Add("v_companyid", MySqlDbType.Int16)
-        companyid.Value = Common.Company_Id
+        companyid.Value = Cmb_Companies.SelectedValue
         Dim fiscalyearid As MySqlParameter = StocksCmd.Parameters.Add("v_fiscalyearid", MySqlDbType.Int16)
-        fiscalyearid.Value = Common.FiscalYear_id
+        fiscalyearid.Value = Cmb_FiscalYear.SelectedValue
         Dim FinancialsTable_Name_param As MySqlParameter = StocksCmd.Parameters.Add("v_StocksTable_Name", MySqlDbType.String)
         FinancialsTable_Name_param.Value = Common.StocksTable_Name
         StocksCmd.CommandTimeout = 0
@@ -486,7 +490,7 @@ Public Class rpt_UpdateCost_Seq
                 Dim dr As DataRow = ds_Xs.Tables(0).Rows(i)
                 Dim V_Val As String = ""
                 If ds.Tables(0).Rows.Count > 0 Then
-                    V_Val = ds.Tables(0).Rows(0).Item(dr("Field"))
+                    V_Val = Convert.ToString(ds.Tables(0).Rows(0).Item(dr("Field")))
                 End If
                 Grd_Setup.Rows.Add(dr("Field"), V_Val)
                 dr = Nothing

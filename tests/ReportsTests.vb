@@ -775,6 +775,24 @@ Public Class ReportsTests
         Assert.Contains("ROW: stock " & Seed + 1 & " 20", Output)
     End Sub
 
+    Public Shared Sub ProductionCostingLogged()
+        Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
+        F.Chk_LogUpdate.Checked = True
+        Costing(F.Cmd_UpdateAverageCosting)
+        PrintRows("select concat('log ', m_id), d_id from log_updatecosting where case_id=3 order by d_id")
+    End Sub
+
+    <Fact>
+    Public Sub ProductionCostingLogsTheLinesOfEachProductionVoucher()
+        ' A production voucher (474) of two lines, and a step costing such vouchers, logged.
+        EnterInvoices({New Object() {1, 1, 474, "2026-04-30", 0}}, {New Object() {1, 1, 4001, 60, 0, 0, 0}, New Object() {2, 1, 4002, 40, 0, 0, 0}})
+        Scalar("insert into updatecosting_seq (vouchertype_id, company_id, fiscalyear_id, seq, item_prod, item_prod_vouchertypeid) values (413, 1, 1, 3, 3, 474)")
+        Dim Output As String = RunAsAdmin("open", "Income Statement", "call", "ReportsTests.ProductionCostingLogged", "quit")
+        Scalar("delete from updatecosting_seq where vouchertype_id=413 and seq>2")
+        Assert.Contains("ROW: log " & M0 + 1 & " " & D0 + 1, Output)
+        Assert.Contains("ROW: log " & M0 + 1 & " " & D0 + 2, Output)
+    End Sub
+
     Public Shared Sub BomCosting()
         Dim F As rpt_BOMupdateCosting = Screen(Of rpt_BOMupdateCosting)()
         ' A harmless mistake: cost of sales with no sale vouchertype picked.
