@@ -186,6 +186,7 @@ Partial Public Class rpt_PendingTransReport3
     End Sub
 
     Private Sub SlcMultiCombo_ItemClass_Dropdown() Handles SlcMultiCombo_ItemClass.Dropdown
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Companies.SelectedValue) Then Exit Sub
         ' Only non-postable items (ispostable = 0) are listed here. Leaf items come from
         ' Txt_Item_n_TextChanged with ispostable = 1.
         Dim Cmd As MySqlCommand = New MySqlCommand("SELECT items.item_id as 'Id', items.item_name as 'Name' FROM items INNER JOIN companies ON items.companies_id = companies.companies_Id INNER JOIN fiscalyear ON items.fiscalyear_id = fiscalyear.fiscalyear_id WHERE (items.ispostable = 0) AND (fiscalyear.fiscalyear_id = " & _
@@ -216,6 +217,7 @@ Partial Public Class rpt_PendingTransReport3
     End Sub
 
     Private Sub Txt_Representative_n_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Representative_n.TextChanged
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Companies.SelectedValue) Then Exit Sub
         ' Each keystroke runs a new query. Apostrophes are removed before escaping, so a name that
         ' contains one can only be found by its other characters.
         FillListBox(Lst_Representative_n, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " WHERE " & _
@@ -234,6 +236,7 @@ Partial Public Class rpt_PendingTransReport3
     End Sub
 
     Private Sub Txt_Item_n_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Item_n.TextChanged
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Companies.SelectedValue) Then Exit Sub
         FillListBox(Lst_Item_n, "items", "items.item_id", "items.item_name", " WHERE " & _
                       " items.ispostable=1 and items.companies_id=" & Cmb_Companies.SelectedValue & " and items.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Item_VoucherTypeId & ") and item_name like '%" & MySqlHelper.EscapeString(Replace(Txt_Item_n.Text, "'", "")) & "%' order by item_name", "")
     End Sub
@@ -250,6 +253,7 @@ Partial Public Class rpt_PendingTransReport3
     End Sub
 
     Private Sub Txt_Party_n_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Party_n.TextChanged
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Companies.SelectedValue) Then Exit Sub
         ' Unlike the other lists, customers have no ispostable filter.
         FillListBox(Lst_Party_n, "customers", "customers.customer_id", "customers.customer_name", " WHERE " & _
             " customers.companies_id=" & Cmb_Companies.SelectedValue & " and customers.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and vouchertype_id in (" & Party_VoucherTypeId & ") and customer_name like '%" & MySqlHelper.EscapeString(Replace(Txt_Party_n.Text, "'", "")) & "%' order by customer_name", "")
@@ -267,6 +271,7 @@ Partial Public Class rpt_PendingTransReport3
     End Sub
 
     Private Sub Txt_Itemtype_n_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_ItemType_n.TextChanged
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Companies.SelectedValue) Then Exit Sub
         ' This list reads customer_type like the representative list and differs only by
         ' ItemType_VoucherTypeId.
         FillListBox(Lst_ItemType_n, "customer_type", "customer_type.customertype_id", "customer_type.customertype_name", " WHERE " & _

@@ -173,7 +173,7 @@ Public Class rpt_PnL_Battery
                 End Select
         End Select
         Dim CrystalRepPara As String = ""
-        CrystalRepPara = CrystalRepPara & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", "To # " & Txt_InvTo.Text)
+        CrystalRepPara = CrystalRepPara & IIf(Txt_InvFrom.Text = "", "", vbCrLf & "From # " & Txt_InvFrom.Text) & IIf(Txt_InvTo.Text = "", "", vbCrLf & "To # " & Txt_InvTo.Text)
         CrystalRepPara = CrystalRepPara & IIf(Not Dt_From.Checked, "", vbCrLf & "From date: " & Dt_From.Text) & IIf(Not Dt_To.Checked, "", vbCrLf & "To Date: " & Dt_To.Text)
 
         CrystalRepPara = CrystalRepPara & IIf(SlcMultiCombo_Customer.MyText = "", "", vbCrLf & "Party: " & SlcMultiCombo_Customer.MyText & "(" & SlcMultiCombo_Customer.MyId & ")")
@@ -218,6 +218,7 @@ Public Class rpt_PnL_Battery
     ''' it matches anywhere in the name.
     ''' </summary>
     Private Sub SlcMultiCombo_Customer_Dropdown() Handles SlcMultiCombo_Customer.Dropdown
+        If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Companies.SelectedValue) Then Exit Sub
         Dim cmd As New MySqlCommand("SELECT        customers.customer_id AS Id, customers.customer_name AS Name, customers.customer_cellno AS Contact, customers.customer_address AS Address, customer_type.customertype_name as 'Cust Type', letterheads.LetterHead_name as 'Head',customers.LetterHead_id as 'Hid' FROM            customers LEFT OUTER JOIN letterheads ON customers.LetterHead_id = letterheads.LetterHead_id LEFT OUTER JOIN customer_type ON customers.customertype_id = customer_type.customertype_id WHERE  customers.companies_id=" & Cmb_Companies.SelectedValue & " and customers.fiscalyear_id=" & Cmb_FiscalYear.SelectedValue & " and customers.Customer_name like @customer_name and customers.vouchertype_id in (" & Party_VoucherTypeId & ") " _
                                     , conn)
         cmd.Parameters.AddWithValue("@customer_name", "%" & Replace(SlcMultiCombo_Customer.MyText, "'", "") & "%")

@@ -305,6 +305,24 @@ Public Class ReportsTests
         Assert.Contains("ROW: claim " & D0 + 1 & " 1 7 3000 8 2500 -", Output)
         Assert.Contains("ROW: claim " & D0 + 2 & " 1     -", Output)
     End Sub
+    ' Claims 1 to 9; then the company list opened and closed without a pick, and the party finder.
+    Public Shared Sub BatteryClaimsBoundsAndPartyFinder()
+        Dim F As rpt_PnL_Battery = Screen(Of rpt_PnL_Battery)()
+        F.Txt_InvFrom.Text = "1" : F.Txt_InvTo.Text = "9"
+        Press(F.Cmd_General)
+        Console.WriteLine("CRITERIA: " & CStr(CType(App.Frm_PrintPreview.rpt_Viewer.ParameterFieldInfo(0).CurrentValues(0), CrystalDecisions.Shared.ParameterDiscreteValue).Value).Replace(vbCrLf, " | "))
+        GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_Companies, {EventArgs.Empty})
+        GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.SlcMultiCombo_Customer, Nothing)
+        Console.WriteLine("PARTY FINDER OPENED")
+    End Sub
+
+    <Fact>
+    Public Sub BatteryClaimBoundsOnTwoLinesAndPartyFinderWithoutCompany()
+        Dim Output As String = RunAsAdmin("open", "Battery Claims Gain/Loss", "call", "ReportsTests.BatteryClaimsBoundsAndPartyFinder", "quit")
+        Assert.Contains("CRITERIA:  | From # 1 | To # 9" & vbLf, Output)
+        Assert.Contains("PARTY FINDER OPENED", Output)
+    End Sub
+
     Public Shared Sub PartyLedger()
         Dim F As rpt_LedgerCust = Screen(Of rpt_LedgerCust)()
         F.Dt_From.Value = #4/1/2026#
