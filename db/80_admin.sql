@@ -1,4 +1,4 @@
--- Area admin (issues 5 and 20): what the users, rights, configuration and data-tool screens
+-- Area admin: what the users, rights, configuration and data-tool screens
 -- read or write beyond the core schema. Written to compose with the schema harvest
 -- (CREATE TABLE IF NOT EXISTS, ADD COLUMN IF NOT EXISTS).
 

@@ -1,4 +1,4 @@
--- Finance area (issues 12-14): what the finance screens read and write that the harvested schema
+-- Finance area: what the finance screens read and write that the harvested schema
 -- (db/00..70) does not hold. Written to compose with it: CREATE TABLE IF NOT EXISTS and ALTER TABLE.
 
 -- Frm_PaymentReceiptVoucher3 (and its line dialog) read these settings of vouchertype_transacc.

@@ -1,4 +1,4 @@
--- Area invoice3 (issue 11): what the gen-3 invoice screens read and write that the harvested
+-- Area invoice3: what the gen-3 invoice screens read and write that the harvested
 -- schema lacks. Composes with the harvest: only IF NOT EXISTS.
 
 -- Frm_SaleTaxInvoice_Printing reads, from its own settings row, the invoice voucher type it

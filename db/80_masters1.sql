@@ -1,4 +1,4 @@
--- Area masters1: chart of accounts, account groups, lookup lists (issue 7) and HR (issue 6).
+-- Area masters1: chart of accounts, account groups, lookup lists and HR.
 -- Written to compose with the harvested schema: tables only if missing, columns only if missing.
 
 -- Account groups (the "T" roots of the chart).
@@ -158,7 +158,7 @@ CREATE TABLE IF NOT EXISTS saletax_d (
 ALTER TABLE saletax_d
   ADD COLUMN IF NOT EXISTS RateCurrency_Id bigint NOT NULL DEFAULT 0;
 
--- HR (issue 6) ------------------------------------------------------------------------------
+-- HR ------------------------------------------------------------------------------
 -- Departments (Frm_Departments): name, description, default; numbered per type, year, company.
 CREATE TABLE IF NOT EXISTS departments (
   department_id bigint NOT NULL,

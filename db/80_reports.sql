@@ -1,4 +1,4 @@
--- Reports area (issues 15 and 16): the tables the report screens and their procedures read and
+-- Reports area: the tables the report screens and their procedures read and
 -- the per-user tmp_* tables they fill, where the harvested schema does not hold them yet.
 -- Written to compose with the harvest and with other areas: each table is created with its key
 -- only when missing, and every column the reports use is added when missing.

@@ -1,4 +1,4 @@
--- Reports area, costing (issue 16 job 3): columns the costing screens read that the harvested
+-- Reports area, costing: columns the costing screens read that the harvested
 -- schema does not hold yet.
 
 -- rpt_UpdateCost_FE maps raw materials (source) to the process product (target) per process

@@ -1,4 +1,4 @@
--- Rice mill (issue 19): what the rice sale, processing and purchase report screens need beyond
+-- Rice mill: what the rice sale, processing and purchase report screens need beyond
 -- the harvest (db/50_trades.sql, db/05_vouchertype_settings.sql) and db/80_trades.sql.
 
 -- Rice sales (Frm_SaleRice): the record owner Fill_All reads; numbers the screen orders and

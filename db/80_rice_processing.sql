@@ -1,4 +1,4 @@
--- Rice mill processing (issue 19, Frm_ProcessingRice and its line dialogs): what the screen
+-- Rice mill processing (Frm_ProcessingRice and its line dialogs): what the screen
 -- reads and writes beyond the harvest (db/50_trades.sql, db/05_vouchertype_settings.sql).
 
 -- The job's header: its numbering, owner, parties and job type, and the totals the screen shows

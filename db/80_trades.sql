@@ -1,4 +1,4 @@
--- Tables of the trade screens (issues 17, 18, 19) that the harvested schema does not hold yet.
+-- Tables of the trade screens that the harvested schema does not hold yet.
 -- Written to compose with it: CREATE TABLE IF NOT EXISTS and ADD COLUMN IF NOT EXISTS.
 
 -- Parties (customers, travel agents, shippers, repairers, ...) as the trade screens read them.

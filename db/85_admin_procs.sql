@@ -1,4 +1,4 @@
--- Stored procedures of the admin area (issue 5), written from how the screens call them.
+-- Stored procedures of the admin area, written from how the screens call them.
 
 DELIMITER $$
 

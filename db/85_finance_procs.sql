@@ -1,4 +1,4 @@
--- Stored procedures of the finance area (issue 14), written from how the screens fill and read
+-- Stored procedures of the finance area, written from how the screens fill and read
 -- their tables.
 --
 -- Subscriptions post their billing as due dates (subscription_duedates): one row per billing

@@ -1,4 +1,4 @@
--- Area invoice3 (issue 11): routines the gen-3 invoice screens call.
+-- Area invoice3: routines the gen-3 invoice screens call.
 -- func_itemMultiplier is also written, the same, by the invoice4 area (db/85_invoice4_procs.sql):
 -- both screens read units through it; either copy makes it.
 

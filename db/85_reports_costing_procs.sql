@@ -1,4 +1,4 @@
--- Reports area, costing (issue 16 job 3): the procedures rpt_UpdateCost_Seq, rpt_UpdateCost_FE and
+-- Reports area, costing: the procedures rpt_UpdateCost_Seq, rpt_UpdateCost_FE and
 -- rpt_BOMupdateCosting call.
 DELIMITER $$
 

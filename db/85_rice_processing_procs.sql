@@ -1,4 +1,4 @@
--- Rice stock procedures (issue 19): the input and loading dialogs of Frm_ProcessingRice (and the
+-- Rice stock procedures: the input and loading dialogs of Frm_ProcessingRice (and the
 -- rice stock of rpt_TrialStock3) call them, then read their rows back by user_id.
 DELIMITER $$
 DROP PROCEDURE IF EXISTS proc_stkRiceBal $$

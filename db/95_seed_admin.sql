@@ -1,4 +1,4 @@
--- Seed of area admin (issues 5 and 20): its screens in the menu (vouchertype ids 10-59), their
+-- Seed of area admin: its screens in the menu (vouchertype ids 10-59), their
 -- settings rows, and admin's rights on them (right_id = vouchertype_id*100 + accesstype_id).
 
 -- access_types.type_id as Frm_UserRights and Frm_UserRightsAddEdit read it: 0 = a right ticked

@@ -1,4 +1,4 @@
--- Seed of the finance area (issues 12-14): its screens in the menu (vouchertype ids 300-399),
+-- Seed of the finance area: its screens in the menu (vouchertype ids 300-399),
 -- their settings rows, the lookup lists they need to be usable, and admin's rights.
 
 -- Lookup lists of the finance screens (rows of customer_type, typed by vouchertype_id).

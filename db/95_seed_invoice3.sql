@@ -1,4 +1,4 @@
--- Area invoice3 (issue 11): the gen-3 invoice screens on the menu (vouchertype ids 250-299).
+-- Area invoice3: the gen-3 invoice screens on the menu (vouchertype ids 250-299).
 --  250 Sale Invoice (gen 3)      Frm_SaleTaxInvoice3          settings: vouchertype_trans
 --  251 Invoice Printing          Frm_SaleTaxInvoice_Printing  settings: vouchertype_trans
 --  252 Sale/Purchase Single Page Frm_SalePurchaseSinglePage   settings: vouchertype_trans_singlepage

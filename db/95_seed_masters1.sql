@@ -66,7 +66,7 @@ INSERT INTO customertype_fk (fk_TableName, fk_FieldName) VALUES
  ('saletax_m', 'location_id'), ('saletax_m', 'middleman_id'), ('saletax_m', 'rep_id'), ('saletax_m', 'Currency_Id'),
  ('saletax_d', 'RateCurrency_Id'), ('users', 'Location_Id');
 
--- HR (issue 6).
+-- HR.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (60, 'Departments', 3, 0, 1, 60);
 INSERT INTO vouchertype_dept (vouchertype_id, FiscalYear_Id, Company_Id, BaseObject_Name, WebObject_Name) VALUES

@@ -1,4 +1,4 @@
--- Reports area, costing (issue 16 job 3): the costing screens in the menu (Reports), their
+-- Reports area, costing: the costing screens in the menu (Reports), their
 -- vouchertype_reversestock rows and admin's rights (right_id = vouchertype_id * 100 + accesstype_id;
 -- 6 Open, 5 Search, 4 Print, 7 Setup). The item lists and vouchertypes they cost are set in their
 -- rows (Setup); the costing method is 10 (perpetual average, proc_ItemPerpetualAVCO_v3). On
@@ -15,7 +15,7 @@ INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (41506, 1, 415, 6), (41505, 1, 415, 5), (41507, 1, 415, 7),
  (41606, 1, 416, 6), (41605, 1, 416, 5), (41607, 1, 416, 7);
 
--- rpt_TrialReverseStock (issue 15): income statement (layout 3, also sent by WhatsApp) and the
+-- rpt_TrialReverseStock: income statement (layout 3, also sent by WhatsApp) and the
 -- perpetual average costing of its raw-material list.
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (417, 'Reverse Stock Balance', 8, 0, 1, 417);

@@ -1,4 +1,4 @@
--- Seed of the rice mill screens (issue 19) beyond db/95_seed_trades.sql: vouchertype ids 522-549
+-- Seed of the rice mill screens beyond db/95_seed_trades.sql: vouchertype ids 522-549
 -- (the lists 550-579 are registered there).
 
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES

@@ -1,4 +1,4 @@
--- Seed of the rice processing screen (issue 19, Frm_ProcessingRice): vouchertype 526 and the
+-- Seed of the rice processing screen (Frm_ProcessingRice): vouchertype 526 and the
 -- list of process job types (580, items) it picks from; the other lists are those of
 -- db/95_seed_trades.sql (579 contractors, 551 parties, 575 articles, 573 crops, 574 brands,
 -- 577 godowns) and its loadings are made against rice sale orders (522, db/95_seed_rice.sql).

@@ -1,4 +1,4 @@
--- Seed of the trade screens (issues 17, 18, 19): vouchertype ids 500-599.
+-- Seed of the trade screens: vouchertype ids 500-599.
 -- 500-549 screens, 550-599 the lists (customer_type / customers kinds) they pick from.
 
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES

@@ -1,4 +1,4 @@
--- The lists the screens' pickers read (issue 25), each registered as the screen that keeps its
+-- The lists the screens' pickers read, each registered as the screen that keeps its
 -- table, with the settings of the registered sibling list of that screen and admin's rights, so
 -- that its menu item opens it and what it saves is what the pickers offer. Loaded after the area
 -- seeds (95_*), which make the lists, their rows and the siblings' settings rows.
@@ -7,7 +7,7 @@
 --   accounts (coa.vouchertype_id)           Frm_COA           settings as Chart of Accounts (110)
 --   lookup lists (customer_type rows)       Frm_CustomerTypes settings as Customer Types (112)
 -- And admin holds Restore from Zip (22), so every screen the menu registers can be granted in
--- Users and Rights (it offers only the screens the signed-in user holds; issue 30).
+-- Users and Rights (it offers only the screens the signed-in user holds).
 
 -- Menu items are told apart by name (the menu lists them under their heading by name only).
 UPDATE vouchertype SET vouchertype_name = 'Customers (invoices)' WHERE vouchertype_id = 210;

@@ -1,5 +1,5 @@
--- Settings the seed's screens need to do their jobs on the database as shipped (issue 25, points
--- 5-7; issue 29, point 4). Each holds the list or value the program's own screens would fill; the
+-- Settings the seed's screens need to do their jobs on the database as shipped.
+-- Each holds the list or value the program's own screens would fill; the
 -- user changes them in each screen's Setup tab (the reports' and the invoice's Setup grids, the
 -- item screen's) or in Configuration (Frm_ConfigData, the vouchertype_* rows).
 

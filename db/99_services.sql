@@ -1,4 +1,4 @@
--- Outside services (issue 4): the FTP server that screens keep in their settings rows
+-- Outside services: the FTP server that screens keep in their settings rows
 -- (ftpServer_address of every vouchertype_* table that has the column) is the one on this machine
 -- (setup.sh: proftpd on 127.0.0.1, folder attachments/), where a seed left it empty. Loaded last,
 -- after every area's seed.

@@ -1,4 +1,4 @@
-' Issues 5 and 20 (area admin): users and rights, validities, configuration, letterheads,
+' Area admin: users and rights, validities, configuration, letterheads,
 ' currency rates, unlinked data, dashboard; data import, Excel migration, backup and restore.
 ' Each test starts the program in a child process, logs in, opens the screen from the menu and
 ' runs one of the scenarios below inside it.
@@ -364,7 +364,7 @@ Public Class AdminTests
     End Sub
 
 
-    ' Issue 41 (1): a record's settings scrolled down (its last field made current), then the next
+    ' A record's settings scrolled down (its last field made current), then the next
     ' record and another table shown.
     Public Shared Sub ConfigScrollAndSwitch()
         Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
@@ -379,7 +379,7 @@ Public Class AdminTests
         Console.WriteLine("SHOWN: " & F.DataGridView1.RowCount)
     End Sub
 
-    ' Issue 41 (3): the date field T_FIELD of the row T_ROW of T_TABLE double-clicked: the picker's date.
+    ' The date field T_FIELD of the row T_ROW of T_TABLE double-clicked: the picker's date.
     Public Shared Sub ConfigEditDate()
         Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
         ShowComboText(F.Cmb_User, 1)

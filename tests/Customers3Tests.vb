@@ -140,7 +140,7 @@ Public Class Customers3Tests
         Return "(none)"
     End Function
 
-    ' Issue 35 (4): a customer added and saved: its name, cell, zone and ledger
+    ' A customer added and saved: its name, cell, zone and ledger
     ' account in the read-only copy, each in sight, after the save and when shown again.
     Public Shared Sub ReadOnlyCopy()
         Dim F As Frm_Customers3 = TradesTests.OpenOnFullScreen(Of Frm_Customers3)("Customers")
@@ -163,7 +163,7 @@ Public Class Customers3Tests
         Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True \| copies 2", Output)
     End Sub
 
-    ' Issue 45.4: the Entry tab's Type box lists the sale party types; a customer saved with one
+    ' The Entry tab's Type box lists the sale party types; a customer saved with one
     ' shows it again when browsed to.
     Public Shared Sub PartyType()
         Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
@@ -194,7 +194,7 @@ Public Class Customers3Tests
         Return G.Rows(Row).Cells("Selected").FormattedValue.ToString
     End Function
 
-    ' Issue 41 (2): the list's Select Inverse and a click tick rows that Mono draws ticked.
+    ' The list's Select Inverse and a click tick rows that Mono draws ticked.
     Public Shared Sub ListTicks()
         Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
         F.Tb_Add.PerformClick() : Pump()

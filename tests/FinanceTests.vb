@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issues 12-14 (finance): vouchers, journal, post-dated cheques, receipts, cheques, schedules,
+' Finance: vouchers, journal, post-dated cheques, receipts, cheques, schedules,
 ' subscriptions and costing, each run from the program's start through its own screens.
 Public Class FinanceTests
     Implements IDisposable
@@ -28,7 +28,7 @@ Public Class FinanceTests
         If Seconds <> "" Then Pump(CDbl(Seconds))
     End Sub
 
-    ' --- Frm_JV_Pending (issue 12, job 5) ---
+    ' --- Frm_JV_Pending ---
     Public Shared Sub PendingChequesScenario()
         Dim F As Global.DORNEMEX.Frm_JV_Pending = Screen(Of Global.DORNEMEX.Frm_JV_Pending)()
         F.Txt_Description.Text = "Cheques of week 1"
@@ -185,7 +185,7 @@ Public Class FinanceTests
         F.Tb_ActionApproveSelected.PerformClick() : Pump()
     End Sub
 
-    ' --- Frm_PaymentReceiptVoucher3 (issue 12, jobs 1-3) ---
+    ' --- Frm_PaymentReceiptVoucher3 ---
     Public Shared Sub ReceiptVoucherScenario()
         Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
         F.Tb_Add.PerformClick() : Pump()
@@ -352,7 +352,7 @@ Public Class FinanceTests
         Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=@p0", AlphaReceipt("d.voucher_id2"))))
         Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where description='Alpha receipt'")))
     End Sub
-    ' --- Frm_PaymentReceiptVoucher3 list (issue 12, job 2) ---
+    ' --- Frm_PaymentReceiptVoucher3 list ---
     Public Shared Sub VoucherListScenario()
         Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
         F.Tb_find.PerformClick() : Pump()
@@ -412,7 +412,7 @@ Public Class FinanceTests
         Pump(0.1)
     End Sub
 
-    ' --- Frm_JV (issue 12, job 4) ---
+    ' --- Frm_JV ---
     Public Shared Sub JournalScenario()
         Dim F As Global.DORNEMEX.Frm_JV = Screen(Of Global.DORNEMEX.Frm_JV)()
         F.Tb_Add.PerformClick() : Pump()
@@ -507,7 +507,7 @@ Public Class FinanceTests
         Pump()
     End Sub
 
-    ' --- Frm_ChequeReceiptIssue (issue 13, job 3) ---
+    ' --- Frm_ChequeReceiptIssue ---
     Public Shared Sub ChequeReceiptScenario()
         Dim F As Global.DORNEMEX.Frm_ChequeReceiptIssue = Screen(Of Global.DORNEMEX.Frm_ChequeReceiptIssue)()
         F.Tb_Add.PerformClick() : Pump()
@@ -575,7 +575,7 @@ Public Class FinanceTests
         Assert.Contains("MSG: Item deleted successfully", Output)
         Assert.Equal(0L, CLng(Scalar("select count(*) from chequereceiveissue_d where Chq_Detail in ('CHQ-1001', 'CHQ-1002')")))
     End Sub
-    ' --- Frm_Schedule_PaymentReceipt (issue 13, job 4) ---
+    ' --- Frm_Schedule_PaymentReceipt ---
     Public Shared Sub ScheduleScenario()
         Dim F As Global.DORNEMEX.Frm_Schedule_PaymentReceipt = Screen(Of Global.DORNEMEX.Frm_Schedule_PaymentReceipt)()
         F.Tb_Add.PerformClick() : Pump()
@@ -605,7 +605,7 @@ Public Class FinanceTests
         Console.WriteLine("INSTALMENTS: " & F.Grd_Schedule.Rows.Count & " DIFF: " & F.Txt_Difference.Text)
         F.Tb_Save.PerformClick() : Pump()
         Hold()
-        ' Issue 41 (4): Refresh, then Move Last shows the saved schedule.
+        ' Refresh, then Move Last shows the saved schedule.
         F.Tb_Refresh.PerformClick() : F.Move_Last.PerformClick() : Pump()
         Console.WriteLine("LAST: " & F.SlcMultiCombo_Party.MyText)
         F.Tb_find.PerformClick() : Pump()
@@ -632,7 +632,7 @@ Public Class FinanceTests
         Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
     End Sub
 
-    ' --- Issue 37 (points 9, 10): a customer ("Customers (invoices)"), a supplier ("Suppliers") and an
+    ' --- A customer ("Customers (invoices)"), a supplier ("Suppliers") and an
     ' item ("Items (invoices)") made in their screens, bought and sold through the invoices. ---
     Private Shared Sub NewParty(ByVal Name As String)
         Screen(Of Global.DORNEMEX.Frm_Customers3)()
@@ -728,7 +728,7 @@ Public Class FinanceTests
             RemoveLedgerData()
         End Try
     End Sub
-    ' --- Frm_SaleReceipt (issue 13, jobs 1-2) ---
+    ' --- Frm_SaleReceipt ---
     Public Shared Sub SaleReceiptScenario()
         Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
         F.Tb_Add.PerformClick() : Pump()
@@ -848,7 +848,7 @@ Public Class FinanceTests
             Scalar("delete from salereceipt_d where SaleReceiptm_id in (select saleReceiptM_id from salereceipt_m where remarks in ('First receipt', 'Second receipt')); delete from salereceipt_m where remarks in ('First receipt', 'Second receipt')")
         End Try
     End Sub
-    ' Issue 34 point 5: the bill-adjustment panel is the topmost control at its Add button, in Add
+    ' The bill-adjustment panel is the topmost control at its Add button, in Add
     ' with the side menu shown and hidden, and in Edit of a receipt saved for a party.
     Public Shared Sub SaleReceiptPanelScenario()
         Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
@@ -902,7 +902,7 @@ Public Class FinanceTests
         Pump()
     End Sub
 
-    ' --- Frm_Subscription (issue 14, job 1) ---
+    ' --- Frm_Subscription ---
     Public Shared Sub SubscriptionScenario()
         Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
         F.Tb_Add.PerformClick() : Pump()
@@ -913,7 +913,7 @@ Public Class FinanceTests
         ' A line without a subscribable is refused by the dialog.
         OnDialog(Of Global.DORNEMEX.Frm_SubscriptionAddEdit)(Sub(D)
                                                                   Press(D.Cmd_Save)
-                                                                  ' Issue 41 (5): Enter in the open list picks its row, not Save.
+                                                                  ' Enter in the open list picks its row, not Save.
                                                                   D.SlcMultiCombo_Subscribable.MyText = "Internet 10MB"
                                                                   GetType(slcMultiCombo.slcMultiCombo).GetMethod("OpenList", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D.SlcMultiCombo_Subscribable, Nothing)
                                                                   Dim Box As TextBox = D.SlcMultiCombo_Subscribable.Controls.OfType(Of TextBox).First
@@ -971,7 +971,7 @@ Public Class FinanceTests
         Return M
     End Function
 
-    ' Issue 41 (2): a click in a row's box of the subscription list and of the receipt list ticks
+    ' A click in a row's box of the subscription list and of the receipt list ticks
     ' it (drawn ticked under Mono) and counts it, the receipt list its amount too.
     Public Shared Sub SubscriptionTickScenario()
         Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
@@ -1008,7 +1008,7 @@ Public Class FinanceTests
         End Try
     End Sub
 
-    ' --- Frm_Subscription list: bulk actions, copy and paste (issue 14, job 1) ---
+    ' --- Frm_Subscription list: bulk actions, copy and paste ---
     Public Shared Sub SubscriptionBulkScenario()
         Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()
         F.Tb_find.PerformClick() : Pump()
@@ -1094,7 +1094,7 @@ Public Class FinanceTests
             Scalar("delete from subscription_duedates where subscriptiond_id in (select subscriptiond_id from subscription_d where subscriptionm_id=@p0) or customer_id=@p1 and subscriptiond_id not in (select subscriptiond_id from subscription_d); delete from subscription_d where subscriptionm_id=@p0; delete from subscription_m where subscriptionm_id=@p0", M, Party("Customer Beta"))
         End Try
     End Sub
-    ' --- closure screens (issue 14, job 2) ---
+    ' --- closure screens ---
     Public Shared Sub MonthlyClosureScenario()
         Dim F As Global.DORNEMEX.Frm_SubscriptionClosureAndExtension = Screen(Of Global.DORNEMEX.Frm_SubscriptionClosureAndExtension)()
         ' Nothing picked: nothing happens.
@@ -1157,7 +1157,7 @@ Public Class FinanceTests
         Assert.Equal(2L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1", M, Service("Cable TV"))))
         Assert.Equal(1L, CLng(Scalar("select count(*) from subscription_d where subscriptionm_id=@p0 and subscribable_id=@p1 and rate=3300", M, Service("Cable TV"))))
     End Sub
-    ' --- Frm_UpdateCostofSales (issue 14, job 4) ---
+    ' --- Frm_UpdateCostofSales ---
     Public Shared Sub UpdateCostScenario()
         Dim F As Global.DORNEMEX.Frm_UpdateCostofSales = Screen(Of Global.DORNEMEX.Frm_UpdateCostofSales)()
         Dim Item As Object = Scalar("select item_id from items where item_name='Cable drum'")
@@ -1187,7 +1187,7 @@ Public Class FinanceTests
         Scalar("delete from saletax_d where item_id in (select item_id from items where item_name='Cable drum')")
         Scalar("delete from items where item_name='Cable drum'")
     End Sub
-    ' Issue 37 point 10: the invoices' item costed by Update Cost of Sales (list 19), then by the
+    ' The invoices' item costed by Update Cost of Sales (list 19), then by the
     ' income statement's costing sequence with Do Logging ticked; the Costing Log lists its lines.
     Public Shared Sub InvoicesCostScenario()
         Dim Item As Object = Scalar("select item_id from items where item_name='Ledger Item'")
@@ -1221,7 +1221,7 @@ Public Class FinanceTests
             RemoveLedgerData()
         End Try
     End Sub
-    ' Issue 40 points 4, 5: the item's opening of 30 at 60 entered in its opening grid, 20 bought at 55,
+    ' The item's opening of 30 at 60 entered in its opening grid, 20 bought at 55,
     ' 12 sold; then the income statement's Update Costing and the Stock Balance.
     Public Shared Sub NewOpening()
         Dim I As Global.DORNEMEX.Frm_Items3 = Screen(Of Global.DORNEMEX.Frm_Items3)()
@@ -1271,7 +1271,7 @@ Public Class FinanceTests
             RemoveLedgerData()
         End Try
     End Sub
-    ' Issue 44 point 1: Update Cost of Sales starts the average from the item's opening as well.
+    ' Update Cost of Sales starts the average from the item's opening as well.
     <Fact>
     Public Sub UpdateCostOfSalesCountsTheOpeningInTheAverage()
         RemoveLedgerData()
@@ -1286,7 +1286,7 @@ Public Class FinanceTests
             RemoveLedgerData()
         End Try
     End Sub
-    ' --- Frm_LogUpdateCosting (issue 14, job 4) ---
+    ' --- Frm_LogUpdateCosting ---
     Public Shared Sub CostingLogScenario()
         Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
         Console.WriteLine("SHOW RESULT IN SIGHT: " & F.ClientRectangle.Contains(F.Cmd_ShowResult.Bounds))
@@ -1325,7 +1325,7 @@ Public Class FinanceTests
         Assert.Contains("OPENED: Logged receipt", Output)
         Assert.Contains("CASE 2 ROWS: 0", Output)
     End Sub
-    ' --- Frm_Subscribables (issue 14, job 3) ---
+    ' --- Frm_Subscribables ---
     Public Shared Sub SubscribablesScenario()
         Dim F As Global.DORNEMEX.Frm_Subscribables = Screen(Of Global.DORNEMEX.Frm_Subscribables)()
         ' The first has no name.
@@ -1362,8 +1362,8 @@ Public Class FinanceTests
         Scalar("delete from subscribables where ifnull(subscribable_name,'')='' and subscription='4321'")
     End Sub
 
-    ' --- The party ledger and balance of the cheque, complaint and subscription screens (issues 13,
-    ' 14): Gamma's opening 5000 (2026-07-01), a receipt of 1200 and a debit note of 300. ---
+    ' --- The party ledger and balance of the cheque, complaint and subscription screens:
+    ' Gamma's opening 5000 (2026-07-01), a receipt of 1200 and a debit note of 300. ---
     Public Shared Sub PartyLedgerScenario()
         Dim F As Form = App.mdiMain.MdiChildren.Last(Function(C) C.Visible)
         Dim Find = Function(Name As String) F.Controls.Find(Name, True)(0)
@@ -1400,9 +1400,9 @@ Public Class FinanceTests
             Assert.Contains("LEDGER " & Screen & ": 5,000.00 | RV" & Receipt & " -1,200.00 | JV" & Journal & " 300.00 BALANCE: 4,100.00", Output)
         Next
     End Sub
-    ' --- Issue 25: a party entered in Finance Parties (list 394) and a subscribable entered in its
+    ' --- A party entered in Finance Parties (list 394) and a subscribable entered in its
     ' screen take a receipt, a cheque and a subscription, each made in its screen (the schedules are
-    ' the invoices' customers', issue 37). ---
+    ' the invoices' customers'). ---
     Public Shared Sub NewPartyScenario()
         Dim F As Global.DORNEMEX.Frm_Customers3 = Screen(Of Global.DORNEMEX.Frm_Customers3)()
         F.Tb_Add.PerformClick() : Pump()

@@ -1,9 +1,9 @@
 Imports System.Reflection
 
-' Issue 11: the gen-3 invoice screen (Frm_SaleTaxInvoice3), invoice printing
+' The gen-3 invoice screen (Frm_SaleTaxInvoice3), invoice printing
 ' (Frm_SaleTaxInvoice_Printing), single-page entry and the tax authority posting.
 Public Class Invoice3Tests
-    ' Issue 63: an invoice to a name with "&" is printed; its SMS goes through the HTTP gateway
+    ' An invoice to a name with "&" is printed; its SMS goes through the HTTP gateway
     ' with the name whole (the text is encoded into the gateway's address).
     Public Shared Sub PrintInvoiceWithSmsToAName()
         Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
@@ -124,7 +124,7 @@ Public Class Invoice3Tests
         Assert.Equal(2L, CLng(Scalar("select count(*) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
         Assert.Equal(-5D, CDec(Scalar("select sum(qty) from saletax_d d join saletax_m m on m.saletaxm_id=d.saletaxm_id where m.vouchertype_id=250")))
     End Sub
-    ' Issue 40.7: a line of 2 x 120 with its tax % typed (17), and the invoice saved.
+    ' A line of 2 x 120 with its tax % typed (17), and the invoice saved.
     Public Shared Sub AddTaxedLine()
         Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
         Click(F.Tb_Add)
@@ -354,7 +354,7 @@ Public Class Invoice3Tests
         End Try
     End Sub
 
-    ' Issue 44 point 3: Hide Menu, then Close of the screen gives the side menu and its Quit back.
+    ' Hide Menu, then Close of the screen gives the side menu and its Quit back.
     Public Shared Sub HideMenuAndClose()
         Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
         ItemsTests.HideMenuAndClose(F, F.Cmd_ShowMenu, F.tb_Close)
@@ -415,7 +415,7 @@ Public Class Invoice3Tests
         Assert.Equal(0L, CLng(Scalar("select QtyPositve from saletax_m where vouchertype_id=252 and Display_Id='3'")))
     End Sub
 
-    ' Issue 63: a saved line's weight (its qty times the unit's weight) keeps its decimals.
+    ' A saved line's weight (its qty times the unit's weight) keeps its decimals.
     Public Shared Sub ShowWeight()
         Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
         Click(F.Move_First)
@@ -433,7 +433,7 @@ Public Class Invoice3Tests
         Assert.Contains("WEIGHT: 0.60" & vbLf, Output)
     End Sub
 
-    ' Issue 63: a line added from the item box, then deleted; leaving the line's type box with no
+    ' A line added from the item box, then deleted; leaving the line's type box with no
     ' line left changes nothing.
     Public Shared Sub LeaveTypeWithoutLine()
         Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()

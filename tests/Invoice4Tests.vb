@@ -264,7 +264,7 @@ Public Class Invoice4Tests
         D.Cmd_Ok.PerformClick()
     End Sub
 
-    ' Issue 41 (2): Select All on the list counts the listed invoices.
+    ' Select All on the list counts the listed invoices.
     Public Shared Sub SelectAllCounts()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "ALL-1", "Widget:1")
@@ -593,7 +593,7 @@ Public Class Invoice4Tests
         F.Tb_SaveTouch.PerformClick() : Pump()
     End Sub
 
-    ' Issue 35 (1): the totals and the Grand Total are in sight on a 1280 x 1024 screen.
+    ' The totals and the Grand Total are in sight on a 1280 x 1024 screen.
     Public Shared Sub TotalsInSight()
         Dim F As Frm_SaleTaxInvoice4 = TradesTests.OpenOnFullScreen(Of Frm_SaleTaxInvoice4)("Sale Invoice")
         Console.WriteLine("TOTALS: " & TradesTests.InSight(F.Txt_SubTotalBeforeTax) & " " & TradesTests.InSight(F.Txt_GrandTotal))
@@ -853,7 +853,7 @@ Public Class Invoice4Tests
         ' Each uploaded (as the user the screen names) under its number.
         Dim Ftp As New Net.WebClient With {.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")}
         Assert.StartsWith("Report: Dsr_SaleTaxInvoicePrint_FenveRio_Multiple", Ftp.DownloadString("ftp://127.0.0.1/files/200-1-1-" & FirstNo + 1 & ".pdf"))
-        ' Issue 60.2: each carries its own invoice alone.
+        ' Each carries its own invoice alone.
         For Each Ref In {"FIRST", "SECOND"}
             Dim Pdf As String = Ftp.DownloadString("ftp://127.0.0.1/files/200-1-1-" & Scalar("select display_id from saletax_m where ref_no=@p0 and saletaxm_id>=@p1", Ref, FirstId) & ".pdf")
             Assert.Contains(vbLf & "  Id = " & Scalar("select saletaxm_id from saletax_m where ref_no=@p0 and saletaxm_id>=@p1", Ref, FirstId) & vbLf, Pdf)
@@ -1093,7 +1093,7 @@ Public Class Invoice4Tests
         Assert.True(IO.File.Exists(Pdf))
     End Sub
 
-    ' Issue 25 end to end, on the lists as shipped: a party saved in "Customers (invoices)", two
+    ' End to end, on the lists as shipped: a party saved in "Customers (invoices)", two
     ' items with an opening stock in "Items (invoices)", a sale of them; then the stock ledger,
     ' the stock balance and the party's ledger, each from its menu item.
     Public Shared Sub PartyItemsSaleAndReports()
@@ -1154,7 +1154,7 @@ Public Class Invoice4Tests
                    "delete from coa where coa_id in (select customer_coaid from customers where customer_name='Walk Party'); delete from customers where customer_name='Walk Party'")
         End Try
     End Sub
-    ' Issue 34.1: two invoices listed, the second ticked and deleted there.
+    ' Two invoices listed, the second ticked and deleted there.
     Public Shared Sub DeleteTickedWithPostings()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "KEEP", "Widget:1")
@@ -1175,7 +1175,7 @@ Public Class Invoice4Tests
         Assert.Equal(FirstId.ToString, Scalar("select group_concat(distinct m_id) from stocks where item_id in (@p0,@p1)", Widget, Gadget).ToString)
     End Sub
 
-    ' Issue 34.2: a scan code typed in the barcode box and Enter, as the seed's re-scan action has it.
+    ' A scan code typed in the barcode box and Enter, as the seed's re-scan action has it.
     Public Shared Sub ScanWithSeededAction()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1199,7 +1199,7 @@ Public Class Invoice4Tests
         Assert.Equal("-1.0000", Scalar("select group_concat(qty) from saletax_d where item_id=@p0", Widget).ToString)
     End Sub
 
-    ' Issue 34.3: the entry tab's Insert From, as seeded (no voucher type to insert from); then the
+    ' The entry tab's Insert From, as seeded (no voucher type to insert from); then the
     ' Setup tab names Delivery Note (InsertFrom_VoucherTypeId 202) and turns it on (InsertFrom_Visible 1).
     Public Shared Sub InsertFrom()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -1234,7 +1234,7 @@ Public Class Invoice4Tests
         Assert.Contains("INSERTED: Insert from Delivery Note DN-1 Inv4 Alpha Stores 2", Output)
     End Sub
 
-    ' Issue 34.4: a line's item history, closed by its Close button; then the invoice takes a click.
+    ' A line's item history, closed by its Close button; then the invoice takes a click.
     Public Shared Sub HistoryClosed()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "H-1", "Widget:2")
@@ -1262,7 +1262,7 @@ Public Class Invoice4Tests
         Assert.Contains("AFTER: True True 0" & vbLf & "ADDING: Add", Output)
     End Sub
 
-    ' Issue 37.6: a saved invoice's line opened in the line editor (Edit, then the line's Edit).
+    ' A saved invoice's line opened in the line editor (Edit, then the line's Edit).
     Public Shared Sub EditSavedLine()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "E-1", "Widget:2")
@@ -1289,7 +1289,7 @@ Public Class Invoice4Tests
         Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
-    ' Issue 40.1: a line added in the line editor and edited there again before the invoice is saved.
+    ' A line added in the line editor and edited there again before the invoice is saved.
     Public Shared Sub EditUnsavedLine()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1317,7 +1317,7 @@ Public Class Invoice4Tests
         Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
-    ' Issue 65: a line added at an exchange rate of 2 (Widget 120) and edited again before the save keeps its amount converted.
+    ' A line added at an exchange rate of 2 (Widget 120) and edited again before the save keeps its amount converted.
     Public Shared Sub EditUnsavedLineAtRate2()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1346,7 +1346,7 @@ Public Class Invoice4Tests
         Assert.Equal("720.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
     End Sub
 
-    ' Issue 40.2: a line of Add Multiple saved, then the invoice edited and saved with no change.
+    ' A line of Add Multiple saved, then the invoice edited and saved with no change.
     Public Shared Sub MultipleResaved()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1368,7 +1368,7 @@ Public Class Invoice4Tests
         Assert.Equal("100.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
     End Sub
 
-    ' Issue 44.4 (a): the first of two lines deleted with the Delete of the line strip; the strip then shows the line left.
+    ' The first of two lines deleted with the Delete of the line strip; the strip then shows the line left.
     Public Shared Sub DeleteLineInStrip()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1387,7 +1387,7 @@ Public Class Invoice4Tests
         Assert.Contains("LEFT: Inv4 Gadget 1 STRIP: Inv4 Gadget", Output)
     End Sub
 
-    ' Issue 44.4 (b): Job 2 turned on in the invoice's Setup tab (off as seeded), the screen closed.
+    ' Job 2 turned on in the invoice's Setup tab (off as seeded), the screen closed.
     Public Shared Sub Job2On()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tab_Main.SelectedTab = F.Tab_Setup : Pump(0.2)
@@ -1408,7 +1408,7 @@ Public Class Invoice4Tests
         Assert.Equal("-3.0000", Scalar("select group_concat(qty) from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
-    ' Issue 48.1: a saved invoice of three lines, Edit, its middle line deleted in the line strip, then Save.
+    ' A saved invoice of three lines, Edit, its middle line deleted in the line strip, then Save.
     Public Shared Sub DeleteLineInStripOnEdit()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "PO-48", "Widget:1", "Gadget:2", "Widget:3")
@@ -1432,7 +1432,7 @@ Public Class Invoice4Tests
         Assert.Equal("480.0000", Scalar("select Amount from financials where coa_id=@p0", AlphaCoa).ToString)
     End Sub
 
-    ' Issue 53 (2): the invoice's Hide Menu hides the main window's side menu, and Show Menu gives it back.
+    ' The invoice's Hide Menu hides the main window's side menu, and Show Menu gives it back.
     Public Shared Sub HideAndShowMenu()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         For I As Integer = 1 To 2
@@ -1446,7 +1446,7 @@ Public Class Invoice4Tests
         Assert.Contains("MENU: Show &Menu False" & vbLf & "MENU: Hide &Menu True" & vbLf, Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.HideAndShowMenu", "quit"))
     End Sub
 
-    ' Issue 63: a purchase and a sale of part of its stock, each saved and closed; then the purchase,
+    ' A purchase and a sale of part of its stock, each saved and closed; then the purchase,
     ' shown again in its screen, deleted.
     Public Shared Sub BuyAndClose()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
@@ -1481,7 +1481,7 @@ Public Class Invoice4Tests
         Assert.Equal("0.0000", Scalar("select cost from saletax_d where saletaxm_id>=@p0", FirstId).ToString)
     End Sub
 
-    ' Issue 65: a saved line whose attrib1 holds no date (the touch entry saves none) is shown.
+    ' A saved line whose attrib1 holds no date (the touch entry saves none) is shown.
     Public Shared Sub LineWithoutDateShown()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "NODATE", "Widget:2")
@@ -1498,7 +1498,7 @@ Public Class Invoice4Tests
         Assert.Contains("SHOWN: 1 NODATE", Output)
     End Sub
 
-    ' Issue 65: with the navigation bar off, an invoice is found by its reference.
+    ' With the navigation bar off, an invoice is found by its reference.
     Public Shared Sub FindByRef()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "R-1", "Widget:1")
@@ -1522,7 +1522,7 @@ Public Class Invoice4Tests
         Assert.Contains("FOUND: R-1", Output)
     End Sub
 
-    ' Issue 65: the strip's only line deleted, then the line type changed and left (no line is current).
+    ' The strip's only line deleted, then the line type changed and left (no line is current).
     Public Shared Sub TransTypeLeftWithNoLine()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1543,7 +1543,7 @@ Public Class Invoice4Tests
         Assert.Contains("LINES: 0", Output)
     End Sub
 
-    ' Issue 65: a line picked in the strip given 10% discount there, then a second item picked.
+    ' A line picked in the strip given 10% discount there, then a second item picked.
     Public Shared Sub StripDiscountThenNextItem()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1563,7 +1563,7 @@ Public Class Invoice4Tests
         Assert.Contains(",Inv4 Gadget=0/0" & vbLf, Output)
     End Sub
 
-    ' Issue 65: a touch sale of one item edited, its line deleted, then Down in the touch quantity box.
+    ' A touch sale of one item edited, its line deleted, then Down in the touch quantity box.
     Public Shared Sub TouchDownAfterLineDeleted()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_AddTouch.PerformClick() : Pump()
@@ -1589,7 +1589,7 @@ Public Class Invoice4Tests
         Assert.Contains("SHOWN: 0", Output)
     End Sub
 
-    ' Issue 65: the strip's item list, where the setup lists items and classes together (PostableItem_Visible 2).
+    ' The strip's item list, where the setup lists items and classes together (PostableItem_Visible 2).
     Public Shared Sub StripListOfItemsAndClasses()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()
@@ -1607,7 +1607,7 @@ Public Class Invoice4Tests
         Assert.Contains("LISTED: [ITM] Inv4 Widget,[ITM] Inv4 Gadget", Output)
     End Sub
 
-    ' Issue 65: an item without sizes or colours picked in the strip, with sizes and colours on.
+    ' An item without sizes or colours picked in the strip, with sizes and colours on.
     Public Shared Sub StripItemWithoutSizes()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         F.Tb_Add.PerformClick() : Pump()

@@ -450,7 +450,7 @@ Public Class ItemsTests
         Console.WriteLine("SHOWN: " & F.Txt_DisplayId.Text)
     End Sub
 
-    ' The open screen's Hide Menu, then its Close: the main window's side menu and its Quit (issue 35: 6).
+    ' The open screen's Hide Menu, then its Close: the main window's side menu and its Quit.
     Friend Shared Sub HideMenuAndClose(ByVal F As Form, ByVal ShowMenu As Button, ByVal Close As ToolStripItem)
         Press(ShowMenu)
         Close.PerformClick() : Pump()
@@ -491,7 +491,7 @@ Public Class ItemsTests
         Assert.Equal("Coffee", Scalar("select i.item_name from items_commission_item c join items i on i.item_id=c.Item_Id"))
         Assert.Equal(0L, CLng(Scalar("select count(*) from items_commission_rep")))
     End Sub
-    ' Issue 41 (2): a click in the list's box ticks the row, drawn ticked under Mono, and counts it.
+    ' A click in the list's box ticks the row, drawn ticked under Mono, and counts it.
     Public Shared Sub ListTick()
         Dim F As Frm_Items3 = Items()
         AddItem(F, "Tick Soap", "50", True)
@@ -776,7 +776,7 @@ Public Class ItemsTests
         Assert.Contains("LINE: 25.00 12.0000 Pink", Output)
     End Sub
 
-    ' Issue 40.3: an item of the invoices' list (19) saved with the ledger account the screen starts
+    ' An item of the invoices' list (19) saved with the ledger account the screen starts
     ' it with, then clicked in the tree.
     Public Shared Sub InvoiceItemShown()
         Dim F As Frm_Items3 = Items()
@@ -795,8 +795,8 @@ Public Class ItemsTests
         Assert.Contains("SHOWN: Invoice Pen | Stock in Trade", Output)
     End Sub
 
-    ' Issue 41.1: with the list searched, an item whose scan code is typed (Save pressed while the
-    ' code is still in its cell) is saved, and a second one added the same way. Issue 45.2: after
+    ' With the list searched, an item whose scan code is typed (Save pressed while the
+    ' code is still in its cell) is saved, and a second one added the same way. After
     ' each save, the scan code grid shown by "..." lies in sight (page scrolled to the units).
     Public Shared Sub ScanCodesTyped()
         Dim F As Frm_Items3 = TradesTests.OpenOnFullScreen(Of Frm_Items3)("Items")
@@ -830,9 +830,9 @@ Public Class ItemsTests
         Assert.Equal(2L, CLng(Scalar("select count(*) from items where item_name in ('Thyme','Sage')")))
     End Sub
 
-    ' Issue 49.1: an item saved with two scan codes on unit 1 and one on unit 2 (the last still in its
+    ' An item saved with two scan codes on unit 1 and one on unit 2 (the last still in its
     ' cell at Save), shown, edited, unit 1's "..." clicked (a row to type into) and saved untyped.
-    ' Issue 49.2: the grid shown covers no other unit's "...". Issue 53.3: both codes of unit 1 are
+    ' The grid shown covers no other unit's "...". Both codes of unit 1 are
     ' in sight in that grid, with the row to type into.
     Public Shared Sub ScanCodesEdited()
         Dim F As Frm_Items3 = TradesTests.OpenOnFullScreen(Of Frm_Items3)("Items")
@@ -865,14 +865,14 @@ Public Class ItemsTests
         Ui.Click(F.Tb_Edit) : Pump()
         Press(F.Cmd_ScanCodesUnit1)
         Ui.Click(F.Tb_Save) : Pump(1)
-        ' Issue 57.2: unit 2's "..." left empty, then unit 1's: unit 1's codes in sight from the first.
+        ' Unit 2's "..." left empty, then unit 1's: unit 1's codes in sight from the first.
         Pick(F, "Clove")
         Ui.Click(F.Tb_Edit) : Pump()
         Press(F.Cmd_ScanCodesUnit2)
         Press(F.Cmd_ScanCodesUnit1)
         Console.WriteLine("CODES IN SIGHT AFTER AN EMPTY ROW: " & String.Join(";", F.Grd_ItemScanCodes.Rows.Cast(Of DataGridViewRow).Where(Function(R) R.Visible And R.Displayed).Select(Function(R) R.Cells(2).Value)))
         Ui.Click(F.Tb_Save) : Pump(1)
-        ' Issue 60.1: a new name and a code on unit 1 reverted: Clove shown as saved, and Edit + Save write neither.
+        ' A new name and a code on unit 1 reverted: Clove shown as saved, and Edit + Save write neither.
         Ui.Click(F.Tb_Edit) : Pump()
         F.Txt_Name.Text = "Clove REVERTME"
         Press(F.Cmd_ScanCodesUnit1)

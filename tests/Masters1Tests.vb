@@ -248,7 +248,7 @@ Public Class Masters1Tests
         Assert.Equal(0L, CLng(Scalar("select count(*) from employees_m where FirstName='Zubair' and SecondName='E'")))
     End Sub
 
-    ' Issue 41 (7): a level typed in the Qualification Levels list, picked in a qualification row.
+    ' A level typed in the Qualification Levels list, picked in a qualification row.
     <Fact>
     Public Sub EmployeeQualificationLevelIsPickedFromItsList()
         Scalar("delete from employee_qualifications where Qualification='Degree Q'; delete from employees_m where SecondName='Q'; delete from customer_type where customertype_name='Masters Q'")
@@ -407,7 +407,7 @@ Public Class Masters1Tests
         ' The opening line is the account's balance.
         Press(F.Cmd_ShowPartyHistory)
         Console.WriteLine("BALANCE: " & F.Lbl_PartyBalance.Text)
-        ' Issue 41 (6): from the postable account to a group, Add opens its dialog.
+        ' From the postable account to a group, Add opens its dialog.
         F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes("T1")
         OnDialog(Of Frm_CoaAddEdit)(Sub(D)
                                         Console.WriteLine("ADD UNDER GROUP: " & F.Tvw_COA.SelectedNode.Text)

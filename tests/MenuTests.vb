@@ -10,7 +10,7 @@ Public Class MenuTests
         Assert.Equal(Registered, Lines.Length)
         Assert.All(Lines, Sub(L) Assert.Matches("^SCREEN: .* -> \w+$", L))
     End Sub
-    ' Issue 25: each list a screen keeps (its settings row names the screen) and the table that
+    ' Each list a screen keeps (its settings row names the screen) and the table that
     ' holds its rows.
     Private Const ListScreens As String = "select l.vouchertype_id, l.BaseObject_Name, l.t from (" &
         "select vouchertype_id, BaseObject_Name, 'customers' t from vouchertype_cust where BaseObject_Name='Frm_Customers3' union all " &
@@ -123,7 +123,7 @@ Public Class MenuTests
         End Try
     End Sub
 
-    ' Issue 53 (1): Hide Menu, then Close of the only open screen (Trade Schemes, Journal Voucher,
+    ' Hide Menu, then Close of the only open screen (Trade Schemes, Journal Voucher,
     ' Invoice Printing) gives the side menu and its Quit back.
     Public Shared Sub SchemesMenuAndClose()
         Dim F As Frm_TransactionAllowance = Screen(Of Frm_TransactionAllowance)()

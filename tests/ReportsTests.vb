@@ -113,7 +113,7 @@ Public Class ReportsTests
         PrintRows("select concat('compare ', coa_id), Balance, Balance_2 from tmp_acctrialclosingbalonly_comparitive where user_id=1 and " & OwnAccounts & " order by coa_id")
     End Sub
 
-    ' Issue 36 (4): the trial balance's Monthly and Comparative buttons can be brought into sight
+    ' The trial balance's Monthly and Comparative buttons can be brought into sight
     ' (their panel scrolls to them), then Reverse Stock Balance opens within the main window.
     Public Shared Sub ReportButtonsInSight()
         Dim F As rpt_TrialAcc = TradesTests.OpenOnFullScreen(Of rpt_TrialAcc)("Trial Balance")
@@ -121,7 +121,7 @@ Public Class ReportsTests
         Dim Comparative As Boolean = TradesTests.InSight(F.Cmd_2ColComparitive)
         F.FlowLayoutPanel1.ScrollControlIntoView(F.Cmd_Show6Col_Monthly) : Pump()
         Console.WriteLine("TRIAL: " & Comparative & " " & TradesTests.InSight(F.Cmd_Show6Col_Monthly))
-        ' Issue 36 (4): 6 Columns keeps the designer's access key Alt+6 (SendKeys reaches no window here).
+        ' 6 Columns keeps the designer's access key Alt+6 (SendKeys reaches no window here).
         Console.WriteLine("ALT6: " & Control.IsMnemonic("6"c, F.Cmd_Show6Col.Text))
         Dim R As rpt_TrialReverseStock = TradesTests.OpenOnFullScreen(Of rpt_TrialReverseStock)("Reverse Stock Balance")
         Console.WriteLine("REVERSE: " & TradesTests.InSight(R) & " " & (R.Tb_Main.Right <= R.ClientSize.Width))
@@ -688,7 +688,7 @@ Public Class ReportsTests
         Assert.Contains("ROW: tag6 " & Coa("Bank") & " " & Tag + 1 & " 0 300 0", Output)
         Assert.DoesNotContain("ROW: tag6 " & Coa("Cash"), Output)
     End Sub
-    ' Costing (issue 16 job 3). Presses a costing button and waits for the screen's "Finished".
+    ' Costing. Presses a costing button and waits for the screen's "Finished".
     Private Shared Sub Costing(ByVal Button As Control)
         Dim Before As Integer = Messages.Count
         Press(Button)
@@ -837,7 +837,7 @@ Public Class ReportsTests
         Assert.Contains("ROW: line " & D0 + 6 & " 30 50 20", Output)
     End Sub
 
-    ' Issue 36 point 1: "Sale Invoice" picked in the options of Reverse Stock Balance and of BOM
+    ' "Sale Invoice" picked in the options of Reverse Stock Balance and of BOM
     ' Costing; each costs the items of its invoices.
     Public Shared Sub SaleTypeCosting()
         Dim R As rpt_TrialReverseStock = Screen(Of rpt_TrialReverseStock)()
@@ -1002,8 +1002,8 @@ Public Class ReportsTests
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(Output, "MSG: WA-Account Expired").Count)
     End Sub
 
-    ' Issue 48.3: a customer saved in Customers (invoices) with a ten-digit cell, its ledger sent.
-    ' Issue 60.2: with a second one, both ticked.
+    ' A customer saved in Customers (invoices) with a ten-digit cell, its ledger sent.
+    ' With a second one, both ticked.
     Public Shared Sub NewCellCustomer()
         Dim C As Frm_Customers3 = Screen(Of Frm_Customers3)()
         For Each Name In {"Ledger Customer", "Ledger Second"}
@@ -1262,7 +1262,7 @@ Public Class ReportsTests
         Assert.Contains("ROW: rice 11 -40 -1980 60 2970", Output)
         Assert.DoesNotContain("ERROR", Output)
     End Sub
-    ' Issue 36: a party in each party list the menu opened (Customers (invoices), Suppliers) and an
+    ' A party in each party list the menu opened (Customers (invoices), Suppliers) and an
     ' item in Items (invoices), entered in their screens; all named "Rpt36 ...".
     Public Shared Sub EnterPartiesAndItem()
         For Each C As Frm_Customers3 In App.mdiMain.MdiChildren.OfType(Of Frm_Customers3).ToList
@@ -1357,7 +1357,7 @@ Public Class ReportsTests
         Assert.Contains("ROW: party 200 2 Rpt36 Customers (invoices)", Output)
     End Sub
 
-    ' Issue 49.3: an item with an opening of 30 at 50 entered in its screen, 10 bought on a
+    ' An item with an opening of 30 at 50 entered in its screen, 10 bought on a
     ' purchase invoice, then the stock ledger in the FIFO layout (15) set in its Setup tab.
     Public Shared Sub FifoItemWithOpening()
         Dim I As Frm_Items3 = Screen(Of Frm_Items3)()

@@ -1,7 +1,6 @@
 Imports System.Reflection
 
-' Issue 17 job 3 (the courier's web service of Shipments) and issue 19 (the rice purchase report,
-' rice processing).
+' The courier's web service of Shipments, and the rice purchase report and rice processing.
 Public Class Rice2Tests
 
     ' Clicks a tool strip button as the user does.
@@ -47,7 +46,7 @@ Public Class Rice2Tests
         Call New Net.WebClient().DownloadString(Global.DORNEMEX.My.Settings.CourierService_Url.Replace("webservice/", "deliver/") & TrackNumber)
     End Sub
 
-    ' ---- Shipments: book with the courier, track, payments and charges (issue 17 job 3) ----
+    ' ---- Shipments: book with the courier, track, payments and charges ----
     Public Shared Sub CourierJobs()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
         Tap(F.Tb_Add)
@@ -116,7 +115,7 @@ Public Class Rice2Tests
         End Try
     End Sub
 
-    ' ---- Rice purchase report: general, item-wise, party-wise (issue 19 job 5) ----
+    ' ---- Rice purchase report: general, item-wise, party-wise ----
     Public Shared Sub PurchaseRiceReport()
         Dim F As rpt_PurchaseRiceReport = Screen(Of rpt_PurchaseRiceReport)()
         Console.WriteLine("BUTTONS: " & F.Cmd_General.Visible & " " & F.Cmd_ItemWise.Visible & " " & F.Cmd_PartyWise.Visible)

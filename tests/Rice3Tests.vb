@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports DORNEMEX.Tests.RiceTests
 
-' Issue 19, job 2: rice processing (Frm_ProcessingRice and its line dialogs).
+' Rice processing (Frm_ProcessingRice and its line dialogs).
 Public Class Rice3Tests
     Implements IDisposable
     Private Const Articles As String = "(select item_id from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Rice Bran', 'Paddy'))"

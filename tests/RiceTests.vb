@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issue 19: the rice mill screens beyond purchase and stock transfer (in TradesTests): rice sale
+' The rice mill screens beyond purchase and stock transfer (in TradesTests): rice sale
 ' orders, loadings against them and invoices (Frm_SaleRice and its line dialogs).
 Public Class RiceTests
 

@@ -1,4 +1,4 @@
-' Issue 4 (area services): the outside services reached through their stand-ins on this machine
+' Area services: the outside services reached through their stand-ins on this machine
 ' (stubs/local.config points the program's address settings at them; setup.sh and the test
 ' command start them): the messaging-account check, the backup by FTP and by e-mail.
 Public Class ServicesTests
@@ -62,7 +62,7 @@ Public Class ServicesTests
         Assert.Contains("X-Auth-User: backup.sender@example.com", Mails(0))
         Assert.Contains(Name, Mails(0))
     End Sub
-    ' Issue 45 (1): the subscription list (Services menu) shown, two rows ticked, shown again and
+    ' The subscription list (Services menu) shown, two rows ticked, shown again and
     ' two rows ticked: the ticks read "n of total" each time, and the second show ends nothing.
     Public Shared Sub SubscriptionListShownTwice()
         Dim F As Global.DORNEMEX.Frm_Subscription = Screen(Of Global.DORNEMEX.Frm_Subscription)()

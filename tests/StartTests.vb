@@ -64,7 +64,7 @@ Public Class StartTests
         Assert.Contains("MSG: Invalid Application Access Credentials", Run("login", "t_change", "old"))
     End Sub
 
-    ' Issue 26: Hide Menu, then Close of the only open screen, shows the side menu again: after the
+    ' Hide Menu, then Close of the only open screen, shows the side menu again: after the
     ' login only the main window and its screens count among the open forms.
     Public Shared Sub HideMenuThenClose()
         Dim F As Frm_COA = Screen(Of Frm_COA)()
@@ -79,7 +79,7 @@ Public Class StartTests
         Assert.Contains("MENU: False" & vbLf & "MENU: True" & vbLf, Run("login", "admin", "admin", "open", "Chart of Accounts", "call", "StartTests.HideMenuThenClose", "quit"))
     End Sub
 
-    ' Issue 26: an exception that escapes a screen's event handler (here the invoice's print preview,
+    ' An exception that escapes a screen's event handler (here the invoice's print preview,
     ' which Mono cannot hand to a viewer) shows the exception dialog, and the program goes on when
     ' the user picks Ignore.
     Public Shared Sub PrintPreviewFailsWithAMessage()

@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issues 17, 18, 19: the trade screens (hotel, transport, shipments, complaints, repair orders,
+' The trade screens (hotel, transport, shipments, complaints, repair orders,
 ' tenders, purchase contracts, sizing/yarn/beam, vehicles, rice mill).
 Public Class TradesTests
 
@@ -145,7 +145,7 @@ Public Class TradesTests
         Pump(15)
     End Sub
 
-    ' ---- Hotel services (issue 17 job 1) ----
+    ' ---- Hotel services ----
     Public Shared Sub HotelBookings()
         Dim F As Frm_HotelService_Trans = Screen(Of Frm_HotelService_Trans)()
         ' A booking without a room type is refused.
@@ -219,7 +219,7 @@ Public Class TradesTests
         Assert.Equal(3, CInt(Scalar("select RoomDays from hotelroom_trans where Guest_Name='Ms. B'")))
         Assert.Equal(900D, CDec(Scalar("select RoomAmount from hotelroom_trans where Guest_Name='Ms. B'")))
     End Sub
-    ' ---- Transport services (issue 17 job 2) ----
+    ' ---- Transport services ----
     Public Shared Sub TransportServices()
         Dim F As Frm_TransportService_Trans = Screen(Of Frm_TransportService_Trans)()
         For Each T In {New With {.Guest = "Mr. C", .Dest = "Airport", .Rate = "1500"},
@@ -275,7 +275,7 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from hotelroom_trans where VoucherType_Id=501 and Guest_Name in ('Mr. C', 'Ms. D')")))
         Assert.Equal("Mr. C", Scalar("select Guest_Name from hotelroom_trans where VoucherType_Id=501 and Guest_Name in ('Mr. C', 'Ms. D')"))
     End Sub
-    ' ---- Purchase contracts (issue 17 job 7) ----
+    ' ---- Purchase contracts ----
     Public Shared Sub PurchaseContracts()
         Dim F As Frm_PurchaseContract = Screen(Of Frm_PurchaseContract)()
         ' Without a party the contract is not saved: the screen stays open for entry.
@@ -332,7 +332,7 @@ Public Class TradesTests
         Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
         Assert.True(IO.File.Exists("/srv/dornemex-ftp/attachments/" & Scalar("select pic_filename from contract_pic where contract_id in (select contract_id from contract where party_id=@p0)", Two)))
     End Sub
-    ' ---- Repair orders and bills (issue 17 job 5) ----
+    ' ---- Repair orders and bills ----
     Private Shared Sub Source(ByVal F As Frm_RepairOrder, ByVal Repairer As String, ByVal Detail As String, ByVal Cost As String, Optional ByVal FirstWithoutRepairer As Boolean = False)
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_RepairOrderSourcing).Any(Function(D) D.Visible),
                   Sub()
@@ -422,7 +422,7 @@ Public Class TradesTests
         Assert.Contains("RO: Laptop B", Output)
         Assert.Equal(2000D, CDec(Scalar("select repair_finalpaid from repairorder where vouchertype_id=505 and repairorder_Id>=@p0", First)))
     End Sub
-    ' Issue 45 (3): Find shows the list page; the Status page then clicked shows in place of the entry.
+    ' Find shows the list page; the Status page then clicked shows in place of the entry.
     Public Shared Sub RepairOrderFound()
         Dim F As Frm_RepairOrder = Screen(Of Frm_RepairOrder)()
         Tap(F.Tb_Add)
@@ -444,7 +444,7 @@ Public Class TradesTests
         Assert.Contains("FOUND: Laptop A ON Tab_mainList True False", Output)
         Assert.Contains("STATUS: True False", Output)
     End Sub
-    ' ---- Shipments (issue 17 job 3) ----
+    ' ---- Shipments ----
     ' Two shipments entered and saved, as a user does.
     Private Shared Sub EnterShipments(ByVal F As Frm_ShipmentCollection)
         For Each P In {New With {.Packet = "ORD-9001", .Consignee = "Ali", .Amount = "2500", .Wt = "0.5"},
@@ -520,7 +520,7 @@ Public Class TradesTests
         Assert.Equal("ORD-9002", Scalar("select CollectPacket_Id from couriershipments where shipper_id=@p0", Shop))
         Assert.Equal(1800D, CDec(Scalar("select CollectedAmount from couriershipments where shipper_id=@p0", Shop)))
     End Sub
-    ' Issue 41 (1): the results scrolled right to their end (the scroll bar's thumb dragged), then
+    ' The results scrolled right to their end (the scroll bar's thumb dragged), then
     ' Show Results pressed again.
     Public Shared Sub ShipmentsScrolledRight()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
@@ -546,7 +546,7 @@ Public Class TradesTests
         Assert.DoesNotContain("UNHANDLED", Output)
         Assert.Contains("RESULTS: 2", Output)
     End Sub
-    ' Both shipments booked with the courier in one run, then the last one's status synced (issue 35: 3).
+    ' Both shipments booked with the courier in one run, then the last one's status synced.
     Public Shared Sub TwoBookingsThenSync()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
         EnterShipments(F)
@@ -571,7 +571,7 @@ Public Class TradesTests
         Assert.Contains("MSG: Status sync successfully", Output)
         Assert.Contains("SYNCED: Consignment Booked", Output)
     End Sub
-    ' A shipment saved with neither shipper nor consignee city picked (issue 65).
+    ' A shipment saved with neither shipper nor consignee city picked.
     Public Shared Sub ShipmentWithoutCities()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
         Tap(F.Tb_Add)
@@ -590,7 +590,7 @@ Public Class TradesTests
         Scalar("delete from couriershipments where CollectPacket_Id='ORD-9100'")
         Assert.Equal(1, Saved)
     End Sub
-    ' ---- Complaints (issue 17 job 4) ----
+    ' ---- Complaints ----
     Public Shared Sub Complaints()
         Dim F As Frm_Complain = Screen(Of Frm_Complain)()
         ' Saving without a customer is refused.
@@ -699,7 +699,7 @@ Public Class TradesTests
             Scalar("delete from complain_m where customer_id=@p0", IdOf("Customer C"))
         End Try
     End Sub
-    ' ---- A courier's API account on the customer screen (issue 28) ----
+    ' ---- A courier's API account on the customer screen ----
     Public Shared Sub ShowApiPanel()
         Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
         F.Tab_Main.SelectedTab = F.Tab_Setup
@@ -725,7 +725,7 @@ Public Class TradesTests
             Scalar("update vouchertype_cust set API_Visible=0 where vouchertype_id=140")
         End Try
     End Sub
-    ' ---- Tenders (issue 17 job 6) ----
+    ' ---- Tenders ----
     Public Shared Sub Tenders()
         Dim F As Frm_Tender = Screen(Of Frm_Tender)()
         ' A tender without a customer and number is refused.
@@ -785,7 +785,7 @@ Public Class TradesTests
         Assert.Equal("scan", IO.File.ReadAllText(File & ".back"))
         Assert.Equal(0, CInt(Scalar("select count(*) from tenders_pic where tender_id>=@p0", First)))
     End Sub
-    ' ---- Vehicle calibration charts (issue 18 job 5) ----
+    ' ---- Vehicle calibration charts ----
     Public Shared Sub CalibrationCharts()
         Dim F As Frm_Veh_CalibrationChart = Screen(Of Frm_Veh_CalibrationChart)()
         ' A chart without a vehicle is refused.
@@ -841,7 +841,7 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from veh_calibration_chart where Calibration_Ref in ('C-1','C-2')")))
         Assert.Equal("C-2", Scalar("select Calibration_Ref from veh_calibration_chart where Calibration_Ref in ('C-1','C-2')"))
     End Sub
-    ' Two charts; the first edited and saved, then Move Last and Delete: the last chart goes (issue 35: 5).
+    ' Two charts; the first edited and saved, then Move Last and Delete: the last chart goes.
     Public Shared Sub EditThenDeleteLast()
         Dim F As Frm_Veh_CalibrationChart = Screen(Of Frm_Veh_CalibrationChart)()
         For Each C In {New With {.Vehicle = "TLA-101", .Ref = "C-1"}, New With {.Vehicle = "TLB-202", .Ref = "C-2"}}
@@ -867,7 +867,7 @@ Public Class TradesTests
         Assert.Contains("LAST: C-2", Output)
         Assert.Equal("C-1", Scalar("select Calibration_Ref from veh_calibration_chart where Calibration_Ref in ('C-1','C-2')"))
     End Sub
-    ' ---- Vehicles (issue 18 job 4) ----
+    ' ---- Vehicles ----
     Public Shared Sub Vehicles()
         Dim F As Frm_Vehicles = Screen(Of Frm_Vehicles)()
         ' A vehicle without a registration number is refused.
@@ -906,7 +906,7 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from vehicle where Reg in ('TLA-101','TLB-202')")))
         Assert.Equal("Isuzu", Scalar("select Make from vehicle where Reg in ('TLA-101','TLB-202')"))
     End Sub
-    ' ---- Beam inward (issue 18 job 3) ----
+    ' ---- Beam inward ----
     Public Shared Sub BeamInward()
         Dim F As Frm_BeamInward = Screen(Of Frm_BeamInward)()
         ' Without a beam the inward is refused.
@@ -953,7 +953,7 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from beaminward where party_id" & OfParties)))
         Assert.Equal(72D, CDec(Scalar("select beam_width from beaminward where party_id" & OfParties)))
     End Sub
-    ' ---- Yarn inward (issue 18 job 3) ----
+    ' ---- Yarn inward ----
     Public Shared Sub YarnInward()
         Dim F As Frm_YarnInward = Screen(Of Frm_YarnInward)()
         ' Without a yarn count the inward is refused.
@@ -1004,7 +1004,7 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from yarninward where party_id" & OfParties)))
         Assert.Equal(360D, CDec(Scalar("select total_weight from yarninward where party_id" & OfParties)))
     End Sub
-    ' ---- Sizing work orders (issue 18 job 2) ----
+    ' ---- Sizing work orders ----
     Public Shared Sub SizingWorkOrders()
         Dim F As Frm_SizingWorkOrder = Screen(Of Frm_SizingWorkOrder)()
         ' Without a beam stock the order is refused.
@@ -1053,7 +1053,7 @@ Public Class TradesTests
         Assert.Contains("RESULTS: 2", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from sizingworkorder where party_id=@p0", One)))
     End Sub
-    ' ---- Sizing orders (issue 18 job 1) ----
+    ' ---- Sizing orders ----
     Public Shared Sub SizingOrders()
         Dim F As Frm_SizingOrder = Screen(Of Frm_SizingOrder)()
         ' Without a customer the order is refused.
@@ -1101,7 +1101,7 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from sizingorder where customer_id=@p0", One)))
         Assert.Equal("Poplin", Scalar("select RequiredQuality from sizingorder where customer_id=@p0", One))
     End Sub
-    ' Issue 35 (1): the entry's second column and the list's Show Results are in sight.
+    ' The entry's second column and the list's Show Results are in sight.
     Public Shared Sub SizingOrderColumns()
         Dim F As Frm_SizingOrder = OpenOnFullScreen(Of Frm_SizingOrder)("Sizing Orders")
         Console.WriteLine("ENTRY: " & InSight(F.Txt_WarpingBeam) & " " & InSight(F.Txt_Remarks))
@@ -1116,7 +1116,7 @@ Public Class TradesTests
         Assert.Contains("LIST: True", Output)
     End Sub
 
-    ' Issue 35 (1): Hotel Services' Show Results is in sight, not under the finder table beside it.
+    ' Hotel Services' Show Results is in sight, not under the finder table beside it.
     Public Shared Sub HotelListColumns()
         Dim F As Frm_HotelService_Trans = OpenOnFullScreen(Of Frm_HotelService_Trans)("Hotel Services")
         F.Tab_Main.SelectedTab = F.Tab_mainList : Pump()
@@ -1128,7 +1128,7 @@ Public Class TradesTests
         Assert.Contains("SHOW: True False", Run("login", "admin", "admin", "call", "TradesTests.HotelListColumns", "quit"))
     End Sub
 
-    ' Issue 35 (2): after Add the entry's second column (COD, weight) is in sight.
+    ' After Add the entry's second column (COD, weight) is in sight.
     Public Shared Sub ShipmentColumns()
         Dim F As Frm_ShipmentCollection = OpenOnFullScreen(Of Frm_ShipmentCollection)("Shipments")
         Tap(F.Tb_Add)
@@ -1142,7 +1142,7 @@ Public Class TradesTests
         Assert.Contains("SECOND: True True True", Output)
     End Sub
 
-    ' ---- Rice stock transfer (issue 19 job 3) ----
+    ' ---- Rice stock transfer ----
     Public Shared Sub RiceStockTransfer()
         Dim F As Frm_StockTransferRice = Screen(Of Frm_StockTransferRice)()
         For Each T In {New With {.Bags = "100", .Packing = "50", .Bardana = "20"}, New With {.Bags = "40", .Packing = "25", .Bardana = "8"}}
@@ -1187,7 +1187,7 @@ Public Class TradesTests
         Assert.Equal(1, CInt(Scalar("select count(*) from transferrice where transferrice_Id>=@p0", First)))
         Assert.Equal(4980D, CDec(Scalar("select net_wt from transferrice where transferrice_Id>=@p0", First)))
     End Sub
-    ' ---- Rice purchase (issue 19 job 1) ----
+    ' ---- Rice purchase ----
     Public Shared Sub RicePurchase()
         Dim F As Frm_PurchaseRice = Screen(Of Frm_PurchaseRice)()
         ' Without a supplier and article the purchase is refused.
