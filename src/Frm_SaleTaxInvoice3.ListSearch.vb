@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 
 ''' <summary>
 ''' The List tab's search (Cmd_ShowResults), ported from the invoice printing screen's search
-''' (Frm_SaleTaxInvoice_Printing.5.vb) to this screen's find boxes and its voucher type (Me.Tag):
+''' (Frm_SaleTaxInvoice_Printing.ListSearch.vb) to this screen's find boxes and its voucher type (Me.Tag):
 ''' detailed (one row per line) or compact (one row per invoice) into Grd_Results, behind the
 ''' "Selected" column that Shown adds, so that Cells(2) is saletaxm_id as Grd_Results_DoubleClick
 ''' reads it.
