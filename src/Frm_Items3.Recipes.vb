@@ -1,6 +1,6 @@
 Imports MySql.Data.MySqlClient
 
-' The first recipe tab (items_receipe_m/_d), ported from the older item screen (Frm_Items2.5.vb)
+' The first recipe tab (items_receipe_m/_d), ported from the older item screen (Frm_Items2.RecipesAndAccounts.vb)
 ' onto this screen's grids, which have the same layout as the second recipe tab's.
 Partial Public Class Frm_Items3
 

@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_Customers3
     Inherits System.Windows.Forms.Form
 
-    ' Members this generation calls and Frm_Customers.5.vb holds (ported to this form's controls),
+    ' Members this generation calls and Frm_Customers.AddAndStatus.vb holds (ported to this form's controls),
     ' the opening of the screen, and the combo and editor handlers its pieces name.
 
     Private Sub Frm_Customers3_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
@@ -375,7 +375,7 @@ Partial Public Class Frm_Customers3
     End Sub
 
     ' The buildings of the list's building list (its settings' BuildingVoucherType_Id) whose name
-    ' holds the typed text (ported from Frm_Customers.9.vb).
+    ' holds the typed text (ported from Frm_Customers.PrintAndZones.vb).
     Private Sub SlcMultiCombo_Building_Dropdown() Handles SlcMultiCombo_Building.Dropdown
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then Exit Sub
         Dim cmd As New MySqlCommand("SELECT customer_type.customertype_id as 'Id', customer_type.customertype_name as 'Name' FROM customer_type WHERE ispostable=1 and company_id=@company_id and fiscalyear_id=@fiscalyear_id and vouchertype_id=@vouchertype_id and (customer_type.customertype_name like @name)", conn)
