@@ -1,6 +1,6 @@
 Imports CrystalDecisions.Shared
 ' The register's WA buttons: the report their plain button makes is exported to PDF, uploaded and
-' sent by WhatsApp, as the trial balance's WA buttons send theirs (rpt_TrialAcc.5.vb).
+' sent by WhatsApp, as the trial balance's WA buttons send theirs (rpt_TrialAcc.PrintAndWhatsApp.vb).
 Partial Public Class rpt_SaleTaxReport3
 
     Private Sub Send_WA(ByVal Report As Object, ByVal CriteriaText As String)
