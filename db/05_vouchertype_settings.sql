@@ -1,5 +1,5 @@
 -- Settings tables of the screens (one row per voucher type, fiscal year and company).
--- Common.Open_Voucher (src/Common.5.vb) searches the first 61 in its order; the columns after the
+-- Common.Open_Voucher (src/Common.VouchersAndPackages.vb) searches the first 61 in its order; the columns after the
 -- key are those the screens' Setup_VoucherType (and siblings) read from their row. The first
 -- column is the row's own id (Setting_Id): Configuration (Frm_ConfigData) keys, adds, copies and
 -- deletes a row by the column at position 1, and adds it with its company, year and voucher type

@@ -984,7 +984,7 @@ CREATE TABLE IF NOT EXISTS purchaserice_pic (
 ) ENGINE=InnoDB DEFAULT CHARSET=utf8mb4;
 
 -- Shipments: our invoice numbers are counted on (NextAvailableID) and an unbilled shipment
--- holds 0 (Frm_ShipmentCollection.10.vb).
+-- holds 0 (Frm_ShipmentCollection.ChargesAndInvoices.vb).
 ALTER TABLE couriershipments MODIFY COLUMN Invoice_No int NOT NULL DEFAULT 0;
 
 -- Columns of the harvested tables that clash with what the trade screens write and read: the

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Xunit
 
-' Area customers2: the list actions of the customer screen (Frm_Customers3.9.vb: SMS, bulk delete,
+' Area customers2: the list actions of the customer screen (Frm_Customers3.BulkActions.vb: SMS, bulk delete,
 ' activate/deactivate) and opening a customer's subscription in Frm_Subscription.
 Public Class Customers2Tests
     Private Shared Sub AddCustomer(ByVal F As Frm_Customers3, ByVal Name As String, ByVal Cell As String)

@@ -1,4 +1,4 @@
--- The log database rb_Log (Frm_Connect opens it as conn_Log); Common.Log (src/Common.2.2.vb)
+-- The log database rb_Log (Frm_Connect opens it as conn_Log); Common.Log (src/Common.ActivityLog.vb)
 -- writes one row per event.
 CREATE TABLE IF NOT EXISTS log (
   log_id int NOT NULL AUTO_INCREMENT,

@@ -1,4 +1,4 @@
--- Stand-in for the messaging-account database that Common.8.vb checks before a WhatsApp message
+-- Stand-in for the messaging-account database that Common.RenewalAndWhatsApp.vb checks before a WhatsApp message
 -- is sent (server: setting WaAccount_Server, database belralix, table wa, user wa). Every account
 -- here has expired, so the senders stop at the program's own check ("WA-Account Expired").
 -- create.sh loads this file with the main database as the current one: each user of the main

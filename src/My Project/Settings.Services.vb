@@ -13,7 +13,7 @@ Namespace My
             End Get
         End Property
 
-        ' The messaging-account database (Common.8.vb).
+        ' The messaging-account database (Common.RenewalAndWhatsApp.vb).
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),
          Global.System.Configuration.DefaultSettingValueAttribute("wa-db.example")>
         Public ReadOnly Property WaAccount_Server() As String
