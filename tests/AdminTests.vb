@@ -259,7 +259,7 @@ Public Class AdminTests
     ' Restore: the screen's file dialog (shown as it loads) is answered with the zip T_ZIP; the
     ' screen extracts it beside the program, then runs its restore.bat (Windows only).
     Public Shared Sub RestoreZip()
-        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_ZIP"))
+        OverseasEmploymentTests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_ZIP"))
         App.mdiMain.Tvw_Menu.SelectedNode = App.mdiMain.Tvw_Menu.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).First(Function(N) N.Text = "Restore from Zip")
         Key(App.mdiMain.Tvw_Menu, Chr(13))
     End Sub

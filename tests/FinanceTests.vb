@@ -979,7 +979,7 @@ Public Class FinanceTests
             Picker.Checked = False
         Next
         Press(F.Cmd_ShowResults)
-        Console.WriteLine("SUBSCRIPTION TICKED: " & Customers3Tests.ClickTick(F.Grd_Results, 0) & " " & F.Tb_StatusSelectedCount.Text)
+        Console.WriteLine("SUBSCRIPTION TICKED: " & TradeSchemeTests.ClickTick(F.Grd_Results, 0) & " " & F.Tb_StatusSelectedCount.Text)
     End Sub
 
     Public Shared Sub ReceiptTickScenario()
@@ -993,7 +993,7 @@ Public Class FinanceTests
         Next
         F.Txt_ChqDetailFind.Text = "TICK-41"
         Press(F.Cmd_ShowResults)
-        Console.WriteLine("RECEIPT TICKED: " & Customers3Tests.ClickTick(F.Grd_Results, 0) & " " & F.Tb_StatusSelectedCount.Text & " " & F.Tb_StatusSelected.Text)
+        Console.WriteLine("RECEIPT TICKED: " & TradeSchemeTests.ClickTick(F.Grd_Results, 0) & " " & F.Tb_StatusSelectedCount.Text & " " & F.Tb_StatusSelected.Text)
     End Sub
 
     <Fact>

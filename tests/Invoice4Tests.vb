@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issue "Sale and purchase invoices": Frm_SaleTaxInvoice4 opened from the menu for its voucher
+' Sale and purchase invoices: Frm_SaleTaxInvoice4 opened from the menu for its voucher
 ' types (Sale Invoice 200, Purchase Invoice 201, Delivery Note 202), run as a user would, on a
 ' customer, a supplier and two items made here.
 Public Class Invoice4Tests

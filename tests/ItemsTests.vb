@@ -1,6 +1,6 @@
 Imports Xunit
 
-' Issue "Items": the item screen Frm_Items3 opened from the menu, its units and dialogs.
+' The item screen Frm_Items3 opened from the menu, its units and dialogs.
 Public Class ItemsTests
     Private Shared Function Items() As Frm_Items3
         Return Screen(Of Frm_Items3)()
@@ -498,7 +498,7 @@ Public Class ItemsTests
         F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_mainList") : Pump()
         Press(F.Cmd_ShowResults) : Pump()
         Dim Row As Integer = F.Grd_Results.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells("Name").Value) = "Tick Soap").Index
-        Console.WriteLine("TICKED: " & Customers3Tests.ClickTick(F.Grd_Results, Row) & " " & F.Tb_StatusSelectedCount.Text)
+        Console.WriteLine("TICKED: " & TradeSchemeTests.ClickTick(F.Grd_Results, Row) & " " & F.Tb_StatusSelectedCount.Text)
     End Sub
 
     <Fact>
@@ -652,18 +652,18 @@ Public Class ItemsTests
         AddItem(F, "Kettle", "900", True)
         Pick(F, "Kettle")
         For Each Name As String In {"big.bin", "kettle.png", "manual.txt"}
-            Hr2Tests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), Name))
+            OverseasEmploymentTests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), Name))
             F.Tb_PicsAdd.PerformClick() : Pump()
         Next
         F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(0).Cells(2)
         GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grd_Pics, {New DataGridViewCellEventArgs(2, 0)})
         Console.WriteLine("SHOWN: " & F.Pic_Pics.Image.Width)
         F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(1).Cells(2)
-        Hr2Tests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), "copy.txt"))
+        OverseasEmploymentTests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), "copy.txt"))
         F.Tb_PicsDownload.PerformClick() : Pump()
         Console.WriteLine("STORED: " & F.Grd_Pics.CurrentRow.Cells(1).Value)
         F.Tb_PicsDelete.PerformClick() : Pump()
-        Hr2Tests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), "kettle.png"))
+        OverseasEmploymentTests.AnswerFileDialog(IO.Path.Combine(Environment.GetEnvironmentVariable("T_DIR"), "kettle.png"))
         Press(F.Cmd_PicFileName) : Pump()
         Console.WriteLine("TOUCH PICTURE: " & F.Txt_PicFileName.Text)
     End Sub
@@ -671,7 +671,7 @@ Public Class ItemsTests
     <Fact>
     Public Sub AttachmentsOnFtp()
         DropItems("Kettle")
-        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "items9 " & Database)
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "item attachments " & Database)
         IO.Directory.CreateDirectory(Dir)
         IO.File.Delete(IO.Path.Combine(Dir, "copy.txt"))
         IO.File.WriteAllBytes(IO.Path.Combine(Dir, "big.bin"), New Byte(1100000) {})

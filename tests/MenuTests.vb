@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports MySql.Data.MySqlClient
 
-' Issue "Database": every screen registered in the menu opens for admin without an error box.
+' Every screen registered in the menu opens for admin without an error box.
 Public Class MenuTests
     <Fact>
     Public Sub EveryRegisteredScreenOpensWithoutAnErrorBox()

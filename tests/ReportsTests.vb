@@ -1,9 +1,9 @@
 Imports System.Reflection
 
-' Issues "Account and stock reports" and "Sales, receipts, costing and contract reports": the
-' report screens opened from the menu, their procedures' tmp_* rows and what they hand the viewer.
-' The chart of accounts, voucher and invoice screens are not in main yet, so the accounts,
-' vouchers and postings the reports read are entered here through SQL, as those screens store them.
+' Account and stock reports; sales, receipts, costing and contract reports: the report screens
+' opened from the menu, their procedures' tmp_* rows and what they hand the viewer. The accounts,
+' vouchers and postings most reports read are entered here through SQL, as the chart of accounts,
+' voucher and invoice screens store them.
 Public Class ReportsTests
     Implements IDisposable
     ' The reports' own invoices, items and parties go after each test: the invoice, item and party

@@ -72,7 +72,7 @@ Public Class ServicesTests
         Next
         For N = 1 To 2
             Press(F.Cmd_ShowResults) : Pump()
-            Customers3Tests.ClickTick(F.Grd_Results, 0) : Customers3Tests.ClickTick(F.Grd_Results, 1) : Pump()
+            TradeSchemeTests.ClickTick(F.Grd_Results, 0) : TradeSchemeTests.ClickTick(F.Grd_Results, 1) : Pump()
             Console.WriteLine("SELECTED: " & F.Tb_StatusSelectedCount.Text & " of " & F.Tb_StatusTotalCount.Text & " rows " & F.Grd_Results.Rows.Count)
         Next
     End Sub

@@ -1,4 +1,4 @@
-' Issue "Start the program": connect, log in, the main window and its menu, change password.
+' Start the program: connect, log in, the main window and its menu, change password.
 Public Class StartTests
     <Fact>
     Public Sub WrongDatabasePasswordShowsTheProgramsErrorBox()

@@ -112,11 +112,11 @@ Public Class TradesTests
     ' Attaches the test's file twice, downloads the first copy (as T_FILE.back), deletes the second.
     Private Shared Sub Attachments(ByVal Grid As DataGridView, ByVal Add As ToolStripItem, ByVal Download As ToolStripItem, ByVal Delete As ToolStripItem)
         For N = 1 To 2
-            Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+            OverseasEmploymentTests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
             Tap(Add)
         Next
         Grid.CurrentCell = Grid.Rows(0).Cells(2)
-        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE") & ".back")
+        OverseasEmploymentTests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE") & ".back")
         Tap(Download)
         Grid.CurrentCell = Grid.Rows(1).Cells(2)
         Tap(Delete)

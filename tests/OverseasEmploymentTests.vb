@@ -1,14 +1,14 @@
 Imports System.Reflection
 
-' Issue "HR and overseas-employment screens" (area hr2): candidates and permissions, each job run
+' The overseas-employment screens: candidates and permissions, each job run
 ' from the menu as a user would.
-Public Class Hr2Tests
+Public Class OverseasEmploymentTests
 
     Private Shared Function RunAsAdmin(ByVal Menu As String, ByVal Scenario As String) As String
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Dim Output As String = Run("login", "admin", "admin", "open", Menu, "call", "Hr2Tests." & Scenario, "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", Menu, "call", "OverseasEmploymentTests." & Scenario, "quit")
         Assert.DoesNotContain("ERROR:", Output)
-        Assert.Contains("CALLED: Hr2Tests." & Scenario, Output)
+        Assert.Contains("CALLED: OverseasEmploymentTests." & Scenario, Output)
         Return Output
     End Function
 

@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ' The rice mill screens beyond purchase and stock transfer (in TradesTests): rice sale
 ' orders, loadings against them and invoices (Frm_SaleRice and its line dialogs).
-Public Class RiceTests
+Public Class RiceSaleTests
 
     ' Clicks a tool strip button as the user does.
     Friend Shared Sub Tap(ByVal Item As ToolStripItem)
@@ -65,7 +65,7 @@ Public Class RiceTests
 
     ' The parties and articles (an earlier run's of these names go first). The rice orders' tables,
     ' and the processing's loadings against their lines, hold only what the rice tests (here and
-    ' Rice3Tests) write, so they are emptied whole.
+    ' RiceProcessingTests) write, so they are emptied whole.
     Private Shared Sub Lookups()
         Scalar("delete from customers where vouchertype_id=551 and customer_name in ('Party One', 'Party Two')")
         Scalar("insert into customers (customer_id, vouchertype_id, fiscalyear_id, companies_id, customer_name, customer_cellno, active, customertype_id, customer_coaid, zone_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (@p0, 551, 1, 1, 'Party One', '0300', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1), (@p0+1, 551, 1, 1, 'Party Two', '0301', 1, 14002, 1, 14001, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", NextId("customers", "customer_id"))
@@ -134,7 +134,7 @@ Public Class RiceTests
     <Fact>
     Public Sub RiceSaleOrderWithLinesIsAddedEditedRevertedFoundSearchedPrintedAndDeleted()
         Lookups()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Sale Orders", "call", "RiceTests.SaleOrder", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Sale Orders", "call", "RiceSaleTests.SaleOrder", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("TOTALS: 4,000.00 | 500,000.00 | 2,500.00 | 501,500.00", Output)
@@ -181,7 +181,7 @@ Public Class RiceTests
         Dim Order As Long = NextId("salerice_m", "salerice_id"), Line As Long = NextId("salerice_articles_d", "salerice_articles_id")
         Scalar("insert into salerice_m (salerice_id, Display_Id, vouchertype_id, fiscalyear_id, company_id, customer_id, dated) values (@p0, 1, 522, 1, 1, @p1, now())", Order, PartyId("Party One"))
         Scalar("insert into salerice_articles_d (salerice_articles_id, salerice_id, locationfrom_id, item_id, crop_id, brand_id, bags, bagweight, gross_weight, emptybag_weight, net_weight, article_rate, net_Amount) values (@p0, @p1, 5161, @p2, 5141, 5151, 80, 50, 4000, 40, 3960, 5000, 495000)", Line, Order, ArticleId("Super Basmati"))
-        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Loading", "call", "RiceTests.Loading", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Loading", "call", "RiceSaleTests.Loading", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LINE: Super Basmati | 5,000.00 | 4,950.00", Output)
         Assert.Contains("MSG: Entered weight is more than the order's balance", Output)

@@ -1,9 +1,9 @@
 Imports System.Reflection
 Imports Xunit
 
-' Area customers2: the list actions of the customer screen (Frm_Customers3.BulkActions.vb: SMS, bulk delete,
+' The list actions of the customer screen (Frm_Customers3.BulkActions.vb: SMS, bulk delete,
 ' activate/deactivate) and opening a customer's subscription in Frm_Subscription.
-Public Class Customers2Tests
+Public Class CustomerListTests
     Private Shared Sub AddCustomer(ByVal F As Frm_Customers3, ByVal Name As String, ByVal Cell As String)
         F.Tb_Add.PerformClick() : Pump()
         F.Txt_CustomerName.Text = Name
@@ -149,7 +149,7 @@ Public Class Customers2Tests
     Public Sub TheListQueuesAnSmsToTheTickedMobileNumbers()
         Forget("Sms %")
         Scalar("delete from sms where message='Bill due `today`'")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.ListSms", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomerListTests.ListSms", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LISTED: 3", Output)
         Assert.Contains("MSG: SMS Sent to SMS-Engine successfully", Output)
@@ -165,13 +165,13 @@ Public Class Customers2Tests
         Dim Shipper As Long = NextId("customers", "customer_id")
         Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header, active) values (@p0, 140, (select ifnull(max(cast(c.Display_Id as unsigned)),0)+1 from customers c where c.VoucherType_Id=140), 'Ship Source', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1, 1)", Shipper)
         Scalar("insert into customer_shipmentcharges (customer_id, ShipmentType_CustTypeId, GeoDist_CustTypeId, WeightSlap_CustTypeId, WeightFrom, WeightTo, DeliveryChg, ReturnChg) values (@p0, 1, 2, 3, 0, 5, '150', '75'), (@p0, 1, 2, 4, 5, 10, '250', '95')", Shipper)
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.BulkShipmentCharges", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomerListTests.BulkShipmentCharges", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LISTED: 1", Output)
         Assert.Contains("MSG: Done successfully", Output)
         Assert.Equal("150,250", CStr(Scalar("select group_concat(DeliveryChg order by WeightFrom) from customer_shipmentcharges where customer_id=(select customer_id from customers where customer_name='Ship One')")))
         ' The shipper itself listed and ticked too keeps its own charges.
-        Output = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.BulkShipmentChargesShipperTicked", "quit")
+        Output = Run("login", "admin", "admin", "open", "Customers", "call", "CustomerListTests.BulkShipmentChargesShipperTicked", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LISTED: 2", Output)
         For Each Name As String In {"Ship Source", "Ship One"}
@@ -182,7 +182,7 @@ Public Class Customers2Tests
     <Fact>
     Public Sub BulkDeleteRemovesTheTickedCustomersWithTheirAccounts()
         Forget("Bulk Del %")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.BulkDelete", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomerListTests.BulkDelete", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LISTED: 2", Output)
         Assert.Contains("MSG: Deleted successfully", Output)
@@ -193,7 +193,7 @@ Public Class Customers2Tests
     <Fact>
     Public Sub TickedCustomersAreDeactivatedAndActivated()
         Forget("Act %")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.ActivateDeactivate", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomerListTests.ActivateDeactivate", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("DEACTIVATED: 0", Output)
         Assert.Contains("MSG: Activated successfully", Output)
@@ -203,7 +203,7 @@ Public Class Customers2Tests
     <Fact>
     Public Sub ACustomersSubscriptionOpensFromItsTab()
         Dim Shown As String = MakeSubscription(140)
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers2Tests.OpenSubscription", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomerListTests.OpenSubscription", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("CUSTOMER: Zeta Subscriber LINES: 2", Output)
         Assert.DoesNotContain("MSG: Record ownership conflict", Output)
@@ -214,7 +214,7 @@ Public Class Customers2Tests
     Public Sub ASubscriptionOpensFromTheReceiptAndChequeScreens()
         Dim Shown As String = MakeSubscription(394)
         For Each Screen As String() In {New String() {"Sale Receipts", "ReceiptSubscription"}, New String() {"Cheque Receipts", "ChequeSubscription"}}
-            Dim Output As String = Run("login", "admin", "admin", "open", Screen(0), "call", "Customers2Tests." & Screen(1), "quit")
+            Dim Output As String = Run("login", "admin", "admin", "open", Screen(0), "call", "CustomerListTests." & Screen(1), "quit")
             Assert.DoesNotContain("ERROR:", Output)
             Assert.DoesNotContain("MSG:", Output)
             Assert.Contains("LINES: 2" & vbLf, Output)

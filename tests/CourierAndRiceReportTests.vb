@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ' The courier's web service of Shipments, and the rice purchase report and rice processing.
-Public Class Rice2Tests
+Public Class CourierAndRiceReportTests
 
     ' Clicks a tool strip button as the user does.
     Private Shared Sub Tap(ByVal Item As ToolStripItem)
@@ -89,7 +89,7 @@ Public Class Rice2Tests
         Scalar("delete from customer_type where VoucherType_Id=558 and customertype_name='Consignment Booked' and customertype_code='CBK'")
         Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name, defa, fiscalyear_id, company_id, owner_Id, ispostable) values (@p0, 558, @p1, 'CBK', 'Consignment Booked', 0, 1, 1, 1, 1)",
                NextId("customer_type", "customertype_id"), Scalar("select ifnull(max(cast(Display_Id as unsigned)),0)+1 from customer_type where VoucherType_Id=558"))
-        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "Rice2Tests.CourierJobs", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "CourierAndRiceReportTests.CourierJobs", "quit")
         Try
             Assert.DoesNotContain("ERROR:", Output)
             Assert.Contains("MSG: Uploaded successfully", Output)
@@ -141,7 +141,7 @@ Public Class Rice2Tests
         Scalar("delete from items where vouchertype_id=575 and item_name='Rice2 Paddy'")
         Dim Paddy As Long = NextId("items", "item_id")
         Scalar("insert into items (item_id, vouchertype_id, item_name) values (@p0, 575, 'Rice2 Paddy')", Paddy)
-        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Purchase Report", "call", "Rice2Tests.PurchaseRiceReport", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Purchase Report", "call", "CourierAndRiceReportTests.PurchaseRiceReport", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("BUTTONS: True True True", Output)
         Assert.Contains("GENERAL: Dsr_PurchaseRiceReportGeneral | {purchaserice.fiscalyear_id} = 1 and  {purchaserice.company_id} = 1 and  {purchaserice.vouchertype_id} in [521] and  True", Output)

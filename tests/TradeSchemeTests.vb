@@ -1,10 +1,10 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue "Customers and trade schemes", continued: trade schemes of the types the first test left
+' Trade schemes of the types CustomersTests left
 ' (tiers of less amount and fixed rate, buy X get Y free, distributor and sole discount), schemes
 ' applied on a sale invoice's line, and a customer's attachments on the FTP server.
-Public Class Customers3Tests
+Public Class TradeSchemeTests
     Private Shared Sub AskCustomer(ByVal F As Frm_TransactionAllowance, ByVal Typed As String)
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_TransactionAllowance_AskCustomer).Any(Function(D) D.Visible),
                   Sub()
@@ -108,7 +108,7 @@ Public Class Customers3Tests
         Dim DisplayId As String = F.Txt_DisplayId.Text
         Dim Dir As String = Environment.GetEnvironmentVariable("T_DIR")
         For Each N As String In {"scan1.txt", "scan2.txt"}
-            Hr2Tests.AnswerFileDialog(IO.Path.Combine(Dir, N))
+            OverseasEmploymentTests.AnswerFileDialog(IO.Path.Combine(Dir, N))
             F.Tb_PicsAdd.PerformClick() : Pump()
         Next
         For Each R As DataGridViewRow In F.Grd_Pics.Rows
@@ -120,7 +120,7 @@ Public Class Customers3Tests
         F.Tb_find.PerformClick() : Pump()
         Console.WriteLine("FOUND: " & F.Txt_CustomerName.Text & " files=" & F.Grd_Pics.RowCount & " shown=" & F.Panel_Pics.Visible)
         F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(0).Cells(2)
-        Hr2Tests.AnswerFileDialog(IO.Path.Combine(Dir, "back.txt"))
+        OverseasEmploymentTests.AnswerFileDialog(IO.Path.Combine(Dir, "back.txt"))
         F.Tb_PicsDownload.PerformClick() : Pump()
         F.Grd_Pics.CurrentCell = F.Grd_Pics.Rows(1).Cells(2)
         F.Tb_PicsDelete.PerformClick() : Pump()
@@ -157,7 +157,7 @@ Public Class Customers3Tests
     <Fact>
     Public Sub ShownCustomerIsReadableInItsReadOnlyCopy()
         Scalar("delete from customers where customer_name='Shown Co'")
-        Dim Output As String = Run("login", "admin", "admin", "call", "Customers3Tests.ReadOnlyCopy", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "call", "TradeSchemeTests.ReadOnlyCopy", "quit")
         Assert.Matches("SAVED: Shown Co True \| 03005550101 True \| City True \| Shown Co \(\d+\) True", Output)
         ' One copy of each of the two panels, not one more at each record shown.
         Assert.Matches("BROWSED: Shown Co True \| City True \| Shown Co \(\d+\) True \| copies 2", Output)
@@ -171,7 +171,7 @@ Public Class Customers3Tests
         F.Txt_CustomerName.Text = "Type Co" : F.Cmb_BusinessCategory.Text = "Individual" : F.Txt_LicienceNumber.Text = "LIC-TYPE-1"
         GetType(ComboBox).GetMethod("OnDropDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Cmb_Type, {EventArgs.Empty})
         Console.WriteLine("TYPES: " & String.Join(",", Enumerable.Range(0, F.Cmb_Type.Items.Count).Select(Function(I) F.Cmb_Type.GetItemText(F.Cmb_Type.Items(I)))))
-        RiceTests.Pick(F.Cmb_Type, "Wholesaler")
+        RiceSaleTests.Pick(F.Cmb_Type, "Wholesaler")
         F.Tb_Save.PerformClick() : Pump()
         F.Tb_Refresh.PerformClick() : Pump()
         F.Move_Last.PerformClick() : Pump()
@@ -182,7 +182,7 @@ Public Class Customers3Tests
     <Fact>
     Public Sub TheTypeBoxListsThePartyTypesAndShowsTheSavedOne()
         Scalar("delete from customers where customer_name='Type Co'")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers3Tests.PartyType", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "TradeSchemeTests.PartyType", "quit")
         Assert.Contains("TYPES: Distributor,Retailer,Wholesaler" & vbLf, Output)
         Assert.Contains("SHOWN: Type Co | Wholesaler" & vbLf, Output)
     End Sub
@@ -212,7 +212,7 @@ Public Class Customers3Tests
     <Fact>
     Public Sub ListRowsAreDrawnTicked()
         Try
-            Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers3Tests.ListTicks", "quit")
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "TradeSchemeTests.ListTicks", "quit")
             Assert.Contains("INVERSE: True" & vbLf, Output)
             Assert.Contains("TICKED: True 1" & vbLf, Output)
         Finally
@@ -239,7 +239,7 @@ Public Class Customers3Tests
     <Fact>
     Public Sub APartyOfTheComplaintsListIsGivenItsBuilding()
         Scalar("delete from coa where coa_id in (select customer_coaid from customers where customer_name='Tower Resident'); delete from customers where customer_name='Tower Resident'")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Parties", "call", "Customers3Tests.PartyBuilding", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Parties", "call", "TradeSchemeTests.PartyBuilding", "quit")
         Assert.Contains("FOUND: Tower Resident / Tower A" & vbLf, Output)
         Assert.Equal("Tower A", Scalar("select t.customertype_name from customers c join customer_type t on t.customertype_id=c.Building_Id where c.customer_name='Tower Resident' and c.vouchertype_id=551"))
     End Sub
@@ -260,8 +260,8 @@ Public Class Customers3Tests
         Scalar("insert into items (item_id, item_name, ispostable) values (@p0, 'Soap Cake', 1), (@p1, 'Soap Gel', 1)", Cake, Gel)
         Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (@p2, @p0, 'Pcs'), (@p2+1, @p1, 'Tube'), (@p2+2, @p1, 'Carton')", Cake, Gel, Unit)
         Try
-            Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Customers3Tests.SchemeTypes", "quit")
-            Assert.Contains("CALLED: Customers3Tests.SchemeTypes", Output)
+            Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "TradeSchemeTests.SchemeTypes", "quit")
+            Assert.Contains("CALLED: TradeSchemeTests.SchemeTypes", Output)
             Assert.Contains("MSG: Please select the item", Output)
             Assert.Contains("MENU: Show &Menu False", Output)
             Assert.Contains("FREE ITEM PICKER: True", Output)
@@ -290,7 +290,7 @@ Public Class Customers3Tests
         Dim Party As Object = Scalar("select max(customer_id) from customers where customer_name='Inv4 Alpha Stores'"), Other As Object = Scalar("select max(customer_id) from customers where customer_name='Inv4 Beta Mills'")
         Dim Widget As Object = Scalar("select max(item_id) from items where item_name='Inv4 Widget'"), OtherItem As Object = Scalar("select item_id from items where item_name='Milling' and VoucherType_Id=580")
         ' Only these schemes of the three types the invoice reads (it takes the first that matches, in
-        ' no order): schemes of these types that another test saved (Masters2Tests' trade offer) go too.
+        ' no order): schemes of these types that another test saved (CustomersTests' trade offer) go too.
         Scalar("delete d from transallowance_cust d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.TransAllowanceType_Id in (14605, 14606, 14607); " &
                "delete d from transallowance_item d join transallowance t on t.TransAllowance_Id=d.TransAllowance_Id where t.TransAllowanceType_Id in (14605, 14606, 14607); " &
                "delete from transallowance where TransAllowanceType_Id in (14605, 14606, 14607)")
@@ -309,7 +309,7 @@ Public Class Customers3Tests
         Scalar("update vouchertype_trans set TO_Active=1, distdisc_Active=1, soledisc_Active=1 where vouchertype_id=200")
         Dim Invoice As Long = NextId("saletax_m", "saletaxm_id")
         Try
-            Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Customers3Tests.SchemeInvoice", "quit")
+            Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "TradeSchemeTests.SchemeInvoice", "quit")
             Assert.Contains("SAVED: id=" & Invoice & " ", Output)
             ' Widget 10 x 120 = 1200: 5% = 60, 4% of 1140 = 46 (no decimals), 2% of 1094 = 22; gadget
             ' 2 x 60 = 120: 5% = 6 only.
@@ -331,7 +331,7 @@ Public Class Customers3Tests
         IO.File.Delete(IO.Path.Combine(Dir, "back.txt"))
         Environment.SetEnvironmentVariable("T_DIR", Dir)
         Dim Before As Object = Scalar("select ifnull(max(custpic_id),0) from customer_pic")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Customers3Tests.Attachments", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "TradeSchemeTests.Attachments", "quit")
         Assert.Contains("FOUND: Attach Co files=2 shown=True", Output)
         Assert.Contains("MSG: Downloaded Successfully", Output)
         Assert.Contains("MSG: Deleted Successfully", Output)

@@ -1,8 +1,8 @@
 Imports System.Reflection
-Imports DORNEMEX.Tests.RiceTests
+Imports DORNEMEX.Tests.RiceSaleTests
 
 ' Rice processing (Frm_ProcessingRice and its line dialogs).
-Public Class Rice3Tests
+Public Class RiceProcessingTests
     Implements IDisposable
     Private Const Articles As String = "(select item_id from items where VoucherType_Id=575 and item_name in ('Super Basmati', 'Rice Bran', 'Paddy'))"
 
@@ -27,7 +27,7 @@ Public Class Rice3Tests
     ' One for 100 bags of Super Basmati that the milled rice is loaded against (its line's id is
     ' returned). All numbered as the program numbers them; an earlier run's rows of these names go
     ' first, with the purchases and transfers of these articles. The processing and rice order tables
-    ' hold only what the rice tests (here and RiceTests) write, so they are emptied whole.
+    ' hold only what the rice tests (here and RiceSaleTests) write, so they are emptied whole.
     Public Shared Function Lookups() As Long
         Scalar("delete from purchaserice where article_id in " & Articles & "; delete from transferrice where article_id in " & Articles)
         Scalar("delete from coa where coa_id in (select customer_coaid from customers where vouchertype_id=579 and customer_name='Mill Contractor')")
@@ -147,7 +147,7 @@ Public Class Rice3Tests
     <Fact>
     Public Sub RiceProcessingContractWithItsLinesIsSavedEditedBrowsedPrintedAndDeleted()
         Dim Line As Long = Lookups()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "Rice3Tests.Processing", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "RiceProcessingTests.Processing", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("MSG: Please select proper value from dropdown list", Output)
         Assert.Contains("MSG: Enter bags are more than present balance", Output)
@@ -185,7 +185,7 @@ Public Class Rice3Tests
     <Fact>
     Public Sub RiceProcessingJobWithOutputBeforeInputLoads()
         Lookups()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "Rice3Tests.OutputBeforeInput", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "RiceProcessingTests.OutputBeforeInput", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("RELOADED: 1 | 0.00", Output)
     End Sub

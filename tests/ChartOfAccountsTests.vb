@@ -1,14 +1,14 @@
 Imports System.Reflection
 
-' Issue "Chart of accounts and lookup lists" (and HR): each job run from the menu as a user would.
-Public Class Masters1Tests
+' Chart of accounts, lookup lists and HR: each job run from the menu as a user would.
+Public Class ChartOfAccountsTests
 
     ' Runs the program as admin (a run that failed may have left admin's session open).
     Private Shared Function RunAsAdmin(ByVal Menu As String, ByVal Scenario As String) As String
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Dim Output As String = Run("login", "admin", "admin", "open", Menu, "call", "Masters1Tests." & Scenario, "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", Menu, "call", "ChartOfAccountsTests." & Scenario, "quit")
         Assert.DoesNotContain("ERROR:", Output)
-        Assert.Contains("CALLED: Masters1Tests." & Scenario, Output)
+        Assert.Contains("CALLED: ChartOfAccountsTests." & Scenario, Output)
         Return Output
     End Function
 
@@ -253,7 +253,7 @@ Public Class Masters1Tests
     Public Sub EmployeeQualificationLevelIsPickedFromItsList()
         Scalar("delete from employee_qualifications where Qualification='Degree Q'; delete from employees_m where SecondName='Q'; delete from customer_type where customertype_name='Masters Q'")
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Qualification Levels", "call", "Masters1Tests.QualificationLevel", "open", "Employees", "call", "Masters1Tests.EmployeeLevel", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Qualification Levels", "call", "ChartOfAccountsTests.QualificationLevel", "open", "Employees", "call", "ChartOfAccountsTests.EmployeeLevel", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("LEVEL SHOWN: Masters Q", Output)
         Assert.Equal(CLng(Scalar("select customertype_id from customer_type where customertype_name='Masters Q'")), CLng(Scalar("select QualificationLevel_Id from employee_qualifications where Qualification='Degree Q'")))
@@ -654,7 +654,7 @@ Public Class Masters1Tests
         Click(F.Tb_Save)
         Console.WriteLine("AFTER EDIT: " & String.Join(",", F.Grd_Qualification.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("School/University").Value)))
         ' An attachment, uploaded to the FTP server of the settings row.
-        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        OverseasEmploymentTests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
         Click(F.Tb_AddAttachment)
         Console.WriteLine("ATTACHED: " & F.Grd_Attachment.Rows(0).Cells(2).Value)
         Click(F.Tb_find)

@@ -1,9 +1,9 @@
 Imports System.Reflection
 Imports Xunit
 
-' Issue "Customers and trade schemes" (masters2): the customer screen Frm_Customers3 opened from the
+' The customer screen Frm_Customers3 opened from the
 ' menu, its price-list and opening-balance dialogs, its list and its print.
-Public Class Masters2Tests
+Public Class CustomersTests
     Private Shared Function Customers() As Frm_Customers3
         Return Screen(Of Frm_Customers3)()
     End Function
@@ -171,7 +171,7 @@ Public Class Masters2Tests
         Console.WriteLine("HISTORY: " & F.Grd_PartyHistory.RowCount & " / " & F.Lbl_PartyBalance.Text)
         Console.WriteLine("LEDGER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
         ' An attachment, uploaded to the FTP server of the settings row.
-        Hr2Tests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
+        OverseasEmploymentTests.AnswerFileDialog(Environment.GetEnvironmentVariable("T_FILE"))
         GetType(ToolStripItem).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Tb_PicsAdd, {EventArgs.Empty})
         Pump()
         Console.WriteLine("ATTACHED: " & F.Grd_Pics.Rows(F.Grd_Pics.RowCount - 1).Cells(1).Value)
@@ -284,9 +284,9 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub CustomersAreAddedWithTheirLedgerAccountsAndAnEmptyNameIsNotSaved()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.AddCustomers", "open", "Trial Balance", "call", "Masters2Tests.AlphaInTrialBalance",
-                                   "open", "Receipt Voucher", "call", "Masters2Tests.AlphaInReceiptVoucher", "quit")
-        Assert.Contains("CALLED: Masters2Tests.AddCustomers", Output)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.AddCustomers", "open", "Trial Balance", "call", "CustomersTests.AlphaInTrialBalance",
+                                   "open", "Receipt Voucher", "call", "CustomersTests.AlphaInReceiptVoucher", "quit")
+        Assert.Contains("CALLED: CustomersTests.AddCustomers", Output)
         ' Its ledger account is active: the trial balance lists it and the voucher offers it.
         Assert.Contains("TREE: 1", Output)
         Assert.Contains("OFFERED: Alpha Traders (", Output)
@@ -304,8 +304,8 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub ACustomerIsEditedBrowsedAndDeletedWithItsAccount()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.EditBrowseDelete", "quit")
-        Assert.Contains("CALLED: Masters2Tests.EditBrowseDelete", Output)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.EditBrowseDelete", "quit")
+        Assert.Contains("CALLED: CustomersTests.EditBrowseDelete", Output)
         Assert.Contains("MSG: Are you Sure ?", Output)
         Assert.Contains("MSG: Deleted successfully", Output)
         Assert.Contains("LAST: Gamma Co", Output)
@@ -321,8 +321,8 @@ Public Class Masters2Tests
         Scalar("insert into items (item_id, item_name, ispostable) select @p0, 'Delta Soap', 1 from dual where not exists (select 1 from items where item_name='Delta Soap')", NextId("items", "item_id"))
         Dim Item As Object = Scalar("select item_id from items where item_name='Delta Soap'")
         Scalar("insert into items_unit (itemunit_id, item_id, uom_name) select @p0, @p1, 'Pcs' from dual where not exists (select 1 from items_unit where item_id=@p1)", NextId("items_unit", "itemunit_id"), Item)
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PriceListAndOpening", "quit")
-        Assert.Contains("CALLED: Masters2Tests.PriceListAndOpening", Output)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.PriceListAndOpening", "quit")
+        Assert.Contains("CALLED: CustomersTests.PriceListAndOpening", Output)
         Assert.Contains("MSG: Invalid Data", Output)
         Assert.Contains("PRICE ROWS: 1 Delta Soap 12.5", Output)
         Assert.Contains("OPENING ROWS: 2", Output)
@@ -333,7 +333,7 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub FamilyMembersJobsDiscountsAndDeliveryDaysAreStored()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.TabLines", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.TabLines", "quit")
         Assert.Contains("REOPENED: Theta Foods members=1 jobs=1 monday=True discount=7.5", Output)
         Dim CustId As Object = Scalar("select customer_id from customers where customer_name='Theta Foods'")
         Assert.Equal("Sara", Scalar("select group_concat(FamilyMember_Name) from customer_familymembers where customer_id=@p0", CustId))
@@ -347,8 +347,8 @@ Public Class Masters2Tests
     Public Sub ACustomerWithoutCategoryIsShownAndEditedWithoutOne()
         Scalar("delete from customers where customer_name like '% NoCat'")
         Scalar("update users set Logged_In=0 where user_name='admin'")
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.NoCategory", "quit")
-        Assert.Contains("CALLED: Masters2Tests.NoCategory", Output)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.NoCategory", "quit")
+        Assert.Contains("CALLED: CustomersTests.NoCategory", Output)
         Assert.Contains("ADD CATEGORY: []", Output)
         Assert.Contains("SAVED CATEGORY: Lambda NoCat []", Output)
         Assert.Contains("EDIT SAVED: mode=[]", Output)
@@ -359,8 +359,8 @@ Public Class Masters2Tests
 
     <Fact>
     Public Sub TheListShowsTheCustomersAndPrintShowsTheCustomerListReport()
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.ListAndPrint", "quit")
-        Assert.Contains("CALLED: Masters2Tests.ListAndPrint", Output)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.ListAndPrint", "quit")
+        Assert.Contains("CALLED: CustomersTests.ListAndPrint", Output)
         Assert.Matches("LISTED ROWS: [1-9]", Output)
         Assert.Contains("REPORT: Dsr_Customers {Customers.VoucherType_Id} = 140", Output)
     End Sub
@@ -372,8 +372,8 @@ Public Class Masters2Tests
         Dim File As String = IO.Path.Combine(IO.Path.GetTempPath(), "licence " & Database & ".txt")
         IO.File.WriteAllText(File, "licence scan")
         Environment.SetEnvironmentVariable("T_FILE", File)
-        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "Masters2Tests.PrintsAndLedger", "quit")
-        Assert.Contains("CALLED: Masters2Tests.PrintsAndLedger", Output)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.PrintsAndLedger", "quit")
+        Assert.Contains("CALLED: CustomersTests.PrintsAndLedger", Output)
         Assert.Contains("PRINT 1: Dsr_CustomersWithPriceList_", Output)
         Assert.Contains("PRINT 2: Dsr_CustomerToken", Output)
         Assert.Matches("PRINT 5: Dsr_Customer_Single_PriceList \{tmp_pricelist.Party_Id\} = [1-9]", Output)
@@ -392,7 +392,7 @@ Public Class Masters2Tests
         Dim Opening As Long = NextId("customer_opening", "customeropening_Id")
         Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) values (3000000000, 140, @p0, 'Far Id', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1)", Scalar("select ifnull(max(display_id),0)+1 from customers where vouchertype_id=140"))
         Scalar("insert into customer_opening (customeropening_Id, customer_Id, currency_id, open_amount) values (@p0, 3000000000, 3, 75)", Opening)
-        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "Masters2Tests.Reindex", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Customers", "call", "CustomersTests.Reindex", "quit")
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Object = Scalar("select customer_id from customers where customer_name='Far Id'")
         Assert.True(CLng(NewId) < 2147483647)
@@ -410,8 +410,8 @@ Public Class Masters2Tests
         Scalar("insert into customers (customer_id, VoucherType_Id, Display_Id, customer_name, fiscalyear_id, companies_id, zone_id, customer_coaid, customertype_id, LetterHead_id, dob, LicienceExpiry, API_ManualConnected, gender, Lead_Days, PartyFiler, PartyLeakageAllowancee, PartyReDistAllowance, PartyUnloadingAllowance, Print_Header) select @p0, 140, @p1, 'Zeta Foods', 1, 1, 14001, 1, 14002, 1, '2000-01-01', '2030-01-01', 0, 0, 0, 0, 0, 0, 0, 1 from dual where not exists (select 1 from customers where customer_name='Zeta Foods')",
                NextId("customers", "customer_id"), Scalar("select ifnull(max(display_id),0)+1 from customers where vouchertype_id=140"))
         Scalar("insert into items (item_id, item_name, ispostable) select @p0, 'Zeta Soap', 1 from dual where not exists (select 1 from items where item_name='Zeta Soap')", NextId("items", "item_id"))
-        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "Masters2Tests.TradeSchemes", "quit")
-        Assert.Contains("CALLED: Masters2Tests.TradeSchemes", Output)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Trade Schemes", "call", "CustomersTests.TradeSchemes", "quit")
+        Assert.Contains("CALLED: CustomersTests.TradeSchemes", Output)
         Assert.Contains("MSG: Please enter the name and the type", Output)
         Assert.Contains("TRADE OFFER PANEL: True", Output)
         Assert.Contains("SAVED: 2 Soap Tiers customers=1 items=1", Output)
@@ -434,7 +434,7 @@ Public Class Masters2Tests
         Scalar("insert into items (item_id, item_name, ispostable) values (2147483647, 'Far Item', 1)")
         Scalar("insert into items_unit (itemunit_id, item_id, uom_name) values (@p0, 2147483647, 'Box')", Unit)
         Scalar("insert into customer_pricelist (customerpricelist_id, customer_id, item_id) values (@p0, 0, 2147483647)", Price)
-        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Items", "call", "Masters2Tests.ReindexItems", "quit")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Re-index Items", "call", "CustomersTests.ReindexItems", "quit")
         Assert.Contains("MSG: Started at:", Output)
         Dim NewId As Object = Scalar("select item_id from items where item_name='Far Item'")
         Assert.True(CLng(NewId) < 2147483647)
