@@ -1,6 +1,6 @@
 -- The customer screen's family-member, job and job-parameter lines are inserted without an id
 -- (Frm_Customers3.Save.vb save_customer, Frm_Customers3.FamilyAndPictures.vb Tb_JobsAdd_Click) and then found, edited and
--- deleted by it: the ids are numbered by the table, as db/80_masters2.sql defines them.
+-- deleted by it: the ids are numbered by the table, as db/80_masters_customers.sql defines them.
 ALTER TABLE customer_familymembers ADD KEY IF NOT EXISTS (customerFamilyMember_id),
   MODIFY customerFamilyMember_id int NOT NULL AUTO_INCREMENT;
 ALTER TABLE customer_jobs ADD KEY IF NOT EXISTS (CustomerJob_Id),

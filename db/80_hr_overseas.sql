@@ -1,4 +1,4 @@
--- Area hr2: the overseas-employment screens, candidates (Frm_CandidatesEmployees) and
+-- The overseas-employment screens, candidates (Frm_CandidatesEmployees) and
 -- permissions (Frm_Permissions). Composes with the harvested schema.
 
 -- Candidates: Frm_CandidatesEmployees.save_saletax writes these columns. The harvest typed some

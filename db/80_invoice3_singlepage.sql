@@ -1,4 +1,4 @@
--- Area invoice3b: the settings the single-page sale/purchase screen
+-- The settings the single-page sale/purchase screen
 -- (Frm_SalePurchaseSinglePage) reads from its vouchertype_trans_singlepage row.
 ALTER TABLE vouchertype_trans_singlepage
   ADD COLUMN IF NOT EXISTS Supp_VoucherTypeId int NOT NULL DEFAULT 0,

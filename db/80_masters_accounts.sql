@@ -1,4 +1,4 @@
--- Area masters1: chart of accounts, account groups, lookup lists and HR.
+-- Chart of accounts, account groups, lookup lists and HR.
 -- Written to compose with the harvested schema: tables only if missing, columns only if missing.
 
 -- Account groups (the "T" roots of the chart).

@@ -1,4 +1,4 @@
--- Area masters1: routines of the chart of accounts and lookup-list screens.
+-- Routines of the chart of accounts and lookup-list screens.
 -- The screens pass an empty text box through VB's Replace(), which gives Nothing for an empty
 -- string, so the parameter arrives as NULL; the screens read these columns back as text. These
 -- triggers store such a NULL as the empty text the user left (MariaDB runs BEFORE triggers

@@ -1,4 +1,4 @@
--- Seed of area hr2: candidates and overseas-employment permissions in the menu, their
+-- Seed of the overseas-employment screens: candidates and overseas-employment permissions in the menu, their
 -- settings rows, the lists candidates pick from, the ledger head of direct passengers' accounts,
 -- and admin's rights. Vouchertype ids 67-79.
 

@@ -1,4 +1,4 @@
--- Area invoice3b: the single-page sale/purchase screen (252, registered
+-- The single-page sale/purchase screen (252, registered
 -- by the invoice3 seed) takes its customers and suppliers from the invoice customer list (253)
 -- and its items from the invoice item list (254), shows avg. cost and balance quantity, and
 -- refreshes its results after a save.

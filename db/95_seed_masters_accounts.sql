@@ -1,4 +1,4 @@
--- Seed of area masters1: the chart of accounts and lookup-list screens in the menu, their settings
+-- Seed: the chart of accounts and lookup-list screens in the menu, their settings
 -- rows, admin's rights, and the lookup data they need to be usable at all.
 -- vouchertype ids: 60-99 HR, 101 and 110-139 chart of accounts and lists.
 

@@ -1,4 +1,4 @@
--- Seed of the masters2 area: the customer screen (Frm_Customers3) in the menu, its settings row,
+-- Seed: the customer screen (Frm_Customers3) in the menu, its settings row,
 -- the lists it needs to be usable (zones; customer types, currencies and item categories are
 -- the lists of the lookup screens, 112-114), the ledger head under which
 -- new customers' accounts are made, and admin's rights. Vouchertype ids 140-199.

@@ -1,4 +1,4 @@
--- The customer screen's jobs and discounts tabs (after 95_seed_masters2.sql, which makes its
+-- The customer screen's jobs and discounts tabs (after 95_seed_masters_customers.sql, which makes its
 -- settings row): a job's parameters are the list 170, its discounts one per item brand (154).
 INSERT INTO vouchertype (vouchertype_id, vouchertype_name, MenuType_Id, Head_VoucherTypeId, ispostable, seq_id) VALUES
  (170, 'Job Parameters', 2, 0, 1, 170);

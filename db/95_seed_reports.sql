@@ -73,7 +73,7 @@ VALUES (407, 1, 1, 'rpt_LedgerStock3', 3);
 INSERT INTO rights (right_id, user_id, module_id, accesstype_id) VALUES
  (40706, 1, 407, 6), (40705, 1, 407, 5), (40707, 1, 407, 7);
 
--- Issue "Sales, receipts, costing and contract reports".
+-- Sales, receipts, costing and contract reports:
 -- Rpt_ContractProduction (its materials and party list are set in its vouchertype_contprod row),
 -- Rpt_PurchaseContractReport, Rpt_RepairOrderReport, rpt_SaleReceiptReport (general 1; party,
 -- job and sub-job 3). The vouchertypes of the contracts, repair orders and receipts they list
