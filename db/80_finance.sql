@@ -113,7 +113,7 @@ ALTER TABLE subscription_m MODIFY COLUMN customer_id int NOT NULL DEFAULT 0, MOD
 ALTER TABLE subscription_d MODIFY COLUMN seq_Id int NOT NULL DEFAULT 0;
 ALTER TABLE subscribables MODIFY COLUMN display_id int NOT NULL DEFAULT 0;
 
--- Subscription lines are inserted without an id by the yearly renewal (Common.8), the closure
+-- Subscription lines are inserted without an id by the yearly renewal (Common.RenewalAndWhatsApp.vb), the closure
 -- procedure and the paste, and with NextAvailableID by the screen: the id counts by itself.
 ALTER TABLE subscription_d MODIFY COLUMN subscriptiond_id int NOT NULL AUTO_INCREMENT;
 ALTER TABLE subscription_m MODIFY COLUMN subscriptionm_id int NOT NULL DEFAULT 0;
