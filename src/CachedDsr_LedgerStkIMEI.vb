@@ -58,7 +58,7 @@ Public Class CachedDsr_LedgerStkIMEI
     ''' </summary>
     Public Overridable Function GetCustomizedCacheKey(ByVal request As RequestContext) As String Implements ICachedReport.GetCustomizedCacheKey
         Dim key As String
-        key = CType(Nothing, String)
+        key = Nothing
         Return key
     End Function
 End Class
