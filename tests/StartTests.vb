@@ -88,8 +88,10 @@ Public Class StartTests
         ' toolbar's Print is otherwise in its overflow, where a click does not reach it).
         Dim F As Frm_SaleTaxInvoice4 = TradesTests.OpenOnFullScreen(Of Frm_SaleTaxInvoice4)("Sale Invoice")
         Invoice4Tests.MakeInvoice(F, "Alpha", "PO-26", "Widget:1")
+        Dim Before As Integer = Messages.Count
         Click(F.Tb_Print)
-        Pump(3)
+        WaitFor(Function() Messages.Count > Before)
+        Pump(0.5)
         Console.WriteLine("GOES ON: " & F.Visible & " " & App.mdiMain.Visible)
     End Sub
 
