@@ -82,11 +82,6 @@ Public Class Invoice4Tests
         Pump(0.1)
     End Sub
 
-    Public Shared Sub Shot(ByVal Name As String)
-        Pump(0.5)
-        Process.Start("import", "-window root /tmp/inv4_" & Name & ".png").WaitForExit()
-    End Sub
-
     ' Adds one line through the line editor (the dialog Add opens): item, quantity, then Save.
     Public Shared Sub AddLine(ByVal F As Frm_SaleTaxInvoice4, ByVal Item As String, ByVal Qty As String)
         Dim Before As Integer = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Count
@@ -109,7 +104,7 @@ Public Class Invoice4Tests
     Public Shared Sub OpenScreen()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         Console.WriteLine("SCREEN: " & F.Lbl_FormCaption.Text & " party=" & F.Lbl_PartyName.Text & " tabs=" & F.Tab_Main.Visible & " columns=" & F.Grd_SaleTax.ColumnCount & " add=" & F.Tb_Add.Visible & " excel=" & F.Tb_ImportFromExcel.Available)
-        Shot("open_" & F.Tag)
+        Pump(0.5)
     End Sub
 
     ' Add, then the line editor opened by Add of the lines: whether its rate can be typed in.
@@ -141,7 +136,7 @@ Public Class Invoice4Tests
     Public Shared Sub PurchaseInvoice()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Beta", "B-12", "Widget:10")
-        Shot("purchase")
+        Pump(0.5)
     End Sub
 
     Public Shared Sub RefusedEntries()
@@ -223,7 +218,7 @@ Public Class Invoice4Tests
     Public Shared Sub NewSaleInvoice()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
         MakeInvoice(F, "Alpha", "PO-77", "Widget:3", "Gadget:4")
-        Shot("saved")
+        Pump(0.5)
     End Sub
 
     ' Two invoices, then the list tab: a (seeded) compact search of today's invoices, one narrowed by
@@ -238,7 +233,7 @@ Public Class Invoice4Tests
         F.Txt_RefFind.Text = "sec"
         F.Cmd_ShowResults.PerformClick() : Pump()
         Console.WriteLine("FOUND: " & F.Grd_Results.Rows.Count & " ref=" & F.Grd_Results.Rows(0).Cells("Ref").Value & " total=" & F.Grd_Results.Rows(0).Cells("Total Bill").Value)
-        Shot("list")
+        Pump(0.5)
         ' The row is ticked by a click on its box (the grid is read-only: its click handler ticks).
         F.Grd_Results.CurrentCell = F.Grd_Results.Rows(0).Cells("Selected")
         GetType(DataGridView).GetMethod("OnCellMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Results, {New DataGridViewCellMouseEventArgs(0, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))})
@@ -292,7 +287,7 @@ Public Class Invoice4Tests
                   Sub() MultipleQty(F, "5"))
         F.Tb_AddMultipleD.PerformClick() : Pump()
         Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
-        Shot("scan")
+        Pump(0.5)
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("SAVED: id=" & F.Txt_Id.Text & " mode=" & F.AddorEdit)
     End Sub
@@ -438,7 +433,7 @@ Public Class Invoice4Tests
             Next
             F.Tb_ActionKnockOffSelected.PerformClick() : Pump()
             PickFrom(F.SlcMultiCombo_KnockOff, "Cash")
-            Shot("knockoff" & Round)
+            Pump(0.5)
             Answers.Enqueue(MsgBoxResult.Yes)
             F.Tb_KnockOffOk.PerformClick() : Pump()
         Next
@@ -469,7 +464,7 @@ Public Class Invoice4Tests
                       MatrixQty(D, 0, 1, "2")
                       MatrixQty(D, 1, 2, "3")
                       Console.WriteLine("MATRIX: " & D.Grd_Items_SizeColor.ColumnCount & "x" & D.Grd_Items_SizeColor.RowCount & " qty=" & D.Txt_Qty.Text & " amount=" & D.Txt_Amount.Text)
-                      Shot("matrix")
+                      Pump(0.5)
                       D.Cmd_Save.PerformClick()
                   End Sub)
         F.Tb_AddD_SizeColor.PerformClick() : Pump()
@@ -488,7 +483,7 @@ Public Class Invoice4Tests
         F.Tb_EditD_SizeColor.PerformClick() : Pump()
         F.Tb_Save.PerformClick() : Pump()
         Console.WriteLine("EDITED: rows=" & F.Grd_SaleTax.Rows.Count & " total=" & F.Txt_GrandTotal.Text & " mode=" & F.AddorEdit)
-        Shot("sizecolor")
+        Pump(0.5)
     End Sub
 
     ' Adds one job link to the current line in the jobs dialog: the job list opened before a
@@ -502,7 +497,7 @@ Public Class Invoice4Tests
                       PickFrom(D.SlcMultiCombo_AgainstVoucher, "")
                       PickFrom(D.SlcMultiCombo_Job, Item)
                       Console.WriteLine("JOB: " & D.cmb_AgainstVoucher.Text & " " & D.SlcMultiCombo_AgainstVoucher.MyText & " / " & D.Txt_JobName.Text & " " & D.Txt_JobQty.Text & " " & D.Txt_JobQtyBal.Text)
-                      Shot("job")
+                      Pump(0.5)
                       D.Cmd_Save.PerformClick()
                   End Sub)
         F.Tb_JobAdd.PerformClick() : Pump()
@@ -519,7 +514,7 @@ Public Class Invoice4Tests
         AddJob(F, "Gadget")
         F.Move_First.PerformClick() : Pump()
         Console.WriteLine("JOBS: " & String.Join(",", F.Grd_Job.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("Item Detail").Value & "/" & R.Cells("Item Bal.").Value)))
-        Shot("jobs")
+        Pump(0.5)
         F.Grd_Job.CurrentCell = F.Grd_Job.Rows(0).Cells("Beam/Waft")
         WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_Jobs).Any(Function(D) D.Visible),
                   Sub()
@@ -650,11 +645,11 @@ Public Class Invoice4Tests
         PickFrom(F.SlcMultiCombo_Customer, "Alpha")
         Dim Aging As DataGridViewRow = F.Grd_PartyAgingSummary.Rows(0)
         Console.WriteLine("PREVIOUS: " & F.Txt_PreviousBal.Text & " AGING: " & Aging.Cells("Total Balance").Value & "/" & Aging.Cells("1~30 Days").Value & " DETAIL: " & F.Grd_PartyAgingDetail.Rows.Count & " SHOWN: " & F.Panel_PartyAging.Visible)
-        Shot("aging")
+        Pump(0.5)
         F.Tab_Main.SelectedTab = F.Tab_Status : Pump()
         F.Cmd_ShowPartyLedger.PerformClick() : Pump()
         Console.WriteLine("LEDGER: " & String.Join(",", F.Grd_PartyLedger.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells("V.No.").Value & "=" & R.Cells("Amount").Value)) & " BALANCE: " & F.Lbl_PartyBalance.Text)
-        Shot("ledger")
+        Pump(0.5)
         ' The balance figure is shown whole, in its label and right of the caption.
         Dim B As Label = F.Lbl_PartyBalance, W As Integer = TextRenderer.MeasureText(B.Text, B.Font).Width
         Console.WriteLine("BALANCE READABLE: " & (W <= B.Width AndAlso B.Left + (B.Width - W) \ 2 >= F.Lbl_PartyLedger.Right))
@@ -677,7 +672,7 @@ Public Class Invoice4Tests
         F.Tb_ActionPrint.PerformClick() : Pump()
         Dim Viewer = Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer
         Console.WriteLine("PRINTED: " & Viewer.ReportSource.GetType.Name & " " & Viewer.SelectionFormula)
-        Shot("ticked")
+        Pump(0.5)
     End Sub
 
     ' WhatsApp: an invoice without a WhatsApp number and one with it (ten digits, no leading 0);
