@@ -146,6 +146,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 #Region "Approve Selected Items in Results grid"
     Private Sub Tb_ActionApproveSelected_Click(sender As Object, e As EventArgs) Handles Tb_ActionApproveSelected.Click
         Dim ds As DataSet = MyDataSet("SELECT ifnull(rights_detail.value,0) FROM rights_detail inner join access_types on rights_detail.accesstype_id=access_types.accesstype_id WHERE rights_detail.module_id= " & Me.Tag & " AND rights_detail.user_id = " & CurrentUser_Id & " AND accesstype_name='Approval'", "rights_detail")
+        If ds.Tables(0).Rows.Count = 0 Then MsgBox("Don't have enough rights") : Exit Sub
         For i As Integer = 0 To ds.Tables(0).Rows.Count - 1
             If ds.Tables(0).Rows(i)(0) = 0 Then
                 MsgBox("Don't have enough rights")

@@ -830,6 +830,17 @@ Public Class Invoice4Tests
     End Sub
 
     <Fact>
+    Public Sub UserWithoutTheApprovalRightCannotApprove()
+        MakeData()
+        ' A user with admin's rights on the screens and no Approval value of his own.
+        MakeUser("t_noapproval", "pw", Today.AddDays(30))
+        Dim Output As String = Run("login", "t_noapproval", "pw", "open", "Sale Invoice", "call", "Invoice4Tests.SearchAndApprove", "quit")
+        Assert.Contains("TICKED: True Boolean 1", Output)
+        Assert.Contains("MSG: Don't have enough rights", Output)
+        Assert.Equal("", Scalar("select approved from saletax_m where ref_no='SECOND' and saletaxm_id>=@p0", FirstId).ToString)
+    End Sub
+
+    <Fact>
     Public Sub TickedInvoicesAreUploadedAsPdfAndStopAtTheMessagingAccount()
         MakeData()
         Scalar("update customers set customer_cellno='3001234567' where customer_id=@p0", Alpha)
