@@ -211,7 +211,7 @@ Partial Module Common
 
     Public Sub CloseActiveForms()
         Dim MyForm As Form
-        Dim FormList(My.Application.OpenForms.Count - 1) As Form
+        Dim FormList(My.Application.OpenForms.Count) As Form
         Dim Scount As Integer = 0
         For Each MyForm In My.Application.OpenForms
             If UCase(MyForm.Name) <> "MDIMAIN" Then
@@ -220,8 +220,8 @@ Partial Module Common
             End If
         Next
 
-        For Scount = 1 To UBound(FormList)
-            FormList(Scount).Dispose()
+        For i As Integer = 1 To Scount
+            FormList(i).Dispose()
         Next
 
     End Sub
