@@ -131,9 +131,10 @@ Partial Public Class Frm_COA
         Dim User_rights As Integer = cmd_rights.ExecuteScalar
         If User_rights = 0 Then MsgBox("Dont have enough rights", MsgBoxStyle.Critical) : Exit Sub
 
-        Log(Tag, "DELETE", Tvw_COA.SelectedNode.Text)
+        Log(Tag, "DELETE", If(Tvw_COA.SelectedNode Is Nothing, "", Tvw_COA.SelectedNode.Text))
 
         If Cmb_Companies.Text = "" Or Cmb_FiscalYear.Text = "" Then Exit Sub
+        If Tvw_COA.SelectedNode Is Nothing Then Exit Sub
         If Tvw_COA.SelectedNode.Nodes.Count > 0 Then Exit Sub
         If Tvw_COA.SelectedNode.Text = "" Then Exit Sub
         If Mid(Tvw_COA.SelectedNode.Name, 1, 1) = "T" Then Exit Sub

@@ -56,6 +56,14 @@ Public Class ChartOfAccountsTests
     End Sub
 
     <Fact>
+    Public Sub CoaDeleteWithNoAccountSelectedDoesNothing()
+        Dim Accounts As Long = Scalar("select count(*) from coa")
+        Dim Output As String = RunAsAdmin("Chart of Accounts", "CoaDeleteNothingSelected")
+        Assert.Contains("SELECTED: False", Output)
+        Assert.Equal(Accounts, CLng(Scalar("select count(*) from coa")))
+    End Sub
+
+    <Fact>
     Public Sub CoaOpeningLines()
         Scalar("delete from coa_d where coa_id in (select coa_id from coa where coa_name like '% O')")
         Scalar("delete from coa where coa_name like '% O'")
@@ -368,6 +376,14 @@ Public Class ChartOfAccountsTests
         Console.WriteLine("HISTORY: " & F.Grd_PartyHistory.RowCount & " " & F.Grd_PartyHistory.Rows(0).Cells("Amount").Value & " / " & F.Lbl_PartyBalance.Text)
         Press(F.Cmd_PrintPartyLedger)
         Console.WriteLine("LEDGER: " & App.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name & " " & App.Frm_PrintPreview.rpt_Viewer.SelectionFormula)
+    End Sub
+
+    Public Shared Sub CoaDeleteNothingSelected()
+        Dim F As Frm_COA = Screen(Of Frm_COA)()
+        WaitFor(Function() F.Tvw_COA.Nodes.Count >= 5)
+        F.Tvw_COA.SelectedNode = Nothing
+        Console.WriteLine("SELECTED: " & (F.Tvw_COA.SelectedNode IsNot Nothing))
+        Click(F.Tb_Delete)
     End Sub
 
     Public Shared Sub CoaOpenings()
