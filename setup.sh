@@ -30,8 +30,8 @@ XML
 
 # FTP (Debian's proftpd, apt proftpd-core libpam-pwdfile) on 127.0.0.1:21 for the attachments,
 # the shared invoices and reports and the backup upload: virtual users, the user names and
-# passwords the program's code names (one user is named with two passwords, so two password files
-# checked through PAM), all sharing one tree /srv/dornemex-ftp. The addresses kept in the
+# passwords stubs/local.config gives the program (one user is named with two passwords, so two
+# password files checked through PAM), all sharing one tree /srv/dornemex-ftp. The addresses kept in the
 # database (ftpServer_address) point at it through the seed (db/99_services.sql), the others
 # through stubs/local.config.
 FTP_ETC=/etc/dornemex-ftp

@@ -484,7 +484,7 @@ Partial Public Class Frm_CandidatesEmployees
         End If
         Dim newFileName As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & fInfo.Extension
         Dim request As Net.FtpWebRequest = DirectCast(Net.WebRequest.Create(ftpServer_address & newFileName), Net.FtpWebRequest)
-        request.Credentials = New Net.NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New Net.NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         request.Method = Net.WebRequestMethods.Ftp.UploadFile
         Dim fileContents As Byte() = IO.File.ReadAllBytes(file.FileName)
         Using requestStream As IO.Stream = request.GetRequestStream
@@ -506,7 +506,7 @@ Partial Public Class Frm_CandidatesEmployees
         If Grd_Attachment.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim Row As DataGridViewRow = Grd_Attachment.Rows(Grd_Attachment.CurrentCellAddress.Y)
         Dim reqFTP As Net.FtpWebRequest = DirectCast(Net.WebRequest.Create(ftpServer_address & Row.Cells("pic_filename").Value), Net.FtpWebRequest)
-        reqFTP.Credentials = New Net.NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        reqFTP.Credentials = New Net.NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         reqFTP.Method = Net.WebRequestMethods.Ftp.DeleteFile
         reqFTP.GetResponse().Close()
         Dim cmd As New MySqlCommand("delete from oep_candidates_pic where candpic_id=@id", conn)
@@ -520,7 +520,7 @@ Partial Public Class Frm_CandidatesEmployees
         If Grd_Attachment.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim Row As DataGridViewRow = Grd_Attachment.Rows(Grd_Attachment.CurrentCellAddress.Y)
         Dim wc As New Net.WebClient()
-        wc.Credentials = New Net.NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        wc.Credentials = New Net.NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         Dim saveit As New SaveFileDialog
         saveit.FileName = Row.Cells("File Name(s)").Value
         If saveit.ShowDialog() <> DialogResult.OK Then Exit Sub

@@ -120,7 +120,7 @@ Partial Public Class Frm_Customers3
 
         reqFTP = DirectCast(Net.WebRequest.Create(ftpServer_address & picFileName), Net.FtpWebRequest)
 
-        reqFTP.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        reqFTP.Credentials = New Net.NetworkCredential(My.Settings.ItemsCustomersFtp_User, My.Settings.ItemsCustomersFtp_Password)
 
         reqFTP.Method = Net.WebRequestMethods.Ftp.UploadFile
 
@@ -160,7 +160,7 @@ Partial Public Class Frm_Customers3
         Dim request As Net.FtpWebRequest
 
         request = DirectCast(Net.WebRequest.Create(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value), Net.FtpWebRequest)
-        request.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New Net.NetworkCredential(My.Settings.ItemsCustomersFtp_User, My.Settings.ItemsCustomersFtp_Password)
         request.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
         Dim cmd As New MySqlCommand("delete from customer_pic where custpic_id=@custpic_id", conn)
@@ -178,7 +178,7 @@ Partial Public Class Frm_Customers3
     Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs) Handles Tb_PicsDownload.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim downloader = New System.Net.WebClient()
-        downloader.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        downloader.Credentials = New Net.NetworkCredential(My.Settings.ItemsCustomersFtp_User, My.Settings.ItemsCustomersFtp_Password)
 
         Dim savefile As New SaveFileDialog
 

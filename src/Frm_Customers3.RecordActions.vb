@@ -195,7 +195,7 @@ Partial Public Class Frm_Customers3
                 If ds_ftp.Tables(0).Rows.Count > 0 Then
                     For i = 0 To ds_ftp.Tables(0).Rows.Count - 1
                         Dim request As FtpWebRequest = DirectCast(WebRequest.Create(ftpServer_address & ds_ftp.Tables(0).Rows(i).Item("pic_filename")), FtpWebRequest)
-                        request.Credentials = New Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
+                        request.Credentials = New Net.NetworkCredential(My.Settings.FilesFtp_User, My.Settings.FilesFtp_Password)
                         request.Method = WebRequestMethods.Ftp.DeleteFile
                         ' GetResponse throws if the server refuses the delete. The customer_pic
                         ' rows are removed after the loop, even when a file could not be deleted.

@@ -30,7 +30,7 @@ Partial Public Class Frm_Items3
         End If
         Dim picFileName As String = CStr(Common.CurrentUser_Id) & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & fi.Extension
         Dim reqFTP As Net.FtpWebRequest = DirectCast(Net.WebRequest.Create(ftpServer_address & picFileName), Net.FtpWebRequest)
-        reqFTP.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        reqFTP.Credentials = New Net.NetworkCredential(My.Settings.ItemsCustomersFtp_User, My.Settings.ItemsCustomersFtp_Password)
         reqFTP.Method = Net.WebRequestMethods.Ftp.UploadFile
         Dim b() As Byte = IO.File.ReadAllBytes(fd.FileName)
         Using s As IO.Stream = reqFTP.GetRequestStream()
@@ -52,7 +52,7 @@ Partial Public Class Frm_Items3
     Private Sub Tb_PicsDelete_Click(sender As Object, e As EventArgs) Handles Tb_PicsDelete.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim request As Net.FtpWebRequest = DirectCast(Net.WebRequest.Create(ftpServer_address & Grd_Pics.CurrentRow.Cells("pic_filename").Value), Net.FtpWebRequest)
-        request.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New Net.NetworkCredential(My.Settings.ItemsCustomersFtp_User, My.Settings.ItemsCustomersFtp_Password)
         request.Method = Net.WebRequestMethods.Ftp.DeleteFile
         request.GetResponse().Close()
         Dim cmd As New MySqlCommand("delete from items_pic where itempic_id=@itempic_id", conn)
@@ -65,7 +65,7 @@ Partial Public Class Frm_Items3
     Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs) Handles Tb_PicsDownload.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim downloader As New Net.WebClient
-        downloader.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        downloader.Credentials = New Net.NetworkCredential(My.Settings.ItemsCustomersFtp_User, My.Settings.ItemsCustomersFtp_Password)
         Dim savefile As New SaveFileDialog
         savefile.FileName = CStr(Grd_Pics.CurrentRow.Cells("File Name(s)").Value)
         If savefile.ShowDialog() <> DialogResult.OK Then Exit Sub
@@ -79,7 +79,7 @@ Partial Public Class Frm_Items3
             Dim fileName As String = IO.Path.Combine(IO.Path.GetTempPath, CStr(Grd_Pics.CurrentRow.Cells("pic_filename").Value))
             If Not IO.File.Exists(fileName) Then
                 Dim myWebClient As New Net.WebClient
-                myWebClient.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")
+                myWebClient.Credentials = New Net.NetworkCredential(My.Settings.ItemsCustomersFtp_User, My.Settings.ItemsCustomersFtp_Password)
                 myWebClient.DownloadFile(ftpServer_address & CStr(Grd_Pics.CurrentRow.Cells("pic_filename").Value), fileName)
             End If
             Pic_Pics.Image = Image.FromFile(fileName)

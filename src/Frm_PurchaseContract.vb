@@ -444,7 +444,7 @@ Public Class Frm_PurchaseContract
                 If ds.Tables(0).Rows.Count > 0 Then
                     For i = 0 To ds.Tables(0).Rows.Count - 1
                         Dim reqFTP As FtpWebRequest = DirectCast(FtpWebRequest.Create(ftpServer_address & ds.Tables(0).Rows(i).Item("pic_filename")), FtpWebRequest)
-                        reqFTP.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+                        reqFTP.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
                         reqFTP.Method = WebRequestMethods.Ftp.DeleteFile
                         Dim ftpResponse = DirectCast(reqFTP.GetResponse(), FtpWebResponse)
                         ftpResponse.Close()
@@ -554,7 +554,7 @@ Public Class Frm_PurchaseContract
 
         Dim newFileName As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & fInfo.Extension
         Dim request As FtpWebRequest = DirectCast(WebRequest.Create(ftpServer_address & newFileName), FtpWebRequest)
-        request.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         request.Method = WebRequestMethods.Ftp.UploadFile
 
         Dim fileContents As Byte() = IO.File.ReadAllBytes(file.FileName)
@@ -580,7 +580,7 @@ Public Class Frm_PurchaseContract
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
 
         Dim reqFTP As FtpWebRequest = DirectCast(FtpWebRequest.Create(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value), FtpWebRequest)
-        reqFTP.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        reqFTP.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         reqFTP.Method = WebRequestMethods.Ftp.DeleteFile
         Dim ftpResponse = DirectCast(reqFTP.GetResponse(), FtpWebResponse)
 
@@ -599,7 +599,7 @@ Public Class Frm_PurchaseContract
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
 
         Dim wc As New Net.WebClient()
-        wc.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        wc.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
 
 
         Dim saveit As New SaveFileDialog

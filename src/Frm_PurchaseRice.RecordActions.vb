@@ -233,7 +233,7 @@ Partial Public Class Frm_PurchaseRice
         If MessageBox.Show("Are you Sure ?", "DORNEMEX Accounting", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Exit Sub
         For Each Pic As DataGridViewRow In Grd_Pics.Rows
             Dim _FtpWebRequest As FtpWebRequest = CType(WebRequest.Create(ftpServer_address & Pic.Cells("pic_filename").Value), FtpWebRequest)
-            _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+            _FtpWebRequest.Credentials = New NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
             _FtpWebRequest.Method = WebRequestMethods.Ftp.DeleteFile
             CType(_FtpWebRequest.GetResponse(), FtpWebResponse).Close()
         Next
@@ -399,7 +399,7 @@ Partial Public Class Frm_PurchaseRice
         End If
         Dim newFilename As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & _finfo.Extension
         Dim _FtpWebRequest As FtpWebRequest = CType(WebRequest.Create(ftpServer_address & newFilename), FtpWebRequest)
-        _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        _FtpWebRequest.Credentials = New NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
         _FtpWebRequest.Method = WebRequestMethods.Ftp.UploadFile
         Dim FileContents() As Byte = IO.File.ReadAllBytes(ofd.FileName)
         Dim _Stream As IO.Stream = _FtpWebRequest.GetRequestStream
@@ -419,7 +419,7 @@ Partial Public Class Frm_PurchaseRice
     Private Sub Tb_PicsDelete_Click(sender As Object, e As EventArgs) Handles Tb_PicsDelete.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim _FtpWebRequest As FtpWebRequest = CType(WebRequest.Create(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value), FtpWebRequest)
-        _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        _FtpWebRequest.Credentials = New NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
         _FtpWebRequest.Method = WebRequestMethods.Ftp.DeleteFile
         Dim _FtpWebResponse As FtpWebResponse = CType(_FtpWebRequest.GetResponse(), FtpWebResponse)
         Dim cmd As New MySqlCommand("delete from purchaserice_pic where purchaserice_pic_id=@id", conn)
@@ -433,7 +433,7 @@ Partial Public Class Frm_PurchaseRice
     Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs) Handles Tb_PicsDownload.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim WebClient As New WebClient
-        WebClient.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        WebClient.Credentials = New NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
         Dim sfd As New SaveFileDialog
         sfd.FileName = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
         If sfd.ShowDialog() <> DialogResult.OK Or sfd.FileName = "" Then Exit Sub

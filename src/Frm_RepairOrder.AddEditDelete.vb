@@ -257,7 +257,7 @@ Partial Public Class Frm_RepairOrder
                         ' The file name is appended straight to ftpServer_address, so the address
                         ' must end with the path separator.
                         Dim request As FtpWebRequest = WebRequest.Create(ftpServer_address & MyDS_pic.Tables(0).Rows(pic)("pic_filename"))
-                        request.Credentials = New NetworkCredential("<ftp-user>", "<ftp-password>")
+                        request.Credentials = New NetworkCredential(My.Settings.RepairOrderFtp_User, My.Settings.RepairOrderFtp_Password)
                         request.Method = WebRequestMethods.Ftp.DeleteFile
                         Dim response As FtpWebResponse = request.GetResponse()
                     Next

@@ -76,7 +76,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         Dim NewFileName As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & inFile.Extension
 
         request = DirectCast(WebRequest.Create(ftpServer_address & NewFileName), FtpWebRequest)
-        request.Credentials = New NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New NetworkCredential(My.Settings.InvoicePicturesFtp_User, My.Settings.InvoicePicturesFtp_Password)
         request.Method = WebRequestMethods.Ftp.UploadFile
 
         '-- Copy the contents of the file to the request stream.
@@ -109,7 +109,7 @@ Partial Public Class Frm_SaleTaxInvoice3
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
 
         Dim request As FtpWebRequest = WebRequest.Create(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value)
-        request.Credentials = New NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New NetworkCredential(My.Settings.InvoicePicturesFtp_User, My.Settings.InvoicePicturesFtp_Password)
         request.Method = WebRequestMethods.Ftp.DeleteFile
         ' The server file is deleted first. If GetResponse throws, the database row and the grid
         ' row stay in place.
@@ -132,7 +132,7 @@ Partial Public Class Frm_SaleTaxInvoice3
     Private Sub Tb_PicsDownload_Click(sender As Object, e As EventArgs) Handles Tb_PicsDownload.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim request As New WebClient()
-        request.Credentials = New NetworkCredential("FTP_USER_PLACEHOLDER", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New NetworkCredential(My.Settings.InvoicePicturesFtp_User, My.Settings.InvoicePicturesFtp_Password)
 
         Dim S As New SaveFileDialog
         S.FileName = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value

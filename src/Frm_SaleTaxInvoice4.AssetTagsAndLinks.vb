@@ -8,7 +8,7 @@ Partial Public Class Frm_SaleTaxInvoice4
             Exit Sub
         End If
         Dim request As New Net.WebClient
-        request.Credentials = New Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        request.Credentials = New Net.NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
         Dim dlg As New SaveFileDialog
         dlg.FileName = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
         If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub

@@ -218,7 +218,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         Dim newFileName As String = Me.Tag & "-" & Company_Id & "-" & FiscalYear_id & "-" & Txt_DisplayId.Text & ".pdf"
         rpt.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.PortableDocFormat, Application.StartupPath & "\" & newFileName)
         Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(My.Settings.FilesFtp_Url & newFileName)
-        request.Credentials = New System.Net.NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
+        request.Credentials = New System.Net.NetworkCredential(My.Settings.FilesFtp_User, My.Settings.FilesFtp_Password)
         request.Method = System.Net.WebRequestMethods.Ftp.UploadFile
         Dim b() As Byte = IO.File.ReadAllBytes(Application.StartupPath & "\" & newFileName)
         Using s As IO.Stream = request.GetRequestStream()

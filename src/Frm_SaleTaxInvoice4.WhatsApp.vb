@@ -195,7 +195,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                             End With
                             rpt.Export()
                             Dim request As FtpWebRequest = WebRequest.Create(My.Settings.FilesFtp_Url & newFileName)
-                            request.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
+                            request.Credentials = New NetworkCredential(My.Settings.FilesFtp_User, My.Settings.FilesFtp_Password)
                             request.Method = WebRequestMethods.Ftp.UploadFile
                             ' The file is read only after rpt.Export() has returned, so the whole
                             ' PDF is uploaded.

@@ -246,7 +246,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
             ' The grid has no current row, shown as -1, when it is empty.
             If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
             Using myWebClient As WebClient = New WebClient
-                myWebClient.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD")
+                myWebClient.Credentials = New NetworkCredential(My.Settings.PicturePreviewFtp_User, My.Settings.PicturePreviewFtp_Password)
                 Dim fileName As String = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
                 If fileName = "" Then Return
                 ' A file already in the temp folder under its server file name is reused and not

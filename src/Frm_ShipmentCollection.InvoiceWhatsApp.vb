@@ -81,7 +81,7 @@ Partial Public Class Frm_ShipmentCollection
                     CrReportDocument.Dispose()
 
                     Dim request As FtpWebRequest = WebRequest.Create(My.Settings.DocsFtp_Url & "htdocs/pdf/" & FN)
-                    request.Credentials = New Net.NetworkCredential("FTP_USER", "FTP_PASSWORD")
+                    request.Credentials = New Net.NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
 
                     request.Method = WebRequestMethods.Ftp.UploadFile
                     Dim doc As Byte() = System.IO.File.ReadAllBytes(Source)

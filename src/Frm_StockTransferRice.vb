@@ -142,7 +142,7 @@ Partial Public Class Frm_StockTransferRice
 
         Dim _FtpWebRequest As FtpWebRequest
         _FtpWebRequest = CType(WebRequest.Create(ftpServer_address & newFilename), FtpWebRequest)
-        _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        _FtpWebRequest.Credentials = New NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
         _FtpWebRequest.Method = WebRequestMethods.Ftp.UploadFile
 
 
@@ -178,7 +178,7 @@ Partial Public Class Frm_StockTransferRice
 
         Dim _FtpWebRequest As FtpWebRequest
         _FtpWebRequest = CType(WebRequest.Create(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value), FtpWebRequest)
-        _FtpWebRequest.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        _FtpWebRequest.Credentials = New NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
         _FtpWebRequest.Method = WebRequestMethods.Ftp.DeleteFile
         ' The server file is deleted first. If GetResponse throws, the database row and the grid
         ' row stay.
@@ -198,7 +198,7 @@ Partial Public Class Frm_StockTransferRice
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
 
         Dim WebClient As New WebClient
-        WebClient.Credentials = New NetworkCredential("FTP_USER", "FTP_PASSWORD")
+        WebClient.Credentials = New NetworkCredential(My.Settings.PicturesFtp_User, My.Settings.PicturesFtp_Password)
 
         Dim sfd As New SaveFileDialog
         ' The original name is offered as the save name, but the file is fetched from the server

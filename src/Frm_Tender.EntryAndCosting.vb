@@ -328,7 +328,7 @@ Partial Public Class Frm_Tender
             Dim pics As DataSet = MyDataSet("select * from tenders_pic where tender_id=" & MyConvertToDecimal(Txt_Id.Text), "tenders_pic")
             For i = 0 To pics.Tables(0).Rows.Count - 1
                 Dim reqFTP As FtpWebRequest = DirectCast(FtpWebRequest.Create(ftpServer_address & pics.Tables(0).Rows(i).Item("pic_filename")), FtpWebRequest)
-                reqFTP.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+                reqFTP.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
                 reqFTP.Method = WebRequestMethods.Ftp.DeleteFile
                 DirectCast(reqFTP.GetResponse(), FtpWebResponse).Close()
             Next
@@ -593,7 +593,7 @@ Partial Public Class Frm_Tender
         End If
         Dim newFileName As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & fInfo.Extension
         Dim request As FtpWebRequest = DirectCast(WebRequest.Create(ftpServer_address & newFileName), FtpWebRequest)
-        request.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         request.Method = WebRequestMethods.Ftp.UploadFile
         Dim fileContents As Byte() = IO.File.ReadAllBytes(file.FileName)
         Using requestStream As IO.Stream = request.GetRequestStream
@@ -613,7 +613,7 @@ Partial Public Class Frm_Tender
     Private Sub Tb_PicsDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_PicsDelete.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim reqFTP As FtpWebRequest = DirectCast(FtpWebRequest.Create(ftpServer_address & Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("pic_filename").Value), FtpWebRequest)
-        reqFTP.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        reqFTP.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         reqFTP.Method = WebRequestMethods.Ftp.DeleteFile
         Dim ftpResponse = DirectCast(reqFTP.GetResponse(), FtpWebResponse)
         Dim cmd As New MySqlCommand("delete from tenders_pic where tenderpic_id=@tenderpic_id", conn)
@@ -627,7 +627,7 @@ Partial Public Class Frm_Tender
     Private Sub Tb_PicsDownload_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tb_PicsDownload.Click
         If Grd_Pics.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim wc As New Net.WebClient()
-        wc.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        wc.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         Dim saveit As New SaveFileDialog
         saveit.FileName = Grd_Pics.Rows(Grd_Pics.CurrentCellAddress.Y).Cells("File Name(s)").Value
         If saveit.ShowDialog() <> DialogResult.OK Then Exit Sub

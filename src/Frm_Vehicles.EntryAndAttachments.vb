@@ -387,7 +387,7 @@ Partial Public Class Frm_Vehicles
         End If
         Dim newFileName As String = CurrentUser_Id & "_" & Now.ToString("yyyy-MM-dd-HH-mm-ss-fff") & fInfo.Extension
         Dim request As FtpWebRequest = DirectCast(WebRequest.Create(ftpServer_address & newFileName), FtpWebRequest)
-        request.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        request.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         request.Method = WebRequestMethods.Ftp.UploadFile
         Dim fileContents As Byte() = IO.File.ReadAllBytes(file.FileName)
         Using requestStream As IO.Stream = request.GetRequestStream
@@ -407,7 +407,7 @@ Partial Public Class Frm_Vehicles
     Private Sub Tb_DeleteAttachment_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_DeleteAttachment.Click
         If Grd_Attachment.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim reqFTP As FtpWebRequest = DirectCast(FtpWebRequest.Create(ftpServer_address & Grd_Attachment.Rows(Grd_Attachment.CurrentCellAddress.Y).Cells("pic_filename").Value), FtpWebRequest)
-        reqFTP.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        reqFTP.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         reqFTP.Method = WebRequestMethods.Ftp.DeleteFile
         Dim ftpResponse = DirectCast(reqFTP.GetResponse(), FtpWebResponse)
         Dim cmd As New MySqlCommand("delete from vehicle_pic where vehiclepic_id=@id", conn)
@@ -421,7 +421,7 @@ Partial Public Class Frm_Vehicles
     Private Sub Tb_DownloadAttachment_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Tb_DownloadAttachment.Click
         If Grd_Attachment.CurrentCellAddress.Y < 0 Then Exit Sub
         Dim wc As New Net.WebClient()
-        wc.Credentials = New NetworkCredential("ftp_user@files.example", "FTP_PASSWORD_PLACEHOLDER")
+        wc.Credentials = New NetworkCredential(My.Settings.AttachmentsFtp_User, My.Settings.AttachmentsFtp_Password)
         Dim saveit As New SaveFileDialog
         saveit.FileName = Grd_Attachment.Rows(Grd_Attachment.CurrentCellAddress.Y).Cells("File Name(s)").Value
         saveit.ShowDialog()

@@ -211,7 +211,7 @@ Partial Public Class rpt_LedgerCust
                         Report.Export()
                         'Here Uploading file to FTP
                         Dim request As System.Net.FtpWebRequest = System.Net.WebRequest.Create(My.Settings.LedgerShareFtp_Url & pdfFileName)
-                        request.Credentials = New System.Net.NetworkCredential("YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
+                        request.Credentials = New System.Net.NetworkCredential(My.Settings.LedgerShareFtp_User, My.Settings.LedgerShareFtp_Password)
                         request.Method = System.Net.WebRequestMethods.Ftp.UploadFile
 
                         Dim retFileData As Byte() = System.IO.File.ReadAllBytes(pdfpath)

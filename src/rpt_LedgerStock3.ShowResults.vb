@@ -1016,7 +1016,7 @@ relookwtsapno:
 
                         '-- upload form local to FTP Server....
                         Dim OpenReq As FtpWebRequest = CType(WebRequest.Create(My.Settings.FilesFtp_Url & fileWtsap), FtpWebRequest)
-                        OpenReq.Credentials = New NetworkCredential("reports@files.example", "<FTP_PASSWORD>")
+                        OpenReq.Credentials = New NetworkCredential(My.Settings.FilesReportsFtp_User, My.Settings.FilesReportsFtp_Password)
                         OpenReq.Method = Net.WebRequestMethods.Ftp.UploadFile
                         ' The whole PDF is read into memory and written in one go.
                         Dim FileBytes() As Byte = IO.File.ReadAllBytes(ftppath)
@@ -1165,7 +1165,7 @@ relookwtsapno2:
 
                         '-- upload form local to FTP Server....
                         Dim OpenReq As FtpWebRequest = CType(WebRequest.Create(My.Settings.FilesFtp_Url & fileWtsap), FtpWebRequest)
-                        OpenReq.Credentials = New NetworkCredential("reports@files.example", "<FTP_PASSWORD>")
+                        OpenReq.Credentials = New NetworkCredential(My.Settings.FilesReportsFtp_User, My.Settings.FilesReportsFtp_Password)
                         OpenReq.Method = Net.WebRequestMethods.Ftp.UploadFile
                         Dim FileBytes() As Byte = IO.File.ReadAllBytes(ftppath)
                         Dim UploadStream As IO.Stream = OpenReq.GetRequestStream()

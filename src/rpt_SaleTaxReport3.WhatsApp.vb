@@ -30,7 +30,7 @@ tryagain:
         Report.Export()
 
         Dim request As System.Net.FtpWebRequest = DirectCast(System.Net.WebRequest.Create(My.Settings.FilesFtp_Url & ReportName), System.Net.FtpWebRequest)
-        request.Credentials = New Net.NetworkCredential("uploader@files.example", "<FTP_PASSWORD>")
+        request.Credentials = New Net.NetworkCredential(My.Settings.FilesUploaderFtp_User, My.Settings.FilesUploaderFtp_Password)
         request.Method = System.Net.WebRequestMethods.Ftp.UploadFile
         Dim fileContents() As Byte = System.IO.File.ReadAllBytes(FileName)
         Using requestStream As IO.Stream = request.GetRequestStream()

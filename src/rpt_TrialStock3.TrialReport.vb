@@ -291,7 +291,7 @@ go_WhatsappNo1:
                 MyReport.Export()
 
                 Dim requestFTP As FtpWebRequest = FtpWebRequest.Create(My.Settings.FilesFtp_Url & FileName)
-                requestFTP.Credentials = New NetworkCredential("<FTP_USER>", "<FTP_PASSWORD>")
+                requestFTP.Credentials = New NetworkCredential(My.Settings.FilesFtp_User, My.Settings.FilesFtp_Password)
                 requestFTP.Method = System.Net.WebRequestMethods.Ftp.UploadFile
 
                 ' Reads the file the export just wrote; Export must finish before this line.

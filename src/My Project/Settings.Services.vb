@@ -2,6 +2,8 @@ Namespace My
     ' Addresses of the outside services the program talks to. Each default is the address the code
     ' named; the program's .config (applicationSettings) points them elsewhere, as the start
     ' (start.sh) and the tests point them at stand-ins on this machine (stubs/local.config).
+    ' The FTP accounts (the *Ftp_User and *Ftp_Password settings) have no default: the .config
+    ' gives them.
     Partial Friend NotInheritable Class MySettings
 
         ' The cloud database server of Frm_Connect's cloud choices.
@@ -163,6 +165,189 @@ Namespace My
         Public ReadOnly Property ReportDb_Server() As String
             Get
                 Return CType(Me("ReportDb_Server"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the pictures of the rice screens (purchase, processing, stock transfer) and
+        ' the gen-4 sale invoice's picture download, and of the shipment invoices on DocsFtp_Url.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property PicturesFtp_User() As String
+            Get
+                Return CType(Me("PicturesFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property PicturesFtp_Password() As String
+            Get
+                Return CType(Me("PicturesFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the attachments of vehicles, calibration charts, employees, candidates,
+        ' permissions, tenders and purchase contracts.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property AttachmentsFtp_User() As String
+            Get
+                Return CType(Me("AttachmentsFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property AttachmentsFtp_Password() As String
+            Get
+                Return CType(Me("AttachmentsFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the pictures of items and customers.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property ItemsCustomersFtp_User() As String
+            Get
+                Return CType(Me("ItemsCustomersFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property ItemsCustomersFtp_Password() As String
+            Get
+                Return CType(Me("ItemsCustomersFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the pictures of the gen-3 and gen-4 sale invoices.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property InvoicePicturesFtp_User() As String
+            Get
+                Return CType(Me("InvoicePicturesFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property InvoicePicturesFtp_Password() As String
+            Get
+                Return CType(Me("InvoicePicturesFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the gen-4 invoice line editor's picture preview.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property PicturePreviewFtp_User() As String
+            Get
+                Return CType(Me("PicturePreviewFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property PicturePreviewFtp_Password() As String
+            Get
+                Return CType(Me("PicturePreviewFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the repair orders' attachments.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property RepairOrderFtp_User() As String
+            Get
+                Return CType(Me("RepairOrderFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property RepairOrderFtp_Password() As String
+            Get
+                Return CType(Me("RepairOrderFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the gen-4 sale invoice's and stock balance's uploads to FilesFtp_Url, and of
+        ' the customers' attachments the customer's delete removes.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property FilesFtp_User() As String
+            Get
+                Return CType(Me("FilesFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property FilesFtp_Password() As String
+            Get
+                Return CType(Me("FilesFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the trial balance, reverse stock and sales tax report uploads to FilesFtp_Url.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property FilesUploaderFtp_User() As String
+            Get
+                Return CType(Me("FilesUploaderFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property FilesUploaderFtp_Password() As String
+            Get
+                Return CType(Me("FilesUploaderFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of the stock ledger's uploads to FilesFtp_Url.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property FilesReportsFtp_User() As String
+            Get
+                Return CType(Me("FilesReportsFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property FilesReportsFtp_Password() As String
+            Get
+                Return CType(Me("FilesReportsFtp_Password"), String)
+            End Get
+        End Property
+
+        ' The FTP account of LedgerShareFtp_Url.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property LedgerShareFtp_User() As String
+            Get
+                Return CType(Me("LedgerShareFtp_User"), String)
+            End Get
+        End Property
+
+        ' Its password.
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),
+         Global.System.Configuration.DefaultSettingValueAttribute("")>
+        Public ReadOnly Property LedgerShareFtp_Password() As String
+            Get
+                Return CType(Me("LedgerShareFtp_Password"), String)
             End Get
         End Property
     End Class
