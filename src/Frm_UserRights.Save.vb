@@ -140,7 +140,7 @@ Partial Public Class Frm_UserRights
                 Fields(0, 39) = "user_type"
                 Fields(1, 39) = Cmb_UserType.SelectedIndex + 1
                 Fields(0, 40) = "password_w"
-                Fields(1, 40) = "'" & MySqlHelper.EscapeString(Txt_Password.Text) & "'"
+                Fields(1, 40) = "'" & AES_Encrypt(Txt_Password.Text, "YOUR_AES_KEY") & "'"
                 Fields(0, 41) = "MultiLogin"
                 Fields(1, 41) = IIf(Chk_MultiLoginAllowed.CheckState = CheckState.Checked, 1, 0)
                 Fields(0, 42) = "message"
@@ -367,7 +367,7 @@ Partial Public Class Frm_UserRights
                 Fields(0, 38) = "user_type"
                 Fields(1, 38) = Cmb_UserType.SelectedIndex + 1
                 Fields(0, 39) = "password_w"
-                Fields(1, 39) = "'" & MySqlHelper.EscapeString(Txt_Password.Text) & "'"
+                Fields(1, 39) = "'" & AES_Encrypt(Txt_Password.Text, "YOUR_AES_KEY") & "'"
                 Fields(0, 40) = "MultiLogin"
                 Fields(1, 40) = IIf(Chk_MultiLoginAllowed.CheckState = CheckState.Checked, 1, 0)
                 Fields(0, 41) = "message"

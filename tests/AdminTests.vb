@@ -498,6 +498,8 @@ Public Class AdminTests
             Assert.DoesNotContain("Don't have enough rights", Output)
             Assert.Contains("MSG: All selected documents approved", Output)
             Assert.Equal("POS-7", CStr(Scalar("select FBR_POS_ID from users where user_id=1")))
+            ' Neither the edit nor the add keeps the password in plain text: password_w holds the encrypted one.
+            Assert.Equal(0L, CLng(Scalar("select count(*) from users where (user_id=1 or user_name='t_approver') and password_w<>password")))
             Assert.Equal(1D, CDec(Scalar("select d.Value from rights_detail d join access_types a on a.accesstype_id=d.accesstype_id where a.accesstype_name='Approval' and d.module_id=301 and d.user_id=(select user_id from users where user_name='t_approver')")))
         Finally
             DropUser("t_approver")
