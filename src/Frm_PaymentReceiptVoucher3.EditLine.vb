@@ -33,7 +33,7 @@ Partial Public Class Frm_PaymentReceiptVoucher3
                 .SlcMultiCombo_Tender.MyId = Common.MyConvertToDecimal(Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Cells("Tender_Id").Value)
                 .SlcMultiCombo_Tender.MyText = Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Cells("Tender Detail").Value
             End If
-            If Me.Project_Visible = 1 Then
+            If Me.Project_Visible = 1 And Me.Tender_Visible <> 1 Then
                 .SlcMultiCombo_Tender.MyId = Common.MyConvertToDecimal(Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Cells("Project_Id").Value)
                 .SlcMultiCombo_Tender.MyText = Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Cells("Project Detail").Value
             End If

@@ -352,6 +352,46 @@ Public Class FinanceTests
         Assert.Equal(0L, CLng(Scalar("select count(*) from vouchers_d_settlement where Against_mId=@p0", AlphaReceipt("d.voucher_id2"))))
         Assert.Equal(1L, CLng(Scalar("select count(*) from vouchers_m where description='Alpha receipt'")))
     End Sub
+    ' The Setup tab turns projects on (Project_Visible 1, tenders stay on); then the tendered
+    ' receipt's line is edited and saved again, unchanged.
+    Public Shared Sub TenderedLineWithProjectsOn()
+        Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
+        F.Tab_Main.SelectedTab = F.Tab_Setup : Pump(0.2)
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "Project_Visible").Cells(1)
+        Invoice4Tests.AnswerInput("1")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+        Pump(0.2)
+        F.Close() : Pump()
+        Global.DORNEMEX.Common.DefaultTransactionToOpen_Id = Scalar("select max(voucher_id) from vouchers_m where description='Tendered receipt'")
+        Global.DORNEMEX.Common.Open_Voucher(302) : Pump(1)
+        F = Global.DORNEMEX.My.MyProject.Forms.mdiMain.MdiChildren.OfType(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3).First(Function(X) X.Tag.ToString = "302")
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Account #")
+        OnDialog(Of Global.DORNEMEX.Frm_PaymentReceiptVoucherAddEdit3)(Sub(D) Press(D.Cmd_Save))
+        F.Tb_EditJvd.PerformClick() : Pump()
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub TenderedLineKeepsItsTenderWhenProjectsAreOn()
+        MakeAccounts()
+        Scalar("delete from tenders where tender_no='T-PRV'")
+        Dim Tender As Long = NextId("tenders", "tender_id")
+        Scalar("insert into tenders (tender_id, vouchertype_id, display_id, fiscalyear_id, company_id, dated, tender_no, ref) values (@p0, 506, @p1, 1, 1, now(), 'T-PRV', 'F-T-PRV')", Tender, NextDisplay("tenders", 506))
+        Scalar("delete from vouchers_d where voucher_id in (select voucher_id from vouchers_m where description='Tendered receipt'); delete from vouchers_m where description='Tendered receipt'")
+        Dim M As Long = NextId("vouchers_m", "voucher_id"), D As Long = NextId("vouchers_d", "voucher_id2"), Display As Long = NextDisplay("vouchers_m", 302)
+        Scalar("insert into vouchers_m (voucher_id, display_id, description, dated, fiscalyear_id, companies_id, vouchertype_id, vno_prefix, vno_suffix) values (@p0, @p1, 'Tendered receipt', now(), 1, 1, 302, 'RV', @p1)", M, Display)
+        Scalar("insert into vouchers_d (voucher_id2, voucher_id, seq_id, parent_voucherid2, coa_id, currency_id, amount, rep_id, tender_id, chq_dated) values (@p1, @p0, 0, 0, @p2, 390, 400, 391, @p4, now()), (@p1+1, @p0, 0, @p1, @p3, 390, -400, 391, @p4, now())", M, D, Account("Cash in Hand"), Account("Customer Alpha"), Tender)
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Receipt Voucher", "call", "FinanceTests.TenderedLineWithProjectsOn", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Equal(1, CInt(Scalar("select Project_Visible from vouchertype_transacc where vouchertype_id=302")))
+            Assert.Equal(Tender, CLng(Scalar("select tender_id from vouchers_d where voucher_id=@p0 and parent_voucherid2=0", M)))
+        Finally
+            Scalar("update vouchertype_transacc set Project_Visible=0 where vouchertype_id=302")
+            Scalar("delete from vouchers_d where voucher_id=@p0; delete from vouchers_m where voucher_id=@p0; delete from tenders where tender_id=@p1", M, Tender)
+        End Try
+    End Sub
     ' --- Frm_PaymentReceiptVoucher3 list ---
     Public Shared Sub VoucherListScenario()
         Dim F As Global.DORNEMEX.Frm_PaymentReceiptVoucher3 = Screen(Of Global.DORNEMEX.Frm_PaymentReceiptVoucher3)()
