@@ -28,7 +28,7 @@ Partial Public Class Frm_JV_Pending
                     clear_date = If(IsDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value)), "1901-01-01")
                     ExecuteQuery("insert into vouchers_d_pending (voucher_id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From,chq_dated,Clear_Date) " &
                         "values (" & Txt_VoucherId.Text & ",'" &
-                                    Grd_JV.Rows(checkrow).Cells("Account Name").Value & "','" &
+                                    MySqlHelper.EscapeString(Grd_JV.Rows(checkrow).Cells("Account Name").Value & "") & "','" &
                                     Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "'," &
                                     Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Net & "," & nextId2 & "," & (checkrow + 1) & ",'" &
                                      Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "','" &
@@ -78,7 +78,7 @@ Partial Public Class Frm_JV_Pending
                             chqdated = If(IsDate(Grd_JV.Rows(checkrow).Cells("Chq. Dated").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Chq. Dated").Value)), MySqlDateTime(Today))
                             clear_date = If(IsDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value)), "1901-01-01")
                             ExecuteQuery("insert into vouchers_d_pending (voucher_Id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From,chq_dated,Clear_Date) " &
-                                  "values (" & CInt(Txt_VoucherId.Text) & ",'" & Grd_JV.Rows(checkrow).Cells("Account Name").Value & "','" &
+                                  "values (" & CInt(Txt_VoucherId.Text) & ",'" & MySqlHelper.EscapeString(Grd_JV.Rows(checkrow).Cells("Account Name").Value & "") & "','" &
                                   Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "'," &
                                   Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Amount & "," & nextId2 & "," & (checkrow + 1) & ",'" &
                                     Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "','" &
@@ -108,7 +108,7 @@ Partial Public Class Frm_JV_Pending
                                          " ,chq_detail='" & Replace(Grd_JV.Rows(checkrow).Cells("Chq. No.").Value, "'", "`") &
                                          "',chq_dated='" & chqdated &
                                          "',DepositSlip_Detail='" & Replace(Grd_JV.Rows(checkrow).Cells("Deposit Slip No.").Value, "'", "`") &
-                                         "',coa_name='" & Grd_JV.Rows(checkrow).Cells("Account Name").Value &
+                                         "',coa_name='" & MySqlHelper.EscapeString(Grd_JV.Rows(checkrow).Cells("Account Name").Value & "") &
                                          "',narration='" & Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") &
                                          "',currency_id=" & Grd_JV.Rows(checkrow).Cells("Curr_Id").Value &
                                          ",amount=" & Amount & ",seq_id=" & (checkrow + 1) &

@@ -101,6 +101,24 @@ Public Class FinanceTests
         Assert.Contains("SHOWN:  " & Today.ToString("yyyy-MM-dd") & ",Chand Bros " & Today.ToString("yyyy-MM-dd"), Output)
         Assert.Contains("MSG: Voucher deleted successfully", Output)
     End Sub
+    ' A register line whose account is typed as O'Brien, shown again (Move Last), then deleted.
+    Public Shared Sub PendingChequeApostropheScenario()
+        Dim F As Global.DORNEMEX.Frm_JV_Pending = Screen(Of Global.DORNEMEX.Frm_JV_Pending)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Cheques of week 3"
+        F.Tb_AddJVd.PerformClick() : Pump()
+        TypeInCell(F.Grd_JV, 0, "Account Name", "O'Brien", Keys.Enter)
+        F.Move_Last.PerformClick() : Pump()
+        Console.WriteLine("SHOWN: " & F.Grd_JV.Rows(0).Cells("Account Name").Value)
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub PendingChequeLineKeepsAnAccountNameWithAnApostrophe()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Post-dated Cheques", "call", "FinanceTests.PendingChequeApostropheScenario", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SHOWN: O'Brien" & vbLf, Output.Replace(vbCrLf, vbLf))
+    End Sub
     ' The open dialog of the given class, once it shows.
     Private Shared Function Dialog(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible)
