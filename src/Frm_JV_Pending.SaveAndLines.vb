@@ -14,7 +14,7 @@ Partial Public Class Frm_JV_Pending
             Case "Add"
                 Txt_VoucherId.Text = NextAvailableID("vouchers_m_pending", "voucher_id", "")
                 ExecuteQuery("insert into vouchers_m_pending (voucher_id,display_id,description,fiscalyear_id,companies_id,vouchertype_id,posted,Owner_Id) " &
-                                 "values (" & CInt(Txt_VoucherId.Text) & "," & MyConvertToDecimal(Lbl_DisplayId.Text) & ",'" & Replace(Txt_Description.Text, "'", "`") & "'," &
+                                 "values (" & CInt(Txt_VoucherId.Text) & "," & MyConvertToDecimal(Lbl_DisplayId.Text) & ",'" & MySqlHelper.EscapeString(Replace(Txt_Description.Text, "'", "`") & "") & "'," &
                                     Cmb_FiscalYear.SelectedValue & "," & Cmb_Company.SelectedValue & "," & Me.Tag & "," & IsPosted & "," & CurrentUser_Id & ")")
                 For checkrow As Integer = 0 To Grd_JV.Rows.Count - 1
 
@@ -29,11 +29,11 @@ Partial Public Class Frm_JV_Pending
                     ExecuteQuery("insert into vouchers_d_pending (voucher_id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From,chq_dated,Clear_Date) " &
                         "values (" & Txt_VoucherId.Text & ",'" &
                                     MySqlHelper.EscapeString(Grd_JV.Rows(checkrow).Cells("Account Name").Value & "") & "','" &
-                                    Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "'," &
+                                    MySqlHelper.EscapeString(Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "") & "'," &
                                     Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Net & "," & nextId2 & "," & (checkrow + 1) & ",'" &
-                                     Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "','" &
-                                     Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "','" &
-                                     Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "','" & chqdated & "','" & clear_date & "'" &
+                                     MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "") & "','" &
+                                     MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "") & "','" &
+                                     MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "") & "','" & chqdated & "','" & clear_date & "'" &
                                     ")")
 
                 Next
@@ -46,7 +46,7 @@ Partial Public Class Frm_JV_Pending
 
 
                 ExecuteQuery("update vouchers_m_pending set display_id=" & MyConvertToDecimal(Lbl_DisplayId.Text) &
-                            ",description = '" & Replace(Txt_Description.Text, "'", "`") &
+                            ",description = '" & MySqlHelper.EscapeString(Replace(Txt_Description.Text, "'", "`") & "") &
                              "',posted=" & IsPosted &
                              " where voucher_Id = " & MyConvertToDecimal(Txt_VoucherId.Text))
 
@@ -79,11 +79,11 @@ Partial Public Class Frm_JV_Pending
                             clear_date = If(IsDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value), MySqlDateTime(CDate(Grd_JV.Rows(checkrow).Cells("Clear Date").Value)), "1901-01-01")
                             ExecuteQuery("insert into vouchers_d_pending (voucher_Id,coa_name,narration,currency_id,amount,voucher_id2,seq_id,Bank_Name,Branch_Name,Rec_From,chq_dated,Clear_Date) " &
                                   "values (" & CInt(Txt_VoucherId.Text) & ",'" & MySqlHelper.EscapeString(Grd_JV.Rows(checkrow).Cells("Account Name").Value & "") & "','" &
-                                  Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "'," &
+                                  MySqlHelper.EscapeString(Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "") & "'," &
                                   Grd_JV.Rows(checkrow).Cells("Curr_Id").Value & "," & Amount & "," & nextId2 & "," & (checkrow + 1) & ",'" &
-                                    Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "','" &
-                                    Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "','" &
-                                    Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "','" & chqdated & "','" & clear_date & "'" &
+                                    MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "") & "','" &
+                                    MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "") & "','" &
+                                    MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "") & "','" & chqdated & "','" & clear_date & "'" &
                                     ")")
 
                         Case Detail_EditStatus.Edited
@@ -105,16 +105,16 @@ Partial Public Class Frm_JV_Pending
                             End If
 
                             ExecuteQuery("update vouchers_d_pending set voucher_id=" & CInt(Txt_VoucherId.Text) &
-                                         " ,chq_detail='" & Replace(Grd_JV.Rows(checkrow).Cells("Chq. No.").Value, "'", "`") &
+                                         " ,chq_detail='" & MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Chq. No.").Value, "'", "`") & "") &
                                          "',chq_dated='" & chqdated &
-                                         "',DepositSlip_Detail='" & Replace(Grd_JV.Rows(checkrow).Cells("Deposit Slip No.").Value, "'", "`") &
+                                         "',DepositSlip_Detail='" & MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Deposit Slip No.").Value, "'", "`") & "") &
                                          "',coa_name='" & MySqlHelper.EscapeString(Grd_JV.Rows(checkrow).Cells("Account Name").Value & "") &
-                                         "',narration='" & Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") &
+                                         "',narration='" & MySqlHelper.EscapeString(Replace(CStr(Grd_JV.Rows(checkrow).Cells("Clear Description").Value), "'", "`") & "") &
                                          "',currency_id=" & Grd_JV.Rows(checkrow).Cells("Curr_Id").Value &
                                          ",amount=" & Amount & ",seq_id=" & (checkrow + 1) &
-                                         ",Bank_Name='" & Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") &
-                                         "',Branch_Name='" & Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") &
-                                         "',Rec_From='" & Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") &
+                                         ",Bank_Name='" & MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Bank Name").Value, "'", "`") & "") &
+                                         "',Branch_Name='" & MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Branch Name").Value, "'", "`") & "") &
+                                         "',Rec_From='" & MySqlHelper.EscapeString(Replace(Grd_JV.Rows(checkrow).Cells("Rec From").Value, "'", "`") & "") &
                                          "',Clear_Date='" & clear_date & "' " &
                              " where voucher_id2=" & Grd_JV.Rows(checkrow).Cells("Id2").Value)
 
