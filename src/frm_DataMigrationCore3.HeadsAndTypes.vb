@@ -8,7 +8,7 @@ Partial Public Class frm_DataMigrationCore3
     Private Function Insert_Into_ItemsHead(ByVal TargetVoucherType_Id As Integer, ByVal ItemHead_Name As String, ByVal Item_id As Long, ByVal item_coaid As Long, ByVal itemscategory_id As Long, ByVal ValuationMethod_Id As Long, ByVal Brand_Id As Long, ByVal Origin_Id As Long, ByVal Group1_Id As Long, ByVal Group2_Id As Long, ByVal Size_Id As Long) As Long
         ' Both combo boxes must have a selection. The SelectedValue values are concatenated
         ' unquoted into the SQL, so an empty one leaves nothing after the equals sign.
-        Dim dsExist As DataSet = Common.MyDataSet("select * from items where item_name='" & Replace(ItemHead_Name, "'", "''") & "' and vouchertype_id=" & TargetVoucherType_Id & " and companies_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, "items")
+        Dim dsExist As DataSet = Common.MyDataSet("select * from items where item_name='" & SqlText(ItemHead_Name) & "' and vouchertype_id=" & TargetVoucherType_Id & " and companies_id=" & Cmb_Company.SelectedValue & " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, "items")
         If dsExist.Tables(0).Rows.Count > 0 Then
             ' If duplicate names exist, the first row returned wins.
             Return dsExist.Tables(0).Rows(0)("item_id")
@@ -82,7 +82,7 @@ Partial Public Class frm_DataMigrationCore3
         DynamicArray(1, arrayIndex) = "'"
         ' Doubling single quotes lets the name sit inside the quoted SQL literal. For example,
         ' O'Neil becomes 'O''Neil'.
-        DynamicArray(2, arrayIndex) = Replace(ItemHead_Name, "'", "''")
+        DynamicArray(2, arrayIndex) = SqlText(ItemHead_Name)
         DynamicArray(3, arrayIndex) = "'"
         arrayIndex = arrayIndex + 1
 
@@ -193,7 +193,7 @@ Partial Public Class frm_DataMigrationCore3
 
         ' This table's company column is company_id, whereas the items table uses companies_id.
         Dim dsExist As DataSet = Common.MyDataSet("select * from " & tblName & _
-                                                  " where customertype_name='" & Replace(CustomerType_Name, "'", "''") & _
+                                                  " where customertype_name='" & SqlText(CustomerType_Name) & _
                                                   "' and vouchertype_id=" & vouchertypeid & _
                                                   " and company_id=" & Cmb_Company.SelectedValue & _
                                                   " and fiscalyear_id=" & Cmb_FiscalYear.SelectedValue, tblName)
@@ -249,7 +249,7 @@ Partial Public Class frm_DataMigrationCore3
         ReDim Preserve DynamicArray(3, arrayIndex)
         DynamicArray(0, arrayIndex) = "customertype_name"
         DynamicArray(1, arrayIndex) = "'"
-        DynamicArray(2, arrayIndex) = Replace(CustomerType_Name, "'", "''")
+        DynamicArray(2, arrayIndex) = SqlText(CustomerType_Name)
         DynamicArray(3, arrayIndex) = "'"
 
         arrayIndex = arrayIndex + 1
@@ -357,7 +357,7 @@ Partial Public Class frm_DataMigrationCore3
         ' The lookup is scoped by Common.Company_Id and Common.FiscalYear_id, not by this screen's
         ' combo boxes, so it can use a different company or year than the other methods.
         Dim dsExist As DataSet = Common.MyDataSet("select coa_id from " & tblName & _
-                                                  " where coa_name='" & Replace(Coa_Name, "'", "''") & _
+                                                  " where coa_name='" & SqlText(Coa_Name) & _
                                                   "' and companies_id=" & Common.Company_Id & _
                                                   " and fiscalyear_id=" & Common.FiscalYear_id, tblName)
         Dim Coa_id As Long

@@ -86,27 +86,27 @@ Partial Public Class frm_DataMigrationCore3
             ItemArray(0, X) = "ispostable" : ItemArray(1, X) = 1 : X += 1
             If dsManifest.Tables(0).Rows(0).Item("item_name") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_name" : ItemArray(1, X) = "'" & Mid(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name")), "'", "`"), 1, 255) & "'" : X = X + 1
+                ItemArray(0, X) = "item_name" : ItemArray(1, X) = SqlQuote(Mid(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name")), "'", "`") & "", 1, 255)) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("item_name2") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_name2" : ItemArray(1, X) = "'" & Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name2")), "'", "`") & "'" : X = X + 1
+                ItemArray(0, X) = "item_name2" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name2")), "'", "`") & "") : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("item_name3") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_name3" : ItemArray(1, X) = "'" & Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name3")), "'", "`") & "'" : X = X + 1
+                ItemArray(0, X) = "item_name3" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name3")), "'", "`") & "") : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("item_nameUrdu") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_nameUrdu" : ItemArray(1, X) = "'" & Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_nameUrdu")), "'", "`") & "'" : X = X + 1
+                ItemArray(0, X) = "item_nameUrdu" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_nameUrdu")), "'", "`") & "") : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("ref") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "ref" : ItemArray(1, X) = "'" & Replace(IIf(TypeOf (dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("ref"))) Is DBNull, 0, dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("ref"))), "'", "`") & "'" : X = X + 1
+                ItemArray(0, X) = "ref" : ItemArray(1, X) = SqlQuote(Replace(IIf(TypeOf (dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("ref"))) Is DBNull, 0, dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("ref"))), "'", "`") & "") : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("pic_filename") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "pic_filename" : ItemArray(1, X) = "'" & Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("pic_filename")), "'", "`") & "'" : X = X + 1
+                ItemArray(0, X) = "pic_filename" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("pic_filename")), "'", "`") & "") : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("touch") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
@@ -134,11 +134,11 @@ Partial Public Class frm_DataMigrationCore3
             End If
             If dsManifest.Tables(0).Rows(0).Item("Remarks1") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "Remarks1" : ItemArray(1, X) = "'" & Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks1")), "'", "`") & "'" : X = X + 1
+                ItemArray(0, X) = "Remarks1" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks1")), "'", "`") & "") : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("Remarks2") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "Remarks2" : ItemArray(1, X) = "'" & Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks2")), "'", "`") & "'" : X = X + 1
+                ItemArray(0, X) = "Remarks2" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks2")), "'", "`") & "") : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("Company_Code") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
