@@ -729,12 +729,10 @@ Partial Public Class Frm_Customers
 
             Next
             ' The three flags above come from the last matching row. With no row the subscription
-            ' grid has no settings to follow, so setup stops with a message instead.
+            ' grid has no settings to follow: a message says so, and the grid is built with the
+            ' flags as they stand.
             If dssubs.Tables(0).Rows.Count = 0 Then
                 MsgBox("Subcription Voucher parameters not properly setup.", MsgBoxStyle.Critical)
-                ' Returning here also skips the family-members grid, the startup tab, the
-                ' read-only panels and the cursor reset below, so the form is left partly set up.
-                Exit Sub
             End If
             With Grd_Subscription
                 ' Sixteen columns: 0 to 14 are set below and the last one, 15, is Edit_Status.

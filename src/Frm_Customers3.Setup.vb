@@ -1292,16 +1292,6 @@ Partial Public Class Frm_Customers3
                 row5 = Nothing
             Next i
 
-            ' With no transaction settings row for the subscription voucher type, the method ends
-            ' here. Everything after this point is then skipped for that company and year: the
-            ' family member and opening balance grids, the Panel_OB toggle, the startup tab
-            ' choice, the job parameter and discount grids, and the cursor reset. Setup moved
-            ' above this check runs in every case; setup left below it runs only when the row
-            ' exists.
-            If ds97.Tables(0).Rows.Count = 0 Then
-                Exit Sub
-            End If
-
 
             With Grd_Subscription
                 ' The grid has 16 fixed columns, 0 to 15. Column 15 is Edit_Status, reached
@@ -1486,7 +1476,7 @@ Partial Public Class Frm_Customers3
             Next
         End If
 
-        ' The cursor reset is reached only when neither early exit was taken.
+        ' The cursor reset is reached unless the early exit at the top was taken.
         Cursor.Current = Cursors.Arrow
 
     End Sub

@@ -211,6 +211,22 @@ Public Class CustomersTests
         AddCustomer(F, "Iota Foods")
     End Sub
 
+    ' The setup tab: the subscriptions' voucher type set to 0 (none has a settings row), then the
+    ' screen closed; opened again it shows its family member and opening balance grids.
+    Public Shared Sub SubscriptionTypeWithoutSettings()
+        Dim F As Frm_Customers3 = Customers()
+        F.Tab_Main.SelectedTab = F.Tab_Setup : Pump()
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "Subscription_VoucherTypeId").Cells(0)
+        Invoice4Tests.AnswerInput("0")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty}) : Pump()
+        F.tb_Close.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub ShowGrids()
+        Dim F As Frm_Customers3 = Customers()
+        Console.WriteLine("GRIDS: family=" & F.Grd_FamilyMembers.ColumnCount & " opening=" & F.Grd_CoaOpening.ColumnCount)
+    End Sub
+
     ' Re-index: the company and year come from the chosen user; Start renumbers the ids out of
     ' int range to the lowest free ids, with the rows that refer to them.
     Public Shared Sub Reindex()
@@ -383,6 +399,19 @@ Public Class CustomersTests
         Assert.Contains("MSG: Attached Successfully", Output)
         Dim Stored As String = Text.RegularExpressions.Regex.Match(Output, "ATTACHED: (\S+)").Groups(1).Value
         Assert.Equal("licence scan", New Net.WebClient With {.Credentials = New Net.NetworkCredential("ftpuser@files.example", "FTP_PASSWORD_PLACEHOLDER")}.DownloadString("ftp://127.0.0.1/attachments/" & Stored))
+    End Sub
+
+    <Fact>
+    Public Sub ASubscriptionTypeWithoutSettingsStillBuildsTheOtherGrids()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.SubscriptionTypeWithoutSettings",
+                                       "open", "Customers", "call", "CustomersTests.ShowGrids", "quit")
+            Assert.Equal(0L, CLng(Scalar("select Subscription_VoucherTypeId from vouchertype_cust where vouchertype_id=140")))
+            Assert.DoesNotContain("UNHANDLED:", Output)
+            Assert.Contains("GRIDS: family=3 opening=11", Output)
+        Finally
+            Scalar("update vouchertype_cust set Subscription_VoucherTypeId=308 where vouchertype_id=140")
+        End Try
     End Sub
 
     <Fact>
