@@ -8,7 +8,7 @@ Partial Public Class Frm_Customers3
     ''' that filtered view. A non-zero CustIdM_Clipboard is used as the id in the master record
     ''' query instead of the id from the row.
     ''' </summary>
-    Private Sub Fill_All(ByVal Customer_Id As Int64, ByVal RowPosition As Int64, ByVal Display_Id As Integer, ByVal CustIdM_Clipboard As Int64)
+    Private Sub Fill_All(ByVal Customer_Id As Int64, ByVal RowPosition As Int64, ByVal Display_Id As Int64, ByVal CustIdM_Clipboard As Int64)
         ' Nothing is loaded, and the form keeps what it shows, until both the company and the
         ' fiscal year combos hold a numeric selection.
         If Not IsNumeric(Tb_CmbCompany.SelectedValue) Or Not IsNumeric(Tb_CmbFiscalYear.SelectedValue) Then

@@ -312,9 +312,9 @@ Partial Public Class Frm_Customers3
            ' Handling Enter stops the key from reaching the text box.
            e.Handled = True
 
-           ' The scanned text is passed as the third Fill_All argument. Convert.ToInt32 rounds
-           ' halves to even (2.5 becomes 2) and throws OverflowException outside the Int32 range.
-           Fill_All(0, 0, Convert.ToInt32(MyConvertToDecimal(ToolStripTxt_Itembarcode.Text)), 0)
+           ' The scanned text is passed as the third Fill_All argument. Convert.ToInt64 rounds
+           ' halves to even (2.5 becomes 2), and holds a 12 or 13 digit retail barcode.
+           Fill_All(0, 0, Convert.ToInt64(MyConvertToDecimal(ToolStripTxt_Itembarcode.Text)), 0)
            ' Clearing the box and refocusing readies it for the next scan.
            ToolStripTxt_Itembarcode.Text = ""
            ToolStripTxt_Itembarcode.Focus()

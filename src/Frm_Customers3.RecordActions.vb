@@ -418,10 +418,10 @@ Partial Public Class Frm_Customers3
             Exit Sub
         End If
 
-        ' The input is converted to Integer, and 0 means nothing is looked up. The value is passed
+        ' The input is converted to Int64, and 0 means nothing is looked up. The value is passed
         ' as the third argument to Fill_All, starting at row 0.
-        Dim Find As Integer
-        If Not Integer.TryParse(InputBox("Enter " & Lbl_FormCaption.Text & " to find", "", "", -1, -1), Find) Then Exit Sub
+        Dim Find As Int64
+        If Not Int64.TryParse(InputBox("Enter " & Lbl_FormCaption.Text & " to find", "", "", -1, -1), Find) Then Exit Sub
         If Find <> 0 Then
             'Fill lower grid
             Fill_All(0, 0, Find, 0)

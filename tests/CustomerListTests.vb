@@ -120,6 +120,14 @@ Public Class CustomerListTests
         EditSecondLine(F.Grd_Subscription, F.Tb_SubscriptionEdit)
     End Sub
 
+    ' A 13-digit retail barcode scanned into the barcode box (no customer has that number).
+    Public Shared Sub ScanBarcode()
+        Dim F As Frm_Customers3 = Screen(Of Frm_Customers3)()
+        F.ToolStripTxt_Itembarcode.Text = "8964000123457"
+        Key(F.ToolStripTxt_Itembarcode.TextBox, Chr(13))
+        Console.WriteLine("SCANNED: [" & F.Txt_CustomerName.Text & "] box=[" & F.ToolStripTxt_Itembarcode.Text & "]")
+    End Sub
+
     ' Customers a scenario adds are removed first, with their accounts (a test run again on the same database).
     ' The shipment charges of the shipper "Ship Source" copied to a listed, ticked customer.
     Public Shared Sub BulkShipmentCharges()
@@ -177,6 +185,14 @@ Public Class CustomerListTests
         For Each Name As String In {"Ship Source", "Ship One"}
             Assert.Equal("150,250", CStr(Scalar("select group_concat(DeliveryChg order by WeightFrom) from customer_shipmentcharges where customer_id=(select customer_id from customers where customer_name=@p0)", Name)))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub AThirteenDigitBarcodeScanFindsNoCustomerWithoutFailing()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomerListTests.ScanBarcode", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("SCANNED: [] box=[]", Output)
     End Sub
 
     <Fact>
