@@ -135,14 +135,14 @@ Partial Public Class Frm_Items3
 
 
             ' Index 0 means not postable, and any other flag value maps to index 1.
-            Cmb_IsPostable.SelectedIndex = IIf(TypeOf (Ds.Tables(0).DefaultView(0).Item("ispostable")) Is System.DBNull Or Ds.Tables(0).DefaultView(0).Item("ispostable") = 0, 0, 1)
+            Cmb_IsPostable.SelectedIndex = IIf(TypeOf (Ds.Tables(0).DefaultView(0).Item("ispostable")) Is System.DBNull OrElse Ds.Tables(0).DefaultView(0).Item("ispostable") = 0, 0, 1)
 
             ' A null head name means the outer join found no head item, so this item has no
             ' parent. The head-of-account row is then collapsed whatever HeadofArticle_visible
             ' says.
             If TypeOf (Ds.Tables(0).DefaultView(0).Item("headofaccount")) Is System.DBNull Then
                 Tlp0.Visible = True
-                If Ds.Tables(0).DefaultView(0).Item("ispostable") = 0 Then
+                If TypeOf (Ds.Tables(0).DefaultView(0).Item("ispostable")) Is System.DBNull OrElse Ds.Tables(0).DefaultView(0).Item("ispostable") = 0 Then
                     Tlp1.Visible = False
                     Tlp2.Visible = False
                     Tlp_Units.Visible = IIf(UnitInGroup_Visible = 1, True, False)
