@@ -8,7 +8,7 @@ Partial Public Class Frm_DashBoard
         Tile.Parent = MyParent
         Tile.Anchor = Lbl_MenuItemName.Anchor
         Tile.SizeMode = PictureBoxSizeMode.AutoSize
-        Tile.ImageLocation = "C:\Users\Administrator\Downloads\dornemex2.jpg"
+        Tile.ImageLocation = Application.StartupPath & "\dornemex2.jpg"
         Tile.Visible = True
     End Sub
     Private Sub Draw_Tile_MenuItem(ByVal MenuItem_Id As Decimal, ByVal MenuItem_name As String, ByVal MyParent As FlowLayoutPanel, ByVal Sz As Size, ByVal BGcolor As String, ByVal FGcolor As String)

@@ -310,6 +310,21 @@ Public Class AdminTests
         DashboardLabels()
     End Sub
 
+    ' Dashboard settings: adds a picture panel, closes the settings (the dashboard draws it) and
+    ' prints the size of the picture it shows.
+    Public Shared Sub DashboardAddPicturePanel()
+        Dim F As Frm_DashBoard = Screen(Of Frm_DashBoard)()
+        F.Tb_Settings.PerformClick() : Pump()
+        F.Tb_AddPanel.PerformClick() : Pump()
+        F.Cmb_PanelType.SelectedValue = 3206 : F.Cmb_Active.Text = "Yes"
+        Press(F.Cmd_SavePanel)
+        Press(F.Cmd_CloseSettings)
+        Pump(1)
+        For Each P As PictureBox In F.Flp_Main.Controls.Cast(Of Control).SelectMany(Function(C) C.Controls.OfType(Of PictureBox))
+            Console.WriteLine("PICTURE: " & If(P.Image Is Nothing, "none", P.Image.Width & "x" & P.Image.Height))
+        Next
+    End Sub
+
     ' Configuration: loads the settings tree for admin's company and year, adds a blank row of the
     ' screen T_NEWVT to the table T_TABLE (Add Blank), shows the row T_ROW of that table, edits its
     ' field T_FIELD to T_VALUE (double-click on the field) and copies the row (Add Like).
@@ -751,6 +766,24 @@ Public Class AdminTests
             Assert.Contains("LABEL: Balances", Output)
         Finally
             Scalar("delete from dashboard")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub DashboardPicturePanelShowsThePictureBesideTheProgram()
+        Scalar("delete from dashboard")
+        ' The picture installed beside the program.
+        Dim Picture As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Db).Assembly.Location), "dornemex2.jpg")
+        Using B As New Drawing.Bitmap(123, 45)
+            B.Save(Picture, Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Dashboard", "call", "AdminTests.DashboardAddPicturePanel", "quit")
+            Assert.Equal(1L, CLng(Scalar("select count(*) from dashboard where Panel_TypeId=3206")))
+            Assert.Contains("PICTURE: 123x45", Output)
+        Finally
+            Scalar("delete from dashboard")
+            IO.File.Delete(Picture)
         End Try
     End Sub
 
