@@ -84,6 +84,9 @@ Public Class Frm_ProcessingRiceLoadingAddEdit
                 Txt_Crop.Text = .Grd_Loading.Rows(.Grd_Loading.CurrentCellAddress.Y).Cells("Crop").Value
 
                 Txt_Bags.Text = .Grd_Loading.Rows(.Grd_Loading.CurrentCellAddress.Y).Cells("Bag").Value
+                ' In edit mode the cap is the line's saved bag count, so an edit can lower the
+                ' bags but not raise them.
+                Txt_Bags.Tag = .Grd_Loading.Rows(.Grd_Loading.CurrentCellAddress.Y).Cells("Bag").Value
                 Txt_WeightPerBag.Text = .Grd_Loading.Rows(.Grd_Loading.CurrentCellAddress.Y).Cells("Wt.(Kg.) /Bag").Value
 
                 Txt_Brand.Tag = .Grd_Loading.Rows(.Grd_Loading.CurrentCellAddress.Y).Cells("brand_id").Value
@@ -119,7 +122,8 @@ Public Class Frm_ProcessingRiceLoadingAddEdit
                      Or Not IsNumeric(MyConvertToDecimal(Txt_BardanaWeight.Text)) Then Exit Sub
 
 
-        ' The bag limit comes from Tag, which is set only when an output row is double-clicked.
+        ' The bag limit comes from Tag: the line's saved bags in edit mode, else set when an output
+        ' row is double-clicked.
         If MyConvertToDecimal(Txt_Bags.Text) > MyConvertToDecimal(Txt_Bags.Tag) Then
             MsgBox("Enter bags are more than present balance")
             Txt_Bags.SelectAll()

@@ -115,13 +115,21 @@ Public Class RiceProcessingTests
                   End Sub)
         Tap(F.Tb_Add_Loading)
         Totals(F)
-        ' Edit: the service's amount through its dialog, the job type on the header.
+        ' Edit: the service's amount through its dialog, the loading line's vehicle (its bags as
+        ' they are), the job type on the header.
         OnDialog(Of Frm_ProcessingRiceServicesAddEdit)(Sub(D)
                                                             D.Txt_Amount.Text = "2500"
                                                             D.Cmd_Ok.PerformClick()
                                                         End Sub)
         F.Grd_Services.CurrentCell = F.Grd_Services.Rows(0).Cells("Services")
         Tap(F.Tb_Edit_Services)
+        OnDialog(Of Frm_ProcessingRiceLoadingAddEdit)(Sub(D)
+                                                           D.Txt_Vehicle.Text = "TLA-2"
+                                                           D.Cmd_Ok.PerformClick()
+                                                           If Not D.IsDisposed Then D.Cmd_Cancel.PerformClick()
+                                                       End Sub)
+        F.Grd_Loading.CurrentCell = F.Grd_Loading.Rows(0).Cells("Vehicle")
+        Tap(F.Tb_Edit_Loading)
         Tap(F.Tb_Edit)
         Pick(F.Cmb_ProcessJobType, "Sortex Cleaning")
         Tap(F.Tb_Save)
@@ -163,6 +171,7 @@ Public Class RiceProcessingTests
         Assert.Equal(14500D, CDec(Scalar("select contractor_bill from processrice where processrice_Id=1")))
         Assert.Equal(15D, CDec(Scalar("select emptybag_weight from processrice_input where bags=30")))
         Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=@p0 and processrice_id=1", Line)))
+        Assert.Equal("TLA-2", CStr(Scalar("select vehicle from processrice_loading where linked_salerice_articles_id=@p0 and processrice_id=1", Line)))
     End Sub
 
     ' A job whose core output is entered before any input lot loads again (its % of no input is 0).
