@@ -11,12 +11,12 @@ Class Invoice
     Property BuyerName As String
     Property BuyerPhoneNumber As String
     Property PaymentMode As Integer
-    Property TotalSaleValue As Integer
-    Property TotalQuantity As Integer
-    Property TotalBillAmount As Integer
-    Property TotalTaxCharged As Integer
-    Property Discount As Integer
-    Property FurtherTax As Integer
+    Property TotalSaleValue As Decimal
+    Property TotalQuantity As Decimal
+    Property TotalBillAmount As Decimal
+    Property TotalTaxCharged As Decimal
+    Property Discount As Decimal
+    Property FurtherTax As Decimal
     Property InvoiceType As Integer
     ''' <summary>
     ''' Without an As clause, Items is typed Object.

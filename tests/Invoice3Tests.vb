@@ -281,6 +281,23 @@ Public Class Invoice3Tests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AFiscalInvoicePostsItsTaxAndTotalWithTheirDecimals()
+        MakeData()
+        Scalar("update vouchertype_trans set FBR_Integrated=1 where vouchertype_id=250")
+        Scalar("update users set FBR_POS_ID=77, FBR_POS_Code='POS-A' where user_name='admin'")
+        Try
+            Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.AddTaxedLine", "quit")
+            ' The invoice as the fiscal service's stand-in kept it, under its fiscal number.
+            Dim Posted As String = IO.File.ReadAllText(IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "fiscal", CStr(Scalar("select ref_no from saletax_m where vouchertype_id=250")) & ".json"))
+            Assert.Contains("""TotalTaxCharged"":40.8", Posted)
+            Assert.Contains("""TotalBillAmount"":280.8", Posted)
+        Finally
+            Scalar("update vouchertype_trans set FBR_Integrated=0 where vouchertype_id=250")
+            Scalar("update users set FBR_POS_ID='', FBR_POS_Code='' where user_name='admin'")
+        End Try
+    End Sub
+
     Public Shared Sub ShowSinglePage()
         Dim F As Frm_SalePurchaseSinglePage = Screen(Of Frm_SalePurchaseSinglePage)()
         Console.WriteLine("SINGLE: " & F.Lbl_FormCaption.Text & " / " & F.Tb_CmbFiscalYear.Text & " / " & F.Tb_CmbCompany.Text & " / " & F.Tb_CmbCompany.Enabled)
