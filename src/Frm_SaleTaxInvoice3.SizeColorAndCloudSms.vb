@@ -311,7 +311,11 @@ Partial Public Class Frm_SaleTaxInvoice3
             ' Calc_Amount must run before Rate/Pc, which divides the refreshed Amount by Total
             ' Pcs. Amount 720 over 36 pieces gives 20 per piece.
             Calc_Amount()
-            .Rows(i).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(i).Cells("Amount").Value / .Rows(i).Cells("Total Pcs").Value, Decimals)
+            If MyConvertToDecimal(.Rows(i).Cells("Total Pcs").Value) = 0 Then
+                .Rows(i).Cells("Rate/Pc").Value = 0
+            Else
+                .Rows(i).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(i).Cells("Amount").Value / .Rows(i).Cells("Total Pcs").Value, Decimals)
+            End If
 
             ' In Add mode a row marked Edited is set back to Inserted so it is saved as a new
             ' line. In Edit mode only an Original row becomes Edited, and Inserted rows keep their
@@ -338,7 +342,11 @@ Partial Public Class Frm_SaleTaxInvoice3
             .Rows(i).Cells("Rate Unit" & vbCrLf & "(C)").Value = Cmb_UnitRate.Text
 
             Calc_Amount()
-            .Rows(i).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(i).Cells("Amount").Value / .Rows(i).Cells("Total Pcs").Value, Decimals)
+            If MyConvertToDecimal(.Rows(i).Cells("Total Pcs").Value) = 0 Then
+                .Rows(i).Cells("Rate/Pc").Value = 0
+            Else
+                .Rows(i).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(i).Cells("Amount").Value / .Rows(i).Cells("Total Pcs").Value, Decimals)
+            End If
         End With
         ' Finishes by running the rate box's own lost-focus handling against the updated row.
         Tb_TxtItemsRateC_LostFocus(sender, e)

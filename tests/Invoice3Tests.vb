@@ -462,6 +462,30 @@ Public Class Invoice3Tests
         Console.WriteLine("LINES: " & F.Grd_SaleTax.Rows.Count)
     End Sub
 
+    ' A line added from the item box is given a quantity of 0 in the entry strip (the type box
+    ' writes it to the line); then the unit boxes and the discount and tax boxes are left.
+    Public Shared Sub LeaveUnitsWithZeroQty()
+        Dim F As Frm_SaleTaxInvoice3 = Screen(Of Frm_SaleTaxInvoice3)()
+        Click(F.Tb_Add)
+        Pick(F.SlcMultiCombo_ItemAddbyBarcode, "Green")
+        F.Tb_TxtItemsQtyC.Text = "0"
+        Leave(F.Tb_CmbTransType)
+        For Each Box As Control In New Control() {F.Cmb_Units, F.Cmb_UnitRate, F.Tb_TxtItemsDiscPercent, F.Tb_TxtItemsDisc2Percent, F.Tb_TxtItemsTaxPercent}
+            Leave(Box)
+            Console.WriteLine("LEFT " & Box.Name & " " & Box.Visible & ": " & CStr(F.Grd_SaleTax.Rows(0).Cells("Total Pcs").Value) & " " & CStr(F.Grd_SaleTax.Rows(0).Cells("Rate/Pc").Value))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheStripBoxesOfALineOfNoPiecesGivesItNoRatePerPiece()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice (gen 3)", "call", "Invoice3Tests.LeaveUnitsWithZeroQty", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("LEFT Cmb_Units True: 0.00 0" & vbLf, Output)
+        Assert.Contains("LEFT Tb_TxtItemsTaxPercent", Output)
+    End Sub
+
     <Fact>
     Public Sub LeavingTheTypeBoxWithNoLineChangesNothing()
         MakeData()
