@@ -134,6 +134,8 @@ txt_SelectedAutoUpdateWt_Click:
 
         Else
             Request_Leopard_Status = False
+            reader.Close()
+            res.Close()
             Exit Function
         End If
 
@@ -145,6 +147,7 @@ txt_SelectedAutoUpdateWt_Click:
         Request_Leopard_Status = True
         Exit Function
 err:
+        If res IsNot Nothing Then res.Close()
         Request_Leopard_Status = False
         Exit Function
     End Function

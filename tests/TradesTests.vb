@@ -571,6 +571,39 @@ Public Class TradesTests
         Assert.Contains("MSG: Status sync successfully", Output)
         Assert.Contains("SYNCED: Consignment Booked", Output)
     End Sub
+    ' The shown packet's status synced twice before it is booked (the courier has no such
+    ' packet), then it is booked and synced twice while the courier's word names no delivery
+    ' status of the list; then the other packet is booked.
+    Public Shared Sub BookingsAfterFailedSyncs()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        EnterShipments(F)
+        For Each Booked In {False, True}
+            Tap(F.Tb_UpdateDeliveryStatus)
+            Tap(F.Tb_UpdateDeliveryStatus)
+            If Not Booked Then Tap(F.tb_Upload)
+        Next
+        Tap(F.Move_First)
+        Tap(F.tb_Upload)
+    End Sub
+
+    <Fact>
+    Public Sub PacketsAreBookedAfterFailedStatusSyncs()
+        Scalar("delete from couriershipments where shipper_id in (select customer_id from customers where vouchertype_id=562 and customer_name='Shop One')")
+        Dim Shop As Long = Party(562, "Shop One")
+        Dim Courier As Long = Party(557, "Courier One")
+        Scalar("update customers set ref='7' where customer_id=@p0", Shop)
+        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=@p0", Courier)
+        ' The delivery status list names the courier's "Consignment Booked" otherwise.
+        Scalar("update customer_type set customertype_name='Booked' where customertype_id=5041")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.BookingsAfterFailedSyncs", "quit")
+        Finally
+            Scalar("update customer_type set customertype_name='Consignment Booked' where customertype_id=5041")
+        End Try
+        Assert.Contains("Wt/Status Sync Error", Output)
+        Assert.Equal(2, CInt(Scalar("select count(*) from couriershipments where shipper_id=@p0 and CourierTracking_Id like 'LE%'", Shop)))
+    End Sub
     ' A shipment saved with neither shipper nor consignee city picked.
     Public Shared Sub ShipmentWithoutCities()
         Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
