@@ -86,19 +86,19 @@ Partial Public Class frm_DataMigrationCore3
             ItemArray(0, X) = "ispostable" : ItemArray(1, X) = 1 : X += 1
             If dsManifest.Tables(0).Rows(0).Item("item_name") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_name" : ItemArray(1, X) = SqlQuote(Mid(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name")), "'", "`") & "", 1, 255)) : X = X + 1
+                ItemArray(0, X) = "item_name" : ItemArray(1, X) = SqlQuote(Mid(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name")) & "", "'", "`"), 1, 255)) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("item_name2") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_name2" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name2")), "'", "`") & "") : X = X + 1
+                ItemArray(0, X) = "item_name2" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name2")) & "", "'", "`")) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("item_name3") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_name3" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name3")), "'", "`") & "") : X = X + 1
+                ItemArray(0, X) = "item_name3" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_name3")) & "", "'", "`")) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("item_nameUrdu") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "item_nameUrdu" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_nameUrdu")), "'", "`") & "") : X = X + 1
+                ItemArray(0, X) = "item_nameUrdu" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("item_nameUrdu")) & "", "'", "`")) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("ref") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
@@ -106,7 +106,7 @@ Partial Public Class frm_DataMigrationCore3
             End If
             If dsManifest.Tables(0).Rows(0).Item("pic_filename") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "pic_filename" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("pic_filename")), "'", "`") & "") : X = X + 1
+                ItemArray(0, X) = "pic_filename" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("pic_filename")) & "", "'", "`")) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("touch") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
@@ -134,11 +134,11 @@ Partial Public Class frm_DataMigrationCore3
             End If
             If dsManifest.Tables(0).Rows(0).Item("Remarks1") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "Remarks1" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks1")), "'", "`") & "") : X = X + 1
+                ItemArray(0, X) = "Remarks1" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks1")) & "", "'", "`")) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("Remarks2") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
-                ItemArray(0, X) = "Remarks2" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks2")), "'", "`") & "") : X = X + 1
+                ItemArray(0, X) = "Remarks2" : ItemArray(1, X) = SqlQuote(Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Remarks2")) & "", "'", "`")) : X = X + 1
             End If
             If dsManifest.Tables(0).Rows(0).Item("Company_Code") <> 999 Then
                 ReDim Preserve ItemArray(1, X)
@@ -348,7 +348,7 @@ Partial Public Class frm_DataMigrationCore3
             Dim pOutQty As Decimal = dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("OutQty"))
             Dim pTag_Id As Long = dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Tag_Id"))
             Dim pAmount As Decimal = dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("Amount"))
-            Call Insert_Into_OpeningBal(ItemId, BalQty, pUnitId, pCustCurrencyMultiplier, pRateUnitId, pCustomeCurrencyId, pCustomCurrencyCost, pBalCustomCurrencyQty, Serial, ExpDate, Attrib2, Attrib3, Attrib4, Attrib5, pRateCurId, pLocationId, pUnit_Equalto, pRate_Unitequalto, pOutQty, pTag_Id, pAmount, Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("detail")), "'", "`"))
+            Call Insert_Into_OpeningBal(ItemId, BalQty, pUnitId, pCustCurrencyMultiplier, pRateUnitId, pCustomeCurrencyId, pCustomCurrencyCost, pBalCustomCurrencyQty, Serial, ExpDate, Attrib2, Attrib3, Attrib4, Attrib5, pRateCurId, pLocationId, pUnit_Equalto, pRate_Unitequalto, pOutQty, pTag_Id, pAmount, Replace(dsUpdateCOlumns.Tables(0).Rows(itm).Item(dsManifest.Tables(0).Rows(0).Item("detail")) & "", "'", "`"))
 
             Cmd_Items.Text = mMessage & " [" & itm & "]  / " & (dsUpdateCOlumns.Tables(0).Rows.Count - 1)
             Application.DoEvents()
@@ -363,7 +363,7 @@ Partial Public Class frm_DataMigrationCore3
     End Sub
 
     Private Shared Function SqlQuote(ByVal value As Object) As String
-        Return "'" & CStr(value).Replace("\", "\\").Replace("'", "''") & "'"
+        Return "'" & CStr(value & "").Replace("\", "\\").Replace("'", "''") & "'"
     End Function
 
     Private Shared Function SqlColumnName(ByVal name As String) As String
