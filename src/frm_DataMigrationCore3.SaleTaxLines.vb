@@ -894,13 +894,12 @@ Partial Public Class frm_DataMigrationCore3
                     Col_count = Col_count + 1
                 End If
             End If
-            ' Insert_Into_Items receives the item cell read through the item_id mapping before the
-            ' 999 check below runs. The resulting Item_Id is needed whether or not item_id itself
-            ' is written, because the unit lookup two steps down takes it as its first argument.
-            ' Keep this call ahead of Insert_Into_Units.
-            Dim Item_Id As Long = Insert_Into_Items(Item_VoucherTypeId, Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("item_id")), "'", "`"))
-            ' The item column is only written when it is mapped. The Item_Id lookup above runs
-            ' either way.
+            ' Insert_Into_Items receives the item cell read through the item_id mapping; with
+            ' item_id not mapped (999) the line has no item and Item_Id stays 0. The unit lookup
+            ' two steps down takes Item_Id as its first argument, so keep this call ahead of
+            ' Insert_Into_Units.
+            Dim Item_Id As Long = If(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("item_id") <> 999, Insert_Into_Items(Item_VoucherTypeId, Replace(ExtraSaletaxD_Ds.Tables(0).Rows(i).Item(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("item_id")), "'", "`")), 0)
+            ' The item column is only written when it is mapped.
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("item_id") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "item_id"
@@ -909,9 +908,9 @@ Partial Public Class frm_DataMigrationCore3
             End If
 
             ' The unit is resolved per item with the fixed name "Each" and the constant arguments
-            ' shown, so it never comes from the sheet. The one unit_Id produced here goes into
-            ' every mapped unit column below.
-            Dim unit_Id As Long = Insert_Into_Units(Item_Id, "Each", 1, CurrencyVoucherType_Id, 0, 0, 0, 0, 1, 0, 1, 0, 0, 0, 1)
+            ' shown, so it never comes from the sheet (a line without an item has unit 0). The one
+            ' unit_Id produced here goes into every mapped unit column below.
+            Dim unit_Id As Long = If(ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("item_id") <> 999, Insert_Into_Units(Item_Id, "Each", 1, CurrencyVoucherType_Id, 0, 0, 0, 0, 1, 0, 1, 0, 0, 0, 1), 0)
             If ColumnVtypeItemD_Ds.Tables(0).Rows(0).Item("unit_id") <> 999 Then
                 ReDim Preserve Col(1, Col_count)
                 Col(0, Col_count) = "unit_id"
