@@ -344,15 +344,21 @@ Partial Public Class Frm_SaleReceipt
         Dim da As MySqlDataAdapter = New MySqlDataAdapter
         da.SelectCommand = cmd2
         da.Fill(ds, "customer_type")
-        ' The four buttons read rows 0 to 3 in id order, so this setup expects at least four
-        ' postable statuses.
+        ' The four buttons read rows 0 to 3 in id order; a button with no row (fewer than four
+        ' postable statuses) keeps its designer caption.
         If ds.Tables(0).Rows.Count > 0 Then
             Rb_ClearingStatus1.Text = ds.Tables(0).Rows(0)("customertype_name")
             Rb_ClearingStatus1.Tag = ds.Tables(0).Rows(0)("customertype_id")
+        End If
+        If ds.Tables(0).Rows.Count > 1 Then
             Rb_ClearingStatus2.Text = ds.Tables(0).Rows(1)("customertype_name")
             Rb_ClearingStatus2.Tag = ds.Tables(0).Rows(1)("customertype_id")
+        End If
+        If ds.Tables(0).Rows.Count > 2 Then
             Rb_ClearingStatus3.Text = ds.Tables(0).Rows(2)("customertype_name")
             Rb_ClearingStatus3.Tag = ds.Tables(0).Rows(2)("customertype_id")
+        End If
+        If ds.Tables(0).Rows.Count > 3 Then
             Rb_ClearingStatus4.Text = ds.Tables(0).Rows(3)("customertype_name")
             Rb_ClearingStatus4.Tag = ds.Tables(0).Rows(3)("customertype_id")
         End If

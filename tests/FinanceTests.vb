@@ -935,6 +935,32 @@ Public Class FinanceTests
                    "delete from coa where coa_id in (select customer_coaid from customers where customer_name='Screen Party'); delete from customers where customer_name='Screen Party'")
         End Try
     End Sub
+    ' "Void / Cancelled" deleted from the cheque statuses in their list.
+    Public Shared Sub DeleteVoidStatusScenario()
+        Dim F As Global.DORNEMEX.Frm_CustomerTypes = Screen(Of Global.DORNEMEX.Frm_CustomerTypes)()
+        App.mdiMain.Activate() : F.Activate() : Pump() : F.Tvw_COA.Select() : Pump()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Cast(Of TreeNode).SelectMany(Function(N) N.Nodes.Cast(Of TreeNode)).First(Function(N) N.Text = "Void / Cancelled")
+        F.Tb_Delete.PerformClick() : Pump()
+    End Sub
+
+    Public Shared Sub SaleReceiptStatusesScenario()
+        Dim F As Global.DORNEMEX.Frm_SaleReceipt = Screen(Of Global.DORNEMEX.Frm_SaleReceipt)()
+        Console.WriteLine("STATUSES: " & String.Join(",", {F.Rb_ClearingStatus1, F.Rb_ClearingStatus2, F.Rb_ClearingStatus3}.Select(Function(R) R.Text & "/" & R.Tag)))
+    End Sub
+
+    <Fact>
+    Public Sub SaleReceiptOpensWithThreeChequeStatuses()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Cheque Statuses", "call", "FinanceTests.DeleteVoidStatusScenario", "open", "Sale Receipts", "call", "FinanceTests.SaleReceiptStatusesScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.DoesNotContain("MSG: There is no row", Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from customer_type where customertype_id=3934")))
+            Assert.Contains("STATUSES: Not Yet Cleared/3931,Issued to Another Account/3932,Cleared/3933" & vbLf, Output.Replace(vbCrLf, vbLf))
+        Finally
+            Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name, defa, fiscalyear_id, company_id, owner_Id, ispostable, head_coaid) " &
+                   "select 3934, 393, 4, 'VOID', 'Void / Cancelled', 0, 1, 1, 1, 1, head_coaid from customer_type where customertype_id=3931 and not exists (select 1 from customer_type where customertype_id=3934)")
+        End Try
+    End Sub
     Private Shared Sub MakeSubscribables()
         MakeParties()
         Dim Id As Long = KeptId("subscribables", "subscribable_id", "subscribable_name='Internet 10MB' and VoucherType_Id=309")
