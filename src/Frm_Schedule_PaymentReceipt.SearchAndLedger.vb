@@ -169,7 +169,7 @@ Partial Public Class Frm_Schedule_PaymentReceipt
         End If
 
 
-        Dim SqlCommand1 As String = "SELECT scheduled_trans_m.SchTransM_Id, scheduled_trans_m.Display_Id as Id, customers.customer_name as 'Party Name', vouchertype.vouchertype_name as 'Entry Type', scheduled_trans_m.Entry_Name as 'Entry Detail' FROM (scheduled_trans_m INNER JOIN vouchertype ON (scheduled_trans_m.Entry_VoucherTypeId = vouchertype.vouchertype_id)) INNER JOIN customers ON (scheduled_trans_m.Party_Id = customers.customer_id)"
+        Dim SqlCommand1 As String = "SELECT scheduled_trans_m.SchTransM_Id, scheduled_trans_m.Display_Id as Id, customers.customer_name as 'Party Name', vouchertype.vouchertype_name as 'Entry Type', scheduled_trans_m.Entry_Name as 'Entry Detail', (SELECT ifnull(sum(if(Amount>0,Amount,0)),0) FROM scheduled_trans_d WHERE scheduled_trans_d.SchTransM_Id=scheduled_trans_m.SchTransM_Id) as Debit, (SELECT ifnull(sum(if(Amount<0,-Amount,0)),0) FROM scheduled_trans_d WHERE scheduled_trans_d.SchTransM_Id=scheduled_trans_m.SchTransM_Id) as Credit FROM (scheduled_trans_m INNER JOIN vouchertype ON (scheduled_trans_m.Entry_VoucherTypeId = vouchertype.vouchertype_id)) INNER JOIN customers ON (scheduled_trans_m.Party_Id = customers.customer_id)"
 
 
         Dim Wherepart As String = ""

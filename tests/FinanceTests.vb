@@ -669,6 +669,9 @@ Public Class FinanceTests
         F.Tb_find.PerformClick() : Pump()
         Press(F.Cmd_ShowResults)
         Console.WriteLine("RESULTS: " & F.Grd_Results.Rows.Count)
+        ' The saved schedule ticked in the list: its instalments count in the selected totals.
+        Dim Saved As Integer = F.Grd_Results.Rows.Cast(Of DataGridViewRow).OrderBy(Function(R) CLng(R.Cells("SchTransM_Id").Value)).Last.Index
+        Console.WriteLine("TICKED: " & TradeSchemeTests.ClickTick(F.Grd_Results, Saved) & " " & F.Tb_StatusSelectedDebits.Text & " " & F.Tb_StatusSelectedCredits.Text)
         F.Tb_Print.PerformClick() : Pump()
         Console.WriteLine("PRINTED: " & Global.DORNEMEX.My.MyProject.Forms.Frm_PrintPreview.rpt_Viewer.ReportSource.GetType.Name)
     End Sub
@@ -687,6 +690,7 @@ Public Class FinanceTests
         Dim Id As Object = Scalar("select max(SchTransM_Id) from scheduled_trans_m")
         Assert.Equal(3L, CLng(Scalar("select count(*) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
         Assert.Equal(3000D, CDec(Scalar("select sum(Amount) from scheduled_trans_d where SchTransM_Id=@p0", Id)))
+        Assert.Contains("TICKED: True " & Global.DORNEMEX.Common.MyConvertToCurrency(3000D) & " " & Global.DORNEMEX.Common.MyConvertToCurrency(0D), Output)
         Assert.Contains("PRINTED: Dsr_VoucherDrCr", Output)
     End Sub
 
