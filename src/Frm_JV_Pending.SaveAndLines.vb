@@ -37,6 +37,7 @@ Partial Public Class Frm_JV_Pending
                                     ")")
 
                 Next
+                ds_JV.Reset()
                 da_JV.SelectCommand = sqlCmd_JV
                 da_JV.Fill(ds_JV, "vouchers_m_pending")
                 RowPosition = ds_JV.Tables(0).Rows.Count - 1

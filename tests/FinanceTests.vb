@@ -119,6 +119,33 @@ Public Class FinanceTests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("SHOWN: O'Brien" & vbLf, Output.Replace(vbCrLf, vbLf))
     End Sub
+    ' Two registers added in turn (each saved as it is added), then browsed from the first to the last.
+    Public Shared Sub PendingChequeBrowseScenario()
+        Dim F As Global.DORNEMEX.Frm_JV_Pending = Screen(Of Global.DORNEMEX.Frm_JV_Pending)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Move_First.PerformClick() : Pump()
+        Dim Browsed As Integer = 1
+        F.Move_Next.PerformClick() : Pump(0.1)
+        While Not Messages.Contains("Records finished") AndAlso Browsed < 100
+            Browsed += 1
+            F.Move_Next.PerformClick() : Pump(0.1)
+        End While
+        Console.WriteLine("BROWSED: " & Browsed)
+    End Sub
+
+    <Fact>
+    Public Sub PendingChequeRegistersAddedInTurnAreEachBrowsedOnce()
+        Dim Before As Long = CLng(Scalar("select ifnull(max(voucher_id),0) from vouchers_m_pending"))
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Post-dated Cheques", "call", "FinanceTests.PendingChequeBrowseScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Equal(Before + 2, CLng(Scalar("select max(voucher_id) from vouchers_m_pending")))
+            Assert.Contains("BROWSED: " & CLng(Scalar("select count(*) from vouchers_m_pending where vouchertype_id=303 and fiscalyear_id=1 and companies_id=1")) & vbLf, Output.Replace(vbCrLf, vbLf))
+        Finally
+            Scalar("delete from vouchers_m_pending where voucher_id>@p0", Before)
+        End Try
+    End Sub
     ' The open dialog of the given class, once it shows.
     Private Shared Function Dialog(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible)
