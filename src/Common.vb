@@ -159,7 +159,9 @@ Partial Module Common
             MyKey.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
+            blnMySQLDSNCreated = False
         End Try
+        Return blnMySQLDSNCreated
     End Function
 
     Public Function checkMySQLDriver(ByRef DriverODBC As String) As Boolean
