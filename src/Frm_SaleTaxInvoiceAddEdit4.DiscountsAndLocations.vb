@@ -49,7 +49,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
     ''' <summary>
     ''' This handler is guarded on the rate, not the quantity. The discount value is the per-piece
     ''' amount times the quantity, and the percent is measured against the line total after the
-    ''' trade offer. For example, 2.5 × 4 = 10, and 10 against 200 is 5%.
+    ''' trade offer (0 while that total is 0). For example, 2.5 × 4 = 10, and 10 against 200 is 5%.
     ''' </summary>
     Private Sub Txt_DiscPerPc_LostFocus(sender As Object, e As EventArgs) Handles Txt_DiscPerPc.LostFocus
 
@@ -58,8 +58,12 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
             Txt_DiscValue.Text = 0
         Else
 
-            Txt_DiscValue.Text = MyConvertToDecimal(Txt_DiscPerPc.Text) * Txt_Qty.Text
-            Txt_DiscPercent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_DiscValue.Text) / MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text)) * 100)
+            Txt_DiscValue.Text = MyConvertToDecimal(Txt_DiscPerPc.Text) * MyConvertToDecimal(Txt_Qty.Text)
+            If MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text) = 0 Then
+                Txt_DiscPercent.Text = 0
+            Else
+                Txt_DiscPercent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_DiscValue.Text) / MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text)) * 100)
+            End If
 
             calc_TaxValue()
             calc_Tax2Value()
@@ -130,8 +134,12 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
             Txt_Disc2Percent.Text = 0
             Txt_Disc2Value.Text = 0
         Else
-            Txt_Disc2Value.Text = MyConvertToDecimal(Txt_Disc2OnRate.Text) * Txt_Qty.Text
-            Txt_Disc2Percent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_Disc2Value.Text) / MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text)) * 100)
+            Txt_Disc2Value.Text = MyConvertToDecimal(Txt_Disc2OnRate.Text) * MyConvertToDecimal(Txt_Qty.Text)
+            If MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text) = 0 Then
+                Txt_Disc2Percent.Text = 0
+            Else
+                Txt_Disc2Percent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_Disc2Value.Text) / MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text)) * 100)
+            End If
 
             calc_TaxValue()
             calc_Tax2Value()

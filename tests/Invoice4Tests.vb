@@ -1631,4 +1631,30 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("PICKED: Inv4 Widget 0", Output)
     End Sub
+
+    ' A line of Widget whose quantity is still empty, given a discount per piece (first and second).
+    Public Shared Sub DiscountPerPieceWithoutQty()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                      PickFrom(D.SlcMultiCombo_Item, "Widget")
+                      D.Txt_Qty.Text = "" : Leave(D.Txt_Qty)
+                      D.Txt_DiscPerPc.Text = "5" : Leave(D.Txt_DiscPerPc)
+                      D.Txt_Disc2OnRate.Text = "5" : Leave(D.Txt_Disc2OnRate)
+                      Console.WriteLine("DISC: " & D.Txt_Rate.Text & " " & D.Txt_DiscValue.Text & "/" & D.Txt_DiscPercent.Text & " " & D.Txt_Disc2Value.Text & "/" & D.Txt_Disc2Percent.Text)
+                      D.Close()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub DiscountPerPieceOnALineWithoutQuantityLeavesNoError()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.DiscountPerPieceWithoutQty", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("DISC: 120 0/0 0/0", Output)
+    End Sub
 End Class
