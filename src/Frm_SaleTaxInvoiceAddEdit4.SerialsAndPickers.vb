@@ -11,11 +11,11 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
         End If
         Dim dt As New DataTable
         Dim da As New MySqlDataAdapter
-        ' Delivered weight is the sum of qty * unit_equalto * unit weight over this contract's
-        ' invoice lines, and balance is Contracted_Weight minus that. For example, qty 10,
+        ' Delivered weight is the sum of qty * unit_equalto * weight of the line's unit over this
+        ' contract's invoice lines, and balance is Contracted_Weight minus that. For example, qty 10,
         ' unit_equalto 12 and weight 0.5 deliver 60, so a contract of 100 shows 40. With no lines,
         ' ifnull makes delivered 0.
-        Dim cmd As New MySqlCommand("select `Id`,`Contract Detail`,format(`Delivered Wt.`,2) as `Delivered Wt.`,format((Contracted_Weight-`Delivered Wt.`),2) as '" & "Balance Wt.' from (SELECT contract_id as 'Id', concat('# ',Display_Id,' Dt: '," & " DATE_FORMAT(dated,'%d %b %Y'),' Wt: ',Contracted_Weight,' @ ', format(Contracted_Rate,0)) as 'Contract Detail'  " & " ,(select  ifnull(sum(saletax_d.qty * saletax_d.unit_equalto * items_unit.weight), 0)  from saletax_d inner JOIN items_unit  ON (saletax_d.item_id = items_unit.item_id) " & " where saletax_d.Contract_Id = contract.contract_id ) as 'Delivered Wt.' " & " ,Contracted_Weight FROM contract WHERE company_id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & SourceForm.Contract_VouchertypeId & " and party_id=" & Common.MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId) & " order by dated) as Table_1", Common.conn)
+        Dim cmd As New MySqlCommand("select `Id`,`Contract Detail`,format(`Delivered Wt.`,2) as `Delivered Wt.`,format((Contracted_Weight-`Delivered Wt.`),2) as '" & "Balance Wt.' from (SELECT contract_id as 'Id', concat('# ',Display_Id,' Dt: '," & " DATE_FORMAT(dated,'%d %b %Y'),' Wt: ',Contracted_Weight,' @ ', format(Contracted_Rate,0)) as 'Contract Detail'  " & " ,(select  ifnull(sum(saletax_d.qty * saletax_d.unit_equalto * items_unit.weight), 0)  from saletax_d inner JOIN items_unit  ON (saletax_d.item_id = items_unit.item_id and saletax_d.unit_id = items_unit.itemunit_id) " & " where saletax_d.Contract_Id = contract.contract_id ) as 'Delivered Wt.' " & " ,Contracted_Weight FROM contract WHERE company_id=" & SourceForm.Cmb_Company.SelectedValue & " and fiscalyear_id=" & SourceForm.Cmb_FiscalYear.SelectedValue & " and vouchertype_id=" & SourceForm.Contract_VouchertypeId & " and party_id=" & Common.MyConvertToDecimal(SourceForm.SlcMultiCombo_Customer.MyId) & " order by dated) as Table_1", Common.conn)
         da.SelectCommand = cmd
         da.Fill(dt)
         SlcMultiCombo_Contract.Table = dt

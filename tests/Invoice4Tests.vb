@@ -1657,4 +1657,52 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("DISC: 120 0/0 0/0", Output)
     End Sub
+
+    ' A purchase contract of 100 for Beta Mills, made in its screen.
+    Public Shared Sub ContractForBeta()
+        Dim F As Frm_PurchaseContract = Screen(Of Frm_PurchaseContract)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.SlcMultiCombo_Party.MyId = Scalar("select customer_id from customers where customer_name='Inv4 Beta Mills'") : F.SlcMultiCombo_Party.MyText = "Inv4 Beta Mills"
+        F.Txt_Wt.Text = "100" : F.Txt_Rate.Text = "50"
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' 2 Pcs of Widget bought against Beta's contract; then the contract list of the next line.
+    Public Shared Sub PurchaseAgainstContract()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Beta")
+        For Each Last As Boolean In {False, True}
+            WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                      Sub()
+                          Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                          PickFrom(D.SlcMultiCombo_Item, "Widget")
+                          PickFrom(D.SlcMultiCombo_Contract, "")
+                          If Last Then
+                              Console.WriteLine("CONTRACT: " & String.Join(",", D.SlcMultiCombo_Contract.Table.Rows.Cast(Of DataRow).Select(Function(R) R("Delivered Wt.") & "/" & R("Balance Wt."))))
+                              D.Close()
+                          Else
+                              D.Txt_Qty.Text = "2" : Leave(D.Txt_Qty)
+                              D.Cmd_Save.PerformClick()
+                          End If
+                      End Sub)
+            F.Tb_AddD.PerformClick() : Pump()
+            If Not Last Then F.Tb_Save.PerformClick() : Pump() : F.Tb_Add.PerformClick() : Pump() : PickFrom(F.SlcMultiCombo_Customer, "Beta")
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ContractDeliveredWeightCountsEachLineOnceWhateverTheItemsUnits()
+        MakeData()
+        Scalar("update items_unit set weight=0.5 where itemunit_id=@p0", WidgetPcs) : Scalar("update items_unit set weight=6 where itemunit_id=@p0", WidgetBox)
+        Scalar("update vouchertype_trans set Contract_VouchertypeId=507 where vouchertype_id=201")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Purchase Contracts", "call", "Invoice4Tests.ContractForBeta", "open", "Purchase Invoice", "call", "Invoice4Tests.PurchaseAgainstContract", "quit")
+        Finally
+            Scalar("update vouchertype_trans set Contract_VouchertypeId=0 where vouchertype_id=201")
+            Scalar("delete from contract where party_id=@p0", Beta)
+        End Try
+        Assert.Contains("CONTRACT: 1.00/99.00", Output)
+    End Sub
 End Class
