@@ -150,6 +150,8 @@ Partial Public Class Frm_SaleTaxInvoice4
     Private Sub SlcMultiCombo_Item_Dropdown() Handles SlcMultiCombo_ItemFind.Dropdown, SlcMultiCombo1.Dropdown
 
         If Not IsNumeric(Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Cmb_Company.SelectedValue) Then Exit Sub
+        ' The event names no sender: the combo being typed in is the one dropped down.
+        Dim Cmb As slcMultiCombo.slcMultiCombo = IIf(SlcMultiCombo1.ContainsFocus, SlcMultiCombo1, SlcMultiCombo_ItemFind)
 
         Dim cmd1 As New MySql.Data.MySqlClient.MySqlCommand
 
@@ -191,13 +193,13 @@ Partial Public Class Frm_SaleTaxInvoice4
             cmd1 = New MySql.Data.MySqlClient.MySqlCommand(strx, conn)
 
         End If
-        cmd1.Parameters.AddWithValue("@ItemName", "%" & Replace(SlcMultiCombo_ItemFind.MyText, "'", "") & "%")
+        cmd1.Parameters.AddWithValue("@ItemName", "%" & Replace(Cmb.MyText, "'", "") & "%")
         Dim dttItem As New DataTable
         Dim dtaItem As New MySql.Data.MySqlClient.MySqlDataAdapter
         dtaItem.SelectCommand = cmd1
         Dim rowsAffectedItem As Int32 = dtaItem.Fill(dttItem)
-        SlcMultiCombo_ItemFind.Table = dttItem
-        SlcMultiCombo_ItemFind.DisplayMember = "id"
+        Cmb.Table = dttItem
+        Cmb.DisplayMember = "id"
 
         Dim ColumnsToDisplay(-1) As String
         Dim n As Integer = 0
@@ -226,7 +228,7 @@ Partial Public Class Frm_SaleTaxInvoice4
         ColumnsToDisplay(n) = "Local Id"
         n = n + 1
 
-        SlcMultiCombo_ItemFind.ColumnsToDisplay = ColumnsToDisplay
+        Cmb.ColumnsToDisplay = ColumnsToDisplay
 
     End Sub
 
