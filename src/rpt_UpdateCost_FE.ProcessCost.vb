@@ -20,7 +20,7 @@ Partial Public Class rpt_UpdateCost_FE
         If IsDBNull(TRDataSet.Tables(0).Rows(0)("MinDate")) Then TRDataSet.Tables(0).Rows(0)("MinDate") = #1/1/1901# : TRDataSet.Tables(0).Rows(0)("MaxDate") = #1/1/1901#
 
         Dim firsttime As Boolean = True
-        Dim FromDate As Date = Format(GetFirstDayOfMonth(TRDataSet.Tables(0).Rows(0)("MinDate")), "MM/dd/yyyy")
+        Dim FromDate As Date = GetFirstDayOfMonth(TRDataSet.Tables(0).Rows(0)("MinDate")).Date
         Dim ToDate As Date
 
 STARTOVER:
@@ -93,7 +93,7 @@ STARTOVER:
             ' The day is added before taking the month start, so a MinDate on the last day of a
             ' month starts this pass in the next month. 31 Mar gives 1 Apr, while 15 Mar still
             ' gives 1 Mar.
-            Dim FromDate As Date = Format(GetFirstDayOfMonth(DateAdd(DateInterval.Day, 1, TRDataSet.Tables(0).Rows(0)("MinDate"))), "MM/dd/yyyy")
+            Dim FromDate As Date = GetFirstDayOfMonth(DateAdd(DateInterval.Day, 1, TRDataSet.Tables(0).Rows(0)("MinDate"))).Date
             Dim ToDate As Date
 
 STARTOVER:
@@ -155,7 +155,7 @@ STARTOVER:
         ' A company without invoices has no dates: its pass starts and ends at 1901-01-01.
         If IsDBNull(TRDataSet.Tables(0).Rows(0)("MinDate")) Then TRDataSet.Tables(0).Rows(0)("MinDate") = #1/1/1901# : TRDataSet.Tables(0).Rows(0)("MaxDate") = #1/1/1901#
 
-        Dim FromDate As Date = Format(GetFirstDayOfMonth(TRDataSet.Tables(0).Rows(0)("MinDate")), "MM/dd/yyyy")
+        Dim FromDate As Date = GetFirstDayOfMonth(TRDataSet.Tables(0).Rows(0)("MinDate")).Date
         Dim ToDate As Date
 
 STARTOVER:

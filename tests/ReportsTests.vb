@@ -769,6 +769,42 @@ Public Class ReportsTests
         Assert.Contains("MSG: Update Plastic Process Cost - Finished", Output)
     End Sub
 
+    ' A purchase of 15 April 2026 through the purchase invoice screen.
+    Public Shared Sub AprilPurchase()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Dt_SaleTax.Value = #4/15/2026#
+        Invoice4Tests.PickFrom(F.SlcMultiCombo_Customer, "Ledger Supplier")
+        Invoice4Tests.AddLine(F, "Ledger Item", "10")
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    ' The tin process costed on a machine whose dates are written day first.
+    Public Shared Sub TinProcessOnADayFirstMachine()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Costing(Screen(Of rpt_UpdateCost_FE)().Cmd_UpdateTinProcessCost)
+        PrintRows("select concat('tin month ', date_format(from_date, '%Y-%m-%d')) from tmp_processbalances where processtype_id=2 order by from_date")
+    End Sub
+
+    <Fact>
+    Public Sub ProcessCostsStartAtTheFirstVouchersMonthOnADayFirstMachine()
+        FinanceTests.RemoveLedgerData()
+        ' Purchases count as the month-end process stock: a user's choice in the report's Setup tab.
+        Scalar("update vouchertype_reversestock set ClosingBalType_VoucherTypeId=201 where vouchertype_id=415")
+        Dim Output As String
+        Try
+            Output = RunAsAdmin("open", "Suppliers", "call", "FinanceTests.NewSupplier", "open", "Items (invoices)", "call", "FinanceTests.NewItem",
+                                "open", "Purchase Invoice", "call", "ReportsTests.AprilPurchase", "open", "Process Costing", "call", "ReportsTests.TinProcessOnADayFirstMachine", "quit")
+        Finally
+            Scalar("update vouchertype_reversestock set ClosingBalType_VoucherTypeId=0 where vouchertype_id=415")
+            FinanceTests.RemoveLedgerData()
+        End Try
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Update Tin Process Cost - Finished", Output)
+        Assert.Contains("ROW: tin month 2026-04-01", Output)
+        Assert.DoesNotContain("ROW: tin month 2026-01", Output)
+    End Sub
+
     Public Shared Sub SequenceCosting()
         Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
         Costing(F.Cmd_UpdateAverageCosting)
