@@ -183,7 +183,7 @@ IIf(Cmb_VoucherType.Text = "", "", " and log_updatecosting.Vouchertype_Id=" & Cm
         ' Example at 14:37: first click sets 02:00 PM today, next click sets midnight today.
         Select Case ToggleDtFrom
             Case 1
-                Me.Dt_From.Value = Format(Now, "MM/dd/yyyy hh:00:00 tt")
+                Me.Dt_From.Value = Today.AddHours(Now.Hour)
                 ToggleDtFrom = 2
             Case 2
                 Me.Dt_From.Value = Today

@@ -1440,6 +1440,21 @@ Public Class FinanceTests
         Assert.Contains("OPENED: Logged receipt", Output)
         Assert.Contains("CASE 2 ROWS: 0", Output)
     End Sub
+
+    ' On a machine whose dates are written day first, the From Date label sets this hour of today.
+    Public Shared Sub CostingLogHourOnADayFirstMachine()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Dim F As Global.DORNEMEX.Frm_LogUpdateCosting = Screen(Of Global.DORNEMEX.Frm_LogUpdateCosting)()
+        Press(F.Lbl_Tag)
+        Console.WriteLine("FROM THIS HOUR: " & (F.Dt_From.Value = Today.AddHours(Now.Hour)))
+    End Sub
+
+    <Fact>
+    Public Sub CostingLogFromDateLabelSetsThisHourOnADayFirstMachine()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Costing Log", "call", "FinanceTests.CostingLogHourOnADayFirstMachine", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("FROM THIS HOUR: True", Output)
+    End Sub
     ' --- Frm_Subscribables ---
     Public Shared Sub SubscribablesScenario()
         Dim F As Global.DORNEMEX.Frm_Subscribables = Screen(Of Global.DORNEMEX.Frm_Subscribables)()
