@@ -1167,7 +1167,11 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' Written before Calc_Amount for the same reason as the first discount.
             .Rows(SelectedRowIndex).Cells("Disc2.%").Value = Tb_TxtItemsDisc2Percent.Text
             Calc_Amount()
-            .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = Common.MyConvertToCurrency_X(.Rows(SelectedRowIndex).Cells("Amount").Value / .Rows(SelectedRowIndex).Cells("Total Pcs").Value, Decimals)
+            If MyConvertToDecimal(.Rows(SelectedRowIndex).Cells("Total Pcs").Value) = 0 Then
+                .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = 0
+            Else
+                .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = Common.MyConvertToCurrency_X(.Rows(SelectedRowIndex).Cells("Amount").Value / .Rows(SelectedRowIndex).Cells("Total Pcs").Value, Decimals)
+            End If
             Select Case AddorEdit
                 Case "Add"
                     If .Rows(SelectedRowIndex).Cells("Edit_Status").Value = Detail_EditStatus.Edited Then
@@ -1215,7 +1219,11 @@ Partial Public Class Frm_SaleTaxInvoice4
             Calc_Amount()
             ' Rate/Pc is derived after Calc_Amount, from the new Amount. For example, Amount 1200
             ' over 48 Total Pcs gives 25, rounded to Decimals.
-            .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = Common.MyConvertToCurrency_X(.Rows(SelectedRowIndex).Cells("Amount").Value / .Rows(SelectedRowIndex).Cells("Total Pcs").Value, Decimals)
+            If MyConvertToDecimal(.Rows(SelectedRowIndex).Cells("Total Pcs").Value) = 0 Then
+                .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = 0
+            Else
+                .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = Common.MyConvertToCurrency_X(.Rows(SelectedRowIndex).Cells("Amount").Value / .Rows(SelectedRowIndex).Cells("Total Pcs").Value, Decimals)
+            End If
             ' In Add mode, an Edited row is marked Inserted. In Edit mode, an Original row becomes
             ' Edited. Any other status is left as it is.
             Select Case AddorEdit
@@ -1260,7 +1268,11 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' tax has.
             .Rows(SelectedRowIndex).Cells(Tax_Caption & " %").Value = Tb_TxtItemsTaxPercent.Text
             Calc_Amount()
-            .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = Common.MyConvertToCurrency_X(.Rows(SelectedRowIndex).Cells("Amount").Value / .Rows(SelectedRowIndex).Cells("Total Pcs").Value, Decimals)
+            If MyConvertToDecimal(.Rows(SelectedRowIndex).Cells("Total Pcs").Value) = 0 Then
+                .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = 0
+            Else
+                .Rows(SelectedRowIndex).Cells("Rate/Pc").Value = Common.MyConvertToCurrency_X(.Rows(SelectedRowIndex).Cells("Amount").Value / .Rows(SelectedRowIndex).Cells("Total Pcs").Value, Decimals)
+            End If
             Select Case AddorEdit
                 Case "Add"
                     If .Rows(SelectedRowIndex).Cells("Edit_Status").Value = Detail_EditStatus.Edited Then

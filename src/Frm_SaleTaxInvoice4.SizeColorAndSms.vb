@@ -373,8 +373,12 @@ Partial Public Class Frm_SaleTaxInvoice4
             ' before Calc_Amount and the Rate/Pc division below.
             .Rows(ic).Cells("Total Pcs").Value = MyConvertToCurrency(CDec(.Rows(ic).Cells(Qty_Caption).Value * UnitQtyEqualTo))
             Calc_Amount()
-            ' Rate/Pc = Amount / Total Pcs, rounded to Decimals places; 720 / 36 gives 20.
-            .Rows(ic).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(ic).Cells("Amount").Value / .Rows(ic).Cells("Total Pcs").Value, Decimals)
+            ' Rate/Pc = Amount / Total Pcs, rounded to Decimals places; 720 / 36 gives 20, no pieces give 0.
+            If MyConvertToDecimal(.Rows(ic).Cells("Total Pcs").Value) = 0 Then
+                .Rows(ic).Cells("Rate/Pc").Value = 0
+            Else
+                .Rows(ic).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(ic).Cells("Amount").Value / .Rows(ic).Cells("Total Pcs").Value, Decimals)
+            End If
 
             ' In Add mode an Edited row becomes Inserted, because it has never been saved. In Edit
             ' mode an Original row becomes Edited. Inserted rows keep their status in both modes.
@@ -417,7 +421,11 @@ Partial Public Class Frm_SaleTaxInvoice4
             .Rows(ic).Cells("Rate Unit" & vbNewLine & "(C)").Value = Cmb_UnitRate.Text
 
             Calc_Amount()
-            .Rows(ic).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(ic).Cells("Amount").Value / .Rows(ic).Cells("Total Pcs").Value, Decimals)
+            If MyConvertToDecimal(.Rows(ic).Cells("Total Pcs").Value) = 0 Then
+                .Rows(ic).Cells("Rate/Pc").Value = 0
+            Else
+                .Rows(ic).Cells("Rate/Pc").Value = MyConvertToCurrency_X(.Rows(ic).Cells("Amount").Value / .Rows(ic).Cells("Total Pcs").Value, Decimals)
+            End If
 
         End With
         ' Hands on to the rate box's LostFocus handler after the new rate unit is stored in the

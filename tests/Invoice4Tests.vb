@@ -1632,6 +1632,31 @@ Public Class Invoice4Tests
         Assert.Contains("PICKED: Inv4 Widget 0", Output)
     End Sub
 
+    ' A line of Widget picked in the strip and given a quantity of 0 there; then the strip's unit,
+    ' discount and tax boxes are left.
+    Public Shared Sub LeaveStripBoxesWithZeroQty()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        PickFrom(F.SlcMultiCombo_ItemAddbyBarcode, "Widget")
+        F.Tb_TxtItemsQtyC.Text = "0"
+        Leave(F.Tb_TxtItemsQtyC)
+        For Each Box As Control In New Control() {F.Cmb_Units, F.Cmb_UnitRate, F.Tb_TxtItemsDiscPercent, F.Tb_TxtItemsDisc2Percent, F.Tb_TxtItemsTaxPercent}
+            Leave(Box)
+            Console.WriteLine("LEFT " & Box.Name & " " & Box.Visible & ": " & CStr(F.Grd_SaleTax.Rows(0).Cells("Total Pcs").Value) & " " & CStr(F.Grd_SaleTax.Rows(0).Cells("Rate/Pc").Value))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub LeavingTheStripBoxesOfALineOfNoPiecesGivesItNoRatePerPiece()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.LeaveStripBoxesWithZeroQty", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("LEFT Cmb_Units True: 0 0" & vbLf, Output)
+        Assert.Contains("LEFT Tb_TxtItemsTaxPercent True: 0 0" & vbLf, Output)
+    End Sub
+
     ' A line of Widget whose quantity is still empty, given a discount per piece (first and second).
     Public Shared Sub DiscountPerPieceWithoutQty()
         Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
