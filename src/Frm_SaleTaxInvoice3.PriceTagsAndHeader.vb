@@ -258,6 +258,8 @@ Partial Public Class Frm_SaleTaxInvoice3
         If Not IsNumeric(Me.Cmb_FiscalYear.SelectedValue) Or Not IsNumeric(Me.Cmb_Company.SelectedValue) Then
             Exit Sub
         End If
+        ' The event names no sender: the combo being typed in is the one dropped down.
+        Dim Cmb As slcMultiCombo.slcMultiCombo = IIf(Me.SlcMultiCombo1.ContainsFocus, Me.SlcMultiCombo1, Me.SlcMultiCombo_ItemFind)
         Dim Cmd As New MySqlCommand, Str_sql As Object
         Select Case PostableItem_Visible
             Case 1
@@ -278,13 +280,13 @@ Partial Public Class Frm_SaleTaxInvoice3
                 Cmd = New MySqlCommand(Str_sql, conn)
 
         End Select
-        Cmd.Parameters.AddWithValue("@item_name", "%" & Replace(Me.SlcMultiCombo_ItemFind.MyText, "'", "") & "%")
+        Cmd.Parameters.AddWithValue("@item_name", "%" & Replace(Cmb.MyText, "'", "") & "%")
         Dim ds As New DataTable
         Dim Da As New MySqlDataAdapter
         Da.SelectCommand = Cmd
         Da.Fill(ds)
-        Me.SlcMultiCombo_ItemFind.Table = ds
-        Me.SlcMultiCombo_ItemFind.DisplayMember = "id"
+        Cmb.Table = ds
+        Cmb.DisplayMember = "id"
 
         Dim ColsStr(-1) As String
         Dim i As Integer = 0
@@ -312,6 +314,6 @@ Partial Public Class Frm_SaleTaxInvoice3
         ColsStr(i) = "Local Id"
         i += 1
 
-        Me.SlcMultiCombo_ItemFind.ColumnsToDisplay = ColsStr
+        Cmb.ColumnsToDisplay = ColsStr
     End Sub
 End Class
