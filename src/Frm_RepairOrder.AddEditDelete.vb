@@ -260,6 +260,7 @@ Partial Public Class Frm_RepairOrder
                         request.Credentials = New NetworkCredential(My.Settings.RepairOrderFtp_User, My.Settings.RepairOrderFtp_Password)
                         request.Method = WebRequestMethods.Ftp.DeleteFile
                         Dim response As FtpWebResponse = request.GetResponse()
+                        response.Close()
                     Next
                     ExecuteQuery("delete from repairorder_pic where repairorder_id=" & Val(Txt_Id.Text))
                 End If
