@@ -37,6 +37,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                 Dim i As Integer = 0
                 Dim j As Integer = 0
                 Dim Qty As Decimal = 0
+                Dim KeepUnit As Boolean = False
                 ' Edits from the line controls always target the current grid row and take the
                 ' quantity from the quantity box.
                 If sender.name = "Tb_TxtItemsRateC" Or sender.name = "Tb_TxtItemsQtyC" Or sender.name = "Tb_TxtItemsTaxPercent" Or sender.name = "Tb_TxtItemsTaxValue" Or sender.name = "Tb_TxtItemsDiscValue" Or sender.name = "Tb_TxtItemsDiscPercent" Or sender.name = "Tb_TxtItemsDisc2Value" Or sender.name = "Tb_TxtItemsDisc2Percent" Or sender.name = "Tb_CmbTransType" Or sender.name = "Cmb_UnitRate" Or sender.name = "Cmb_Units" Then
@@ -69,6 +70,7 @@ Partial Public Class Frm_SaleTaxInvoice3
                                 ' so the recalculation below keeps them.
                                 Qty = .Rows(flag).Cells(Qty_Caption).Value
                                 ShowComboText(Cmb_Units, .Rows(flag).Cells("QtyUnit_id").Value)
+                                KeepUnit = True
 
                                 Tb_TxtItemsDiscPercent.Text = .Rows(flag).Cells("Disc.%").Value
                                 Tb_TxtItemsDiscValue.Text = .Rows(flag).Cells("Disc. Value").Value
@@ -200,13 +202,14 @@ Partial Public Class Frm_SaleTaxInvoice3
                 UnitRateEqualTo = detail.UnitRateEqualTo
                 .Rows(j).Cells(Qty_Caption).Value = Qty
                 '----------Sending Proper id of Qty Unit to Grid
-                .Rows(j).Cells("QtyUnit_id").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.SelectedValue, detail.Units_id)
-                .Rows(j).Cells(Qty_Caption & " Unit").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.Text, detail.Units_name)
+                .Rows(j).Cells("QtyUnit_id").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.SelectedValue, IIf(KeepUnit, .Rows(j).Cells("QtyUnit_id").Value, detail.Units_id))
+                .Rows(j).Cells(Qty_Caption & " Unit").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.Text, IIf(KeepUnit, .Rows(j).Cells(Qty_Caption & " Unit").Value, detail.Units_name))
                 '----------------
-                If sender.name = "Cmb_Units" Then
-                    ' The multiplier of the chosen quantity unit comes from the database. With no
-                    ' row returned, UnitQtyEqualTo keeps its previous value.
-                    Dim ds As DataSet = MyDataSet("select func_itemMultiplier(" & detail.item_id & "," & Cmb_Units.SelectedValue & ")", "items")
+                If sender.name = "Cmb_Units" Or KeepUnit Then
+                    ' The multiplier of the chosen (or, on a merged rescan, the kept) quantity unit
+                    ' comes from the database. With no row returned, UnitQtyEqualTo keeps its
+                    ' previous value.
+                    Dim ds As DataSet = MyDataSet("select func_itemMultiplier(" & detail.item_id & "," & .Rows(j).Cells("QtyUnit_id").Value & ")", "items")
                     If ds.Tables(0).Rows.Count > 0 Then
                         UnitQtyEqualTo = ds.Tables(0).Rows(0).Item(0)
                     End If
