@@ -131,13 +131,15 @@ Partial Public Class Frm_SaleTaxInvoice3
     ''' </summary>
     Private Sub Bw_SmsDornemexCloud_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles Bw_SmsDornemexCloud.DoWork
         Connect_Cloud()
-        If Len(Txt_CellNumber.Text) = 11 And Mid(Txt_CellNumber.Text, 1, 2) = "03" And IsNumeric(Txt_CellNumber.Text) = True Then
+        ' The worker runs off the UI thread, so the form's boxes are read through UiText.
+        Dim CellNumber As String = UiText(Txt_CellNumber), CustomerCellNo As String = UiText(Txt_CustomerCellNo)
+        If Len(CellNumber) = 11 And Mid(CellNumber, 1, 2) = "03" And IsNumeric(CellNumber) = True Then
             Select Case SmsToSend_Id
                 Case 1
                     Dim lh_name1 As String = Trim(lh_name)
-                    Dim Dis_id As String = Txt_DisplayId.Text
-                    Dim Amount As String = Txt_TotalAfterSpecialDiscount.Text
-                    Dim Date1 As String = Dt_SaleTax.Text
+                    Dim Dis_id As String = UiText(Txt_DisplayId)
+                    Dim Amount As String = UiText(Txt_TotalAfterSpecialDiscount)
+                    Dim Date1 As String = UiText(Dt_SaleTax)
                     'SmsCompanyName@@1_@@2_on_@@3_@@4
                     Dim Message As String = ""
                     Dim ds As DataSet
@@ -156,15 +158,15 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                     End If
                     Dim cmdAddClient As MySqlCommand = New MySqlCommand("insert into sms (number,message,owner_id,Create_DateTime)values (@number,@message," & CurrentUser_Id & ",now())", conn_Cloud)
-                    cmdAddClient.Parameters.AddWithValue("@number", Txt_CellNumber.Text)
+                    cmdAddClient.Parameters.AddWithValue("@number", CellNumber)
                     cmdAddClient.Parameters.AddWithValue("@message", Message)
                     cmdAddClient.ExecuteNonQuery()
 
                 Case 4 'StockIssuance -> SaleTaxInvoice 
                     Dim lh_name1 As String = Trim(lh_name)
-                    Dim Dis_id As String = Txt_DisplayId.Text
-                    Dim Amount As String = Txt_TotalAfterSpecialDiscount.Text
-                    Dim Date1 As String = Dt_SaleTax.Text
+                    Dim Dis_id As String = UiText(Txt_DisplayId)
+                    Dim Amount As String = UiText(Txt_TotalAfterSpecialDiscount)
+                    Dim Date1 As String = UiText(Dt_SaleTax)
                     'SmsCompanyName@@1_@@2_on_@@3_@@4
                     Dim Message As String = ""
                     Dim ds As DataSet
@@ -179,14 +181,14 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                     End If
                     Dim cmdAddClient As MySqlCommand = New MySqlCommand("insert into sms (number,message,owner_id,Create_DateTime)values (@number,@message," & CurrentUser_Id & ",now())", conn_Cloud)
-                    cmdAddClient.Parameters.AddWithValue("@number", Txt_CellNumber.Text)
+                    cmdAddClient.Parameters.AddWithValue("@number", CellNumber)
                     cmdAddClient.Parameters.AddWithValue("@message", Message)
                     cmdAddClient.ExecuteNonQuery()
                 Case 2
                     'SmsCompanyName@@1_@@2_on_@@3_@@4
-                    Dim Dis_id As String = Txt_DisplayId.Text
-                    Dim Date1 As String = Dt_SaleTax.Text
-                    Dim Company As Object = SlcMultiCombo_Customer.MyText
+                    Dim Dis_id As String = UiText(Txt_DisplayId)
+                    Dim Date1 As String = UiText(Dt_SaleTax)
+                    Dim Company As Object = Me.Invoke(New Func(Of String)(Function() SlcMultiCombo_Customer.MyText))
                     ' "Add" in AddorEdit_Preserved gives "New "; any other value gives the amended
                     ' label.
                     Dim AddorEditOperation As Object = IIf(AddorEdit_Preserved = "Add", "New ", "Ammended")
@@ -206,7 +208,7 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                     End If
                     Dim cmdAddClient As MySqlCommand = New MySqlCommand("insert into sms (number,message,owner_id,Create_DateTime)values (@number,@message," & CurrentUser_Id & ",now())", conn_Cloud)
-                    cmdAddClient.Parameters.AddWithValue("@number", Txt_CellNumber.Text)
+                    cmdAddClient.Parameters.AddWithValue("@number", CellNumber)
                     cmdAddClient.Parameters.AddWithValue("@message", Message)
                     cmdAddClient.ExecuteNonQuery()
 
@@ -215,13 +217,13 @@ Partial Public Class Frm_SaleTaxInvoice3
         End If
         ' Only template 4 goes to the customer. These replacements are not trimmed, unlike those
         ' for Txt_CellNumber.
-        If Len(Txt_CustomerCellNo.Text) = 11 And Mid(Txt_CustomerCellNo.Text, 1, 2) = "03" And IsNumeric(Txt_CustomerCellNo.Text) = True Then
+        If Len(CustomerCellNo) = 11 And Mid(CustomerCellNo, 1, 2) = "03" And IsNumeric(CustomerCellNo) = True Then
             Select Case SmsToSend_Id
                 Case 4
                     Dim lh_name1 As String = lh_name
-                    Dim Dis_id As String = Txt_DisplayId.Text
-                    Dim Amount As String = Txt_TotalAfterSpecialDiscount.Text
-                    Dim Date1 As String = Dt_SaleTax.Text
+                    Dim Dis_id As String = UiText(Txt_DisplayId)
+                    Dim Amount As String = UiText(Txt_TotalAfterSpecialDiscount)
+                    Dim Date1 As String = UiText(Dt_SaleTax)
                     Dim Message As String = ""
                     Dim ds As DataSet
                     ds = MyDataSet_Cloud("select * from sms_Strings where smsString_id=" & SmsToSend_Id, "sms_Strings")
@@ -235,7 +237,7 @@ Partial Public Class Frm_SaleTaxInvoice3
 
                     End If
                     Dim cmdAddClient As MySqlCommand = New MySqlCommand("insert into sms (number,message,owner_id,Create_DateTime)values (@number,@message," & CurrentUser_Id & ",now())", conn_Cloud)
-                    cmdAddClient.Parameters.AddWithValue("@number", Txt_CustomerCellNo.Text)
+                    cmdAddClient.Parameters.AddWithValue("@number", CustomerCellNo)
                     cmdAddClient.Parameters.AddWithValue("@message", Message)
                     cmdAddClient.ExecuteNonQuery()
             End Select
@@ -250,9 +252,9 @@ Partial Public Class Frm_SaleTaxInvoice3
         If Len(SmsAt_MobileNumber) = 11 And Mid(SmsAt_MobileNumber, 1, 2) = "03" And IsNumeric(SmsAt_MobileNumber) = True Then
             Select Case SmsToSend_Id
                 Case 2
-                    Dim Dis_id As String = Txt_DisplayId.Text
-                    Dim Date1 As String = Dt_SaleTax.Text
-                    Dim Company As Object = SlcMultiCombo_Customer.MyText
+                    Dim Dis_id As String = UiText(Txt_DisplayId)
+                    Dim Date1 As String = UiText(Dt_SaleTax)
+                    Dim Company As Object = Me.Invoke(New Func(Of String)(Function() SlcMultiCombo_Customer.MyText))
                     Dim AddorEditOperation As Object = IIf(AddorEdit_Preserved = "Add", "New ", "Ammended")
                     Dim Message As String = ""
                     Dim ds As DataSet
