@@ -248,6 +248,7 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
                 ' Every write in this branch re-reads CurrentCellAddress.Y. The current cell must
                 ' stay on the edited row until the branch ends, including across the DoEvents
                 ' calls.
+                Dim OldItem_Id As Object = DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Item #").Value
                 DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Trans #").Value = Txt_SaleTaxdId.Text
                 DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Job_SaleTaxD_id").Value = SlcMultiCombo_Job.MyId
                 DGV.Rows(DGV.CurrentCellAddress.Y).Cells("Order").Value = SlcMultiCombo_Job.MyText
@@ -276,10 +277,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit3
                         ' The loop walks backwards so RemoveAt does not shift the rows still to be
                         ' visited.
                         For Line_No As Integer = SourceForm.Grd_Serial.Rows.Count - 1 To 0 Step -1
-                            ' Item # of this row was already overwritten above, so this matches
-                            ' the newly selected item. It removes that item's serial rows from
-                            ' every invoice line that carries it, not only this one.
-                            If SourceForm.Grd_Serial.Rows(Line_No).Cells("Item #").Value = SourceForm.Grd_SaleTax.Rows(DGV.CurrentCellAddress.Y).Cells("Item #").Value Then
+                            ' The rows replaced are those of the line's item before the edit,
+                            ' which Fill_Serial copied into this editor.
+                            If SourceForm.Grd_Serial.Rows(Line_No).Cells("Item #").Value = OldItem_Id Then
                                 SourceForm.Grd_Serial.Rows.RemoveAt(Line_No)
                             End If
                         Next
