@@ -263,7 +263,7 @@ Partial Public Class Frm_Items3
             Txt_MinorServiceTime.Text = Ds.Tables(0).DefaultView(0).Item("MinorServiceTime")
             Txt_MajorServiceTime.Text = Ds.Tables(0).DefaultView(0).Item("MajorServiceTime")
             SlcMultiCombo_Coa.MyId = Ds.Tables(0).DefaultView(0).Item("item_coaid")
-            SlcMultiCombo_Coa.MyText = Ds.Tables(0).DefaultView(0).Item("item_coaname")
+            SlcMultiCombo_Coa.MyText = IIf(TypeOf (Ds.Tables(0).DefaultView(0).Item("item_coaname")) Is System.DBNull, "", Ds.Tables(0).DefaultView(0).Item("item_coaname"))
             ' The valuation list has to be filled before ShowCombotext looks up the stored method
             ' id in it. Reversing these two lines leaves the combo without a match.
             Cmb_Valuation_DropDown(Me, ea)

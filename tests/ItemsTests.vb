@@ -795,6 +795,25 @@ Public Class ItemsTests
         Assert.Contains("SHOWN: Invoice Pen | Stock in Trade", Output)
     End Sub
 
+    ' An item of the rice articles (whose settings start a new item with no ledger account)
+    ' saved, then clicked in the tree.
+    Public Shared Sub ItemWithoutAccountShown()
+        Dim F As Frm_Items3 = Items()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Name.Text = "Plain Grain"
+        F.Tb_Save.PerformClick() : Pump()
+        Pick(F, "Plain Grain")
+        Console.WriteLine("SHOWN: " & F.Txt_Name.Text & " | " & F.SlcMultiCombo_Coa.MyText & " | " & F.Lbl_ItemNameOpeningBalance.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AnItemWithoutAccountIsShown()
+        DropItems("Plain Grain")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Articles", "call", "ItemsTests.ItemWithoutAccountShown", "quit")
+        Assert.DoesNotContain("DBNull", Output)
+        Assert.Matches("SHOWN: Plain Grain \|  \| \([0-9]+\) Plain Grain - ", Output)
+    End Sub
+
     ' With the list searched, an item whose scan code is typed (Save pressed while the
     ' code is still in its cell) is saved, and a second one added the same way. After
     ' each save, the scan code grid shown by "..." lies in sight (page scrolled to the units).
