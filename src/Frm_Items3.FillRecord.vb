@@ -80,8 +80,8 @@ Partial Public Class Frm_Items3
 
         ' The item is re-read by the item_id of the chosen view row, not by the Item_Id argument,
         ' so a lookup by Display_Id also ends up here. Voucher type and category are inner joins:
-        ' an item whose category or voucher type row is missing returns no row, and the whole
-        ' detail block below is skipped. Chart account, head item and brand customer are outer
+        ' an item whose category or voucher type row is missing returns no row, and the form is
+        ' blanked. Chart account, head item and brand customer are outer
         ' joins and can come back DBNull.
         cmd = New MySql.Data.MySqlClient.MySqlCommand("SELECT Items.*, items_1.item_name AS headofaccount, customer_type.customertype_name, coa.coa_name AS item_coaname, customers.customer_name as BrandCust_Name   FROM ((items INNER JOIN vouchertype ON (items.VoucherType_Id = vouchertype.vouchertype_id)) INNER JOIN customer_type ON (items.itemscategory_id = customer_type.customertype_id)) left outer JOIN coa ON (items.item_coaid = coa.coa_id) LEFT OUTER JOIN items items_1 ON items.head_itemid = items_1.item_id left outer join customers on items.brandcust_id=customers.customer_id WHERE items.item_id =" & Ds_Coa.Tables(0).DefaultView(RowPosition).Item("item_id"), conn)
 
@@ -89,6 +89,7 @@ Partial Public Class Frm_Items3
 
         Ds.Reset()
         Da.Fill(Ds, "Items")
+        If Ds.Tables(0).Rows.Count = 0 Then Tb_Main.Visible = Not Tb_Main.Visible : Blank_All() : Exit Sub
 
         If Ds.Tables(0).Rows.Count > 0 Then
 

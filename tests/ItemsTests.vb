@@ -814,6 +814,30 @@ Public Class ItemsTests
         Assert.Matches("SHOWN: Plain Grain \|  \| \([0-9]+\) Plain Grain - ", Output)
     End Sub
 
+    ' The rice articles open twice: an item saved and listed in the first, deleted in the second,
+    ' then clicked in the first one's tree (not refreshed since).
+    Public Shared Sub DeletedItemClicked()
+        Dim Both As Frm_Items3() = App.mdiMain.MdiChildren.OfType(Of Frm_Items3).ToArray
+        Dim F As Frm_Items3 = Both(0), G As Frm_Items3 = Both(1)
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Name.Text = "Gone Grain"
+        F.Tb_Save.PerformClick() : Pump()
+        Press(F.Cmd_Refresh) : Pump()
+        Pick(G, "Gone Grain")
+        Answers.Enqueue(MsgBoxResult.Yes)
+        G.Tb_Delete.PerformClick() : Pump()
+        F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Cast(Of TreeNode).First(Function(N) N.Text.StartsWith("Gone Grain (")) : Pump()
+        Console.WriteLine("SHOWN: [" & F.Txt_Name.Text & "] toolbar=" & F.Tb_Main.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub AnItemDeletedInAnotherScreenIsShownBlank()
+        DropItems("Gone Grain")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Articles", "open", "Rice Articles", "call", "ItemsTests.DeletedItemClicked", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("SHOWN: [] toolbar=True", Output)
+    End Sub
+
     ' With the list searched, an item whose scan code is typed (Save pressed while the
     ' code is still in its cell) is saved, and a second one added the same way. After
     ' each save, the scan code grid shown by "..." lies in sight (page scrolled to the units).
