@@ -367,11 +367,19 @@ Partial Public Class Frm_Customers3
                     Common.CustIdM_Clipboard = Txt_CustomerId.Text
                 End If
                 If AutoCreateCoa_Enabled = 1 And CreateCOAzone_Enabled = 0 Then
-                    Common.ExecuteQuery("update coa set coa_name='" & Replace(Me.Txt_CustomerName.Text, "'", "`") & "' where coa_id=" & Me.SlcMultiCombo_Coa.MyId)
+                    Dim CmdHeadCoa As MySqlCommand = New MySqlCommand("update coa set coa_name=@coa_name where coa_id=" & Me.SlcMultiCombo_Coa.MyId & " and head_coaId=@head_coaId and not exists (select 1 from customers where customers.customer_coaid=coa.coa_id and customers.customer_id<>@customer_id)", conn)
+                    CmdHeadCoa.Parameters.AddWithValue("@coa_name", Replace(Me.Txt_CustomerName.Text, "'", "`"))
+                    CmdHeadCoa.Parameters.AddWithValue("@head_coaId", LedgerAccHead_CoaId)
+                    CmdHeadCoa.Parameters.AddWithValue("@customer_id", MyConvertToDecimal(Txt_CustomerId.Text))
+                    CmdHeadCoa.ExecuteNonQuery()
                 ElseIf AutoCreateCoa_Enabled = 1 And CreateCOAzone_Enabled = 1 Then
                     Dim _IsHead_CoaMoreRecords As DataSet = Common.MyDataSet("select coa_id from coa where companies_id=" & Tb_CmbCompany.SelectedValue & " and fiscalyear_id=" & Tb_CmbFiscalYear.SelectedValue & " and ispostable=0 and head_coaId=" & LedgerAccHead_CoaId & " and coa_name='" & MySqlHelper.EscapeString(Convert.ToString(SlcMultiCombo_Zone.MyText)) & "'", "coa")
                     If Not _IsHead_CoaMoreRecords.Tables(0).Rows.Count = 0 Then
-                        Common.ExecuteQuery("update coa set coa_name='" & Replace(Me.Txt_CustomerName.Text, "'", "`") & "'" & ",head_coaId=" & _IsHead_CoaMoreRecords.Tables(0).Rows(0)(0) & " where coa_id=" & Me.SlcMultiCombo_Coa.MyId)
+                        Dim CmdHeadCoa As MySqlCommand = New MySqlCommand("update coa left join coa h on h.coa_id=coa.head_coaId set coa.coa_name=@coa_name,coa.head_coaId=" & _IsHead_CoaMoreRecords.Tables(0).Rows(0)(0) & " where coa.coa_id=" & Me.SlcMultiCombo_Coa.MyId & " and @head_coaId in (coa.head_coaId,h.head_coaId) and not exists (select 1 from customers where customers.customer_coaid=coa.coa_id and customers.customer_id<>@customer_id)", conn)
+                        CmdHeadCoa.Parameters.AddWithValue("@coa_name", Replace(Me.Txt_CustomerName.Text, "'", "`"))
+                        CmdHeadCoa.Parameters.AddWithValue("@head_coaId", LedgerAccHead_CoaId)
+                        CmdHeadCoa.Parameters.AddWithValue("@customer_id", MyConvertToDecimal(Txt_CustomerId.Text))
+                        CmdHeadCoa.ExecuteNonQuery()
                     End If
                 End If
 

@@ -155,6 +155,20 @@ Public Class CustomersTests
         Console.WriteLine("EDIT SAVED: mode=[" & F.AddorEdit & "]")
     End Sub
 
+    ' A customer saved on the ledger account of another customer (picked in the account box), then
+    ' edited and saved.
+    Public Shared Sub PickedAccountEdit()
+        Dim F As Frm_Customers3 = Customers()
+        AddCustomer(F, "Mu Holdings")
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_CustomerName.Text = "Mu Branch"
+        PickFirst(F.SlcMultiCombo_Coa, "Mu Holdings (")
+        F.Tb_Save.PerformClick() : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Txt_Address.Text = "Branch Road"
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
     ' Each print type of the screen's settings (1-7) for a new customer, then (browsed to it) its
     ' ledger and an attachment.
     Public Shared Sub PrintsAndLedger()
@@ -371,6 +385,17 @@ Public Class CustomersTests
         Assert.DoesNotContain("mandatory", Output)
         Scalar("delete from coa where coa_name like '% NoCat (%'")
         Scalar("delete from customers where customer_name like '% NoCat'")
+    End Sub
+
+    <Fact>
+    Public Sub EditingACustomerOnAPickedAccountLeavesThatAccountsName()
+        Scalar("delete from coa where coa_name like 'Mu %'")
+        Scalar("delete from customers where customer_name like 'Mu %'")
+        Dim Output As String = Run("login", "admin", "admin", "open", "Customers", "call", "CustomersTests.PickedAccountEdit", "quit")
+        Assert.Contains("CALLED: CustomersTests.PickedAccountEdit", Output)
+        Dim CoaId As Object = Scalar("select customer_coaid from customers where customer_name='Mu Holdings'")
+        Assert.Equal(CoaId, Scalar("select customer_coaid from customers where customer_name='Mu Branch' and customer_address='Branch Road'"))
+        Assert.Equal("Mu Holdings (" & Scalar("select display_id from customers where customer_name='Mu Holdings'").ToString & ")", Scalar("select coa_name from coa where coa_id=@p0", CoaId))
     End Sub
 
     <Fact>
