@@ -430,8 +430,10 @@ Public Class rpt_Worksheet
 
         ' Type nodes have no parent; their accounts come from Fill_Node_Level_1.
         If Tvw_COA.SelectedNode.Parent Is Nothing Then Exit Sub
-        ' A fill runs while the button reads "Stop" (as Cmd_Refresh_Click runs it).
+        ' A fill runs while the button reads "Stop" (as Cmd_Refresh_Click runs it), over the node's
+        ' children cleared, so a second double-click does not add them twice.
         Cmd_Refresh.Text = "Stop"
+        Tvw_COA.SelectedNode.Nodes.Clear()
         Call Fill_Node_Level_n(Tvw_COA.SelectedNode)
         Cmd_Refresh.Text = "Refresh"
     End Sub

@@ -1343,6 +1343,23 @@ Public Class ReportsTests
         Assert.Contains("Rpt36 Suppliers", Output.Substring(Output.IndexOf("ACCOUNTS: ")))
     End Sub
 
+    ' The head WorksheetHeadDoubleClicked loaded, double-clicked once more.
+    Public Shared Sub WorksheetHeadDoubleClickedAgain()
+        Dim F As rpt_Worksheet = Screen(Of rpt_Worksheet)()
+        Dim Head As TreeNode = F.Tvw_COA.SelectedNode
+        GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Tvw_COA, {New TreeNodeMouseClickEventArgs(Head, MouseButtons.Left, 2, 0, 0)})
+        Console.WriteLine("AGAIN: " & String.Join(",", Head.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
+    End Sub
+
+    <Fact>
+    Public Sub WorksheetHeadDoubleClickedTwiceListsEachAccountOnce()
+        Dim Output As String = RunWithPartiesAndItem("open", "Customers (invoices)", "open", "Suppliers", "call", "ReportsTests.EnterPartiesAndItem", "open", "Worksheet",
+                                                     "call", "ReportsTests.WorksheetHeadDoubleClicked", "call", "ReportsTests.WorksheetHeadDoubleClickedAgain", "quit")
+        Dim Again As String = Output.Substring(Output.IndexOf("AGAIN: "))
+        Assert.Equal(Again.IndexOf("Rpt36 Suppliers"), Again.LastIndexOf("Rpt36 Suppliers"))
+        Assert.Contains("Rpt36 Suppliers", Again)
+    End Sub
+
     ' The main window over the whole screen, as a window manager shows it maximized (the tests run under none).
     Public Shared Sub MainWindowOnWholeScreen()
         App.mdiMain.Bounds = System.Windows.Forms.Screen.PrimaryScreen.Bounds
