@@ -82,6 +82,7 @@ Public Class Frm_ConfigData
             cmd = New MySqlCommand(s, conn)
             cmd.Parameters.AddWithValue("@id", Me.DataGridView1.Rows(Me.DataGridView1.CurrentCellAddress.Y).Cells(0).Value)
             cmd.ExecuteNonQuery()
+            Tvw_COA.SelectedNode.Nodes.RemoveByKey(CStr(cmd.Parameters("@id").Value))
             Tvw_COA_AfterSelect(Me, Nothing)
         End If
 
@@ -231,8 +232,11 @@ Public Class Frm_ConfigData
         Dim ds As DataSet, hasID As DataSet
         Dim idColumns As DataSet
         Dim companyIdName As String = ""
-        ' At table level the grid is cleared only when the table has a company column. Otherwise
-        ' it keeps its previous contents.
+        ' A table's list scrolled right is brought back to its first cell before its columns go
+        ' (Mono kept drawing from the scrolled-to column and threw).
+        If DataGridView1.RowCount > 0 Then DataGridView1.CurrentCell = DataGridView1.Rows(0).Cells(0)
+        ' At table level the grid is cleared and refilled with the table's rows only when the table
+        ' has a company column. Otherwise it keeps its previous contents.
         If N.Parent Is Nothing = True Then
             hasID = Common.MyDataSetWithConn("select * from columns where TABLE_SCHEMA='retailer-basic' and TABLE_NAME='" & MySqlHelper.EscapeString(N.Text) & "' and COLUMN_NAME='company_id'", "columns", conn_infoschema)
             If hasID.Tables(0).Rows.Count > 0 Then
@@ -253,6 +257,15 @@ Public Class Frm_ConfigData
                 ' row whose columns are being removed, and throws drawing a scrolled grid).
                 DataGridView1.RowCount = Nothing
                 DataGridView1.ColumnCount = Nothing
+                ' The table's rows of the chosen company and year, key column first, as the
+                ' double-click and delete read them.
+                Dim cmdRows As New MySqlCommand("select * from " & QuoteName(N.Text) & " where " & QuoteName(companyIdName) & "=@company_id and fiscalyear_id=@fiscalyear_id", conn)
+                cmdRows.Parameters.AddWithValue("@company_id", Cmb_Company.SelectedValue)
+                cmdRows.Parameters.AddWithValue("@fiscalyear_id", Cmb_FiscalYear.SelectedValue)
+                ds = New DataSet()
+                Dim adpRows As New MySqlDataAdapter(cmdRows)
+                adpRows.Fill(ds, N.Text)
+                DataGridView1.DataSource = ds.Tables(0)
             End If
         Else
             DataGridView1.DataSource = Nothing

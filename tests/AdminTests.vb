@@ -426,6 +426,20 @@ Public Class AdminTests
         Console.WriteLine("AFTER DELETE: " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
     End Sub
 
+    ' Configuration: deletes the row T_ROW of the table T_TABLE picked in the table's own list.
+    Public Shared Sub ConfigDeleteFromTable()
+        Dim F As Frm_ConfigData = Screen(Of Frm_ConfigData)()
+        ShowComboText(F.Cmb_User, 1)
+        Press(F.Cmd_Refresh)
+        Dim Table As TreeNode = F.Tvw_COA.Nodes(Environment.GetEnvironmentVariable("T_TABLE"))
+        F.Tvw_COA.SelectedNode = Table
+        Pump()
+        F.DataGridView1.CurrentCell = F.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = Environment.GetEnvironmentVariable("T_ROW")).Cells(0)
+        F.Tb_Delete.PerformClick()
+        Pump()
+        Console.WriteLine("AFTER DELETE: " & String.Join(",", Table.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
+    End Sub
+
 
     ' Excel migration: shows the column map of the items module T_VT; the first double-click
     ' makes the module's map row, the second edits the Excel column of item_name (answered 3).
@@ -843,6 +857,27 @@ Public Class AdminTests
             Output = RunWith(New Dictionary(Of String, String) From {{"T_ROW", Copy}}, "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigDelete", "quit")
             Assert.Contains("AFTER DELETE: Change Password,Users and Rights,User Validities,Configuration" & vbLf, Output)
             Assert.Equal(1L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=10")))
+        Finally
+            Scalar("delete from vouchertype_users where vouchertype_id=12 or (vouchertype_id=10 and Setting_Id<>@p0)", Row)
+            Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationDeletesTheRowPickedInATablesList()
+        If Not NamedDatabase Then Return
+        Dim Row As String = CStr(Scalar("select min(Setting_Id) from vouchertype_users where vouchertype_id=10"))
+        Scalar("delete from vouchertype_users where vouchertype_id=12 or (vouchertype_id=10 and Setting_Id<>@p0)", Row)
+        Try
+            RunWith(New Dictionary(Of String, String) From {{"T_TABLE", "vouchertype_users"}, {"T_NEWVT", "12"}, {"T_ROW", Row}, {"T_FIELD", "DeliveryRoute_Caption"}, {"T_VALUE", "Route"}},
+                    "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigEditCopyDelete", "quit")
+            ' The blank row of Configuration (12) picked in the table's list and deleted.
+            Dim Blank As String = CStr(Scalar("select Setting_Id from vouchertype_users where vouchertype_id=12"))
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_ROW", Blank}}, "login", "admin", "admin", "open", "Configuration", "call", "AdminTests.ConfigDeleteFromTable", "quit")
+            Assert.DoesNotContain("MSG:", Output)
+            Assert.Contains("AFTER DELETE: Change Password,Users and Rights,Users and Rights,User Validities" & vbLf, Output)
+            Assert.Equal(0L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=12")))
+            Assert.Equal(2L, CLng(Scalar("select count(*) from vouchertype_users where vouchertype_id=10")))
         Finally
             Scalar("delete from vouchertype_users where vouchertype_id=12 or (vouchertype_id=10 and Setting_Id<>@p0)", Row)
             Scalar("update vouchertype_users set DeliveryRoute_Caption='Delivery Route'")
