@@ -540,12 +540,12 @@ Partial Public Class Frm_SaleTaxInvoice4
             If Tax2_visible = 1 Then
                 Select Case sender.name
                     Case "Tb_TxtItemsTax2Percent"
-                        ' When ApplyTax2onValueAfterTax1_enabled is nonzero, Rate_TaxPercent is
-                        ' added to the gross before the tax2 percentage is applied.
-                        Rate_Tax2Percent = (((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Rate_TaxPercent)) * Common.MyConvertToDecimal(Tb_TxtItemsTax2Percent.Text) / 100
+                        ' When ApplyTax2onValueAfterTax1_enabled is nonzero, the amount in
+                        ' Tb_TxtItemsTaxValue is added to the gross before tax2 is applied.
+                        Rate_Tax2Percent = (((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text))) * Common.MyConvertToDecimal(Tb_TxtItemsTax2Percent.Text) / 100
                         Tb_TxtItemsTax2Value.Text = Common.MyConvertToCurrency_X(Rate_Tax2Percent, Decimals)
                     Case "Tb_TxtItemsTax2Value"
-                        Rate_Tax2Value = Common.MyConvertToDecimal(Tb_TxtItemsTax2Value.Text) / (((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Rate_TaxPercent)) * 100
+                        Rate_Tax2Value = Common.MyConvertToDecimal(Tb_TxtItemsTax2Value.Text) / (((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text))) * 100
                         Tb_TxtItemsTax2Percent.Text = Common.MyConvertToCurrency_X(Rate_Tax2Value, Decimals)
                     Case Else
                         If LineAddedorEdited = 1 Then
