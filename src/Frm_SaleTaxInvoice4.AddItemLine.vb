@@ -391,17 +391,17 @@ Partial Public Class Frm_SaleTaxInvoice4
                     UnitRate_Disc2 = ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) * Common.MyConvertToDecimal(Tb_TxtItemsDisc2Percent.Text) / 100
                     Tb_TxtItemsDisc2Value.Text = Common.MyConvertToCurrency_X(UnitRate_Disc2, Decimals)
                 Case "Tb_TxtItemsDiscValue"
-                    If Common.MyConvertToDecimal(Tb_TxtItemsDiscValue.Text) = 0 Then
+                    If Common.MyConvertToDecimal(Tb_TxtItemsDiscValue.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) = 0 Then
                         UnitRate_DiscValue = 0
                     Else
                         ' This is the reverse of the percent case. Example: a value of 12 on a
-                        ' gross of 120 gives 12 / 120 * 100 = 10%. A zero value takes the branch
-                        ' above and skips the division.
+                        ' gross of 120 gives 12 / 120 * 100 = 10%. A zero value, rate or quantity
+                        ' takes the branch above and skips the division.
                         UnitRate_DiscValue = Common.MyConvertToDecimal(Tb_TxtItemsDiscValue.Text) / ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) * 100
                     End If
                     Tb_TxtItemsDiscPercent.Text = MyConvertToCurrency(UnitRate_DiscValue)
                 Case "Tb_TxtItemsDisc2Value"
-                    If Common.MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text) = 0 Then
+                    If Common.MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) = 0 Then
                         UnitRate_Disc2Value = 0
                     Else
 
@@ -435,7 +435,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                     UnitRate_Disc2Calc = ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) * Common.MyConvertToDecimal(Tb_TxtItemsDisc2Percent.Text) / 100
                     Tb_TxtItemsDisc2Value.Text = Common.MyConvertToCurrency_X(UnitRate_Disc2, Decimals)
                 Case "Tb_TxtItemsDisc2Value"
-                    If Common.MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text) = 0 Then
+                    If Common.MyConvertToDecimal(Tb_TxtItemsDisc2Value.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) = 0 Then
                         UnitRate_Disc2Value = 0
                     Else
 
@@ -470,7 +470,11 @@ Partial Public Class Frm_SaleTaxInvoice4
                         Rate_TaxPercent = ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) * Common.MyConvertToDecimal(Tb_TxtItemsTaxPercent.Text) / 100
                         Tb_TxtItemsTaxValue.Text = Common.MyConvertToCurrency_X(Rate_TaxPercent, Decimals)
                     Case "Tb_TxtItemsTaxValue"
-                        Rate_TaxValue = Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) * 100
+                        If Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) = 0 Then
+                            Rate_TaxValue = 0
+                        Else
+                            Rate_TaxValue = Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text) / ((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) * 100
+                        End If
                         Tb_TxtItemsTaxPercent.Text = Common.MyConvertToCurrency_X(Rate_TaxValue, Decimals)
                     ' The item's tax method is applied only to new lines. An edit that does not
                     ' come from a tax field leaves the row's tax cells as they were.
@@ -545,7 +549,11 @@ Partial Public Class Frm_SaleTaxInvoice4
                         Rate_Tax2Percent = (((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text))) * Common.MyConvertToDecimal(Tb_TxtItemsTax2Percent.Text) / 100
                         Tb_TxtItemsTax2Value.Text = Common.MyConvertToCurrency_X(Rate_Tax2Percent, Decimals)
                     Case "Tb_TxtItemsTax2Value"
-                        Rate_Tax2Value = Common.MyConvertToDecimal(Tb_TxtItemsTax2Value.Text) / (((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text))) * 100
+                        If Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) = 0 Or Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) = 0 Then
+                            Rate_Tax2Value = 0
+                        Else
+                            Rate_Tax2Value = Common.MyConvertToDecimal(Tb_TxtItemsTax2Value.Text) / (((Common.MyConvertToDecimal(Tb_TxtItemsRateC.Text) / UnitRateEqualTo) * (Common.MyConvertToDecimal(Tb_TxtItemsQtyC.Text) * UnitQtyEqualTo)) + IIf(ApplyTax2onValueAfterTax1_enabled = 0, 0, Common.MyConvertToDecimal(Tb_TxtItemsTaxValue.Text))) * 100
+                        End If
                         Tb_TxtItemsTax2Percent.Text = Common.MyConvertToCurrency_X(Rate_Tax2Value, Decimals)
                     Case Else
                         If LineAddedorEdited = 1 Then
