@@ -315,10 +315,10 @@ Public Class Frm_ProcessingRiceInput
     End Sub
 
     ''' <summary>
-    ''' Milling amount is rate per bag times bags, e.g. 120 x 80 = 9600.00. It is recalculated only
-    ''' when the rate changes, not when bags change.
+    ''' Milling amount is rate per bag times bags, e.g. 120 x 80 = 9600.00. It is recalculated
+    ''' when the rate or the bags change.
     ''' </summary>
-    Private Sub Txt_MillingRateMnd_TextChanged(sender As Object, e As EventArgs) Handles Txt_MillingRatePerBag.TextChanged
+    Private Sub Txt_MillingRateMnd_TextChanged(sender As Object, e As EventArgs) Handles Txt_MillingRatePerBag.TextChanged, Txt_Bags.TextChanged
         Txt_MillingAmount.Text = MyConvertToCurrency_X(MyConvertToDecimal(Txt_MillingRatePerBag.Text) * MyConvertToDecimal(Txt_Bags.Text), 2)
     End Sub
 End Class

@@ -161,14 +161,14 @@ Public Class RiceProcessingTests
         Assert.Contains("MSG: Enter bags are more than present balance", Output)
         ' Input 4950 + 1485 kg; core 2970, by-product 790; milling 100 a bag; bill = milling +
         ' services - dust (100 kg at 800 a maund).
-        Assert.Contains("TOTALS: 6,435.00 | 2,970.00 | 46.15 | 790.00 | 2,675.00 | 41.57 | 14,000.00 | 1,500.00 | 2,000.00 | 13,500.00", Output)
-        Assert.Contains("TOTALS: 6,435.00 | 2,970.00 | 46.15 | 790.00 | 2,675.00 | 41.57 | 14,000.00 | 2,500.00 | 2,000.00 | 14,500.00", Output)
+        Assert.Contains("TOTALS: 6,435.00 | 2,970.00 | 46.15 | 790.00 | 2,675.00 | 41.57 | 13,000.00 | 1,500.00 | 2,000.00 | 12,500.00", Output)
+        Assert.Contains("TOTALS: 6,435.00 | 2,970.00 | 46.15 | 790.00 | 2,675.00 | 41.57 | 13,000.00 | 2,500.00 | 2,000.00 | 13,500.00", Output)
         Assert.Contains("LINES: 2 1 1 1 1 1 | Sortex Cleaning | 1/Godown One/Super Basmati/Golden", Output)
         Assert.Contains("REPORT: Dsr_ProcessRice | Id=1", Output)
         Assert.Contains("RESULTS: 2", Output)
         Assert.Contains("HISTORY: Mill Contractor | ", Output)
         Assert.Equal(1, CInt(Scalar("select count(*) from processrice")))
-        Assert.Equal(14500D, CDec(Scalar("select contractor_bill from processrice where processrice_Id=1")))
+        Assert.Equal(13500D, CDec(Scalar("select contractor_bill from processrice where processrice_Id=1")))
         Assert.Equal(15D, CDec(Scalar("select emptybag_weight from processrice_input where bags=30")))
         Assert.Equal(1980D, CDec(Scalar("select net_weight from processrice_loading where linked_salerice_articles_id=@p0 and processrice_id=1", Line)))
         Assert.Equal("TLA-2", CStr(Scalar("select vehicle from processrice_loading where linked_salerice_articles_id=@p0 and processrice_id=1", Line)))
@@ -197,5 +197,29 @@ Public Class RiceProcessingTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "RiceProcessingTests.OutputBeforeInput", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("RELOADED: 1 | 0.00", Output)
+    End Sub
+
+    ' An input lot whose milling rate is typed before its bags are lowered to 30.
+    Public Shared Sub MillingRateThenBags()
+        Dim F As Frm_ProcessingRice = Screen(Of Frm_ProcessingRice)()
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_ProcessingCont.MyId = CStr(Scalar("select max(customer_id) from customers where vouchertype_id=579 and customer_name='Mill Contractor'"))
+        F.SlcMultiCombo_Customer.MyId = PartyId("Party One")
+        Tap(F.Tb_Save)
+        OnDialog(Of Frm_ProcessingRiceInput)(Sub(D)
+                                                 DoubleClick(D.Grd_Stock, 0)
+                                                 D.Txt_MillingRatePerBag.Text = "100"
+                                                 D.Txt_Bags.Text = "30"
+                                                 D.Cmd_Ok.PerformClick()
+                                             End Sub)
+        Tap(F.Tb_Add_Input)
+    End Sub
+
+    <Fact>
+    Public Sub RiceProcessingMillingAmountFollowsBagsTypedAfterTheRate()
+        Lookups()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "RiceProcessingTests.MillingRateThenBags", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Equal(3000D, CDec(Scalar("select Milling_Amount from processrice_input where bags=30")))
     End Sub
 End Class
