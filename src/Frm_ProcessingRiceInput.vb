@@ -89,7 +89,7 @@ Public Class Frm_ProcessingRiceInput
 
     Private Sub Cmd_Ok_Click(sender As Object, e As EventArgs) Handles Cmd_Ok.Click
 
-        If (IsNumeric(MyConvertToDecimal(Txt_Bags.Text)) = False) Or (IsNumeric(MyConvertToDecimal(Txt_GrossWeight.Text)) = False) Or (IsNumeric(MyConvertToDecimal(Txt_BardanaWeight.Text)) = False) Then
+        If (IsNumeric(Txt_Bags.Text) = False) Or (IsNumeric(Txt_GrossWeight.Text) = False) Or (IsNumeric(Txt_BardanaWeight.Text) = False) Then
             Exit Sub
         End If
 

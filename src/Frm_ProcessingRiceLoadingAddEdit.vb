@@ -117,9 +117,9 @@ Public Class Frm_ProcessingRiceLoadingAddEdit
     Private Sub Cmd_Ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cmd_Ok.Click
         ' The dialog returns without a message until an output row has been picked. A picked row
         ' sets non-zero item and location tags, and Load sets both to 0 in add mode.
-        If Txt_Item.Tag = 0 Or Txt_Location.Tag = 0 Or Not IsNumeric(MyConvertToDecimal(Txt_Bags.Text)) _
-                Or Not IsNumeric(MyConvertToDecimal(Txt_GrossWeight.Text)) _
-                     Or Not IsNumeric(MyConvertToDecimal(Txt_BardanaWeight.Text)) Then Exit Sub
+        If Txt_Item.Tag = 0 Or Txt_Location.Tag = 0 Or Not IsNumeric(Txt_Bags.Text) _
+                Or Not IsNumeric(Txt_GrossWeight.Text) _
+                     Or Not IsNumeric(Txt_BardanaWeight.Text) Then Exit Sub
 
 
         ' The bag limit comes from Tag: the line's saved bags in edit mode, else set when an output

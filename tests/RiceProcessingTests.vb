@@ -199,6 +199,12 @@ Public Class RiceProcessingTests
         Assert.Contains("RELOADED: 1 | 0.00", Output)
     End Sub
 
+    ' Fills the input dialog once its Load has run to the end (it locks the milling amount last).
+    Private Shared Sub OnInputDialog(ByVal Action As Action(Of Frm_ProcessingRiceInput))
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ProcessingRiceInput).Any(Function(D) D.Visible AndAlso Not D.Txt_MillingAmount.Enabled),
+                  Sub() Action(Application.OpenForms.OfType(Of Frm_ProcessingRiceInput).First(Function(D) D.Visible)))
+    End Sub
+
     ' An input lot whose milling rate is typed before its bags are lowered to 30.
     Public Shared Sub MillingRateThenBags()
         Dim F As Frm_ProcessingRice = Screen(Of Frm_ProcessingRice)()
@@ -206,12 +212,12 @@ Public Class RiceProcessingTests
         F.SlcMultiCombo_ProcessingCont.MyId = CStr(Scalar("select max(customer_id) from customers where vouchertype_id=579 and customer_name='Mill Contractor'"))
         F.SlcMultiCombo_Customer.MyId = PartyId("Party One")
         Tap(F.Tb_Save)
-        OnDialog(Of Frm_ProcessingRiceInput)(Sub(D)
-                                                 DoubleClick(D.Grd_Stock, 0)
-                                                 D.Txt_MillingRatePerBag.Text = "100"
-                                                 D.Txt_Bags.Text = "30"
-                                                 D.Cmd_Ok.PerformClick()
-                                             End Sub)
+        OnInputDialog(Sub(D)
+                          DoubleClick(D.Grd_Stock, 0)
+                          D.Txt_MillingRatePerBag.Text = "100"
+                          D.Txt_Bags.Text = "30"
+                          D.Cmd_Ok.PerformClick()
+                      End Sub)
         Tap(F.Tb_Add_Input)
     End Sub
 
@@ -221,5 +227,52 @@ Public Class RiceProcessingTests
         Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "RiceProcessingTests.MillingRateThenBags", "quit")
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Equal(3000D, CDec(Scalar("select Milling_Amount from processrice_input where bags=30")))
+    End Sub
+
+    ' An input lot and a loading line, each first OK'd with its bags box cleared, then with bags.
+    Public Shared Sub BagsCleared()
+        Dim F As Frm_ProcessingRice = Screen(Of Frm_ProcessingRice)()
+        Tap(F.Tb_Add)
+        F.SlcMultiCombo_ProcessingCont.MyId = CStr(Scalar("select max(customer_id) from customers where vouchertype_id=579 and customer_name='Mill Contractor'"))
+        F.SlcMultiCombo_Customer.MyId = PartyId("Party One")
+        Tap(F.Tb_Save)
+        OnInputDialog(Sub(D)
+                          DoubleClick(D.Grd_Stock, 0)
+                          D.Txt_Bags.Text = ""
+                          Try
+                              D.Cmd_Ok.PerformClick()
+                          Finally
+                              D.Txt_Bags.Text = "30" : D.Cmd_Ok.PerformClick()
+                          End Try
+                      End Sub)
+        Tap(F.Tb_Add_Input)
+        OnDialog(Of Frm_ProcessingRiceOutputCoreAddEdit)(Sub(D)
+                                                              Pick(D.Cmb_Location, "Godown One") : Pick(D.Cmb_Article, "Super Basmati") : Pick(D.Cmb_Crop, "Crop 2026") : Pick(D.Cmb_Brand, "Golden")
+                                                              D.Txt_Bags.Text = "60" : D.Txt_WeightPerBag.Text = "50" : D.Txt_BardanaWeight.Text = "30"
+                                                              D.Cmd_Ok.PerformClick()
+                                                          End Sub)
+        Tap(F.Tb_Add_OutputCore)
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_ProcessingRiceLoadingAddEdit).Any(Function(L) L.Grd_Stock.RowCount > 0),
+                  Sub()
+                      Dim D = Application.OpenForms.OfType(Of Frm_ProcessingRiceLoadingAddEdit).First
+                      DoubleClick(D.Grd_Output, 0)
+                      D.Txt_Bags.Text = ""
+                      Try
+                          D.Cmd_Ok.PerformClick()
+                      Finally
+                          D.Txt_Bags.Text = "40" : D.Cmd_Ok.PerformClick()
+                      End Try
+                  End Sub)
+        Tap(F.Tb_Add_Loading)
+    End Sub
+
+    <Fact>
+    Public Sub RiceProcessingLineDialogsStayOpenWhenTheirBagsBoxIsCleared()
+        Lookups()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Rice Processing", "call", "RiceProcessingTests.BagsCleared", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Equal(40D, CDec(Scalar("select bags from processrice_loading")))
+        Assert.Equal(30D, CDec(Scalar("select bags from processrice_input")))
     End Sub
 End Class
