@@ -240,6 +240,13 @@ Partial Public Class Frm_JV_Pending
                 Grd_JV.Rows.Remove(Grd_JV.CurrentRow)
             End If
             Update_Net()
+        ElseIf AddorEdit = "Edit" Then
+            Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Cells("Edit_Status").Value = Detail_EditStatus.Deleted
+            Grd_JV.Rows(Grd_JV.CurrentCellAddress.Y).Visible = False
+            Update_Net()
+        ElseIf AddorEdit = "Add" Then
+            Grd_JV.Rows.Remove(Grd_JV.CurrentRow)
+            Update_Net()
         End If
     End Sub
 

@@ -146,6 +146,44 @@ Public Class FinanceTests
             Scalar("delete from vouchers_m_pending where voucher_id>@p0", Before)
         End Try
     End Sub
+    ' A register of two cheques (saved as they are typed); then direct saving is turned off in
+    ' Setup, the screen opened again, the register edited, its first line deleted and saved.
+    Public Shared Sub PendingChequeDeleteLineScenario()
+        Dim F As Global.DORNEMEX.Frm_JV_Pending = Screen(Of Global.DORNEMEX.Frm_JV_Pending)()
+        F.Tb_Add.PerformClick() : Pump()
+        F.Txt_Description.Text = "Line deleted"
+        F.Tb_AddJVd.PerformClick() : Pump()
+        F.Tb_AddJVd.PerformClick() : Pump()
+        TypeInCell(F.Grd_JV, 0, "Amount", "1500", Keys.Down)
+        TypeInCell(F.Grd_JV, 1, "Amount", "2500", Keys.Up)
+        F.Tab_Main.SelectedTab = F.Tab_Setup : Pump(0.2)
+        F.Grd_Setup.CurrentCell = F.Grd_Setup.Rows.Cast(Of DataGridViewRow).First(Function(R) CStr(R.Cells(0).Value) = "SaveDirect_Enabled").Cells(1)
+        Invoice4Tests.AnswerInput("0")
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.Grd_Setup, {EventArgs.Empty})
+        Pump(0.2)
+        F.Close() : Pump()
+        Global.DORNEMEX.Common.Open_Voucher(303) : Pump(1)
+        F = Screen(Of Global.DORNEMEX.Frm_JV_Pending)()
+        F.Move_Last.PerformClick() : Pump()
+        F.Tb_Edit.PerformClick() : Pump()
+        F.Grd_JV.CurrentCell = F.Grd_JV.Rows(0).Cells("Amount")
+        F.Tb_DeleteJVd.PerformClick() : Pump()
+        Console.WriteLine("TOTAL: " & F.Txt_AmountTotal.Text)
+        F.Tb_Save.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub PendingChequeLineIsDeletedInEditWithoutDirectSaving()
+        Try
+            Dim Output As String = Run("login", "admin", "admin", "open", "Post-dated Cheques", "call", "FinanceTests.PendingChequeDeleteLineScenario", "quit")
+            Assert.DoesNotContain("ERROR:", Output)
+            Assert.Contains("TOTAL: 2,500.00", Output)
+            Assert.Equal(2500D, CDec(Scalar("select sum(amount) from vouchers_d_pending where voucher_id=(select max(voucher_id) from vouchers_m_pending where description='Line deleted')")))
+        Finally
+            Scalar("update vouchertype_transacc set SaveDirect_Enabled=1 where vouchertype_id=303")
+            Scalar("delete from vouchers_d_pending where voucher_id in (select voucher_id from vouchers_m_pending where description='Line deleted'); delete from vouchers_m_pending where description='Line deleted'")
+        End Try
+    End Sub
     ' The open dialog of the given class, once it shows.
     Private Shared Function Dialog(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(F) F.Visible)
