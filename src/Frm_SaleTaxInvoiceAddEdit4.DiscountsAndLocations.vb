@@ -127,7 +127,8 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
 
     ''' <summary>
     ''' This mirrors the first-discount per-piece handler. The value is the per-piece amount times
-    ''' the quantity, and the percent is measured against the line total after the trade offer.
+    ''' the quantity, and the percent is measured, as in the percent handler, against the line
+    ''' total after the first discount (0 while that total is 0).
     ''' </summary>
     Private Sub Txt_Disc2OnRate_LostFocus(sender As Object, e As EventArgs) Handles Txt_Disc2OnRate.LostFocus
         If MyConvertToDecimal(Txt_Rate.Text) = 0 Then
@@ -135,10 +136,10 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
             Txt_Disc2Value.Text = 0
         Else
             Txt_Disc2Value.Text = MyConvertToDecimal(Txt_Disc2OnRate.Text) * MyConvertToDecimal(Txt_Qty.Text)
-            If MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text) = 0 Then
+            If MyConvertToDecimal(Txt_LineTotalAfterSoleDisc.Text) - MyConvertToDecimal(Txt_DiscValue.Text) = 0 Then
                 Txt_Disc2Percent.Text = 0
             Else
-                Txt_Disc2Percent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_Disc2Value.Text) / MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text)) * 100)
+                Txt_Disc2Percent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_Disc2Value.Text) / (MyConvertToDecimal(Txt_LineTotalAfterSoleDisc.Text) - MyConvertToDecimal(Txt_DiscValue.Text))) * 100)
             End If
 
             calc_TaxValue()
@@ -168,8 +169,9 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
     End Sub
 
     ''' <summary>
-    ''' This mirrors the first-discount value handler. With a zero quantity only the percent and
-    ''' per-piece fields are cleared.
+    ''' This mirrors the first-discount value handler, with the percent measured against the line
+    ''' total after the first discount. With a zero quantity only the percent and per-piece fields
+    ''' are cleared.
     ''' </summary>
     Private Sub Txt_Disc2Value_LostFocus(sender As Object, e As EventArgs) Handles Txt_Disc2Value.LostFocus
         If MyConvertToDecimal(Txt_Qty.Text) = 0 Then
@@ -183,10 +185,10 @@ Partial Public Class Frm_SaleTaxInvoiceAddEdit4
             calc_Wht1Value()
             Calc_LineTotal()
 
-            If MyConvertToDecimal(Txt_LineTotalAfterTradeOffer.Text) = 0 Then
+            If MyConvertToDecimal(Txt_LineTotalAfterSoleDisc.Text) - MyConvertToDecimal(Txt_DiscValue.Text) = 0 Then
                 Txt_Disc2Percent.Text = 0
             Else
-                Txt_Disc2Percent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_Disc2Value.Text) / MyConvertToDecimal(Txt_LineTotalAfterSoleDisc.Text)) * 100)
+                Txt_Disc2Percent.Text = MyConvertToCurrency4((MyConvertToDecimal(Txt_Disc2Value.Text) / (MyConvertToDecimal(Txt_LineTotalAfterSoleDisc.Text) - MyConvertToDecimal(Txt_DiscValue.Text))) * 100)
             End If
 
             If MyConvertToDecimal(Txt_Qty.Text) = 0 Then

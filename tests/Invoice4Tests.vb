@@ -1730,4 +1730,33 @@ Public Class Invoice4Tests
         End Try
         Assert.Contains("CONTRACT: 1.00/99.00", Output)
     End Sub
+
+    ' A line of 10 Widget at 120 given a first discount of 10%, then a second discount of 108
+    ' typed as a value, then as 10.8 per piece.
+    Public Shared Sub SecondDiscountAfterFirst()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4).First(Function(X) X.Visible)
+                      PickFrom(D.SlcMultiCombo_Item, "Widget")
+                      D.Txt_Qty.Text = "10" : Leave(D.Txt_Qty)
+                      D.Txt_DiscPercent.Text = "10" : Leave(D.Txt_DiscPercent)
+                      D.Txt_Disc2Value.Text = "108" : Leave(D.Txt_Disc2Value)
+                      Console.Write("DISC2: " & CDbl(D.Txt_DiscValue.Text) & " " & CDbl(D.Txt_Disc2Percent.Text))
+                      D.Txt_Disc2OnRate.Text = "10.8" : Leave(D.Txt_Disc2OnRate)
+                      Console.WriteLine(" " & CDbl(D.Txt_Disc2Value.Text) & "/" & CDbl(D.Txt_Disc2Percent.Text))
+                      D.Close()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub SecondDiscountPercentIsTakenAfterTheFirstDiscount()
+        MakeData()
+        Dim Output As String = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.SecondDiscountAfterFirst", "quit")
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("DISC2: 120 10 108/10", Output)
+    End Sub
 End Class
