@@ -1759,4 +1759,36 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("DISC2: 120 10 108/10", Output)
     End Sub
+
+    ' On a machine whose dates are written day first, the linked-document dialog listed with an
+    ' expiry from the 25th of March.
+    Public Shared Sub ExpiryFilterOnADayFirstMachine()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit_Dc4).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit_Dc4 = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit_Dc4).First
+                      D.Dt_ExpiryFrom.Value = New Date(2026, 3, 25) : D.Dt_ExpiryFrom.Checked = True
+                      D.Cmd_ShowResults.PerformClick()
+                      Console.WriteLine("LISTED: " & D.Grd_UnInvoicedDCs.Rows.Count)
+                      D.Cancel.PerformClick()
+                  End Sub)
+        F.Tb_AddD.PerformClick() : Pump()
+    End Sub
+
+    <Fact>
+    Public Sub ExpiryFilterOfLinkedLinesWorksOnADayFirstMachine()
+        MakeData()
+        Scalar("update vouchertype_trans set DetailLinked=1, DetailLinked_VoucherTypeId=202, StockEntries=0 where vouchertype_id=200")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.ExpiryFilterOnADayFirstMachine", "quit")
+        Finally
+            Scalar("update vouchertype_trans set DetailLinked=0, DetailLinked_VoucherTypeId=0, StockEntries=1 where vouchertype_id=200")
+        End Try
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.Contains("LISTED: 0", Output)
+    End Sub
 End Class
