@@ -35,6 +35,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 				Dim qty As Decimal
 				Dim Tb As Point
 				Dim lnPos As Integer
+				Dim KeepUnit As Boolean = False
 				' An edit from a line-entry field rewrites the current grid row in place, taking
 				' its quantity from the quantity box. Any other sender, such as a scan, goes
 				' through ItemReScan_Action.
@@ -82,6 +83,7 @@ Partial Public Class Frm_SaleTaxInvoice4
 								' the discount and tax steps below read the boxes, not the row.
 								qty = v.Rows(lnPos).Cells(Qty_Caption).Value
 								ShowComboText(Cmb_Units, v.Rows(lnPos).Cells("QtyUnit_id").Value)
+								KeepUnit = True
 								Tb_TxtItemsDiscPercent.Text = v.Rows(lnPos).Cells("Disc.%").Value
 								Tb_TxtItemsDiscValue.Text = v.Rows(lnPos).Cells("Disc. Value").Value
 								Tb_TxtItemsDisc2Percent.Text = v.Rows(lnPos).Cells("Disc2.%").Value
@@ -229,20 +231,20 @@ Partial Public Class Frm_SaleTaxInvoice4
 				End If
 				UnitRateEqualTo = iDt.UnitRateEqualTo
 				v.Rows(i).Cells(Qty_Caption).Value = qty
-				v.Rows(i).Cells("QtyUnit_id").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.SelectedValue, iDt.Units_id)
-				v.Rows(i).Cells(Qty_Caption & " Unit").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.Text, iDt.Units_name)
+				v.Rows(i).Cells("QtyUnit_id").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.SelectedValue, IIf(KeepUnit, v.Rows(i).Cells("QtyUnit_id").Value, iDt.Units_id))
+				v.Rows(i).Cells(Qty_Caption & " Unit").Value = IIf(sender.name = "Cmb_Units", Cmb_Units.Text, IIf(KeepUnit, v.Rows(i).Cells(Qty_Caption & " Unit").Value, iDt.Units_name))
 
-				If sender.name = "Cmb_Units" Then
+				If sender.name = "Cmb_Units" Or KeepUnit Then
 
 					Dim ds As DataSet
-					ds = MyDataSet("select func_itemMultiplier(" & iDt.item_id & "," & Cmb_Units.SelectedValue & ")", "items")
+					ds = MyDataSet("select func_itemMultiplier(" & iDt.item_id & "," & v.Rows(i).Cells("QtyUnit_id").Value & ")", "items")
 					If ds.Tables(0).Rows.Count > 0 Then
 						' If the function returns no row, UnitQtyEqualTo keeps its previous value.
 						UnitQtyEqualTo = ds.Tables(0).Rows(0).Item(0)
 					End If
 				Else
-					' Unless the quantity unit was changed, quantity and rate share the item's
-					' multiplier.
+					' Unless the quantity unit was changed (or kept on a merged rescan), quantity
+					' and rate share the item's multiplier.
 					UnitQtyEqualTo = UnitRateEqualTo
 				End If
 				dtCustomerT = MyDataSet("select * from customer_type where ispostable=1 and vouchertype_id=" & CurrencyVoucherType_Id & " and defa=1", "customer_type")
