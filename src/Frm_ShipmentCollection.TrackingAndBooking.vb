@@ -106,7 +106,7 @@ txt_SelectedAutoUpdateWt_Click:
 
         Dim req As WebRequest = WebRequest.Create(My.Settings.CourierService_Url & "trackBookedPacket")
         req.Method = "POST"
-        Dim reqstring As String = "api_key=" & api_key & "&api_password=" & api_pwd & "&track_numbers=" & cn
+        Dim reqstring As String = "api_key=" & WebUtility.UrlEncode(api_key) & "&api_password=" & WebUtility.UrlEncode(api_pwd) & "&track_numbers=" & WebUtility.UrlEncode(cn)
         Dim reqarray1() As Byte
         reqarray1 = System.Text.Encoding.UTF8.GetBytes(reqstring)
         req.ContentType = "application/x-www-form-urlencoded"
@@ -155,7 +155,7 @@ err:
         On Error GoTo err
         Dim req As WebRequest = WebRequest.Create(My.Settings.CourierService_Url & "trackBookedPacket")
         req.Method = "POST"
-        Dim reqstring As String = "api_key=" & api_key & "&api_password=" & api_pwd & "&track_numbers=" & cn
+        Dim reqstring As String = "api_key=" & WebUtility.UrlEncode(api_key) & "&api_password=" & WebUtility.UrlEncode(api_pwd) & "&track_numbers=" & WebUtility.UrlEncode(cn)
         Dim reqarray1() As Byte
         reqarray1 = System.Text.Encoding.UTF8.GetBytes(reqstring)
         req.ContentType = "application/x-www-form-urlencoded"
@@ -201,31 +201,31 @@ err:
 
         Dim req As WebRequest = WebRequest.Create(My.Settings.CourierMerchantApi_Url & "bookPacket/format/json/")
         req.Method = "POST"
-        Dim reqstring As String = "api_key=" & api_key & "&api_password=" & api_pwd _
+        Dim reqstring As String = "api_key=" & WebUtility.UrlEncode(api_key) & "&api_password=" & WebUtility.UrlEncode(api_pwd) _
                                   & "&booked_packet_weight=" & booked_packet_weight _
                                   & "&booked_packet_vol_weight_w=" & booked_packet_vol_weight_w _
                                   & "&booked_packet_vol_weight_h=" & booked_packet_vol_weight_h _
                                   & "&booked_packet_vol_weight_l=" & booked_packet_vol_weight_l _
                                   & "&booked_packet_no_piece=" & booked_packet_no_piece _
                                   & "&booked_packet_collect_amount=" & booked_packet_collect_amount _
-                                  & "&booked_packet_order_id=" & booked_packet_order_id _
-                                  & "&origin_city=" & origin_city _
-                                  & "&destination_city=" & destination_city _
+                                  & "&booked_packet_order_id=" & WebUtility.UrlEncode(booked_packet_order_id) _
+                                  & "&origin_city=" & WebUtility.UrlEncode(origin_city) _
+                                  & "&destination_city=" & WebUtility.UrlEncode(destination_city) _
                                   & "&shipment_id=" & shipment_id _
-                                  & "&shipment_name_eng=" & shipment_name_eng _
-                                  & "&shipment_email=" & shipment_email _
-                                  & "&shipment_phone=" & shipment_phone _
-                                  & "&shipment_address=" & shipment_address _
-                                  & "&consignment_name_eng=" & consignment_name_eng _
-                                  & "&consignment_email=" & consignment_email _
-                                  & "&consignment_phone=" & consignment_phone _
-                                  & "&consignment_phone_two=" & consignment_phone_two _
-                                  & "&consignment_phone_three=" & consignment_phone_three _
-                                  & "&consignment_address=" & consignment_address _
-                                  & "&special_instructions=" & special_instructions _
-                                  & "&shipment_type=" & shipment_type _
-                                  & "&custom_data=" & custom_data _
-                                  & "&return_address=" & return_address _
+                                  & "&shipment_name_eng=" & WebUtility.UrlEncode(shipment_name_eng) _
+                                  & "&shipment_email=" & WebUtility.UrlEncode(shipment_email) _
+                                  & "&shipment_phone=" & WebUtility.UrlEncode(shipment_phone) _
+                                  & "&shipment_address=" & WebUtility.UrlEncode(shipment_address) _
+                                  & "&consignment_name_eng=" & WebUtility.UrlEncode(consignment_name_eng) _
+                                  & "&consignment_email=" & WebUtility.UrlEncode(consignment_email) _
+                                  & "&consignment_phone=" & WebUtility.UrlEncode(consignment_phone) _
+                                  & "&consignment_phone_two=" & WebUtility.UrlEncode(consignment_phone_two) _
+                                  & "&consignment_phone_three=" & WebUtility.UrlEncode(consignment_phone_three) _
+                                  & "&consignment_address=" & WebUtility.UrlEncode(consignment_address) _
+                                  & "&special_instructions=" & WebUtility.UrlEncode(special_instructions) _
+                                  & "&shipment_type=" & WebUtility.UrlEncode(shipment_type) _
+                                  & "&custom_data=" & WebUtility.UrlEncode(custom_data) _
+                                  & "&return_address=" & WebUtility.UrlEncode(return_address) _
                                   & "&return_city=" & return_city _
                                   & "&is_vpc=" & is_vpc
         Dim reqarray1() As Byte

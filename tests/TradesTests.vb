@@ -623,6 +623,37 @@ Public Class TradesTests
         Scalar("delete from couriershipments where CollectPacket_Id='ORD-9100'")
         Assert.Equal(1, Saved)
     End Sub
+    ' The shown packet's consignee, address and remarks edited to hold "&", "+" and "#", then
+    ' the packet booked with the courier and its status synced.
+    Public Shared Sub ShipmentWithSignsBooked()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        EnterShipments(F)
+        Tap(F.Tb_Edit)
+        F.Txt_ConsigneeName.Text = "Sara & Sons"
+        F.Txt_ConsigneeAddress.Text = "House #5, Street 1+2"
+        F.Txt_Remarks.Text = "Glass & china"
+        Tap(F.Tb_Save)
+        Tap(F.tb_Upload)
+        Tap(F.Tb_UpdateDeliveryStatus)
+        Console.WriteLine("BOOKED: " & F.Txt_CourierTrackingId.Text.StartsWith("LE") & " " & F.Txt_DeliveryStatus.Text)
+    End Sub
+
+    <Fact>
+    Public Sub ShipmentWithSignsIsBookedAsEntered()
+        Scalar("delete from couriershipments where shipper_id in (select customer_id from customers where vouchertype_id=562 and customer_name='Shop One')")
+        Dim Shop As Long = Party(562, "Shop One")
+        Dim Courier As Long = Party(557, "Courier One")
+        Scalar("update customers set ref='7' where customer_id=@p0", Shop)
+        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=@p0", Courier)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.ShipmentWithSignsBooked", "quit")
+        Assert.Contains("MSG: Uploaded successfully", Output)
+        Assert.Contains("BOOKED: True Consignment Booked", Output)
+        ' The courier's booking slip shows what it received.
+        Dim Slip As String = New Net.WebClient().DownloadString(CStr(Scalar("select slip_link from couriershipments where shipper_id=@p0 and CollectPacket_Id='ORD-9002'", Shop)))
+        Assert.Contains("<td>consignment_name_eng</td><td>Sara &amp; Sons</td>", Slip)
+        Assert.Contains("<td>consignment_address</td><td>House #5, Street 1+2</td>", Slip)
+        Assert.Contains("<td>special_instructions</td><td>Glass &amp; china</td>", Slip)
+    End Sub
     ' ---- Complaints ----
     Public Shared Sub Complaints()
         Dim F As Frm_Complain = Screen(Of Frm_Complain)()

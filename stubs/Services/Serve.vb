@@ -77,8 +77,7 @@ Namespace StandIns
             Response.OutputStream.Close()
         End Sub
 
-        ' Reads a form body (name=value&...) as the program sends it: values are not escaped by the
-        ' callers, so each pair is split at its first "=" only.
+        ' Reads a form body (name=value&..., each name and value escaped) as the program sends it.
         Public Function FormFields(ByVal Body As String) As Specialized.NameValueCollection
             Dim Fields As New Specialized.NameValueCollection()
             For Each Pair As String In Body.Split("&"c)
