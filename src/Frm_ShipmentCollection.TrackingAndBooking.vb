@@ -236,7 +236,7 @@ err:
         Try
             dataStream = req.GetRequestStream()
         Catch ex As Exception
-            Book_Packet = Err.Description
+            Book_Packet = New JavaScriptSerializer().Serialize(New Dictionary(Of String, Object) From {{"status", 0}, {"error", Err.Description}})
             Exit Function
         End Try
 
@@ -246,7 +246,7 @@ err:
         Try
             res = req.GetResponse()
         Catch ex As Exception
-            Book_Packet = "No Internet"
+            Book_Packet = "{""status"":0,""error"":""No Internet""}"
             Exit Function
         End Try
 
@@ -278,6 +278,7 @@ err:
             responseData = System.Text.Encoding.UTF8.GetString(byteResponse)
         Catch ex As Exception
             responseData = "Error: " & ex.Message
+            Return 0
         End Try
         Dim CityNameFind As Boolean = False
         Dim ShipmentTypeFind As Boolean = False

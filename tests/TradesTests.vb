@@ -654,6 +654,27 @@ Public Class TradesTests
         Assert.Contains("<td>consignment_address</td><td>House #5, Street 1+2</td>", Slip)
         Assert.Contains("<td>special_instructions</td><td>Glass &amp; china</td>", Slip)
     End Sub
+    ' The courier cannot be reached (its address answers nothing) when the shown packet is booked.
+    Public Shared Sub ShipmentBookedWhileCourierUnreachable()
+        Dim F As Frm_ShipmentCollection = Screen(Of Frm_ShipmentCollection)()
+        EnterShipments(F)
+        Global.DORNEMEX.My.Settings("CourierMerchantApi_Url") = "http://127.0.0.1:1/courier/api/"
+        Tap(F.tb_Upload)
+        Console.WriteLine("TRACKING: " & F.Txt_CourierTrackingId.Text)
+    End Sub
+
+    <Fact>
+    Public Sub BookingWhileCourierUnreachableReportsTheError()
+        Scalar("delete from couriershipments where shipper_id in (select customer_id from customers where vouchertype_id=562 and customer_name='Shop One')")
+        Dim Shop As Long = Party(562, "Shop One")
+        Dim Courier As Long = Party(557, "Courier One")
+        Scalar("update customers set API_Key='K1', API_Password='P1', API_ManualConnected='1' where customer_id=@p0", Courier)
+        Dim Output As String = Run("login", "admin", "admin", "open", "Shipments", "call", "TradesTests.ShipmentBookedWhileCourierUnreachable", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED", Output)
+        Assert.Contains("MSG: Error at Packet Id: ORD-9002", Output)
+        Assert.Contains("TRACKING: 0", Output)
+    End Sub
     ' ---- Complaints ----
     Public Shared Sub Complaints()
         Dim F As Frm_Complain = Screen(Of Frm_Complain)()
