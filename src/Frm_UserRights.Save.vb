@@ -261,6 +261,7 @@ Partial Public Class Frm_UserRights
                     Next
                 End If
                 'and Filling the Dataset
+                ds_user.Reset()
                 da_user.SelectCommand = sqlCmd_user
                 da_user.Fill(ds_user, "users")
                 RowPosition = ds_user.Tables(0).Rows.Count - 1

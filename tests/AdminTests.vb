@@ -97,6 +97,20 @@ Public Class AdminTests
         Pump()
     End Sub
 
+    ' Walks the users with Move First, then Move Next until the screen says the records are
+    ' finished, printing each user shown.
+    Public Shared Sub WalkUsers()
+        Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
+        F.Move_First.PerformClick() : Pump()
+        Console.WriteLine("WALK: " & F.Txt_UserName.Text)
+        For i As Integer = 1 To 100
+            Dim Shown As Integer = Messages.Count
+            F.Move_Next.PerformClick() : Pump()
+            If Messages.Count > Shown Then Exit For
+            Console.WriteLine("WALK: " & F.Txt_UserName.Text)
+        Next
+    End Sub
+
     ' Tries to save a new user without a name (the screen refuses it).
     Public Shared Sub AddUserWithoutName()
         Dim F As Frm_UserRights = Screen(Of Frm_UserRights)()
@@ -609,6 +623,21 @@ Public Class AdminTests
         Assert.Contains(": Backup sent: " & Database & "_", Output)
         Dim Mails As String = IO.Path.Combine(IO.Path.GetTempPath(), "dornemex-stand-ins", "mail")
         Assert.Contains(IO.Directory.GetFiles(Mails, "*.eml").Select(Function(M) IO.File.ReadAllText(M)), Function(M) M.Contains(Recipient) AndAlso M.Contains("X-Auth-User: office@example.com"))
+    End Sub
+
+    <Fact>
+    Public Sub AfterANewUserIsSavedMoveNextShowsEachUserOnceAndTheNewOneLast()
+        DropUser("t_walk")
+        Try
+            Dim Output As String = RunWith(New Dictionary(Of String, String) From {{"T_USER", "t_walk"}, {"T_PASSWORD", "walk1"}, {"T_DAYS", "10"}, {"T_MODULES", "1"}},
+                                           "login", "admin", "admin", "open", "Users and Rights", "call", "AdminTests.AddUser", "call", "AdminTests.WalkUsers", "quit")
+            Assert.Contains("MSG: Records finished", Output)
+            Dim Walked As String() = Output.Split(ChrW(10)).Where(Function(L) L.StartsWith("WALK: ")).Select(Function(L) L.Substring(6).Trim()).ToArray()
+            Assert.Equal(CInt(Scalar("select count(*) from users")), Walked.Length)
+            Assert.Equal("t_walk", Walked.Last)
+        Finally
+            DropUser("t_walk")
+        End Try
     End Sub
 
     <Fact>
