@@ -120,7 +120,7 @@ Public Class rpt_Worksheet
         If sender.name = "Cmd_ShowResults" Then
             OuterInsertRecursive(Tvw_COA, key)
         ElseIf sender.name = "SlcMultiCombo_Item" Then
-            Dim Sql_ins As New MySqlCommand("insert into tmp_coaids (`key`,coa_id) values (" & key & ",@coa_id)", conn)
+            Dim Sql_ins As New MySqlCommand("insert into tmp_coaids (`key`,coa_id) values (" & key.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@coa_id)", conn)
             Sql_ins.Parameters.AddWithValue("@coa_id", SlcMultiCombo_Item.MyId)
             Sql_ins.ExecuteNonQuery()
         End If
@@ -297,7 +297,7 @@ Public Class rpt_Worksheet
         ' Each checked node at any depth adds one row; children are visited even when the parent
         ' is unchecked.
         If n.Checked Then
-            Dim Sql_ins As New MySqlCommand("insert into tmp_coaids (`key`,coa_id) values (" & rndKey & ",@coa_id)", conn)
+            Dim Sql_ins As New MySqlCommand("insert into tmp_coaids (`key`,coa_id) values (" & rndKey.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",@coa_id)", conn)
             Sql_ins.Parameters.AddWithValue("@coa_id", Mid(n.Name, 2))
             Sql_ins.ExecuteNonQuery()
         End If

@@ -202,6 +202,22 @@ Public Class ReportsTests
         Assert.Contains("ROW: key " & Coa("Current Assets"), Output)
         Assert.DoesNotContain("ROW: key " & Coa("Capital and Income"), Output)
     End Sub
+    ' The worksheet on a machine that writes numbers with a decimal comma.
+    Public Shared Sub WorksheetOnADecimalCommaMachine()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Worksheet()
+    End Sub
+
+    <Fact>
+    Public Sub WorksheetHandsTheTickedAccountsToItsLayoutOnADecimalCommaMachine()
+        EnterAccounts()
+        Dim Output As String = RunAsAdmin("open", "Worksheet", "call", "ReportsTests.WorksheetOnADecimalCommaMachine", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("ROW: key " & Coa("Current Assets"), Output)
+        Assert.DoesNotContain("ROW: key " & Coa("Capital and Income"), Output)
+    End Sub
+
     ' Invoices as the invoice screens store them: header (n, number, vouchertype, date) and lines
     ' (n, header's n, item, qty, amount, cost, n of the line it delivers or settles), of the party
     ' given (an item of no row, 4001-4005, has an id below the seed's last, which the program never
