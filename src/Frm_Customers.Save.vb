@@ -12,6 +12,9 @@ Partial Public Class Frm_Customers
                 Txt_CustomerId.Text = NextAvailableID("customers", "customer_id")
                 NextAvailableCustomerDisplayId()
                 NextAvailableCustomerFolio()
+                Dim AddTrans As MySqlTransaction = conn.BeginTransaction()
+                Dim Coa_Id As String = SlcMultiCombo_Coa.MyId
+                Try
                 If SlcMultiCombo_Coa.MyId = "" And AutoCreateCoa_Enabled = 1 And LedgerAccHead_CoaId <> 0 Then
                     Dim CmdHeadCoa As Object = New MySqlCommand("select coatype_id from coa where coa_id=" & LedgerAccHead_CoaId, conn)
                     Dim HeadCoaTypeId As Integer = CmdHeadCoa.ExecuteScalar
@@ -102,10 +105,19 @@ Partial Public Class Frm_Customers
                         cmd1.ExecuteNonQuery()
                     End With
                 Next
+                AddTrans.Commit()
+                Catch
+                AddTrans.Rollback()
+                ' The account made above is rolled back too, so saving again makes it anew.
+                SlcMultiCombo_Coa.MyId = Coa_Id
+                Throw
+                End Try
 
                 AddorEdit = ""
                 If AutoRefreshAfterDataManipulation = 1 Then Tb_Refresh_Click(Me, Nothing) : Fill_All(MyConvertToDecimal(Txt_CustomerId.Text), 0, 0, 0)
             Case "Edit"
+                Dim EditTrans As MySqlTransaction = conn.BeginTransaction()
+                Try
                 If AutoCreateCoa_Enabled = 1 And LedgerAccHead_CoaId <> 0 Then
                     Dim CmdHeadCoa As Object = New MySqlCommand("update coa set coa_name=@coa_name where coa_id=" & SlcMultiCombo_Coa.MyId & " and head_coaId=@head_coaId and not exists (select 1 from customers where customers.customer_coaid=coa.coa_id and customers.customer_id<>@customer_id)", conn)
                     CmdHeadCoa.Parameters.AddWithValue("@coa_name", Replace(Txt_CustomerName.Text, "'", "`") & "-" & Txt_DisplayId.Text)
@@ -243,6 +255,11 @@ Partial Public Class Frm_Customers
                             cmd1.ExecuteNonQuery()
                     End Select
                 Next
+                EditTrans.Commit()
+                Catch
+                EditTrans.Rollback()
+                Throw
+                End Try
                 AddorEdit = ""
                 If AutoRefreshAfterDataManipulation = 1 Then Tb_Refresh_Click(Me, Nothing) : Fill_All(MyConvertToDecimal(Txt_CustomerId.Text), 0, 0, 0)
         End Select
