@@ -367,6 +367,9 @@ Partial Public Class Frm_Items3
 
                     ElseIf OpeningCost_Locked = 1 Then
 
+                        ' Under the cost lock the rate is rebuilt from the amount, per rate unit:
+                        ' Amount ÷ (qty × QtyUnitEqualTo) × RateUnitEqualTo. For example, 2 boxes
+                        ' of 12 worth 1,920 give 80 per piece. A line of no quantity shows its rate.
                         With Grd_ItemsOpening.Rows()
                             .Add(
                                {dgvr("itemsopening_id"), _
@@ -377,7 +380,7 @@ Partial Public Class Frm_Items3
                                 dgvr("unit_id"),
                                 dgvr("uom_name"),
                                 dgvr("RateCurrency_Id"), dgvr("RateCurrency_Name"),
-                                MyConvertToCurrency_X((dgvr("Amount") / dgvr("Qty")) * dgvr("QtyUnitEqualTo"), 9),
+                                MyConvertToCurrency_X(If(dgvr("Qty") * dgvr("QtyUnitEqualTo") = 0, dgvr("rate"), dgvr("Amount") / (dgvr("Qty") * dgvr("QtyUnitEqualTo")) * dgvr("RateUnitEqualTo")), 9),
                                 dgvr("rate_UnitId"), dgvr("RateUom_name"), _
                                 MyConvertToCurrency_X(dgvr("Amount"), 9), _
                                 dgvr("seq_id"), Detail_EditStatus.Original})

@@ -967,4 +967,39 @@ Public Class ItemsTests
         Assert.DoesNotContain("COVERS:", Output)
         Assert.Equal("SC-A,SC-B,SC-C2,SC-F,SC-G2,SC-H,SC-I,SC-J2,SC-K", Scalar("select group_concat(s.scancode order by s.scancode) from items_unit_scancodes s join items_unit u on u.itemunit_id=s.itemunit_id join items i on i.item_id=u.item_id where i.item_name like 'Clove%'"))
     End Sub
+
+    ' With the opening cost locked (the rate shown from the amount), two opening lines of an
+    ' item: 2 boxes (of 12 pieces) at 80 a piece, and 24 pieces at 960 a box.
+    Public Shared Sub CostLockedOpenings()
+        Dim F As Frm_Items3 = Items()
+        AddItem(F, "Lentils", "80", True)
+        Pick(F, "Lentils")
+        F.Tab_Main.SelectedTab = F.Tab_Main.TabPages("Tab_OpeningBalance") : Pump()
+        For Each Line As String() In {New String() {"2", "1", "80", "0"}, New String() {"24", "0", "960", "1"}}
+            Dim Entered As String() = Line
+            OnDialog(Of Frm_ItemsAddEdit3)(Sub(D)
+                                               D.Txt_Qty.Text = Entered(0) : D.Cmb_Unit.SelectedIndex = CInt(Entered(1))
+                                               D.Txt_Rate.Text = Entered(2) : D.Cmb_RateUnit.SelectedIndex = CInt(Entered(3))
+                                               D.Cmd_Ok.PerformClick()
+                                           End Sub)
+            F.Tb_AddItemsOpeningD.PerformClick() : Pump()
+        Next
+        Console.WriteLine("OPENINGS: " & Cells(F.Grd_ItemsOpening, 10, 12, 15, 17, 18))
+    End Sub
+
+    <Fact>
+    Public Sub OpeningRatesUnderTheCostLockAreInTheRateUnit()
+        ' An earlier run's item with its opening lines and sizes (what Delete would leave otherwise).
+        Scalar("delete from items_opening where item_id in (select item_id from items where item_name='Lentils'); delete from items_sizes where item_id in (select item_id from items where item_name='Lentils')")
+        DropItems("Lentils")
+        Dim Output As String
+        Try
+            Scalar("update vouchertype_item set OpeningValue_Locked=0, OpeningCost_Locked=1 where vouchertype_id=151")
+            Output = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.CostLockedOpenings", "quit")
+        Finally
+            Scalar("update vouchertype_item set OpeningValue_Locked=1, OpeningCost_Locked=0 where vouchertype_id=151")
+        End Try
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("OPENINGS: 2.000000000 Box 80.000000000 Pc 1,920.000000000;24.000000000 Pc 960.000000000 Box 1,920.000000000" & vbLf, Output.Replace(vbCr, ""))
+    End Sub
 End Class
