@@ -953,6 +953,14 @@ Partial Public Class Frm_Items3
 
                 End Select
             Next
+            ' Slots past this item's sizes are blanked as Blank_All and the size set's list blank
+            ' them, so they keep no size or price of the item shown before.
+            For s As Integer = ds_Sizes.Tables(0).Rows.Count + 1 To 25
+                For Each Box As String In {"Lbl_SizeId", "Txt_SizesMRP", "Txt_SizesDiscRate", "Txt_SizesMinRate", "Txt_SizesCostRate"}
+                    Me.Controls.Find(Box & s, True)(0).Text = 0
+                Next
+                Me.Controls.Find("Lbl_Size" & s, True)(0).Text = "" : Me.Controls.Find("Lbl_Size" & s, True)(0).Tag = 0
+            Next
 
             ' All colour nodes are unchecked first, so only this item's colours end up ticked.
             For i As Integer = 0 To Tvw_Colors.Nodes.Count - 1

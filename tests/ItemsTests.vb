@@ -82,12 +82,13 @@ Public Class ItemsTests
         Console.WriteLine("TREE: " & String.Join(",", F.Tvw_COA.Nodes.Cast(Of TreeNode).Select(Function(N) N.Text)))
     End Sub
 
-    ' An earlier run's items of these names (made on the item screen), taken out with their units
-    ' and scan codes, as the screen's Delete takes them out.
+    ' An earlier run's items of these names (made on the item screen), taken out with their units,
+    ' scan codes, sizes and colours, as the screen's Delete takes them out.
     Private Shared Sub DropItems(ParamArray Names As String())
         For Each Name As String In Names
             Scalar("delete from items_unit_scancodes where itemunit_id in (select u.itemunit_id from items_unit u join items i on i.item_id=u.item_id where i.item_name=@p0); " &
-                   "delete from items_unit where item_id in (select item_id from items where item_name=@p0); delete from items where item_name=@p0", Name)
+                   "delete from items_unit where item_id in (select item_id from items where item_name=@p0); delete from items_sizes where item_id in (select item_id from items where item_name=@p0); " &
+                   "delete from items_colors where item_id in (select item_id from items where item_name=@p0); delete from items where item_name=@p0", Name)
         Next
     End Sub
 
@@ -1001,5 +1002,48 @@ Public Class ItemsTests
         End Try
         Assert.DoesNotContain("ERROR", Output)
         Assert.Contains("OPENINGS: 2.000000000 Box 80.000000000 Pc 1,920.000000000;24.000000000 Pc 960.000000000 Box 1,920.000000000" & vbLf, Output.Replace(vbCr, ""))
+    End Sub
+
+    ' An item with the three sizes of the standard set and their prices, then one of a set with a
+    ' single size, each shown in turn.
+    Public Shared Sub SizesOfTwoItems()
+        Dim F As Frm_Items3 = Items()
+        Dim Kids As Integer = CInt(Scalar("select customertype_id from customer_type where customertype_name='Kids Z' and ispostable=0"))
+        For Each Item As Object() In {New Object() {"Big Shirt", 16001, New String() {"10", "20", "30"}}, New Object() {"Kid Shirt", Kids, New String() {"5"}}}
+            F.Tvw_COA.SelectedNode = Nothing : F.Tb_Add.PerformClick() : Pump()
+            F.Cmb_Sizes.SelectedValue = Item(1) : Pump()
+            Dim Prices As String() = CType(Item(2), String())
+            For N As Integer = 1 To Prices.Length
+                F.Controls.Find("Txt_SizesMRP" & N, True)(0).Text = Prices(N - 1)
+            Next
+            AddItem(F, CStr(Item(0)), "10", False)
+        Next
+        ' The second straight after the first, from the tree the first one's pick refreshed.
+        For Each Name As String In {"Big Shirt", "Kid Shirt"}
+            If Name = "Big Shirt" Then Pick(F, Name) Else F.Tvw_COA.SelectedNode = F.Tvw_COA.Nodes.Cast(Of TreeNode).First(Function(N) N.Text.StartsWith(Name & " (")) : Pump()
+            Console.WriteLine("SIZES OF " & Name & ": " & String.Join(";", {1, 2, 3}.Select(Function(N) F.Controls.Find("Lbl_Size" & N, True)(0).Text & " " & F.Controls.Find("Txt_SizesMRP" & N, True)(0).Text & " " & F.Controls.Find("Lbl_SizeId" & N, True)(0).Text)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub AnItemWithFewerSizesShowsNoneOfThePreviousItemsSizes()
+        DropItems("Big Shirt", "Kid Shirt")
+        ' Size rows of items that other runs took out without them: a new item takes a freed id.
+        Scalar("delete s from items_sizes s left join items i on i.item_id=s.item_id where i.item_id is null")
+        Scalar("delete from customer_type where customertype_name in ('Kids Z','Tiny Z')")
+        ' A size set of one size, as the Item Sizes list writes it.
+        Dim Kids As Long = NextId("customer_type", "customertype_id")
+        Scalar("insert into customer_type (customertype_id, VoucherType_Id, Display_Id, customertype_code, customertype_name, defa, fiscalyear_id, company_id, owner_Id, ispostable, head_coaid) values " &
+               "(@p0, 160, 5, 'KZ', 'Kids Z', 0, 1, 1, 1, 0, 0), (@p0+1, 160, 6, 'TZ', 'Tiny Z', 0, 1, 1, 1, 1, @p0)", Kids)
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Items", "call", "ItemsTests.SizesOfTwoItems", "quit")
+        Finally
+            DropItems("Big Shirt", "Kid Shirt")
+            Scalar("delete from customer_type where customertype_name in ('Kids Z','Tiny Z')")
+        End Try
+        Assert.DoesNotContain("ERROR", Output)
+        Assert.Contains("SIZES OF Big Shirt: Small 10", Output)
+        Assert.Matches("SIZES OF Kid Shirt: Tiny Z 5\.0+ [0-9]+; 0 0; 0 0" & vbLf, Output.Replace(vbCr, ""))
     End Sub
 End Class
