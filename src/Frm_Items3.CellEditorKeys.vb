@@ -15,15 +15,15 @@ Partial Public Class Frm_Items3
             ' exactly. The second tax column is headed Tax_Caption & " 2".
             Select Case Grd_Results.Columns(Grd_Results.CurrentCellAddress.X).HeaderText
                 Case RetailPrice_Caption
-                    ' The text is converted implicitly to Decimal. Non-numeric text fails here
-                    ' before any query runs.
-                    Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "retail_price", sender.text)
+                    ' The text is converted implicitly to Decimal, so empty or non-numeric text
+                    ' is skipped without saving, as for the tax columns below.
+                    If IsNumeric(sender.text) Then Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "retail_price", sender.text)
                 Case DiscPrice_Caption
-                    Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "discounted_price", sender.text)
+                    If IsNumeric(sender.text) Then Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "discounted_price", sender.text)
                 Case "Cost"
-                    Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "cost_price", sender.text)
+                    If IsNumeric(sender.text) Then Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "cost_price", sender.text)
                 Case MinSelling_Caption
-                    Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "min_price", sender.text)
+                    If IsNumeric(sender.text) Then Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "min_price", sender.text)
                 Case Tax_Caption
                     ' Tax and Disc % apply to the whole item by item_id, while prices apply per
                     ' unit by itemunit_id. Non-numeric text is skipped without saving.
@@ -31,7 +31,7 @@ Partial Public Class Frm_Items3
                 Case Tax_Caption & " 2"
                     If IsNumeric(sender.text) Then ExecuteQuery("update items set Tax2_Multiplier=" & sender.text & " where item_id=" & Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("item_id").Value)
                 Case MaxSelling_Caption
-                    Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "max_price", sender.text)
+                    If IsNumeric(sender.text) Then Update_db_afterEdit(Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("itemunit_id").Value, "max_price", sender.text)
                 Case "Disc %"
                     If IsNumeric(sender.text) Then ExecuteQuery("update items set DiscPerentOnDiscountedPrice=" & sender.text & " where item_id=" & Grd_Results.Rows(Grd_Results.CurrentCellAddress.Y).Cells("item_id").Value)
             End Select
