@@ -497,7 +497,7 @@ Partial Public Class Frm_SaleTaxInvoice4
                                     x.Rows(row_index).Cells(Tax_Caption & " / Count").Value = 0
                                     ' Method 1 multiplies the line's weight by a per-weight tax
                                     ' amount.
-                                    x.Rows(row_index).Cells(Tax_Caption & " Value").Value = Common.MyConvertToCurrency_X(x.Rows(row_index).Cells("Weight").Value * itm.Tax_Multiplier, Decimals)
+                                    x.Rows(row_index).Cells(Tax_Caption & " Value").Value = Common.MyConvertToCurrency_X(x.Rows(row_index).Cells(Weight_Caption).Value * itm.Tax_Multiplier, Decimals)
                                 Case 2 ''Count Multiply
                                     x.Rows(row_index).Cells(Tax_Caption & " %").Value = 0
                                     x.Rows(row_index).Cells(Tax_Caption & " / Weight").Value = 0

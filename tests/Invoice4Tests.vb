@@ -1791,4 +1791,32 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("MSG:", Output)
         Assert.Contains("LISTED: 0", Output)
     End Sub
+
+    ' Widget, whose tax goes by its weight, picked in the line strip; then its line's weight and tax.
+    Public Shared Sub StripLineTaxedByWeight()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        PickFrom(F.SlcMultiCombo_ItemAddbyBarcode, "Widget")
+        Console.WriteLine("TAXED: " & F.Grd_SaleTax.Rows.Count & " " & F.Grd_SaleTax.Rows(0).Cells(F.Qty_Caption & " Unit").Value & " " & CDbl(F.Grd_SaleTax.Rows(0).Cells("Net Wt").Value) & " x " & CDbl(F.Grd_SaleTax.Rows(0).Cells("Tax / Weight").Value) & " = " & CDbl(F.Grd_SaleTax.Rows(0).Cells("Tax Value").Value))
+    End Sub
+
+    <Fact>
+    Public Sub LineTaxedByWeightIsAddedWhenTheWeightColumnHasItsOwnCaption()
+        MakeData()
+        ' Tax by weight: 2 a kilo, on Widget's piece of 3 kilos (the item screen's fields).
+        Scalar("update items set TaxMethod_Id='1', Tax_Multiplier=2 where item_id=@p0", Widget)
+        Scalar("update items_unit set weight=3 where itemunit_id=@p0", WidgetPcs)
+        ' The weight column's caption: a user's choice in the item screen's Setup tab (list 19).
+        Scalar("update vouchertype_item set Weight_Caption='Net Wt' where vouchertype_id=19")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.StripLineTaxedByWeight", "quit")
+        Finally
+            Scalar("update vouchertype_item set Weight_Caption='Weight' where vouchertype_id=19")
+        End Try
+        Assert.DoesNotContain("MSG:", Output)
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("TAXED: 1 Pcs 3 x 2 = 6" & vbLf, Output)
+    End Sub
 End Class
