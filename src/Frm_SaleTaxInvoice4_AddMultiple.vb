@@ -286,7 +286,7 @@ Public Class Frm_SaleTaxInvoice4_AddMultiple
                 .Rows(r).Cells("DC").Value = 0
                 .Rows(r).Cells("S.No.").Value = 0
                 Dim Netweight As Integer = 0
-                .Rows(r).Cells("Weight").Value = Common.MyConvertToDecimal(Netweight)
+                .Rows(r).Cells(SourceForm.Weight_Caption).Value = Common.MyConvertToDecimal(Netweight)
                 .Rows(r).Cells("Edit_Status").Value = Common.Detail_EditStatus.Inserted
                 .Rows(r).Cells("Type").Value = "Normal"
             End With

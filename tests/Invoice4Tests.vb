@@ -1819,4 +1819,40 @@ Public Class Invoice4Tests
         Assert.DoesNotContain("ERROR:", Output)
         Assert.Contains("TAXED: 1 Pcs 3 x 2 = 6" & vbLf, Output)
     End Sub
+
+    ' Add Multiple of the lines: the items listed, Gadget's row given 2, taken (a dialog left open
+    ' by an error is closed, as a user closes it).
+    Public Shared Sub MultipleWithOwnWeightCaption()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).Any(Function(D) D.Visible),
+                  Sub()
+                      Try
+                          MultipleQty(F, "2")
+                      Finally
+                          For Each D As Frm_SaleTaxInvoice4_AddMultiple In Application.OpenForms.OfType(Of Frm_SaleTaxInvoice4_AddMultiple).Where(Function(X) X.Visible).ToList
+                              D.Close()
+                          Next
+                      End Try
+                  End Sub)
+        F.Tb_AddMultipleD.PerformClick() : Pump()
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AddMultipleAddsLinesWhenTheWeightColumnHasItsOwnCaption()
+        MakeData()
+        ' The weight column's caption: a user's choice in the item screen's Setup tab (list 19).
+        Scalar("update vouchertype_item set Weight_Caption='Net Wt' where vouchertype_id=19")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.MultipleWithOwnWeightCaption", "quit")
+        Finally
+            Scalar("update vouchertype_item set Weight_Caption='Weight' where vouchertype_id=19")
+        End Try
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("LISTED: 3" & vbLf, Output)
+        Assert.Contains("ROWS: 1 TOTAL: 100" & vbLf, Output)
+    End Sub
 End Class
