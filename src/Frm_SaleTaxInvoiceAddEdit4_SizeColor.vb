@@ -515,7 +515,7 @@ Public Class Frm_SaleTaxInvoiceAddEdit4_SizeColor
             Application.DoEvents()
             D = 0
             Application.DoEvents()
-            .Rows(.Rows.Count - 1).Cells("Weight").Value = MyConvertToCurrency(D)
+            .Rows(.Rows.Count - 1).Cells(SourceForm.Weight_Caption).Value = MyConvertToCurrency(D)
             .Rows(.Rows.Count - 1).Cells(SourceForm.LineRemark_Caption).Value = ""
 
             ' Marks the line as new for whatever later persists Grd_SaleTax.

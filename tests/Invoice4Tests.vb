@@ -1855,4 +1855,45 @@ Public Class Invoice4Tests
         Assert.Contains("LISTED: 3" & vbLf, Output)
         Assert.Contains("ROWS: 1 TOTAL: 100" & vbLf, Output)
     End Sub
+
+    ' Widget in two cells of the size/colour matrix, saved into the lines (a dialog left open by an
+    ' error is closed, as a user closes it).
+    Public Shared Sub MatrixWithOwnWeightCaption()
+        Dim F As Frm_SaleTaxInvoice4 = Screen(Of Frm_SaleTaxInvoice4)()
+        F.Tb_Add.PerformClick() : Pump()
+        PickFrom(F.SlcMultiCombo_Customer, "Alpha")
+        WhenReady(Function() Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).Any(Function(D) D.Visible),
+                  Sub()
+                      Dim D As Frm_SaleTaxInvoiceAddEdit4_SizeColor = Application.OpenForms.OfType(Of Frm_SaleTaxInvoiceAddEdit4_SizeColor).First
+                      Try
+                          PickFrom(D.SlcMultiCombo_Item, "Widget")
+                          MatrixQty(D, 0, 1, "2")
+                          MatrixQty(D, 1, 2, "3")
+                          Pump(0.5)
+                          D.Cmd_Save.PerformClick()
+                      Finally
+                          If D.Visible Then D.Close()
+                      End Try
+                  End Sub)
+        F.Tb_AddD_SizeColor.PerformClick() : Pump()
+        Console.WriteLine("ROWS: " & F.Grd_SaleTax.Rows.Count & " TOTAL: " & F.Txt_GrandTotal.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SizeAndColourMatrixAddsLinesWhenTheWeightColumnHasItsOwnCaption()
+        MakeData()
+        Dim S As Long = ListEntry(237, "S"), M As Long = ListEntry(237, "M"), Red As Long = ListEntry(238, "Red"), Blue As Long = ListEntry(238, "Blue")
+        Scalar("insert into items_sizes (item_id, size_id, discounted_price) values (@p0, @p1, 100), (@p0, @p2, 100); insert into items_colors (item_id, color_id) values (@p0, @p3), (@p0, @p4)", Widget, S, M, Red, Blue)
+        ' Sizes and colours on, and the weight column's caption: a user's choices in the item
+        ' screen's Setup tab (list 19).
+        Scalar("update vouchertype_item set Size_Visible=1, color_visible=1, Size_VoucherTypeId=237, color_vouchertypeid=238, Weight_Caption='Net Wt' where vouchertype_id=19")
+        Dim Output As String
+        Try
+            Output = Run("login", "admin", "admin", "open", "Sale Invoice", "call", "Invoice4Tests.MatrixWithOwnWeightCaption", "quit")
+        Finally
+            Scalar("update vouchertype_item set Size_Visible=0, color_visible=0, Size_VoucherTypeId=0, color_vouchertypeid=0, Weight_Caption='Weight' where vouchertype_id=19")
+        End Try
+        Assert.DoesNotContain("UNHANDLED:", Output)
+        Assert.Contains("ROWS: 2 TOTAL: 500" & vbLf, Output)
+    End Sub
 End Class
