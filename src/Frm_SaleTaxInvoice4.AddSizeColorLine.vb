@@ -385,9 +385,12 @@ Partial Public Class Frm_SaleTaxInvoice4
 
 				End Select
 
-				' These are reset to 0 on every call, edits included.
-				v.Rows(i).Cells(Tax2_Caption & " %").Value = 0
-				v.Rows(i).Cells(Tax2_Caption & " Value").Value = 0
+				' The second tax starts at 0 on a new line and an edit keeps it; the rest are
+				' reset to 0 on every call, edits included.
+				If LineAddedorEdited = 1 Then
+					v.Rows(i).Cells(Tax2_Caption & " %").Value = 0
+					v.Rows(i).Cells(Tax2_Caption & " Value").Value = 0
+				End If
 				v.Rows(i).Cells(WHT1_Caption & " %").Value = 0
 				v.Rows(i).Cells(WHT1_Caption & " Value").Value = 0
 				v.Rows(i).Cells("Linked with").Value = 0
