@@ -26,7 +26,7 @@ Partial Public Class rpt_UpdateCost_FE
 STARTOVER:
         ' The end bound is pushed to 23:59:59 of the month's last day, so vouchers dated during
         ' that day fall inside the DateTime range.
-        ToDate = GetLastDayOfMonth(FromDate) & " 23:59:59"
+        ToDate = DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, GetLastDayOfMonth(FromDate)))
 
         Dim Cmd As MySqlCommand = Nothing
         Cmd = New MySqlCommand("proc_stkProcess_Oil", conn)
@@ -97,7 +97,7 @@ STARTOVER:
             Dim ToDate As Date
 
 STARTOVER:
-            ToDate = GetLastDayOfMonth(FromDate) & " 23:59:59"
+            ToDate = DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, GetLastDayOfMonth(FromDate)))
 
             Cmd = New MySqlCommand("proc_stkProcess_Oil_item", conn)
             Cmd.CommandType = CommandType.StoredProcedure
@@ -159,7 +159,7 @@ STARTOVER:
         Dim ToDate As Date
 
 STARTOVER:
-        ToDate = GetLastDayOfMonth(FromDate) & " 23:59:59"
+        ToDate = DateAdd(DateInterval.Second, -1, DateAdd(DateInterval.Day, 1, GetLastDayOfMonth(FromDate)))
 
         Dim Cmd As MySqlCommand = Nothing
         Cmd = New MySqlCommand("proc_stkProcess_TinPlastic", conn)

@@ -821,6 +821,24 @@ Public Class ReportsTests
         Assert.DoesNotContain("ROW: tin month 2026-01", Output)
     End Sub
 
+    ' The tin process costed where the dates are written day first with a two-digit year (fr-BE:
+    ' dd-MM-yy), for a company without closing balances (its pass is January 1901).
+    Public Shared Sub TinProcessOnATwoDigitYearMachine()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-BE")
+        Costing(Screen(Of rpt_UpdateCost_FE)().Cmd_UpdateTinProcessCost)
+        PrintRows("select concat('tin month ', date_format(from_date, '%Y-%m-%d'), ' to ', date_format(to_date, '%Y-%m-%d %H:%i:%s')) from tmp_processbalances where processtype_id=2 order by from_date")
+    End Sub
+
+    <Fact>
+    Public Sub ProcessCostsEndAtTheMonthsLastSecondOnATwoDigitYearMachine()
+        ' As seeded: no closing-balance voucher type, so the costing finds no invoices to date it.
+        Scalar("update vouchertype_reversestock set ClosingBalType_VoucherTypeId=0 where vouchertype_id=415")
+        Dim Output As String = RunAsAdmin("open", "Process Costing", "call", "ReportsTests.TinProcessOnATwoDigitYearMachine", "quit")
+        Assert.DoesNotContain("ERROR:", Output)
+        Assert.Contains("MSG: Update Tin Process Cost - Finished", Output)
+        Assert.Contains("ROW: tin month 1901-01-01 to 1901-01-31 23:59:59", Output)
+    End Sub
+
     Public Shared Sub SequenceCosting()
         Dim F As rpt_UpdateCost_Seq = Screen(Of rpt_UpdateCost_Seq)()
         Costing(F.Cmd_UpdateAverageCosting)
