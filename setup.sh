@@ -15,6 +15,9 @@ if ! mysqladmin -uroot status >/dev/null 2>&1; then
   service mariadb start >/dev/null || (mysqld_safe >/dev/null 2>&1 &)
   for i in $(seq 30); do mysqladmin -uroot status >/dev/null 2>&1 && break; sleep 1; done
 fi
+# A server that was killed can come back with a system table crashed (seen: mysql.proc, whose index
+# then misses rows, so a recreated database's routines stand twice and calling one fails).
+mysqlcheck -uroot --auto-repair --silent mysql >/dev/null || true
 if [ "${1:-}" = "--fresh" ] || ! mysql -uroot -e 'use `retailer-basic`' 2>/dev/null; then
   bash "$HERE/db/create.sh" >/dev/null
 fi
